@@ -1,0 +1,3 @@
+Public Class cls_utilitarios_arquivo
+
+End Class

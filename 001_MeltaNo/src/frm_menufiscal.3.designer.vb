@@ -1,0 +1,4 @@
+Partial Class frm_menufiscal
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class frm_vendas_balcao
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
+    Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents lblcartao As System.Windows.Forms.Label
+    Friend WithEvents lbldescricaoproduto As System.Windows.Forms.Label
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Private WithEvents DigitalBackgroundLayerComponent1 As DevExpress.XtraGauges.Win.Gauges.Digital.DigitalBackgroundLayerComponent
+    Private WithEvents DigitalBackgroundLayerComponent5 As DevExpress.XtraGauges.Win.Gauges.Digital.DigitalBackgroundLayerComponent
+    Private WithEvents DigitalBackgroundLayerComponent6 As DevExpress.XtraGauges.Win.Gauges.Digital.DigitalBackgroundLayerComponent
+    Private WithEvents DigitalBackgroundLayerComponent2 As DevExpress.XtraGauges.Win.Gauges.Digital.DigitalBackgroundLayerComponent
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents GridControl1 As DXSample.MyGridControl
+    Friend WithEvents GridView1 As DXSample.MyGridView
+    Friend WithEvents lblqtd As System.Windows.Forms.Label
+    Friend WithEvents lblcodigo As System.Windows.Forms.Label
+    Friend WithEvents lblatendente As System.Windows.Forms.Label
+    Friend WithEvents lblunitario As System.Windows.Forms.Label
+    Friend WithEvents lblunidade As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents CheckButton17 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents CheckButton16 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents btnbaixoprodutos As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents btncimaprodutos As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents txtatendente As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtcartao As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtqtd As System.Windows.Forms.TextBox
+    Friend WithEvents ShapeContainer2 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents LineShape2 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents txtcodigo As System.Windows.Forms.TextBox
+    Friend WithEvents CheckButton18 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents CheckButton19 As DevExpress.XtraEditors.CheckButton
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents BarButtonItem1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btndesconto As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btncancelaultimo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem6 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnnovo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnidentificacao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents lblnumeropedido As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnobsmenu As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup6 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup7 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup2 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup5 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup8 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPage2 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPage3 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonStatusBar1 As DevExpress.XtraBars.Ribbon.RibbonStatusBar
+End Class

@@ -1,0 +1,24 @@
+''' <summary>
+''' Holds both the vBC/pPIS pair and the qBCProd/vAliqProd pair. Each is stored exactly as the
+''' caller passes it, empty or not.
+''' </summary>
+Public Class PIS49A99
+    Public Property CST As String
+    Public Property vBC As String
+    Public Property pPIS As String
+    Public Property qBCProd As String
+    Public Property vAliqProd As String
+    Public Property vPIS As String
+    Public Property PosicaoProduto As Integer
+
+    'Construtor que permite criar e já incializar as propriedades
+    Public Sub New(ByVal _CST As String, ByVal _vBC As String, ByVal _pPIS As String, ByVal _qBCProd As String, ByVal _vAliqProd As String, ByVal _vPIS As String, ByVal _PosicaoProduto As Integer)
+        CST = _CST
+        vBC = _vBC
+        pPIS = _pPIS
+        qBCProd = _qBCProd
+        vAliqProd = _vAliqProd
+        vPIS = _vPIS
+        PosicaoProduto = _PosicaoProduto
+    End Sub
+End Class

@@ -1,0 +1,5 @@
+Public Enum EcommerceOpcaoSetor
+    TODOS
+    OPERACAO
+    FINANCEIRO
+End Enum

@@ -1,0 +1,51 @@
+Partial Class frm_compras_entrada_nota
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents LayoutControlItem36 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem37 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControl4 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup7 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents txtValorDupliacata As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents dtpVencimento As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtNumeroDupliacata As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlGroup6 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem38 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem39 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem40 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents grdControlDupliacata As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewDuplicata As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem41 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnGravarDuplicata As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LayoutControlItem42 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnImportarXml As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup5 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents txtValorNfe As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtValorAcrescimo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtValorDesconto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtValorSeguro As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtValorFrete As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtValorSt As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtValorProduto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlGroup8 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem43 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem44 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem45 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem46 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem47 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem48 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem49 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtValorIPI As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem50 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents grdControlNfPendente As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewNfPendente As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents Aba_PedidosPendentes As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents LayoutControl3 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup5 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents grdControlProdutosPendentes As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutosPendentes As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdControlPedidosPendentes As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewPedidoPendentes As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem51 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem52 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControl5 As DevExpress.XtraLayout.LayoutControl
+End Class

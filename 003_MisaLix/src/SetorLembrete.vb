@@ -1,0 +1,7 @@
+Public Enum SetorLembrete
+    SUPORTE
+    FINANCEIRO
+    COMPRAS
+    ESTOQUE
+    TODOS
+End Enum

@@ -1,0 +1,340 @@
+Imports System.Data
+Imports System.Data.OleDb
+Imports System.Convert
+Imports Newtonsoft.Json
+Imports System.Math
+
+
+Partial Public Class cls_entrada_nota
+    Public Function GravaItemNota(Optional entradaPorAquivoXml As Boolean = False) As Boolean
+        Try
+
+            If IsNumeric(Emitente.CodigoFornecedor) = True Then
+                Fornecedor.IdLojaCadastro = _idLojaCadastro
+                Fornecedor.CodigoFornecedor = Emitente.CodigoFornecedor
+                Fornecedor.CarregaInformacoesFornecedores()
+            Else
+                Return False
+            End If
+
+            Dim tbl As DataTable = New DataTable
+            If IsNumeric(_numeroControleNfe) = False Then
+                RealizaConecaoMysqlDataTable("insert into gw_compras_entrada (numero_caixa,idloja,codigo_operador,nome_operador,datahora_operacao,data_base,nfe_numero,cnpj,codigo_fornecedor,nome_fornecedor) values ('" & NumeroCaixa & "','" & _idLojaCadastro & "','" & CodigoUsuarioAbertura & "','" & NomeUsuarioAbertura & "','" & ObterDataHoraPadraoMysql() & "','" & FormataDataMysql(IdentificacaoNFe.DataEmissao) & "','" & IdentificacaoNFe.nNF & "','" & Emitente.CNPJ & "','" & Emitente.CodigoFornecedor & "','" & Emitente.xFant & "')")
+
+                tbl = RealizaConecaoMysqlDataTable("select id from gw_compras_entrada where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_caixa='" & NumeroCaixa & "' and codigo_operador='" & CodigoUsuarioAbertura & "' and nfe_numero='" & IdentificacaoNFe.nNF & "' and codigo_fornecedor='" & Emitente.CodigoFornecedor & "' order by id desc limit 0,1")
+                If tbl.Rows.Count > 0 Then
+                    _numeroControleNfe = tbl.Rows(0)("id")
+                Else
+                    Throw New Exception("Id de entrada da nota não foi encontrada,operação cancelada!")
+                End If
+
+            End If
+
+            If IsNumeric(ProdutoNfe.vDesc) = False Then
+                ProdutoNfe.vDesc = "0"
+            End If
+
+            If IsNumeric(ProdutoNfe.vFrete) = False Then
+                ProdutoNfe.vFrete = "0"
+            End If
+
+            If IsNumeric(ProdutoNfe.vOutro) = False Then
+                ProdutoNfe.vOutro = "0"
+            End If
+
+            If IsNumeric(ProdutoNfe.vProd) = False Then
+                ProdutoNfe.vProd = "0"
+            End If
+
+            If IsNumeric(ProdutoNfe.vSeg) = False Then
+                ProdutoNfe.vSeg = "0"
+            End If
+
+            If IsNumeric(ProdutoNfe.vUnCom) = False Then
+                ProdutoNfe.vUnCom = "0"
+            End If
+
+            If IsNumeric(ProdutoNfe.vUnTrib) = False Then
+                ProdutoNfe.vUnTrib = "0"
+            End If
+
+            If IsNumeric(ProdutoNfe.CFOP) = False Then
+                ProdutoNfe.CFOP = "0"
+            End If
+
+            If IsNumeric(ProdutoNfe.qCom) = False Then
+                ProdutoNfe.qCom = "0"
+            End If
+
+            If IsNumeric(ProdutoNfe.qTrib) = False Then
+                ProdutoNfe.qTrib = "0"
+            End If
+
+            If IsNumeric(ProdutoNfe.indTot) = False Then
+                ProdutoNfe.indTot = "0"
+            End If
+
+            If IsNumeric(ProdutoNfe.indTot) = False Then
+                ProdutoNfe.indTot = "0"
+            End If
+
+            If IsNumeric(IdentificacaoNFe.cUF) = False Then
+                IdentificacaoNFe.cUF = "0"
+            End If
+
+            If IsNumeric(IdentificacaoNFe.cNF) = False Then
+                IdentificacaoNFe.cNF = "0"
+            End If
+
+            If IsNumeric(IdentificacaoNFe.indPag) = False Then
+                IdentificacaoNFe.indPag = "0"
+            End If
+
+            If IsDate(IdentificacaoNFe.dhSaiEnt) = False Then
+                IdentificacaoNFe.dhSaiEnt = ObterDataAtualPadraoMysql()
+            End If
+
+            If IsNumeric(IdentificacaoNFe.tpNF) = False Then
+                IdentificacaoNFe.tpNF = "0"
+            End If
+
+            If IsNumeric(IdentificacaoNFe.cMunFG) = False Then
+                IdentificacaoNFe.cMunFG = "0"
+            End If
+
+            If IsNumeric(IdentificacaoNFe.tpImp) = False Then
+                IdentificacaoNFe.tpImp = "0"
+            End If
+
+            If IsNumeric(IdentificacaoNFe.tpEmis) = False Then
+                IdentificacaoNFe.tpEmis = "0"
+            End If
+
+            If IsNumeric(IdentificacaoNFe.cDV) = False Then
+                IdentificacaoNFe.cDV = "0"
+            End If
+
+            If IsNumeric(IdentificacaoNFe.tpAmb) = False Then
+                IdentificacaoNFe.tpAmb = "0"
+            End If
+
+            If IsNumeric(IdentificacaoNFe.finNFe) = False Then
+                IdentificacaoNFe.finNFe = "0"
+            End If
+
+            If IsNumeric(IdentificacaoNFe.procEmi) = False Then
+                IdentificacaoNFe.procEmi = "0"
+            End If
+
+            If IsDate(IdentificacaoNFe.dhCont) = False Then
+                IdentificacaoNFe.dhCont = ObterDataHoraPadraoMysql()
+            End If
+
+            If IsNumeric(TotalNfe.vBC) = False Then
+                TotalNfe.vBC = "0"
+            End If
+
+            If IsNumeric(TotalNfe.vICMS) = False Then
+                TotalNfe.vICMS = "0"
+            End If
+
+            If IsNumeric(TotalNfe.vBCST) = False Then
+                TotalNfe.vBCST = "0"
+            End If
+
+            If IsNumeric(TotalNfe.vST) = False Then
+                TotalNfe.vST = "0"
+            End If
+
+            If IsNumeric(TotalNfe.vProd) = False Then
+                TotalNfe.vProd = "0"
+            End If
+
+            If IsNumeric(TotalNfe.vFrete) = False Then
+                TotalNfe.vFrete = "0"
+            End If
+
+            If IsNumeric(TotalNfe.vSeg) = False Then
+                TotalNfe.vSeg = "0"
+            End If
+
+            If IsNumeric(TotalNfe.vDesc) = False Then
+                TotalNfe.vDesc = "0"
+            End If
+
+            If IsNumeric(TotalNfe.vII) = False Then
+                TotalNfe.vII = "0"
+            End If
+
+            If IsNumeric(TotalNfe.vIPI) = False Then
+                TotalNfe.vIPI = "0"
+            End If
+
+            If IsNumeric(TotalNfe.vPIS) = False Then
+                TotalNfe.vPIS = "0"
+            End If
+
+            If IsNumeric(TotalNfe.vCOFINS) = False Then
+                TotalNfe.vCOFINS = "0"
+            End If
+
+            If IsNumeric(TotalNfe.vOutro) = False Then
+                TotalNfe.vOutro = "0"
+            End If
+
+            If IsNumeric(TotalNfe.vNF) = False Then
+                TotalNfe.vNF = "0"
+            End If
+
+            If IsNumeric(TotalNfeIss.vServ) = False Then
+                TotalNfeIss.vServ = "0"
+            End If
+
+            If IsNumeric(TotalNfeIss.vBC) = False Then
+                TotalNfeIss.vBC = "0"
+            End If
+
+            If IsNumeric(TotalNfeIss.vISS) = False Then
+                TotalNfeIss.vISS = "0"
+            End If
+
+            If IsNumeric(TotalNfeIss.vPIS) = False Then
+                TotalNfeIss.vPIS = "0"
+            End If
+
+            If IsNumeric(TotalNfeIss.vCOFINS) = False Then
+                TotalNfeIss.vCOFINS = "0"
+            End If
+
+            If IsNumeric(RetencaoImposto.vRetPIS) = False Then
+                RetencaoImposto.vRetPIS = "0"
+            End If
+
+            If IsNumeric(RetencaoImposto.vRetCOFINS) = False Then
+                RetencaoImposto.vRetCOFINS = "0"
+            End If
+
+            If IsNumeric(RetencaoImposto.vRetCSLL) = False Then
+                RetencaoImposto.vRetCSLL = "0"
+            End If
+
+            If IsNumeric(RetencaoImposto.vBCIRRF) = False Then
+                RetencaoImposto.vBCIRRF = "0"
+            End If
+
+            If IsNumeric(RetencaoImposto.vIRRF) = False Then
+                RetencaoImposto.vIRRF = "0"
+            End If
+
+            If IsNumeric(RetencaoImposto.vBCRetPrev) = False Then
+                RetencaoImposto.vBCRetPrev = "0"
+            End If
+
+            If IsNumeric(RetencaoImposto.vRetPrev) = False Then
+                RetencaoImposto.vRetPrev = "0"
+            End If
+
+
+            If IsNumeric(Faturamento.vOrig) = False Then
+                Faturamento.vOrig = "0"
+            End If
+
+            If IsNumeric(Faturamento.vDesc) = False Then
+                Faturamento.vDesc = "0"
+            End If
+
+            If IsNumeric(Faturamento.vLiq) = False Then
+                Faturamento.vLiq = "0"
+            End If
+
+            If IsNumeric(TotalNfe.vProd) = False Then
+                TotalNfe.vProd = "0"
+            End If
+
+            If IsNumeric(_descontoManual) = False Then
+                _descontoManual = "0"
+            End If
+
+            If IsNumeric(_acrescimoManual) = False Then
+                _acrescimoManual = "0"
+            End If
+
+            If IsNumeric(_bonificada) = False Then
+                _bonificada = "0"
+            End If
+
+            If IsNumeric(TotalNfe.vTotTrib) = False Then
+                TotalNfe.vTotTrib = "0"
+            End If
+
+            If IsNumeric(_numeroPedidoCompra) = False Then
+                _numeroPedidoCompra = "0"
+            End If
+
+            If IsNumeric(ProdutoNfe.CodigoProdutoInterno) = False Then
+                ProdutoNfe.CodigoProdutoInterno = "0"
+            End If
+
+            RealizaConecaoMysqlDataTable("update gw_compras_entrada set datahora_operacao='" & ObterDataHoraPadraoMysql() & "',data_base='" & FormataDataMysql(IdentificacaoNFe.DataEmissao) & "',nfe_numero='" & IdentificacaoNFe.nNF & "',cnpj='" & Emitente.CNPJ & "',codigo_fornecedor='" & Emitente.CodigoFornecedor & "',nome_fornecedor='" & Fornecedor.Nome & "',plano1='" & Emitente.Plano1 & "',plano2='" & Emitente.Plano2 & "',plano3='" & Emitente.Plano3 & "',plano4='" & Emitente.Plano4 & "',cUF='" & IdentificacaoNFe.cUF & "',cNF='" & IdentificacaoNFe.cNF & "',natOp='" & IdentificacaoNFe.natOp & "',indPag='" & IdentificacaoNFe.indPag & "',modulo='" & IdentificacaoNFe.modulo & "',serie='" & IdentificacaoNFe.serie & "',nNF='" & IdentificacaoNFe.nNF & "',dEmi='" & FormataDataMysql(IdentificacaoNFe.DataEmissao) & "',dSaiEnt='" & FormataDataMysql(IdentificacaoNFe.dhSaiEnt) & "',tpNF='" & IdentificacaoNFe.tpNF & "',cMunFG='" & IdentificacaoNFe.cMunFG & "',tpImp='" & IdentificacaoNFe.tpImp & "',tpEmis='" & IdentificacaoNFe.tpEmis & "',cDV='" & IdentificacaoNFe.cDV & "',tpAmb='" & IdentificacaoNFe.tpAmb & "',finNFe='" & IdentificacaoNFe.finNFe & "',procEmi='" & IdentificacaoNFe.procEmi & "',verProc='" & IdentificacaoNFe.verProc & "',dhCont='" & FormataDataMysql(IdentificacaoNFe.dhCont) & "',xJust='" & IdentificacaoNFe.xJust & "',ICMSTot_vBC='" & FormataMoedaMysql(TotalNfe.vBC) & "',ICMSTot_vICMS='" & FormataMoedaMysql(TotalNfe.vICMS) & "',ICMSTot_vBCST='" & FormataMoedaMysql(TotalNfe.vBCST) & "',ICMSTot_vST='" & FormataMoedaMysql(TotalNfe.vST) & "',ICMSTot_vProd='" & FormataMoedaMysql(TotalNfe.vProd) & "',ICMSTot_vFrete='" & FormataMoedaMysql(TotalNfe.vFrete) & "',ICMSTot_vSeg='" & FormataMoedaMysql(TotalNfe.vSeg) & "',ICMSTot_vDesc='" & FormataMoedaMysql(TotalNfe.vDesc) & "',ICMSTot_vII='" & FormataMoedaMysql(TotalNfe.vII) & "',ICMSTot_vIPI='" & FormataMoedaMysql(TotalNfe.vIPI) & "',ICMSTot_vPIS='" & FormataMoedaMysql(TotalNfe.vPIS) & "',ICMSTot_vCOFINS='" & FormataMoedaMysql(TotalNfe.vCOFINS) & "',ICMSTot_vOutro='" & FormataMoedaMysql(TotalNfe.vOutro) & "',ICMSTot_vNF='" & FormataMoedaMysql(TotalNfe.vNF) & "',ISSQNTOT_vServ='" & FormataMoedaMysql(TotalNfeIss.vServ) & "',ISSQNTOT_vBC='" & FormataMoedaMysql(TotalNfeIss.vBC) & "',ISSQNTOT_vISS='" & FormataMoedaMysql(TotalNfeIss.vISS) & "',ISSQNTOT_vPIS='" & FormataMoedaMysql(TotalNfeIss.vPIS) & "',ISSQNTOT_vCOFINS='" & FormataMoedaMysql(TotalNfeIss.vCOFINS) & "',retTrib_vRetPIS='" & FormataMoedaMysql(RetencaoImposto.vRetPIS) & "',retTrib_vRetCOFINS='" & FormataMoedaMysql(RetencaoImposto.vRetCOFINS) & "',retTrib_vRetCSLL='" & FormataMoedaMysql(RetencaoImposto.vRetCSLL) & "',retTrib_vBCIRRF='" & FormataMoedaMysql(RetencaoImposto.vBCIRRF) & "',retTrib_vIRRF='" & FormataMoedaMysql(RetencaoImposto.vIRRF) & "',retTrib_vBCRetPrev='" & FormataMoedaMysql(RetencaoImposto.vBCRetPrev) & "',retTrib_vRetPrev='" & FormataMoedaMysql(RetencaoImposto.vRetPrev) & "',FAT_nFat='" & Faturamento.nFat & "',FAT_vOrig='" & FormataMoedaMysql(Faturamento.vOrig) & "',FAT_vDesc='" & FormataMoedaMysql(Faturamento.vDesc) & "',FAT_vLiq='" & FormataMoedaMysql(Faturamento.vLiq) & "',total_nfe='" & FormataMoedaMysql(ProdutoNfe.vProd) & "',tipo_entrada='" & _tipoEntrada & "',desconto_manual='" & FormataMoedaMysql(_descontoManual) & "',acrescimo_manual='" & FormataMoedaMysql(_acrescimoManual) & "',bonificada='" & _bonificada & "',razao_social='" & Fornecedor.RazaoSocial & "',chave_nfe='" & IdentificacaoNFe.IdChaveNfe & "',numero_pedido='" & _numeroPedidoCompra & "',ICMSTot_vTotTrib='" & FormataMoedaMysql(TotalNfe.vTotTrib) & "',dhEmi='" & IdentificacaoNFe.dhEmi & "',dhSaiEnt='" & IdentificacaoNFe.dhSaiEnt & "',idDest='" & IdentificacaoNFe.idDest & "',indFinal='" & IdentificacaoNFe.indFinal & "',indPres='" & IdentificacaoNFe.indPres & "',ICMSTot_vICMSDeson='" & TotalNfe.vICMSDeson & "',ISSQNTOT_dCompet='" & TotalNfeIss.dCompet & "',ISSQNTOT_vDeducao='" & TotalNfeIss.vDeducao & "',ISSQNTOT_vOutro='" & TotalNfeIss.vOutro & "',ISSQNTOT_vDescIncond='" & TotalNfeIss.vDescIncond & "',ISSQNTOT_vDescCond='" & TotalNfeIss.vDescIncond & "',ISSQNTOT_vISSRet='" & TotalNfeIss.vISSRet & "',ISSQNTOT_cRegTrib='" & TotalNfeIss.cRegTrib & "' where id='" & _numeroControleNfe & "'")
+
+            If IsNumeric(_idProdutoLancamentoNfe) = True Then
+                tbl = RealizaConecaoMysqlDataTable("select id from gw_compras_produto where excluido=0 and idloja='" & _idLojaCadastro & "' and id='" & _idProdutoLancamentoNfe & "'")
+            ElseIf _entradaXml = True Then
+                If entradaPorAquivoXml = False Then
+                    tbl = RealizaConecaoMysqlDataTable("select id from gw_compras_produto where excluido=0 and idloja='" & _idLojaCadastro & "' and identradanfe='" & _numeroControleNfe & "' and cProd='" & ProdutoNfe.cProd & "'")
+                Else
+                    tbl.Rows.Clear()
+                End If
+            Else
+                tbl = RealizaConecaoMysqlDataTable("select id from gw_compras_produto where excluido=0 and idloja='" & _idLojaCadastro & "' and identradanfe='" & _numeroControleNfe & "' and codigo_produto='" & ProdutoNfe.CodigoProdutoInterno & "'")
+            End If
+
+            If tbl.Rows.Count > 0 Then
+                _idProdutoLancamento = tbl.Rows(0)("id")
+            Else
+
+                RealizaConecaoMysqlDataTable("insert into gw_compras_produto (idloja,identradanfe,codigo_produto,numero_caixa,codigo_operador,nome_operador,cProd) values ('" & _idLojaCadastro & "','" & _numeroControleNfe & "','" & ProdutoNfe.CodigoProdutoInterno & "','" & NumeroCaixa & "','" & CodigoUsuarioAbertura & "','" & NomeUsuarioAbertura & "','" & ProdutoNfe.cProd & "')")
+
+                If EntradaXml = True Then
+                    tbl = RealizaConecaoMysqlDataTable("select id from gw_compras_produto where excluido=0 and idloja='" & _idLojaCadastro & "' and identradanfe='" & _numeroControleNfe & "' and cprod='" & ProdutoNfe.cProd & "' order by id desc limit 0,1")
+                Else
+                    tbl = RealizaConecaoMysqlDataTable("select id from gw_compras_produto where excluido=0 and idloja='" & _idLojaCadastro & "' and identradanfe='" & _numeroControleNfe & "' and codigo_produto='" & ProdutoNfe.CodigoProdutoInterno & "'")
+                End If
+
+                If tbl.Rows.Count > 0 Then
+                    _idProdutoLancamento = tbl.Rows(0)("id")
+                Else
+
+
+                    Throw New Exception("Id do produto não foi encontrado,operação cancelada!")
+                End If
+
+            End If
+
+            ProdutoNfe.xProd = RemoveAcentos(ProdutoNfe.xProd)
+
+            RealizaConecaoMysqlDataTable("update gw_compras_produto set datahora_operacao='" & ObterDataHoraPadraoMysql() & "',data_base='" & FormataDataMysql(IdentificacaoNFe.DataEmissao) & "',nfe_numero='" & IdentificacaoNFe.nNF & "',codigo_fornecedor='" & Emitente.CodigoFornecedor & "',fantasia='" & Fornecedor.Nome & "',CNPJ='" & Fornecedor.CnpjCpf & "',nItem='" & "0" & "',grupo='" & ProdutoNfe.Grupo & "',subgrupo1='" & ProdutoNfe.SubGrupo & "',plano1='" & ProdutoNfe.Plano1 & "',plano2='" & ProdutoNfe.Plano2 & "',plano3='" & ProdutoNfe.Plano3 & "',plano4='" & ProdutoNfe.Plano4 & "',cProd='" & ProdutoNfe.cProd & "',cEAN='" & ProdutoNfe.cEAN & "',xProd='" & ProdutoNfe.xProd & "',NCM='" & ProdutoNfe.NCM & "',EXTIPI='" & ProdutoNfe.EXTIPI & "',CFOP='" & ProdutoNfe.CFOP & "',uCom='" & ProdutoNfe.uCom & "',qCom='" & FormataMoedaMysql4CasasDecimais(ProdutoNfe.qCom) & "',vUnCom='" & FormataMoedaMysql4CasasDecimais(ProdutoNfe.vUnCom) & "',vProd='" & FormataMoedaMysql4CasasDecimais(ProdutoNfe.vProd) & "',cEANTrib='" & ProdutoNfe.cEANTrib & "',uTrib='" & ProdutoNfe.uTrib & "',qTrib='" & FormataMoedaMysql4CasasDecimais(ProdutoNfe.qTrib) & "',vUnTrib='" & FormataMoedaMysql(ProdutoNfe.vUnTrib) & "',vFrete='" & FormataMoedaMysql(ProdutoNfe.vFrete) & "',vSeg='" & FormataMoedaMysql(ProdutoNfe.vSeg) & "',vDesc='" & FormataMoedaMysql(ProdutoNfe.vDesc) & "',vOutro='" & FormataMoedaMysql(ProdutoNfe.vOutro) & "',indTot='" & ProdutoNfe.indTot & "',infAdProd='" & ProdutoNfe.infAdProd & "',prod_estoque='" & ProdutoNfe.Estoque & "',prod_fator='" & FormataMoedaMysql(ProdutoNfe.FatorProduto) & "',codigo_produto='" & ProdutoNfe.CodigoProdutoInterno & "',identradanfe='" & _numeroControleNfe & "',bonificada='" & _bonificada & "',unidade_venda='" & ProdutoNfe.UnidadeVenda & "',subtotal='" & FormataMoedaMysql(ProdutoNfe.SubTotal) & "',valor_st='" & FormataMoedaMysql(ProdutoNfe.ValorST) & "',valor_ipi='" & FormataMoedaMysql(ProdutoNfe.ValorIPI) & "' where id='" & _idProdutoLancamento & "'")
+
+            RealizaConecaoMysqlDataTable("update gw_compras_produto set data_base='" & FormataDataMysql(IdentificacaoNFe.DataEmissao) & "' where idloja='" & _idLojaCadastro & "' and nfe_numero='" & IdentificacaoNFe.nNF & "' and codigo_fornecedor='" & Emitente.CodigoFornecedor & "' and identradanfe='" & _numeroControleNfe & "'")
+
+            If _entradaXml = False Then
+                tbl = RealizaConecaoMysqlDataTable("select sum(vProd) as vProd from gw_compras_produto where excluido=0 and idloja='" & _idLojaCadastro & "' and identradanfe='" & _numeroControleNfe & "'")
+                If tbl.Rows.Count > 0 Then
+                    If IsDBNull(tbl.Rows(0)("vProd")) = False Then
+                        RealizaConecaoMysqlDataTable("update gw_compras_entrada set ICMSTot_vProd='" & FormataMoedaMysql(tbl.Rows(0)("vProd")) & "',ICMSTot_vNF='" & FormataMoedaMysql(tbl.Rows(0)("vProd")) & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and id='" & _numeroControleNfe & "'")
+                    End If
+                End If
+            End If
+
+
+            Return True
+
+        Catch ex As Exception
+            Throw New Exception(ex.Message)
+        End Try
+
+
+    End Function
+
+
+End Class

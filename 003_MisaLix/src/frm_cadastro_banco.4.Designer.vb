@@ -1,0 +1,49 @@
+Partial Class frm_cadastro_banco
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents txtNomeCedente As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents chkCompartilhado As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Tab_Banco As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents txtIdContato As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnTipoContato As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup6 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents LabelControl14 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtNomeContato As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl13 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtRamalContato As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents grdControlCarteira As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewCarteira As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtAgenciaDigito As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl20 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtCodigoCedente As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl21 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents grdControlInstrucoes As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewInstrucoes As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LabelControl25 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtDescricaoCarteira As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnGravarCarteira As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents chkAplicacao As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LayoutControl2 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup3 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciListaCarteira As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBoletoBanco As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lcDadosFinanceirosBanco As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcgDadosFinanceirosBanco As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciSaldo As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciPlanoDespesas As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciPlanoReceitas As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTaxas As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControl1 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcgDadosBanco As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciListaCantotosBanco As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciContatosBanco As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciEnderecoBanco As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciDadosBanco As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlCadastroBanco As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcgCadastroBanco As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciListaBancos As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciTabCadastroBanco As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblEmpresa As DevExpress.XtraBars.BarStaticItem
+End Class

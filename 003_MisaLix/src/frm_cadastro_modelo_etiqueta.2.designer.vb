@@ -1,0 +1,64 @@
+Partial Class frm_cadastro_modelo_etiqueta
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents grdControlEtiquetas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewEtiquetas As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents Tab_ModelosEtiquetas As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents Aba_Historico As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents Aba_Modelos As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grpCamposEtiquetas As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grdControlHistorico As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewHistorico As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
+    Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblNumeroEtiquetas As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtNumeroEtiquetas As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtLinhas As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblLinhas As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblColunas As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtCodigo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblTitulo As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtTitulo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents BarStaticItem1 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem3 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem2 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnVoltardoExlcuido As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnVoltar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImprimirExemplo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnExcluir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnGravar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnNovo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup5 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup6 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup4 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup3 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup2 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents btnIncluir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnGrava As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnExclui As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImprimir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnVoltarExcluido As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnVolta As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPage2 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup7 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup8 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup9 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup10 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup11 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup12 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarButtonItem1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonStatusBar1 As DevExpress.XtraBars.Ribbon.RibbonStatusBar
+    Friend WithEvents BarButtonItem3 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents txtEtiquetaEspacoVertical As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents chkTextoVertical As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents PictureEdit2 As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents PictureEdit1 As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents lblPaginaDireita As DevExpress.XtraEditors.LabelControl
+
+End Class

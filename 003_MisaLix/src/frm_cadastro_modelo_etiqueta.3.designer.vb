@@ -1,0 +1,50 @@
+Partial Class frm_cadastro_modelo_etiqueta
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents txtPaginaDireita As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblPaginaRodape As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtPaginaRodape As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblPaginaEsquerda As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtPaginaEsquerda As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblPaginaTop As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtPaginaTop As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblPaginaLargura As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtPaginaLargura As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPaginaAltura As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblPaginaAltura As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lblEtiquetaEspaco As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtEtiquetaEspaco As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblEtiquetaEsquerda As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtEtiquetaEsquerda As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblEtiquetaTop As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtEtiquetaTop As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblEtiquetaLargura As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtEtiquetaLargura As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblEtiquetaAltura As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtEtiquetaAltura As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents PictureEdit3 As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents LabelControl6 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtMargemTopoConteudo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblMargemEsquerdaConteudo As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtMargemEsquerdaConteudo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblConteudoLargura As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtConteudoLargura As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblConteudoAltura As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtConteudoAltura As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtColunas As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents ShapeContainer2 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents LineShape5 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape6 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape4 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape3 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape2 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape1 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents ShapeContainer3 As Microsoft.VisualBasic.PowerPacks.ShapeContainer
+    Friend WithEvents LineShape11 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape9 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape10 As Microsoft.VisualBasic.PowerPacks.LineShape
+    Friend WithEvents LineShape8 As Microsoft.VisualBasic.PowerPacks.LineShape
+End Class

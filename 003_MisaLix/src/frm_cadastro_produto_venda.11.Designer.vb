@@ -1,0 +1,51 @@
+Partial Class frm_cadastro_produto_venda
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents cmbCfopFora As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl19 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbCfopDentro As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl18 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cmbGrupoFiscalNFe As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl20 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl5 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents cmbUnidadeCompra As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl21 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl22 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtPrecoCompra As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl23 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtFator As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl24 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtEstoqueMinimo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl25 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtCodigoReferencia As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnDeletaImagem As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnAbreImagem As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents pctImagem As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents btnNovo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnGravarProduto As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup2 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents GroupControl6 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents cmbMontagemSubGrupo As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl29 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnMontagemGravar As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents grdControlMontagem As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewMontagem As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents chkMontagem As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents xtpEspeciais As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl7 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents chkPizza As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkBorda As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl8 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents chkPizzaTerco As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkPizzaMeio As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkPizzaQuarto As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupControl9 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents chkGrossa As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkMedia As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents chkFina As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents xtpCombo As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl10 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents chkCombo As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents cmbComboSubGrupoPrincipal As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl27 As DevExpress.XtraEditors.LabelControl
+End Class

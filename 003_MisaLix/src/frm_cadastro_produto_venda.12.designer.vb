@@ -1,0 +1,53 @@
+Partial Class frm_cadastro_produto_venda
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents btnComboGravarSubGrupoPrincipal As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl28 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtComboQtd As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents grdControlComboSubGrupoPrincipal As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewComboSubGrupoPrincipal As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdControlComboSubGrupoOpcional As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewComboSubgrupoOpcional As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GroupControl11 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents btnComboGravarSubGrupoOpcional As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl30 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtSubGrupoPrincipal As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmbComboSubGrupoOpcional As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LabelControl31 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents xtpCentroCusto As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl12 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents txtReceitaPlano4 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtReceitaPlano3 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtReceitaPlano2 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnConsultaPlanoContaReceita As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl32 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtReceitaPlano1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl35 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl34 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl33 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents GroupControl13 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents LabelControl36 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl37 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LabelControl38 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtDespesasPlano4 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDespesasPlano3 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDespesasPlano2 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnConsultaPlanoContaDespesas As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl39 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtDespesasPlano1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents xtpVinculacaoTabelaPreco As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents Aba_Gw As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents xtpBalanca As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grdControlProdutos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutos As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents btnAdicionarUnidadeVendaCompra As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnAdicionaSetoresImpressao As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents chkCobrarServico As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents btnConsultaSubGrupoPrincipal As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnConsultaSubGrupoComboOpcional As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnLimpaCamposCentroCusto As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnLimpaCamposCentroCustoDespesas As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents GroupControl15 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents btnProcuraFornecedor As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl43 As DevExpress.XtraEditors.LabelControl
+End Class

@@ -1,0 +1,51 @@
+Partial Class frm_compras_cotacao_novo
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
+    Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents BarStaticItem1 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents grupoAnalise As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonStatusBar1 As DevExpress.XtraBars.Ribbon.RibbonStatusBar
+    Friend WithEvents lycBase As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents grdControlCotacaoPendente As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewCotacaoPendente As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents tabGrupoOpcao As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents tabCotacaoPendente As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents tabSolicitacaoPendente As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents tabFavorito As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents tabCotacaoLancamento As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents grdControlSolicitacoes As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewSolicitacoes As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents grdControlProdutos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutos As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents tabControlCotacao As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents tabCotacaoProdutos As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem3 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblNumeroCotacao As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LayoutControlItem4 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtSetorEstoque As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem5 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents cboSetorLancamento As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LayoutControlItem6 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtCodigoProduto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem7 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblDescricaoProduto As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lciDescricaoProduto As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblUndCompra As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lciUndCompra As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblFatorProduto As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lciFatorProduto As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblEstoque As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lciEstoque As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtQtdProduto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lciQtd As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnSalvaProdutoFornecedor As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LayoutControlItem13 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnMenuAnalise As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnAnalisePorProduto As DevExpress.XtraBars.BarButtonItem
+End Class

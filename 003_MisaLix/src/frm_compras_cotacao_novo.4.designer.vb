@@ -1,0 +1,52 @@
+Partial Class frm_compras_cotacao_novo
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents grdViewResultado As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents btnProcuraCotacao As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtCriterio As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents dtpFinal As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents dtpInicial As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents cboOpcaoProcura As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LayoutControlItem19 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciDataInicial As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciDataFinal As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciCriterio As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem23 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem24 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnReenviarPedidoFornecedor As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents pagCotacoesFinalizadas As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarSubItem1 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnImprimirResultadoPesquisa As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImprimirListagemProdutoCotacao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImprimirListagemTodosFornecedoresProdutos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImprimirPedidoRealizado As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImprimirPedidoSintetico As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCancelarCotacao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImprimirSolicitacaoVinculada As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnExcluirCotacao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents LayoutControlGroup2 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents chtControlAnaliseProduto As DevExpress.XtraCharts.ChartControl
+    Friend WithEvents grdControlFornecedoresAnalise As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewForncedoresAnalise As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdControlProdutoAnalise As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutoAnalise As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem20 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem21 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem22 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents grdControlResumoEmpresas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewResumoEmpresas As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem25 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BarSubItem2 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents BarButtonItem1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem3 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem4 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImprimir As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnImprimirListagemCompleta As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImprimirSomenteVencedoresLancamento As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImprimirResumoEmpresas As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents chkSomenteExcluidas As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LayoutControlItem26 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents grdControlCotacaoPendenteProdutos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewCotacaoPendenteProdutos As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem27 As DevExpress.XtraLayout.LayoutControlItem
+End Class

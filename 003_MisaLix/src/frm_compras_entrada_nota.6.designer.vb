@@ -1,0 +1,53 @@
+Partial Class frm_compras_entrada_nota
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonStatusBar1 As DevExpress.XtraBars.Ribbon.RibbonStatusBar
+    Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
+    Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents BarStaticItem1 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents XtraTabControl1 As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents Aba_EntradaNota As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents Aba_NotaPendente As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents LayoutControl1 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents dtpEmissao As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtSerieNf As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtModeloNf As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtNumeroNotaFiscal As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlGroup2 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem3 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem4 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem5 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtPlanoConta4Fornecedor As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPlanoConta3Fornecedor As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPlanoConta2Fornecedor As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPlanoConta1Fornecedor As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtRazaoFornecedor As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtFantasiaFornecedor As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigoFornecedor As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem6 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem7 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem8 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem9 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem10 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem11 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem12 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup3 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents txtCnpjFornecedor As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem14 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnNovo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup2 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnFinalizarNfe As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents XtraTabControl2 As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents Aba_Produtos As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents Aba_Faturamento As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents LayoutControlItem13 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControl2 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents grdControlProdutos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutos As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents txtPlano3 As DevExpress.XtraEditors.TextEdit
+End Class

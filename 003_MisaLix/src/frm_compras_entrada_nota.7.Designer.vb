@@ -1,0 +1,49 @@
+Partial Class frm_compras_entrada_nota
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents txtPlano4 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPlano2 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPlano1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtSubGrupo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtGrupo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmbUndVenda As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtFator As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmbUndCompra As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtQtd As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtValorUnitario As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigoProduto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlGroup4 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem15 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem17 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem18 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem19 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem20 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem21 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem22 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem23 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem24 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem25 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem26 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem27 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem28 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnGravaItem As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LayoutControlItem29 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem30 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtDescricaoProduto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem16 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtAcrescimo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem31 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtDescontoProduto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem32 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtTotalProduto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem33 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents chkBonificada As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents LayoutControlItem34 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnExcluiProduto As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup3 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnExcluirNfe As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup4 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents txtNumeroPedido As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem35 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents chkEstoque As DevExpress.XtraEditors.CheckEdit
+End Class

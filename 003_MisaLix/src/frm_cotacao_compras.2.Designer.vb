@@ -1,0 +1,57 @@
+Partial Class frm_cotacao_compras
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents txtQuantidade As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblQuantidade As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents aba_SolicitacaoCompra As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grdControlProdutosSolicitacaoPendente As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutosSolicitacaoPendente As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents DefaultToolTipController As DevExpress.Utils.DefaultToolTipController
+    Friend WithEvents txtDescricaoProdutoFornecedor As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnAnalisarProduto As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents rpGroupAnalizar As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents txtTipoQtd As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtFator As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtQuantidadeEstoqueAtual As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents aba_PedidosPendentes As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grdControlSolicitacoesPendentes As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewSolicitacoesPendentes As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grpControlProdutosPedidos As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grdControlProdutosPedidos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutosPedidos As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grpControlPedidosPendentes As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grdControlPedidosPendentes As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewPedidosPendentes As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grpControlCotacoesFinalizadas As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grdControlCotacoesFinalizadas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewCotacoesFinalizada As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents btnGerarPedidos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents rpGroupGerarPedido As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents tabGraficoPedidosPendentes As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents aba_GraficoPedidosPendentes As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents ChartControlProdutoPedidosPendentes As DevExpress.XtraCharts.ChartControl
+    Friend WithEvents aba_FornecedoresPedidoPendentes As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grdControlFornecedoresPedidosPendentes As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewFornecedoresPedidosPendentes As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents aba_AnaliticaPedidosPendentes As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grdControlFornecedoresCotacao As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewFornecedoresCotacao As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents aba_Analitica As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grpDataAnaliticoCotacao As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lblDataFinalAnaliticoCotacao As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblDataInicialAnaliticoCotacao As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents grdControlProdutosAnaliticosCotacao As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutosAnaliticosCotacao As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents dtpFinalAnaliticoCotacao As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents dtpInicioAnaliticoCotacao As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents dtpFinalAnaliticoPedidosPendentes As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents dtpInicioAnaliticaPedidosPendentes As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents lblDataFinalAnaliticoPedidosPendentes As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblDataInicioAnaliticoPedidosPendentes As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents grdControlProdutosAnaliticosPedidosPendentes As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutosAnaliticosPedidosPendentes As DevExpress.XtraGrid.Views.Grid.GridView
+End Class

@@ -1,0 +1,50 @@
+Partial Class frm_cotacao_compras
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
+    Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents BarButtonItem1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarStaticItem1 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnFinalizarCotacao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnNovaCotacao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem4 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnVoltar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents rpGroupNovaCotacao As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents rpGroupFinalizarCotacao As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents rpGroupVoltar As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonStatusBar1 As DevExpress.XtraBars.Ribbon.RibbonStatusBar
+    Friend WithEvents tabControlCotacao As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents aba_CotacoesPendentes As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents aba_Cotacao As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grpControlProdutosCotacaoPendente As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grdControlProdutosCotacaoPendente As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutosCotacaoPendente As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grpControlCotacoesPendentes As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grdControlCotacoesPendentes As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewCotacoesPendentes As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdControlProdutosCotacao As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutosCotacao As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents tabControlGraficoFornecedores As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents aba_Grafico As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents aba_fornecedores As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grdControlCotacaoFornecedores As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewCotacaoFornecedores As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grpControlCotacao As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lblFornecedorProduto As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cboFornecedorProduto As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtCodigoProdutoFornecedor As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigoSetorEstoque As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnAdicionarProdutoFornecedorCotacao As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lblQtdEstoqueAtual As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblTipoQtd As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFator As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblDescricaoProdutoFornecedor As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblCodigoProdutoFornecedor As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblEstoqueSaida As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblNumeroRequisicao As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents ChartControlProdutoFornecedor As DevExpress.XtraCharts.ChartControl
+    Friend WithEvents txtNumeroCotacao As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtDescricaoEstoque As DevExpress.XtraEditors.TextEdit
+End Class

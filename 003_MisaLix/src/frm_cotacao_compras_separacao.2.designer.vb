@@ -1,0 +1,54 @@
+Partial Class frm_cotacao_compras_separacao
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents rpOperacao As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonStatusBar1 As DevExpress.XtraBars.Ribbon.RibbonStatusBar
+    Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
+    Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents btnGerarPedido As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnVoltar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bsItemGw As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents RibbonPageGroup2 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents LayoutControl1 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents grpProdutosSeparados As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grdControlProdutosSeparados As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutosSeparados As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grpSolicitacoes As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grdControlSolicitacoesCotacao As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewSolicitacoesCotacao As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grpProdutoCotacoesPedidosAutorizadas As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grdControlProdutosCotacoesAutorizadas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutosCotacoesAutorizadas As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grpOpcaoLancamento As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents lblDescricaoProdutoSeparacao As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblQuantidadeProdutoSeparacao As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblQuantidadePendente As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblUnidadeProdutoSeparacao As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtQtdPendenteProdutoLancamento As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtUnidadeProdutoLancamento As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtDescricaoProdutoLancamento As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblCodigoProdutoSeparacao As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnGravaSeparacao As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtQuantidadeProdutoLancamento As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigoProdutoLancamento As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtObservacaoCotacaoAutorizada As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents cboEmpresa As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents layoutControlOpcaoLancamento As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlProdutosCotacao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlSolicitacoes As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LabelControl3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents btnImprimir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup3 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents prgPanelCarregaProdutosSolitacao As DevExpress.XtraWaitForm.ProgressPanel
+    Friend WithEvents btnRealizaSeparacaoItensSolicitacao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup4 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents grdControlTotaisProdutosFornecedores As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewTotaisProdutosFornecedores As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlProdutosSeparadas As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup2 As DevExpress.XtraLayout.LayoutControlGroup
+End Class

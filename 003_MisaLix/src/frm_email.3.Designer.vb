@@ -1,0 +1,4 @@
+Partial Class frm_email
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

@@ -1,0 +1,51 @@
+Partial Class frm_estoque_solicitacao_mercadoria
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarStaticItem1 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents RibbonStatusBar1 As DevExpress.XtraBars.Ribbon.RibbonStatusBar
+    Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
+    Friend WithEvents btnNovo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnFinalizarSolicitacao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnExcluir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnVoltar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup2 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup3 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup4 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents tabControlSolicitacao As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents aba_Solicitacao As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents aba_SolicitacaoPendente As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grdControlProdutosSolicitacao As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutosSolicitacao As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdControlProdutosSolicitacaoPendente As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutosSolicitacaoPendente As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdControlSolicitacoesPendentes As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewSolicitacoesPendentes As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents txtObservacao As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents txtQuantidadeSolicitacao As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigoProduto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDescricaoEstoque As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigoSetorEstoque As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnAdicionarProdutoSolicitacao As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LayoutControl1 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents layoutControlItemgrdControlProdutosSolicitacao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItembtnAdicionarProdutoSolicitacao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemtxtCodigoProduto As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemtxtCodigoSetorEstoque As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemtxtDescricaoEstoque As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemtxtObservacao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemtxtQuantidadeSolicitacao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents aba_SolicitacaoRealizadas As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grdControlSolicitacoesRealizadas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewSolicitacoesRealizadas As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlGroup2 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lblQuantidadeEstoqueAtual As Label
+    Friend WithEvents lblFatorProduto As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblDescricaoProduto As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents layoutControlItemlblDescricaoProduto As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemlblFatorProduto As DevExpress.XtraLayout.LayoutControlItem
+End Class

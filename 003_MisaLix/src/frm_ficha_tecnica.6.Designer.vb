@@ -1,0 +1,57 @@
+Partial Class frm_ficha_tecnica
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents txtCodigoProdutoFicha As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents GroupControl4 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grdControlInsumos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewInsumos As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grdControlProdutoFichaTecnica As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutoFichaTecnica As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControl1 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents layoutControlItemtxtCodigoProdutoFicha As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemtxtPrecoVenda As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemLblCodigo As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemLblPrecoVenda As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemtxtUnidadeVendaFicha As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemLblUnidadeVendaFichaTecnica As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemtxtSubGrupoFicha As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemLblGrupoFichaTecnica As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemtxtGrupoFicha As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemTxtDescricao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup2 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents layoutControlgrpFichaTecnica As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents layoutControlItemLblFichaSubGrupo As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlgrpListaFichaTecnica As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents layoutControlItemListaFichaTecnica As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlgrpTotais As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents layoutControlItemTotalPrecoVenda As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemTotalValorLiquido As DevExpress.XtraLayout.LayoutControlItem
+    Protected WithEvents layoutControlItemPrecoCusto As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents layoutControlItemLblDescricao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents rdGroupOpcaoPerca As DevExpress.XtraEditors.RadioGroup
+    Friend WithEvents lblOpcaoPerca As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtRendimentoLiquido As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtRendimentoBruto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblRendimentoLiquido As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LblRendimentoBruto As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents layoutControlItemLblRendimentoBruto As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemRendimentoLiquido As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemtxtRendimentoBruto As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemtxtRendimentoLiquido As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemOpcaoPerda As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemrdGroupOpcaoPerca As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControl2 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents layoutControlGroupListasProdutosInsumos As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents layoutControlItemListaProdutosFichaTecnica As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemListaProdutosInsumos As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtValorPerca As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblValorPerca As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents layoutControlItemtxtValorPerca As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemLblValorPerca As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlGroupProdutosInsumos As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents layoutControlItemtxtQtdProdutoInsumo As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemlblCodigoProdutoInsumo As DevExpress.XtraLayout.LayoutControlItem
+End Class

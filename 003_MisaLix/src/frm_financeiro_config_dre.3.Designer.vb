@@ -1,0 +1,4 @@
+Partial Class frm_financeiro_config_dre
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

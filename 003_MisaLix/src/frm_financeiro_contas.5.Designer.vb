@@ -1,0 +1,54 @@
+Partial Class frm_financeiro_contas
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents ChangeAppointmentReminderItem1 As DevExpress.XtraScheduler.UI.ChangeAppointmentReminderItem
+    Friend WithEvents RepositoryItemDuration1 As DevExpress.XtraScheduler.UI.RepositoryItemDuration
+    Friend WithEvents CalendarToolsRibbonPageCategory1 As DevExpress.XtraScheduler.UI.CalendarToolsRibbonPageCategory
+    Friend WithEvents sbcBarControleCalendario As DevExpress.XtraScheduler.UI.SchedulerBarController
+    Friend WithEvents btnProximoCalendario As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnVoltaCalendario As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lciBtnVoltaCalendario As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnProximoCalendario As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnSelecionaContas As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtCriterioProcura As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmbOpcaoProcura As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LayoutControlGroup3 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnProcuraContas As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtCodigoCredorDevedor As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lcgGrupoContasGeral As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents txtAcrescimo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDescontoValor As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtValorBruto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem10 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem11 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem12 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtCodigoBarras As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtNumeroDocumento As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem14 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem15 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtDescontoPorcentagem As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem16 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents cmbCarteiraBoleto As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtFormaPagamento As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem18 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem20 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtDiasRecebimento As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents dtpVencimento As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents dtpEmissao As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents LayoutControlItem22 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem23 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem24 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem3 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtCodigoBanco As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem26 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents chkNaoIncluirResultado As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents lciCheckNaoIncluir As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtObs As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents optDebitoContas As System.Windows.Forms.RadioButton
+    Friend WithEvents optCreditoContas As System.Windows.Forms.RadioButton
+    Friend WithEvents btnAtualizaCalendario As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lciBtnAtualizarContasCalendario As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblFantasia As DevExpress.XtraEditors.LabelControl
+End Class

@@ -1,0 +1,54 @@
+Partial Class frm_financeiro_credito_mensal
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
+    Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents BarStaticItem1 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents grupoGravarLancamento As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonStatusBar1 As DevExpress.XtraBars.Ribbon.RibbonStatusBar
+    Friend WithEvents LayoutControl1 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lblConsultor As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblRazao As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblFantasia As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtCodigoCliente As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents grdControlClientes As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewClientes As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents tabGeral As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents abaLancamento As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents abaGeracao As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents abaEmail As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents txtValor As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lblEspecie As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblPlano4 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblPlano3 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblPlano2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtFormaPagamento As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPlano1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnGravaLancamentoForm As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cboDia As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents dtInicioCobranca As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents btnGravaLancamento As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnGerarManutencao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents grupoGeracao As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents chkProximoMes As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtDiaFinal As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDiaInicial As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem11 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem12 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem17 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents grdControlGeradas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewGeradas As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem18 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblCodigoConsultor As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblBanco As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblIdBanco As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents cboModeloEtiqueta As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LayoutControlItem23 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnNovoLancamento As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImprimirListagem As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents grupoLimpa As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents grupoImprimir As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+End Class

@@ -1,0 +1,53 @@
+Partial Class frm_financeiro_credito_mensal
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents btnVincularCobranca As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDesvincularCobranca As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents rpgOperacaoVinculo As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnTransferenciaRevenda As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents rpgTransferenciaRevenda As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarSubItem1 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnAtivarCobranca As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDesativarCobranca As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents rpgAtivarDesativarCobranca As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnAlterarValorManutencao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents rpgAlterarValorManutencao As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnFinanceiro As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnBanco As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents rpgFinanceiro As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents grdControlTags As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewTags As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents txtCorpoMensagem As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents txtAssuntoEmail As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents lciTxtAssuntoEmail As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents lciGrdTags As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnAlteraPlanoConta As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnFiltrarStatus As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmbFiltrar As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents lciCmbStatus As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciBtnFiltrarStatus As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem3 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents btnAlterarDataGeracao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnAlterarDataCobranca As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnDescontoProgramado As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents LayoutControlGroup4 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents grdControlOcorrencias As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewOcorrencias As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem34 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents cboOpcaoOcorrencia As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents lciOpcaoOcorrencias As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnAtualizaOcorrencias As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LayoutControlItem35 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtConfigPlano4 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtConfigPlano3 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtConfigPlano2 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtConfigPlano1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents EmptySpaceItem5 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents EmptySpaceItem6 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents LayoutControlGroup5 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciPlano1 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciPlano2 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciPlano3 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciPlano4 As DevExpress.XtraLayout.LayoutControlItem
+End Class

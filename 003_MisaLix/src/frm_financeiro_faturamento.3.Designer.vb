@@ -1,0 +1,4 @@
+Partial Class frm_financeiro_faturamento
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

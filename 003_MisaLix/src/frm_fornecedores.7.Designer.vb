@@ -1,0 +1,52 @@
+Partial Class frm_fornecedores
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnNovo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents q As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnExcluir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImprimir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnVoltarExcluido As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSair As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup2 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup3 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup4 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup5 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup6 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonStatusBar1 As DevExpress.XtraBars.Ribbon.RibbonStatusBar
+    Friend WithEvents tabControlFornecedor As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents tabDadosFornecedor As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents tabHistoricoExcluido As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents txtInscricaoMunicipal As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtObservacao As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents cboEstado As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtBairro As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCEP As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtNumero As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtComplemento As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtEndereco As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents chkDesabilitado As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtNome As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtSobreNomeRazaoSocial As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents grdControlHistorico As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewHistorico As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents cboTipo As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents tabDadosFinanceiroContatos As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents cboSetor As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cboConexao As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtRedeSocialContato As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cboTipoContato As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents btnAdicionarContato As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents grdControlContatosFornecedores As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewContatosFornecedores As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents txtDDContato As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtEmailContato As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtTelefoneContato As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents grdControlFornecedores As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewFornecedores As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents txtCPFCNPJ As DevExpress.XtraEditors.TextEdit
+End Class

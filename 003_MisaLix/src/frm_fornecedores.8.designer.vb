@@ -1,0 +1,55 @@
+Partial Class frm_fornecedores
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents txtInscricaoEstadual As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cboIndicadorIE As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtReferencia As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtTelefone As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDDD As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cboRamoAtividade As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtEmail As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtSite As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtInscricaoEstadualSubsTributaria As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnLimpaPlanoReceitas As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtPlano4Receitas As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPlano3Receitas As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPlano2Receitas As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPlano1Receitas As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnLimpaPlanoDespesas As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtPlano4Despesas As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPlano3Despesas As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPlano2Despesas As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPlano1Despesas As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtValorMinimoEntrega As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtPrazoEntrega As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDiasPagamento As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnPesquisaFornecedores As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtPalavraPesquisa As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cboOpcao As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents txtCodigoMunicipio As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCidade As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtNomeContato As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents BarButtonItem2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup9 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
+    Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents btnExpandir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnContrair As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup12 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup11 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents txtRamalContato As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtIdContato As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents tabDadosSintegra As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents txtSituacaoEspecial As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDataSituacaoCadastral As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtMotivoSituacaoCadastral As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDataSituacaoEspecial As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigoAtividadeSecundaria As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDataAbertura As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigoNaturezaJuridica As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtAtividadeEconomicaPrincipal As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtefr As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtSituacaoCadastral As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnTipoContatoCadastro As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnSetorContatoCadastro As DevExpress.XtraEditors.SimpleButton
+End Class

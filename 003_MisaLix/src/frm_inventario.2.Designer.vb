@@ -1,0 +1,49 @@
+Partial Class frm_inventario
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents rpgNovo As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonStatusBar1 As DevExpress.XtraBars.Ribbon.RibbonStatusBar
+    Friend WithEvents btnNovo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnFinalizarInventario As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnExcluirInventario As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMontaLista As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImprimirLista As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCalculadora As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnVoltar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents rpgFinalizarInventario As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents rpgExcluirInventario As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents rpgMontarLista As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents rpgImprimirLista As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup6 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents rpgVoltar As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents tabControlInventario As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents abaInventario As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grdControlInventario As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewInventario As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents abaInventarioPendentes As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grdControlProdutosInventarioSelecionado As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutosInventarioSelecionado As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdControlListaInventarioPendentes As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewListaInventarioPendentes As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents lblObservacao As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblDataContagem As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblNumeroInventario As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtQtdCompra As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigoProduto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigoOperador As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigoSetorEstoque As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnAdicionarProdutoInventario As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents dtpDataContagem As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
+    Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents txtObservacao As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents txtCodigoInventario As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents BarStaticItem1 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents LayoutControl1 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents layoutControlGroupAbaInventario As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents layoutControlGroupInventario As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents layoutControlItemtxtObservacao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemlblNumeroInventario As DevExpress.XtraLayout.LayoutControlItem
+End Class

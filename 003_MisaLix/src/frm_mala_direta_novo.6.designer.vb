@@ -1,0 +1,57 @@
+Partial Class frm_mala_direta_novo
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
+    Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents BarStaticItem1 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonStatusBar1 As DevExpress.XtraBars.Ribbon.RibbonStatusBar
+    Friend WithEvents btnNovo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnVoltar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup2 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents tabGeral As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents abaFiltroGrupos As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents abaModeloEmail As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents LayoutControl1 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents cboSexo As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents cboEstado As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents chkComEmail As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents txtSemPedido As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtObs As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtMes As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDia As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents grdControlClientes As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewClientes As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdControlGrupos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewGrupos As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem15 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnRealizaFiltro As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup3 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents txtCep As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtBairro As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCidade As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtEndereco As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnGravaGrupo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup4 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarStaticItem2 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem3 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents txtNomeGrupo As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents RibbonPageGroup5 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarSubItem1 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnExportaExcel As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnExportarCsv As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents tabGrupoDestino As DevExpress.XtraLayout.TabbedControlGroup
+    Friend WithEvents abaGrupo As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem13 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem14 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup4 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents cboEtiquetas As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents LayoutControlItem12 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtComecarPosicao As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem17 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnImprimeEtiqueta As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LayoutControlItem18 As DevExpress.XtraLayout.LayoutControlItem
+End Class

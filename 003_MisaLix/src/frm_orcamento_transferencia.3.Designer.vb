@@ -1,0 +1,56 @@
+Partial Class frm_orcamento_transferencia
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents txtCodigoEmpresa As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem21 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblFantasiaEmpresa As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LayoutControlItem22 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblQtdLancada As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LayoutControlItem23 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnFinalizarLancamento As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents grupoFinalizaTransferencia As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents LayoutControl2 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup8 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents grdControlDetalhes As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewDetalhes As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdControlFinalizados As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewFinalizados As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem24 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem27 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents grdControlOrcamentos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewOrcamentos As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem28 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents abaResumo As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents LayoutControl3 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup9 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents grdControlResumo As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewResumo As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdControlOrcamentoResumo As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewOrcamentoResumo As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents lciOrcamentos As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem30 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents optOpcaoVisualizacao As DevExpress.XtraEditors.RadioGroup
+    Friend WithEvents LayoutControlItem31 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlGroup4 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem9 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnOcultarVisualizarOrcamentos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents grupoOcultarOrcamentos As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnExpandirGrupos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem3 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnContrairGrupos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents grupoExpandir As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents grupoContrair As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnImprimir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents grupoImprimir As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnCancelarLancamento As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCancelarTodosLancamentos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents grupoCancelarLancamento As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents grupoCancelarTodosLancamentos As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnCarregaOrcamentoPendente As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents grupoCarregaOrcamentoPendente As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents LayoutControl4 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup5 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents grdControlProdutosPendentes As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutosPendentes As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdControlOrcamentoPendente As DevExpress.XtraGrid.GridControl
+End Class

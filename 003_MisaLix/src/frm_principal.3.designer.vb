@@ -1,0 +1,52 @@
+Partial Class frm_principal
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents BarButtonItem56 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem57 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem58 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem59 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem60 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem61 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPage4 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents BarSubItem13 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents BarButtonItem62 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup11 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnCadastroSetorImpressao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCadastroUnidadeVenda As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarSubItem14 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents BarSubItem15 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents BarButtonItem67 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem68 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem66 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents grupoCadastroFinanceiro As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarButtonItem69 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem70 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCadastroGrupoSubGrupo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem72 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarSubItem16 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents BarButtonItem73 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarEditItem1 As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemMemoExEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemMemoExEdit
+    Friend WithEvents BarButtonItem74 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem75 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnMenuCadastroProduto As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnCadastroProdutoVenda As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCadastroEtiqueta As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnCadastroObservacao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem79 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem80 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem81 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem82 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarSubItem18 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents BarButtonItem83 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem84 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarSubItem19 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnCadastroSetorEstoque As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents grupoArquivoDigital As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarButtonItem86 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents categoriaEstoque As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents btnCadastroFichaTecnica As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem88 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem89 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem90 As DevExpress.XtraBars.BarButtonItem
+End Class

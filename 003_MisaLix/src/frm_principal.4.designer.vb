@@ -1,0 +1,55 @@
+Partial Class frm_principal
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents BarButtonItem91 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem92 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarSubItem22 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents BarButtonItem93 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents categoriaCompras As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RepositoryItemButtonEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+    Friend WithEvents BarSubItem21 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents BarButtonItem94 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarSubItem23 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents BarButtonItem95 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents grupoBilheteiro As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents grupoOrcamento As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup17 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnGerarOrcamento As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem97 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RepositoryItemComboBox1 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents RepositoryItemComboBox2 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents RepositoryItemComboBox3 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents RepositoryItemMemoExEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemMemoExEdit
+    Friend WithEvents cboLojas As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents repositoryILUpEditLojas As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents btnLogOff As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup18 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnTabelaPreco As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup19 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarSubItem24 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnPerfil As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnOperadores As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarSubItem25 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents RibbonPageGroup20 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnFornecedor As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarSubItem26 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents RibbonPageGroup21 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnEntregadores As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarSubItem27 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMalaDireta As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents grupoMalaDireta As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarSubItem28 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnMenuCadastroSubCliente As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnCategoriaCliente As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnSetoresContato As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnTipoContato As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnRamoAtividade As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup23 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnClientes As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarSubItem30 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnCadDescontos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents grupoPromocoes As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarSubItem31 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents btnGrupoTributacao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarSubItem32 As DevExpress.XtraBars.BarSubItem
+End Class

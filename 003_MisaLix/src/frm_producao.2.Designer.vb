@@ -1,0 +1,55 @@
+Partial Class frm_producao
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents rbControlProducao As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents rpbOperacao As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents rpgNovoProducao As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents rsBarProducao As DevExpress.XtraBars.Ribbon.RibbonStatusBar
+    Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
+    Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents btnNovoProducao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnFinalizaProducao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnExcluirProducao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnImprimirProducao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnVoltar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents rpgFinalizarProducao As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents rpgExcluirProducao As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents rpgImprimirProducao As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents rpgVoltar As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents bsiGw As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents TabControlProdutoProducao As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents aba_producao As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents aba_producaopendente As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grdControlProdutoProducao As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutoProducao As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdControlProdutoProducaoSelecionada As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutoProducaoSelecionada As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdControlProducaoPendente As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProducaoPendente As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents lblTipoOperacao As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtDescricaoEstoqueEntrada As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigoSetorEstoqueEntrada As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents dtpDataVencimento As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtQuantidadeProducao As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtQuantidadeEstoqueAtual As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtTipoQtd As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDias As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDescricaoProduto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigoProduto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDescricaoEstoqueSaida As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigoSetorEstoqueSaida As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtNumeroProducao As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnAdicionarProdutoProducao As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lblQtdEstoqueRequisicao As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblQtdEstoqueAtual As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblTipoQtd As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblDias As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblDescricaoProduto As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblCodigoProduto As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents dtgProducao As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents layoutControlAbaProducao As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents layoutControlGroupProducao As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents layoutControlItemListaProducao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlAbaProducaoPendente As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents layoutControlGroupAbaProducoesPendentes As DevExpress.XtraLayout.LayoutControlGroup
+End Class

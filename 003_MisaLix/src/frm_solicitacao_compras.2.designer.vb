@@ -1,0 +1,50 @@
+Partial Class frm_solicitacao_compras
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarStaticItem1 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents RibbonStatusBar1 As DevExpress.XtraBars.Ribbon.RibbonStatusBar
+    Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
+    Friend WithEvents btnNovo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnFinalizarSolicitacao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnExcluir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnVoltar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup2 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup3 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonPageGroup4 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents tabControlSolicitacao As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents aba_Solicitacao As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents aba_SolicitacaoPendente As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grpControlProdutosSolicitacaoPendente As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grpControlSolicitacoesPendentes As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents grdControlProdutosSolicitacao As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutosSolicitacao As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdControlProdutosSolicitacaoPendente As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutosSolicitacaoPendente As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdControlSolicitacoesPendentes As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewSolicitacoesPendentes As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents txtObservacao As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents rdgTipoUnidade As DevExpress.XtraEditors.RadioGroup
+    Friend WithEvents txtQuantidadeSolicitacao As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigoProduto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnAdicionarProdutoSolicitacao As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtDescricaoEstoque As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtCodigoSetorEstoque As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents aba_Favoritos As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents grdControlFavoritos As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewFavoritos As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents btnGravarTituloFavorito As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtTituloFavorito As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents grdControlProdutoFavorito As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutoFavorito As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents aba_SolicitacaoRealizadas As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents LayoutControl1 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents grdControlProdutosSolicitacoesRealizadas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutosSolicitacoesRealizadas As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdControlSolicitacoesRealizadas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewSolicitacoesRealizadas As DevExpress.XtraGrid.Views.Grid.GridView
+End Class

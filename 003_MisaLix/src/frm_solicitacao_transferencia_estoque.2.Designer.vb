@@ -1,0 +1,54 @@
+Partial Class frm_solicitacao_transferencia_estoque
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents FormAssistant1 As DevExpress.XtraBars.FormAssistant
+    Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents rcSolicitacaoTransferencia As DevExpress.XtraBars.Ribbon.RibbonControl
+    Friend WithEvents bsiGw As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents btnNovo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnFinalizarSolicitacao As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnExcluir As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnVoltar As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents rpgNovo As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents rpgFinalizarSolicitacao As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents rpgExcluir As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents rpgVoltar As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RibbonStatusBar1 As DevExpress.XtraBars.Ribbon.RibbonStatusBar
+    Friend WithEvents lcSolicitacaoTransferencia As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents lcgTabControlSolicitacaoTransferencia As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents TabControlSolicitacaoTransferencia As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents tab_SolicitacaoTransferencia As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents tab_SolicitacaoTransferenciaPendentes As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents lciTabSolicitacaoTransferencia As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents tab_SolicitacaoTransferenciaRealizadas As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents LayoutControl1 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents dtpDataSolicitacao As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents txtCodigoProduto As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents grdControlProdutosSolicitacao As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutosSolicitacao As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciProdutosSolicitacao As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lcgCamposSolicitacaoTransferencia As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem7 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciCodigoProduto As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControl2 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents grdControlSolicitacoesPendentes As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewSolicitacoesPendentes As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdControlProdutosSolicitacoesPendentes As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutosSolicitacoesPendentes As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlGroup2 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciListaProdutosSolicitacoesPendentes As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciListaSolicitacoesPendentes As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControl3 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents grdControlSolicitacoesRealizadas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewSolicitacoesRealizadas As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdControlProdutosSolicitacoesRealizadas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutosSolicitacoesRealizadas As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlGroup3 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lciListaProdutosSolicitacoesRealizadas As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lciSolicitacoesRealizadas As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnGravarProduto As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents lblEstoqueAtual As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblNumeroSolicitacaoTransferencia As DevExpress.XtraEditors.LabelControl
+End Class

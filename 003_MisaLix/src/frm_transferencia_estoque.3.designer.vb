@@ -1,0 +1,55 @@
+Partial Class frm_transferencia_estoque
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents lblUndCompra As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents lblDescricaoProduto As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents LayoutControlItem2 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem13 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem14 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem15 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnPesquisaEstoqueEntrega As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnPesquisaEmpresaEntrada As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnPesquisaEstoqueSaida As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnPesquisaEmpresaSaida As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents layoutControlItembtnPesquisaEmpresaSaida As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItembtnPesquisaEstoqueSaida As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItembtnPesquisaEmpresaEntrada As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItembtnPesquisaEstoqueEntrega As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtDescricaoEstoqueEntrada As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDescricaoLojaEntrada As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDescricaoEstoqueSaida As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtDescricaoLojaSaida As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem26 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemtxtDescricaoEstoqueSaida As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem27 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem28 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents txtQtdVenda As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents layoutControlItemtxtQuantidadeTransferencia As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents aba_transferenciasRealizadas As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents LayoutControl3 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents layoutControlGroupTransferenciasRealizadas As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents grdControlTransferenciasRealizadas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewTransferenciasRealizadas As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdControlProdutosTransferenciasRealizadas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutosTransferenciasRealizadas As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents layoutControlItemgrdControlProdutosTransferenciasRealizadas As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlItemgrdControlTransferenciasRealizadas As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents layoutControlGroupgrdTransferenciasRealizadas As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents layoutControlGroupProdutosTransferenciasRealizadas As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents btnRetornarTransferencia As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents rpGroupRetornaTransferencia As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents btnReimprimirTransferencia As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents rpgReimprimirTransferencia As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents aba_solicitacacoesPendentes As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents LayoutControl4 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents grdControlProdutosSolicitacoesRealizadas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewProdutosSolicitacoesRealizadas As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents grdControlSolicitacoesRealizadas As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grdViewSolicitacoesRealizadas As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlGroup1 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents lcgSolicitacoesPendentes As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem7 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lcgListaProdutosSolicitacoesPendentes As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem8 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents lblEmpresa As DevExpress.XtraBars.BarStaticItem
+End Class
