@@ -1,0 +1,251 @@
+' Stand-in for DevExpress (XtraEditors library): BaseControl, BaseEdit (EditValue, EditValueChanged, Properties) and TextEdit.
+Imports System.ComponentModel
+Imports DevExpress.Utils
+Imports DevExpress.Utils.Menu
+Imports DevExpress.LookAndFeel
+Imports DevExpress.XtraEditors.Controls
+Imports DevExpress.XtraEditors.Repository
+
+Namespace DevExpress.XtraEditors
+
+    Public Interface IStyleController
+    End Interface
+
+    Public Class BaseControl
+        Inherits Control
+        Public ReadOnly Property LookAndFeel As New UserLookAndFeel
+        Public Property StyleController As IStyleController
+        Public Property ToolTip As String
+        Public Property ToolTipTitle As String
+        Public Property SuperTip As SuperToolTip
+        Public Property ToolTipController As ToolTipController
+    End Class
+
+    ''' <summary>
+    ''' An editor: a WinForms control inside (Inner) takes the input; EditValue holds the value,
+    ''' EditValueChanged fires when it changes, Properties holds the designer's settings.
+    ''' </summary>
+    Public Class BaseEdit
+        Inherits BaseControl
+        Private ReadOnly _props As RepositoryItem
+        Private _value As Object
+        Private _focused As Boolean
+        Protected ReadOnly Inner As Control
+        Protected Showing As Boolean
+        Public Event EditValueChanged As EventHandler
+        Public Event EditValueChanging As ChangingEventHandler
+
+        Public Sub New()
+            _props = CreateProperties()
+            _props.OwnerEdit = Me
+            Inner = CreateInner()
+            If Inner IsNot Nothing Then
+                Inner.Dock = DockStyle.Fill
+                Controls.Add(Inner)
+                SetStyle(ControlStyles.Selectable, False)
+                AddHandler Inner.KeyDown, AddressOf InnerKeyDown
+                AddHandler Inner.KeyPress, Sub(s, e) OnKeyPress(e)
+                AddHandler Inner.KeyUp, Sub(s, e) OnKeyUp(e)
+                AddHandler Inner.Click, Sub(s, e) OnClick(e)
+                AddHandler Inner.DoubleClick, Sub(s, e) OnDoubleClick(e)
+                AddHandler Inner.MouseDown, Sub(s, e) OnMouseDown(e)
+                AddHandler Inner.MouseUp, Sub(s, e) OnMouseUp(e)
+                AddHandler Inner.TextChanged, Sub(s, e) OnTextChanged(e)
+                AddHandler Inner.GotFocus, Sub(s, e) SetFocused(True)
+                AddHandler Inner.LostFocus, Sub(s, e) SetFocused(False)
+            End If
+            AddHandler _props.Appearance.Changed, Sub(s, e) ApplyAppearance()
+        End Sub
+
+        Protected Overridable Function CreateProperties() As RepositoryItem
+            Return New RepositoryItem
+        End Function
+
+        Protected Overridable Function CreateInner() As Control
+            Return Nothing
+        End Function
+
+        Public ReadOnly Property Properties As RepositoryItem
+            Get
+                Return _props
+            End Get
+        End Property
+
+        Public Property EnterMoveNextControl As Boolean
+        Public Property MenuManager As IDXMenuManager
+        Public Property IsModified As Boolean
+        Public Property ErrorText As String
+
+        Public Overridable Property EditValue As Object
+            Get
+                Return _value
+            End Get
+            Set(value As Object)
+                SetEditValue(value, True)
+            End Set
+        End Property
+
+        ''' <summary>Stores a new value; showIt puts it on the inner control (False when the user typed it there).</summary>
+        Protected Sub SetEditValue(value As Object, showIt As Boolean)
+            If Object.Equals(_value, value) Then Return
+            Dim e As New ChangingEventArgs(_value, value)
+            RaiseEvent EditValueChanging(Me, e)
+            If e.Cancel Then
+                ShowValue()
+                Return
+            End If
+            _value = e.NewValue
+            If showIt Then ShowValue() Else IsModified = True
+            OnEditValueChanged()
+        End Sub
+
+        Protected Overridable Sub OnEditValueChanged()
+            RaiseEvent EditValueChanged(Me, EventArgs.Empty)
+            _props.RaiseEditValueChanged(Me)
+        End Sub
+
+        ''' <summary>Puts EditValue on the inner control.</summary>
+        Protected Overridable Sub ShowValue()
+            If Inner Is Nothing Then Return
+            Showing = True
+            Try
+                Inner.Text = _props.GetDisplayText(_value)
+            Finally
+                Showing = False
+            End Try
+        End Sub
+
+        Public Overrides Property Text As String
+            Get
+                Return If(Inner Is Nothing, MyBase.Text, Inner.Text)
+            End Get
+            Set(value As String)
+                If Inner Is Nothing Then MyBase.Text = value Else Inner.Text = value
+            End Set
+        End Property
+
+        Public Overrides ReadOnly Property Focused As Boolean
+            Get
+                Return MyBase.Focused OrElse (Inner IsNot Nothing AndAlso Inner.Focused)
+            End Get
+        End Property
+
+        Public Function DoValidate() As Boolean
+            Dim e As New CancelEventArgs
+            OnValidating(e)
+            If Not e.Cancel Then OnValidated(EventArgs.Empty)
+            Return Not e.Cancel
+        End Function
+
+        Protected Overrides Sub OnGotFocus(e As EventArgs)
+            MyBase.OnGotFocus(e)
+            If Inner IsNot Nothing AndAlso Inner.CanFocus Then Inner.Focus()
+        End Sub
+
+        Protected Overrides Sub [Select](directed As Boolean, forward As Boolean)
+            If Inner IsNot Nothing Then Inner.Select() Else MyBase.Select(directed, forward)
+        End Sub
+
+        Private Sub InnerKeyDown(sender As Object, e As KeyEventArgs)
+            OnKeyDown(e)
+            If EnterMoveNextControl AndAlso e.KeyCode = Keys.Enter AndAlso Not e.Handled Then
+                e.Handled = True : e.SuppressKeyPress = True
+                Dim f = FindForm()
+                If f IsNot Nothing Then f.SelectNextControl(Inner, True, True, True, True)
+            End If
+        End Sub
+
+        Private Sub SetFocused(value As Boolean)
+            _focused = value
+            ApplyAppearance()
+        End Sub
+
+        ''' <summary>Called when Properties change: applies them to the inner control.</summary>
+        Friend Overridable Sub PropertiesChanged()
+            ApplyAppearance()
+        End Sub
+
+        Protected Sub ApplyAppearance()
+            Dim p = _props
+            p.Appearance.ApplyTo(Me)
+            If Inner Is Nothing Then Return
+            Dim a As AppearanceObject = If(_focused AndAlso p.AppearanceFocused.Options.UseBackColor, p.AppearanceFocused,
+                                        If(p.ReadOnly AndAlso p.AppearanceReadOnly.Options.UseBackColor, p.AppearanceReadOnly, p.Appearance))
+            If a.Options.UseBackColor AndAlso Not a.BackColor.IsEmpty Then Inner.ResetBackColor() : Inner.BackColor = a.BackColor Else Inner.ResetBackColor()
+        End Sub
+
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            PropertiesChanged()
+        End Sub
+    End Class
+
+    Public Class TextEdit
+        Inherits BaseEdit
+
+        Public Sub New()
+            AddHandler Inner.TextChanged, Sub(s, e) If Not Showing Then SetEditValue(Inner.Text, False)
+        End Sub
+
+        Protected Overrides Function CreateProperties() As RepositoryItem
+            Return New RepositoryItemTextEdit
+        End Function
+
+        Protected Overrides Function CreateInner() As Control
+            Return New TextBox With {.BorderStyle = BorderStyle.Fixed3D}
+        End Function
+
+        Public Shadows ReadOnly Property Properties As RepositoryItemTextEdit
+            Get
+                Return DirectCast(MyBase.Properties, RepositoryItemTextEdit)
+            End Get
+        End Property
+
+        Friend Overrides Sub PropertiesChanged()
+            MyBase.PropertiesChanged()
+            Dim b = TryCast(Inner, TextBoxBase)
+            If b Is Nothing Then Return
+            b.ReadOnly = Properties.ReadOnly
+            b.MaxLength = If(Properties.MaxLength > 0, Properties.MaxLength, 32767)
+            b.HideSelection = Properties.HideSelection
+            Dim t = TryCast(b, TextBox)
+            If t IsNot Nothing Then
+                t.CharacterCasing = Properties.CharacterCasing
+                t.PasswordChar = Properties.PasswordChar
+                t.UseSystemPasswordChar = Properties.UseSystemPasswordChar
+            End If
+        End Sub
+
+        Public Property SelectionStart As Integer
+            Get
+                Return CObj(Inner).SelectionStart
+            End Get
+            Set(value As Integer)
+                CObj(Inner).SelectionStart = value
+            End Set
+        End Property
+
+        Public Property SelectionLength As Integer
+            Get
+                Return CObj(Inner).SelectionLength
+            End Get
+            Set(value As Integer)
+                CObj(Inner).SelectionLength = value
+            End Set
+        End Property
+
+        Public Property SelectedText As String
+            Get
+                Return CObj(Inner).SelectedText
+            End Get
+            Set(value As String)
+                CObj(Inner).SelectedText = value
+            End Set
+        End Property
+
+        Public Sub SelectAll()
+            CObj(Inner).SelectAll()
+        End Sub
+    End Class
+
+End Namespace

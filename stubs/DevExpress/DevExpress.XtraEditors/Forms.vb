@@ -1,0 +1,142 @@
+' Stand-in for DevExpress (XtraEditors library): XtraForm, XtraUserControl, SimpleButton, CheckButton, LabelControl, PanelControl, GroupControl.
+Imports System.ComponentModel
+Imports DevExpress.Utils
+Imports DevExpress.LookAndFeel
+Imports DevExpress.XtraEditors.Controls
+
+Namespace DevExpress.XtraEditors
+
+    Public Enum ImageLocation
+        [Default]
+        TopLeft
+        TopCenter
+        TopRight
+        MiddleLeft
+        MiddleCenter
+        MiddleRight
+        BottomLeft
+        BottomCenter
+        BottomRight
+    End Enum
+
+    Public Enum LabelAutoSizeMode
+        [Default]
+        None
+        Horizontal
+        Vertical
+    End Enum
+
+    Public Class XtraForm
+        Inherits Form
+        Public ReadOnly Property LookAndFeel As New UserLookAndFeel
+        Public ReadOnly Property Appearance As New AppearanceObject
+    End Class
+
+    Public Class XtraUserControl
+        Inherits UserControl
+        Public ReadOnly Property LookAndFeel As New UserLookAndFeel
+        Public ReadOnly Property Appearance As New AppearanceObject
+    End Class
+
+    Public Class SimpleButton
+        Inherits Button
+        Private _loc As ImageLocation
+        Public Sub New()
+            AddHandler Appearance.Changed, Sub(s, e) Appearance.ApplyTo(Me)
+        End Sub
+        Public ReadOnly Property Appearance As New AppearanceObject
+        Public ReadOnly Property LookAndFeel As New UserLookAndFeel
+        Public Property StyleController As IStyleController
+        Public Property ToolTip As String
+        Public Property ToolTipTitle As String
+        Public Property SuperTip As SuperToolTip
+        Public Property ButtonStyle As BorderStyles
+        Public Property AllowFocus As Boolean = True
+
+        ''' <summary>Where the image stands against the caption.</summary>
+        Public Property ImageLocation As ImageLocation
+            Get
+                Return _loc
+            End Get
+            Set(value As ImageLocation)
+                _loc = value
+                Select Case value
+                    Case ImageLocation.MiddleLeft : TextImageRelation = TextImageRelation.ImageBeforeText
+                    Case ImageLocation.MiddleRight : TextImageRelation = TextImageRelation.TextBeforeImage
+                    Case ImageLocation.TopCenter, ImageLocation.TopLeft, ImageLocation.TopRight : TextImageRelation = TextImageRelation.ImageAboveText
+                    Case ImageLocation.BottomCenter, ImageLocation.BottomLeft, ImageLocation.BottomRight : TextImageRelation = TextImageRelation.TextAboveImage
+                    Case Else : TextImageRelation = TextImageRelation.Overlay
+                End Select
+            End Set
+        End Property
+    End Class
+
+    Public Class LabelControl
+        Inherits Label
+        Private _mode As LabelAutoSizeMode
+        Public Sub New()
+            AutoSize = True
+            AddHandler Appearance.Changed, Sub(s, e) Appearance.ApplyTo(Me)
+        End Sub
+        Public ReadOnly Property Appearance As New AppearanceObject
+        Public ReadOnly Property LookAndFeel As New UserLookAndFeel
+        Public Property StyleController As IStyleController
+        Public Property AllowHtmlString As Boolean
+        Public Shadows Property BorderStyle As BorderStyles
+
+        Public Property AutoSizeMode As LabelAutoSizeMode
+            Get
+                Return _mode
+            End Get
+            Set(value As LabelAutoSizeMode)
+                _mode = value : AutoSize = value <> LabelAutoSizeMode.None
+            End Set
+        End Property
+
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            Appearance.ApplyTo(Me)
+            If Appearance.Options.UseTextOptions Then
+                Dim h = Appearance.TextOptions.HAlignment, v = Appearance.TextOptions.VAlignment
+                Dim col = If(h = HorzAlignment.Far, 2, If(h = HorzAlignment.Center, 1, 0))
+                Dim row = If(v = VertAlignment.Bottom, 2, If(v = VertAlignment.Top, 0, 1))
+                TextAlign = CType(1 << (row * 4 + col), ContentAlignment)
+            End If
+        End Sub
+    End Class
+
+    Public Class PanelControl
+        Inherits Panel
+        Implements ISupportInitialize
+        Public Sub New()
+            AddHandler Appearance.Changed, Sub(s, e) Appearance.ApplyTo(Me)
+        End Sub
+        Public ReadOnly Property Appearance As New AppearanceObject
+        Public ReadOnly Property LookAndFeel As New UserLookAndFeel
+        Public Shadows Property BorderStyle As BorderStyles
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Class GroupControl
+        Inherits GroupBox
+        Implements ISupportInitialize
+        Private _text As String
+        Public Sub New()
+            AddHandler Appearance.Changed, Sub(s, e) Appearance.ApplyTo(Me)
+        End Sub
+        Public ReadOnly Property Appearance As New AppearanceObject
+        Public ReadOnly Property AppearanceCaption As New AppearanceObject
+        Public ReadOnly Property LookAndFeel As New UserLookAndFeel
+        Public Property CaptionImage As Image
+        Public Property CaptionImageLocation As GroupElementLocation
+        Public Property ShowCaption As Boolean = True
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+End Namespace
