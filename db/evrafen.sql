@@ -15,84 +15,20 @@ CREATE TABLE `ac` (
   `tp_logradouro` TEXT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
-CREATE TABLE `al` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE `am` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE `ap` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE `ba` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE `ce` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
+CREATE TABLE `al` LIKE `ac`;
+CREATE TABLE `am` LIKE `ac`;
+CREATE TABLE `ap` LIKE `ac`;
+CREATE TABLE `ba` LIKE `ac`;
+CREATE TABLE `ce` LIKE `ac`;
 CREATE TABLE `cep_log_index` (
   `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `cep5` TEXT NULL DEFAULT '',
   `uf` TEXT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
-CREATE TABLE `df` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE `es` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE `go` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
+CREATE TABLE `df` LIKE `ac`;
+CREATE TABLE `es` LIKE `ac`;
+CREATE TABLE `go` LIKE `ac`;
 CREATE TABLE `gw_abertura_caixa` (
   `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `codigo_gerente` BIGINT NULL DEFAULT 0,
@@ -4855,18 +4791,7 @@ CREATE TABLE `gw_planodespesa` (
   `plano4` TEXT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
-CREATE TABLE `gw_planoreceita` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `codigo_operador` BIGINT NULL DEFAULT 0,
-  `datahora` DATETIME NULL,
-  `excluido` INT NULL DEFAULT 0,
-  `idloja` BIGINT NULL DEFAULT 0,
-  `nome_operador` TEXT NULL DEFAULT '',
-  `plano1` TEXT NULL DEFAULT '',
-  `plano2` TEXT NULL DEFAULT '',
-  `plano3` TEXT NULL DEFAULT '',
-  `plano4` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+CREATE TABLE `gw_planoreceita` LIKE `gw_planodespesa`;
 
 CREATE TABLE `gw_posreimpressao` (
   `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
@@ -6377,15 +6302,7 @@ CREATE TABLE `gw_versao` (
   `versao_sistema` TEXT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
-CREATE TABLE `ma` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
+CREATE TABLE `ma` LIKE `ac`;
 CREATE TABLE `meltano_bloqueio` (
   `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `bloqueio` INT NULL DEFAULT 0,
@@ -6401,33 +6318,9 @@ CREATE TABLE `meltano_bloqueio` (
   `numero_cartao` BIGINT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
-CREATE TABLE `mg` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE `ms` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE `mt` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
+CREATE TABLE `mg` LIKE `ac`;
+CREATE TABLE `ms` LIKE `ac`;
+CREATE TABLE `mt` LIKE `ac`;
 CREATE TABLE `obvivik_cancelamento` (
   `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `caminho_arquivo` MEDIUMTEXT NULL DEFAULT '',
@@ -6495,131 +6388,20 @@ CREATE TABLE `obvivik_numero` (
   `numero_caixa` BIGINT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
-CREATE TABLE `pa` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE `pb` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE `pe` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE `pi` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE `pr` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE `rj` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE `rn` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE `ro` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE `rr` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE `rs` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE `sc` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE `se` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE `sp` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE `to` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
-  `bairro` TEXT NULL DEFAULT '',
-  `cep` TEXT NULL DEFAULT '',
-  `cidade` TEXT NULL DEFAULT '',
-  `logradouro` TEXT NULL DEFAULT '',
-  `tp_logradouro` TEXT NULL DEFAULT ''
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+CREATE TABLE `pa` LIKE `ac`;
+CREATE TABLE `pb` LIKE `ac`;
+CREATE TABLE `pe` LIKE `ac`;
+CREATE TABLE `pi` LIKE `ac`;
+CREATE TABLE `pr` LIKE `ac`;
+CREATE TABLE `rj` LIKE `ac`;
+CREATE TABLE `rn` LIKE `ac`;
+CREATE TABLE `ro` LIKE `ac`;
+CREATE TABLE `rr` LIKE `ac`;
+CREATE TABLE `rs` LIKE `ac`;
+CREATE TABLE `sc` LIKE `ac`;
+CREATE TABLE `se` LIKE `ac`;
+CREATE TABLE `sp` LIKE `ac`;
+CREATE TABLE `to` LIKE `ac`;
 
 -- Rows the programs cannot run without: store 1 with register 1, and one operator
 -- (code 1, password 1) whose profile allows every action, to log in behind the licence.
