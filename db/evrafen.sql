@@ -59,7 +59,7 @@ CREATE TABLE `gw_android_aut` (
   `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `datahora` DATETIME NULL,
   `operador` TEXT NULL DEFAULT '',
-  `pc` TEXT NULL DEFAULT '',
+  `pc` DECIMAL(18,4) NULL DEFAULT 0,
   `tipo` TEXT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
@@ -81,7 +81,7 @@ CREATE TABLE `gw_android_msg` (
   `datahorarep` DATETIME NULL,
   `msg` MEDIUMTEXT NULL DEFAULT '',
   `operador_envio` TEXT NULL DEFAULT '',
-  `pc` TEXT NULL DEFAULT ''
+  `pc` DECIMAL(18,4) NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `gw_androidgwfast` (
@@ -272,7 +272,7 @@ CREATE TABLE `gw_balcao_temp` (
   `pis_imp` DECIMAL(18,4) NULL DEFAULT 0,
   `pizza` INT NULL DEFAULT 0,
   `pizza_finalizado` INT NULL DEFAULT 0,
-  `pizza_master` TEXT NULL DEFAULT '',
+  `pizza_master` INT NULL DEFAULT 0,
   `pizza_pedaco` TEXT NULL DEFAULT '',
   `plano1` TEXT NULL DEFAULT '',
   `plano2` TEXT NULL DEFAULT '',
@@ -308,7 +308,7 @@ CREATE TABLE `gw_banco` (
   `conta` TEXT NULL DEFAULT '',
   `datahora` DATETIME NULL,
   `desativado` TEXT NULL DEFAULT '',
-  `dias_protesto` TEXT NULL DEFAULT '',
+  `dias_protesto` INT NULL DEFAULT 0,
   `digito_verificador` TEXT NULL DEFAULT '',
   `endereco` TEXT NULL DEFAULT '',
   `esp_doc` TEXT NULL DEFAULT '',
@@ -359,10 +359,10 @@ CREATE TABLE `gw_banco_carteira` (
   `desconto_dia_valor` DECIMAL(18,4) NULL DEFAULT 0,
   `descricao_carteira` TEXT NULL DEFAULT '',
   `descricao_manual` TEXT NULL DEFAULT '',
-  `dias_devolver` TEXT NULL DEFAULT '',
-  `dias_nao_receber` TEXT NULL DEFAULT '',
-  `dias_protesto` TEXT NULL DEFAULT '',
-  `dias_protesto_uteis` TEXT NULL DEFAULT '',
+  `dias_devolver` INT NULL DEFAULT 0,
+  `dias_nao_receber` INT NULL DEFAULT 0,
+  `dias_protesto` INT NULL DEFAULT 0,
+  `dias_protesto_uteis` INT NULL DEFAULT 0,
   `especie_doc` TEXT NULL DEFAULT '',
   `especie_documento` TEXT NULL DEFAULT '',
   `excluido` INT NULL DEFAULT 0,
@@ -795,7 +795,7 @@ CREATE TABLE `gw_checkout_ocorrencia_acumulado` (
 CREATE TABLE `gw_clientes` (
   `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `aceitar_negativo` TEXT NULL DEFAULT '',
-  `alterar_endereco` TEXT NULL DEFAULT '',
+  `alterar_endereco` INT NULL DEFAULT 0,
   `bairro` TEXT NULL DEFAULT '',
   `bairroentrega` TEXT NULL DEFAULT '',
   `categoria` TEXT NULL DEFAULT '',
@@ -943,7 +943,7 @@ CREATE TABLE `gw_clientes_maladireta_config` (
   `nome_operador` TEXT NULL DEFAULT '',
   `porta` TEXT NULL DEFAULT '',
   `razao_empresa` TEXT NULL DEFAULT '',
-  `requer_autenticacao` TEXT NULL DEFAULT '',
+  `requer_autenticacao` INT NULL DEFAULT 0,
   `senha` TEXT NULL DEFAULT '',
   `smtp` TEXT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
@@ -965,10 +965,10 @@ CREATE TABLE `gw_clientes_maladireta_filtro` (
   `nome_operador` TEXT NULL DEFAULT '',
   `observacao` MEDIUMTEXT NULL DEFAULT '',
   `razao_empresa` TEXT NULL DEFAULT '',
-  `sem_cliente_revenda` TEXT NULL DEFAULT '',
+  `sem_cliente_revenda` INT NULL DEFAULT 0,
   `sem_pedidos` TEXT NULL DEFAULT '',
   `sexo` TEXT NULL DEFAULT '',
-  `somente_gw` TEXT NULL DEFAULT '',
+  `somente_gw` INT NULL DEFAULT 0,
   `somento_email` TEXT NULL DEFAULT '',
   `uf` TEXT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
@@ -1454,7 +1454,7 @@ CREATE TABLE `gw_compras_produto` (
   `plano2` TEXT NULL DEFAULT '',
   `plano3` TEXT NULL DEFAULT '',
   `plano4` TEXT NULL DEFAULT '',
-  `prod_estoque` TEXT NULL DEFAULT '',
+  `prod_estoque` DECIMAL(18,4) NULL DEFAULT 0,
   `prod_fator` DECIMAL(18,4) NULL DEFAULT 0,
   `qcom` DECIMAL(18,4) NULL DEFAULT 0,
   `qtrib` DECIMAL(18,4) NULL DEFAULT 0,
@@ -1569,8 +1569,8 @@ CREATE TABLE `gw_config_cx` (
   `balanca` TEXT NULL DEFAULT '',
   `balcao_teclador` TEXT NULL DEFAULT '',
   `balcao_touch` TEXT NULL DEFAULT '',
-  `bilheteiro_ingresso` TEXT NULL DEFAULT '',
-  `bilheteiro_servico` TEXT NULL DEFAULT '',
+  `bilheteiro_ingresso` INT NULL DEFAULT 0,
+  `bilheteiro_servico` INT NULL DEFAULT 0,
   `boqueta_ativar` TEXT NULL DEFAULT '',
   `cartao_teclador` TEXT NULL DEFAULT '',
   `cartao_touch` TEXT NULL DEFAULT '',
@@ -1598,8 +1598,8 @@ CREATE TABLE `gw_config_cx` (
   `servidor_sat` TEXT NULL DEFAULT '',
   `setor_venda` TEXT NULL DEFAULT '',
   `tef` TEXT NULL DEFAULT '',
-  `tef_confirmar` TEXT NULL DEFAULT '',
-  `tef_valoravulso` TEXT NULL DEFAULT '',
+  `tef_confirmar` INT NULL DEFAULT 0,
+  `tef_valoravulso` INT NULL DEFAULT 0,
   `velocidade_balanca_cx` TEXT NULL DEFAULT '',
   `vias_tef` TEXT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
@@ -1647,7 +1647,7 @@ CREATE TABLE `gw_configuracao` (
   `integracao_fabricante` TEXT NULL DEFAULT '',
   `integracao_pasta` TEXT NULL DEFAULT '',
   `integracao_servidor` TEXT NULL DEFAULT '',
-  `leitor_checkin` TEXT NULL DEFAULT '',
+  `leitor_checkin` INT NULL DEFAULT 0,
   `listacupons_cancelados` TEXT NULL DEFAULT '',
   `listaprodutos_cancelados` TEXT NULL DEFAULT '',
   `listaprodutos_tranferidos` TEXT NULL DEFAULT '',
@@ -1658,7 +1658,7 @@ CREATE TABLE `gw_configuracao` (
   `nao_imprimir_fechamento` TEXT NULL DEFAULT '',
   `nao_imprimir_leiturax` TEXT NULL DEFAULT '',
   `nao_imprimir_repique` TEXT NULL DEFAULT '',
-  `nfce_nt2015_002` TEXT NULL DEFAULT '',
+  `nfce_nt2015_002` INT NULL DEFAULT 0,
   `nfe_modo_conexao` TEXT NULL DEFAULT '',
   `palavra_chave` TEXT NULL DEFAULT '',
   `pedir_garcomfechamento` TEXT NULL DEFAULT '',
@@ -1877,7 +1877,7 @@ CREATE TABLE `gw_email_configuracao` (
   `nome_operador` TEXT NULL DEFAULT '',
   `numero_caixa` BIGINT NULL DEFAULT 0,
   `porta` TEXT NULL DEFAULT '',
-  `requer_autenticacao` TEXT NULL DEFAULT '',
+  `requer_autenticacao` INT NULL DEFAULT 0,
   `senha` TEXT NULL DEFAULT '',
   `smtp` TEXT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
@@ -2575,7 +2575,7 @@ CREATE TABLE `gw_financeiro_preconciliacao` (
   `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `acrescimo` DECIMAL(18,4) NULL DEFAULT 0,
   `banco` TEXT NULL DEFAULT '',
-  `bruto` TEXT NULL DEFAULT '',
+  `bruto` DECIMAL(18,4) NULL DEFAULT 0,
   `codigo_cliente` BIGINT NULL DEFAULT 0,
   `codigo_operador` BIGINT NULL DEFAULT 0,
   `credito_debito` TEXT NULL DEFAULT '',
@@ -2710,8 +2710,8 @@ CREATE TABLE `gw_formas_recebimento` (
   `gravar_ecf` TEXT NULL DEFAULT '',
   `idbanco` BIGINT NULL DEFAULT 0,
   `idloja` BIGINT NULL DEFAULT 0,
-  `nao_visualizar_orcamento` TEXT NULL DEFAULT '',
-  `nao_visualizar_pdv` TEXT NULL DEFAULT '',
+  `nao_visualizar_orcamento` INT NULL DEFAULT 0,
+  `nao_visualizar_pdv` INT NULL DEFAULT 0,
   `nome_operador` TEXT NULL DEFAULT '',
   `numero_caixa` BIGINT NULL DEFAULT 0,
   `observacao` MEDIUMTEXT NULL DEFAULT '',
@@ -2820,7 +2820,7 @@ CREATE TABLE `gw_grupo` (
   `categoria_ecommerce` TEXT NULL DEFAULT '',
   `codigo_operador` BIGINT NULL DEFAULT 0,
   `datahora` DATETIME NULL,
-  `dom` TEXT NULL DEFAULT '',
+  `dom` INT NULL DEFAULT 0,
   `excluido` INT NULL DEFAULT 0,
   `grupo` TEXT NULL DEFAULT '',
   `hora_final_dom` TEXT NULL DEFAULT '',
@@ -2840,32 +2840,32 @@ CREATE TABLE `gw_grupo` (
   `idloja` BIGINT NULL DEFAULT 0,
   `nome_operador` TEXT NULL DEFAULT '',
   `ordem` INT NULL DEFAULT 0,
-  `qua` TEXT NULL DEFAULT '',
-  `qui` TEXT NULL DEFAULT '',
-  `sab` TEXT NULL DEFAULT '',
-  `seg` TEXT NULL DEFAULT '',
-  `sex` TEXT NULL DEFAULT '',
+  `qua` INT NULL DEFAULT 0,
+  `qui` INT NULL DEFAULT 0,
+  `sab` INT NULL DEFAULT 0,
+  `seg` INT NULL DEFAULT 0,
+  `sex` INT NULL DEFAULT 0,
   `subgrupo` TEXT NULL DEFAULT '',
-  `ter` TEXT NULL DEFAULT ''
+  `ter` INT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `gw_grupo_ordenacao` (
   `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `codigo_operador` BIGINT NULL DEFAULT 0,
   `data` DATETIME NULL,
-  `dom` TEXT NULL DEFAULT '',
+  `dom` INT NULL DEFAULT 0,
   `excluido` INT NULL DEFAULT 0,
   `grupo` TEXT NULL DEFAULT '',
   `idloja` BIGINT NULL DEFAULT 0,
   `nome_operador` TEXT NULL DEFAULT '',
   `ordem` INT NULL DEFAULT 0,
-  `qua` TEXT NULL DEFAULT '',
-  `qui` TEXT NULL DEFAULT '',
-  `sab` TEXT NULL DEFAULT '',
-  `seg` TEXT NULL DEFAULT '',
-  `sex` TEXT NULL DEFAULT '',
+  `qua` INT NULL DEFAULT 0,
+  `qui` INT NULL DEFAULT 0,
+  `sab` INT NULL DEFAULT 0,
+  `seg` INT NULL DEFAULT 0,
+  `sex` INT NULL DEFAULT 0,
   `subgrupo` TEXT NULL DEFAULT '',
-  `ter` TEXT NULL DEFAULT ''
+  `ter` INT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `gw_historico_estoque` (
@@ -3269,7 +3269,7 @@ CREATE TABLE `gw_mov_mesas` (
   `pis` DECIMAL(18,4) NULL DEFAULT 0,
   `pis_imp` DECIMAL(18,4) NULL DEFAULT 0,
   `pizza` INT NULL DEFAULT 0,
-  `pizza_master` TEXT NULL DEFAULT '',
+  `pizza_master` INT NULL DEFAULT 0,
   `pizza_pedaco` TEXT NULL DEFAULT '',
   `plano1` TEXT NULL DEFAULT '',
   `plano2` TEXT NULL DEFAULT '',
@@ -3782,7 +3782,7 @@ CREATE TABLE `gw_nota_numero_nota` (
   `idloja` BIGINT NULL DEFAULT 0,
   `numero_caixa` BIGINT NULL DEFAULT 0,
   `numero_nfe` BIGINT NULL DEFAULT 0,
-  `serie_nfe` TEXT NULL DEFAULT ''
+  `serie_nfe` DECIMAL(18,4) NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `gw_nota_numero_serie` (
@@ -3790,7 +3790,7 @@ CREATE TABLE `gw_nota_numero_serie` (
   `ambiente` TEXT NULL DEFAULT '',
   `idloja` BIGINT NULL DEFAULT 0,
   `numero_caixa` BIGINT NULL DEFAULT 0,
-  `serie_nfe` TEXT NULL DEFAULT ''
+  `serie_nfe` DECIMAL(18,4) NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `gw_nota_numero_sessao` (
@@ -3934,7 +3934,7 @@ CREATE TABLE `gw_nota_volume` (
   `nvol` TEXT NULL DEFAULT '',
   `pesob` DECIMAL(18,4) NULL DEFAULT 0,
   `pesol` DECIMAL(18,4) NULL DEFAULT 0,
-  `qvol` TEXT NULL DEFAULT ''
+  `qvol` DECIMAL(18,4) NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `gw_numero_controle` (
@@ -4009,7 +4009,7 @@ CREATE TABLE `gw_orcamento` (
   `grupo` TEXT NULL DEFAULT '',
   `gw_check` TEXT NULL DEFAULT '',
   `idloja` BIGINT NULL DEFAULT 0,
-  `imagem` MEDIUMTEXT NULL DEFAULT '',
+  `imagem` INT NULL DEFAULT 0,
   `modulo` TEXT NULL DEFAULT '',
   `nome_operador` TEXT NULL DEFAULT '',
   `nome_operador_desconto` TEXT NULL DEFAULT '',
@@ -4077,7 +4077,7 @@ CREATE TABLE `gw_orcamento_cadcomissao` (
   `desconto_produto` DECIMAL(18,4) NULL DEFAULT 0,
   `desconto_servico` DECIMAL(18,4) NULL DEFAULT 0,
   `descricao` TEXT NULL DEFAULT '',
-  `dia_pagamento` TEXT NULL DEFAULT '',
+  `dia_pagamento` DECIMAL(18,4) NULL DEFAULT 0,
   `excluido` INT NULL DEFAULT 0,
   `idloja` BIGINT NULL DEFAULT 0,
   `meta_produto` DECIMAL(18,4) NULL DEFAULT 0,
@@ -4164,8 +4164,8 @@ CREATE TABLE `gw_orcamento_parametrorel` (
   `codigo_operador` BIGINT NULL DEFAULT 0,
   `exibir_banco` INT NULL DEFAULT 0,
   `idloja` BIGINT NULL DEFAULT 0,
-  `imagem` MEDIUMTEXT NULL DEFAULT '',
-  `marca_dagua` TEXT NULL DEFAULT '',
+  `imagem` INT NULL DEFAULT 0,
+  `marca_dagua` INT NULL DEFAULT 0,
   `modelo` TEXT NULL DEFAULT '',
   `nome_operador` TEXT NULL DEFAULT '',
   `numero_caixa` BIGINT NULL DEFAULT 0
@@ -4278,7 +4278,7 @@ CREATE TABLE `gw_pagamento_delivery_local` (
   `numero_portal_web` TEXT NULL DEFAULT '',
   `obsweb` MEDIUMTEXT NULL DEFAULT '',
   `pedido_web` TEXT NULL DEFAULT '',
-  `previsao_entrega` TEXT NULL DEFAULT '',
+  `previsao_entrega` DATETIME NULL,
   `retira_balcao` TEXT NULL DEFAULT '',
   `taxa_entrega` DECIMAL(18,4) NULL DEFAULT 0,
   `telefone` TEXT NULL DEFAULT '',
@@ -4367,7 +4367,7 @@ CREATE TABLE `gw_pedidodelivery_local` (
   `pis` DECIMAL(18,4) NULL DEFAULT 0,
   `pis_imp` DECIMAL(18,4) NULL DEFAULT 0,
   `pizza` INT NULL DEFAULT 0,
-  `pizza_master` TEXT NULL DEFAULT '',
+  `pizza_master` INT NULL DEFAULT 0,
   `pizza_pedaco` TEXT NULL DEFAULT '',
   `plano1` TEXT NULL DEFAULT '',
   `plano2` TEXT NULL DEFAULT '',
@@ -5154,7 +5154,7 @@ CREATE TABLE `gw_produto_imposto` (
   `icmspartilha10_picms` TEXT NULL DEFAULT '',
   `icmspartilha90_picms` TEXT NULL DEFAULT '',
   `idloja` BIGINT NULL DEFAULT 0,
-  `interestadual` TEXT NULL DEFAULT '',
+  `interestadual` INT NULL DEFAULT 0,
   `interestadual_aliquota_destino` DECIMAL(18,4) NULL DEFAULT 0,
   `interestadual_aliquota_envolvidas` DECIMAL(18,4) NULL DEFAULT 0,
   `interestadual_aliquota_provisoria` DECIMAL(18,4) NULL DEFAULT 0,
@@ -5314,7 +5314,7 @@ CREATE TABLE `gw_produto_mov` (
   `pis` DECIMAL(18,4) NULL DEFAULT 0,
   `pis_imp` DECIMAL(18,4) NULL DEFAULT 0,
   `pizza` INT NULL DEFAULT 0,
-  `pizza_master` TEXT NULL DEFAULT '',
+  `pizza_master` INT NULL DEFAULT 0,
   `pizza_pedaco` TEXT NULL DEFAULT '',
   `plano1` TEXT NULL DEFAULT '',
   `plano1_cliente` TEXT NULL DEFAULT '',
@@ -5530,7 +5530,7 @@ CREATE TABLE `gw_promocao_cupom` (
   `nome_operador` TEXT NULL DEFAULT '',
   `numero_caixa` BIGINT NULL DEFAULT 0,
   `numero_promocao` BIGINT NULL DEFAULT 0,
-  `por_grupo` TEXT NULL DEFAULT '',
+  `por_grupo` INT NULL DEFAULT 0,
   `porcentagem` DECIMAL(18,4) NULL DEFAULT 0,
   `razao` TEXT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
@@ -5655,7 +5655,7 @@ CREATE TABLE `gw_recebimento_caixa` (
   `pendura` DECIMAL(18,4) NULL DEFAULT 0,
   `pendura_bruto` DECIMAL(18,4) NULL DEFAULT 0,
   `periodo` TEXT NULL DEFAULT '',
-  `previsao_entrega` TEXT NULL DEFAULT '',
+  `previsao_entrega` DATETIME NULL,
   `sat_numero_cupom` TEXT NULL DEFAULT '',
   `sat_numero_cupom_cancelado` TEXT NULL DEFAULT '',
   `sat_numero_serie` TEXT NULL DEFAULT '',
@@ -5733,7 +5733,7 @@ CREATE TABLE `gw_recebimento_mov` (
   `pendura` DECIMAL(18,4) NULL DEFAULT 0,
   `pendura_bruto` DECIMAL(18,4) NULL DEFAULT 0,
   `periodo` TEXT NULL DEFAULT '',
-  `previsao_entrega` TEXT NULL DEFAULT '',
+  `previsao_entrega` DATETIME NULL,
   `sat_numero_cupom` TEXT NULL DEFAULT '',
   `sat_numero_cupom_cancelado` TEXT NULL DEFAULT '',
   `sat_numero_serie` TEXT NULL DEFAULT '',
@@ -5950,7 +5950,7 @@ CREATE TABLE `gw_sistema_contratos` (
   `fantasia_empresa` TEXT NULL DEFAULT '',
   `idloja` BIGINT NULL DEFAULT 0,
   `indice_contrato` TEXT NULL DEFAULT '',
-  `meses_contrato` TEXT NULL DEFAULT '',
+  `meses_contrato` INT NULL DEFAULT 0,
   `nome_arquivo` TEXT NULL DEFAULT '',
   `nome_operador` TEXT NULL DEFAULT '',
   `razao_empresa` TEXT NULL DEFAULT '',
@@ -6030,7 +6030,7 @@ CREATE TABLE `gw_sistema_licenca` (
   `nome_vendedor` TEXT NULL DEFAULT '',
   `numero_caixa` BIGINT NULL DEFAULT 0,
   `numero_orcamento` BIGINT NULL DEFAULT 0,
-  `pc` TEXT NULL DEFAULT '',
+  `pc` DECIMAL(18,4) NULL DEFAULT 0,
   `qtd` DECIMAL(18,4) NULL DEFAULT 0,
   `razao` TEXT NULL DEFAULT '',
   `vencimento` DATE NULL
@@ -6197,7 +6197,7 @@ CREATE TABLE `gw_transportadora` (
   `fantasia_empresa` TEXT NULL DEFAULT '',
   `idloja` BIGINT NULL DEFAULT 0,
   `ie` TEXT NULL DEFAULT '',
-  `isento` TEXT NULL DEFAULT '',
+  `isento` INT NULL DEFAULT 0,
   `nome_operador` TEXT NULL DEFAULT '',
   `numero` TEXT NULL DEFAULT '',
   `numero_caixa` BIGINT NULL DEFAULT 0,
