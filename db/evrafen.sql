@@ -1128,7 +1128,7 @@ CREATE TABLE `gw_compras_cotacao_fornecedores` (
   `descricao_produto` TEXT NULL DEFAULT '',
   `dias_entrega` INT NULL DEFAULT 0,
   `diferenca` TEXT NULL DEFAULT '',
-  `email` DECIMAL(18,4) NULL DEFAULT 0,
+  `email` TEXT NULL DEFAULT '',
   `email_comprador` MEDIUMTEXT NULL DEFAULT '',
   `email_enviado` INT NULL DEFAULT 0,
   `envio_email` TEXT NULL DEFAULT '',
@@ -1902,7 +1902,7 @@ CREATE TABLE `gw_entregadores` (
   `doc_cpf` TEXT NULL DEFAULT '',
   `doc_rg` TEXT NULL DEFAULT '',
   `endereco` TEXT NULL DEFAULT '',
-  `endereco_numero` INT NULL DEFAULT 0,
+  `endereco_numero` TEXT NULL DEFAULT '',
   `estado` TEXT NULL DEFAULT '',
   `excluido` INT NULL DEFAULT 0,
   `idloja` BIGINT NULL DEFAULT 0,
@@ -3175,7 +3175,7 @@ CREATE TABLE `gw_montagem_pre` (
   `qtd` DECIMAL(18,4) NULL DEFAULT 0,
   `subgrupo` TEXT NULL DEFAULT '',
   `total` DECIMAL(18,4) NULL DEFAULT 0,
-  `und` DECIMAL(18,4) NULL DEFAULT 0,
+  `und` TEXT NULL DEFAULT '',
   `unitario` DECIMAL(18,4) NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
