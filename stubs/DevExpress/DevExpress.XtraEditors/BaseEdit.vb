@@ -34,9 +34,11 @@ Namespace DevExpress.XtraEditors
         Protected Showing As Boolean
         Public Event EditValueChanged As EventHandler
         Public Event EditValueChanging As ChangingEventHandler
+        Public Event InvalidValue As InvalidValueExceptionEventHandler
+        <ThreadStatic> Friend Shared PendingProperties As RepositoryItem
 
         Public Sub New()
-            _props = CreateProperties()
+            _props = If(PendingProperties, CreateProperties())
             _props.OwnerEdit = Me
             Inner = CreateInner()
             If Inner IsNot Nothing Then
@@ -99,6 +101,12 @@ Namespace DevExpress.XtraEditors
             OnEditValueChanged()
         End Sub
 
+        ''' <summary>Sets the starting value without events.</summary>
+        Protected Sub InitEditValue(value As Object)
+            _value = value
+            ShowValue()
+        End Sub
+
         Protected Overridable Sub OnEditValueChanged()
             RaiseEvent EditValueChanged(Me, EventArgs.Empty)
             _props.RaiseEditValueChanged(Me)
@@ -137,6 +145,27 @@ Namespace DevExpress.XtraEditors
             Return Not e.Cancel
         End Function
 
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            MyBase.OnKeyDown(e)
+            _props.RaiseKey(Me, e, Nothing, Nothing)
+        End Sub
+
+        Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
+            MyBase.OnKeyPress(e)
+            _props.RaiseKey(Me, Nothing, e, Nothing)
+        End Sub
+
+        Protected Overrides Sub OnKeyUp(e As KeyEventArgs)
+            MyBase.OnKeyUp(e)
+            _props.RaiseKey(Me, Nothing, Nothing, e)
+        End Sub
+
+        ''' <summary>A refused value (Validating cancelled) raises InvalidValue with ErrorText.</summary>
+        Protected Overrides Sub OnValidating(e As CancelEventArgs)
+            MyBase.OnValidating(e)
+            If e.Cancel Then RaiseEvent InvalidValue(Me, New InvalidValueExceptionEventArgs(ErrorText, EditValue))
+        End Sub
+
         Protected Overrides Sub OnGotFocus(e As EventArgs)
             MyBase.OnGotFocus(e)
             If Inner IsNot Nothing AndAlso Inner.CanFocus Then Inner.Focus()
@@ -148,7 +177,8 @@ Namespace DevExpress.XtraEditors
 
         Private Sub InnerKeyDown(sender As Object, e As KeyEventArgs)
             OnKeyDown(e)
-            If EnterMoveNextControl AndAlso e.KeyCode = Keys.Enter AndAlso Not e.Handled Then
+            Dim memo = TypeOf Inner Is TextBox AndAlso DirectCast(Inner, TextBox).AcceptsReturn
+            If EnterMoveNextControl AndAlso e.KeyCode = Keys.Enter AndAlso Not e.Handled AndAlso Not memo Then
                 e.Handled = True : e.SuppressKeyPress = True
                 Dim f = FindForm()
                 If f IsNot Nothing Then f.SelectNextControl(Inner, True, True, True, True)
@@ -184,7 +214,12 @@ Namespace DevExpress.XtraEditors
         Inherits BaseEdit
 
         Public Sub New()
-            AddHandler Inner.TextChanged, Sub(s, e) If Not Showing Then SetEditValue(Inner.Text, False)
+            AddHandler Inner.TextChanged, Sub(s, e) If Not Showing Then OnInnerTextChanged()
+        End Sub
+
+        ''' <summary>The user changed the text: it becomes the value.</summary>
+        Protected Overridable Sub OnInnerTextChanged()
+            SetEditValue(Inner.Text, False)
         End Sub
 
         Protected Overrides Function CreateProperties() As RepositoryItem

@@ -26,10 +26,61 @@ Namespace DevExpress.XtraEditors
         Vertical
     End Enum
 
+    Public Enum ImageAlignToText
+        None
+        LeftTop
+        LeftCenter
+        LeftBottom
+        RightTop
+        RightCenter
+        RightBottom
+        TopLeft
+        TopCenter
+        TopRight
+        BottomLeft
+        BottomCenter
+        BottomRight
+    End Enum
+
+    Public Enum FormBorderEffect
+        [Default]
+        None
+        Shadow
+        Glow
+    End Enum
+
     Public Class XtraForm
         Inherits Form
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public ReadOnly Property Appearance As New AppearanceObject
+        Public Property FormBorderEffect As FormBorderEffect
+    End Class
+
+    ''' <summary>The image of a button or label and where it stands against the text.</summary>
+    Public Class ImageOptions
+        Private _image As Image, _location As ImageLocation
+        Public Event Changed As EventHandler
+        Public Property ImageToTextAlignment As ImageAlignToText
+        Public Property Alignment As ContentAlignment
+        Public Property ImageIndex As Integer = -1
+        Public Property ImageList As Object
+        Public Property AllowGlyphSkinning As DefaultBoolean
+        Public Property Image As Image
+            Get
+                Return _image
+            End Get
+            Set(value As Image)
+                _image = value : RaiseEvent Changed(Me, EventArgs.Empty)
+            End Set
+        End Property
+        Public Property Location As ImageLocation
+            Get
+                Return _location
+            End Get
+            Set(value As ImageLocation)
+                _location = value : RaiseEvent Changed(Me, EventArgs.Empty)
+            End Set
+        End Property
     End Class
 
     Public Class XtraUserControl
@@ -43,8 +94,13 @@ Namespace DevExpress.XtraEditors
         Private _loc As ImageLocation
         Public Sub New()
             AddHandler Appearance.Changed, Sub(s, e) Appearance.ApplyTo(Me)
+            AddHandler ImageOptions.Changed, Sub(s, e)
+                                                 Image = ImageOptions.Image
+                                                 If ImageOptions.Location <> ImageLocation.Default Then ImageLocation = ImageOptions.Location
+                                             End Sub
         End Sub
         Public ReadOnly Property Appearance As New AppearanceObject
+        Public ReadOnly Property ImageOptions As New ImageOptions
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public Property StyleController As IStyleController
         Public Property ToolTip As String
@@ -83,6 +139,8 @@ Namespace DevExpress.XtraEditors
         Public Property StyleController As IStyleController
         Public Property AllowHtmlString As Boolean
         Public Shadows Property BorderStyle As BorderStyles
+        Public Property LineColor As Color
+        Public ReadOnly Property ImageOptions As New ImageOptions
 
         Public Property AutoSizeMode As LabelAutoSizeMode
             Get
@@ -114,6 +172,8 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public Shadows Property BorderStyle As BorderStyles
+        Public Property AllowTouchScroll As Boolean
+        Public Property ScrollBarSmallChange As Integer
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit

@@ -13,6 +13,11 @@ Namespace DevExpress.XtraEditors.Repository
         Private _readOnly As Boolean
         Friend OwnerEdit As BaseEdit
         Public Event EditValueChanged As EventHandler
+        Public Event KeyDown As KeyEventHandler
+        Public Event KeyPress As KeyPressEventHandler
+        Public Event KeyUp As KeyEventHandler
+        Public Property Tag As Object
+        Public Property EditValueChangedFiringMode As EditValueChangedFiringMode
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property AppearanceFocused As New AppearanceObject
         Public ReadOnly Property AppearanceReadOnly As New AppearanceObject
@@ -45,8 +50,38 @@ Namespace DevExpress.XtraEditors.Repository
             RaiseEvent EditValueChanged(sender, EventArgs.Empty)
         End Sub
 
+        Friend Sub RaiseKey(sender As Object, down As KeyEventArgs, press As KeyPressEventArgs, up As KeyEventArgs)
+            If down IsNot Nothing Then RaiseEvent KeyDown(sender, down)
+            If press IsNot Nothing Then RaiseEvent KeyPress(sender, press)
+            If up IsNot Nothing Then RaiseEvent KeyUp(sender, up)
+        End Sub
+
         Public Overridable Function GetDisplayText(value As Object) As String
             Return DisplayFormat.GetDisplayText(value)
+        End Function
+
+        ''' <summary>Name of the editor class that works with this item.</summary>
+        Public Overridable ReadOnly Property EditorTypeName As String
+            Get
+                Return NameOf(TextEdit)
+            End Get
+        End Property
+
+        ''' <summary>An editor of this item's kind that shares this item (as a grid cell's editor does).</summary>
+        Public Function CreateEditor() As BaseEdit
+            BaseEdit.PendingProperties = Me
+            Try
+                Return DirectCast(Activator.CreateInstance(GetType(BaseEdit).Assembly.GetType("DevExpress.XtraEditors." & EditorTypeName)), BaseEdit)
+            Finally
+                BaseEdit.PendingProperties = Nothing
+            End Try
+        End Function
+
+        ''' <summary>Values match when equal, or when both read the same as text (an Integer key against a Long column).</summary>
+        Public Shared Function SameValue(a As Object, b As Object) As Boolean
+            If Object.Equals(a, b) Then Return True
+            If a Is Nothing OrElse b Is Nothing OrElse IsDBNull(a) OrElse IsDBNull(b) Then Return False
+            Return Convert.ToString(a, Globalization.CultureInfo.InvariantCulture) = Convert.ToString(b, Globalization.CultureInfo.InvariantCulture)
         End Function
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit

@@ -286,6 +286,10 @@ Namespace DevExpress.Utils
             Images.Add(image)
         End Sub
 
+        Public Sub InsertGalleryImage(name As String, path As String, image As Image, index As Integer)
+            InsertImage(image, name, Nothing, index)
+        End Sub
+
         Public Sub InsertImage(image As Image, name As String, resourceType As Type, index As Integer)
             Images.Insert(Math.Min(index, Images.Count), image)
             Images.SetKeyName(index, name)
@@ -303,4 +307,49 @@ Namespace DevExpress.Utils.Menu
     ''' <summary>What gives an editor its context menu (a bar manager or ribbon).</summary>
     Public Interface IDXMenuManager
     End Interface
+End Namespace
+
+Namespace DevExpress.Utils.DragDrop
+
+    Public Enum DragDropActions
+        None
+        Copy
+        Move
+        Link
+        All
+    End Enum
+
+    Public Enum InsertType
+        None
+        Before
+        After
+        AsChild
+    End Enum
+
+    ''' <summary>A drop of data from one control onto another.</summary>
+    Public Class DragDropEventArgs
+        Inherits EventArgs
+        Public Sub New(source As Object, target As Object, data As Object, action As DragDropActions)
+            Me.Source = source : Me.Target = target : Me.Data = data : Me.Action = action
+        End Sub
+        Public ReadOnly Property Source As Object
+        Public ReadOnly Property Target As Object
+        Public ReadOnly Property Data As Object
+        Public Property Action As DragDropActions
+        Public Property InsertType As InsertType
+        Public Property Handled As Boolean
+        Public Function GetData(Of T)() As T
+            Return CType(Data, T)
+        End Function
+    End Class
+
+    Public Class DragOverEventArgs
+        Inherits DragDropEventArgs
+        Public Sub New(source As Object, target As Object, data As Object, action As DragDropActions)
+            MyBase.New(source, target, data, action)
+        End Sub
+        Public Property InsertIndicatorLocation As Object
+        Public Property Cursor As Cursor
+    End Class
+
 End Namespace

@@ -1,0 +1,496 @@
+' Stand-in for DevExpress (XtraEditors library): DevExpress.XtraLayout, a panel holding its controls where the designer put them,
+' with item captions, hidden items and tabbed groups that show the selected page's controls.
+Imports System.ComponentModel
+Imports DevExpress.Utils
+Imports DevExpress.XtraEditors.Controls
+Imports DevExpress.XtraLayout.Utils
+
+Namespace DevExpress.XtraLayout.Utils
+
+    Public Enum LayoutVisibility
+        Always
+        Never
+        OnlyInCustomization
+        OnlyInRuntime
+    End Enum
+
+    Public Enum LayoutType
+        Horizontal
+        Vertical
+    End Enum
+
+    Public Enum MoveType
+        Inside
+        Outside
+    End Enum
+
+    Public Enum InsertLocation
+        Before
+        After
+    End Enum
+
+    Public Structure Padding
+        Public Sub New(all As Integer)
+            Me.New(all, all, all, all)
+        End Sub
+        Public Sub New(left As Integer, right As Integer, top As Integer, bottom As Integer)
+            Me.Left = left : Me.Right = right : Me.Top = top : Me.Bottom = bottom
+        End Sub
+        Public Property Left As Integer
+        Public Property Right As Integer
+        Public Property Top As Integer
+        Public Property Bottom As Integer
+    End Structure
+
+End Namespace
+
+Namespace DevExpress.XtraLayout
+
+    Public Enum SizeConstraintsType
+        [Default]
+        SupportHorzAlignment
+        Custom
+    End Enum
+
+    Public Enum TextAlignModeItem
+        UseParentOptions
+        AutoSize
+        CustomSize
+    End Enum
+
+    Public Enum ItemDragDropMode
+        [Default]
+        None
+        Allow
+    End Enum
+
+    Public Class OptionsToolTip
+        Public Property ToolTip As String
+        Public Property ToolTipTitle As String
+        Public Property ToolTipIconType As ToolTipIconType
+    End Class
+
+    Public Class OptionsCustomizationItem
+        Public Property AllowDrag As ItemDragDropMode
+        Public Property AllowDrop As ItemDragDropMode
+    End Class
+
+    ''' <summary>Where Move puts an item: beside (Horizontal) or under (Vertical) the target, before or after it.</summary>
+    Public Class LayoutItemDragController
+        Public Sub New(item As BaseLayoutItem, target As BaseLayoutItem, moveType As MoveType, insertLocation As InsertLocation, layoutType As LayoutType)
+            Me.Item = item : Me.Target = target : Me.MoveType = moveType : Me.InsertLocation = insertLocation : Me.LayoutType = layoutType
+        End Sub
+        Public ReadOnly Property Item As BaseLayoutItem
+        Public ReadOnly Property Target As BaseLayoutItem
+        Public ReadOnly Property MoveType As MoveType
+        Public ReadOnly Property InsertLocation As InsertLocation
+        Public ReadOnly Property LayoutType As LayoutType
+    End Class
+
+    ''' <summary>One piece of a layout; Location is within its parent group.</summary>
+    Public Class BaseLayoutItem
+        Inherits Component
+        Implements ISupportInitialize
+        Private _visibility As LayoutVisibility
+        Private _text As String = ""
+        Friend Parent As BaseLayoutItem
+        Public Property Name As String
+        Public Property CustomizationFormText As String
+        Public Property Location As Point
+        Public Property Size As Size
+        Public Property MinSize As Size
+        Public Property MaxSize As Size
+        Public Property SizeConstraintsType As SizeConstraintsType
+        Public Property Padding As Padding
+        Public Property Spacing As Padding
+        Public Property TextSize As Size
+        Public Property TextLocation As Locations
+        Public Property TextToControlDistance As Integer = 5
+        Public Property TextVisible As Boolean = True
+        Public Property TextAlignMode As TextAlignModeItem
+        Public Property Image As Image
+        Public Property ImageAlignment As ContentAlignment
+        Public Property AllowHotTrack As Boolean
+        Public Property Tag As Object
+        Public Property ShowInCustomizationForm As Boolean = True
+        Public Property ControlAlignment As ContentAlignment
+        Public Property BestFitWeight As Integer
+        Public ReadOnly Property AppearanceItemCaption As New AppearanceObject
+        Public ReadOnly Property OptionsToolTip As New OptionsToolTip
+        Public ReadOnly Property ImageOptions As New XtraEditors.ImageOptions
+        Public Event Click As EventHandler
+
+        Protected Friend Sub RaiseClick()
+            RaiseEvent Click(Me, EventArgs.Empty)
+        End Sub
+
+        Public Property Width As Integer
+            Get
+                Return Size.Width
+            End Get
+            Set(value As Integer)
+                Size = New Size(value, Size.Height)
+            End Set
+        End Property
+
+        Public Property Height As Integer
+            Get
+                Return Size.Height
+            End Get
+            Set(value As Integer)
+                Size = New Size(Size.Width, value)
+            End Set
+        End Property
+
+        ''' <summary>Puts the item beside or under the controller's target; its control moves with it.</summary>
+        Public Function Move(controller As LayoutItemDragController) As Boolean
+            Dim t = controller.Target
+            Dim p = t.ScreenLocation
+            If controller.LayoutType = LayoutType.Horizontal Then
+                p.X += If(controller.InsertLocation = InsertLocation.After, t.Size.Width, -Size.Width)
+            Else
+                p.Y += If(controller.InsertLocation = InsertLocation.After, t.Size.Height, -Size.Height)
+            End If
+            Dim delta As New Size(p.X - ScreenLocation.X, p.Y - ScreenLocation.Y)
+            Location += delta
+            Shift(delta)
+            Relayout()
+            Return True
+        End Function
+
+        ''' <summary>Moves what this item shows on screen by delta.</summary>
+        Friend Overridable Sub Shift(delta As Size)
+        End Sub
+
+        Public Overridable Property Text As String
+            Get
+                Return _text
+            End Get
+            Set(value As String)
+                _text = value
+                Relayout()
+            End Set
+        End Property
+
+        Public Property Visibility As LayoutVisibility
+            Get
+                Return _visibility
+            End Get
+            Set(value As LayoutVisibility)
+                _visibility = value
+                Relayout()
+            End Set
+        End Property
+
+        ''' <summary>The LayoutControl whose Root this item is under.</summary>
+        Public ReadOnly Property Owner As LayoutControl
+            Get
+                Dim i = Me
+                While i.Parent IsNot Nothing
+                    i = i.Parent
+                End While
+                Dim g = TryCast(i, LayoutControlGroup)
+                Return If(g Is Nothing, Nothing, g.OwnerControl)
+            End Get
+        End Property
+
+        Friend ReadOnly Property ScreenLocation As Point
+            Get
+                Dim p = Location
+                If Parent IsNot Nothing Then p.Offset(Parent.ScreenLocation)
+                Return p
+            End Get
+        End Property
+
+        Protected Sub Relayout()
+            Dim o = Owner
+            If o IsNot Nothing AndAlso o.IsHandleCreated Then o.ApplyLayout()
+        End Sub
+
+        ''' <summary>Shows or hides what this item puts on the layout control.</summary>
+        Friend Overridable Sub Apply(owner As LayoutControl, shown As Boolean)
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    ''' <summary>A control with its caption beside (or above) it.</summary>
+    Public Class LayoutControlItem
+        Inherits BaseLayoutItem
+        Private caption As Label
+        Private lastShown As Boolean?
+        Public Property Control As Control
+        Public Property FillControlToClientArea As Boolean = True
+
+        Public Property Enabled As Boolean
+            Get
+                Return Control Is Nothing OrElse Control.Enabled
+            End Get
+            Set(value As Boolean)
+                If Control IsNot Nothing Then Control.Enabled = value
+            End Set
+        End Property
+
+        Friend Overrides Sub Shift(delta As Size)
+            If Control IsNot Nothing Then Control.Location += delta
+        End Sub
+
+        Friend Overrides Sub Apply(owner As LayoutControl, shown As Boolean)
+            If Control Is Nothing Then Return
+            If lastShown <> shown OrElse Not lastShown.HasValue Then Control.Visible = shown
+            lastShown = shown
+            Dim wantCaption = shown AndAlso TextVisible AndAlso Text <> ""
+            If caption Is Nothing AndAlso wantCaption Then
+                caption = New Label With {.AutoSize = True}
+                AddHandler caption.Click, Sub(s, e) RaiseClick()
+                owner.Controls.Add(caption)
+            End If
+            If caption Is Nothing Then Return
+            caption.Visible = wantCaption
+            caption.Text = Text
+            Dim app = If(AppearanceItemCaption.Options.UseFont, AppearanceItemCaption, If(Parent IsNot Nothing, Parent.AppearanceItemCaption, AppearanceItemCaption))
+            app.ApplyTo(caption)
+            Dim c = Control.Bounds
+            If TextLocation = Locations.Top Then
+                caption.Location = New Point(c.Left, c.Top - caption.PreferredHeight - 2)
+            Else
+                Dim w = If(TextSize.Width > 0, TextSize.Width, caption.PreferredWidth)
+                caption.Location = New Point(Math.Max(0, c.Left - TextToControlDistance - w), c.Top + (c.Height - caption.PreferredHeight) \ 2)
+            End If
+        End Sub
+    End Class
+
+    Public Class EmptySpaceItem
+        Inherits BaseLayoutItem
+    End Class
+
+    Public Class LayoutGroupItemCollection
+        Inherits NotifyingCollection(Of BaseLayoutItem)
+    End Class
+
+    ''' <summary>A group of items; with borders it is drawn as a framed box with its caption.</summary>
+    Public Class LayoutControlGroup
+        Inherits BaseLayoutItem
+        Friend OwnerControl As LayoutControl
+        Public ReadOnly Property Items As New LayoutGroupItemCollection
+        Public ReadOnly Property AppearanceGroup As New AppearanceObject
+        Public ReadOnly Property AppearanceTabPage As New XtraTab.PageAppearance
+        Public Property GroupBordersVisible As Boolean = True
+        Public Property EnableIndentsWithoutBorders As DefaultBoolean
+        Public Property CaptionImage As Image
+        Public Property ExpandButtonVisible As Boolean
+        Public Property Expanded As Boolean = True
+        Public Property AllowCustomizeChildren As Boolean = True
+        Public Property BackgroundImage As Image
+        Public Property BackgroundImageLayout As ImageLayout
+        Public Property ContentImageAlignment As ContentAlignment
+        Public Property CaptionImagePadding As Padding
+        Public ReadOnly Property OptionsCustomization As New OptionsCustomizationItem
+
+        ''' <summary>Takes the group off the layout (into the customization list): it and its controls are hidden.</summary>
+        Public Sub HideToCustomization()
+            Visibility = LayoutVisibility.OnlyInCustomization
+        End Sub
+
+        Friend Overrides Sub Shift(delta As Size)
+            For Each i In Items
+                i.Shift(delta)
+            Next
+        End Sub
+
+        Public Sub New()
+            AddHandler Items.Changed, Sub(s, e)
+                                          For Each i In Items
+                                              i.Parent = Me
+                                          Next
+                                          Relayout()
+                                      End Sub
+        End Sub
+
+        Friend Overrides Sub Apply(owner As LayoutControl, shown As Boolean)
+            For Each i In Items
+                i.Apply(owner, shown AndAlso Expanded AndAlso (i.Visibility = LayoutVisibility.Always OrElse i.Visibility = LayoutVisibility.OnlyInRuntime))
+            Next
+        End Sub
+
+        Friend Sub Paint(g As Graphics, font As Font)
+            If Visibility = LayoutVisibility.Never Then Return
+            If GroupBordersVisible AndAlso Parent IsNot Nothing AndAlso Not TypeOf Parent Is TabbedControlGroup Then
+                Dim r As New Rectangle(ScreenLocation, Size)
+                r.Width -= 1 : r.Height -= 1
+                g.DrawRectangle(SystemPens.ControlDark, r)
+                If TextVisible Then g.DrawString(Text, If(AppearanceGroup.Options.UseFont, AppearanceGroup.Font, font), SystemBrushes.ControlText, r.X + 4, r.Y + 2)
+            End If
+            For Each sg In Items.OfType(Of LayoutControlGroup)()
+                sg.Paint(g, font)
+            Next
+        End Sub
+    End Class
+
+    Public Class TabbedGroupsCollection
+        Inherits NotifyingCollection(Of LayoutControlGroup)
+        Public Overloads Sub AddRange(items As BaseLayoutItem())
+            MyBase.AddRange(items.Cast(Of LayoutControlGroup)())
+        End Sub
+    End Class
+
+    Public Class LayoutTabPageChangedEventArgs
+        Inherits EventArgs
+        Public Sub New(prevPage As LayoutControlGroup, page As LayoutControlGroup)
+            Me.PrevPage = prevPage : Me.Page = page
+        End Sub
+        Public ReadOnly Property PrevPage As LayoutControlGroup
+        Public ReadOnly Property Page As LayoutControlGroup
+    End Class
+
+    Public Delegate Sub LayoutTabPageChangedEventHandler(sender As Object, e As LayoutTabPageChangedEventArgs)
+
+    ''' <summary>Groups shown one at a time under a strip of tabs; SelectedPageChanged fires when the page changes.</summary>
+    Public Class TabbedControlGroup
+        Inherits BaseLayoutItem
+        Private _selected As LayoutControlGroup
+        Private strip As TabControl
+        Public Event SelectedPageChanged As LayoutTabPageChangedEventHandler
+        Public ReadOnly Property TabPages As New TabbedGroupsCollection
+        Public ReadOnly Property AppearanceGroup As New AppearanceObject
+        Public ReadOnly Property AppearanceTabPage As New XtraTab.PageAppearance
+
+        Public Sub New()
+            AddHandler TabPages.Changed, Sub(s, e)
+                                             For Each p In TabPages
+                                                 p.Parent = Me
+                                             Next
+                                             Relayout()
+                                         End Sub
+        End Sub
+
+        Public Property SelectedTabPage As LayoutControlGroup
+            Get
+                Return _selected
+            End Get
+            Set(value As LayoutControlGroup)
+                If value Is _selected Then Return
+                Dim old = _selected
+                _selected = value
+                Relayout()
+                RaiseEvent SelectedPageChanged(Me, New LayoutTabPageChangedEventArgs(old, value))
+            End Set
+        End Property
+
+        Public Property SelectedTabPageIndex As Integer
+            Get
+                Return TabPages.IndexOf(_selected)
+            End Get
+            Set(value As Integer)
+                If value >= 0 AndAlso value < TabPages.Count Then SelectedTabPage = TabPages(value)
+            End Set
+        End Property
+
+        Friend Overrides Sub Apply(owner As LayoutControl, shown As Boolean)
+            If _selected Is Nothing AndAlso TabPages.Count > 0 Then _selected = TabPages(0)
+            Dim pages = TabPages.Where(Function(p) p.Visibility <> LayoutVisibility.Never).ToList()
+            If strip Is Nothing Then
+                strip = New TabControl
+                owner.Controls.Add(strip)
+                AddHandler strip.SelectedIndexChanged, Sub(s, e) If strip.SelectedTab IsNot Nothing Then SelectedTabPage = DirectCast(strip.SelectedTab.Tag, LayoutControlGroup)
+            End If
+            If Not strip.TabPages.Cast(Of TabPage).Select(Function(t) t.Tag).SequenceEqual(pages) Then
+                strip.TabPages.Clear()
+                For Each p In pages
+                    strip.TabPages.Add(New TabPage(p.Text) With {.Tag = p})
+                Next
+            End If
+            strip.Bounds = New Rectangle(ScreenLocation, New Size(Size.Width, strip.ItemSize.Height + 4))
+            strip.Visible = shown
+            Dim i = pages.IndexOf(_selected)
+            If i >= 0 AndAlso strip.SelectedIndex <> i Then strip.SelectedIndex = i
+            For Each p In TabPages
+                p.Apply(owner, shown AndAlso p Is _selected AndAlso p.Visibility <> LayoutVisibility.Never)
+            Next
+        End Sub
+    End Class
+
+    Public Class OptionsFocus
+        Public Property EnableAutoTabOrder As Boolean = True
+    End Class
+
+    Public Class OptionsView
+        Public Property ShareLookAndFeelWithChildren As Boolean = True
+        Public Property UseDefaultDragAndDropRendering As Boolean = True
+    End Class
+
+    Public Class OptionsCustomizationForm
+        Public Property DesignTimeCustomizationFormPositionAndSize As Rectangle
+    End Class
+
+    Public Class LayoutAppearance
+        Public ReadOnly Property Control As New AppearanceObject
+        Public ReadOnly Property ControlFocused As New AppearanceObject
+        Public ReadOnly Property ControlReadOnly As New AppearanceObject
+        Public ReadOnly Property ControlDisabled As New AppearanceObject
+    End Class
+
+    ''' <summary>A panel that holds its controls where the designer placed them and lays captions, hidden items and tabs over them.</summary>
+    Public Class LayoutControl
+        Inherits Panel
+        Implements ISupportInitialize
+        Private _root As LayoutControlGroup
+        Private updating As Integer
+
+        Public Property AllowCustomization As Boolean = True
+        Public Property AllowCustomizationMenu As Boolean = True
+        Public ReadOnly Property OptionsFocus As New OptionsFocus
+        Public ReadOnly Property OptionsView As New OptionsView
+        Public ReadOnly Property OptionsCustomizationForm As New OptionsCustomizationForm
+        Public ReadOnly Property Appearance As New LayoutAppearance
+        Public ReadOnly Property HiddenItems As New LayoutGroupItemCollection
+        Public ReadOnly Property LookAndFeel As New LookAndFeel.UserLookAndFeel
+
+        Public Property Root As LayoutControlGroup
+            Get
+                Return _root
+            End Get
+            Set(value As LayoutControlGroup)
+                _root = value
+                If value IsNot Nothing Then value.OwnerControl = Me
+            End Set
+        End Property
+
+        Public Sub BeginUpdate()
+            updating += 1
+        End Sub
+
+        Public Sub EndUpdate()
+            updating = Math.Max(0, updating - 1)
+            If updating = 0 AndAlso IsHandleCreated Then ApplyLayout()
+        End Sub
+
+        ''' <summary>Shows the controls of visible items (and the selected tab pages) with their captions.</summary>
+        Friend Sub ApplyLayout()
+            If updating > 0 OrElse _root Is Nothing Then Return
+            _root.Apply(Me, True)
+            Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            ApplyLayout()
+        End Sub
+
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If _root IsNot Nothing Then _root.Paint(e.Graphics, Font)
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            BeginUpdate()
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            EndUpdate()
+        End Sub
+    End Class
+
+End Namespace
