@@ -88,6 +88,13 @@ Partial Module MdlFuncoesGerais
     Public FormPadraoDocumentos As String = ""
     Public BilheteiroAltercaoModelo As String = "" 'LISTA OS PRODUTOS QUE SERÃO TROCADOS NA ALTERCAO 
 
+    'DLLS GW
+    Public utilDllGlobal As New GwUtilitarios.Funcoes
+    Public cadastroDllGlobal As New GwCadastro.Operacoes
+    Public financeiroDll As New GwFinanceiro.Financeiro
+    Public gestorLicenca As New GwGestorDll.AppEvraFen.Funcoes
+    Public licencaDll As New GwGestorDll.DadosLicenca
+
     'MYSQL FUNÇÔES GERAIS
     Public myCON As MySqlConnection
     Public myCON2 As MySqlConnection
