@@ -38,8 +38,10 @@ Namespace DevExpress.XtraEditors
             For Each b In Properties.Buttons
                 If Not b.Visible Then Continue For
                 Dim eb = b
-                Dim btn As New Button With {.Text = If(b.Caption <> "", b.Caption, Glyph(b.Kind)), .Image = b.Image, .Width = If(b.Width > 0, b.Width, 20),
-                    .Dock = If(tb.Visible, DockStyle.Right, DockStyle.Fill), .Enabled = b.Enabled, .TabStop = False, .Margin = Padding.Empty}
+                Dim btn As New Button With {.Image = b.Image, .Width = If(b.Width > 0, b.Width, 20),
+                    .Dock = If(tb.Visible, DockStyle.Right, DockStyle.Fill), .Enabled = b.Enabled, .TabStop = False}
+                Dim caption = If(b.Caption <> "", b.Caption, Glyph(b.Kind))
+                AddHandler btn.Paint, Sub(s, e) TextRenderer.DrawText(e.Graphics, caption, btn.Font, btn.ClientRectangle, btn.ForeColor, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.NoPadding)
                 AddHandler btn.Click, Sub(s, e) PerformClick(eb)
                 Controls.Add(btn)
                 shown.Add(btn)
@@ -479,6 +481,11 @@ Namespace DevExpress.XtraEditors
 
         Public Property UseOptimizedRendering As Boolean
 
+        Protected Overrides Sub OnLayout(e As LayoutEventArgs)
+            MyBase.OnLayout(e)
+            Inner.Bounds = ClientRectangle ' Mono's dock layout keeps a text box at one line
+        End Sub
+
         Friend Overrides Sub PropertiesChanged()
             MyBase.PropertiesChanged()
             Dim t = DirectCast(Inner, TextBox)
@@ -610,8 +617,8 @@ Namespace DevExpress.XtraEditors
 
         ''' <summary>Lays the buttons out in Columns columns (all in a row, or all in a column when the group is tall).</summary>
         Private Sub Arrange()
+            If buttons Is Nothing OrElse buttons.Count = 0 Then Return
             Dim n = buttons.Count
-            If n = 0 Then Return
             Dim cols = If(Properties.Columns > 0, Properties.Columns, If(Inner.Height >= n * 20 AndAlso Inner.Height > Inner.Width \ 2, 1, n))
             Dim rowsCount = (n + cols - 1) \ cols
             Dim w = Inner.ClientSize.Width \ cols, h = Inner.ClientSize.Height \ rowsCount
