@@ -35,22 +35,6 @@ Partial Module mdlfuncoesgerais
 #End Region
 
 #Region "ATRIBUTOS"
-    <DllImport("user32")> Public Function SetParent(ByVal hWndChild As IntPtr, ByVal hWndNewParent As IntPtr) As IntPtr
-    End Function
-    <DllImport("user32")> Private Function BlockInput(ByVal fBlock As Boolean) As Boolean
-    End Function
-    Private Declare Auto Function GetPrivateProfileString Lib "Kernel32" (
-          ByVal lpAppName As String,
-          ByVal lpKeyName As String,
-          ByVal lpDefault As String,
-          ByVal lpReturnedString As System.Text.StringBuilder,
-          ByVal nSize As Integer,
-          ByVal lpFileName As String) As Integer
-    Declare Auto Function WritePrivateProfileString Lib "Kernel32" (
-          ByVal lpAppName As String,
-          ByVal lpKeyName As String,
-          ByVal lpString As String,
-          ByVal lpFileName As String) As Integer
 
     Function VerificarFormAberto(ByVal frm As Form) As Boolean
         Try

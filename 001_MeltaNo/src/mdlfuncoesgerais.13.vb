@@ -6,18 +6,6 @@ Imports Newtonsoft
 
 Partial Module mdlfuncoesgerais
 
-#Region "API de Sistema"
-
-    ''' <summary>
-    ''' Declare Auto chooses the ANSI or Unicode form of the API by platform.
-    ''' </summary>
-    Declare Auto Function WritePrivateProfileString Lib "Kernel32" Alias _
-    "WritePrivateProfileString" (ByVal lpAppName As String, _
-    ByVal lpKeyName As String, ByVal lpString As String, _
-    ByVal lpFileName As String) As Integer
-
-#End Region
-
     ''' <summary>
     ''' Every value spliced inside quotes in SQL text goes through here. Nothing becomes an empty
     ''' string.

@@ -238,7 +238,7 @@ Trata_Erro:
         Try
 
             Dim clsid As New Guid("2FA7365D-A87B-4E50-B24A-B059CFCCECFA")
-            FuncoesGeraisLicensa = Activator.CreateInstance(Marshal.GetTypeFromCLSID(clsid))
+            FuncoesGeraisLicensa = New GwLocation.funcoesgeraisdll
             dadosIdentificacao1 = FuncoesGeraisLicensa.ObtemDadosEmpresa("identificacao1")
             dadosIdentificacao2 = FuncoesGeraisLicensa.ObtemDadosEmpresa("identificacao2")
             ReDim pcEncontrado(0)
@@ -280,7 +280,7 @@ Trata_Erro:
         Dim VencimentoDeuMaquina As Date
         Try
             Dim clsid As New Guid("2FA7365D-A87B-4E50-B24A-B059CFCCECFA")
-            FuncoesGeraisLicensa = Activator.CreateInstance(Marshal.GetTypeFromCLSID(clsid))
+            FuncoesGeraisLicensa = New GwLocation.funcoesgeraisdll
             VencimentoAtual = FuncoesGeraisLicensa.ObtemDadosEmpresa("vencimento")
 
             If Not IsDate(VencimentoAtual) Then
@@ -349,7 +349,7 @@ Trata_Erro:
             VersaoSistema = CurrentVersion.FileMajorPart & "." & CurrentVersion.FileMinorPart
 
             Dim idSoftware As New Guid("2FA7365D-A87B-4E50-B24A-B059CFCCECFA")
-            FuncoesGeraisLicensa = Activator.CreateInstance(Marshal.GetTypeFromCLSID(idSoftware))
+            FuncoesGeraisLicensa = New GwLocation.funcoesgeraisdll
             consultaDadosRetorno = FuncoesGeraisLicensa.ObtemDadosEmpresa("identificacao2")
             ReDim pcEncontrado(0)
             contador = 0
@@ -415,7 +415,7 @@ Erro:
         Dim RetornoConsulta As String
         Try
             Dim clsid As New Guid("2FA7365D-A87B-4E50-B24A-B059CFCCECFA")
-            FuncoesGeraisLicensa = Activator.CreateInstance(Marshal.GetTypeFromCLSID(clsid))
+            FuncoesGeraisLicensa = New GwLocation.funcoesgeraisdll
             RetornoConsulta = FuncoesGeraisLicensa.GravaEmpresasAtende()
             If RetornoConsulta = "OK" Then
                 MultEmpresaSistema = "OK"
@@ -434,7 +434,7 @@ Erro:
         Try
 
             Dim clsid As New Guid("2FA7365D-A87B-4E50-B24A-B059CFCCECFA")
-            FuncoesGeraisLicensa = Activator.CreateInstance(Marshal.GetTypeFromCLSID(clsid))
+            FuncoesGeraisLicensa = New GwLocation.funcoesgeraisdll
             dataOperacao = FuncoesGeraisLicensa.ObtemDadosEmpresa("dataoperacao")
             If Not IsDate(dataOperacao) Then
                 MsgBox("Foi identificado alteração no registro do sistema segue o retorno" & vbNewLine _
@@ -474,7 +474,7 @@ Erro:
     Public Function CarregaVariaveisEmpresa() As Boolean
         Try
             Dim clsid As New Guid("2FA7365D-A87B-4E50-B24A-B059CFCCECFA")
-            FuncoesGeraisLicensa = Activator.CreateInstance(Marshal.GetTypeFromCLSID(clsid))
+            FuncoesGeraisLicensa = New GwLocation.funcoesgeraisdll
             CodUserSistema = FuncoesGeraisLicensa.ObtemDadosEmpresa("cod_user")
             If CodUserSistema = "Licença não encontrada!" Then
                 CarregaVariaveisEmpresa = False

@@ -7,23 +7,6 @@ Partial Module mdl_sat
     Public CnpjDesenvolvedor As String = "00000000000000"
     Public CodigoAtivacaoSat, ChaveLiberacaoSat As String
     Public DadosCrid As New DataTable
-    Public Declare Function AbreSerialSAT Lib "sat.dll" () As IntPtr
-    Public Declare Function ConsultarSAT Lib "sat.dll" (ByVal nSessionRandom As Integer) As IntPtr
-    Public Declare Function CodigoErro Lib "sat.dll" () As IntPtr
-    Public Declare Function AtivarSAT Lib "sat.dll" (ByVal nSessionRandom As Integer, ByVal SubComando As Integer, ByVal CodigoAtivacao As String, ByVal CnpjEmpresa As String, ByVal CodigoUf As Integer) As IntPtr
-    Public Declare Function ConsultarStatusOperacional Lib "sat.dll" (ByVal nSessionRandom As Integer, ByVal CodigoAtivacao As String) As IntPtr
-    Public Declare Function ConsultarNumeroSessao Lib "sat.dll" (ByVal nSessionRandom As Integer, ByVal CodigoAtivacao As String, ByVal sessaoConsulta As Integer) As IntPtr
-    Public Declare Function ConfigurarInterfaceDeRede Lib "sat.dll" (ByVal nSessionRandom As Integer, ByVal CodigoAtivacao As String, ByVal DadosConfiguracao As String) As IntPtr
-    Public Declare Function AssociarAssinatura Lib "sat.dll" (ByVal nSessionRandom As Integer, ByVal CodigoAtivacao As String, ByVal CnpjDesenvolvedoraContribuinte As String, ByVal AssinaturaDigital As String) As IntPtr
-    Public Declare Function BloquearSAT Lib "sat.dll" (ByVal nSessionRandom As Integer, ByVal CodigoAtivacao As String) As IntPtr
-    Public Declare Function DesbloquearSAT Lib "sat.dll" (ByVal nSessionRandom As Integer, ByVal CodigoAtivacao As String) As IntPtr
-    Public Declare Function TrocarCodigoDeAtivacao Lib "sat.dll" (ByVal nSessionRandom As Integer, ByVal CodigoAtivacao As String, ByVal oPCAO As Integer, ByVal novoCodigo As String, ByVal confirmaCodigo As String) As IntPtr
-    Public Declare Function AtualizarSoftwareSAT Lib "sat.dll" (ByVal nSessionRandom As Integer, ByVal CodigoAtivacao As String) As IntPtr
-    Public Declare Function ExtrairLogs Lib "sat.dll" (ByVal nSessionRandom As Integer, ByVal CodigoAtivacao As String) As IntPtr
-    Public Declare Function ComunicarCertificadoICPBRASIL Lib "sat.dll" (ByVal nSessionRandom As Integer, ByVal CodigoAtivacao As String, ByVal AssinaturaDigital As String) As IntPtr
-    Public Declare Function TesteFimAFim Lib "sat.dll" (ByVal nSessionRandom As Integer, ByVal CodigoAtivacao As String, ByVal dadosVenda As String) As IntPtr
-    Public Declare Function EnviarDadosVenda Lib "sat.dll" (ByVal nSessionRandom As Integer, ByVal CodigoAtivacao As String, ByVal dadosVenda As String) As IntPtr
-    Public Declare Function CancelarUltimaVenda Lib "sat.dll" (ByVal nSessionRandom As Integer, ByVal CodigoAtivacao As String, ByVal chave As String, ByVal dadosCancelamento As String) As IntPtr
     Function DecodificarBase64(ByVal Conteudo As String) As String
         Try
             Dim ConteudoRetorno As String

@@ -3,16 +3,6 @@ Imports MySql.Data.MySqlClient
 Partial Module mdlfuncoesgerais
 
     ''' <summary>
-    ''' Auto lets the runtime pick the Unicode entry point. The API creates the file or section when
-    ''' it is missing.
-    ''' </summary>
-    Public Declare Auto Function WritePrivateProfileString _
-      Lib "Kernel32" (ByVal lpAppName As String, _
-      ByVal lpKeyName As String, _
-      ByVal lpString As String, _
-      ByVal lpFileName As String) As Integer
-
-    ''' <summary>
     ''' Records a manual tip (manual 1, cheque 0) for the current cash opening and operator, then
     ''' registers it on the fiscal printer as a supply named "REPIQUE". False is returned only on an
     ''' exception.

@@ -94,11 +94,10 @@ Partial Module mdlfuncoesgerais
     Public CancelamentoTodoCartaoBaixa As String = "0"
     Public FechaContaSemServico As Boolean = False
     Public ControleMapaDelivery As String
-    Public Declare Function SetParent Lib "user32" (ByVal hWndChild As IntPtr, ByVal hWndNewParent As IntPtr) As IntPtr
-    Private Declare Function BlockInput Lib "user32" (ByVal fBlock As Boolean) As Boolean
-    Private Declare Auto Function GetPrivateProfileString Lib "Kernel32" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As System.Text.StringBuilder, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-
-    Public Declare Auto Function WritePrivateProfileString Lib "Kernel32" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
+    ' Some callers name it as mdlfuncoesgerais.WritePrivateProfileString, so the INI write stays a member here.
+    Public Function WritePrivateProfileString(ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
+        Return Kernel32.WritePrivateProfileString(lpAppName, lpKeyName, lpString, lpFileName)
+    End Function
     Public ImprimirListagemProdutosCancelados As String
     Public ImprimirListagemProdutosTransferidos As String
     Public ImprimirListagemCupomCancelados As String

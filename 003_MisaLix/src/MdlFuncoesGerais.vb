@@ -134,12 +134,6 @@ Partial Module MdlFuncoesGerais
     Private ps As New PrintingSystem
     Private link As New PrintableComponentLink(ps)
 
-    <System.Runtime.InteropServices.DllImport("user32", EntryPoint:="SetParent")>
-    Public Function SetParent(ByVal hWndChild As IntPtr, ByVal hWndNewParent As IntPtr) As IntPtr
-    End Function
-
-    Public Declare Ansi Function ConsisteInscricaoEstadual Lib "DllInscE32.dll" (ByVal IncricaoEstadual As String, ByVal Estado As String) As Integer
-
     Public Function VerificarFormAberto(ByVal frm As Form) As Boolean
 
         Try
@@ -472,17 +466,6 @@ erro:
     End Function
 
 #Region "FUNCOES DO ARQUIVO INI"
-    Private Declare Auto Function GetPrivateProfileString Lib "Kernel32" Alias _
-     "GetPrivateProfileString" (ByVal lpAppName As String,
-     ByVal lpKeyName As String,
-     ByVal lpDefault As String,
-     ByVal lpReturnedString As System.Text.StringBuilder,
-     ByVal nSize As Integer,
-     ByVal lpFileName As String) As Integer
-
-    Declare Auto Function WritePrivateProfileString Lib "Kernel32" (ByVal lpAppName As String, ByVal lpKeyName As String,
-     ByVal lpString As String, ByVal lpFileName As String) As Integer
-
     Public Function LeArquivoINI(ByVal file_name As String, ByVal section_name As String, ByVal key_name As String, ByVal default_value As String) As String
         Dim temp As New System.Text.StringBuilder(500)
         Dim i As Integer

@@ -19,24 +19,6 @@ Public Class cls_gerador_codigo_barras
     Private _exibirValor As Boolean
     Private _utilitariosBarra As cls_utilitarios
 
-    ''' <summary>
-    ''' WINPPLA.DLL entry points. A Declare without Ansi or Unicode marshals strings as ANSI.
-    ''' </summary>
-    Private Declare Sub A_ClosePrn Lib "WINPPLA.DLL" ()
-    Private Declare Function A_CreatePrn Lib "WINPPLA.DLL" (ByVal selection As Integer, ByVal filename As String) As Integer
-    Private Declare Function A_Get_DLL_Version Lib "WINPPLA.DLL" (ByVal nShowMessage As Integer) As String
-    Private Declare Function A_Get_DLL_VersionA Lib "WINPPLA.DLL" (ByVal nShowMessage As Integer) As Integer
-    Private Declare Function A_Print_Out Lib "WINPPLA.DLL" (ByVal width As Integer, ByVal height As Integer, ByVal copies As Integer, ByVal amount As Integer) As Integer
-    Private Declare Function A_Prn_Barcode Lib "WINPPLA.DLL" (ByVal x As Integer, ByVal y As Integer, ByVal ori As Integer, ByVal typee As Byte, ByVal narrow As Integer, ByVal width As Integer, ByVal height As Integer, ByVal mode As Byte, ByVal numeric As Integer, ByVal data As String) As Integer
-    Private Declare Function A_EnumUSB Lib "WINPPLA.DLL" (ByVal buf As Byte()) As Integer
-    Private Declare Function A_Prn_Text Lib "WINPPLA.DLL" (ByVal x As Integer, ByVal y As Integer, ByVal ori As Integer, ByVal font As Integer, ByVal typee As Integer, ByVal hor_factor As Integer, ByVal ver_factor As Integer, ByVal mode As Byte, ByVal numeric As Integer, ByVal data As String) As Integer
-    Private Declare Function A_Prn_Text_TrueType_W Lib "WINPPLA.DLL" (ByVal x As Integer, ByVal y As Integer, ByVal FHeight As Integer, ByVal FWidth As Integer, ByVal FType As String, ByVal Fspin As Integer, ByVal FWeight As Integer, ByVal FItalic As Integer, ByVal FUnline As Integer, ByVal FStrikeOut As Integer, ByVal id_name As String, ByVal data As String, ByVal mem_mode As Integer) As Integer
-    Private Declare Function A_GetUSBBufferLen Lib "WINPPLA.DLL" () As Integer
-    Private Declare Function A_GetUSBDeviceInfo Lib "WINPPLA.DLL" (ByVal nPort As Integer, ByVal pDeviceName As Byte(), ByRef pDeviceNameLen As Integer, ByVal pDevicePath As Byte(), ByRef pDevicePathLen As Integer) As Integer
-    Private Declare Function A_Prn_Text_TrueType Lib "WINPPLA.DLL" (ByVal x As Integer, ByVal y As Integer, ByVal FSize As Integer, ByVal FType As String, ByVal Fspin As Integer, ByVal FWeight As Integer, ByVal FItalic As Integer, ByVal FUnline As Integer, ByVal FStrikeOut As Integer, ByVal id_name As String, ByVal data As String, ByVal mem_mode As Integer) As Integer
-    Private Declare Function A_Bar2d_QR_A Lib "WINPPLA.DLL" (ByVal x As Integer, ByVal y As Integer, ByVal ori As Integer, ByVal mult As Byte, ByVal value As Integer, ByVal mode As Byte, ByVal numeric As Integer, ByVal data As String) As Integer
-    Private Declare Sub A_Clear_Memory Lib "WINPPLA.DLL" ()
-
     Public Property idLojaCadastro() As String
         Get
             Return _idLojaCadastro
