@@ -259,7 +259,8 @@ Public Module SatDll
             Dim vProd = If(regra = "A", Math.Round(bruto, 2, MidpointRounding.AwayFromZero), Math.Truncate(bruto * 100) / 100)
             Dim vItem = vProd - Valor(prod, "vDesc", "1468", True) + Valor(prod, "vOutro", "1469", True)
             prod.Element("vUnCom").AddAfterSelf(New XElement("vProd", Dinheiro(vProd)))
-            prod.Element("indRegra").AddAfterSelf(New XElement("vItem", Dinheiro(vItem)))
+            Dim anterior = If(prod.Element("vOutro"), If(prod.Element("vDesc"), prod.Element("indRegra")))
+            anterior.AddAfterSelf(New XElement("vItem", Dinheiro(vItem)))
             soma("vProd") += vProd
             soma("vDesc") += Valor(prod, "vDesc", "1468", True)
             soma("vOutro") += Valor(prod, "vOutro", "1469", True)
