@@ -6,13 +6,14 @@ Imports System.Text
 ''' The INI calls with the Windows rules the callers rely on: sections and keys match whatever their
 ''' case, a value loses the blanks around it and one pair of enclosing quotes, a missing file, section
 ''' or key yields the default, and a write creates the file, the section or the key when missing (not
-''' the folder). The file is ANSI (code page 1252) with CRLF line ends. On a machine whose paths are
+''' the folder). The file is in the system's ANSI code page (1252 on Windows, UTF-8 without BOM
+''' under Mono on Linux) with CRLF line ends. On a machine whose paths are
 ''' not in Windows form, a Windows path is taken over: backslashes become slashes, the drive letter
 ''' falls away (c:\EvraFen\Sat is /EvraFen/Sat) and the file name matches whatever its case.
 ''' </summary>
 Public Module Kernel32
 
-    Private ReadOnly Ansi As Encoding = Encoding.GetEncoding(1252)
+    Private ReadOnly Ansi As Encoding = If(Encoding.Default.CodePage = 65001, New UTF8Encoding(False), Encoding.Default)
 
     ''' <summary>
     ''' Copies the value, or the default, into lpReturnedString, cut to nSize - 1 characters, and
