@@ -1,0 +1,317 @@
+' Stand-in for DevExpress (XtraGrid library): GridControl, its level tree and the view registrators.
+Imports System.ComponentModel
+Imports DevExpress.LookAndFeel
+Imports DevExpress.Utils
+Imports DevExpress.Utils.Menu
+Imports DevExpress.XtraEditors.Repository
+Imports DevExpress.XtraGrid.Registrator
+Imports DevExpress.XtraGrid.Views.Base
+
+Namespace DevExpress.XtraGrid
+
+    ''' <summary>
+    ''' Shows the rows of its MainView in a DataGridView inside (Inner); the view reads them from DataSource
+    ''' (+DataMember). Clicks and keys on the inner grid are raised as this control's own events.
+    ''' </summary>
+    Public Class GridControl
+        Inherits Control
+        Implements ISupportInitialize
+        Public Const InvalidRowHandle As Integer = Integer.MinValue
+        Friend ReadOnly Inner As New GridInner
+        Friend ReadOnly Footer As New Panel With {.Dock = DockStyle.Bottom, .Height = 22, .Visible = False}
+        Private ReadOnly _available As New InfoCollection
+        Private _main As BaseView
+        Private _source As Object
+        Private _member As String = ""
+        Private _init As Integer
+
+        Public Sub New()
+            RegisterAvailableViewsCore(_available)
+            Inner.Dock = DockStyle.Fill
+            Controls.Add(Inner)
+            Controls.Add(Footer)
+            AddHandler Footer.Paint, Sub(s, e) If View IsNot Nothing Then View.PaintFooter(e.Graphics, Footer.ClientRectangle)
+            AddHandler Inner.Scroll, Sub(s, e) Footer.Invalidate()
+            AddHandler Inner.ColumnWidthChanged, Sub(s, e) Footer.Invalidate()
+            AddHandler Inner.Click, Sub(s, e)
+                                            If _main IsNot Nothing Then _main.RaiseClick(e)
+                                            OnClick(e)
+                                        End Sub
+            AddHandler Inner.DoubleClick, Sub(s, e)
+                                            If _main IsNot Nothing Then _main.RaiseDoubleClick(e)
+                                            OnDoubleClick(e)
+                                        End Sub
+            AddHandler Inner.KeyDown, Sub(s, e)
+                                            If _main IsNot Nothing Then _main.RaiseKeyDown(e)
+                                            OnKeyDown(e)
+                                        End Sub
+            AddHandler Inner.KeyUp, Sub(s, e)
+                                            If _main IsNot Nothing Then _main.RaiseKeyUp(e)
+                                            OnKeyUp(e)
+                                        End Sub
+            AddHandler Inner.KeyPress, Sub(s, e)
+                                            If _main IsNot Nothing Then _main.RaiseKeyPress(e)
+                                            OnKeyPress(e)
+                                        End Sub
+            AddHandler Inner.MouseDown, Sub(s, e) OnMouseDown(e)
+            AddHandler Inner.MouseUp, Sub(s, e) OnMouseUp(e)
+            AddHandler Inner.GotFocus, Sub(s, e) OnGotFocus(e)
+            AddHandler Inner.LostFocus, Sub(s, e)
+                                            If _main IsNot Nothing Then _main.RaiseLostFocus(e)
+                                            OnLostFocus(e)
+                                        End Sub
+            AddHandler Inner.CellValueNeeded, Sub(s, e) If View IsNot Nothing Then View.InnerCellValueNeeded(e)
+            AddHandler Inner.CellValuePushed, Sub(s, e) If View IsNot Nothing Then View.InnerCellValuePushed(e)
+            AddHandler Inner.CellFormatting, Sub(s, e) If View IsNot Nothing Then View.InnerCellFormatting(e)
+            AddHandler Inner.CellPainting, Sub(s, e) If View IsNot Nothing Then View.InnerCellPainting(e)
+            AddHandler Inner.CellErrorTextNeeded, Sub(s, e) If View IsNot Nothing Then View.InnerCellErrorTextNeeded(e)
+            AddHandler Inner.CurrentCellChanged, Sub(s, e) If View IsNot Nothing Then View.InnerCurrentCellChanged()
+            AddHandler Inner.SelectionChanged, Sub(s, e) If View IsNot Nothing Then View.InnerSelectionChanged()
+            AddHandler Inner.CellMouseClick, Sub(s, e) If View IsNot Nothing Then View.InnerCellMouseClick(e)
+            AddHandler Inner.ColumnHeaderMouseClick, Sub(s, e) If View IsNot Nothing Then View.InnerHeaderClick(e)
+            AddHandler Inner.ColumnWidthChanged, Sub(s, e) If View IsNot Nothing Then View.InnerColumnWidthChanged(e)
+            AddHandler Inner.CellBeginEdit, Sub(s, e) If View IsNot Nothing Then View.InnerCellBeginEdit(e)
+            AddHandler Inner.EditingControlShowing, Sub(s, e) If View IsNot Nothing Then View.InnerEditingControlShowing(e)
+            AddHandler Inner.CellValidating, Sub(s, e) If View IsNot Nothing Then View.InnerCellValidating(e)
+            AddHandler Inner.RowValidating, Sub(s, e) If View IsNot Nothing Then View.InnerRowValidating(e)
+            AddHandler Inner.CurrentCellDirtyStateChanged, Sub(s, e) If Inner.IsCurrentCellDirty AndAlso TypeOf Inner.CurrentCell Is DataGridViewCheckBoxCell Then Inner.CommitEdit(DataGridViewDataErrorContexts.Commit)
+            AddHandler Inner.DataError, Sub(s, e) e.ThrowException = False
+            MainView = CreateDefaultView()
+        End Sub
+
+        ''' <summary>The MainView when it is a view with rows (every view of this library is).</summary>
+        Private ReadOnly Property View As ColumnView
+            Get
+                Return TryCast(_main, ColumnView)
+            End Get
+        End Property
+
+        Public ReadOnly Property ViewCollection As New ViewRepositoryCollection
+        Public ReadOnly Property LevelTree As New GridLevelNode
+        Public ReadOnly Property RepositoryItems As New List(Of RepositoryItem)
+        Public ReadOnly Property LookAndFeel As New UserLookAndFeel
+        Public ReadOnly Property EmbeddedNavigator As New GridControlNavigator
+        Public Property MenuManager As IDXMenuManager
+        Public Property UseEmbeddedNavigator As Boolean
+        Public Property AllowRestoreSelectionAndFocusedRow As DefaultBoolean
+
+        Public Property DataSource As Object
+            Get
+                Return _source
+            End Get
+            Set(value As Object)
+                _source = value : DataChanged()
+            End Set
+        End Property
+
+        Public Property DataMember As String
+            Get
+                Return _member
+            End Get
+            Set(value As String)
+                _member = If(value, "") : DataChanged()
+            End Set
+        End Property
+
+        Public Property MainView As BaseView
+            Get
+                Return _main
+            End Get
+            Set(value As BaseView)
+                If _main Is value Then Return
+                _main = value
+                If value IsNot Nothing AndAlso value.GridControl IsNot Me Then value.GridControl = Me
+                Inner.Columns.Clear()
+                DataChanged()
+            End Set
+        End Property
+
+        Public ReadOnly Property FocusedView As BaseView
+            Get
+                Return _main
+            End Get
+        End Property
+
+        ''' <summary>The list the views read: DataSource resolved with DataMember.</summary>
+        Friend Function GetList() As IList
+            If _source Is Nothing Then Return Nothing
+            Return TryCast(ListBindingHelper.GetList(_source, _member), IList)
+        End Function
+
+        Friend ReadOnly Property Initializing As Boolean
+            Get
+                Return _init > 0
+            End Get
+        End Property
+
+        Private Sub DataChanged()
+            If View IsNot Nothing Then View.DataChanged()
+        End Sub
+
+        Public Sub RefreshDataSource()
+            DataChanged()
+        End Sub
+
+        Public Sub BeginUpdate()
+            _init += 1
+        End Sub
+
+        Public Sub EndUpdate()
+            _init -= 1
+            If _init = 0 Then DataChanged()
+        End Sub
+
+        Protected Overridable Function CreateDefaultView() As BaseView
+            Return CreateView("GridView")
+        End Function
+
+        ''' <summary>Creates a view by the name its registrator gives.</summary>
+        Public Function CreateView(name As String) As BaseView
+            Dim r = _available.FirstOrDefault(Function(i) i.ViewName = name)
+            Return If(r Is Nothing, Nothing, r.CreateView(Me))
+        End Function
+
+        Protected Overridable Sub RegisterAvailableViewsCore(collection As InfoCollection)
+            collection.Add(New GridInfoRegistrator)
+        End Sub
+
+        Protected Overrides Sub OnGotFocus(e As EventArgs)
+            MyBase.OnGotFocus(e)
+            If Not Inner.Focused AndAlso Inner.CanFocus Then Inner.Focus()
+        End Sub
+
+        Protected Overrides Sub [Select](directed As Boolean, forward As Boolean)
+            Inner.Select()
+        End Sub
+
+        Public Overrides ReadOnly Property Focused As Boolean
+            Get
+                Return MyBase.Focused OrElse Inner.ContainsFocus
+            End Get
+        End Property
+
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            DataChanged()
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            _init += 1
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+            EndUpdate()
+        End Sub
+    End Class
+
+    ''' <summary>The grid inside a GridControl: virtual rows, and Enter left to the code (it does not move the row).</summary>
+    Friend Class GridInner
+        Inherits DataGridView
+        Public Sub New()
+            VirtualMode = True
+            DoubleBuffered = True
+            AllowUserToAddRows = False
+            AllowUserToDeleteRows = False
+            AllowUserToResizeRows = False
+            SelectionMode = DataGridViewSelectionMode.FullRowSelect
+            EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2
+            BackgroundColor = SystemColors.Window
+            BorderStyle = BorderStyle.None
+            RowHeadersWidth = 24
+            ShowCellErrors = True
+        End Sub
+
+        Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
+            If (keyData And Keys.KeyCode) = Keys.Enter AndAlso Not IsCurrentCellInEditMode Then
+                OnKeyDown(New KeyEventArgs(keyData))
+                Return True
+            End If
+            Return MyBase.ProcessDialogKey(keyData)
+        End Function
+
+        Protected Overrides Function ProcessDataGridViewKey(e As KeyEventArgs) As Boolean
+            If e.KeyCode = Keys.Enter Then Return True
+            Return MyBase.ProcessDataGridViewKey(e)
+        End Function
+    End Class
+
+    Public Class ViewRepositoryCollection
+        Inherits ObjectModel.Collection(Of BaseView)
+        Public Sub AddRange(views As BaseView())
+            For Each v In views
+                Add(v)
+            Next
+        End Sub
+    End Class
+
+    ''' <summary>A detail level: a relation name and the view that shows it (kept, not shown).</summary>
+    Public Class GridLevelNode
+        Public Property RelationName As String
+        Public Property LevelTemplate As BaseView
+        Public ReadOnly Property Nodes As New GridLevelNodeCollection
+    End Class
+
+    Public Class GridLevelNodeCollection
+        Inherits ObjectModel.Collection(Of GridLevelNode)
+        Public Overloads Function Add(relationName As String, template As BaseView) As GridLevelNode
+            Dim n As New GridLevelNode With {.RelationName = relationName, .LevelTemplate = template}
+            Add(n)
+            Return n
+        End Function
+        Public Sub AddRange(nodes As GridLevelNode())
+            For Each n In nodes
+                Add(n)
+            Next
+        End Sub
+    End Class
+
+    ''' <summary>The navigator bar's settings (the bar itself is not drawn).</summary>
+    Public Class GridControlNavigator
+        Public ReadOnly Property Appearance As New AppearanceObject
+    End Class
+
+End Namespace
+
+Namespace DevExpress.XtraGrid.Registrator
+
+    ''' <summary>Makes a kind of view by its name.</summary>
+    Public MustInherit Class BaseInfoRegistrator
+        Public MustOverride ReadOnly Property ViewName As String
+        Public MustOverride Function CreateView(grid As GridControl) As BaseView
+        Public Overridable Function CreateViewInfo(view As BaseView) As ViewInfo.BaseViewInfo
+            Return New ViewInfo.BaseViewInfo(view)
+        End Function
+    End Class
+
+    Public Class GridInfoRegistrator
+        Inherits BaseInfoRegistrator
+        Public Overrides ReadOnly Property ViewName As String
+            Get
+                Return "GridView"
+            End Get
+        End Property
+        Public Overrides Function CreateView(grid As GridControl) As BaseView
+            Return New Views.Grid.GridView(grid)
+        End Function
+        Public Overrides Function CreateViewInfo(view As BaseView) As ViewInfo.BaseViewInfo
+            Return New Views.Grid.ViewInfo.GridViewInfo(DirectCast(view, Views.Grid.GridView))
+        End Function
+    End Class
+
+    Public Class LayoutViewInfoRegistrator
+        Inherits BaseInfoRegistrator
+        Public Overrides ReadOnly Property ViewName As String
+            Get
+                Return "LayoutView"
+            End Get
+        End Property
+        Public Overrides Function CreateView(grid As GridControl) As BaseView
+            Return New Views.Layout.LayoutView(grid)
+        End Function
+    End Class
+
+    Public Class InfoCollection
+        Inherits ObjectModel.Collection(Of BaseInfoRegistrator)
+    End Class
+
+End Namespace
