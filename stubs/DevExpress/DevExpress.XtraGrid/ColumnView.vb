@@ -69,6 +69,9 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Overridable Sub RefreshData()
         End Sub
 
+        Public Overridable Sub CopyToClipboard()
+        End Sub
+
         Public Function GetViewInfo() As ViewInfo.BaseViewInfo
             Return CreateViewInfo()
         End Function
@@ -165,6 +168,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                 If old IsNot Nothing Then RemoveHandler old.ListChanged, AddressOf ListChanged
                 _list = list
                 _unbound.Clear()
+                _focused = GridControl.InvalidRowHandle
                 Dim b = TryCast(list, IBindingList)
                 If b IsNot Nothing Then AddHandler b.ListChanged, AddressOf ListChanged
             End If
@@ -209,6 +213,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         ''' <summary>Orders the list's rows by grouped then sorted columns, builds the groups and shows them.</summary>
         Private Sub BuildRows()
             If Suspended Then Return
+            Dim record = GetDataSourceRowIndex(_focused)
             Dim n = If(_list Is Nothing, 0, _list.Count)
             Dim rows = Enumerable.Range(0, n).ToList()
             Dim pending = If(_newItem Is Nothing, -1, _list.IndexOf(_newItem))
@@ -238,6 +243,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             _selected.Clear()
             BuildGroups()
             Dim old = _focused
+            If record >= 0 AndAlso _visible.Contains(_rows.IndexOf(record)) Then _focused = _rows.IndexOf(record)
             If Not IsValidRowHandle(_focused) Then _focused = If(_visible.Count > 0, _visible(0), GridControl.InvalidRowHandle)
             ShowRows()
             If old <> _focused Then OnFocusedRowChanged(old)
@@ -329,7 +335,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Function
 
         Public Function IsGroupRow(rowHandle As Integer) As Boolean
-            Return rowHandle < 0 AndAlso -rowHandle - 1 < _groups.Count
+            Return rowHandle < 0 AndAlso rowHandle > GridControl.InvalidRowHandle AndAlso -rowHandle - 1 < _groups.Count
         End Function
 
         Public Function GetGroupRowValue(rowHandle As Integer) As Object
@@ -504,6 +510,22 @@ Namespace DevExpress.XtraGrid.Views.Base
             _newItem = b.AddNew()
             BuildRows()
             FocusedRowHandle = _rows.Count - 1
+        End Sub
+
+        ''' <summary>Removes a data row from the data source.</summary>
+        Public Sub DeleteRow(rowHandle As Integer)
+            Dim i = GetDataSourceRowIndex(rowHandle)
+            If i < 0 Then Return
+            Dim v = TryCast(_list(i), DataRowView)
+            If v IsNot Nothing Then v.Delete() Else _list.RemoveAt(i)
+            If TypeOf _list IsNot IBindingList Then BuildRows()
+        End Sub
+
+        ''' <summary>Puts the selected rows' shown texts on the clipboard, a tab between cells.</summary>
+        Public Overrides Sub CopyToClipboard()
+            Dim cols = VisibleColumns
+            Dim lines = GetSelectedRows().Where(Function(h) h >= 0).Select(Function(h) String.Join(vbTab, cols.Select(Function(c) GetRowCellDisplayText(h, c))))
+            If lines.Any() Then Clipboard.SetText(String.Join(vbCrLf, lines))
         End Sub
 
         Private Sub CommitNewRow()
@@ -796,7 +818,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             _syncing = True
             Try
                 If i >= 0 AndAlso i < grid.RowCount Then
-                    Dim col = If(grid.CurrentCell IsNot Nothing, grid.CurrentCell.ColumnIndex, grid.Columns.GetFirstColumn(DataGridViewElementStates.Visible).Index)
+                    Dim col = If(grid.CurrentCell IsNot Nothing, grid.CurrentCell.ColumnIndex, 0)
                     If grid.CurrentCell Is Nothing OrElse grid.CurrentCell.RowIndex <> i Then grid.CurrentCell = grid(col, i)
                 End If
             Catch ex As InvalidOperationException

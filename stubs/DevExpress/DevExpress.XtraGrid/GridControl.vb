@@ -3,6 +3,7 @@ Imports System.ComponentModel
 Imports DevExpress.LookAndFeel
 Imports DevExpress.Utils
 Imports DevExpress.Utils.Menu
+Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Repository
 Imports DevExpress.XtraGrid.Registrator
 Imports DevExpress.XtraGrid.Views.Base
@@ -24,12 +25,15 @@ Namespace DevExpress.XtraGrid
         Private _source As Object
         Private _member As String = ""
         Private _init As Integer
+        Private _useNavigator As Boolean
 
         Public Sub New()
             RegisterAvailableViewsCore(_available)
             Inner.Dock = DockStyle.Fill
             Controls.Add(Inner)
             Controls.Add(Footer)
+            EmbeddedNavigator = New GridControlNavigator(Me)
+            Controls.Add(EmbeddedNavigator)
             AddHandler Footer.Paint, Sub(s, e) If View IsNot Nothing Then View.PaintFooter(e.Graphics, Footer.ClientRectangle)
             AddHandler Inner.Scroll, Sub(s, e) Footer.Invalidate()
             AddHandler Inner.ColumnWidthChanged, Sub(s, e) Footer.Invalidate()
@@ -90,9 +94,17 @@ Namespace DevExpress.XtraGrid
         Public ReadOnly Property LevelTree As New GridLevelNode
         Public ReadOnly Property RepositoryItems As New List(Of RepositoryItem)
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
-        Public ReadOnly Property EmbeddedNavigator As New GridControlNavigator
+        Public ReadOnly Property EmbeddedNavigator As GridControlNavigator
         Public Property MenuManager As IDXMenuManager
         Public Property UseEmbeddedNavigator As Boolean
+            Get
+                Return _useNavigator
+            End Get
+            Set(value As Boolean)
+                _useNavigator = value
+                EmbeddedNavigator.Visible = value
+            End Set
+        End Property
         Public Property AllowRestoreSelectionAndFocusedRow As DefaultBoolean
 
         Public Property DataSource As Object
@@ -265,9 +277,92 @@ Namespace DevExpress.XtraGrid
         End Sub
     End Class
 
-    ''' <summary>The navigator bar's settings (the bar itself is not drawn).</summary>
+    Public Class NavigatorButton
+        Inherits NavigatorButtonBase
+        Private ReadOnly _type As NavigatorButtonType
+        Friend Sub New(type As NavigatorButtonType)
+            _type = type
+        End Sub
+        Public Overrides ReadOnly Property ButtonType As NavigatorButtonType
+            Get
+                Return _type
+            End Get
+        End Property
+    End Class
+
+    Public Class NavigatorButtons
+        Public ReadOnly Property First As New NavigatorButton(NavigatorButtonType.First)
+        Public ReadOnly Property Prev As New NavigatorButton(NavigatorButtonType.Prev)
+        Public ReadOnly Property [Next] As New NavigatorButton(NavigatorButtonType.Next)
+        Public ReadOnly Property Last As New NavigatorButton(NavigatorButtonType.Last)
+        Public ReadOnly Property Append As New NavigatorButton(NavigatorButtonType.Append)
+        Public ReadOnly Property Remove As New NavigatorButton(NavigatorButtonType.Remove)
+        Public ReadOnly Property Edit As New NavigatorButton(NavigatorButtonType.Edit)
+        Public ReadOnly Property EndEdit As New NavigatorButton(NavigatorButtonType.EndEdit)
+        Public ReadOnly Property CancelEdit As New NavigatorButton(NavigatorButtonType.CancelEdit)
+        Public ReadOnly Property CustomButtons As New NavigatorCustomButtons
+        Public Property EnabledAutoRepeat As Boolean = True
+        Public Property ImageList As Object
+
+        Friend Function All() As IEnumerable(Of NavigatorButtonBase)
+            Return {First, Prev, [Next], Last, Append, Remove, Edit, EndEdit, CancelEdit}.Concat(CustomButtons)
+        End Function
+    End Class
+
+    ''' <summary>The bar under the rows (shown with UseEmbeddedNavigator): moves, adds and removes rows, or runs custom buttons.</summary>
     Public Class GridControlNavigator
-        Public ReadOnly Property Appearance As New AppearanceObject
+        Inherits ToolStrip
+        Private Shared ReadOnly Kinds As NavigatorButtonType() = {NavigatorButtonType.First, NavigatorButtonType.Prev, NavigatorButtonType.Next, NavigatorButtonType.Last,
+            NavigatorButtonType.Append, NavigatorButtonType.Remove, NavigatorButtonType.Edit, NavigatorButtonType.EndEdit, NavigatorButtonType.CancelEdit}
+        Private Shared ReadOnly Captions As String() = {"|<", "<", ">", ">|", "+", "-", "Edit", "OK", "X"}
+        Private ReadOnly _grid As GridControl
+        Public Event ButtonClick(sender As Object, e As NavigatorButtonClickEventArgs)
+
+        Friend Sub New(grid As GridControl)
+            MyBase.New(New ToolStripItem() {})
+            _grid = grid
+            Dock = DockStyle.Bottom
+            GripStyle = ToolStripGripStyle.Hidden
+            Visible = False
+            AddHandler Appearance.Changed, Sub(s, e) Appearance.ApplyTo(Me)
+        End Sub
+
+        Public Shadows ReadOnly Property Appearance As New AppearanceObject
+        Public ReadOnly Property Buttons As New NavigatorButtons
+
+        Protected Overrides Sub OnVisibleChanged(e As EventArgs)
+            MyBase.OnVisibleChanged(e)
+            If Visible Then MakeItems()
+        End Sub
+
+        Private Sub MakeItems()
+            Items.Clear()
+            Dim images = TryCast(Buttons.ImageList, ImageCollection)
+            For Each b In Buttons.All()
+                If Not b.Visible Then Continue For
+                Dim k = Array.IndexOf(Kinds, b.ButtonType)
+                Dim item As New ToolStripButton With {.Enabled = b.Enabled, .ToolTipText = b.Hint, .Tag = b, .Text = If(k < 0, Convert.ToString(b.Tag), Captions(k))}
+                If images IsNot Nothing AndAlso b.ImageIndex >= 0 AndAlso b.ImageIndex < images.Images.Count Then item.Image = images.Images(b.ImageIndex) : item.DisplayStyle = ToolStripItemDisplayStyle.Image
+                AddHandler item.Click, Sub(s, e) Press(DirectCast(DirectCast(s, ToolStripItem).Tag, NavigatorButtonBase))
+                Items.Add(item)
+            Next
+        End Sub
+
+        Private Sub Press(b As NavigatorButtonBase)
+            Dim e As New NavigatorButtonClickEventArgs(b)
+            RaiseEvent ButtonClick(Me, e)
+            Dim v = TryCast(_grid.MainView, ColumnView)
+            If e.Handled OrElse v Is Nothing Then Return
+            Select Case b.ButtonType
+                Case NavigatorButtonType.First : v.MoveFirst()
+                Case NavigatorButtonType.Prev : v.MovePrev()
+                Case NavigatorButtonType.Next : v.MoveNext()
+                Case NavigatorButtonType.Last : v.MoveLast()
+                Case NavigatorButtonType.Append : v.AddNewRow()
+                Case NavigatorButtonType.Remove : v.DeleteRow(v.FocusedRowHandle)
+                Case NavigatorButtonType.EndEdit : v.UpdateCurrentRow()
+            End Select
+        End Sub
     End Class
 
 End Namespace

@@ -213,9 +213,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim h = GetVisibleRowHandle(e.RowIndex)
             Dim col = If(e.ColumnIndex >= 0, TryCast(GridControl.Inner.Columns(e.ColumnIndex).Tag, GridColumn), Nothing)
             Dim m As New MouseEventArgs(e.Button, e.Clicks, e.X, e.Y, 0)
-            If e.Button = MouseButtons.Right Then
-                RaiseEvent PopupMenuShowing(Me, New PopupMenuShowingEventArgs(GridMenuType.Row, Nothing, CalcHitInfo(GridControl.Inner.PointToClient(Control.MousePosition))))
-            End If
+            If e.Button = MouseButtons.Right Then ShowMenu(GridMenuType.Row, New Menu.GridViewMenu(Me))
             If col IsNot Nothing Then RaiseEvent RowCellClick(Me, New RowCellClickEventArgs(m, h, col, GetRowCellValue(h, col)))
             RaiseEvent RowClick(Me, New RowClickEventArgs(m, h))
         End Sub
@@ -223,10 +221,18 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Friend Overrides Sub InnerHeaderClick(e As DataGridViewCellMouseEventArgs)
             If e.Button = MouseButtons.Right Then
                 Dim col = If(e.ColumnIndex >= 0, TryCast(GridControl.Inner.Columns(e.ColumnIndex).Tag, GridColumn), Nothing)
-                RaiseEvent PopupMenuShowing(Me, New PopupMenuShowingEventArgs(GridMenuType.Column, New Menu.GridViewColumnMenu(Me, col), CalcHitInfo(GridControl.Inner.PointToClient(Control.MousePosition))))
+                ShowMenu(GridMenuType.Column, New Menu.GridViewColumnMenu(Me, col))
             Else
                 MyBase.InnerHeaderClick(e)
             End If
+        End Sub
+
+        ''' <summary>Lets PopupMenuShowing fill (or forbid) the menu, then shows it where the mouse is.</summary>
+        Private Sub ShowMenu(type As GridMenuType, menu As Menu.GridViewMenu)
+            Dim pt = GridControl.Inner.PointToClient(Control.MousePosition)
+            Dim e As New PopupMenuShowingEventArgs(type, menu, CalcHitInfo(pt))
+            RaiseEvent PopupMenuShowing(Me, e)
+            If e.Allow AndAlso e.Menu IsNot Nothing AndAlso e.Menu.Items.Count > 0 Then e.Menu.ShowPopup(GridControl.Inner, pt)
         End Sub
 
         Public Function CalcHitInfo(pt As Point) As GridHitInfo
@@ -258,7 +264,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
 
         Public Sub ExpandGroupRow(rowHandle As Integer)
-            SetExpanded(Function(k) k = -rowHandle - 1, True)
+            If IsGroupRow(rowHandle) Then SetExpanded(Function(k) k = -rowHandle - 1, True)
         End Sub
 
         ''' <summary>Details are not shown, so there is nothing to collapse or expand.</summary>
@@ -492,11 +498,11 @@ Namespace DevExpress.XtraGrid.Menu
 
     ''' <summary>The menu a view shows on a right click (its items are the code's to fill).</summary>
     Public Class GridViewMenu
+        Inherits Utils.Menu.DXPopupMenu
         Public Sub New(view As Views.Grid.GridView)
             Me.View = view
         End Sub
         Public ReadOnly Property View As Views.Grid.GridView
-        Public ReadOnly Property Items As New List(Of Object)
     End Class
 
     Public Class GridViewColumnMenu
