@@ -400,17 +400,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
     End Class
 
-    Public Class RowCellStyleEventArgs
-        Inherits EventArgs
-        Public Sub New(rowHandle As Integer, column As GridColumn, cellValue As Object, appearance As AppearanceObject)
-            Me.RowHandle = rowHandle : Me.Column = column : Me.CellValue = cellValue : Me.Appearance = appearance
-        End Sub
-        Public ReadOnly Property RowHandle As Integer
-        Public ReadOnly Property Column As GridColumn
-        Public ReadOnly Property CellValue As Object
-        Public ReadOnly Property Appearance As AppearanceObject
-    End Class
-
     Public Class RowStyleEventArgs
         Inherits EventArgs
         Public Sub New(rowHandle As Integer, appearance As AppearanceObject)
@@ -418,6 +407,16 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
         Public ReadOnly Property RowHandle As Integer
         Public ReadOnly Property Appearance As AppearanceObject
+    End Class
+
+    Public Class RowCellStyleEventArgs
+        Inherits RowStyleEventArgs
+        Public Sub New(rowHandle As Integer, column As GridColumn, cellValue As Object, appearance As AppearanceObject)
+            MyBase.New(rowHandle, appearance)
+            Me.Column = column : Me.CellValue = cellValue
+        End Sub
+        Public ReadOnly Property Column As GridColumn
+        Public ReadOnly Property CellValue As Object
     End Class
 
     Public Class RowClickEventArgs

@@ -127,7 +127,7 @@ Namespace DevExpress.XtraGrid.Views.Layout
         End Sub
 
         Friend Overrides Sub OnRowCellStyle(rowHandle As Integer, column As GridColumn, appearance As AppearanceObject)
-            RaiseEvent CustomFieldValueStyle(Me, New Events.LayoutViewFieldValueStyleEventArgs(rowHandle, column, appearance))
+            RaiseEvent CustomFieldValueStyle(Me, New Events.LayoutViewFieldValueStyleEventArgs(rowHandle, column, GetRowCellValue(rowHandle, column), appearance))
         End Sub
 
         Friend Overrides Function CreateViewInfo() As Base.ViewInfo.BaseViewInfo
@@ -194,13 +194,10 @@ End Namespace
 
 Namespace DevExpress.XtraGrid.Views.Layout.Events
     Public Class LayoutViewFieldValueStyleEventArgs
-        Inherits EventArgs
-        Public Sub New(rowHandle As Integer, column As GridColumn, appearance As AppearanceObject)
-            Me.RowHandle = rowHandle : Me.Column = column : Me.Appearance = appearance
+        Inherits Grid.RowCellStyleEventArgs
+        Public Sub New(rowHandle As Integer, column As GridColumn, cellValue As Object, appearance As AppearanceObject)
+            MyBase.New(rowHandle, column, cellValue, appearance)
         End Sub
-        Public ReadOnly Property RowHandle As Integer
-        Public ReadOnly Property Column As GridColumn
-        Public ReadOnly Property Appearance As AppearanceObject
     End Class
 
     Public Class LayoutViewVisibleRecordIndexChangedEventArgs
