@@ -90,6 +90,11 @@ Namespace DevExpress.XtraEditors
         ''' <summary>Stores a new value; showIt puts it on the inner control (False when the user typed it there).</summary>
         Protected Sub SetEditValue(value As Object, showIt As Boolean)
             If Object.Equals(_value, value) Then Return
+            If Loading Then
+                _value = value
+                If showIt Then ShowValue()
+                Return
+            End If
             Dim e As New ChangingEventArgs(_value, value)
             RaiseEvent EditValueChanging(Me, e)
             If e.Cancel Then
@@ -100,6 +105,12 @@ Namespace DevExpress.XtraEditors
             If showIt Then ShowValue() Else IsModified = True
             OnEditValueChanged()
         End Sub
+
+        Protected ReadOnly Property Loading As Boolean
+            Get
+                Return _props.IsLoading
+            End Get
+        End Property
 
         ''' <summary>Sets the starting value without events.</summary>
         Protected Sub InitEditValue(value As Object)

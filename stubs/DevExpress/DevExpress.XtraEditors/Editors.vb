@@ -193,6 +193,7 @@ Namespace DevExpress.XtraEditors
 
         Private Sub ComboIndexChanged(sender As Object, e As EventArgs)
             If Not Showing AndAlso Combo.SelectedIndex >= 0 Then SetEditValue(shownItems(Combo.SelectedIndex), False)
+            If Loading Then Return
             RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
             RaiseEvent SelectedValueChanged(Me, EventArgs.Empty)
         End Sub
@@ -542,6 +543,7 @@ Namespace DevExpress.XtraEditors
 
         Private Sub BoxChanged(sender As Object, e As EventArgs)
             If Not Showing Then SetEditValue(Properties.GetValue(Box.CheckState), False)
+            If Loading Then Return
             RaiseEvent CheckedChanged(Me, EventArgs.Empty)
             Properties.RaiseCheckedChanged(Me)
             RaiseEvent CheckStateChanged(Me, EventArgs.Empty)
@@ -632,7 +634,7 @@ Namespace DevExpress.XtraEditors
             index = i
             SetEditValue(If(i >= 0, Properties.Items(i).Value, Nothing), True)
             ShowValue()
-            If changed Then RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
+            If changed AndAlso Not Loading Then RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
         End Sub
 
         Protected Overrides Sub ShowValue()

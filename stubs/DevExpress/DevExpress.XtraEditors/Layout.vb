@@ -93,6 +93,7 @@ Namespace DevExpress.XtraLayout
         Implements ISupportInitialize
         Private _visibility As LayoutVisibility
         Private _text As String = ""
+        Private initCount As Integer
         Friend Parent As BaseLayoutItem
         Public Property Name As String
         Public Property CustomizationFormText As String
@@ -211,9 +212,18 @@ Namespace DevExpress.XtraLayout
         Friend Overridable Sub Apply(owner As LayoutControl, shown As Boolean)
         End Sub
 
+        ''' <summary>True while the designer builds the layout (BeginInit on the item or its control): no events.</summary>
+        Protected ReadOnly Property Loading As Boolean
+            Get
+                Return initCount > 0 OrElse Owner Is Nothing OrElse Owner.updating > 0
+            End Get
+        End Property
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            initCount += 1
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            initCount = Math.Max(0, initCount - 1)
         End Sub
     End Class
 
@@ -376,7 +386,7 @@ Namespace DevExpress.XtraLayout
                 Dim old = _selected
                 _selected = value
                 Relayout()
-                RaiseEvent SelectedPageChanged(Me, New LayoutTabPageChangedEventArgs(old, value))
+                If Not Loading Then RaiseEvent SelectedPageChanged(Me, New LayoutTabPageChangedEventArgs(old, value))
             End Set
         End Property
 
@@ -438,7 +448,7 @@ Namespace DevExpress.XtraLayout
         Inherits Panel
         Implements ISupportInitialize
         Private _root As LayoutControlGroup
-        Private updating As Integer
+        Friend updating As Integer
 
         Public Property AllowCustomization As Boolean = True
         Public Property AllowCustomizationMenu As Boolean = True

@@ -11,6 +11,7 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits Component
         Implements ISupportInitialize
         Private _readOnly As Boolean
+        Private initCount As Integer
         Friend OwnerEdit As BaseEdit
         Public Event EditValueChanged As EventHandler
         Public Event KeyDown As KeyEventHandler
@@ -84,9 +85,18 @@ Namespace DevExpress.XtraEditors.Repository
             Return Convert.ToString(a, Globalization.CultureInfo.InvariantCulture) = Convert.ToString(b, Globalization.CultureInfo.InvariantCulture)
         End Function
 
+        ''' <summary>True between BeginInit and EndInit (the designer's InitializeComponent): the editor raises no events.</summary>
+        Public ReadOnly Property IsLoading As Boolean
+            Get
+                Return initCount > 0
+            End Get
+        End Property
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            initCount += 1
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            initCount = Math.Max(0, initCount - 1)
             OnPropertiesChanged()
         End Sub
     End Class

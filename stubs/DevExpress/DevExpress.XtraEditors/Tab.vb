@@ -61,8 +61,9 @@ Namespace DevExpress.XtraTab
     Public Class XtraTabControl
         Inherits TabControl
         Implements ISupportInitialize
-        Private prev As XtraTabPage
+        Private prev, pending As XtraTabPage
         Private syncing As Boolean
+        Private initCount As Integer
         Public Event SelectedPageChanged As TabPageChangedEventHandler
         Public Event SelectedPageChanging As TabPageChangingEventHandler
         Public Shadows Event Selecting As TabPageCancelEventHandler
@@ -94,10 +95,12 @@ Namespace DevExpress.XtraTab
                 While MyBase.TabPages.Count > want.Count
                     MyBase.TabPages.RemoveAt(MyBase.TabPages.Count - 1)
                 End While
+                If pending IsNot Nothing AndAlso want.Contains(pending) Then sel = pending : pending = Nothing
                 If sel IsNot Nothing AndAlso want.Contains(sel) Then SelectedTab = sel
             Finally
                 syncing = False
             End Try
+            If initCount > 0 Then prev = SelectedTabPage
             If SelectedTabPage IsNot prev Then OnSelectedIndexChanged(EventArgs.Empty)
         End Sub
 
@@ -106,7 +109,7 @@ Namespace DevExpress.XtraTab
                 Return TryCast(SelectedTab, XtraTabPage)
             End Get
             Set(value As XtraTabPage)
-                SelectedTab = value
+                If MyBase.TabPages.Contains(value) Then SelectedTab = value Else pending = value
             End Set
         End Property
 
@@ -121,7 +124,7 @@ Namespace DevExpress.XtraTab
 
         Protected Overrides Sub OnSelecting(e As TabControlCancelEventArgs)
             MyBase.OnSelecting(e)
-            If syncing Then Return
+            If syncing OrElse initCount > 0 Then Return
             Dim page = TryCast(e.TabPage, XtraTabPage)
             Dim c As New TabPageCancelEventArgs(page, TabPages.IndexOf(page), e.Cancel, e.Action)
             RaiseEvent Selecting(Me, c)
@@ -133,14 +136,18 @@ Namespace DevExpress.XtraTab
         Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
             MyBase.OnSelectedIndexChanged(e)
             If syncing OrElse SelectedTabPage Is prev Then Return
+            If initCount > 0 Then prev = SelectedTabPage : Return
             Dim old = prev
             prev = SelectedTabPage
             RaiseEvent SelectedPageChanged(Me, New TabPageChangedEventArgs(old, prev))
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            initCount += 1
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            initCount = Math.Max(0, initCount - 1)
+            If initCount = 0 Then SyncPages()
         End Sub
     End Class
 
