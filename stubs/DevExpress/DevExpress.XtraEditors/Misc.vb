@@ -1,5 +1,5 @@
 ' Stand-in for DevExpress (XtraEditors library): tile and table-layout settings, the grid navigator's buttons, menus,
-' the checked combo box, scroll bar, pivot summary types, image cache and the Office URI provider.
+' the checked combo box, scroll bar, pivot summary types, image cache and the Office URI provider, the printable mark.
 Imports System.ComponentModel
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Controls
@@ -291,6 +291,14 @@ Namespace DevExpress.Office.Services
     Public Interface IUriProvider
         Function CreateCssUri(rootUri As String, styleText As String, relativeUri As String) As String
         Function CreateImageUri(rootUri As String, image As Utils.OfficeImage, relativeUri As String) As String
+    End Interface
+
+End Namespace
+
+Namespace DevExpress.XtraPrinting
+
+    ''' <summary>Marks a control that a printing link can print (grids, charts); the printing library lays it out.</summary>
+    Public Interface IPrintable
     End Interface
 
 End Namespace
