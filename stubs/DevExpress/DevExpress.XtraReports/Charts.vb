@@ -439,21 +439,21 @@ Namespace DevExpress.XtraCharts
                 area = New RectangleF(area.X, area.Y + h, area.Width, area.Height - h)
             Next
             Dim visible = Series.Where(Function(s) s.Visible).ToList()
-            Dim legend As New List(Of Tuple(Of String, Color))
+            Dim keys As New List(Of Tuple(Of String, Color))
             Dim pies = visible.Where(Function(s) TypeOf s.View Is PieSeriesView).ToList()
             Dim legendW = If(Legend.Visible, CSng(Math.Min(area.Width * Legend.MaxHorizontalPercentage / 100, 150)), 0)
             Dim plot As New RectangleF(area.X + 4, area.Y + 4, area.Width - legendW - 8, area.Height - 8)
             If pies.Count > 0 Then
                 Dim w = plot.Width / pies.Count
                 For i = 0 To pies.Count - 1
-                    DrawPie(g, pies(i), New RectangleF(plot.X + i * w, plot.Y, w, plot.Height), legend)
+                    DrawPie(g, pies(i), New RectangleF(plot.X + i * w, plot.Y, w, plot.Height), keys)
                 Next
             ElseIf visible.Count > 0 Then
-                DrawXY(g, visible, plot, legend)
+                DrawXY(g, visible, plot, keys)
             End If
-            If Legend.Visible AndAlso legend.Count > 0 Then
+            If Legend.Visible AndAlso keys.Count > 0 Then
                 Dim y = area.Y + 4
-                For Each item In legend
+                For Each item In keys
                     Using b As New SolidBrush(item.Item2)
                         g.FillRectangle(b, area.Right - legendW, y + 2, 10, 10)
                     End Using

@@ -78,7 +78,7 @@ Namespace DevExpress.XtraReports.UI
             report.Bands.Clear()
             Apply(report, root)
             Dim m = root.Attribute("Margins")?.Value.Split(";"c)
-            If m IsNot Nothing Then report.Margins = New Drawing.Printing.Margins(CInt(m(0)), CInt(m(1)), CInt(m(2)), CInt(m(3)))
+            If m IsNot Nothing Then report.Margins = New System.Drawing.Printing.Margins(CInt(m(0)), CInt(m(1)), CInt(m(2)), CInt(m(3)))
         End Sub
 
         Private Sub Apply(o As Object, e As XElement)

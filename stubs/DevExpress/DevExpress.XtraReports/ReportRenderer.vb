@@ -183,9 +183,9 @@ Namespace DevExpress.XtraReports.UI
                 Case TypeOf c Is XRSubreport
                     Dim src = DirectCast(c, XRSubreport).ReportSource
                     If src Is Nothing Then Return r.Height
-                    Dim sub As New ReportRenderer(src)
+                    Dim inner As New ReportRenderer(src)
                     Dim ph As DocumentBlock = Nothing, pf As DocumentBlock = Nothing
-                    For Each sb In sub.Body(False, ph, pf)
+                    For Each sb In inner.Body(False, ph, pf)
                         For Each br In sb.Bricks
                             br.Rect = New RectangleF(br.Rect.X + r.X, br.Rect.Y, br.Rect.Width, br.Rect.Height)
                         Next
