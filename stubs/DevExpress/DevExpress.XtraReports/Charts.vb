@@ -167,21 +167,11 @@ Namespace DevExpress.XtraCharts
     End Class
 
     Public Class SeriesPointCollection
-        Inherits Collection(Of SeriesPoint)
-        Public Sub AddRange(points As SeriesPoint())
-            For Each p In points
-                Add(p)
-            Next
-        End Sub
+        Inherits DevExpress.XtraEditors.Controls.NotifyingCollection(Of SeriesPoint)
     End Class
 
     Public Class ValueDataMemberCollection
-        Inherits Collection(Of String)
-        Public Sub AddRange(members As String())
-            For Each m In members
-                Add(m)
-            Next
-        End Sub
+        Inherits DevExpress.XtraEditors.Controls.NotifyingCollection(Of String)
     End Class
 
     ''' <summary>What series made from a data source share: view, label and the fields of argument and value.</summary>
@@ -238,12 +228,7 @@ Namespace DevExpress.XtraCharts
     End Class
 
     Public Class SeriesCollection
-        Inherits Collection(Of Series)
-        Public Sub AddRange(items As Series())
-            For Each s In items
-                Add(s)
-            Next
-        End Sub
+        Inherits DevExpress.XtraEditors.Controls.NotifyingCollection(Of Series)
         Default Public Overloads ReadOnly Property Item(name As String) As Series
             Get
                 Return Me.FirstOrDefault(Function(s) s.Name = name)
@@ -265,12 +250,7 @@ Namespace DevExpress.XtraCharts
     End Class
 
     Public Class ChartTitleCollection
-        Inherits Collection(Of ChartTitle)
-        Public Sub AddRange(items As ChartTitle())
-            For Each t In items
-                Add(t)
-            Next
-        End Sub
+        Inherits DevExpress.XtraEditors.Controls.NotifyingCollection(Of ChartTitle)
     End Class
 
     Public Class Legend

@@ -120,15 +120,10 @@ End Namespace
 Namespace DevExpress.XtraGauges.Win
 
     Public Class GaugeCollection
-        Inherits Collection(Of IGauge)
+        Inherits DevExpress.XtraEditors.Controls.NotifyingCollection(Of IGauge)
         Private ReadOnly owner As Control
         Friend Sub New(owner As Control)
             Me.owner = owner
-        End Sub
-        Public Sub AddRange(gauges As IGauge())
-            For Each g In gauges
-                Add(g)
-            Next
         End Sub
         Protected Overrides Sub InsertItem(index As Integer, item As IGauge)
             MyBase.InsertItem(index, item)

@@ -139,17 +139,11 @@ Namespace DevExpress.XtraReports.UI
 
     ''' <summary>A collection whose items learn their owner when added.</summary>
     Public Class XRCollection(Of T)
-        Inherits Collection(Of T)
+        Inherits DevExpress.XtraEditors.Controls.NotifyingCollection(Of T)
         Private ReadOnly attach As Action(Of T)
 
         Friend Sub New(attach As Action(Of T))
             Me.attach = attach
-        End Sub
-
-        Public Sub AddRange(items As T())
-            For Each i In items
-                Add(i)
-            Next
         End Sub
 
         Protected Overrides Sub InsertItem(index As Integer, item As T)
@@ -188,12 +182,7 @@ Namespace DevExpress.XtraReports.UI
     End Class
 
     Public Class XRBindingCollection
-        Inherits Collection(Of XRBinding)
-        Public Sub AddRange(items As XRBinding())
-            For Each b In items
-                Add(b)
-            Next
-        End Sub
+        Inherits DevExpress.XtraEditors.Controls.NotifyingCollection(Of XRBinding)
         Default Public Overloads ReadOnly Property Item(propertyName As String) As XRBinding
             Get
                 Return Me.FirstOrDefault(Function(b) String.Equals(b.PropertyName, propertyName, StringComparison.OrdinalIgnoreCase))
@@ -232,12 +221,7 @@ Namespace DevExpress.XtraReports.UI
     End Class
 
     Public Class FormattingRuleSheet
-        Inherits Collection(Of FormattingRule)
-        Public Sub AddRange(items As FormattingRule())
-            For Each r In items
-                Add(r)
-            Next
-        End Sub
+        Inherits DevExpress.XtraEditors.Controls.NotifyingCollection(Of FormattingRule)
     End Class
 
     Public Class XRControlStyle
@@ -253,12 +237,7 @@ Namespace DevExpress.XtraReports.UI
     End Class
 
     Public Class XRControlStyleSheet
-        Inherits Collection(Of XRControlStyle)
-        Public Sub AddRange(items As XRControlStyle())
-            For Each s In items
-                Add(s)
-            Next
-        End Sub
+        Inherits DevExpress.XtraEditors.Controls.NotifyingCollection(Of XRControlStyle)
         Default Public Overloads ReadOnly Property Item(name As String) As XRControlStyle
             Get
                 Return Me.FirstOrDefault(Function(s) s.Name = name)
@@ -279,12 +258,7 @@ Namespace DevExpress.XtraReports.UI
     End Class
 
     Public Class CalculatedFieldCollection
-        Inherits Collection(Of CalculatedField)
-        Public Sub AddRange(items As CalculatedField())
-            For Each f In items
-                Add(f)
-            Next
-        End Sub
+        Inherits DevExpress.XtraEditors.Controls.NotifyingCollection(Of CalculatedField)
     End Class
 
     ''' <summary>Base of every report element: position and size in the report's units, look, bindings and print events.</summary>
@@ -726,12 +700,7 @@ Namespace DevExpress.XtraReports.Parameters
     End Class
 
     Public Class ParameterCollection
-        Inherits Collection(Of Parameter)
-        Public Sub AddRange(items As Parameter())
-            For Each p In items
-                Add(p)
-            Next
-        End Sub
+        Inherits DevExpress.XtraEditors.Controls.NotifyingCollection(Of Parameter)
         Default Public Overloads ReadOnly Property Item(name As String) As Parameter
             Get
                 Return Me.FirstOrDefault(Function(p) p.Name = name)

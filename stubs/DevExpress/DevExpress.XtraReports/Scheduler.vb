@@ -76,20 +76,7 @@ Namespace DevExpress.XtraScheduler
     End Class
 
     Public Class AppointmentCollection
-        Inherits Collection(Of Appointment)
-        Friend Changed As Action
-        Protected Overrides Sub InsertItem(index As Integer, item As Appointment)
-            MyBase.InsertItem(index, item)
-            Changed?.Invoke()
-        End Sub
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index)
-            Changed?.Invoke()
-        End Sub
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems()
-            Changed?.Invoke()
-        End Sub
+        Inherits DevExpress.XtraEditors.Controls.NotifyingCollection(Of Appointment)
     End Class
 
     ''' <summary>Holds the appointments and resources that schedulers show.</summary>
@@ -97,13 +84,10 @@ Namespace DevExpress.XtraScheduler
         Inherits Component
         Implements ISupportInitialize
         Public Sub New()
-            Appointments.Changed = Sub() RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
         Public Sub New(container As IContainer)
-            Me.New()
             container.Add(Me)
         End Sub
-        Friend Event Changed As EventHandler
         Public ReadOnly Property Appointments As New AppointmentCollection
         Public ReadOnly Property Resources As New Collection(Of Resource)
 
@@ -251,9 +235,9 @@ Namespace DevExpress.XtraScheduler
                 Return _storage
             End Get
             Set(value As SchedulerStorage)
-                If _storage IsNot Nothing Then RemoveHandler _storage.Changed, AddressOf StorageChanged
+                If _storage IsNot Nothing Then RemoveHandler _storage.Appointments.Changed, AddressOf StorageChanged
                 _storage = value
-                If value IsNot Nothing Then AddHandler value.Changed, AddressOf StorageChanged
+                If value IsNot Nothing Then AddHandler value.Appointments.Changed, AddressOf StorageChanged
                 Invalidate()
             End Set
         End Property

@@ -97,33 +97,32 @@ Namespace DevExpress.XtraReports.UI
         End Sub
 
         Public Sub ShowPreview()
-            CreateDocument()
-            PrintingSystem.PreviewForm().Show()
+            Tool.ShowPreview()
         End Sub
 
         Public Sub ShowPreviewDialog()
-            CreateDocument()
-            Using f = PrintingSystem.PreviewForm()
-                f.ShowDialog()
-            End Using
+            Tool.ShowPreviewDialog()
         End Sub
 
         Public Sub ShowRibbonPreview()
-            ShowPreview()
+            Tool.ShowPreview()
         End Sub
 
         Public Sub ShowRibbonPreviewDialog()
-            ShowPreviewDialog()
+            Tool.ShowPreviewDialog()
         End Sub
 
         Public Sub Print()
-            CreateDocument()
-            PrintingSystem.Print()
+            Tool.Print()
         End Sub
 
         Public Sub Print(printerName As String)
-            Print()
+            Tool.Print()
         End Sub
+
+        Private Function Tool() As ReportPrintTool
+            Return New ReportPrintTool(Me)
+        End Function
 
         Public Sub ExportToPdf(path As String)
             CreateDocument()
