@@ -312,6 +312,14 @@ Namespace NFe.Classes.Informacoes.Transporte
         <XmlEnum("2")> mfContaTerceiros = 2
         <XmlEnum("9")> mfSemFrete = 9
     End Enum
+
+    ' The older name the code gives the same modality as a type.
+    Public Enum modFrete
+        mfContaEmitente = 0
+        mfContaDestinatario = 1
+        mfContaTerceiros = 2
+        mfSemFrete = 9
+    End Enum
 End Namespace
 
 Namespace NFe.Classes.Informacoes.Pagamento
