@@ -4,7 +4,6 @@ Imports MySql.Data.MySqlClient
 Imports System.Net.NetworkInformation
 Imports System.Runtime.InteropServices
 Imports System.Security.Cryptography
-Imports System.IO.File
 Module MdlLicenca
     Public Const ENCRYPT = 1
     Public Const DECRYPT = 2

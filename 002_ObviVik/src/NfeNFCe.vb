@@ -336,4 +336,146 @@ Public Class NfeNFCe
         End Try
     End Function
 
+    ''' <summary>
+    ''' Emits the NFC-e of an order. Items and totals, buyer and freight and the payments come from
+    ''' the same builders as the SAT receipt; number and series from gw_nfce_numero and
+    ''' gw_nfce_serie. The authorised note is filed like the other NFC-e XML and recorded in
+    ''' obvivik_cupom. Returns "EMITIDO COM SUCESSO", or the reason it was not authorised.
+    ''' </summary>
+    Function GerarNFCe(Sessao As String, NumeroPedido As String, NumeroCaixaNFCe As String, SetorVenda As String, ValorServico As String) As String
+        Try
+            If GravaLogSat Then SatGravaLog("SOLICITACAO: NFCE CUPOM " & NumeroPedido)
+            ' An order that already has its NFC-e is answered as emitted, as the SAT receipt is.
+            If ExecutaSql("select id from obvivik_cupom where excluido=0 and idloja=@0 and numero_pedido=@1 and nprot<>''", Idloja, NumeroPedido).Rows.Count > 0 Then
+                Return "EMITIDO COM SUCESSO"
+            End If
+            ConfigurarModeloNota(NFe.Classes.Informacoes.Identificacao.Tipos.ModeloDocumento.NFCe)
+            ' The items builder replaces infNFe, so it runs before the others fill it.
+            Dim Itens As String = XmlprodProduto(NumeroPedido, SetorVenda, ValorServico)
+            If Not Itens.StartsWith("<det") Then
+                Return If(Itens = "", "PRODUTO OU TRIBUTACAO NFCE NAO ENCONTRADA,OPERACAO CANCELADA!", Itens)
+            End If
+            XmldestDestinatario(NumeroPedido, SetorVenda)
+            XmlpgtoFormaPagamento(NumeroPedido, SetorVenda)
+            Dim Numero As String = NFCeGeraNumero()
+            Dim Serie As String = NFCeGeraSerie()
+            _NfeNFCe.infNFe.versao = NFe.Utils.Auxiliar.VersaoServicoParaString(Configuracao.VersaoNFeAutorizacao)
+            _NfeNFCe.infNFe.ide = ObterIdentificacao(Numero, Serie, Sessao)
+            _NfeNFCe.infNFe.emit = ObterDadosEmitente()
+            NFe.Utils.NFe.ExtNFe.Assina(_NfeNFCe)
+            ' The number stays open (finalizada=0) until the note is authorised.
+            ExecutaSql("insert into gw_nfce_controle (idloja,numero_nota,serie_nota,finalizada) values (@0,@1,@2,0)", Idloja, Numero, Serie)
+            nf.Clear()
+            nf.Add(_NfeNFCe)
+            retornoNfe = ServicoNfe.NFeAutorizacao(CInt(Sessao), MetodoNFEcEmissao, nf)
+            If Not TratamentoSolicitacao(retornoNfe.Retorno.cStat) Then
+                Return retornoNfe.Retorno.xMotivo
+            End If
+            Dim Lote As NFe.Servicos.Retorno.RetornoNFeRetAutorizacao
+            Do
+                Lote = ConsultaReciboNfe(retornoNfe.Retorno.infRec.nRec)
+                If Lote Is Nothing Then Return MsgErroNfe
+                If Lote.Retorno.cStat <> 105 Then Exit Do
+                System.Threading.Thread.Sleep(1000)
+            Loop
+            If Lote.Retorno.protNFe.Count = 0 Then Return Lote.Retorno.xMotivo
+            Dim Protocolo = Lote.Retorno.protNFe(0)
+            If Not TratamentoSolicitacao(Protocolo.infProt.cStat) Then
+                Return Protocolo.infProt.xMotivo
+            End If
+            Dim Chave As String = Protocolo.infProt.chNFe
+            Dim Arquivo As String = Chave & "-nfe.xml"
+            ArquivaXml(New NFe.Classes.nfeProc With {.NFe = _NfeNFCe, .protNFe = Protocolo, .versao = _NfeNFCe.infNFe.versao}, Arquivo, _NfeNFCe.infNFe.ide.dhEmi, NumeroCaixaNFCe, NumeroPedido, "Emissao")
+            ExecutaSql("insert into obvivik_cupom (numero_pedido,numero_caixa,codigo_operador,nome_operador,idloja,datahora,database_sat,database_sistema,numero_sessao,msg_retorno,descricao_retorno,chave_xml,nprot,nome_arquivo,sat_numero_serie,sat_numero_cfe) values (@0,@1,@2,@3,@4,@5,@6,@6,@7,@8,@9,@10,@11,@12,@13,@14)",
+                       NumeroPedido, NumeroCaixaNFCe, CodigoUsuarioAbertura, NomeUsuarioAbertura, Idloja, Date.Now, Date.Now.ToString("yyyy-MM-dd"), Sessao, Protocolo.infProt.cStat, Protocolo.infProt.xMotivo, Chave, Protocolo.infProt.nProt, Arquivo, Serie, Numero)
+            ExecutaSql("update gw_nfce_controle set finalizada=1 where idloja=@0 and numero_nota=@1 and serie_nota=@2", Idloja, Numero, Serie)
+            If GravaLogSat Then SatGravaLog("RESPOSTA: " & Protocolo.infProt.xMotivo)
+            Return "EMITIDO COM SUCESSO"
+        Catch ex As Exception
+            MsgErroNfe = ex.Message
+            Return ex.Message
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Cancels the NFC-e recorded in obvivik_cupom for the order and records the event in
+    ''' obvivik_cancelamento. Returns "OPERACAO REALIZADA COM SUCESSO", or the reason.
+    ''' </summary>
+    Function CancelarNFe(Sessao As String, NumeroPedido As String, NumeroCaixaNFCe As String, SetorVenda As String, ValorServico As String) As String
+        Try
+            If GravaLogSat Then SatGravaLog("SOLICITACAO: NFCE CANCELAR CUPOM " & NumeroPedido)
+            Dim Cupom As DataTable = ExecutaSql("select chave_xml,nprot from obvivik_cupom where excluido=0 and idloja=@0 and (numero_pedido=@1 or numero_pedido_base=@1) and nprot<>'' order by id desc", Idloja, NumeroPedido)
+            If Cupom.Rows.Count = 0 Then
+                Return "NFCE DO PEDIDO NAO ENCONTRADA,OPERACAO CANCELADA!"
+            End If
+            Dim Chave As String = Cupom.Rows(0)("chave_xml")
+            Dim Retorno = ServicoNfe.RecepcaoEventoCancelamento(CInt(Sessao), 1, Cupom.Rows(0)("nprot"), Chave, "CANCELAMENTO DO CUPOM SOLICITADO PELO CAIXA", DadosEmitente.CNPJ)
+            If Not TratamentoSolicitacao(Retorno.Retorno.cStat) Then
+                Return Retorno.Retorno.xMotivo
+            End If
+            Dim Evento = Retorno.Retorno.retEvento(0).infEvento
+            If Not TratamentoSolicitacao(Evento.cStat) Then
+                Return Evento.xMotivo
+            End If
+            Dim Arquivo As String = Chave & "-can.xml"
+            ArquivaXml(Retorno.Retorno, Arquivo, Evento.dhRegEvento.ToString("yyyy-MM-ddTHH:mm:ss"), NumeroCaixaNFCe, NumeroPedido, "Cancelamento")
+            ExecutaSql("insert into obvivik_cancelamento (numero_pedido,numero_caixa,codigo_operador,nome_operador,idloja,datahora,numero_sessao,msg_retorno,descricao_retorno,cod_referencia_msg,chave_xml,nome_arquivo) values (@0,@1,@2,@3,@4,@5,@6,@7,@8,@9,@10,@11)",
+                       NumeroPedido, NumeroCaixaNFCe, CodigoUsuarioAbertura, NomeUsuarioAbertura, Idloja, Date.Now, Sessao, Evento.cStat, Evento.xMotivo, Evento.nProt, Chave, Arquivo)
+            If GravaLogSat Then SatGravaLog("RESPOSTA: " & Evento.xMotivo)
+            Return "OPERACAO REALIZADA COM SUCESSO"
+        Catch ex As Exception
+            MsgErroNfe = ex.Message
+            Return ex.Message
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Voids an NFC-e number range, given as "series|first|last", and records it in
+    ''' gw_nfce_inutilizacao. Returns "OPERACAO REALIZADA COM SUCESSO", or the reason.
+    ''' </summary>
+    Function InutilizarNFe(Sessao As String, FaixaNumeracao As String, NumeroCaixaNFCe As String, SetorVenda As String, ValorServico As String) As String
+        Try
+            If GravaLogSat Then SatGravaLog("SOLICITACAO: NFCE INUTILIZACAO " & FaixaNumeracao)
+            Dim Faixa() As String = Split(FaixaNumeracao, "|")
+            Dim Retorno = ServicoNfe.NfeInutilizacao(DadosEmitente.CNPJ, Date.Now.ToString("yy"), NFe.Classes.Informacoes.Identificacao.Tipos.ModeloDocumento.NFCe, CInt(Faixa(0)), CInt(Faixa(1)), CInt(Faixa(2)), "NUMERACAO DA NFCE NAO UTILIZADA")
+            Dim Inutilizacao = Retorno.Retorno.infInut
+            If Not TratamentoSolicitacao(Inutilizacao.cStat) Then
+                Return Inutilizacao.xMotivo
+            End If
+            Dim Arquivo As String = Faixa(0) & "-" & Faixa(1) & "-" & Faixa(2) & "-inu.xml"
+            ArquivaXml(Retorno.Retorno, Arquivo, Inutilizacao.dhRecbto.ToString("yyyy-MM-ddTHH:mm:ss"), NumeroCaixaNFCe, "", "Inutilizacao")
+            ExecutaSql("insert into gw_nfce_inutilizacao (idloja,numero_caixa,datahora,serie_nota,nnfini,nnffin,numero_protocolo,xmotivo) values (@0,@1,@2,@3,@4,@5,@6,@7)",
+                       Idloja, NumeroCaixaNFCe, Date.Now, Faixa(0), Faixa(1), Faixa(2), Inutilizacao.nProt, Inutilizacao.xMotivo)
+            If GravaLogSat Then SatGravaLog("RESPOSTA: " & Inutilizacao.xMotivo)
+            Return "OPERACAO REALIZADA COM SUCESSO"
+        Catch ex As Exception
+            MsgErroNfe = ex.Message
+            Return ex.Message
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Writes a document of the NFC-e jobs to Sat\NFeNFCe and files it as the other NFC-e XML.
+    ''' </summary>
+    Private Sub ArquivaXml(Documento As Object, Arquivo As String, DataHora As String, NumeroCaixaNFCe As String, NumeroPedido As String, LocalEmissao As String)
+        NFe.Utils.FuncoesXml.ClasseParaArquivoXml(Documento, Application.StartupPath & "\Sat\NFeNFCe\" & Arquivo)
+        GravaNFePastaPadrao(DataHora, NumeroCaixaNFCe, NumeroPedido, Arquivo, LocalEmissao)
+    End Sub
+
+    ''' <summary>
+    ''' Runs the NFC-e jobs' own SQL with its values as parameters @0, @1, ...
+    ''' </summary>
+    Private Function ExecutaSql(Sql As String, ParamArray Valores() As Object) As DataTable
+        Dim Tabela As New DataTable
+        Using Conexao As New MySql.Data.MySqlClient.MySqlConnection("server=" & ServidorBancoGw & ";user id=" & UsuarioBancoGw & ";password=" & SenhaBancoGw & ";database=evrafen")
+            Conexao.Open()
+            Dim Comando As New MySql.Data.MySqlClient.MySqlCommand(Sql, Conexao)
+            For i As Integer = 0 To Valores.Length - 1
+                Comando.Parameters.Add(New MySql.Data.MySqlClient.MySqlParameter With {.ParameterName = "@" & i, .Value = Valores(i)})
+            Next
+            Tabela.Load(Comando.ExecuteReader())
+        End Using
+        Return Tabela
+    End Function
+
 End Class

@@ -7,7 +7,7 @@ Imports System.IO
 Imports MySql.Data.MySqlClient
 
 Partial Public Class cls_nfe
-    Private NFeNFCe As NfeNFCe
+    Private NFeNFCe As New NfeNFCe
 
     ''' <summary>
     ''' Returns "OK" on success; any other value is a message to show, including exception text.
@@ -364,20 +364,20 @@ VERIFICA_PROTOCOLO_NFE:
                 End If
 
                 ' NO SERIDOR TEM-SE UM DIRETÓRIO ONDE O CRON VERIFICA A EXISTENCIA DE UM NOVO ARQUIVO E COPIA A PASTA DO ROCEDOR PARA A PASTA ONDE A PRÓXIMA LINHA COPIA
-                If File.Exists("C:\EvraFen\GwServer\wamp\www\NFePHP\" & chaveNfe & ".pdf") Then
+                If File.Exists(PastaWww & "\NFePHP\" & chaveNfe & ".pdf") Then
                     ' File.Copy without overwrite throws if the target exists, and the Catch
                     ' then returns False even though the note was already authorized.
-                    System.IO.File.Copy("C:\EvraFen\GwServer\wamp\www\NFePHP\" & chaveNfe & ".pdf", diretorioAntes & "\" & chaveNfe & ".pdf")
+                    System.IO.File.Copy(PastaWww & "\NFePHP\" & chaveNfe & ".pdf", diretorioAntes & "\" & chaveNfe & ".pdf")
                 End If
 
                 ' SE O CRON JA PROCESSOU O DOCUMENTO E EXISTE UM ARQUIVO NO DIRETÓRIO DO SERVIDOR COPIA O ARQUIVO PARA A PASTA QUE FICARÁ LA TRAVADA PELO BLOWFISH=0
                 If File.Exists(diretorioDepois) Then
-                    System.IO.File.Copy(diretorioDepois, "C:\EvraFen\GwServer\wamp\www\" & _camihoProvedor & "\" & chaveNfe & "-nfe.xml")
+                    System.IO.File.Copy(diretorioDepois, PastaWww & "\" & _camihoProvedor & "\" & chaveNfe & "-nfe.xml")
                 End If
 
                 'SE O CRON JA PROCESSOU O DOCUMENTO  E EXISTE UM ARQUIVO NO DIRETÓRIO  DO SERVIDOR COPIA O ARQUIVO PARA A PASTA QUE FICARÁ LA TRAVADA PELO BLOWFISH=0
                 If File.Exists(diretorioAntes & "\" & chaveNfe & ".pdf") Then
-                    System.IO.File.Copy(diretorioAntes & "\" & chaveNfe & ".pdf", "C:\EvraFen\GwServer\wamp\www\" & _camihoProvedor & "\" & chaveNfe & ".pdf")
+                    System.IO.File.Copy(diretorioAntes & "\" & chaveNfe & ".pdf", PastaWww & "\" & _camihoProvedor & "\" & chaveNfe & ".pdf")
                 End If
 
                 ' From here diretorioAntes holds the PDF path that is stored as caminho_danfe.
@@ -451,8 +451,8 @@ VERIFICA_PROTOCOLO_NFE:
 
                         ' The PDF produced in the NFePHP folder is copied to the stored
                         ' caminho_danfe path.
-                        If File.Exists("C:\EvraFen\GwServer\wamp\www\NFePHP\" & tabela.Rows(0).Item("chNFe") & ".pdf") Then
-                            System.IO.File.Copy("C:\EvraFen\GwServer\wamp\www\NFePHP\" & tabela.Rows(0).Item("chNFe") & ".pdf", Replace(tabela.Rows(0).Item("caminho_danfe"), "/", "\"))
+                        If File.Exists(PastaWww & "\NFePHP\" & tabela.Rows(0).Item("chNFe") & ".pdf") Then
+                            System.IO.File.Copy(PastaWww & "\NFePHP\" & tabela.Rows(0).Item("chNFe") & ".pdf", Replace(tabela.Rows(0).Item("caminho_danfe"), "/", "\"))
                         End If
 
                         Return True

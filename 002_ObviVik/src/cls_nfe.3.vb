@@ -92,14 +92,10 @@ Partial Public Class cls_nfe
 
             Try
 
-                Dim MeuNav As New System.Windows.Forms.WebBrowser
-                Call MeuNav.Navigate("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/criapasta.php?caminho=" & caminhoPasta)
-                ' WebBrowser loads asynchronously on the UI thread. Pumping messages until
-                ' Complete makes each call finish before the next, so parent folders on the server
-                ' exist before their children.
-                While Not MeuNav.ReadyState = WebBrowserReadyState.Complete
-                    Application.DoEvents()
-                End While
+                Dim MeuNav As New System.Net.WebClient
+                Call MeuNav.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/criapasta.php?caminho=" & caminhoPasta)
+                ' Each call returns before the next, so parent folders on the server exist before
+                ' their children.
 
             Catch ex As Exception
                 ' Failures are only logged, never returned, so server folder errors do not stop

@@ -291,6 +291,8 @@ Public Class frm_gerenciador
             MediaCompra = "6"
             AlicotaEmpresa = "0"
             PortaWamp = LeArquivoINI("", "SERVIDOR", "PORTAWAMP", "80", False)
+            PastaSat = LeArquivoINI("", "SERVIDOR", "PASTASAT", Application.StartupPath & "\Sat", False)
+            PastaWww = LeArquivoINI("", "SERVIDOR", "PASTAWWW", Application.StartupPath & "\GwServer\wamp\www", False)
             MdlLicenca.ValidaDataAtual()
             MdlLicenca.VerificacaoValidadeSoftware()
             MdlLicenca.CarregaVariaveisEmpresa()
@@ -513,19 +515,18 @@ Public Class frm_gerenciador
                     ' ms tick then sees an empty SOLICITACAO and does not repeat the request, even
                     ' when the operation takes longer than the timer interval. Writing an empty
                     ' string keeps the key with no value rather than deleting it. The path here is
-                    ' fixed to c:\EvraFen\Sat, so the file LeArquivoINI reads with its last
-                    ' argument True has to be this same file, or the request would run again on
-                    ' every tick.
-                    WritePrivateProfileString("NumeroCaixa" & I, "SOLICITACAO", "", "c:\EvraFen\Sat\ObviVikReq" & I & ".ini")
-                    WritePrivateProfileString("NumeroCaixa" & I, "NUMERO CAIXA", "", "c:\EvraFen\Sat\ObviVikReq" & I & ".ini")
-                    WritePrivateProfileString("NumeroCaixa" & I, "NUMERO PEDIDO", "", "c:\EvraFen\Sat\ObviVikReq" & I & ".ini")
-                    WritePrivateProfileString("NumeroCaixa" & I, "CODIGO OPERADOR", "", "c:\EvraFen\Sat\ObviVikReq" & I & ".ini")
-                    WritePrivateProfileString("NumeroCaixa" & I, "NOME OPERADOR", "", "c:\EvraFen\Sat\ObviVikReq" & I & ".ini")
-                    WritePrivateProfileString("NumeroCaixa" & I, "SETOR VENDA", "", "c:\EvraFen\Sat\ObviVikReq" & I & ".ini")
-                    WritePrivateProfileString("NumeroCaixa" & I, "VALOR SERVICO", "", "c:\EvraFen\Sat\ObviVikReq" & I & ".ini")
-                    WritePrivateProfileString("NumeroCaixa" & I, "NOVO CODIGO", "", "c:\EvraFen\Sat\ObviVikReq" & I & ".ini")
-                    WritePrivateProfileString("NumeroCaixa" & I, "SESSAO", "", "c:\EvraFen\Sat\ObviVikReq" & I & ".ini")
-                    WritePrivateProfileString("NumeroCaixa" & I, "CODIGO ATIVACAO", "", "c:\EvraFen\Sat\ObviVikReq" & I & ".ini")
+                    ' PastaSat, the folder LeArquivoINI reads with its last argument True, so it is
+                    ' this same file, or the request would run again on every tick.
+                    WritePrivateProfileString("NumeroCaixa" & I, "SOLICITACAO", "", PastaSat & "\ObviVikReq" & I & ".ini")
+                    WritePrivateProfileString("NumeroCaixa" & I, "NUMERO CAIXA", "", PastaSat & "\ObviVikReq" & I & ".ini")
+                    WritePrivateProfileString("NumeroCaixa" & I, "NUMERO PEDIDO", "", PastaSat & "\ObviVikReq" & I & ".ini")
+                    WritePrivateProfileString("NumeroCaixa" & I, "CODIGO OPERADOR", "", PastaSat & "\ObviVikReq" & I & ".ini")
+                    WritePrivateProfileString("NumeroCaixa" & I, "NOME OPERADOR", "", PastaSat & "\ObviVikReq" & I & ".ini")
+                    WritePrivateProfileString("NumeroCaixa" & I, "SETOR VENDA", "", PastaSat & "\ObviVikReq" & I & ".ini")
+                    WritePrivateProfileString("NumeroCaixa" & I, "VALOR SERVICO", "", PastaSat & "\ObviVikReq" & I & ".ini")
+                    WritePrivateProfileString("NumeroCaixa" & I, "NOVO CODIGO", "", PastaSat & "\ObviVikReq" & I & ".ini")
+                    WritePrivateProfileString("NumeroCaixa" & I, "SESSAO", "", PastaSat & "\ObviVikReq" & I & ".ini")
+                    WritePrivateProfileString("NumeroCaixa" & I, "CODIGO ATIVACAO", "", PastaSat & "\ObviVikReq" & I & ".ini")
                     ' This is set before the dispatch so that log entries written during the
                     ' operation carry this register number.
                     StrNumeroCaixaLog = I
@@ -558,7 +559,7 @@ Public Class frm_gerenciador
                             ' The result is wrapped in double quotes so that leading and trailing
                             ' spaces survive. GetPrivateProfileString strips one pair of enclosing
                             ' quotes when the register reads msg.
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & NFeEmissao.InutilizacaoNFe & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & NFeEmissao.InutilizacaoNFe & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
                             ' Dropping the instance means each NFe request starts from a new
                             ' cls_nfe, with no fields left over from the previous register.
@@ -575,7 +576,7 @@ Public Class frm_gerenciador
                             ' MotivoCancelamento.
                             NFeEmissao.MotivoCancelamento = StrNumeroNFE
 
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & NFeEmissao.CartaCorrecaoNFe & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & NFeEmissao.CartaCorrecaoNFe & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
                             NFeEmissao = Nothing
 
@@ -588,7 +589,7 @@ Public Class frm_gerenciador
                             NFeEmissao.IdLojaCadastro = StrNumeroSerie
                             NFeEmissao.MotivoCancelamento = StrNumeroNFE
 
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & NFeEmissao.CancelarNFeNFCe & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & NFeEmissao.CancelarNFeNFCe & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
                             NFeEmissao = Nothing
 
@@ -600,20 +601,20 @@ Public Class frm_gerenciador
                             NFeEmissao.NumeroControle = StrNumeroPedido
                             NFeEmissao.IdLojaCadastro = StrNumeroSerie
 
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & NFeEmissao.GerarNFeNFCe & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & NFeEmissao.GerarNFeNFCe & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
                             NFeEmissao = Nothing
 
                         Case "CONSULTAR CERTIFICADO"
                             tmrOperacoes.Enabled = False
 
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & CertificadoConsulta() & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & CertificadoConsulta() & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "ATIVA CERTIFICADO"
                             tmrOperacoes.Enabled = False
 
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(NFeDoc.AtivaCertificado()) & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(NFeDoc.AtivaCertificado()) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
 
@@ -622,86 +623,86 @@ Public Class frm_gerenciador
                             StrSesssao = GeraNumeroSesssao()
                             ' The NFC-e cases use the shared NFeDoc, configured once at startup by
                             ' CarregaConfNFe, plus a new session number for each request.
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(NFeDoc.InutilizarNFe(StrSesssao, StrNumeroPedido, StrNumeroCaixa, StrOperador, StrValorServico)) & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(NFeDoc.InutilizarNFe(StrSesssao, StrNumeroPedido, StrNumeroCaixa, StrOperador, StrValorServico)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "NFCE CANCELAR CUPOM"
                             tmrOperacoes.Enabled = False
                             StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(NFeDoc.CancelarNFe(StrSesssao, StrNumeroPedido, StrNumeroCaixa, StrOperador, StrValorServico)) & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(NFeDoc.CancelarNFe(StrSesssao, StrNumeroPedido, StrNumeroCaixa, StrOperador, StrValorServico)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
 
                         Case "NFCE CUPOM"
                             tmrOperacoes.Enabled = False
                             StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(NFeDoc.GerarNFCe(StrSesssao, StrNumeroPedido, StrNumeroCaixa, StrOperador, StrValorServico)) & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(NFeDoc.GerarNFCe(StrSesssao, StrNumeroPedido, StrNumeroCaixa, StrOperador, StrValorServico)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
 
                         Case "PROGRAMA ABERTO"
                             tmrOperacoes.Enabled = False
 
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """ABERTO""", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """ABERTO""", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "RPS GERA SERIE"
                             tmrOperacoes.Enabled = False
 
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RpsGeraSerie() & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RpsGeraSerie() & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "RPS GERA NUMERO"
                             tmrOperacoes.Enabled = False
 
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RpsGeraNumero() & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RpsGeraNumero() & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "CRIAR CHAVE VINCULACAO"
                             tmrOperacoes.Enabled = False
 
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & GeraChaveVinculacaoSistema(StrNumeroPedido) & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & GeraChaveVinculacaoSistema(StrNumeroPedido) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "GERENCIADOR ATIVO"
                             tmrOperacoes.Enabled = False
 
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & SatGerenciadorAtivo() & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & SatGerenciadorAtivo() & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
                         Case "CONFIG PORTA"
                             tmrOperacoes.Enabled = False
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatConfiguraPorta(StrNumeroPedido)) & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatConfiguraPorta(StrNumeroPedido)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
                         Case "CUPOM SAT"
                             tmrOperacoes.Enabled = False
                             StrSesssao = GeraNumeroSesssao()
                             ' SETOR VENDA is passed for two of the arguments, and NOME OPERADOR is
                             ' passed as the last one.
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatEnviarDadosVenda(StrSesssao, CodigoAtivacaoSat, StrNumeroPedido, StrNumeroCaixa, StrOperador, StrValorServico, StrOperador, StrNumeroNFE)) & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatEnviarDadosVenda(StrSesssao, CodigoAtivacaoSat, StrNumeroPedido, StrNumeroCaixa, StrOperador, StrValorServico, StrOperador, StrNumeroNFE)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "CANCELAMENTO CUPOM SAT"
                             tmrOperacoes.Enabled = False
                             StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatCancelarUltimaVendaCupomDividido(StrSesssao, CodigoAtivacaoSat, StrNumeroPedido, StrNumeroCaixa, StrOperador)) & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatCancelarUltimaVendaCupomDividido(StrSesssao, CodigoAtivacaoSat, StrNumeroPedido, StrNumeroCaixa, StrOperador)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "TESTE FIM A FIM"
                             tmrOperacoes.Enabled = False
                             StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatTesteFimAFim(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatTesteFimAFim(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "EXTRAIR LOG SAT"
                             tmrOperacoes.Enabled = False
                             StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatExtrairLogs(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatExtrairLogs(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "ATUALIZAR SAT"
                             tmrOperacoes.Enabled = False
                             StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatAtualizarSoftwareSAT(StrSesssao, CodigoAtivacaoSat)) & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatAtualizarSoftwareSAT(StrSesssao, CodigoAtivacaoSat)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "TROCAR CODIGO SAT"
@@ -709,25 +710,25 @@ Public Class frm_gerenciador
                             StrSesssao = GeraNumeroSesssao()
                             ' NOVO CODIGO is sent as both the new code and its confirmation,
                             ' together with the current code loaded from gw_config_cx.
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatTrocarCodigoDeAtivacao(StrSesssao, CodigoAtivacaoSat, 1, StrNovoCodigo, StrNovoCodigo, StrNumeroCaixa)) & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatTrocarCodigoDeAtivacao(StrSesssao, CodigoAtivacaoSat, 1, StrNovoCodigo, StrNovoCodigo, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "BLOQUEAR SAT"
                             tmrOperacoes.Enabled = False
                             StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatBloquearSAT(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatBloquearSAT(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "DESBLOQUEAR SAT"
                             tmrOperacoes.Enabled = False
                             StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatDesBloquearSAT(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatDesBloquearSAT(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "ASSOCIAR SOFTWARE SAT"
                             tmrOperacoes.Enabled = False
                             StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatAssociarAssinatura(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatAssociarAssinatura(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "CONSULTAR SESSAO"
@@ -735,7 +736,7 @@ Public Class frm_gerenciador
                             StrSesssao = GeraNumeroSesssao()
                             ' SESSAO from the request names the session to look up; StrSesssao is
                             ' only the number of this call itself.
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatConsultarSessao(StrSesssao, CodigoAtivacaoSat, StrDocumentoId, StrNumeroCaixa)) & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatConsultarSessao(StrSesssao, CodigoAtivacaoSat, StrDocumentoId, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "OBTER NUMERO SERIE SAT"
@@ -746,25 +747,25 @@ Public Class frm_gerenciador
                             ' an empty quoted value.
                             If ConfiguracaoGeral.Sat.NumeroSerie = "" Then
                                 If GravaNumeroSerieEquipamento() = "OK" Then
-                                    WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & ConfiguracaoGeral.Sat.NumeroSerie & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                                    WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & ConfiguracaoGeral.Sat.NumeroSerie & """", PastaSat & "\ObviVikResp" & I & ".ini")
                                 Else
-                                    WritePrivateProfileString("NumeroCaixa" & I, "msg", """""", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                                    WritePrivateProfileString("NumeroCaixa" & I, "msg", """""", PastaSat & "\ObviVikResp" & I & ".ini")
                                 End If
                             Else
-                                WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & ConfiguracaoGeral.Sat.NumeroSerie & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                                WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & ConfiguracaoGeral.Sat.NumeroSerie & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             End If
                             tmrOperacoes.Enabled = True
 
                         Case "CONSULTA OPERACIONAL SAT"
                             tmrOperacoes.Enabled = False
                             StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatConsultarStatusOperacional(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatConsultarStatusOperacional(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "CONSULTA SAT"
                             tmrOperacoes.Enabled = False
                             StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatConsultaSat(StrSesssao, StrNumeroCaixa)) & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatConsultaSat(StrSesssao, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "ATIVAR SAT"
@@ -775,10 +776,10 @@ Public Class frm_gerenciador
                             ' licensed CNPJ and the company's state code.
                             If SatemHomologacao Then
 
-                                WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatAtivaSat(StrSesssao, 1, "123456789", "61099008000141", "11", StrNumeroCaixa)) & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                                WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatAtivaSat(StrSesssao, 1, "123456789", "61099008000141", "11", StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             Else
 
-                                WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatAtivaSat(StrSesssao, 1, CodigoAtivacaoSat, MdlLicenca.CnpjEmpresa, CodigoUfEmpresa(MdlLicenca.UfEmpresa), StrNumeroCaixa)) & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                                WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatAtivaSat(StrSesssao, 1, CodigoAtivacaoSat, MdlLicenca.CnpjEmpresa, CodigoUfEmpresa(MdlLicenca.UfEmpresa), StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             End If
 
                             tmrOperacoes.Enabled = True
@@ -786,18 +787,18 @@ Public Class frm_gerenciador
                         Case "CONFIG REDE SAT"
                             tmrOperacoes.Enabled = False
                             StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatConfigurarInterfaceDeRede(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatConfigurarInterfaceDeRede(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "CERTIFICADO ICPBRASIL SAT"
                             tmrOperacoes.Enabled = False
                             StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatComunicarCertificadoICPBRASIL(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatComunicarCertificadoICPBRASIL(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         ' This branch never stopped the timer, so it leaves it running.
                         Case Else
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """ERRO PARAMETRO NAO DEFINIDO NA REQUISICAO""", "c:\EvraFen\Sat\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """ERRO PARAMETRO NAO DEFINIDO NA REQUISICAO""", PastaSat & "\ObviVikResp" & I & ".ini")
 
 
                     End Select

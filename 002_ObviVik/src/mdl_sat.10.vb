@@ -101,7 +101,7 @@ VoltaSat:
                     WritePrivateProfileString("NumeroCaixa" & NumeroCaixaSat, "msgsefaz", """" & _vetor(3) & """", Application.StartupPath & "\Sat\ObviVikResp" & CInt(NumeroCaixaSat) & ".ini")
                     Select Case _vetor(1)
                         Case "06000"
-                            Dim _NumeroSessao, _msgRetorno, _msgSefaz, _chaveacesso, _cupomfiscal, _timestamp, _validacao, _XML As String
+                            Dim _NumeroSessao, _msgRetorno, _msgSefaz, _cupomfiscal, _timestamp, _validacao, _XML As String
                             Dim _CpfCnpj, _AssinaturaQRCode As String
                             Dim _EnconderXmlCupom As String
 
@@ -187,36 +187,16 @@ VoltaSat:
                             RealizaConecaoMysqlDinamicaDataTable("update gw_caixa_detalha set sat_numero_serie='" & SatEscapaSql(ConfiguracaoGeral.Sat.NumeroSerie) & "',sat_numero_cupom='" & SatEscapaSql(Replace(_chaveacesso, "CFe", "")) & "' where excluido=0 and idloja='" & SatEscapaSql(MdlLicenca.Idloja) & "' and numero_caixa='" & SatEscapaSql(NumeroCaixaSat) & "' and numero_pedido='" & SatEscapaSql(NumeroPedido) & "'", 1)
                             Try
                                 ' Server folders are created one level at a time, each request
-                                ' waiting for the previous one to finish. DoEvents keeps the UI
-                                ' thread pumping meanwhile, so other UI events can run mid-call.
-                                ' Failures are only logged.
-                                Dim MyWebBrowser As New System.Windows.Forms.WebBrowser
+                                ' returning before the next is sent. Failures are only logged.
+                                Dim MyWebBrowser As New System.Net.WebClient
                                 ' criapasta takes a backslash-separated path, while the upload URL
                                 ' below uses forward slashes.
-                                MyWebBrowser.Navigate("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Emissao")
-                                While MyWebBrowser.ReadyState <> WebBrowserReadyState.Complete
-                                    Application.DoEvents()
-                                End While
-                                MyWebBrowser.Navigate("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Emissao\" & MdlLicenca.Idloja)
-                                While MyWebBrowser.ReadyState <> WebBrowserReadyState.Complete
-                                    Application.DoEvents()
-                                End While
-                                MyWebBrowser.Navigate("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Emissao\" & MdlLicenca.Idloja & "\NumeroCaixa" & NumeroCaixaSat)
-                                While MyWebBrowser.ReadyState <> WebBrowserReadyState.Complete
-                                    Application.DoEvents()
-                                End While
-                                MyWebBrowser.Navigate("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Emissao\" & MdlLicenca.Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(_timestamp, 1, 4))
-                                While MyWebBrowser.ReadyState <> WebBrowserReadyState.Complete
-                                    Application.DoEvents()
-                                End While
-                                MyWebBrowser.Navigate("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Emissao\" & MdlLicenca.Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(_timestamp, 1, 4) & "\" & Mid(_timestamp, 5, 2))
-                                While MyWebBrowser.ReadyState <> WebBrowserReadyState.Complete
-                                    Application.DoEvents()
-                                End While
-                                MyWebBrowser.Navigate("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Emissao\" & MdlLicenca.Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(_timestamp, 1, 4) & "\" & Mid(_timestamp, 5, 2) & "\" & Mid(_timestamp, 7, 2) & Mid(_timestamp, 5, 2) & Mid(_timestamp, 1, 4))
-                                While MyWebBrowser.ReadyState <> WebBrowserReadyState.Complete
-                                    Application.DoEvents()
-                                End While
+                                MyWebBrowser.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Emissao")
+                                MyWebBrowser.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Emissao\" & MdlLicenca.Idloja)
+                                MyWebBrowser.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Emissao\" & MdlLicenca.Idloja & "\NumeroCaixa" & NumeroCaixaSat)
+                                MyWebBrowser.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Emissao\" & MdlLicenca.Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(_timestamp, 1, 4))
+                                MyWebBrowser.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Emissao\" & MdlLicenca.Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(_timestamp, 1, 4) & "\" & Mid(_timestamp, 5, 2))
+                                MyWebBrowser.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Emissao\" & MdlLicenca.Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(_timestamp, 1, 4) & "\" & Mid(_timestamp, 5, 2) & "\" & Mid(_timestamp, 7, 2) & Mid(_timestamp, 5, 2) & Mid(_timestamp, 1, 4))
                                 MyWebBrowser.Dispose()
                             Catch ex As Exception
                                 SatGravaLog("ERROR NA GRAVACAO NA CRIACAO DA PASTA NO SERVIDOR: " & ex.Message)

@@ -295,15 +295,11 @@ Partial Module mdl_sat
                             End If
 
                             Try
-                                ' The folder is created on the server through a WebBrowser page
-                                ' request, and the loop pumps messages until the page reports
-                                ' Complete. The loop has no timeout. A failure here is only
-                                ' logged, and the upload below is still attempted.
-                                Dim WbCriaPasta As New System.Windows.Forms.WebBrowser
-                                WbCriaPasta.Navigate("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=LogsExtraido")
-                                While WbCriaPasta.ReadyState <> WebBrowserReadyState.Complete
-                                    Application.DoEvents()
-                                End While
+                                ' The folder is created on the server through a page request.
+                                ' A failure here is only logged, and the upload below is still
+                                ' attempted.
+                                Dim WbCriaPasta As New System.Net.WebClient
+                                WbCriaPasta.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=LogsExtraido")
                                 WbCriaPasta.Dispose()
                             Catch ex As Exception
                                 SatGravaLog("ERROR NA GRAVACAO NA CRIACAO DA PASTA NO SERVIDOR: " & ex.Message)

@@ -451,10 +451,10 @@ TENTAR:     retorno = SatConsultarStatusOperacional(CInt(GeraNumeroSesssao()), C
                     Chave = "NumeroCaixa" & NumeroCaixaSat
                     msgsefaz = "msgsefaz"
 
-                    ' Here the INI path is fixed under c:\EvraFen instead of the startup path.
+                    ' Here the INI path is PastaSat instead of the startup path's Sat folder.
                     ' The register number also goes through CInt, so "01" writes ObviVikResp1.ini,
                     ' and a non-numeric value raises an error that ends up in the catch.
-                    mdlfuncoesgerais.WritePrivateProfileString(Chave, msgsefaz, Retorno, "c:\" & "EvraFen" & "\Sat\ObviVikResp" & CInt(NumeroCaixaSat) & ".ini")
+                    mdlfuncoesgerais.WritePrivateProfileString(Chave, msgsefaz, Retorno, PastaSat & "\ObviVikResp" & CInt(NumeroCaixaSat) & ".ini")
                     Return Retorno
                 End If
 
@@ -463,7 +463,7 @@ TENTAR:     retorno = SatConsultarStatusOperacional(CInt(GeraNumeroSesssao()), C
                     Chave = "NumeroCaixa" & NumeroCaixaSat
                     msgsefaz = "msgsefaz"
 
-                    mdlfuncoesgerais.WritePrivateProfileString(Chave, msgsefaz, Retunr(4), "c:\" & "EvraFen" & "\Sat\ObviVikResp" & CInt(NumeroCaixaSat) & ".ini")
+                    mdlfuncoesgerais.WritePrivateProfileString(Chave, msgsefaz, Retunr(4), PastaSat & "\ObviVikResp" & CInt(NumeroCaixaSat) & ".ini")
                     Select Case Retunr(1)
                         Case "10000"
                             Return Retorno

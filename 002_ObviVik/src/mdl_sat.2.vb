@@ -290,69 +290,43 @@ Partial Module mdl_sat
                             'Verifica se as pastas existem e caso não existam ele cria as pastas no servidor
                             Try
                                 ' cria caso nao tenha Gwfuncoes\
-                                Dim webBrowser1 As WebBrowser
+                                Dim webBrowser1 As System.Net.WebClient
                                 ' The server folders are created one level at a time, parent
                                 ' first, by a separate criapasta.php request per level.
-                                webBrowser1 = New WebBrowser
+                                webBrowser1 = New System.Net.WebClient
 
                                 With webBrowser1
-                                    .Navigate("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Cancelamento") 'nome da action do php 
+                                    .DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Cancelamento") 'nome da action do php 
                                 End With
-                                'espera a pagina ser carregada
-                                While webBrowser1.ReadyState <> WebBrowserReadyState.Complete
-                                    ' Pumps the message loop while the page loads, so other form
-                                    ' events can run during each wait.
-                                    Application.DoEvents()
-                                End While
 
                                 ' cria caso nao tenha Gwfuncoes\Idloja\
                                 With webBrowser1
-                                    .Navigate("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Cancelamento\" & Idloja) 'nome da action do php 
+                                    .DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Cancelamento\" & Idloja) 'nome da action do php 
                                 End With
-                                'espera a pagina ser carregada
-                                While webBrowser1.ReadyState <> WebBrowserReadyState.Complete
-                                    Application.DoEvents()
-                                End While
 
                                 ' cria caso nao tenha Gwfuncoes\Idloja\NumeroCaixa
                                 With webBrowser1
-                                    .Navigate("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Cancelamento\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat) 'nome da action do php 
+                                    .DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Cancelamento\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat) 'nome da action do php 
                                 End With
-                                'espera a pagina pagina ser carregada
-                                While webBrowser1.ReadyState <> WebBrowserReadyState.Complete
-                                    Application.DoEvents()
-                                End While
 
                                 ' cria caso nao tenha Gwfuncoes\Idloja\NumeroCaixa\ANO
                                 With webBrowser1
-                                    .Navigate("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Cancelamento\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(msg_Sefaz, 1, 4)) 'nome da action do php 
+                                    .DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Cancelamento\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(msg_Sefaz, 1, 4)) 'nome da action do php 
                                 End With
-                                'espera a pagina pagina ser carregada
-                                While webBrowser1.ReadyState <> WebBrowserReadyState.Complete
-                                    Application.DoEvents()
-                                End While
 
 
                                 ' cria caso nao tenha Gwfuncoes\Idloja\NumeroCaixa\ANO\MES
                                 With webBrowser1
-                                    .Navigate("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Cancelamento\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(msg_Sefaz, 1, 4) & "\" & Mid(msg_Sefaz, 5, 2)) 'nome da action do php 
+                                    .DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Cancelamento\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(msg_Sefaz, 1, 4) & "\" & Mid(msg_Sefaz, 5, 2)) 'nome da action do php 
                                 End With
-                                'espera a pagina pagina ser carregada
-                                While webBrowser1.ReadyState <> WebBrowserReadyState.Complete
-                                    Application.DoEvents()
-                                End While
 
 
                                 ' cria caso nao tenha Gwfuncoes\Idloja\NumeroCaixa\ANO\MES\DIA
                                 With webBrowser1
                                     ' These backslash paths must name the same folders as the
                                     ' forward-slash path in the upload URL below.
-                                    .Navigate("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Cancelamento\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(msg_Sefaz, 1, 4) & "\" & Mid(msg_Sefaz, 5, 2) & "\" & Mid(msg_Sefaz, 7, 2) & Mid(msg_Sefaz, 5, 2) & Mid(msg_Sefaz, 1, 4)) 'nome da action do php 
+                                    .DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=Cancelamento\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(msg_Sefaz, 1, 4) & "\" & Mid(msg_Sefaz, 5, 2) & "\" & Mid(msg_Sefaz, 7, 2) & Mid(msg_Sefaz, 5, 2) & Mid(msg_Sefaz, 1, 4)) 'nome da action do php 
                                 End With
-                                'espera a pagina pagina ser carregada
-                                While webBrowser1.ReadyState <> WebBrowserReadyState.Complete
-                                    Application.DoEvents()
-                                End While
                                 webBrowser1.Dispose()
 
                             Catch ex As Exception

@@ -95,17 +95,6 @@ Partial Module mdlfuncoesgerais
 
     End Sub
 
-    ''' <summary>
-    ''' Nothing and DBNull become an empty string. Other values are escaped so they can go inside
-    ''' the single-quoted literals of the SQL text.
-    ''' </summary>
-    Private Function EscapaValorSql(ByVal Valor As Object) As String
-        If Valor Is Nothing OrElse IsDBNull(Valor) Then
-            Return ""
-        End If
-        Return MySqlHelper.EscapeString(Valor.ToString())
-    End Function
-
     Public Sub GravaProdutoPerda(ByVal CodigoProduto As String, ByVal QtdInformada As String, ByVal StrMotivoPerda As String, Optional ByVal SqlSetorestoque As String = "")
         Try
             Dim numerorandow As Integer = GeraNumeroRandow()

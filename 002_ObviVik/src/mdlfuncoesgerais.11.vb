@@ -181,18 +181,6 @@ Partial Module mdlfuncoesgerais
     End Function
 
     ''' <summary>
-    ''' Nothing and DBNull become an empty string, so the query then matches rows whose column is
-    ''' empty. The result is escaped only for use inside single quotes, and every caller wraps it
-    ''' that way.
-    ''' </summary>
-    Private Function EscapaValorSql(ByVal Valor As Object) As String
-        If Valor Is Nothing OrElse IsDBNull(Valor) Then
-            Return ""
-        End If
-        Return MySqlHelper.EscapeString(CStr(Valor))
-    End Function
-
-    ''' <summary>
     ''' Every stock change failure inside is logged through AlteracaoEstoqueErro and not reported
     ''' back. The function returns False only when an exception escapes, so True does not mean the
     ''' stock was changed.

@@ -162,44 +162,19 @@ Partial Module mdlfuncoesgerais
                 Return False
             End If
             CaminhoNfe = Application.StartupPath & "\Sat\NFeNFCe\NFCe\" & LocalEmissao & "\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(DataHoraXml, 1, 4) & "\" & Mid(DataHoraXml, 5, 2) & "\" & Mid(DataHoraXml, 7, 2) & Mid(DataHoraXml, 5, 2) & Mid(DataHoraXml, 1, 4) & "\" & numeroChave
-            ' The server folders are created one level per request, parents first. Each navigation
-            ' is pumped with DoEvents until it completes, so the next level is only requested
-            ' after the previous one finishes. Errors here are only logged, and the upload is
-            ' still attempted.
+            ' The server folders are created one level per request, parents first, each request
+            ' returning before the next level is requested. Errors here are only logged, and the
+            ' upload is still attempted.
             Try
-                Dim wbua As New WebBrowser
-                wbua.Navigate("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe")
-                While Not wbua.ReadyState = WebBrowserReadyState.Complete
-                    Application.DoEvents()
-                End While
-                wbua.Navigate("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe")
-                While Not wbua.ReadyState = WebBrowserReadyState.Complete
-                    Application.DoEvents()
-                End While
-                wbua.Navigate("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao)
-                While Not wbua.ReadyState = WebBrowserReadyState.Complete
-                    Application.DoEvents()
-                End While
-                wbua.Navigate("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao & "\" & Idloja)
-                While Not wbua.ReadyState = WebBrowserReadyState.Complete
-                    Application.DoEvents()
-                End While
-                wbua.Navigate("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao & "\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat)
-                While Not wbua.ReadyState = WebBrowserReadyState.Complete
-                    Application.DoEvents()
-                End While
-                wbua.Navigate("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao & "\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(DataHoraXml, 1, 4))
-                While Not wbua.ReadyState = WebBrowserReadyState.Complete
-                    Application.DoEvents()
-                End While
-                wbua.Navigate("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao & "\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(DataHoraXml, 1, 4) & "\" & Mid(DataHoraXml, 5, 2))
-                While Not wbua.ReadyState = WebBrowserReadyState.Complete
-                    Application.DoEvents()
-                End While
-                wbua.Navigate("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao & "\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(DataHoraXml, 1, 4) & "\" & Mid(DataHoraXml, 5, 2) & "\" & Mid(DataHoraXml, 7, 2) & Mid(DataHoraXml, 5, 2) & Mid(DataHoraXml, 1, 4))
-                While Not wbua.ReadyState = WebBrowserReadyState.Complete
-                    Application.DoEvents()
-                End While
+                Dim wbua As New System.Net.WebClient
+                wbua.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe")
+                wbua.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe")
+                wbua.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao)
+                wbua.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao & "\" & Idloja)
+                wbua.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao & "\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat)
+                wbua.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao & "\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(DataHoraXml, 1, 4))
+                wbua.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao & "\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(DataHoraXml, 1, 4) & "\" & Mid(DataHoraXml, 5, 2))
+                wbua.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao & "\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(DataHoraXml, 1, 4) & "\" & Mid(DataHoraXml, 5, 2) & "\" & Mid(DataHoraXml, 7, 2) & Mid(DataHoraXml, 5, 2) & Mid(DataHoraXml, 1, 4))
                 wbua.Dispose()
             Catch ex As Exception
                 SatGravaLog("ERROR NA GRAVACAO NA CRIACAO DA PASTA NO SERVIDOR: " & ex.Message)

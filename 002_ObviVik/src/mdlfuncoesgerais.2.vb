@@ -14,7 +14,7 @@ Partial Module mdlfuncoesgerais
 
     ''' <summary>
     ''' An empty file_name means Gwconfig.ini in the startup folder, and ModuloSat reads from the
-    ''' fixed SAT folder. A missing key yields default_value, and values longer than the buffer come
+    ''' SAT folder PastaSat. A missing key yields default_value, and values longer than the buffer come
     ''' back truncated. Any exception returns the literal "Error".
     ''' </summary>
     Public Function LeArquivoINI(ByVal file_name As String, ByVal section_name As String, ByVal key_name As String, ByVal default_value As String, Optional ByVal ModuloSat As Boolean = False) As String
@@ -23,7 +23,7 @@ Partial Module mdlfuncoesgerais
                 file_name = Application.StartupPath + "\Gwconfig.ini"
             Else
                 If ModuloSat = True Then
-                    file_name = "c:\EvraFen\Sat\" + file_name
+                    file_name = PastaSat + "\" + file_name
                 Else
                     file_name = Application.StartupPath + "\" + file_name
                 End If

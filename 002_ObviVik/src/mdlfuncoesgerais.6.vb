@@ -12,14 +12,6 @@ Imports MySql.Data.MySqlClient
 
 Partial Module mdlfuncoesgerais
 
-    ''' <summary>
-    ''' Converts any value to text (Nothing gives "") and escapes it for use inside single quotes in
-    ''' the SQL strings below.
-    ''' </summary>
-    Private Function TextoSql(ByVal Valor As Object) As String
-        Return MySqlHelper.EscapeString(Convert.ToString(Valor))
-    End Function
-
     Public Function FuncaoGravaCliente(ByVal IdCliente As String, PessoaFisicaJuridica As String, ByVal SexoCliente As String,
                                        ByVal NomeCliente As String, ByVal SobrenomeCliente As String, ByVal CpfCnpjCliente As String,
                                        ByVal CepCliente As String, ByVal EnderecoCliente As String, ByVal NumeroEnd As String,

@@ -162,6 +162,8 @@ Partial Module mdlfuncoesgerais
     Public PortaBancoGw As String
     Public SenhaBancoGw As String
     Public PortaWamp As String
+    Public PastaSat As String
+    Public PastaWww As String
     Public PerfilOperadorSistema As String
     Public PerfilUsuarioSistema As String
     Public Sql As String
@@ -476,10 +478,6 @@ Trata_Erro:
         Catch ex As Exception
             Return 0
         End Try
-    End Function
-
-    Private Function TextoSql(ByVal Valor As Object) As String
-        Return MySql.Data.MySqlClient.MySqlHelper.EscapeString(Convert.ToString(Valor))
     End Function
 
 End Module
