@@ -256,6 +256,8 @@ Namespace DevExpress.XtraEditors
             b.HideSelection = Properties.HideSelection
             Dim t = TryCast(b, TextBox)
             If t IsNot Nothing Then
+                Dim h = Properties.Appearance.TextOptions.HAlignment
+                t.TextAlign = If(h = HorzAlignment.Far, HorizontalAlignment.Right, If(h = HorzAlignment.Center, HorizontalAlignment.Center, HorizontalAlignment.Left))
                 t.CharacterCasing = Properties.CharacterCasing
                 t.PasswordChar = Properties.PasswordChar
                 t.UseSystemPasswordChar = Properties.UseSystemPasswordChar

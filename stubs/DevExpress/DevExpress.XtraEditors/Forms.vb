@@ -167,7 +167,7 @@ Namespace DevExpress.XtraEditors
         Inherits Panel
         Implements ISupportInitialize
         Public Sub New()
-            AddHandler Appearance.Changed, Sub(s, e) Appearance.ApplyTo(Me)
+            AddHandler Appearance.Changed, Sub(s, e) If Appearance.Options.UseBackColor Then BackColor = Appearance.BackColor
         End Sub
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
@@ -183,16 +183,35 @@ Namespace DevExpress.XtraEditors
     Public Class GroupControl
         Inherits GroupBox
         Implements ISupportInitialize
-        Private _text As String
         Public Sub New()
-            AddHandler Appearance.Changed, Sub(s, e) Appearance.ApplyTo(Me)
+            AddHandler Appearance.Changed, Sub(s, e) If Appearance.Options.UseBackColor Then BackColor = Appearance.BackColor
         End Sub
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property AppearanceCaption As New AppearanceObject
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public Property CaptionImage As Image
         Public Property CaptionImageLocation As GroupElementLocation
-        Public Property ShowCaption As Boolean = True
+        Private _caption As String = "", _showCaption As Boolean = True
+
+        Public Overrides Property Text As String
+            Get
+                Return _caption
+            End Get
+            Set(value As String)
+                _caption = value
+                MyBase.Text = If(_showCaption, value, "")
+            End Set
+        End Property
+
+        Public Property ShowCaption As Boolean
+            Get
+                Return _showCaption
+            End Get
+            Set(value As Boolean)
+                _showCaption = value
+                Text = _caption
+            End Set
+        End Property
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
