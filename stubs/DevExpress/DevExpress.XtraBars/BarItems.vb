@@ -310,8 +310,7 @@ Namespace DevExpress.XtraBars
 
         Friend Overrides Sub UpdateStripItem(ti As ToolStripItem, v As LinkView)
             MyBase.UpdateStripItem(ti, v)
-            If TypeOf ti Is ToolStripButton Then DirectCast(ti, ToolStripButton).Checked = _down
-            If TypeOf ti Is ToolStripMenuItem Then DirectCast(ti, ToolStripMenuItem).Checked = _down
+            SetChecked(ti, _down)
         End Sub
     End Class
 
@@ -343,8 +342,7 @@ Namespace DevExpress.XtraBars
 
         Friend Overrides Sub UpdateStripItem(ti As ToolStripItem, v As LinkView)
             MyBase.UpdateStripItem(ti, v)
-            If TypeOf ti Is ToolStripButton Then DirectCast(ti, ToolStripButton).Checked = _checked
-            If TypeOf ti Is ToolStripMenuItem Then DirectCast(ti, ToolStripMenuItem).Checked = _checked
+            SetChecked(ti, _checked)
         End Sub
     End Class
 
@@ -573,27 +571,31 @@ Namespace DevExpress.XtraBars
         End Sub
     End Class
 
-    ''' <summary>The items a manager or ribbon holds; each gets the manager so its clicks reach the manager too.</summary>
-    Public Class BarItems
-        Inherits ObjectModel.Collection(Of BarItem)
-        Private ReadOnly manager As BarManager
-        Friend Sub New(manager As BarManager)
-            Me.manager = manager
+    ''' <summary>A list of parts (items, bars, pages, groups) that tells its owner of each part added and of every change.</summary>
+    Public Class OwnedCollection(Of T)
+        Inherits ObjectModel.Collection(Of T)
+        Private ReadOnly added As Action(Of T), changed As Action
+        Friend Sub New(added As Action(Of T), Optional changed As Action = Nothing)
+            Me.added = added : Me.changed = changed
         End Sub
-        Public Sub AddRange(items As BarItem())
+        Public Sub AddRange(items As T())
             For Each i In items
                 Add(i)
             Next
         End Sub
-        Protected Overrides Sub InsertItem(index As Integer, item As BarItem)
+        Protected Overrides Sub InsertItem(index As Integer, item As T)
             MyBase.InsertItem(index, item)
-            If item.Manager Is Nothing Then item.Manager = manager
+            added.Invoke(item)
+            changed?.Invoke()
         End Sub
-        Default Public Overloads ReadOnly Property Item(name As String) As BarItem
-            Get
-                Return Me.FirstOrDefault(Function(i) i.Name = name)
-            End Get
-        End Property
+        Protected Overrides Sub RemoveItem(index As Integer)
+            MyBase.RemoveItem(index)
+            changed?.Invoke()
+        End Sub
+        Protected Overrides Sub ClearItems()
+            MyBase.ClearItems()
+            changed?.Invoke()
+        End Sub
     End Class
 
     Friend Module LinkStrips
@@ -614,6 +616,11 @@ Namespace DevExpress.XtraBars
                 ti.Dispose()
             Next
             items.Clear()
+        End Sub
+
+        Sub SetChecked(ti As ToolStripItem, value As Boolean)
+            If TypeOf ti Is ToolStripButton Then DirectCast(ti, ToolStripButton).Checked = value
+            If TypeOf ti Is ToolStripMenuItem Then DirectCast(ti, ToolStripMenuItem).Checked = value
         End Sub
 
         ''' <summary>A plain strip for bars, ribbon groups and status bars.</summary>

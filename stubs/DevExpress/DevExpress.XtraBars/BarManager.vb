@@ -37,16 +37,19 @@ Namespace DevExpress.XtraBars
         Public Event ItemClick As ItemClickEventHandler
 
         Public Sub New()
-            Items = New BarItems(Me)
-            Bars = New BarCollection(Me)
+            Items = New OwnedCollection(Of BarItem)(Sub(i) If i.Manager Is Nothing Then i.Manager = Me)
+            Bars = New OwnedCollection(Of Bar)(Sub(b)
+                                                   b.Manager = Me
+                                                   b.Rebuild()
+                                               End Sub)
         End Sub
         Public Sub New(container As IContainer)
             Me.New()
             container.Add(Me)
         End Sub
 
-        Public ReadOnly Property Items As BarItems
-        Public ReadOnly Property Bars As BarCollection
+        Public ReadOnly Property Items As OwnedCollection(Of BarItem)
+        Public ReadOnly Property Bars As OwnedCollection(Of Bar)
         Public ReadOnly Property DockControls As New List(Of BarDockControl)
         Public ReadOnly Property RepositoryItems As New List(Of RepositoryItem)
         Public Property Form As Control
@@ -100,29 +103,6 @@ Namespace DevExpress.XtraBars
             Dim d = If(side = BarDockStyle.Bottom, DockStyle.Bottom, If(side = BarDockStyle.Left, DockStyle.Left, If(side = BarDockStyle.Right, DockStyle.Right, DockStyle.Top)))
             Return If(CType(DockControls.FirstOrDefault(Function(c) c.Dock = d), Control), Form)
         End Function
-    End Class
-
-    Public Class BarCollection
-        Inherits ObjectModel.Collection(Of Bar)
-        Private ReadOnly manager As BarManager
-        Friend Sub New(manager As BarManager)
-            Me.manager = manager
-        End Sub
-        Public Sub AddRange(bars As Bar())
-            For Each b In bars
-                Add(b)
-            Next
-        End Sub
-        Protected Overrides Sub InsertItem(index As Integer, bar As Bar)
-            MyBase.InsertItem(index, bar)
-            bar.Manager = manager
-            bar.Rebuild()
-        End Sub
-        Default Public Overloads ReadOnly Property Item(name As String) As Bar
-            Get
-                Return Me.FirstOrDefault(Function(b) b.BarName = name)
-            End Get
-        End Property
     End Class
 
     Public Class BarOptions

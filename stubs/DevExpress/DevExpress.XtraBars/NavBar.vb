@@ -137,11 +137,11 @@ Namespace DevExpress.XtraNavBar
 
         Public Sub New()
             OptionsNavPane = New NavPaneOptions(Me)
-            Groups = New NavBarGroupCollection(Me)
+            Groups = New XtraBars.OwnedCollection(Of NavBarGroup)(Sub(g) g.Owner = Me, AddressOf PerformLayout)
         End Sub
 
         Public ReadOnly Property OptionsNavPane As NavPaneOptions
-        Public ReadOnly Property Groups As NavBarGroupCollection
+        Public ReadOnly Property Groups As XtraBars.OwnedCollection(Of NavBarGroup)
         Public ReadOnly Property Items As New List(Of NavBarItem)
         Public Property PaintStyleKind As NavBarViewKind
 
@@ -188,21 +188,4 @@ Namespace DevExpress.XtraNavBar
         End Sub
     End Class
 
-    Public Class NavBarGroupCollection
-        Inherits ObjectModel.Collection(Of NavBarGroup)
-        Private ReadOnly owner As NavBarControl
-        Friend Sub New(owner As NavBarControl)
-            Me.owner = owner
-        End Sub
-        Public Sub AddRange(groups As NavBarGroup())
-            For Each g In groups
-                Add(g)
-            Next
-        End Sub
-        Protected Overrides Sub InsertItem(index As Integer, g As NavBarGroup)
-            MyBase.InsertItem(index, g)
-            g.Owner = owner
-            owner.PerformLayout()
-        End Sub
-    End Class
 End Namespace

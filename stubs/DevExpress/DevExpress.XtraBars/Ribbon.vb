@@ -80,30 +80,6 @@ Namespace DevExpress.XtraBars.Ribbon
 
     Public Delegate Sub RibbonPageChangingEventHandler(sender As Object, e As RibbonPageChangingEventArgs)
 
-    ''' <summary>A list that tells its owner when it changes.</summary>
-    Public Class RibbonCollection(Of T)
-        Inherits ObjectModel.Collection(Of T)
-        Private ReadOnly added As Action(Of T), changed As Action
-        Friend Sub New(added As Action(Of T), changed As Action)
-            Me.added = added : Me.changed = changed
-        End Sub
-        Public Sub AddRange(items As T())
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
-        Protected Overrides Sub InsertItem(index As Integer, item As T)
-            MyBase.InsertItem(index, item)
-            added.Invoke(item) : changed.Invoke()
-        End Sub
-        Protected Overrides Sub RemoveItem(index As Integer)
-            MyBase.RemoveItem(index) : changed.Invoke()
-        End Sub
-        Protected Overrides Sub ClearItems()
-            MyBase.ClearItems() : changed.Invoke()
-        End Sub
-    End Class
-
     ''' <summary>The bar manager behind a ribbon: its clicks reach the ribbon's ItemClick too.</summary>
     Public Class RibbonBarManager
         Inherits BarManager
@@ -145,8 +121,8 @@ Namespace DevExpress.XtraBars.Ribbon
 
         Public Sub New()
             Manager = New RibbonBarManager(Me)
-            Pages = New RibbonCollection(Of RibbonPage)(Sub(p) p.Ribbon = Me, AddressOf RefreshView)
-            PageCategories = New RibbonCollection(Of RibbonPageCategory)(Sub(c) c.Ribbon = Me, AddressOf RefreshView)
+            Pages = New OwnedCollection(Of RibbonPage)(Sub(p) p.Ribbon = Me, AddressOf RefreshView)
+            PageCategories = New OwnedCollection(Of RibbonPageCategory)(Sub(c) c.Ribbon = Me, AddressOf RefreshView)
             ExpandCollapseItem = New BarButtonItem With {.Name = "ExpandCollapseItem", .Visibility = BarItemVisibility.Never}
             Dock = DockStyle.Top
             header.Dock = DockStyle.Top
@@ -155,8 +131,8 @@ Namespace DevExpress.XtraBars.Ribbon
         End Sub
 
         Public ReadOnly Property Manager As RibbonBarManager
-        Public ReadOnly Property Pages As RibbonCollection(Of RibbonPage)
-        Public ReadOnly Property PageCategories As RibbonCollection(Of RibbonPageCategory)
+        Public ReadOnly Property Pages As OwnedCollection(Of RibbonPage)
+        Public ReadOnly Property PageCategories As OwnedCollection(Of RibbonPageCategory)
         Public ReadOnly Property ExpandCollapseItem As BarButtonItem
         Public ReadOnly Property Toolbar As New RibbonQuickAccessToolbar
         Public ReadOnly Property OptionsCustomizationForm As New RibbonCustomizationFormOptions
@@ -179,7 +155,7 @@ Namespace DevExpress.XtraBars.Ribbon
         Public Property AllowMinimizeRibbon As Boolean = True
         Public Property ApplicationButtonText As String
 
-        Public ReadOnly Property Items As BarItems
+        Public ReadOnly Property Items As OwnedCollection(Of BarItem)
             Get
                 Return Manager.Items
             End Get
@@ -290,23 +266,12 @@ Namespace DevExpress.XtraBars.Ribbon
         End Sub
     End Class
 
-    Public Class RibbonPage
+    ''' <summary>What pages, groups and categories share: a caption and whether it shows; a change shows the ribbon anew.</summary>
+    Public MustInherit Class RibbonElement
         Inherits Component
         Private _text As String = "", _visible As Boolean = True
-        Public Sub New()
-            Groups = New RibbonCollection(Of RibbonPageGroup)(Sub(g) g.Page = Me, AddressOf OnChanged)
-        End Sub
-        Public Sub New(text As String)
-            Me.New()
-            _text = text
-        End Sub
-        Public ReadOnly Property Groups As RibbonCollection(Of RibbonPageGroup)
-        Public ReadOnly Property ReduceOperations As New List(Of ReduceOperation)
         Public Property Name As String
         Public Property Tag As Object
-        Public Property Image As Image
-        Public Property AllowTextClipping As Boolean = True
-        Friend Property Ribbon As RibbonControl
 
         Public Property Text As String
             Get
@@ -326,49 +291,39 @@ Namespace DevExpress.XtraBars.Ribbon
             End Set
         End Property
 
-        Friend Sub OnChanged()
+        Friend MustOverride Sub OnChanged()
+    End Class
+
+    Public Class RibbonPage
+        Inherits RibbonElement
+        Public Sub New()
+            Groups = New OwnedCollection(Of RibbonPageGroup)(Sub(g) g.Page = Me, AddressOf OnChanged)
+        End Sub
+        Public ReadOnly Property Groups As OwnedCollection(Of RibbonPageGroup)
+        Public ReadOnly Property ReduceOperations As New List(Of ReduceOperation)
+        Public Property Image As Image
+        Public Property AllowTextClipping As Boolean = True
+        Friend Property Ribbon As RibbonControl
+
+        Friend Overrides Sub OnChanged()
             If Ribbon IsNot Nothing Then Ribbon.RefreshView()
         End Sub
     End Class
 
     ''' <summary>A captioned group of item links on a ribbon page.</summary>
     Public Class RibbonPageGroup
-        Inherits Component
-        Private _text As String = "", _visible As Boolean = True, _enabled As Boolean = True
+        Inherits RibbonElement
+        Private _enabled As Boolean = True
         Public Sub New()
             ItemLinks = New BarItemLinkCollection(AddressOf OnChanged)
         End Sub
-        Public Sub New(text As String)
-            Me.New()
-            _text = text
-        End Sub
         Public ReadOnly Property ItemLinks As BarItemLinkCollection
-        Public Property Name As String
-        Public Property Tag As Object
         Public ReadOnly Property ImageOptions As New RibbonImageOptions
         Public Property ShowCaptionButton As Boolean = True
         Public Property AllowMinimize As Boolean = True
         Public Property AllowTextClipping As Boolean = True
         Public Property SuperTip As SuperToolTip
         Friend Property Page As RibbonPage
-
-        Public Property Text As String
-            Get
-                Return _text
-            End Get
-            Set(value As String)
-                _text = value : OnChanged()
-            End Set
-        End Property
-
-        Public Property Visible As Boolean
-            Get
-                Return _visible
-            End Get
-            Set(value As Boolean)
-                _visible = value : OnChanged()
-            End Set
-        End Property
 
         Public Property Glyph As Image
             Get
@@ -388,13 +343,13 @@ Namespace DevExpress.XtraBars.Ribbon
             End Set
         End Property
 
-        Private Sub OnChanged()
+        Friend Overrides Sub OnChanged()
             If Page IsNot Nothing AndAlso Page.Ribbon IsNot Nothing AndAlso Page.Ribbon.SelectedPage Is Page Then Page.OnChanged()
         End Sub
 
         ''' <summary>A box captioned with the group's text holding a strip of its links.</summary>
         Friend Function CreateView() As Control
-            Dim box As New GroupBox With {.Text = _text, .Enabled = _enabled}
+            Dim box As New GroupBox With {.Text = Text, .Enabled = _enabled}
             Dim strip = NewStrip()
             strip.Dock = DockStyle.None : strip.AutoSize = False : strip.Location = New Point(3, 16)
             ShowLinks(strip.Items, ItemLinks, False, True)
@@ -407,7 +362,7 @@ Namespace DevExpress.XtraBars.Ribbon
                               w += sz.Width + ti.Margin.Horizontal : h = Math.Max(h, sz.Height + ti.Margin.Vertical)
                           Next
                           strip.Size = New Size(w + strip.Padding.Horizontal + 4, Math.Max(h, 20) + strip.Padding.Vertical + 2)
-                          box.Size = New Size(Math.Max(strip.Width, TextRenderer.MeasureText(_text, box.Font).Width) + 8, strip.Height + 20)
+                          box.Size = New Size(Math.Max(strip.Width, TextRenderer.MeasureText(Text, box.Font).Width) + 8, strip.Height + 20)
                       End Sub
             AddHandler strip.LayoutCompleted, Sub(s, e) fit()
             fit()
@@ -416,16 +371,15 @@ Namespace DevExpress.XtraBars.Ribbon
     End Class
 
     Public Class RibbonPageCategory
-        Inherits Component
-        Private _visible As Boolean = True
+        Inherits RibbonElement
+        Private _ribbon As RibbonControl
         Public Sub New()
-            Pages = New RibbonCollection(Of RibbonPage)(Sub(p) p.Ribbon = Ribbon, AddressOf OnChanged)
+            Pages = New OwnedCollection(Of RibbonPage)(Sub(p) p.Ribbon = _ribbon, AddressOf OnChanged)
         End Sub
-        Public ReadOnly Property Pages As RibbonCollection(Of RibbonPage)
-        Public Property Name As String
-        Public Property Text As String
+        Public ReadOnly Property Pages As OwnedCollection(Of RibbonPage)
         Public Property Color As Color
         Public Property Control As Control
+
         Friend Property Ribbon As RibbonControl
             Get
                 Return _ribbon
@@ -437,18 +391,8 @@ Namespace DevExpress.XtraBars.Ribbon
                 Next
             End Set
         End Property
-        Private _ribbon As RibbonControl
 
-        Public Property Visible As Boolean
-            Get
-                Return _visible
-            End Get
-            Set(value As Boolean)
-                _visible = value : OnChanged()
-            End Set
-        End Property
-
-        Private Sub OnChanged()
+        Friend Overrides Sub OnChanged()
             If _ribbon IsNot Nothing Then _ribbon.RefreshView()
         End Sub
     End Class

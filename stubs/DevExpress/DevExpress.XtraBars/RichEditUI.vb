@@ -49,28 +49,20 @@ Namespace DevExpress.XtraRichEdit.UI
     Public Class RichEditBarController
         Inherits Component
         Public Sub New()
-            BarItems = New RichEditBarItems(Me)
+            BarItems = New OwnedCollection(Of BarItem)(AddressOf Wire)
         End Sub
         Public Sub New(container As IContainer)
             Me.New()
             container.Add(Me)
         End Sub
         Public Property Control As RichEditControl
-        Public ReadOnly Property BarItems As RichEditBarItems
-    End Class
+        Public ReadOnly Property BarItems As OwnedCollection(Of BarItem)
 
-    Public Class RichEditBarItems
-        Inherits ObjectModel.Collection(Of BarItem)
-        Private ReadOnly controller As RichEditBarController
-        Friend Sub New(controller As RichEditBarController)
-            Me.controller = controller
-        End Sub
-        Protected Overrides Sub InsertItem(index As Integer, item As BarItem)
-            MyBase.InsertItem(index, item)
+        Private Sub Wire(item As BarItem)
             If TypeOf item Is BarEditItem Then
-                AddHandler DirectCast(item, BarEditItem).EditValueChanged, Sub(s, e) Run(item, controller.Control)
+                AddHandler DirectCast(item, BarEditItem).EditValueChanged, Sub(s, e) Run(item, Control)
             Else
-                AddHandler item.ItemClick, Sub(s, e) Run(item, controller.Control)
+                AddHandler item.ItemClick, Sub(s, e) Run(item, Control)
             End If
         End Sub
     End Class
