@@ -19,7 +19,7 @@ Namespace GwUtilitarios
         Padrao
     End Enum
 
-    Public Class Funcoes
+    Partial Public Class Funcoes
 
         Private Shared ReadOnly MoedaBrasil As New NumberFormatInfo With {.NumberDecimalSeparator = ",", .NumberGroupSeparator = ".", .NumberGroupSizes = {3}}
 
