@@ -12,9 +12,9 @@ Namespace DevExpress.XtraPrinting
         Private Shared ReadOnly measure As Graphics = NewMeasure()
 
         Private Shared Function NewMeasure() As Graphics
-            Dim g = Graphics.FromImage(New Bitmap(1, 1))
-            g.PageUnit = GraphicsUnit.Inch : g.PageScale = 0.01F
-            Return g
+            Dim bmp As New Bitmap(1, 1)
+            bmp.SetResolution(100, 100)
+            Return Graphics.FromImage(bmp)
         End Function
 
         Friend Shared Function TextWidth(s As String, f As Font) As Single
@@ -74,14 +74,17 @@ Namespace DevExpress.XtraPrinting
     Friend Class GdiCanvas
         Inherits Canvas
         Private ReadOnly g As Graphics
+        Private ReadOnly scale As Single
 
-        Public Sub New(g As Graphics)
-            Me.g = g
+        ''' <summary>Draws on a Graphics whose units are hundredths of an inch once scaled by the given factor.</summary>
+        Public Sub New(g As Graphics, scale As Single)
+            Me.g = g : Me.scale = scale
+            If scale <> 1 Then g.ScaleTransform(scale, scale)
         End Sub
 
         Protected Overrides Sub TextLine(s As String, f As Font, c As Color, x As Single, y As Single, w As Single)
-            Using b As New SolidBrush(c)
-                g.DrawString(s, f, b, x, y, StringFormat.GenericTypographic)
+            Using b As New SolidBrush(c), sized As New Font(f.FontFamily, f.SizeInPoints / scale, f.Style, GraphicsUnit.Point)
+                g.DrawString(s, sized, b, x, y, StringFormat.GenericTypographic)
             End Using
         End Sub
 
@@ -326,8 +329,7 @@ Namespace DevExpress.XtraPrinting
             bmp.SetResolution(96, 96)
             Using g = Graphics.FromImage(bmp)
                 g.Clear(Color.White)
-                g.PageUnit = GraphicsUnit.Inch : g.PageScale = 0.01F
-                p.Draw(New GdiCanvas(g), PointF.Empty, i + 1, Pages.Count)
+                p.Draw(New GdiCanvas(g, 0.96F), PointF.Empty, i + 1, Pages.Count)
             End Using
             Return bmp
         End Function
@@ -338,8 +340,8 @@ Namespace DevExpress.XtraPrinting
             Using doc As New PrintDocument
                 doc.DefaultPageSettings.Landscape = Landscape
                 AddHandler doc.PrintPage, Sub(s, e)
-                                              e.Graphics.PageUnit = GraphicsUnit.Inch : e.Graphics.PageScale = 0.01F
-                                              If i < Pages.Count Then Pages(i).Draw(New GdiCanvas(e.Graphics), PointF.Empty, i + 1, Pages.Count)
+                                              e.Graphics.PageUnit = GraphicsUnit.Display
+                                              If i < Pages.Count Then Pages(i).Draw(New GdiCanvas(e.Graphics, 1), PointF.Empty, i + 1, Pages.Count)
                                               i += 1
                                               e.HasMorePages = i < Pages.Count
                                           End Sub

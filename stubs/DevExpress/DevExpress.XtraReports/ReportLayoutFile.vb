@@ -14,7 +14,7 @@ Namespace DevExpress.XtraReports.UI
             Dim root = Element(report)
             root.Add(New XAttribute("Margins", String.Join(";", report.Margins.Left, report.Margins.Right, report.Margins.Top, report.Margins.Bottom)))
             For Each p In report.Parameters
-                root.Add(New XElement("Parameter", New XAttribute("Name", p.Name), New XAttribute("Type", p.Type.FullName), New XAttribute("Value", Convert.ToString(p.Value, CultureInfo.InvariantCulture))))
+                root.Add(New XElement("Parameter", New XAttribute("Name", p.Name), New XAttribute("ValueType", p.Type.FullName), New XAttribute("Value", Convert.ToString(p.Value, CultureInfo.InvariantCulture))))
             Next
             root.Save(path)
         End Sub
@@ -59,10 +59,9 @@ Namespace DevExpress.XtraReports.UI
             If t.IsEnum Then Return [Enum].Parse(t, s)
             If t Is GetType(Color) Then Return Color.FromArgb(Integer.Parse(s, CultureInfo.InvariantCulture))
             If t Is GetType(Font) Then Return TypeDescriptor.GetConverter(GetType(Font)).ConvertFromInvariantString(s)
-            Dim n = s.Split(";"c).Select(Function(x) Single.Parse(If(x = "", "0", x), CultureInfo.InvariantCulture)).ToArray()
-            If t Is GetType(PointFloat) Then Return New PointFloat(n(0), n(1))
-            If t Is GetType(SizeF) Then Return New SizeF(n(0), n(1))
-            Return Convert.ChangeType(s, t, CultureInfo.InvariantCulture)
+            If t IsNot GetType(PointFloat) AndAlso t IsNot GetType(SizeF) Then Return Convert.ChangeType(s, t, CultureInfo.InvariantCulture)
+            Dim n = s.Split(";"c).Select(Function(x) Single.Parse(x, CultureInfo.InvariantCulture)).ToArray()
+            Return If(t Is GetType(SizeF), CObj(New SizeF(n(0), n(1))), New PointFloat(n(0), n(1)))
         End Function
 
         Sub Load(report As XtraReport, path As String)
@@ -70,7 +69,7 @@ Namespace DevExpress.XtraReports.UI
             For Each p In root.Elements("Parameter")
                 Dim par = report.Parameters(p.@Name)
                 If par Is Nothing Then
-                    par = New Parameters.Parameter With {.Name = p.@Name, .Type = If(Type.GetType(p.@Type), GetType(String))}
+                    par = New Parameters.Parameter With {.Name = p.@Name, .Type = If(Type.GetType(p.@ValueType), GetType(String))}
                     report.Parameters.Add(par)
                 End If
                 par.Value = FromText(p.@Value, par.Type)
