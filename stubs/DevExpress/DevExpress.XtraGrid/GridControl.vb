@@ -16,7 +16,7 @@ Namespace DevExpress.XtraGrid
     ''' </summary>
     Public Class GridControl
         Inherits Control
-        Implements ISupportInitialize
+        Implements ISupportInitialize, DevExpress.XtraPrinting.IPrintable
         Public Const InvalidRowHandle As Integer = Integer.MinValue
         Friend ReadOnly Inner As New GridInner
         Friend ReadOnly Footer As New Panel With {.Dock = DockStyle.Bottom, .Height = 22, .Visible = False}

@@ -163,6 +163,7 @@ Namespace DevExpress.XtraPivotGrid
     ''' </summary>
     Public Class PivotGridControl
         Inherits DataGridView
+        Implements DevExpress.XtraPrinting.IPrintable
         Private _source As Object
         Private _list As IList
         Private _props As PropertyDescriptorCollection
