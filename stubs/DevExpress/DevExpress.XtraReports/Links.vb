@@ -253,12 +253,37 @@ Namespace DevExpress.XtraPrinting.Native
                 result.Add(ImageBlock(chart.PrintImage(), width, chart.OptionsPrint.SizeMode <> DevExpress.XtraCharts.Printing.PrintSizeMode.None))
                 Return result
             End If
+            Dim rows = TableRows(component)
+            If rows IsNot Nothing Then Return TableBlocks(rows, width)
             Dim c = TryCast(component, Control)
             If c IsNot Nothing AndAlso c.Width > 0 AndAlso c.Height > 0 Then
                 Dim bmp As New Bitmap(c.Width, c.Height)
                 c.DrawToBitmap(bmp, New Rectangle(Point.Empty, c.Size))
                 result.Add(ImageBlock(bmp, width, False))
             End If
+            Return result
+        End Function
+
+        ''' <summary>The captions and cell texts of a grid's view or of a pivot grid (Nothing for other components).</summary>
+        Private Function TableRows(component As Object) As List(Of String())
+            Dim grid = TryCast(component, DevExpress.XtraGrid.GridControl)
+            Dim view = TryCast(grid?.MainView, DevExpress.XtraGrid.Views.Base.ColumnView)
+            If view IsNot Nothing Then
+                Dim cols = view.VisibleColumns
+                Dim rows As New List(Of String()) From {cols.Select(Function(c) If(String.IsNullOrEmpty(c.Caption), c.FieldName, c.Caption)).ToArray()}
+                For h = 0 To view.DataRowCount - 1
+                    Dim handle = h
+                    rows.Add(cols.Select(Function(c) view.GetRowCellDisplayText(handle, c)).ToArray())
+                Next
+                Return rows
+            End If
+            Dim dgv = TryCast(component, DataGridView)
+            If dgv Is Nothing Then Return Nothing
+            Dim visible = dgv.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible).ToList()
+            Dim result As New List(Of String()) From {visible.Select(Function(c) c.HeaderText).ToArray()}
+            For Each r As DataGridViewRow In dgv.Rows
+                If Not r.IsNewRow Then result.Add(visible.Select(Function(c) Convert.ToString(r.Cells(c.Index).FormattedValue)).ToArray())
+            Next
             Return result
         End Function
 
