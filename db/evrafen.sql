@@ -887,7 +887,10 @@ CREATE TABLE `gw_clientes` (
   `uf` TEXT NULL DEFAULT '',
   `ufentrega` TEXT NULL DEFAULT '',
   `valor_maximo` DECIMAL(18,4) NULL DEFAULT 0,
-  `valortaxa` DECIMAL(18,4) NULL DEFAULT 0
+  `valortaxa` DECIMAL(18,4) NULL DEFAULT 0,
+  `revenda` INT NULL DEFAULT 0,
+  `dia_vencimentogw` INT NULL DEFAULT 0,
+  `dia_vencimento_revenda` INT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `gw_clientes_categoria` (
@@ -1697,7 +1700,8 @@ CREATE TABLE `gw_configuracao` (
   `versaonferetautorizacao` TEXT NULL DEFAULT '',
   `versaonferetrecepcao` TEXT NULL DEFAULT '',
   `versaonfestatusservico` TEXT NULL DEFAULT '',
-  `versaorecepcaoevento` TEXT NULL DEFAULT ''
+  `versaorecepcaoevento` TEXT NULL DEFAULT '',
+  `pasta_boleto` TEXT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `gw_contatos_gerais` (
@@ -2513,7 +2517,19 @@ CREATE TABLE `gw_financeiro_contas` (
   `setor_referencia` TEXT NULL DEFAULT '',
   `sobrenome_razao` TEXT NULL DEFAULT '',
   `tipo_pagamento` TEXT NULL DEFAULT '',
-  `valor_bruto` DECIMAL(18,4) NULL DEFAULT 0
+  `valor_bruto` DECIMAL(18,4) NULL DEFAULT 0,
+  `desconto` DECIMAL(18,4) NULL DEFAULT 0,
+  `data_emissao` DATETIME NULL,
+  `numero_lote` TEXT NULL DEFAULT '',
+  `codigo_barras` TEXT NULL DEFAULT '',
+  `numero_documento` TEXT NULL DEFAULT '',
+  `manutencao_gw` INT NULL DEFAULT 0,
+  `boleto` INT NULL DEFAULT 0,
+  `boleto_remessa` INT NULL DEFAULT 0,
+  `boleto_ocorrencia` TEXT NULL DEFAULT '',
+  `boleto_instrucao1` TEXT NULL DEFAULT '',
+  `boleto_instrucao2` TEXT NULL DEFAULT '',
+  `email_erro` TEXT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `gw_financeiro_departamento` (
@@ -6046,7 +6062,7 @@ CREATE TABLE `gw_sistema_manutencao` (
   `data_geracao` DATE NULL,
   `data_vencimento` DATE NULL,
   `datahora` DATETIME NULL,
-  `desativado` TEXT NULL DEFAULT '',
+  `desativado` INT NULL DEFAULT 0,
   `dia_vencimento` TEXT NULL DEFAULT '',
   `excluido` INT NULL DEFAULT 0,
   `fantasia` TEXT NULL DEFAULT '',
@@ -6056,7 +6072,23 @@ CREATE TABLE `gw_sistema_manutencao` (
   `parcela` TEXT NULL DEFAULT '',
   `razao` TEXT NULL DEFAULT '',
   `valor` DECIMAL(18,4) NULL DEFAULT 0,
-  `vencimento_portal` DATE NULL
+  `vencimento_portal` DATE NULL,
+  `id_master` INT NULL DEFAULT 0,
+  `fantasia_revenda` TEXT NULL DEFAULT '',
+  `razao_revenda` TEXT NULL DEFAULT '',
+  `cobrar` INT NULL DEFAULT 0,
+  `motivo_desativado` TEXT NULL DEFAULT '',
+  `plano_conta1` TEXT NULL DEFAULT '',
+  `plano_conta2` TEXT NULL DEFAULT '',
+  `plano_conta3` TEXT NULL DEFAULT '',
+  `plano_conta4` TEXT NULL DEFAULT '',
+  `forma_pagamento` TEXT NULL DEFAULT '',
+  `forma_pagamento_tipo` INT NULL DEFAULT 0,
+  `banco` TEXT NULL DEFAULT '',
+  `banco_codigo` INT NULL DEFAULT 0,
+  `contrato_titulo` TEXT NULL DEFAULT '',
+  `contrato_data` DATETIME NULL,
+  `contrato_data_renovacao` DATETIME NULL
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `gw_sistema_sugestao_modulos` (
