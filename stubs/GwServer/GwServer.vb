@@ -92,6 +92,16 @@ Partial Module GwServer
     Private Sub Atende(ctx As Pedido)
         Dim url = ctx.Caminho
         Dim pastaPagina = url.Substring(0, url.LastIndexOf("/"c) + 1)
+        ' The provider's file API (GwApiPdv/api/util): an upload named by diretorio= lands in the EmailMarketing folder
+        ' beside it, where download/?arquivo=EmailMarketing/<name> reads it back; other arquivo= paths are files there too.
+        Dim api = url.IndexOf("/api/util/", StringComparison.OrdinalIgnoreCase)
+        If api >= 0 AndAlso url.IndexOf("/UploadFile/diretorio=", api, StringComparison.OrdinalIgnoreCase) >= 0 Then
+            SalvaArquivo(ctx, url.Substring(0, api + 1) & "EmailMarketing/", url.Substring(url.IndexOf("="c, api) + 1))
+            Responde(ctx, "OK")
+            Return
+        ElseIf api >= 0 Then
+            url = url.Substring(0, api + 1) & Q(ctx, "arquivo")
+        End If
         Select Case Path.GetFileName(url).ToLowerInvariant
             Case "requisicao.php" : Responde(ctx, Requisicao(ctx))
             Case "resposta.php" : Responde(ctx, Resposta(Q(ctx, "numero_caixa")))
@@ -145,14 +155,14 @@ Partial Module GwServer
     End Function
 
     ' WebClient.UploadFile sends one multipart/form-data part; the file keeps its own name inside the folder named.
-    Private Sub SalvaArquivo(ctx As Pedido, pasta As String)
+    Private Sub SalvaArquivo(ctx As Pedido, pasta As String, Optional nomeDado As String = Nothing)
         Dim corpo = ctx.Corpo
         Dim latin1 = Encoding.GetEncoding(28591)
         Dim texto = latin1.GetString(corpo)
         Dim limite = "--" & ctx.TipoConteudo.Substring(ctx.TipoConteudo.IndexOf("boundary=") + 9).Trim(""""c)
         Dim inicio = texto.IndexOf("filename=""") + 10
         Dim nome = Encoding.UTF8.GetString(latin1.GetBytes(texto.Substring(inicio, texto.IndexOf(""""c, inicio) - inicio)))
-        nome = nome.Substring(nome.LastIndexOfAny({"/"c, "\"c}) + 1)
+        nome = If(nomeDado, nome.Substring(nome.LastIndexOfAny({"/"c, "\"c}) + 1))
         Dim dados = texto.IndexOf(vbCrLf & vbCrLf, inicio) + 4
         Dim arquivo = Local(pasta & nome)
         Directory.CreateDirectory(Path.GetDirectoryName(arquivo))
