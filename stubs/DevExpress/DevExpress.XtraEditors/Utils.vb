@@ -301,6 +301,11 @@ Namespace DevExpress.Utils
         End Sub
     End Class
 
+    ''' <summary>Which parts of a control's layout are saved and restored.</summary>
+    Public Class OptionsLayoutBase
+        Public Shared ReadOnly Property FullLayout As New OptionsLayoutBase
+    End Class
+
 End Namespace
 
 Namespace DevExpress.Utils.Menu
