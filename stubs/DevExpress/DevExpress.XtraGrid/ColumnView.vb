@@ -131,6 +131,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private _edited As Object, _hasEdited As Boolean
         Private _editor As TextEdit
         Private _findText As String = ""
+        Private _find As TextBox
 
         Public Event FocusedRowChanged(sender As Object, e As FocusedRowChangedEventArgs)
         Public Event CellValueChanged(sender As Object, e As CellValueChangedEventArgs)
@@ -193,12 +194,24 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Sub
 
         ''' <summary>Keeps only the rows where a shown column contains this text (the find panel's).</summary>
-        Friend WriteOnly Property FindText As String
+        Friend Property FindText As String
+            Get
+                Return _findText
+            End Get
             Set(value As String)
                 _findText = value
                 BuildRows()
             End Set
         End Property
+
+        ''' <summary>Shows a box above the rows; typing in it keeps the rows whose shown text contains it.</summary>
+        Public Sub ShowFindPanel()
+            If _find Is Nothing Then
+                _find = New TextBox With {.Dock = DockStyle.Top}
+                AddHandler _find.TextChanged, Sub(s, e) FindText = _find.Text
+            End If
+            If IsShown AndAlso _find.Parent Is Nothing Then GridControl.Controls.Add(_find) : _find.BringToFront() : GridControl.Inner.BringToFront()
+        End Sub
 
         Public Overrides Sub RefreshData()
             DataChanged()
@@ -383,6 +396,12 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Public Function GetNextVisibleRow(visibleIndex As Integer) As Integer
             Return If(visibleIndex + 1 < _visible.Count, visibleIndex + 1, GridControl.InvalidRowHandle)
+        End Function
+
+        ''' <summary>The handle of the data row at an index of the data source.</summary>
+        Public Function GetRowHandle(listSourceRowIndex As Integer) As Integer
+            Dim h = _rows.IndexOf(listSourceRowIndex)
+            Return If(h < 0, GridControl.InvalidRowHandle, h)
         End Function
 
         ''' <summary>The index in the data source of a data row, or -1.</summary>

@@ -85,7 +85,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Property AllowMultiSelectInCheckedFilterPopup As Boolean = True
     End Class
 
+    ''' <summary>The appearances of a view's elements; enumerating gives each of them.</summary>
     Public Class GridViewAppearances
+        Implements IEnumerable
         Public ReadOnly Property Row As New AppearanceObject
         Public ReadOnly Property EvenRow As New AppearanceObject
         Public ReadOnly Property FocusedRow As New AppearanceObject
@@ -97,13 +99,24 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public ReadOnly Property GroupRow As New AppearanceObject
         Public ReadOnly Property ViewCaption As New AppearanceObject
         Public ReadOnly Property Lines As New AppearanceObject
+        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return GetType(GridViewAppearances).GetProperties().Select(Function(p) p.GetValue(Me)).GetEnumerator()
+        End Function
+    End Class
+
+    Public Class OptionsLayoutColumns
+        Public Property StoreAllOptions As Boolean
+    End Class
+
+    Public Class OptionsLayoutGrid
+        Inherits OptionsLayoutBase
+        Public ReadOnly Property Columns As New OptionsLayoutColumns
     End Class
 
     ''' <summary>Rows under column headers; group rows for grouped columns; a footer with the columns' summaries.</summary>
     Public Class GridView
         Inherits ColumnView
         Private _scroll As Scrolling.ScrollInfo
-        Private _find As TextBox
         Public Event RowCellStyle(sender As Object, e As RowCellStyleEventArgs)
         Public Event RowStyle(sender As Object, e As RowStyleEventArgs)
         Public Event RowClick(sender As Object, e As RowClickEventArgs)
@@ -158,9 +171,31 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Public ReadOnly Property FilterPanelText As String
             Get
-                Return If(_find Is Nothing, "", _find.Text)
+                Return FindText
             End Get
         End Property
+
+        ''' <summary>Number of detail levels under the rows (the grid's level tree).</summary>
+        Public ReadOnly Property LinkCount As Integer
+            Get
+                Return If(IsShown, GridControl.LevelTree.Nodes.Count, 0)
+            End Get
+        End Property
+
+        ''' <summary>The master row of a detail view; views here are never details.</summary>
+        Public ReadOnly Property SourceRowHandle As Integer
+            Get
+                Return GridControl.InvalidRowHandle
+            End Get
+        End Property
+
+        Public Sub BeginSort()
+            BeginUpdate()
+        End Sub
+
+        Public Sub EndSort()
+            EndUpdate()
+        End Sub
 
         Friend Overrides ReadOnly Property MultiSelectOn As Boolean
             Get
@@ -282,15 +317,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Next
         End Sub
 
-        ''' <summary>Shows a box above the rows; typing in it keeps the rows whose shown text contains it.</summary>
-        Public Sub ShowFindPanel()
-            If _find Is Nothing Then
-                _find = New TextBox With {.Dock = DockStyle.Top}
-                AddHandler _find.TextChanged, Sub(s, e) FindText = _find.Text
-            End If
-            If GridControl IsNot Nothing AndAlso _find.Parent Is Nothing Then GridControl.Controls.Add(_find) : _find.BringToFront() : GridControl.Inner.BringToFront()
-        End Sub
-
         ''' <summary>Lets the user choose the shown columns.</summary>
         Public Sub ColumnsCustomization()
             Using f As New Form With {.Text = "Customization", .Size = New Size(220, 320), .StartPosition = FormStartPosition.CenterParent, .FormBorderStyle = FormBorderStyle.SizableToolWindow}
@@ -308,16 +334,31 @@ Namespace DevExpress.XtraGrid.Views.Grid
             ColumnsCustomization()
         End Sub
 
+        Public ReadOnly Property OptionsLayout As New OptionsLayoutGrid
+
         Public Sub SaveLayoutToXml(path As String)
-            Dim x As New XElement("Layout", Columns.Select(Function(c) New XElement("Column",
-                New XAttribute("Name", c.Name), New XAttribute("FieldName", c.FieldName), New XAttribute("VisibleIndex", If(c.Visible, c.VisibleIndex, -1)),
-                New XAttribute("Width", c.Width), New XAttribute("SortOrder", c.SortOrder), New XAttribute("SortIndex", c.SortIndex), New XAttribute("GroupIndex", c.GroupIndex))))
-            x.Save(path)
+            Using s = File.Create(path)
+                SaveLayoutToStream(s)
+            End Using
         End Sub
 
         Public Sub RestoreLayoutFromXml(path As String)
+            Using s = File.OpenRead(path)
+                RestoreLayoutFromStream(s)
+            End Using
+        End Sub
+
+        ''' <summary>Writes each column's place, width, sort and group as XML.</summary>
+        Public Sub SaveLayoutToStream(stream As Stream, Optional options As OptionsLayoutBase = Nothing)
+            Dim x As New XElement("Layout", Columns.Select(Function(c) New XElement("Column",
+                New XAttribute("Name", c.Name), New XAttribute("FieldName", c.FieldName), New XAttribute("VisibleIndex", If(c.Visible, c.VisibleIndex, -1)),
+                New XAttribute("Width", c.Width), New XAttribute("SortOrder", c.SortOrder), New XAttribute("SortIndex", c.SortIndex), New XAttribute("GroupIndex", c.GroupIndex))))
+            x.Save(stream)
+        End Sub
+
+        Public Sub RestoreLayoutFromStream(stream As Stream, Optional options As OptionsLayoutBase = Nothing)
             BeginUpdate()
-            For Each e In XElement.Load(path).Elements("Column")
+            For Each e In XElement.Load(stream).Elements("Column")
                 Dim c = If(Columns.ColumnByName(e.@Name), Columns.ColumnByFieldName(e.@FieldName))
                 If c Is Nothing Then Continue For
                 c.VisibleIndex = CInt(e.@VisibleIndex)

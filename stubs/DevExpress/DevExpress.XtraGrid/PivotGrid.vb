@@ -213,6 +213,13 @@ Namespace DevExpress.XtraPivotGrid
             AutoResizeColumns(DataGridViewAutoSizeColumnsMode.AllCells)
         End Sub
 
+        ''' <summary>Fits the columns of the row fields' values.</summary>
+        Public Sub BestFitRowArea()
+            For c = 0 To Math.Min(Math.Max(If(_rowFields Is Nothing, 0, _rowFields.Count), 1), ColumnCount) - 1
+                AutoResizeColumn(c, DataGridViewAutoSizeColumnMode.AllCells)
+            Next
+        End Sub
+
         ''' <summary>A row or column of the pivot: the values of the first Level+1 fields, or a grand total.</summary>
         Private Class Header
             Public Values As Object(), Level As Integer, Type As PivotGridValueType
