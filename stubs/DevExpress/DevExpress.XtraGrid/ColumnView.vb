@@ -132,6 +132,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Private _editor As TextEdit
         Private _findText As String = ""
         Private _find As TextBox
+        Private _displayPending As Boolean
 
         Public Event FocusedRowChanged(sender As Object, e As FocusedRowChangedEventArgs)
         Public Event CellValueChanged(sender As Object, e As CellValueChangedEventArgs)
@@ -175,7 +176,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             End If
             _props = If(list Is Nothing, New PropertyDescriptorCollection(Nothing), ListBindingHelper.GetListItemProperties(list))
             If Columns.Count = 0 AndAlso list IsNot Nothing Then PopulateColumns()
-            LayoutColumns()
             BuildRows()
         End Sub
 
@@ -258,7 +258,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             Dim old = _focused
             If record >= 0 AndAlso _visible.Contains(_rows.IndexOf(record)) Then _focused = _rows.IndexOf(record)
             If Not IsValidRowHandle(_focused) Then _focused = If(_visible.Count > 0, _visible(0), GridControl.InvalidRowHandle)
-            ShowRows()
+            ScheduleDisplay()
             If old <> _focused Then OnFocusedRowChanged(old)
         End Sub
 
@@ -316,6 +316,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             For k = 0 To _groups.Count - 1
                 If _groups(k).Level = 0 Then AddVisible(-k - 1)
             Next
+            If _newItem IsNot Nothing AndAlso Not _visible.Contains(_rows.Count - 1) Then _visible.Add(_rows.Count - 1)
         End Sub
 
         Private Sub AddVisible(handle As Integer)
@@ -339,7 +340,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             BuildVisible()
             Dim old = _focused
             If Not _visible.Contains(_focused) Then _focused = If(_visible.Count > 0, _visible(0), GridControl.InvalidRowHandle)
-            ShowRows()
+            ScheduleDisplay()
             If old <> _focused Then OnFocusedRowChanged(old)
         End Sub
 
@@ -480,7 +481,9 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Function GetRowCellDisplayText(rowHandle As Integer, column As GridColumn) As String
             Dim v = GetRowCellValue(rowHandle, column)
             Dim text As String
-            If column.DisplayFormat.FormatString <> "" OrElse column.ColumnEdit Is Nothing Then
+            If column.DisplayFormat.FormatString = "" AndAlso column.ColumnEdit Is Nothing AndAlso TypeOf v Is Date AndAlso CDate(v).TimeOfDay = TimeSpan.Zero Then
+                text = CDate(v).ToShortDateString()
+            ElseIf column.DisplayFormat.FormatString <> "" OrElse column.ColumnEdit Is Nothing Then
                 text = column.DisplayFormat.GetDisplayText(v)
             Else
                 text = column.ColumnEdit.GetDisplayText(v)
@@ -547,6 +550,11 @@ Namespace DevExpress.XtraGrid.Views.Base
             If lines.Any() Then Clipboard.SetText(String.Join(vbCrLf, lines))
         End Sub
 
+        ''' <summary>Moving off the row AddNewRow added puts it into the data source for good.</summary>
+        Private Sub LeaveNewRow()
+            If _newItem IsNot Nothing AndAlso GetRow(_focused) IsNot _newItem Then CommitNewRow()
+        End Sub
+
         Private Sub CommitNewRow()
             If _newItem Is Nothing Then Return
             Dim i = _newItem
@@ -585,6 +593,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                 If value = _focused Then Return
                 Dim old = _focused
                 _focused = value
+                LeaveNewRow()
                 If _selected.Count > 0 AndAlso Not MultiSelectOn Then _selected.Clear()
                 ShowFocus()
                 OnFocusedRowChanged(old)
@@ -593,7 +602,6 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Private Sub OnFocusedRowChanged(old As Integer)
             _errors.Clear()
-            If _newItem IsNot Nothing AndAlso GetRow(_focused) IsNot _newItem Then CommitNewRow()
             RaiseEvent FocusedRowChanged(Me, New FocusedRowChangedEventArgs(old, _focused))
         End Sub
 
@@ -744,9 +752,20 @@ Namespace DevExpress.XtraGrid.Views.Base
 
 #Region "display"
         Friend Sub LayoutChanged()
-            If Suspended Then Return
-            LayoutColumns()
             BuildRows()
+        End Sub
+
+        ''' <summary>Shows columns and rows on the inner grid once the current changes are done (it has a window).</summary>
+        Private Sub ScheduleDisplay()
+            Dim grid = Me.Grid
+            If grid Is Nothing OrElse _displayPending OrElse Not grid.IsHandleCreated Then Return
+            _displayPending = True
+            grid.BeginInvoke(Sub()
+                                 _displayPending = False
+                                 If grid.IsDisposed OrElse Me.Grid IsNot grid Then Return
+                                 LayoutColumns()
+                                 ShowRows()
+                             End Sub)
         End Sub
 
         Public ReadOnly Property VisibleColumns As List(Of GridColumn)
@@ -955,6 +974,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             If h = _focused OrElse h = GridControl.InvalidRowHandle Then Return
             Dim old = _focused
             _focused = h
+            LeaveNewRow()
             OnFocusedRowChanged(old)
         End Sub
 

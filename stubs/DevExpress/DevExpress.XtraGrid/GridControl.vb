@@ -80,6 +80,7 @@ Namespace DevExpress.XtraGrid
             AddHandler Inner.RowValidating, Sub(s, e) If View IsNot Nothing Then View.InnerRowValidating(e)
             AddHandler Inner.CurrentCellDirtyStateChanged, Sub(s, e) If Inner.IsCurrentCellDirty AndAlso TypeOf Inner.CurrentCell Is DataGridViewCheckBoxCell Then Inner.CommitEdit(DataGridViewDataErrorContexts.Commit)
             AddHandler Inner.DataError, Sub(s, e) e.ThrowException = False
+            AddHandler Inner.HandleCreated, Sub(s, e) DataChanged()
             MainView = CreateDefaultView()
         End Sub
 
@@ -201,11 +202,6 @@ Namespace DevExpress.XtraGrid
                 Return MyBase.Focused OrElse Inner.ContainsFocus
             End Get
         End Property
-
-        Protected Overrides Sub OnHandleCreated(e As EventArgs)
-            MyBase.OnHandleCreated(e)
-            DataChanged()
-        End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             _init += 1

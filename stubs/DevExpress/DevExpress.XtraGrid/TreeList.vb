@@ -58,7 +58,6 @@ Namespace DevExpress.XtraTreeList
 
         ''' <summary>Makes the nodes from the data source's rows.</summary>
         Private Sub BuildNodes()
-            Dim old = FocusedNode
             _building = True
             BeginUpdate()
             Try
@@ -98,7 +97,6 @@ Namespace DevExpress.XtraTreeList
                 _building = False
             End Try
             If MyBase.Nodes.Count > 0 Then SelectedNode = MyBase.Nodes(0)
-            If old IsNot FocusedNode Then RaiseEvent FocusedNodeChanged(Me, New FocusedNodeChangedEventArgs(FocusedNode, Nothing))
         End Sub
 
         Private Sub ApplyImages()
