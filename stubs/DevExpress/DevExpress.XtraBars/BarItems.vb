@@ -540,7 +540,7 @@ Namespace DevExpress.XtraBars
             Me.Item = item : Me.UserDefines = userDefines : Me.BeginGroup = beginGroup
         End Sub
         Public Sub New(userDefines As BarLinkUserDefines, item As BarItem, caption As String, beginGroup As Boolean, flag As Boolean, visible As Boolean,
-                       width As Integer, glyph As Image, paintStyle As BarItemPaintStyle, keyTip As String, dropDownKeyTip As String)
+                       width As Integer, glyph As Image, paintStyle As BarItemPaintStyle, Optional keyTip As String = "", Optional dropDownKeyTip As String = "")
             Me.Item = item : Me.UserDefines = userDefines : UserCaption = caption : Me.BeginGroup = beginGroup
             Me.Visible = visible : UserPaintStyle = paintStyle : Me.KeyTip = keyTip
         End Sub
