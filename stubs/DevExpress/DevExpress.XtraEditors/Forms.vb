@@ -54,6 +54,27 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Property FormBorderEffect As FormBorderEffect
+        Public Property ActiveGlowColor As Color
+        Public Property InactiveGlowColor As Color
+
+        ''' <summary>The background image as the designer stores it.</summary>
+        Public Property BackgroundImageStore As Image
+            Get
+                Return BackgroundImage
+            End Get
+            Set(value As Image)
+                BackgroundImage = value
+            End Set
+        End Property
+
+        Public Property BackgroundImageLayoutStore As ImageLayout
+            Get
+                Return BackgroundImageLayout
+            End Get
+            Set(value As ImageLayout)
+                BackgroundImageLayout = value
+            End Set
+        End Property
     End Class
 
     ''' <summary>The image of a button or label and where it stands against the text.</summary>
