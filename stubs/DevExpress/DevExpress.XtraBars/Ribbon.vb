@@ -216,7 +216,7 @@ Namespace DevExpress.XtraBars.Ribbon
             Dim sel = SelectedPage
             For Each p In pages
                 Dim page = p
-                Dim tab As New ToolStripButton(p.Text) With {.Checked = p Is sel, .Image = p.Image}
+                Dim tab As New ToolStripButton(p.Text) With {.Checked = p Is sel, .Image = p.Image, .AutoToolTip = False}
                 AddHandler tab.Click, Sub(s, e) SelectedPage = page
                 header.Items.Add(tab)
             Next
