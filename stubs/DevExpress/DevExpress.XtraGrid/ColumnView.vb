@@ -356,11 +356,21 @@ Namespace DevExpress.XtraGrid.Views.Base
             Return If(IsGroupRow(rowHandle), _groups(-rowHandle - 1).Value, Nothing)
         End Function
 
-        Public ReadOnly Property GroupCount As Integer
+        ''' <summary>Grouped columns; setting it groups by the first columns of SortInfo.</summary>
+        Public Property GroupCount As Integer
             Get
                 Return GroupedColumns.Count
             End Get
+            Set(value As Integer)
+                SortGroupCount = value
+                For i = 0 To SortInfo.Count - 1
+                    SortInfo(i).Column.SetGroupIndex(If(i < value, i, -1))
+                Next
+                LayoutChanged()
+            End Set
         End Property
+
+        Friend SortGroupCount As Integer
 
         Public Sub ClearGrouping()
             For Each c In Columns

@@ -320,6 +320,7 @@ Namespace DevExpress.XtraGrid.Columns
             MyBase.InsertItem(index, item)
             item.Column.SetSortOrder(item.SortOrder)
             item.Column.SortIndex = Count - 1
+            If index < _view.SortGroupCount Then item.Column.SetGroupIndex(index)
             _view.LayoutChanged()
         End Sub
     End Class
