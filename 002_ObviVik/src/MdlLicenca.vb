@@ -49,6 +49,7 @@ Module MdlLicenca
     Public StrObsProdutoLancamento As String
     ' variavel de fornulario padraco solicitada
     Public FormularioSolicitadoPadrao As String
+    Public MotivoRetornoRequisicao As String
     '--------------------------------------------------------
     ' Inserido para identificar o vencimento do software 
     Public VencimentoSoftware As String
