@@ -393,6 +393,48 @@ Partial Module MdlFuncoesGerais
 
     End Sub
     '###################################################################################
+    Public Function RealizaConecaoMysqlDataTable(ByVal SqlBanco As String) As DataTable
+        Dim tabela As New DataTable
+        Dim ds As New DataSet
+        Try
+            If IsNothing(myCONnew) Then
+                myCONnew = New MySql.Data.MySqlClient.MySqlConnection("server=" & ServidorBancoGw & ";user id=" & UsuarioBancoGw & ";password=" & SenhaBancoGw & ";database=evrafen")
+                myCONnew.Open()
+            ElseIf myCONnew.State <> ConnectionState.Open Then
+                myCONnew = New MySql.Data.MySqlClient.MySqlConnection("server=" & ServidorBancoGw & ";user id=" & UsuarioBancoGw & ";password=" & SenhaBancoGw & ";database=evrafen")
+                myCONnew.Open()
+            End If
+
+            myCMDnew = New MySqlCommand(SqlBanco, myCONnew)
+            ds.Tables.Add(tabela)
+            ds.EnforceConstraints = False
+            Using rs As MySqlDataReader = myCMDnew.ExecuteReader
+                tabela.Load(rs)
+            End Using
+            ds.Tables.Remove(tabela)
+        Catch ex As Exception
+            Call GravaErroGeral(ex.Message, ex.Message, Nothing)
+        End Try
+        Return tabela
+    End Function
+    '###################################################################################
+    ' Query whose values go in as parameters @p0, @p1, ... on a connection of its own.
+    Public Function ConsultaMysqlParametros(ByVal SqlBanco As String, ByVal ParamArray valores() As Object) As DataTable
+        Dim tabela As New DataTable
+        Using conexao As New MySqlConnection("server=" & ServidorBancoGw & ";user id=" & UsuarioBancoGw & ";password=" & SenhaBancoGw & ";database=evrafen")
+            conexao.Open()
+            Using comando As New MySqlCommand(SqlBanco, conexao)
+                For i As Integer = 0 To valores.Length - 1
+                    comando.Parameters.AddWithValue("@p" & i, valores(i))
+                Next
+                Using rs As MySqlDataReader = comando.ExecuteReader
+                    tabela.Load(rs)
+                End Using
+            End Using
+        End Using
+        Return tabela
+    End Function
+    '###################################################################################
     '**************************
     '>-----------------> FUNÇÃO QUE TESTA SE USUARIO TEM PERMISSÂO DE ACESSO AO SISTEMA
     '**************************
