@@ -1607,6 +1607,17 @@ CREATE TABLE `gw_config_cx` (
   `vias_tef` TEXT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
+CREATE TABLE `gw_configuracao_fonte` (
+  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `idloja` BIGINT NULL DEFAULT 0,
+  `setor` TEXT NULL DEFAULT '',
+  `fonte_linha` TEXT NULL DEFAULT '',
+  `fonte_painel_cabecalho` TEXT NULL DEFAULT '',
+  `fonte_grupo_linha` TEXT NULL DEFAULT '',
+  `fonte_grupo_rodape` TEXT NULL DEFAULT '',
+  `fonte_painel_rodape` TEXT NULL DEFAULT ''
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
 CREATE TABLE `gw_configuracao` (
   `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `area_atendimento` TEXT NULL DEFAULT '',
@@ -5801,7 +5812,8 @@ CREATE TABLE `gw_relatorio_favorito` (
   `nome_operador` TEXT NULL DEFAULT '',
   `numero_caixa` BIGINT NULL DEFAULT 0,
   `setor_relatorio` TEXT NULL DEFAULT '',
-  `titulo` TEXT NULL DEFAULT ''
+  `titulo` TEXT NULL DEFAULT '',
+  `comando` MEDIUMTEXT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `gw_requisicaolancamento` (
