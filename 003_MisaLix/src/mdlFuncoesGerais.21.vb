@@ -411,6 +411,36 @@ Partial Module MdlFuncoesGerais
             Throw New Exception(ex.Message)
         End Try
     End Sub
+    ''' <summary>
+    ''' Makes the store idLojaAtende of LojasEmpresa (the store switch of the main screen) the one in use:
+    ''' its row goes into the company fields in the order of the columns of CarregaLojasAtendimento.
+    ''' </summary>
+    Public Sub CarregaEmpresaAtende(ByVal idLojaAtende As Object)
+        Dim ds() As DataRow = LojasEmpresa.Select("id = " & Val(idLojaAtende))
+        If ds.Length = 0 Then Exit Sub
+        Dim campo = Function(i As Integer) IIf(IsDBNull(ds(0).ItemArray(i)), "", ds(0).ItemArray(i)).ToString
+        Idloja = campo(0)
+        FormSetorEstoqueLoja = Val(Idloja)
+        RazaoSocial = campo(1)
+        NomeFantasia = campo(2)
+        CepEmpresa = campo(3)
+        EnderecoEmpresa = campo(4)
+        NumeroEmpresa = campo(5)
+        ComplementoEmpresa = campo(6)
+        ReferenciaEmpresa = campo(7)
+        BairroEmpresa = campo(8)
+        CidadeEmpresa = campo(9)
+        EstadoEmpresa = campo(10)
+        UfEmpresa = campo(11)
+        ContatoEmpresa = campo(12)
+        TelefoneEmpresa = campo(13)
+        CelularEmpresa = campo(14)
+        EmailAdministrativo = campo(15)
+        SiteEmpresa = campo(16)
+        IeEmpresa = campo(17)
+        CnpjEmpresa = campo(18)
+        LatLongEmpresa = campo(19)
+    End Sub
     Public Function VerificaEmpresaUsuarioPerfil() As Boolean
         Try
             Dim DTconsultaEmpresa As New DataTable
