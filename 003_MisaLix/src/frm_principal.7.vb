@@ -16,9 +16,7 @@ Partial Public Class frm_principal
                     ' the window handle if it does not exist yet.
                     SetParent(frm_relatorio_solicitacao_transferencia.Handle, Me.Handle)
                     frm_relatorio_solicitacao_transferencia.Show()
-                    ' Utilitario is not created in this handler. If no other handler has created
-                    ' it, this line throws after the form is already shown, and the catch only
-                    ' logs it.
+                    ' Utilitario is created in Load.
                     Utilitario.AjusteTelaFormMdi(Me, frm_relatorio_solicitacao_transferencia)
                 End If
             Else
@@ -189,11 +187,10 @@ Partial Public Class frm_principal
         End Try
     End Sub
 
-    Private Sub btnOrcamentoTransferencia_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnOrcamentoTransferencia_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnOrcamentoTransferencia.ItemClick
         Try
             If IsNothing(Utilitario) Then Utilitario = New cls_utilitarios()
-            ' The permission key is handed to AbreFormFilho, so this handler does no permission
-            ' check of its own.
+            ' The permission key is handed to AbreFormFilho, which checks it.
             Utilitario.AbreFormFilho(Me, frm_orcamento_transferencia, "orcamento_transferencia", True)
         Catch ex As Exception
 
@@ -201,7 +198,7 @@ Partial Public Class frm_principal
         End Try
     End Sub
 
-    Private Sub btnLancamentoReceitaDespesa_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnLancamentoReceitaDespesa_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnLancamentoReceitaDespesa.ItemClick
         Try
             If IsNothing(Utilitario) Then Utilitario = New cls_utilitarios()
             Utilitario.AbreFormFilho(Me, frm_orcamento_receita_despesa, "orcamento_receitasdespesas", True)
@@ -211,7 +208,7 @@ Partial Public Class frm_principal
         End Try
     End Sub
 
-    Private Sub btnCadastroFinanceiroDepartamento_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnCadastroFinanceiroDepartamento_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnCadastroFinanceiroDepartamento.ItemClick
         Try
             If IsNothing(Utilitario) Then Utilitario = New cls_utilitarios()
             Utilitario.AbreFormFilho(Me, frm_financeiro_departamento, "financeiro_departamento", False)
@@ -221,7 +218,7 @@ Partial Public Class frm_principal
         End Try
     End Sub
 
-    Private Sub btnOrcamentoGestor_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnOrcamentoGestor_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnOrcamentoGestor.ItemClick
         Try
             If IsNothing(Utilitario) Then Utilitario = New cls_utilitarios()
             Utilitario.AbreFormFilho(Me, frm_orcamento_gestor, "orcamento_gestor", True)
@@ -287,6 +284,182 @@ Partial Public Class frm_principal
 
         Catch ex As Exception
 
+        End Try
+    End Sub
+
+    Private Sub frm_principal_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Try
+            Utilitario = New cls_utilitarios
+            Me.Text = "Gestor Web Office - " & Idloja & " | " & NomeFantasia
+            lblVersao.Caption = NomeVersaoGw
+            ' The store switch lists the stores of the licence; its EditValue is the chosen row.
+            repositoryILUpEditLojas.Columns.Add(New DevExpress.XtraEditors.Controls.LookUpColumnInfo("id", 50, "id"))
+            repositoryILUpEditLojas.Columns.Add(New DevExpress.XtraEditors.Controls.LookUpColumnInfo("Fantasia", 300, "Fantasia"))
+            repositoryILUpEditLojas.DisplayMember = "Fantasia"
+            repositoryILUpEditLojas.DataSource = LojasEmpresa
+            repositoryILUpEditLojas.NullText = NomeFantasia
+            cboLojas.Enabled = LojasEmpresa.Rows.Count > 1
+            bgwMaisVendidos.RunWorkerAsync()
+        Catch ex As Exception
+            GravaErroGeral(Err.Number, Err.Description, ex)
+        End Try
+    End Sub
+
+    Private Sub bgwMaisVendidos_DoWork(sender As Object, e As DoWorkEventArgs) Handles bgwMaisVendidos.DoWork
+        CarregaInformacoesVendasProdutoMaisVendidos()
+    End Sub
+
+    Private Sub bgwMaisVendidos_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles bgwMaisVendidos.RunWorkerCompleted
+        CarregaInformacoesGraficos()
+    End Sub
+
+    Private Sub chc_Graficos_CustomDrawSeriesPoint(sender As Object, e As DevExpress.XtraCharts.CustomDrawSeriesPointEventArgs) Handles chc_vendas_subgrupo.CustomDrawSeriesPoint, chc_produos_modulo.CustomDrawSeriesPoint, chc_Produtos_Vendedor.CustomDrawSeriesPoint
+        Try
+            e.LabelText = "R$ " & FormataMoedaBrasil2CasasDecimais(e.LabelText)
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
+    Private Sub BarButtonItem8_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem8.ItemClick
+        If MsgBox("Você confirma a finalização do sistema?", vbQuestion + vbYesNo, "Gw") = vbYes Then
+            End
+        End If
+    End Sub
+
+    Private Sub BarButtonItem2_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem2.ItemClick
+        Try
+            Utilitario.AbreFormFilho(Me, frm_relatorio_cadperfil, "cadastro_perfil", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Gw")
+        End Try
+    End Sub
+
+    Private Sub BarButtonItem44_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem44.ItemClick
+        Try
+            Utilitario.AbreFormFilho(Me, frm_solicitacao_transferencia_estoque, "transferencia_solicitacao", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Gw")
+        End Try
+    End Sub
+
+    Private Sub BarButtonItem6_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem6.ItemClick
+        Try
+            Utilitario.AbreFormFilho(Me, frm_relatorio_vendas_produto, "rel_vendasproduto", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Gw")
+        End Try
+    End Sub
+
+    Private Sub btnCadastroMarkup_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnCadastroMarkup.ItemClick
+        Try
+            Utilitario.AbreFormFilho(Me, frm_cadastro_markup, "markup_cadastro", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Gw")
+        End Try
+    End Sub
+
+    Private Sub btnDreConfig_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnDreConfig.ItemClick
+        Try
+            Utilitario.AbreFormFilho(Me, frm_financeiro_config_dre, "config_dre", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Gw")
+        End Try
+    End Sub
+
+    Private Sub btnExportacaoCadastro_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnExportacaoCadastro.ItemClick
+        Try
+            Utilitario.AbreFormFilho(Me, frm_exportacao_cadastro, "exportacao", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Gw")
+        End Try
+    End Sub
+
+    Private Sub btnFichaKardexRelatorio_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnFichaKardexRelatorio.ItemClick
+        Try
+            Utilitario.AbreFormFilho(Me, frm_ficha_kardex, "estoque_fichakardex", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Gw")
+        End Try
+    End Sub
+
+    Private Sub btnGerarOrcamento_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnGerarOrcamento.ItemClick
+        Try
+            Utilitario.AbreFormFilho(Me, frm_orcamento, "orcamento_gerarorcamento", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Gw")
+        End Try
+    End Sub
+
+    Private Sub btnGerarRps_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnGerarRps.ItemClick
+        Try
+            Utilitario.AbreFormFilho(Me, frm_relatorio_fiscal, "arquivo_fiscal", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Gw")
+        End Try
+    End Sub
+
+    Private Sub btnLivroCaixa_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnLivroCaixa.ItemClick
+        Try
+            Utilitario.AbreFormFilho(Me, frm_financeiro_livro_caixa, "financeiro_livrocaixa", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Gw")
+        End Try
+    End Sub
+
+    Private Sub btnMalaDiretaMenuNovo_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMalaDiretaMenuNovo.ItemClick
+        Try
+            Utilitario.AbreFormFilho(Me, frm_mala_direta_novo, "mala_direta", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Gw")
+        End Try
+    End Sub
+
+    Private Sub btnNFeConfig_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnNFeConfig.ItemClick
+        Try
+            Utilitario.AbreFormFilho(Me, frm_nfe_config, "nfe_configuracao", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Gw")
+        End Try
+    End Sub
+
+    Private Sub btnNFeEmissao_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnNFeEmissao.ItemClick
+        Try
+            Utilitario.AbreFormFilho(Me, frm_nfe_emissao, "financeiro_nfe", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Gw")
+        End Try
+    End Sub
+
+    Private Sub btnNFeGestor_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnNFeGestor.ItemClick
+        Try
+            Utilitario.AbreFormFilho(Me, frm_nfe_gestor, "nfe_gestor", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Gw")
+        End Try
+    End Sub
+
+    Private Sub btnNovaRevenda_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnNovaRevenda.ItemClick
+        Try
+            Utilitario.AbreFormFilho(Me, frm_revenda, "revenda_cadastro", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Gw")
+        End Try
+    End Sub
+
+    Private Sub btnProdutosNaoVendidos_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnProdutosNaoVendidos.ItemClick
+        Try
+            Utilitario.AbreFormFilho(Me, frm_rpt_produto_nao_vendido, "produtos_nao_vendidos", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Gw")
+        End Try
+    End Sub
+
+    Private Sub btnReceitasDespesas_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnReceitasDespesas.ItemClick
+        Try
+            Utilitario.AbreFormFilho(Me, frm_relatorio_PlanoReceitaDespesa, "receita_despesas", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Gw")
         End Try
     End Sub
 

@@ -77,7 +77,7 @@ Partial Public Class frm_principal
 
 #Region "Variáveis"
     ''' <summary>
-    ''' Nothing until assigned. Any call through it before assignment raises NullReferenceException.
+    ''' Created in Load; the menu handlers place their screens through it.
     ''' </summary>
     Private Utilitario As cls_utilitarios
     ''' <summary>
