@@ -12,14 +12,6 @@ Imports DevExpress.XtraReports.UI
 
 Partial Module MdlFuncoesGerais
 
-    ''' <summary>
-    ''' Escapes text for a quoted SQL literal. Nothing becomes "" and is saved as an empty string,
-    ''' not NULL.
-    ''' </summary>
-    Private Function TextoSql(ByVal valor As String) As String
-        Return MySqlHelper.EscapeString(If(valor, ""))
-    End Function
-
 #Region "Fichatecnica"
     ''' <summary>
     ''' Soft-deletes an ingredient from a product's recipe sheet. The excluido = 0 filter leaves

@@ -10,15 +10,6 @@ Imports MySql.Data.MySqlClient
 
 Partial Module MdlFuncoesGerais
 
-    ''' <summary>
-    ''' Nothing becomes an empty string. The result is escaped only for use inside single-quoted SQL
-    ''' literals.
-    ''' </summary>
-    Private Function TextoSql(valor As Object) As String
-        If valor Is Nothing Then Return ""
-        Return MySqlHelper.EscapeString(CStr(valor))
-    End Function
-
 #Region "ALTERA QTD COMPRA PRODUTO"
 
     Public Sub AlteraQtdCompraProduto(vId As Double, vValorQtdCompra As Double)
