@@ -47,6 +47,7 @@ Namespace DevExpress.XtraPrinting.BarCode
     End Enum
 
     Public MustInherit Class BarCodeGeneratorBase
+        Public Property CalcCheckSum As Boolean = True
         ''' <summary>Draws the code of the text into the rectangle.</summary>
         Friend Overridable Sub Draw(c As Canvas, text As String, r As RectangleF)
             Dim bits As New List(Of Boolean)
@@ -96,7 +97,6 @@ Namespace DevExpress.XtraPrinting.BarCode
     Public Class Interleaved2of5Generator
         Inherits BarCodeGeneratorBase
         Public Property WideNarrowRatio As Single = 3
-        Public Property CalcCheckSum As Boolean = True
     End Class
 
     Public Class EAN13Generator

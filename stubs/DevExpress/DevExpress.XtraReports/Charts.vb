@@ -19,6 +19,7 @@ Namespace DevExpress.XtraCharts
         StepLine
         Spline
         Area
+        SplineArea
         StackedArea
         Pie
         Doughnut
@@ -187,6 +188,7 @@ Namespace DevExpress.XtraCharts
         Public Property SynchronizePointOptions As Boolean = True
         Public Property ToolTipPointPattern As String = ""
         Public Property CrosshairLabelPattern As String = ""
+        Public Property CrosshairEnabled As DefaultBoolean
         Public Property ShowInLegend As Boolean = True
 
         Public Property View As SeriesViewBase
@@ -258,6 +260,20 @@ Namespace DevExpress.XtraCharts
         Public Property MaxHorizontalPercentage As Double = 100
         Public Property MaxVerticalPercentage As Double = 100
         Public Property Font As Font = New Font("Tahoma", 8)
+        Public ReadOnly Property Shadow As New Shadow
+    End Class
+
+    Public Class ToolTipPosition
+    End Class
+
+    Public Class ToolTipRelativePosition
+        Inherits ToolTipPosition
+        Public Property OffsetX As Integer
+        Public Property OffsetY As Integer
+    End Class
+
+    Public Class ChartToolTipOptions
+        Public Property ToolTipPosition As ToolTipPosition = New ToolTipRelativePosition
     End Class
 
     Public Class ScrollingRange
@@ -338,6 +354,8 @@ Namespace DevExpress.XtraCharts
         Public Property Diagram As Diagram = New XYDiagram
         Public ReadOnly Property OptionsPrint As New Printing.ChartOptionsPrint
         Public Property ToolTipEnabled As DefaultBoolean
+        Public Property ToolTipController As ToolTipController
+        Public ReadOnly Property ToolTipOptions As New ChartToolTipOptions
         Public Property CrosshairEnabled As DefaultBoolean
         Public Property AppearanceName As String = ""
         Public Property PaletteName As String = ""
@@ -363,7 +381,7 @@ Namespace DevExpress.XtraCharts
 
         Friend Shared Function NewView(t As ViewType) As SeriesViewBase
             Select Case t
-                Case ViewType.Line, ViewType.StepLine, ViewType.Spline, ViewType.Area, ViewType.StackedArea : Return New LineSeriesView
+                Case ViewType.Line, ViewType.StepLine, ViewType.Spline, ViewType.Area, ViewType.SplineArea, ViewType.StackedArea : Return New LineSeriesView
                 Case ViewType.Pie, ViewType.Doughnut, ViewType.Funnel : Return New PieSeriesView
                 Case ViewType.Point, ViewType.Bubble : Return New PointSeriesView
                 Case Else : Return New SideBySideBarSeriesView

@@ -497,6 +497,20 @@ Namespace DevExpress.XtraReports.UI
             Rows = New XRCollection(Of XRTableRow)(Sub(r) r.Parent = Me)
         End Sub
         Public ReadOnly Property Rows As XRCollection(Of XRTableRow)
+
+        Public Sub DeleteRow(row As XRTableRow)
+            Rows.Remove(row)
+        End Sub
+
+        ''' <summary>Removes the column of a cell: the cell at its index in every row.</summary>
+        Public Sub DeleteColumn(cell As XRTableCell)
+            Dim row = TryCast(cell.Parent, XRTableRow)
+            Dim i = If(row Is Nothing, -1, row.Cells.IndexOf(cell))
+            If i < 0 Then Return
+            For Each r In Rows.Where(Function(x) i < x.Cells.Count)
+                r.Cells.RemoveAt(i)
+            Next
+        End Sub
     End Class
 
     Public Class XRPanel
@@ -706,6 +720,19 @@ Namespace DevExpress.XtraReports.Parameters
                 Return Me.FirstOrDefault(Function(p) p.Name = name)
             End Get
         End Property
+    End Class
+
+End Namespace
+
+Namespace DevExpress.XtraReports.UI.PivotGrid
+
+    ''' <summary>A field of a report's pivot grid: a data field and the area it stands in.</summary>
+    Public Class XRPivotGridField
+        Public Sub New(fieldName As String, area As DevExpress.XtraPivotGrid.PivotArea)
+            Me.FieldName = fieldName : Me.Area = area
+        End Sub
+        Public Property FieldName As String
+        Public Property Area As DevExpress.XtraPivotGrid.PivotArea
     End Class
 
 End Namespace

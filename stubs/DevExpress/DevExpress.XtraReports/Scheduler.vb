@@ -158,6 +158,11 @@ Namespace DevExpress.XtraScheduler
         Public Property AllowAppointmentMultiSelect As Boolean = True
     End Class
 
+    Public Class SchedulerOptionsRangeControl
+        Public Property RangeMinimum As Date
+        Public Property RangeMaximum As Date
+    End Class
+
     Public Class ResourceNavigator
         Public Property Visibility As ResourceNavigatorVisibility
     End Class
@@ -220,6 +225,7 @@ Namespace DevExpress.XtraScheduler
         Public ReadOnly Property OptionsView As New SchedulerOptionsView
         Public ReadOnly Property OptionsCustomization As New SchedulerOptionsCustomization
         Public ReadOnly Property ResourceNavigator As New ResourceNavigator
+        Public ReadOnly Property OptionsRangeControl As New SchedulerOptionsRangeControl
         Public ReadOnly Property Appearance As New SchedulerAppearance
         Public Property MenuManager As IDXMenuManager
         Public ReadOnly Property SelectedAppointments As New List(Of Appointment)
@@ -332,6 +338,7 @@ Namespace DevExpress.XtraScheduler
         Inherits MonthCalendar
         Implements ISupportInitialize
         Private _scheduler As SchedulerControl
+        Public Property HotDate As Date?
         Public Property SchedulerControl As SchedulerControl
             Get
                 Return _scheduler
