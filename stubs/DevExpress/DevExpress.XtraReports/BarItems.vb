@@ -15,10 +15,6 @@ Namespace DevExpress.XtraPrinting.Native
             Return Regex.Replace(n, "(?<=[a-z])(?=[A-Z])", " ")
         End Function
 
-        ''' <summary>Makes a controller's items run their command on a click.</summary>
-        Function Wired(run As Action(Of BarItem)) As XRCollection(Of BarItem)
-            Return New XRCollection(Of BarItem)(Sub(item) AddHandler item.ItemClick, Sub(s, e) run(item))
-        End Function
 
         ''' <summary>Prints or previews a control through a printing link.</summary>
         Sub PrintControl(c As IComponent, preview As Boolean)
@@ -37,14 +33,45 @@ Namespace DevExpress.XtraPrinting.Native
 
 End Namespace
 
+Namespace DevExpress.XtraPrinting.Native
+
+    ''' <summary>A controller whose bar items run their command on its control when clicked.</summary>
+    Public MustInherit Class BarCommandController(Of T As Control)
+        Inherits Component
+        Public Sub New()
+            BarItems = New XRCollection(Of BarItem)(Sub(item) AddHandler item.ItemClick, Sub(s, e) If Control IsNot Nothing Then Run(item))
+        End Sub
+        Public Sub New(container As IContainer)
+            Me.New()
+            container.Add(Me)
+        End Sub
+        Public Property Control As T
+        Public ReadOnly Property BarItems As XRCollection(Of BarItem)
+        Protected MustOverride Sub Run(item As BarItem)
+    End Class
+
+    ''' <summary>A button captioned after its kind.</summary>
+    Public Class CommandButtonItem
+        Inherits BarButtonItem
+        Public Sub New()
+            Caption = CaptionOf(Me.GetType())
+        End Sub
+        Public Property UseCommandCaption As Boolean
+    End Class
+
+    Public Class CommandSubItem
+        Inherits BarSubItem
+        Public Sub New()
+            Caption = CaptionOf(Me.GetType())
+        End Sub
+    End Class
+
+End Namespace
+
 Namespace DevExpress.XtraScheduler.UI
 
     Public Class SchedulerCommandBarButtonItem
-        Inherits BarButtonItem
-        Public Sub New()
-            Caption = DevExpress.XtraPrinting.Native.CaptionOf(Me.GetType())
-        End Sub
-        Public Property UseCommandCaption As Boolean
+        Inherits DevExpress.XtraPrinting.Native.CommandButtonItem
     End Class
 
     Public Class SchedulerCommandBarCheckItem
@@ -56,10 +83,7 @@ Namespace DevExpress.XtraScheduler.UI
     End Class
 
     Public Class SchedulerCommandBarSubItem
-        Inherits BarSubItem
-        Public Sub New()
-            Caption = DevExpress.XtraPrinting.Native.CaptionOf(Me.GetType())
-        End Sub
+        Inherits DevExpress.XtraPrinting.Native.CommandSubItem
     End Class
 
     Public Class OpenScheduleItem : Inherits SchedulerCommandBarButtonItem : End Class
@@ -140,20 +164,10 @@ Namespace DevExpress.XtraScheduler.UI
 
     ''' <summary>Runs the scheduler commands of its items on the scheduler: views, navigation, today, delete, print.</summary>
     Public Class SchedulerBarController
-        Inherits Component
-        Public Sub New()
-            BarItems = DevExpress.XtraPrinting.Native.Wired(AddressOf Run)
-        End Sub
-        Public Sub New(container As IContainer)
-            Me.New()
-            container.Add(Me)
-        End Sub
-        Public Property Control As SchedulerControl
-        Public ReadOnly Property BarItems As XRCollection(Of BarItem)
+        Inherits DevExpress.XtraPrinting.Native.BarCommandController(Of SchedulerControl)
 
-        Private Sub Run(item As BarItem)
+        Protected Overrides Sub Run(item As BarItem)
             Dim s = Control
-            If s Is Nothing Then Return
             Dim views As New Dictionary(Of Type, SchedulerViewType) From {{GetType(SwitchToDayViewItem), SchedulerViewType.Day}, {GetType(SwitchToWorkWeekViewItem), SchedulerViewType.WorkWeek},
                 {GetType(SwitchToWeekViewItem), SchedulerViewType.Week}, {GetType(SwitchToMonthViewItem), SchedulerViewType.Month}, {GetType(SwitchToTimelineViewItem), SchedulerViewType.Timeline}, {GetType(SwitchToGanttViewItem), SchedulerViewType.Gantt}}
             Dim step_ = If(s.ActiveViewType = SchedulerViewType.Month, 30, If(s.ActiveViewType = SchedulerViewType.Day, 1, 7))
@@ -178,17 +192,11 @@ End Namespace
 Namespace DevExpress.XtraCharts.UI
 
     Public Class ChartCommandBarButtonItem
-        Inherits BarButtonItem
-        Public Sub New()
-            Caption = DevExpress.XtraPrinting.Native.CaptionOf(Me.GetType())
-        End Sub
+        Inherits DevExpress.XtraPrinting.Native.CommandButtonItem
     End Class
 
     Public Class ChartCommandBarSubItem
-        Inherits BarSubItem
-        Public Sub New()
-            Caption = DevExpress.XtraPrinting.Native.CaptionOf(Me.GetType())
-        End Sub
+        Inherits DevExpress.XtraPrinting.Native.CommandSubItem
     End Class
 
     Public Class CreateBarBaseItem : Inherits ChartCommandBarButtonItem : End Class
@@ -220,20 +228,10 @@ Namespace DevExpress.XtraCharts.UI
 
     ''' <summary>Runs the chart commands of its items: series views, print, templates and the picture and PDF exports.</summary>
     Public Class ChartBarController
-        Inherits Component
-        Public Sub New()
-            BarItems = DevExpress.XtraPrinting.Native.Wired(AddressOf Run)
-        End Sub
-        Public Sub New(container As IContainer)
-            Me.New()
-            container.Add(Me)
-        End Sub
-        Public Property Control As ChartControl
-        Public ReadOnly Property BarItems As XRCollection(Of BarItem)
+        Inherits DevExpress.XtraPrinting.Native.BarCommandController(Of ChartControl)
 
-        Private Sub Run(item As BarItem)
+        Protected Overrides Sub Run(item As BarItem)
             Dim c = Control
-            If c Is Nothing Then Return
             Dim views As New Dictionary(Of Type, ViewType) From {{GetType(CreateBarBaseItem), ViewType.Bar}, {GetType(CreateRotatedBarBaseItem), ViewType.Bar},
                 {GetType(CreateLineBaseItem), ViewType.Line}, {GetType(CreateAreaBaseItem), ViewType.Area}, {GetType(CreatePieBaseItem), ViewType.Pie}, {GetType(CreateOtherSeriesTypesBaseItem), ViewType.Point}}
             Dim images As New Dictionary(Of Type, ImageFormat) From {{GetType(ExportToBMPChartItem), ImageFormat.Bmp}, {GetType(ExportToGIFChartItem), ImageFormat.Gif},
