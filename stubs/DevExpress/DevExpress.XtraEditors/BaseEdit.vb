@@ -13,6 +13,9 @@ Namespace DevExpress.XtraEditors
 
     Public Class BaseControl
         Inherits Control
+        Public Sub New()
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
+        End Sub
         Public ReadOnly Property LookAndFeel As New UserLookAndFeel
         Public Property StyleController As IStyleController
         Public Property ToolTip As String
@@ -212,7 +215,7 @@ Namespace DevExpress.XtraEditors
             If Inner Is Nothing Then Return
             Dim a As AppearanceObject = If(_focused AndAlso p.AppearanceFocused.Options.UseBackColor, p.AppearanceFocused,
                                         If(p.ReadOnly AndAlso p.AppearanceReadOnly.Options.UseBackColor, p.AppearanceReadOnly, p.Appearance))
-            If a.Options.UseBackColor AndAlso Not a.BackColor.IsEmpty Then Inner.ResetBackColor() : Inner.BackColor = a.BackColor Else Inner.ResetBackColor()
+            If a.Options.UseBackColor AndAlso a.BackColor.A = 255 Then Inner.ResetBackColor() : Inner.BackColor = a.BackColor Else Inner.ResetBackColor()
         End Sub
 
         Protected Overrides Sub OnHandleCreated(e As EventArgs)
