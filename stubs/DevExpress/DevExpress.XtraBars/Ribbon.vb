@@ -113,7 +113,7 @@ Namespace DevExpress.XtraBars.Ribbon
         Inherits Control
         Implements ISupportInitialize, IDXMenuManager
         Private ReadOnly header As ToolStrip = NewStrip()
-        Private ReadOnly body As New Panel With {.Dock = DockStyle.Top}
+        Private ReadOnly body As New Panel With {.Dock = DockStyle.Top, .AutoScroll = True}
         Private _selected As RibbonPage, _headersMode As ShowPageHeadersMode, initializing As Integer, headerShown As Boolean = True
         Public Event ItemClick As ItemClickEventHandler
         Public Event SelectedPageChanging As RibbonPageChangingEventHandler
@@ -239,15 +239,15 @@ Namespace DevExpress.XtraBars.Ribbon
             ArrangeGroups()
         End Sub
 
-        ''' <summary>Places the group boxes left to right, wrapping to a new row when the width runs out, and takes their height.</summary>
+        ''' <summary>Places the group boxes in one row, left to right, scrolled sideways when wider than the ribbon, and takes their height.</summary>
         Private Sub ArrangeGroups()
-            Dim x = 2, y = 2, rowHeight = 0
+            Dim x = 2, rowHeight = 0
             For Each box As Control In body.Controls
-                If x > 2 AndAlso x + box.Width > Width Then x = 2 : y += rowHeight + 2 : rowHeight = 0
-                box.Location = New Point(x, y)
+                box.Location = New Point(x + body.AutoScrollPosition.X, 2)
                 x += box.Width + 2 : rowHeight = Math.Max(rowHeight, box.Height)
             Next
-            body.Height = If(body.Controls.Count > 0, y + rowHeight + 2, 0)
+            Dim scroll = If(x > Width, SystemInformation.HorizontalScrollBarHeight, 0)
+            body.Height = If(body.Controls.Count > 0, rowHeight + 4 + scroll, 0)
             Height = If(headerShown, header.Height, 0) + body.Height
         End Sub
 
@@ -351,7 +351,7 @@ Namespace DevExpress.XtraBars.Ribbon
         Friend Function CreateView() As Control
             Dim box As New GroupBox With {.Text = Text, .Enabled = _enabled}
             Dim strip = NewStrip()
-            strip.Dock = DockStyle.None : strip.AutoSize = False : strip.Location = New Point(3, 16)
+            strip.Dock = DockStyle.None : strip.AutoSize = False : strip.Location = New Point(3, 16) : strip.Padding = Padding.Empty
             ShowLinks(strip.Items, ItemLinks, False, True)
             box.Controls.Add(strip)
             Dim fit = Sub()
@@ -361,8 +361,8 @@ Namespace DevExpress.XtraBars.Ribbon
                               Dim sz = If(ti.AutoSize, ti.GetPreferredSize(Size.Empty), ti.Size)
                               w += sz.Width + ti.Margin.Horizontal : h = Math.Max(h, sz.Height + ti.Margin.Vertical)
                           Next
-                          strip.Size = New Size(w + strip.Padding.Horizontal + 4, Math.Max(h, 20) + strip.Padding.Vertical + 2)
-                          box.Size = New Size(Math.Max(strip.Width, TextRenderer.MeasureText(Text, box.Font).Width) + 8, strip.Height + 20)
+                          strip.Size = New Size(w + 2, Math.Max(h, 20) + 2)
+                          box.Size = New Size(Math.Max(strip.Width, TextRenderer.MeasureText(Text, box.Font).Width) + 6, strip.Height + 20)
                       End Sub
             AddHandler strip.LayoutCompleted, Sub(s, e) fit()
             fit()
