@@ -12,8 +12,18 @@ Namespace DevExpress.XtraEditors.Repository
         Public Event ButtonPressed As ButtonPressedEventHandler
         Public ReadOnly Property Buttons As New EditorButtonCollection
         Public Property ButtonsStyle As BorderStyles
+        Private _defaultButton As EditorButton
+        ''' <summary>A new item has one button (a drop-down one for popup editors); buttons the designer adds replace it.</summary>
         Public Sub New()
-            AddHandler Buttons.Changed, Sub(s, e) OnPropertiesChanged()
+            _defaultButton = New EditorButton(If(TypeOf Me Is RepositoryItemPopupBase, ButtonPredefines.Combo, ButtonPredefines.Ellipsis))
+            Buttons.Add(_defaultButton)
+            AddHandler Buttons.Changed, Sub(s, e)
+                                            If IsLoading AndAlso _defaultButton IsNot Nothing AndAlso Buttons.Count > 1 AndAlso Buttons(0) Is _defaultButton Then
+                                                _defaultButton = Nothing
+                                                Buttons.RemoveAt(0)
+                                            End If
+                                            OnPropertiesChanged()
+                                        End Sub
         End Sub
         Public Property TextEditStyle As TextEditStyles
             Get
