@@ -801,7 +801,8 @@ Namespace DevExpress.XtraGrid.Views.Base
                 ApplyOptions(grid)
                 For Each c In VisibleColumns
                     Dim p = FindProperty(c.FieldName)
-                    Dim dc As DataGridViewColumn = If(IsCheckColumn(c, p), CType(New DataGridViewCheckBoxColumn, DataGridViewColumn), New DataGridViewTextBoxColumn)
+                    Dim dc As DataGridViewColumn = If(IsCheckColumn(c, p), New DataGridViewCheckBoxColumn,
+                        If(ButtonItem(c) IsNot Nothing, CType(New DataGridViewButtonColumn, DataGridViewColumn), New DataGridViewTextBoxColumn))
                     dc.Name = c.Name
                     dc.HeaderText = c.GetCaption()
                     dc.Tag = c
@@ -828,6 +829,22 @@ Namespace DevExpress.XtraGrid.Views.Base
                 Case HorzAlignment.Center : style.Alignment = DataGridViewContentAlignment.MiddleCenter
                 Case HorzAlignment.Far : style.Alignment = DataGridViewContentAlignment.MiddleRight
             End Select
+        End Sub
+
+        ''' <summary>The button editor of a column shown as buttons (not a combo, look-up or other popup editor).</summary>
+        Private Shared Function ButtonItem(c As GridColumn) As RepositoryItemButtonEdit
+            Return If(TypeOf c.ColumnEdit Is RepositoryItemPopupBase, Nothing, TryCast(c.ColumnEdit, RepositoryItemButtonEdit))
+        End Function
+
+        ''' <summary>A click on a button cell is a click on the column editor's first button, its editor holding the cell's value.</summary>
+        Friend Sub InnerCellContentClick(e As DataGridViewCellEventArgs)
+            Dim h = RowAt(e.RowIndex), c = ColumnAt(e.ColumnIndex)
+            Dim item = If(c Is Nothing OrElse h < 0, Nothing, ButtonItem(c))
+            If item Is Nothing OrElse item.Buttons.Count = 0 Then Return
+            Dim ed = TryCast(item.CreateEditor(), ButtonEdit)
+            If ed Is Nothing Then Return
+            ed.EditValue = GetRowCellValue(h, c)
+            ed.PerformClick(item.Buttons(0))
         End Sub
 
         Private Shared Function IsCheckColumn(c As GridColumn, p As PropertyDescriptor) As Boolean
@@ -907,6 +924,10 @@ Namespace DevExpress.XtraGrid.Views.Base
                 Dim g = _groups(-h - 1)
                 e.Value = If(e.ColumnIndex = 0, New String(" "c, g.Level * 3) & If(_expanded.Contains(g.Key), "▾ ", "▸ ") & g.Column.GetCaption() & ": " &
                              g.Column.DisplayFormat.GetDisplayText(g.Value) & " (" & (g.Last - g.First + 1) & ")", Nothing)
+            ElseIf TypeOf Grid.Columns(e.ColumnIndex) Is DataGridViewButtonColumn Then
+                Dim b = ButtonItem(c)
+                e.Value = If(b.TextEditStyle <> TextEditStyles.HideTextEditor OrElse b.Buttons.Count = 0, GetRowCellDisplayText(h, c),
+                             If(b.Buttons(0).Caption <> "", b.Buttons(0).Caption, b.Buttons(0).Kind.ToString()))
             ElseIf TypeOf Grid.Columns(e.ColumnIndex) Is DataGridViewCheckBoxColumn Then
                 Dim v = GetRowCellValue(h, c)
                 Dim ce = TryCast(c.ColumnEdit, RepositoryItemCheckEdit)

@@ -72,6 +72,7 @@ Namespace DevExpress.XtraGrid
             AddHandler Inner.CurrentCellChanged, Sub(s, e) If View IsNot Nothing Then View.InnerCurrentCellChanged()
             AddHandler Inner.SelectionChanged, Sub(s, e) If View IsNot Nothing Then View.InnerSelectionChanged()
             AddHandler Inner.CellMouseClick, Sub(s, e) If View IsNot Nothing Then View.InnerCellMouseClick(e)
+            AddHandler Inner.CellContentClick, Sub(s, e) If View IsNot Nothing Then View.InnerCellContentClick(e)
             AddHandler Inner.ColumnHeaderMouseClick, Sub(s, e) If View IsNot Nothing Then View.InnerHeaderClick(e)
             AddHandler Inner.ColumnWidthChanged, Sub(s, e) If View IsNot Nothing Then View.InnerColumnWidthChanged(e)
             AddHandler Inner.CellBeginEdit, Sub(s, e) If View IsNot Nothing Then View.InnerCellBeginEdit(e)
