@@ -11,14 +11,6 @@ Imports DevExpress.XtraGrid.Views.Card
 Partial Public Class frm_pizza
     Inherits DevExpress.XtraEditors.XtraForm
 
-    ''' <summary>
-    ''' Doubles backslashes and single quotes so a value can sit inside a quoted MySQL string
-    ''' literal; every value put into this form's SQL goes through here.
-    ''' </summary>
-    Private Shared Function EscapaSql(ByVal valor As Object) As String
-        Return Convert.ToString(valor).Replace("\", "\\").Replace("'", "''")
-    End Function
-
     Private Sub CarregaComplemento()
         Try
             Dim dTableTemp As DataTable

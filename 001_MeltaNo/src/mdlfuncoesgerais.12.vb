@@ -309,13 +309,4 @@ Partial Module mdlfuncoesgerais
         End Try
     End Function
 
-    ''' <summary>
-    ''' Nothing becomes "". Other values are escaped by MySqlHelper.EscapeString for use inside the
-    ''' single-quoted literals built in this module.
-    ''' </summary>
-    Private Function EscapaValorSql(ByVal Valor As String) As String
-        If Valor Is Nothing Then Return ""
-        Return MySqlHelper.EscapeString(Valor)
-    End Function
-
 End Module

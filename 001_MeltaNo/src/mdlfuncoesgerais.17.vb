@@ -200,17 +200,6 @@ Partial Module mdlfuncoesgerais
     End Function
 
     ''' <summary>
-    ''' Nothing becomes an empty string. The escaped text must be placed between single quotes in
-    ''' the SQL, because this function does not add them.
-    ''' </summary>
-    Private Function EscapaValorSql(valor As String) As String
-        If valor Is Nothing Then
-            Return ""
-        End If
-        Return MySqlHelper.EscapeString(valor)
-    End Function
-
-    ''' <summary>
     ''' Only "FECHAMENTO DE CAIXA" changes stock, and every other operation returns True without
     ''' doing anything. Failed stock changes are logged through AlteracaoEstoqueErro, yet the
     ''' function still returns True. It returns False only when an exception occurs.

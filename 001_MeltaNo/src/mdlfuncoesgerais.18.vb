@@ -18,12 +18,6 @@ Imports MySql.Data.MySqlClient
 Partial Module mdlfuncoesgerais
 #Region "Calculo de Estoque em Saida Tabelas Direto e Fichatecnica"
 
-    Private Function EscapaValorSql(ByVal Valor As Object) As String
-        ' The value is concatenated with an empty string first, so Nothing becomes an empty string
-        ' before it is escaped.
-        Return MySqlHelper.EscapeString("" & Valor)
-    End Function
-
     '' Tabela histórico estoque
     Private Function AlteracaoEstoqueProdutoDireto(ByVal CodigoProduto As String, ByVal QtdProduto As String, ByVal IdLojaEntrada As String, ByVal CodigoOperadorEstque As String, ByVal NomeOperadorEstoque As String, ByVal NumeroCaixaEstoque As String, ByVal DataBaseEstoque As String, ByVal SetorOperacao As String, ByVal NumeroSetorOperacao As String, ByVal IdEstoque As String, ByVal DescricaoEstoque As String) As Boolean
         Try

@@ -266,10 +266,6 @@ Partial Module mdlfuncoesgerais
 
     End Function
 
-    Private Function TextoSql(ByVal Valor As Object) As String
-        Return MySqlHelper.EscapeString(Convert.ToString(Valor))
-    End Function
-
 #End Region
 
 End Module

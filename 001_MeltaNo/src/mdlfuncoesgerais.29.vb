@@ -18,7 +18,6 @@ Imports System.IO.Ports
 Partial Module mdlfuncoesgerais
 
 
-    Public SatMensagemSefaz As String
     ''' <summary>
     ''' Sends one request to the device service and reads its reply. The reply text is left in
     ''' SatMensagemOperacao and SatMensagemSefaz, and the result is returned. If AguardarResposta is

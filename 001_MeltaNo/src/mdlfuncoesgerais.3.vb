@@ -31,8 +31,6 @@ Module mdlfuncoesgerais
     Public myCON As MySqlConnection
     Public myCMD As MySqlCommand
     Public RsTabela As MySqlDataReader
-    Public RsTab() As MySqlDataReader
-    Public ConexaoBd() As MySqlConnection
     Public CodigoUsuarioAbertura As String
     Public NomeUsuarioAbertura As String
     Public PerfildoOperadorLogado As String

@@ -301,12 +301,4 @@ Partial Module mdlfuncoesgerais
         End Try
     End Sub
 
-    ''' <summary>
-    ''' MySQL reads a backslash inside a quoted literal as an escape, so backslashes are doubled and
-    ''' single quotes doubled. For example O'Neil\ becomes O''Neil\\.
-    ''' </summary>
-    Private Function EscapaTextoSql(ByVal Texto As String) As String
-        Return Replace(Replace(Texto, "\", "\\"), "'", "''")
-    End Function
-
 End Module

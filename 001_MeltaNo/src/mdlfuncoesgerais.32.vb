@@ -132,10 +132,6 @@ Partial Module mdlfuncoesgerais
 
     End Function
 
-    Private Function TextoSql(ByVal Valor As Object) As String
-        Return MySqlHelper.EscapeString("" & Valor)
-    End Function
-
     Public Function ObterDiaSemana(ByVal DataProcura As Date) As String
         Try
             Select Case DataProcura.DayOfWeek
@@ -259,8 +255,6 @@ Partial Module mdlfuncoesgerais
         End Try
 
     End Sub
-
-    Public Property BalancaAcbr As ACBrFramework.BAL.ACBrBAL
 
     Sub ConfigurarBalancaCaixa()
 
