@@ -452,11 +452,20 @@ Namespace ACBrFramework.ECF
         End Sub
 
         Public Sub Suprimento(valor As Decimal, observacao As String, Optional descricaoCNF As String = "SUPRIMENTO", Optional descricaoFPG As String = "DINHEIRO", Optional indiceBMP As Integer = 0)
+            NaoFiscal("Suprimento", valor, observacao, descricaoCNF, descricaoFPG)
+        End Sub
+
+        ''' <summary>Cash taken out of the drawer: a non-fiscal receipt, summed apart from the supplies.</summary>
+        Public Sub Sangria(valor As Decimal, observacao As String, Optional descricaoCNF As String = "SANGRIA", Optional descricaoFPG As String = "DINHEIRO", Optional indiceBMP As Integer = 0)
+            NaoFiscal("Sangria", valor, observacao, descricaoCNF, descricaoFPG)
+        End Sub
+
+        Private Sub NaoFiscal(total As String, valor As Decimal, observacao As String, descricaoCNF As String, descricaoFPG As String)
             Exigir(EstadoECF.Livre)
             AbreDocumento("COMPROVANTE NÃO FISCAL")
             Imprime(descricaoCNF & " " & descricaoFPG & " R$ " & Moeda(valor))
             If observacao <> "" Then Imprime(observacao)
-            Soma("Suprimento", valor)
+            Soma(total, valor)
             ultimoCupom = -1
             Grava()
         End Sub
@@ -468,7 +477,7 @@ Namespace ACBrFramework.ECF
             Dim linhas As New List(Of String) From {
                 "Venda bruta diária R$ " & Moeda(Num("VendaBruta")), "Cancelamentos R$ " & Moeda(Num("Cancelado")),
                 "Descontos R$ " & Moeda(Num("Desconto")), "Acréscimos R$ " & Moeda(Num("Acrescimo")),
-                "Venda líquida R$ " & Moeda(liquida), "Suprimentos R$ " & Moeda(Num("Suprimento")),
+                "Venda líquida R$ " & Moeda(liquida), "Suprimentos R$ " & Moeda(Num("Suprimento")), "Sangrias R$ " & Moeda(Num("Sangria")),
                 "Grande total R$ " & Moeda(Num("GT")), "Contador de reduções Z: " & Num("CRZ").ToString("0000")}
             For Each f In FormasPagamento
                 linhas.Add(f.Descricao & " R$ " & Moeda(Num("TFPG" & f.Indice)))
@@ -492,7 +501,7 @@ Namespace ACBrFramework.ECF
             Imprime(Totais())
             Dim liquida = Num("VendaBruta") - Num("Desconto") + Num("Acrescimo") - Num("Cancelado")
             Dado("Z" & Num("CRZ").ToString("0000")) = String.Join(";", movimento, NumCOO, liquida.ToString(Inv), Num("GT").ToString(Inv))
-            For Each k In Dado.Keys.Where(Function(c) c.StartsWith("TFPG") OrElse {"VendaBruta", "Desconto", "Acrescimo", "Cancelado", "Suprimento"}.Contains(c)).ToList()
+            For Each k In Dado.Keys.Where(Function(c) c.StartsWith("TFPG") OrElse {"VendaBruta", "Desconto", "Acrescimo", "Cancelado", "Suprimento", "Sangria"}.Contains(c)).ToList()
                 Dado.Remove(k)
             Next
             Dado("DataMovimento") = ""
