@@ -101,6 +101,8 @@ Module MdlLicenca
     Public ModuloCartaoLancamento As String
     Public ModuloMesaLancamento As String
     Public ModuloTerminalDeliveryLancamento As String
+    Public ModuloBilheteiro As String
+    Public TelaMesaCartaoTeclado As Boolean
     Dim FuncoesGeraisLicensa As GwLocation.funcoesgeraisdll
     '----- Função para encriptação ------'
     Public Function EncryptString(ByVal UserKey As String, ByVal Text As String, ByVal Action As Single) As String
