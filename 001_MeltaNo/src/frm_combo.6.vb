@@ -13,6 +13,8 @@ Imports MySql.Data.MySqlClient
 Imports MeltaNo.mdlBeneficiarioPixNInter
 Partial Public Class frm_combo
 
+    Private Const TIMEOUT_sqls As Integer = 30
+
     ''' <summary>
     ''' Turns Nothing or DBNull into an empty string, so optional columns such as obs are stored as
     ''' '' and never as NULL.

@@ -6,6 +6,9 @@ Partial Public Class frm_vendas_delivery
     Dim MudancaModulo As Boolean
 
     Dim utilitarios As cls_utilitarios
+    Dim clientes As cls_clientes
+    Dim delivery, deliveryStatus As cls_delivery_pedidos
+    Dim tabela As cls_tabela_preco
 
     Private Sub FechamentoCaixa()
         Try

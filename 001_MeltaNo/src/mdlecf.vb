@@ -1,6 +1,6 @@
 Imports MySql.Data.MySqlClient
 
-Module mdlecf
+Partial Module mdlecf
     Public WithEvents EcfBase As New ACBrFramework.ECF.ACBrECF
     Public VerificarReducaoZ As Boolean = False
     Public NumeroSerieEcf As String
@@ -957,6 +957,15 @@ Module mdlecf
                     EcfBase.Suprimento(ValorSuplimento, DescricaoSuplimento, "SUPRIMENTO", "DINHEIRO", 0)
                 End If
             End If
+            Return True
+        Catch ex As Exception
+            EcfMensagemErroRetorno = Err.Description
+            Return False
+        End Try
+    End Function
+    Public Function EcfSangriaIncluir(ValorSangria As String, DescricaoSangria As String) As Boolean
+        Try
+            If IsNumeric(ValorSangria) AndAlso CDbl(ValorSangria) > 0 Then EcfBase.Sangria(ValorSangria, DescricaoSangria, "SANGRIA", "DINHEIRO", 0)
             Return True
         Catch ex As Exception
             EcfMensagemErroRetorno = Err.Description
