@@ -287,6 +287,7 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits RepositoryItem
         Private _mode As PictureSizeMode
         Public Property ShowMenu As Boolean = True
+        Public Property ShowScrollBars As Boolean
         Public Property PictureAlignment As ContentAlignment = ContentAlignment.MiddleCenter
         Public Property SizeMode As PictureSizeMode
             Get
