@@ -275,7 +275,7 @@ Public Class cls_clientes
             ' them in the message, and nothing is inserted.
             If dtconsulta.Rows.Count > 0 Then
 
-                _idlojaCadastro = Idloja()
+                _idlojaCadastro = Idloja
                 _codigoCliente = dtconsulta.Rows(0)("codigo_setor")
 
                 If CarregaVariaveisCliente() = True Then
@@ -295,7 +295,7 @@ Public Class cls_clientes
 
                 If CarregaVariaveisCliente() = True Then
 
-                    mdlfuncoesgerais.RealizaConecaoMysqlDinamicaDataTable("insert into gw_contatos_gerais (numero_caixa,datahora,codigo_operador,nome_operador,idloja,codigo_setor,descricao_setor,tipo_contato,ddd,telefone,nome_contato) values ('" & EscapaSql(NumeroCaixa) & "','" & mdlfuncoesgerais.ObterDataHoraPadraoMysql & "','" & EscapaSql(mdlfuncoesgerais.CodigoUsuarioAbertura) & "','" & EscapaSql(mdlfuncoesgerais.NomeUsuarioAbertura) & "','" & EscapaSql(Idloja()) & "','" & EscapaSql(_codigoCliente) & "','" & "CLIENTES" & "','" & "DELIVERY" & "','" & EscapaSql(telefoneTemp) & "','" & EscapaSql(DDDTemp) & "','" & EscapaSql(_nomeCliente & " " & _sobreNomeCliente) & "')", 1, 30, True)
+                    mdlfuncoesgerais.RealizaConecaoMysqlDinamicaDataTable("insert into gw_contatos_gerais (numero_caixa,datahora,codigo_operador,nome_operador,idloja,codigo_setor,descricao_setor,tipo_contato,ddd,telefone,nome_contato) values ('" & EscapaSql(NumeroCaixa) & "','" & mdlfuncoesgerais.ObterDataHoraPadraoMysql & "','" & EscapaSql(mdlfuncoesgerais.CodigoUsuarioAbertura) & "','" & EscapaSql(mdlfuncoesgerais.NomeUsuarioAbertura) & "','" & EscapaSql(Idloja) & "','" & EscapaSql(_codigoCliente) & "','" & "CLIENTES" & "','" & "DELIVERY" & "','" & EscapaSql(telefoneTemp) & "','" & EscapaSql(DDDTemp) & "','" & EscapaSql(_nomeCliente & " " & _sobreNomeCliente) & "')", 1, 30, True)
 
                 Else
                     Throw New Exception("Não foi possível selecionar os dados do cliente!")

@@ -114,7 +114,7 @@ Partial Public Class frm_pizza
         Try
             Dim btn As RepositoryItemButtonEdit
             Dim g As GridColumn
-            Dim View As ColumnView
+            Dim View As Base.ColumnView
 
             View = grdControlComplemento.MainView
 
@@ -223,7 +223,7 @@ Partial Public Class frm_pizza
         Try
             Dim btn As RepositoryItemButtonEdit
             Dim g As GridColumn
-            Dim View As ColumnView
+            Dim View As Base.ColumnView
 
             View = grdControlListaVendidos.MainView
 
@@ -420,7 +420,7 @@ Partial Public Class frm_pizza
                 aLayoutViewField = aLayoutViewColumn.LayoutViewField
                 ' A Custom constraint type is needed, or MinSize is not applied to the field.
                 aLayoutViewField.SizeConstraintsType = DevExpress.XtraLayout.SizeConstraintsType.Custom
-                aLayoutViewField.MinSize = New Drawing.Size(90, 40)
+                aLayoutViewField.MinSize = New System.Drawing.Size(90, 40)
 
                 If aColunm.FieldName = "Codigo" Then
                     ' The code stays in the data source for lookups but is not drawn on the card.
@@ -488,7 +488,7 @@ Partial Public Class frm_pizza
                 aLayoutViewColumn = aColunm
                 aLayoutViewField = aLayoutViewColumn.LayoutViewField
                 aLayoutViewField.SizeConstraintsType = DevExpress.XtraLayout.SizeConstraintsType.Custom
-                aLayoutViewField.MinSize = New Drawing.Size(90, 40)
+                aLayoutViewField.MinSize = New System.Drawing.Size(90, 40)
 
                 If aColunm.FieldName = "Opcional" Then
                     aColunm.Visible = False
