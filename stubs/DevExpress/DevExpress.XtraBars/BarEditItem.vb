@@ -38,7 +38,7 @@ Namespace DevExpress.XtraBars
                 If Object.Equals(_value, value) Then Return
                 _value = value
                 For Each l In Links.OfType(Of BarEditItemLink)()
-                    If l.Editor IsNot Nothing AndAlso Not Object.Equals(l.Editor.EditValue, value) Then l.Editor.EditValue = value
+                    If l.Editor IsNot Nothing AndAlso Not l.Editor.IsDisposed AndAlso Not Object.Equals(l.Editor.EditValue, value) Then l.Editor.EditValue = value
                 Next
                 RaiseEvent EditValueChanged(Me, EventArgs.Empty)
             End Set

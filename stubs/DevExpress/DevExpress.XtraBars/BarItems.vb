@@ -249,7 +249,10 @@ Namespace DevExpress.XtraBars
         ''' <summary>Puts the item's current state on every strip item that shows it.</summary>
         Friend Sub OnChanged()
             For Each ti In Shown.ToArray()
-                If ti.IsDisposed Then Shown.Remove(ti) Else UpdateStripItem(ti, DirectCast(ti.Tag, LinkView))
+                If ti.IsDisposed Then Shown.Remove(ti) : Continue For
+                UpdateStripItem(ti, DirectCast(ti.Tag, LinkView))
+                Dim refit = If(ti.Owner Is Nothing, Nothing, TryCast(ti.Owner.Tag, Action))
+                If refit IsNot Nothing Then refit()
             Next
         End Sub
 
@@ -260,6 +263,7 @@ Namespace DevExpress.XtraBars
             Dim v As New LinkView With {.Link = link, .InMenu = inMenu, .Large = large}
             Dim ti = CreateStripItem(v)
             ti.Tag = v
+            Shown.RemoveAll(Function(old) old.IsDisposed)
             If large Then ti.TextImageRelation = TextImageRelation.ImageAboveText : ti.ImageScaling = ToolStripItemImageScaling.None
             Shown.Add(ti)
             UpdateStripItem(ti, v)

@@ -354,7 +354,7 @@ Namespace DevExpress.XtraBars.Ribbon
             strip.Dock = DockStyle.None : strip.AutoSize = False : strip.Location = New Point(3, 16) : strip.Padding = Padding.Empty
             ShowLinks(strip.Items, ItemLinks, False, True)
             box.Controls.Add(strip)
-            Dim fit = Sub()
+            Dim fit As Action = Sub()
                           Dim w = 0, h = 0
                           For Each ti As ToolStripItem In strip.Items
                               If Not ti.Available Then Continue For
@@ -365,6 +365,7 @@ Namespace DevExpress.XtraBars.Ribbon
                           box.Size = New Size(Math.Max(strip.Width, TextRenderer.MeasureText(Text, box.Font).Width) + 6, strip.Height + 20)
                       End Sub
             AddHandler strip.LayoutCompleted, Sub(s, e) fit()
+            strip.Tag = fit : strip.CanOverflow = False
             fit()
             Return box
         End Function
