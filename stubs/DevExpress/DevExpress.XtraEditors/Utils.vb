@@ -148,10 +148,15 @@ Namespace DevExpress.Utils
             RaiseEvent Changed(Me, EventArgs.Empty)
         End Sub
 
-        ''' <summary>Puts the set font and colours on a control.</summary>
+        ''' <summary>Puts the set font and colours on a control; a see-through back colour on a control that cannot show one leaves its own.</summary>
         Public Sub ApplyTo(c As Control)
             If Options.UseFont AndAlso _font IsNot Nothing Then c.Font = _font
-            If Options.UseBackColor AndAlso Not _back.IsEmpty Then c.BackColor = _back
+            If Options.UseBackColor AndAlso Not _back.IsEmpty Then
+                Try
+                    c.BackColor = _back
+                Catch ex As ArgumentException When _back.A < 255
+                End Try
+            End If
             If Options.UseForeColor AndAlso Not _fore.IsEmpty Then c.ForeColor = _fore
         End Sub
     End Class
