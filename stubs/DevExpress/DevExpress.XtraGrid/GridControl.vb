@@ -28,6 +28,7 @@ Namespace DevExpress.XtraGrid
         Private _useNavigator As Boolean
 
         Public Sub New()
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
             RegisterAvailableViewsCore(_available)
             Inner.Dock = DockStyle.Fill
             Controls.Add(Inner)
