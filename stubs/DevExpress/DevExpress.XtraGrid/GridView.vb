@@ -508,6 +508,20 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public ReadOnly Property Info As FooterCellInfoArgs
     End Class
 
+
+    ''' <summary>A drag over a grid view: the generic drag arguments as the grid places the drop.</summary>
+    Public Class DragOverGridEventArgs
+        Inherits DevExpress.Utils.DragDrop.DragOverEventArgs
+        Private Sub New(e As DevExpress.Utils.DragDrop.DragOverEventArgs)
+            MyBase.New(e.Source, e.Target, e.Data, e.Action)
+            InsertType = e.InsertType
+            InsertIndicatorLocation = e.InsertIndicatorLocation
+            Cursor = If(e.Cursor, Cursors.Default)
+        End Sub
+        Public Shared Function GetDragOverGridEventArgs(e As DevExpress.Utils.DragDrop.DragOverEventArgs) As DragOverGridEventArgs
+            Return New DragOverGridEventArgs(e)
+        End Function
+    End Class
 End Namespace
 
 Namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
