@@ -8,41 +8,6 @@ Partial Public Class cls_produto_venda
 
 #End Region
 
-    Public Property Producao As Boolean
-    Public Property Ecommerce As Boolean
-    Public Property NomeImagemProduto As String
-    Public Property ChkCobraServico As String
-    Public Property GrupoFiscalNFe As String
-    Public Property CfopFora As String
-    Public Property CfopDentro As String
-    Public Property CodigoEan As String
-    Public Property CodigoIssMunicipal As String
-    Public Property CodigoIssFederal As String
-    Public Property CodigoNcm As String
-    Public Property OrigemMercadoria As String
-    Public Property GrupoFiscalSat As String
-    Public Property IpttProduto As String
-    Public Property IatProduto As String
-    Public Property AliquotaProduto As String
-    Public Property TributoProduto As String
-    Public Property EstoqueMinimo As String
-    Public Property FatorProduto As String
-    Public Property UnidadeCompra As String
-
-    Public Property ChkSoftwareCobrado As String
-    Public Property ChkSoftwareGw As String
-    Public Property ChkProducao As String
-    Public Property ChkServico As String
-    Public Property ChkEstoque As String
-    Public Property SubGrupo As String
-    Public Property Grupo As String
-    Public Property PrecoVenda As String
-    Public Property SetorImpressao As String
-    Public Property UnidadeVenda As String
-    Public Property CodigoReferencia As String
-    Public Property DescricaoProduto As String
-    Public Property IdLojaCadastro As String
-
 #Region "Function"
 
     Public Function CarregaVariaveisProdutoSelecionado(CodigoProdutoSelecionado As String, Optional parametroOpcional As String = "") As Boolean
