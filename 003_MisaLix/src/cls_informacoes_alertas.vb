@@ -193,6 +193,43 @@ Public Class cls_informacoes_alertas
     End Sub
 
     ''' <summary>
+    ''' Bar chart of the ten best-selling products (totals per Descrição of DtDadosVendaProduto), smallest
+    ''' first, with the total of all sales in the title.
+    ''' </summary>
+    Sub CarregaGraficoDezMaisVendidos()
+        Try
+            Dim dt As New DataTable
+            dt.Columns.Add("Descrição", GetType(String))
+            dt.Columns.Add("Total", GetType(Double))
+            Dim total As Double = 0
+            For Each linha As DataRow In DtDadosVendaProduto.Rows
+                Dim achado() As DataRow = dt.Select("[Descrição] = '" & Replace(linha("Descrição").ToString, "'", "''") & "'")
+                If achado.Length > 0 Then
+                    achado(0)("Total") = CDbl(achado(0)("Total")) + CDbl(linha("Total"))
+                Else
+                    dt.Rows.Add(linha("Descrição").ToString, CDbl(linha("Total")))
+                End If
+                total += CDbl(linha("Total"))
+            Next
+            _grafico.Series.Clear()
+            _grafico.Titles.Clear()
+            Dim maiores = dt.Select("", "Total DESC").Take(10).Reverse()
+            For Each linha As DataRow In maiores
+                Dim series As New DevExpress.XtraCharts.Series("Produto", DevExpress.XtraCharts.ViewType.Bar)
+                series.Points.Add(New DevExpress.XtraCharts.SeriesPoint(linha("Descrição").ToString, linha("Total").ToString))
+                series.ArgumentScaleType = DevExpress.XtraCharts.ScaleType.Qualitative
+                series.LabelsVisibility = DevExpress.Utils.DefaultBoolean.True
+                _grafico.Series.Add(series)
+            Next
+            _grafico.Legend.Visible = False
+            Dim title As New DevExpress.XtraCharts.ChartTitle()
+            title.Text = ("Total R$ " & FormataMoedaBrasil2CasasDecimais(total))
+            _grafico.Titles.Add(title)
+        Catch ex As Exception
+            Throw New Exception(ex.Message)
+        End Try
+    End Sub
+    ''' <summary>
     ''' Builds a bar chart of totals per SubGrupo from DtDadosVendaProduto, which must be set
     ''' beforehand and must have the columns SubGrupo and Total. It is not loaded here.
     ''' </summary>
