@@ -425,7 +425,7 @@ Partial Module MdlFuncoesGerais
             conexao.Open()
             Using comando As New MySqlCommand(SqlBanco, conexao)
                 For i As Integer = 0 To valores.Length - 1
-                    comando.Parameters.AddWithValue("@p" & i, valores(i))
+                    comando.Parameters.Add(New MySqlParameter With {.ParameterName = "@p" & i, .Value = valores(i)})
                 Next
                 Using rs As MySqlDataReader = comando.ExecuteReader
                     tabela.Load(rs)

@@ -280,7 +280,7 @@ Public Class cls_utilitarios
 
     Public Sub ExpandirDetaisGrid(ByVal grid As GridView)
         For i As Integer = 0 To grid.DataRowCount - 1
-            grid.ExpandMasterRow(i)
+            grid.SetMasterRowExpanded(i, True)
         Next
     End Sub
 

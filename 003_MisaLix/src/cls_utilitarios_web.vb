@@ -395,7 +395,7 @@ Public Class cls_utilitarios_web
             ' byte-order mark at the start of the file.
             Dim writer As New XmlTextWriter(nomeArquivoComCaminho, System.Text.Encoding.UTF8)
             writer.WriteStartDocument(True)
-            writer.Formatting = Formatting.Indented
+            writer.Formatting = System.Xml.Formatting.Indented
             writer.Indentation = 2
 
             writer.WriteStartElement("exportacao")

@@ -13,7 +13,7 @@ Partial Public Class frm_principal
         Try
 
             'verifica se usuario tem permissao para acessar menu
-            Dim pflUsuario As String = PerfildoOperadorLogado()
+            Dim pflUsuario As String = PerfildoOperadorLogado
             'passa perfil usuario ,tela ,permissao
             If VerificaPermissaoUsuario(pflUsuario, "analise_compra") = True Then
 
@@ -39,7 +39,7 @@ Partial Public Class frm_principal
     ''' </summary>
     Private Sub BarButtonItem3_ItemClick_1(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem3.ItemClick
         'verifica se usuario tem permissao para ver relatorio
-        Dim pflUsuario As String = PerfildoOperadorLogado()
+        Dim pflUsuario As String = PerfildoOperadorLogado
         'passa perfil usuario ,tela ,permissao
 
         If VerificaPermissaoUsuario(pflUsuario, "rel_financeiro_taxa") = True Then
@@ -69,7 +69,7 @@ Partial Public Class frm_principal
     Private Sub BarButtonItem55_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem55.ItemClick
         Try
             'verifica se usuario tem permissao para ver relatorio
-            Dim pflUsuario As String = PerfildoOperadorLogado()
+            Dim pflUsuario As String = PerfildoOperadorLogado
             'passa perfil usuario ,tela ,permissao
             If VerificaPermissaoUsuario(pflUsuario, "rel_transferenciabancaria") = True Then
                 If Not Application.OpenForms().OfType(Of frm_relatorio_financeiro_transferenciabancaria).Any Then
@@ -89,7 +89,7 @@ Partial Public Class frm_principal
     Private Sub BarButtonItem56_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem56.ItemClick
         Try
             'verifica se usuario tem permissao para ver relatorio
-            Dim pflUsuario As String = PerfildoOperadorLogado()
+            Dim pflUsuario As String = PerfildoOperadorLogado
             'passa perfil usuario ,tela ,permissao
             If VerificaPermissaoUsuario(pflUsuario, "rel_acertosbancarios") = True Then
                 If Not Application.OpenForms().OfType(Of frm_relatorio_financeiro_acerto_bancario).Any Then
@@ -109,7 +109,7 @@ Partial Public Class frm_principal
     Private Sub BarButtonItem57_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem57.ItemClick
         Try
             'verifica se usuario tem permissao para ver relatorio
-            Dim pflUsuario As String = PerfildoOperadorLogado()
+            Dim pflUsuario As String = PerfildoOperadorLogado
             'passa perfil usuario ,tela ,permissao
             If VerificaPermissaoUsuario(pflUsuario, "rel_descompensacaocontas") = True Then
                 If Not Application.OpenForms().OfType(Of frm_relatorio_financeiro_descompensacao_contas).Any Then
@@ -147,7 +147,7 @@ Partial Public Class frm_principal
     Private Sub BarButtonItem58_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem58.ItemClick
         Try
             'verifica se usuario tem permissao para ver relatorio
-            Dim pflUsuario As String = PerfildoOperadorLogado()
+            Dim pflUsuario As String = PerfildoOperadorLogado
             'passa perfil usuario ,tela ,permissao
             If VerificaPermissaoUsuario(pflUsuario, "estoque_relsetorestoque") = True Then
                 If Not Application.OpenForms().OfType(Of frm_relatorio_estoque_setor_estoque).Any Then
@@ -167,7 +167,7 @@ Partial Public Class frm_principal
     Private Sub BarButtonItem60_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem60.ItemClick
         Try
             'verifica se usuario tem permissao para ver relatorio
-            Dim pflUsuario As String = PerfildoOperadorLogado()
+            Dim pflUsuario As String = PerfildoOperadorLogado
             'passa perfil usuario ,tela ,permissao
             If VerificaPermissaoUsuario(pflUsuario, "gestor_penduras") = True Then
                 If Not Application.OpenForms().OfType(Of frm_relatorio_penduras).Any Then
@@ -187,7 +187,7 @@ Partial Public Class frm_principal
     Private Sub BarButtonItem59_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem59.ItemClick
         Try
             'verifica se usuario tem permissao para ver relatorio
-            Dim pflUsuario As String = PerfildoOperadorLogado()
+            Dim pflUsuario As String = PerfildoOperadorLogado
             'passa perfil usuario ,tela ,permissao
             If VerificaPermissaoUsuario(pflUsuario, "estoque_relproducao") = True Then
                 If Not Application.OpenForms().OfType(Of frm_relatorio_estoque_producao).Any Then
@@ -207,7 +207,7 @@ Partial Public Class frm_principal
     Private Sub BarButtonItem61_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem61.ItemClick
         Try
             'verifica se usuario tem permissao para ver relatorio
-            Dim pflUsuario As String = PerfildoOperadorLogado()
+            Dim pflUsuario As String = PerfildoOperadorLogado
             'passa perfil usuario ,tela ,permissao
             If VerificaPermissaoUsuario(pflUsuario, "compras_solicitacao") = True Then
                 If Not Application.OpenForms().OfType(Of frm_relatorio_compras_solicitacao).Any Then
@@ -228,7 +228,7 @@ Partial Public Class frm_principal
 
         Try
             'verifica se usuario tem permissao para essa etapa
-            Dim pflUsuario As String = PerfildoOperadorLogado()
+            Dim pflUsuario As String = PerfildoOperadorLogado
             'passa perfil usuario ,tela ,permissao
             If VerificaPermissaoUsuario(pflUsuario, "setores_impressao") = True Then
 
@@ -252,7 +252,7 @@ Partial Public Class frm_principal
 
         Try
             'verifica se usuario tem permissao  essa etapa
-            Dim pflUsuario As String = PerfildoOperadorLogado()
+            Dim pflUsuario As String = PerfildoOperadorLogado
             'passa perfil usuario ,tela ,permissao
             If VerificaPermissaoUsuario(pflUsuario, "cadastro_unidade") = True Then
                 If Not Application.OpenForms().OfType(Of frm_cadunidade).Any Then
@@ -279,7 +279,7 @@ Partial Public Class frm_principal
 
         Try
             'verifica se usuario tem permissao essa etapa
-            Dim pflUsuario As String = PerfildoOperadorLogado()
+            Dim pflUsuario As String = PerfildoOperadorLogado
             'passa perfil usuario ,tela ,permissao
             If VerificaPermissaoUsuario(pflUsuario, "plano_receita") = True Then
 
@@ -308,7 +308,7 @@ Partial Public Class frm_principal
     Private Sub BarButtonItem68_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem68.ItemClick
         Try
             'verifica se usuario tem permissao essa etapa
-            Dim pflUsuario As String = PerfildoOperadorLogado()
+            Dim pflUsuario As String = PerfildoOperadorLogado
             'passa perfil usuario ,tela ,permissao
             If VerificaPermissaoUsuario(pflUsuario, "plano_despesa") = True Then
 
@@ -334,7 +334,7 @@ Partial Public Class frm_principal
         ' message twice.
         Try
             'verifica se usuario tem permissao essa etapa
-            Dim pflUsuario As String = PerfildoOperadorLogado()
+            Dim pflUsuario As String = PerfildoOperadorLogado
             'passa perfil usuario ,tela ,permissao
             If VerificaPermissaoUsuario(pflUsuario, "cadastro_grupo") = True Then
 
@@ -355,7 +355,7 @@ Partial Public Class frm_principal
 
         Try
             'verifica se usuario tem permissao essa etapa
-            Dim pflUsuario As String = PerfildoOperadorLogado()
+            Dim pflUsuario As String = PerfildoOperadorLogado
             'passa perfil usuario ,tela ,permissao
             If VerificaPermissaoUsuario(pflUsuario, "cad_bancos") = True Then
                 ' Banks is one of the registry screens that also goes through AjusteTelaFormMdi
@@ -378,7 +378,7 @@ Partial Public Class frm_principal
     Private Sub BarButtonItem73_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem73.ItemClick
         Try
             'verifica se usuario tem permissao essa etapa
-            Dim pflUsuario As String = PerfildoOperadorLogado()
+            Dim pflUsuario As String = PerfildoOperadorLogado
             'passa perfil usuario ,tela ,permissao
             If VerificaPermissaoUsuario(pflUsuario, "banco_carteira") = True Then
 
@@ -398,7 +398,7 @@ Partial Public Class frm_principal
     Private Sub BarButtonItem74_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem74.ItemClick
         Try
             'verifica se usuario tem permissao essa etapa
-            Dim pflUsuario As String = PerfildoOperadorLogado()
+            Dim pflUsuario As String = PerfildoOperadorLogado
             'passa perfil usuario ,tela ,permissao
             If VerificaPermissaoUsuario(pflUsuario, "cadastro_recebimento") = True Then
 
@@ -422,7 +422,7 @@ Partial Public Class frm_principal
 
         Try
             'verifica se usuario tem permissao essa etapa
-            Dim pflUsuario As String = PerfildoOperadorLogado()
+            Dim pflUsuario As String = PerfildoOperadorLogado
             'passa perfil usuario ,tela ,permissao
             If VerificaPermissaoUsuario(pflUsuario, "gerar_codigo_barras") = True Then
                 If Not Application.OpenForms().OfType(Of frm_gerador_codigo_barras).Any Then
@@ -443,7 +443,7 @@ Partial Public Class frm_principal
 
         Try
             'verifica se usuario tem permissao essa etapa
-            Dim pflUsuario As String = PerfildoOperadorLogado()
+            Dim pflUsuario As String = PerfildoOperadorLogado
             'passa perfil usuario ,tela ,permissao
             If VerificaPermissaoUsuario(pflUsuario, "cad_obs") = True Then
 
@@ -464,7 +464,7 @@ Partial Public Class frm_principal
 
         Try
             'verifica se usuario tem permissao essa etapa
-            Dim pflUsuario As String = PerfildoOperadorLogado()
+            Dim pflUsuario As String = PerfildoOperadorLogado
             'passa perfil usuario ,tela ,permissao
             If VerificaPermissaoUsuario(pflUsuario, "cad_setorestoque") = True Then
 

@@ -298,7 +298,7 @@ Partial Module MdlFuncoesGerais
         Catch ex As Exception
             ' Write errors are shown to the operator instead of being logged, and the function
             ' returns False.
-            MsgBox("Ocorreu um erro na gravação do arquivo!" & vbCrLf & ex.Message, Title:="Gw", Style:=MsgBoxStyle.Critical)
+            MsgBox("Ocorreu um erro na gravação do arquivo!" & vbCrLf & ex.Message, Title:="Gw", Buttons:=MsgBoxStyle.Critical)
             Return False
         End Try
     End Function
