@@ -152,6 +152,11 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
 
+        ''' <summary>Selects all the text of the editor's box.</summary>
+        Public Sub SelectAll()
+            If TypeOf Inner Is TextBoxBase OrElse TypeOf Inner Is ComboBox Then CObj(Inner).SelectAll()
+        End Sub
+
         Public Function DoValidate() As Boolean
             Dim e As New CancelEventArgs
             OnValidating(e)
@@ -293,10 +298,6 @@ Namespace DevExpress.XtraEditors
                 CObj(Inner).SelectedText = value
             End Set
         End Property
-
-        Public Sub SelectAll()
-            CObj(Inner).SelectAll()
-        End Sub
     End Class
 
 End Namespace
