@@ -3505,7 +3505,7 @@ CREATE TABLE `gw_nota_evento` (
   `datahora` DATETIME NULL,
   `datahora_registro` DATETIME NULL,
   `evento` TEXT NULL DEFAULT '',
-  `id_prot` BIGINT NULL DEFAULT 0,
+  `id_prot` TEXT NULL DEFAULT '',
   `idloja` BIGINT NULL DEFAULT 0,
   `msg_operador` MEDIUMTEXT NULL DEFAULT '',
   `msg_sefaz` MEDIUMTEXT NULL DEFAULT '',

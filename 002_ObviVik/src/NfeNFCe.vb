@@ -418,7 +418,7 @@ Public Class NfeNFCe
                 Return Evento.xMotivo
             End If
             Dim Arquivo As String = Chave & "-can.xml"
-            ArquivaXml(Retorno.Retorno, Arquivo, Evento.dhRegEvento.ToString("yyyy-MM-ddTHH:mm:ss"), NumeroCaixaNFCe, NumeroPedido, "Cancelamento")
+            ArquivaXml(Retorno.Retorno, Arquivo, CDate(Evento.dhRegEvento).ToString("yyyy-MM-ddTHH:mm:ss"), NumeroCaixaNFCe, NumeroPedido, "Cancelamento")
             ExecutaSql("insert into obvivik_cancelamento (numero_pedido,numero_caixa,codigo_operador,nome_operador,idloja,datahora,numero_sessao,msg_retorno,descricao_retorno,cod_referencia_msg,chave_xml,nome_arquivo) values (@0,@1,@2,@3,@4,@5,@6,@7,@8,@9,@10,@11)",
                        NumeroPedido, NumeroCaixaNFCe, CodigoUsuarioAbertura, NomeUsuarioAbertura, Idloja, Date.Now, Sessao, Evento.cStat, Evento.xMotivo, Evento.nProt, Chave, Arquivo)
             If GravaLogSat Then SatGravaLog("RESPOSTA: " & Evento.xMotivo)
@@ -443,7 +443,7 @@ Public Class NfeNFCe
                 Return Inutilizacao.xMotivo
             End If
             Dim Arquivo As String = Faixa(0) & "-" & Faixa(1) & "-" & Faixa(2) & "-inu.xml"
-            ArquivaXml(Retorno.Retorno, Arquivo, Inutilizacao.dhRecbto.ToString("yyyy-MM-ddTHH:mm:ss"), NumeroCaixaNFCe, "", "Inutilizacao")
+            ArquivaXml(Retorno.Retorno, Arquivo, CDate(Inutilizacao.dhRecbto).ToString("yyyy-MM-ddTHH:mm:ss"), NumeroCaixaNFCe, "", "Inutilizacao")
             ExecutaSql("insert into gw_nfce_inutilizacao (idloja,numero_caixa,datahora,serie_nota,nnfini,nnffin,numero_protocolo,xmotivo) values (@0,@1,@2,@3,@4,@5,@6,@7)",
                        Idloja, NumeroCaixaNFCe, Date.Now, Faixa(0), Faixa(1), Faixa(2), Inutilizacao.nProt, Inutilizacao.xMotivo)
             If GravaLogSat Then SatGravaLog("RESPOSTA: " & Inutilizacao.xMotivo)
