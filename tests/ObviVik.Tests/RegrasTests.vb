@@ -1,0 +1,119 @@
+Imports System.IO
+Imports Xunit
+Imports ObviVik
+Imports G = ObviVik.Tests.Gerenciador
+
+''' <summary>The rules, branches and error paths the jobs rest on.</summary>
+Public Class RegrasTests
+    Private ReadOnly Loja As String = G.Loja
+
+    Private Function Linhas(sql As String, ParamArray valores() As Object) As Integer
+        Return G.Sql(sql, valores).Rows.Count
+    End Function
+
+    ' Dispatch: the request's keys are blanked before the job runs, so the next tick does not run it again.
+    <Fact>
+    Public Sub Um_pedido_e_atendido_uma_vez()
+        G.Pede("PROGRAMA ABERTO")
+        File.Delete(Path.Combine(PastaSat, "ObviVikResp1.ini"))
+        G.Privado(G.Form, "tmrOperacoes_Tick", G.Form, EventArgs.Empty)
+        Assert.False(File.Exists(Path.Combine(PastaSat, "ObviVikResp1.ini")))
+    End Sub
+
+    ' SAT replies: the result code of the device's answer picks the text sent back.
+    <Fact>
+    Public Sub Cupom_sat_com_codigo_de_ativacao_errado_e_recusado()
+        Dim codigo = mdl_sat.CodigoAtivacaoSat
+        G.Pedido("901201")
+        mdl_sat.CodigoAtivacaoSat = "111111111"
+        Try
+            Assert.Equal("CODIGO DE ATIVACAO INVALIDO.", G.Pede("CUPOM SAT", pedido:="901201", setor:="BALCAO"))
+        Finally
+            mdl_sat.CodigoAtivacaoSat = codigo
+        End Try
+        Assert.Equal(0, Linhas("select id from obvivik_cupom where idloja=@0 and numero_pedido=901201", Loja))
+    End Sub
+
+    <Fact>
+    Public Sub Cupom_sat_sem_itens_devolve_o_alerta_do_sat()
+        Assert.Equal("REJEICAO: ERRO NAO IDENTIFICADO I", G.Pede("CUPOM SAT", pedido:="901202", setor:="BALCAO"))
+    End Sub
+
+    <Fact>
+    Public Sub Cupom_sat_ja_emitido_nao_e_emitido_de_novo()
+        G.Pedido("901203")
+        G.Pede("CUPOM SAT", pedido:="901203", setor:="BALCAO")
+        Assert.Equal("EMITIDO COM SUCESSO", G.Pede("CUPOM SAT", pedido:="901203", setor:="BALCAO"))
+        Assert.Equal(1, Linhas("select id from obvivik_cupom where idloja=@0 and numero_pedido=901203", Loja))
+    End Sub
+
+    ' NF-e: what stops an emission before SEFAZ, and SEFAZ's answers to events and voiding.
+    <Fact>
+    Public Sub Emissao_nfe_sem_certificado_configurado_e_cancelada()
+        G.NotaFiscal("90121")
+        G.Sql("update gw_configuracao set certificado_serial='' where idloja=@0", Loja)
+        Try
+            Assert.Equal("Certificado não foi configurado,operação cancelada!", G.Pede("EMISSAO NFE", pedido:="90121", operador:=Loja))
+        Finally
+            G.Sql("update gw_configuracao set certificado_serial='0A1B2C3D' where idloja=@0", Loja)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Emissao_nfe_sem_produtos_e_cancelada()
+        Assert.Equal("Não foi possível obter o numero de controle,operação cancelada!", G.Pede("EMISSAO NFE", pedido:="90122", operador:=Loja))
+    End Sub
+
+    <Fact>
+    Public Sub Cancelamento_nfe_ja_cancelada_devolve_a_recusa_da_sefaz()
+        G.NotaFiscal("90123")
+        G.Pede("EMISSAO NFE", pedido:="90123", operador:=Loja)
+        G.Pede("CANCELAMENTO NFE", pedido:="90123", operador:=Loja)
+        Assert.Equal("Rejeição: NF-e já está cancelada na base de dados da SEFAZ", G.Pede("CANCELAMENTO NFE", pedido:="90123", operador:=Loja))
+        Assert.Equal(1, Linhas("select id from gw_nota_evento where idloja=@0 and numero_controle=90123", Loja))
+    End Sub
+
+    <Fact>
+    Public Sub Cancelamento_de_nota_gerada_e_excluida_nao_vai_a_sefaz()
+        G.NotaFiscal("90124")
+        G.Sql("update gw_nota_identificacao set gerada_excluida=1 where idloja=@0 and numero_controle=90124", Loja)
+        Assert.Equal("OK", G.Pede("CANCELAMENTO NFE", pedido:="90124", operador:=Loja))
+        Assert.Equal(0, Linhas("select id from gw_nota_evento where idloja=@0 and numero_controle=90124", Loja))
+    End Sub
+
+    <Fact>
+    Public Sub Segunda_carta_de_correcao_leva_o_numero_seguinte()
+        G.NotaFiscal("90125")
+        G.Pede("EMISSAO NFE", pedido:="90125", operador:=Loja)
+        G.Pede("CARTA CORRECAO NFE", pedido:="90125", operador:=Loja, nomeOperador:="PRIMEIRA CORRECAO DA NOTA")
+        Assert.Equal("OK", G.Pede("CARTA CORRECAO NFE", pedido:="90125", operador:=Loja, nomeOperador:="SEGUNDA CORRECAO DA NOTA"))
+        Assert.Equal("2", G.Sql("select max(numero_evento) from gw_nota_evento where idloja=@0 and numero_controle=90125", Loja).Rows(0)(0).ToString)
+    End Sub
+
+    <Fact>
+    Public Sub Inutilizacao_de_faixa_ja_inutilizada_e_recusada()
+        G.Pede("INUTILIZACAO NFE", pedido:="90", nomeOperador:="95", setor:="4", operador:=Loja, sessao:="NUMERACAO NAO UTILIZADA", novoCodigo:="11222333000181")
+        Assert.StartsWith("Rejeição: Uma NF-e da faixa", G.Pede("INUTILIZACAO NFE", pedido:="93", nomeOperador:="99", setor:="4", operador:=Loja, sessao:="NUMERACAO NAO UTILIZADA", novoCodigo:="11222333000181"))
+        Assert.Equal(1, Linhas("select id from gw_nota_inutilizacao where idloja=@0 and numero_serie=4", Loja))
+    End Sub
+
+    ' Numbering: RPS keeps only the number just issued; NFC-e numbers past nine digits open a new series.
+    <Fact>
+    Public Sub Rps_guarda_so_o_ultimo_numero()
+        G.Pede("RPS GERA NUMERO")
+        Dim ultimo = G.Pede("RPS GERA NUMERO").Split("|"c)(0)
+        Assert.Equal({ultimo}, G.Sql("select id from gw_rps_numero where idloja=@0", Loja).Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString))
+    End Sub
+
+    <Fact>
+    Public Sub Nfce_alem_de_nove_digitos_abre_nova_serie()
+        G.Sql("insert into gw_nfce_serie (idloja) values (@0)", Loja)
+        G.Sql("insert into gw_nfce_numero (id,idloja) values (999999999,@0)", Loja)
+        Dim antiga = G.Sql("select max(id) from gw_nfce_serie where idloja=@0", Loja).Rows(0)(0).ToString
+        G.Pedido("901204")
+        Assert.Equal("EMITIDO COM SUCESSO", G.Pede("NFCE CUPOM", pedido:="901204", setor:="BALCAO"))
+        Dim cupom = G.Sql("select sat_numero_cfe,sat_numero_serie from obvivik_cupom where idloja=@0 and numero_pedido=901204", Loja).Rows(0)
+        Assert.Equal("1", cupom("sat_numero_cfe"))
+        Assert.True(CInt(cupom("sat_numero_serie")) > CInt(antiga))
+    End Sub
+End Class
