@@ -343,7 +343,10 @@ CREATE TABLE `gw_banco` (
   `taxa_mensal` DECIMAL(18,4) NULL DEFAULT 0,
   `telefone` TEXT NULL DEFAULT '',
   `uf` TEXT NULL DEFAULT '',
-  `visualizar_orcamento` TEXT NULL DEFAULT ''
+  `visualizar_orcamento` TEXT NULL DEFAULT '',
+  `saldo` DECIMAL(18,4) NULL DEFAULT 0,
+  `agencia_digito` TEXT NULL DEFAULT '',
+  `aplicacao` INT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `gw_banco_carteira` (
@@ -2540,7 +2543,18 @@ CREATE TABLE `gw_financeiro_contas` (
   `boleto_ocorrencia` TEXT NULL DEFAULT '',
   `boleto_instrucao1` TEXT NULL DEFAULT '',
   `boleto_instrucao2` TEXT NULL DEFAULT '',
-  `email_erro` TEXT NULL DEFAULT ''
+  `email_erro` TEXT NULL DEFAULT '',
+  `especie_conta` TEXT NULL DEFAULT '',
+  `carteira` TEXT NULL DEFAULT '',
+  `desconto_porcentagem` DECIMAL(18,4) NULL DEFAULT 0,
+  `dias_pagamento` TEXT NULL DEFAULT '',
+  `data_lancamento` DATE NULL,
+  `datahora_lancamento` DATETIME NULL,
+  `investimento` INT NULL DEFAULT 0,
+  `nao_incluir` INT NULL DEFAULT 0,
+  `manutencao_ms` INT NULL DEFAULT 0,
+  `motivo_exclusao` TEXT NULL DEFAULT '',
+  `datahora_excluido` DATETIME NULL
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `gw_financeiro_departamento` (

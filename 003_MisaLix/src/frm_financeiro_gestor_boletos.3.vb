@@ -77,7 +77,7 @@ Partial Public Class frm_financeiro_gestor_boletos
                     End If
             End Select
 
-            financeiro = New cls_financeiro_contas
+            financeiro = New GwFinanceiro.cls_financeiro_contas
             financeiro.DadosGerais.IdLojaCadastro = mdllicenca.Idloja
             financeiro.DadosGerais.OpcaoProcura = cboOpcaoProcura.Text
             financeiro.DadosGerais.DataInicial = CDate(dtpInicial.EditValue)
@@ -227,7 +227,7 @@ Partial Public Class frm_financeiro_gestor_boletos
 
             If dialogo.ShowDialog() = DialogResult.OK Then
                 lblDiretorioPadrao.Text = dialogo.SelectedPath
-                financeiro = New cls_financeiro_contas
+                financeiro = New GwFinanceiro.cls_financeiro_contas
                 financeiro.DadosGerais.IdLojaCadastro = mdllicenca.Idloja
                 financeiro.DadosGerais.PastaPadrao = lblDiretorioPadrao.Text
                 financeiro.GravaPastaPadrao()
@@ -251,7 +251,7 @@ Partial Public Class frm_financeiro_gestor_boletos
                 objDialogo = Nothing
 
                 'Carrega arquivo retorno e lê as informações
-                financeiro = New cls_financeiro_contas
+                financeiro = New GwFinanceiro.cls_financeiro_contas
                 financeiro.DadosGerais.IdLojaCadastro = mdllicenca.Idloja
                 financeiro.DadosGerais.PastaPadrao = lblArquivoRetorno.Text
                 ' The return grid is filled first; any ocorrencia text is then shown as a warning

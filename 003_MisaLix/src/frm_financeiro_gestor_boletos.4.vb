@@ -54,7 +54,7 @@ Partial Public Class frm_financeiro_gestor_boletos
             If MsgBox("Você confirma a baixa?", MsgBoxStyle.DefaultButton2 + MsgBoxStyle.YesNo, "Gw") = MsgBoxResult.No Then Exit Sub
 
             livroCaixa = New cls_financeiro_livro_caixa
-            financeiro = New cls_financeiro_contas
+            financeiro = New GwFinanceiro.cls_financeiro_contas
 
             utilitarios = New cls_utilitarios
             utilitarios.BarraProgressoInicializa(Me)
@@ -221,7 +221,7 @@ Partial Public Class frm_financeiro_gestor_boletos
     ''' </summary>
     Sub ConsultaAntecipacao()
         Try
-            If IsNothing(financeiro) Then financeiro = New cls_financeiro_contas
+            If IsNothing(financeiro) Then financeiro = New GwFinanceiro.cls_financeiro_contas
 
             financeiro.DadosGerais.IdLojaCadastro = mdllicenca.Idloja
 
@@ -361,7 +361,7 @@ Partial Public Class frm_financeiro_gestor_boletos
 
             If MessageBox.Show("Você confirma o desconto de R$ " & FormataMoedaBrasil2CasasDecimais(desconto) & " do lote nº: " & antecipador("antecipada_lote").ToString & " ?", "GW", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.No Then Exit Sub
 
-            If IsNothing(financeiro) Then financeiro = New cls_financeiro_contas
+            If IsNothing(financeiro) Then financeiro = New GwFinanceiro.cls_financeiro_contas
 
             financeiro.DadosGerais.IdLojaCadastro = mdllicenca.Idloja
             financeiro.AntecipacaoDescontoManual(antecipador("antecipada_lote").ToString, desconto)
@@ -392,7 +392,7 @@ Partial Public Class frm_financeiro_gestor_boletos
 
             If MessageBox.Show("Você confirma a baixa manual da conta nº: " & antecipador("id").ToString & " ?", "GW", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.No Then Exit Sub
 
-            If IsNothing(financeiro) Then financeiro = New cls_financeiro_contas
+            If IsNothing(financeiro) Then financeiro = New GwFinanceiro.cls_financeiro_contas
 
             financeiro.DadosGerais.IdLojaCadastro = mdllicenca.Idloja
             financeiro.AntecipacaoBaixaManual(antecipador("antecipada_lote").ToString, antecipador("id").ToString)

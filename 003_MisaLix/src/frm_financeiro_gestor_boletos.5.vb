@@ -25,7 +25,7 @@ Partial Public Class frm_financeiro_gestor_boletos
             If MessageBox.Show("Você confirma o desconto de R$ " & FormataMoedaBrasil2CasasDecimais(strValor) & " na conta nº: " & _Linha("id").ToString & " ?", "GW", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.No Then Exit Sub
             ' The instance is created only when needed and cleared after use, so each discount
             ' starts from a fresh object.
-            If IsNothing(financeiro) Then financeiro = New cls_financeiro_contas
+            If IsNothing(financeiro) Then financeiro = New GwFinanceiro.cls_financeiro_contas
             financeiro.DadosGerais.IdLojaCadastro = Idloja
             ' If antecipada_lote or id is empty or not a whole number, CLng throws. The Catch then
             ' shows the message, and the list is not refreshed.
@@ -43,7 +43,7 @@ Partial Public Class frm_financeiro_gestor_boletos
         Try
             If IsNothing(drLinha) Then Exit Sub
             ' A new instance is made on every call, replacing any earlier one in the shared field.
-            financeiro = New cls_financeiro_contas
+            financeiro = New GwFinanceiro.cls_financeiro_contas
             financeiro.DadosGerais.IdLojaCadastro = Idloja
             financeiro.DadosGerais.IdConta = drLinha("id").ToString
             financeiro.Boleto.InstrucaoBoleto1 = drLinha("boleto_instrucao1").ToString
