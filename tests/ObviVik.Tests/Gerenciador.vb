@@ -14,7 +14,7 @@ Public NotInheritable Class Gerenciador
     Public Const Loja As String = "901"
     Public Const ChaveSat As String = "ASSINATURA-AC-DE-TESTE"
     ' A certificate serial the user's store does not hold: the NF-e jobs go on, unsigned.
-    Private Const SerialAusente As String = "0A1B2C3D"
+    Public Const SerialAusente As String = "0A1B2C3D"
     Public Shared ReadOnly Form As frm_gerenciador = Prepara()
     Private Shared Servidor As Process
 

@@ -55,7 +55,7 @@ Public Class RegrasTests
         Try
             Assert.Equal("Certificado não foi configurado,operação cancelada!", G.Pede("EMISSAO NFE", pedido:="90121", operador:=Loja))
         Finally
-            G.Sql("update gw_configuracao set certificado_serial='0A1B2C3D' where idloja=@0", Loja)
+            G.Sql("update gw_configuracao set certificado_serial=@1 where idloja=@0", Loja, G.SerialAusente)
         End Try
     End Sub
 

@@ -147,7 +147,8 @@ Public Class TrabalhosTests
     Public Sub Consultar_certificado_devolve_a_validade_do_certificado_da_loja()
         Dim certificado = G.Certificado()
         Try
-            Assert.Equal(certificado.GetExpirationDateString, G.Pede("CONSULTAR CERTIFICADO"))
+            Dim validade = G.Pede("CONSULTAR CERTIFICADO")
+            Assert.Equal(certificado.GetExpirationDateString, validade)
         Finally
             G.RetiraCertificado(certificado)
         End Try
