@@ -90,6 +90,36 @@ CREATE TABLE `gw_androidgwfast` (
   `qtd` DECIMAL(18,4) NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
+CREATE TABLE `gw_arquivo_digital` (
+  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `arquivo` TEXT NULL DEFAULT '',
+  `descricao` TEXT NULL DEFAULT '',
+  `excluido` INT NULL DEFAULT 0,
+  `gaveta` TEXT NULL DEFAULT '',
+  `idloja` BIGINT NULL DEFAULT 0,
+  `numero_caixa` BIGINT NULL DEFAULT 0,
+  `pasta` TEXT NULL DEFAULT '',
+  `perfis` TEXT NULL DEFAULT '',
+  `tipo` INT NULL DEFAULT 0,
+  `codigo_operador` BIGINT NULL DEFAULT 0,
+  `datahora` DATETIME NULL,
+  `nome_operador` TEXT NULL DEFAULT ''
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE `gw_arquivo_digital_documento` (
+  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `arquivo` TEXT NULL DEFAULT '',
+  `excluido` INT NULL DEFAULT 0,
+  `gaveta` TEXT NULL DEFAULT '',
+  `idloja` BIGINT NULL DEFAULT 0,
+  `motivo_exclusao` TEXT NULL DEFAULT '',
+  `pasta` TEXT NULL DEFAULT '',
+  `titulo` TEXT NULL DEFAULT '',
+  `codigo_operador` BIGINT NULL DEFAULT 0,
+  `datahora` DATETIME NULL,
+  `nome_operador` TEXT NULL DEFAULT ''
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
 CREATE TABLE `gw_arquivo_digital_numero` (
   `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `codigo_operador` BIGINT NULL DEFAULT 0,
@@ -766,9 +796,14 @@ CREATE TABLE `gw_cartaonumero` (
 
 CREATE TABLE `gw_cfop` (
   `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `automatico` INT NULL DEFAULT 0,
   `cfop` TEXT NULL DEFAULT '',
+  `codigo_operador` BIGINT NULL DEFAULT 0,
+  `datahora` DATETIME NULL,
+  `descricao` TEXT NULL DEFAULT '',
   `entrada` TEXT NULL DEFAULT '',
-  `excluido` INT NULL DEFAULT 0
+  `excluido` INT NULL DEFAULT 0,
+  `nome_operador` TEXT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `gw_checkout_cupom_acumulado` (
@@ -3337,6 +3372,16 @@ CREATE TABLE `gw_ms_manutencao` (
   `codigo_cliente` BIGINT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
+CREATE TABLE `gw_natureza_operacao` (
+  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `descricao` TEXT NULL DEFAULT '',
+  `excluido` INT NULL DEFAULT 0,
+  `idloja` BIGINT NULL DEFAULT 0,
+  `codigo_operador` BIGINT NULL DEFAULT 0,
+  `datahora` DATETIME NULL,
+  `nome_operador` TEXT NULL DEFAULT ''
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
 CREATE TABLE `gw_ncm_ibpt` (
   `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `chave` TEXT NULL DEFAULT '',
@@ -3650,6 +3695,8 @@ CREATE TABLE `gw_nota_icms` (
   `40_orig` TEXT NULL DEFAULT '',
   `41_cst` TEXT NULL DEFAULT '',
   `41_orig` TEXT NULL DEFAULT '',
+  `500_csosn` TEXT NULL DEFAULT '',
+  `500_orig` TEXT NULL DEFAULT '',
   `50_cst` TEXT NULL DEFAULT '',
   `50_orig` TEXT NULL DEFAULT '',
   `51_cst` TEXT NULL DEFAULT '',
@@ -3675,6 +3722,8 @@ CREATE TABLE `gw_nota_icms` (
   `70_vicms` DECIMAL(18,4) NULL DEFAULT 0,
   `70_vicmsdeson` DECIMAL(18,4) NULL DEFAULT 0,
   `70_vicmsst` DECIMAL(18,4) NULL DEFAULT 0,
+  `900_csosn` TEXT NULL DEFAULT '',
+  `900_orig` TEXT NULL DEFAULT '',
   `90_cst` TEXT NULL DEFAULT '',
   `90_orig` TEXT NULL DEFAULT '',
   `codigo_operador` BIGINT NULL DEFAULT 0,
