@@ -317,6 +317,7 @@ Public Enum SetorCadastroContatos
     Clientes = 4
     Entregadores = 5
     revenda = 6
+    BANCOS = Banco
 End Enum
 
 Public Enum SetorEmail
@@ -403,6 +404,10 @@ Public Enum SetorPizzaSelecao
     BORDA = 1
     MASSA = 2
     ADICIONAIS = 3
+    MONTAGEM_PIZZA = MONTAGEM
+    PIZZA_BORDAS = BORDA
+    PIZZA_MASSAS = MASSA
+    PIZZA_ADICIONAIS = ADICIONAIS
 End Enum
 
 Public Enum SetorProcura

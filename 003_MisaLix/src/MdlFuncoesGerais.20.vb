@@ -358,8 +358,8 @@ Partial Module MdlFuncoesGerais
     End Function
 
     Sub CriaColunaGridGeral(ByVal GridViewEntrada As GridView, ByVal GridControlEntrada As GridControl, ByVal LimparColuna As Boolean, ByVal NomeColuna As String,
-                            ByVal TipoColuna As FormatType, ByVal HabilitarEdiacao As Boolean, ByVal HabilitarProcura As Boolean, ByVal StrFormatacao As String,
-                            ByVal HabilitarCampoSoma As Boolean, Optional ByVal ColunaVisivel As Boolean = True, Optional ByVal OrdernarColuna As Boolean = True,
+                            Optional ByVal TipoColuna As FormatType = FormatType.None, Optional ByVal HabilitarEdiacao As Boolean = False, Optional ByVal HabilitarProcura As Boolean = True, Optional ByVal StrFormatacao As String = "",
+                            Optional ByVal HabilitarCampoSoma As Boolean = False, Optional ByVal ColunaVisivel As Boolean = True, Optional ByVal OrdernarColuna As Boolean = True,
                             Optional ByVal CriaCampoMemo As Boolean = False, Optional ByVal TamanhoCampo As String = "", Optional ByVal PermitirRemoverColuna As Boolean = True,
                             Optional ByVal HabilitaTag As Double = 0, Optional ByVal ExibirGroupPainel As Boolean = True, Optional ByVal ExibirFootPanel As Boolean = False,
                             Optional ByVal HabiliaSomaCustomizada As Boolean = False, Optional ByVal HabilitarFiltroNaGrid As Boolean = False, Optional ByVal LarguraFixa As Boolean = True,
