@@ -150,8 +150,8 @@ Partial Public Class frm_cadastro_operadores
             End If
             ' fim validar existencia para gravar em multi-empresa
 
-            Call BarraProgressoInicializa(Me)
-            Call BarraProgressoEditaValor(2, 1, "Gravando produto Aguarde... ")
+            Call Utilitarios.BarraProgressoInicializa(Me)
+            Call Utilitarios.BarraProgressoEditaValor(2, 1, "Gravando produto Aguarde... ")
 
             ' escrever informações do operador na classe
             cadastroOperadores.IdLojaCadastro = Idloja
@@ -212,10 +212,10 @@ Partial Public Class frm_cadastro_operadores
                 ' gravar dados
                 cadastroOperadores.Gravar()
 
-                Call BarraProgressoFecha()
+                Call Utilitarios.BarraProgressoFecha()
 
-                Call BarraProgressoInicializa(Me)
-                Call BarraProgressoEditaValor(2, 1, "Gravando contatos aguarde ...")
+                Call Utilitarios.BarraProgressoInicializa(Me)
+                Call Utilitarios.BarraProgressoEditaValor(2, 1, "Gravando contatos aguarde ...")
                 ' grava contatos
                 Dim j As Double = 0
                 ' With an empty grid vCont is -1, so the loop does not run and only the operator
@@ -265,7 +265,7 @@ Partial Public Class frm_cadastro_operadores
                     cadastroOperadores.GravaContatoOperador()
                 Next j
 
-                Call BarraProgressoFecha()
+                Call Utilitarios.BarraProgressoFecha()
 
             End If
 
@@ -298,7 +298,7 @@ Partial Public Class frm_cadastro_operadores
                         ' carrega tipos de contatos
                         CarregaTipoContatoCombo(cboTipoContato)
 
-                        Call BarraProgressoFecha()
+                        Call Utilitarios.BarraProgressoFecha()
                     End If
 
                     dtConsulta = Nothing
@@ -310,7 +310,7 @@ Partial Public Class frm_cadastro_operadores
                     ' other companies and the "new" prompt are skipped, and focus returns to the
                     ' contact name for the next entry.
                     If VindodoContato = False Then
-                        Call BarraProgressoFecha()
+                        Call Utilitarios.BarraProgressoFecha()
 
                         ' This runs only on a single-company save made from this screen, never
                         ' inside a multi-company pass, because that pass sets GravaMultiEmpresa to
@@ -345,7 +345,7 @@ Partial Public Class frm_cadastro_operadores
                 End If
             End If
 
-            Call BarraProgressoFecha()
+            Call Utilitarios.BarraProgressoFecha()
 
         Catch ex As Exception
             Call GravaErroGeral(Err.Number, Err.Description, Nothing)

@@ -228,7 +228,7 @@ Partial Public Class frm_fornecedores
         End Try
     End Sub
 
-    Private Sub btnGravar_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles q.ItemClick
+    Private Sub btnGravar_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnGravar.ItemClick
         Gravar(False)
     End Sub
 

@@ -5,7 +5,7 @@ Partial Class frm_fornecedores
     Friend WithEvents RibbonPage1 As DevExpress.XtraBars.Ribbon.RibbonPage
     Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
     Friend WithEvents btnNovo As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents q As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnGravar As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnExcluir As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnImprimir As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnVoltarExcluido As DevExpress.XtraBars.BarButtonItem
