@@ -269,6 +269,7 @@ Namespace DevExpress.XtraEditors.Repository
         Public ReadOnly Property Items As New RadioGroupItemCollection
         Public Property Columns As Integer
         Public Property EnableFocusRect As Boolean
+        Public Property GlyphAlignment As HorzAlignment
         Public Sub New()
             AddHandler Items.Changed, Sub(s, e) OnPropertiesChanged()
         End Sub
