@@ -100,9 +100,9 @@ Partial Public Class cls_compras_cotacao
                 _numeroCotacao = GeraNumeroCotacao()
             End If
 
-            ' PRODUTO adds or updates one product line, then fills in supplier rows for it. Any
+            ' PRODUTOS adds or updates one product line, then fills in supplier rows for it. Any
             ' other sector adds a supplier to an existing quotation.
-            If _setorCadastro = SetorCadastroCotacao.PRODUTO Then
+            If _setorCadastro = SetorCadastroCotacao.PRODUTOS Then
                 produto.IdLojaCadastro = _idLojaCadastro
                 If Not produto.CarregaVariaveisProdutoSelecionado(_codigoProduto, "") Then
                     Throw New Exception("Produto não encontrado!")

@@ -340,11 +340,4 @@ Partial Public Class cls_compras_cotacao
         End Try
     End Function
 
-    Private Shared Function EscapaValorSql(valor As String) As String
-        ' Nothing becomes an empty string. Other values have quotes and backslashes escaped for
-        ' use inside the single-quoted SQL literals.
-        If valor Is Nothing Then Return ""
-        Return MySqlHelper.EscapeString(valor)
-    End Function
-
 End Class

@@ -321,8 +321,8 @@ Partial Public Class cls_compras_cotacao
             Dim dt As New DataTable
             Dim setor As String = ""
 
-            ' Any value other than email_fornecedor_cotacao selects the finalization text.
-            If setorEmailFavorito = SetorEmailCotacao.email_fornecedor_cotacao Then
+            ' Any value other than COTACAO selects the finalization text.
+            If setorEmailFavorito = SetorEmailCotacao.COTACAO Then
                 setor = "ENVIO EMAIL FORNECEDOR"
             Else
                 setor = "ENVIO EMAIL FORNECEDOR FINALIZACAO"

@@ -5,16 +5,6 @@ Partial Public Class cls_compras_pedido
 #End Region
 
     ''' <summary>
-    ''' Returns an empty string for Nothing and otherwise escapes the text for use between single
-    ''' quotes in the SQL built below. Only text values pass through here; numeric fields and
-    ''' CodigoUsuarioAbertura are concatenated as they are.
-    ''' </summary>
-    Private Shared Function TextoSql(valor As Object) As String
-        If IsNothing(valor) Then Return ""
-        Return MySqlHelper.EscapeString(valor.ToString())
-    End Function
-
-    ''' <summary>
     ''' Writes the unit price held in fornecedores together with vTotal onto one supplier's row for
     ''' one product of the current quotation. fornecedores must already hold the product, supplier
     ''' and observation. Deleted rows are never touched, and no matching row means nothing changes.

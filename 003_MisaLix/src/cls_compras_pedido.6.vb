@@ -336,8 +336,4 @@ Partial Public Class cls_compras_pedido
         End Try
     End Function
 
-    Private Shared Function TextoSql(ByVal valor As Object) As String
-        Return Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(Convert.ToString(valor))
-    End Function
-
 End Class

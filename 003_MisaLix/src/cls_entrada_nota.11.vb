@@ -2,14 +2,6 @@ Partial Public Class cls_entrada_nota
 
 #Region "Metodos"
 
-    ''' <summary>
-    ''' Escapes the value for use inside single-quoted SQL literals. Nothing becomes an empty
-    ''' string.
-    ''' </summary>
-    Private Function TextoSql(ByVal valor As Object) As String
-        Return MySql.Data.MySqlClient.MySqlHelper.EscapeString(Convert.ToString(valor))
-    End Function
-
 
     ''' <summary>
     ''' Fills IdentificacaoNFe, which must already be set, from the infNFe and ide elements of the

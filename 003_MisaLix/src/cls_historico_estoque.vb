@@ -146,33 +146,33 @@ Public Class cls_historico_estoque
 
     ''' <summary>
     ''' setor_operacao stores and filters on these labels. Both production values share one label,
-    ''' and PERDA_CONSUMO returns the free text in SetorPerdaConsumo. An unmatched value returns
+    ''' and OUTROS returns the free text in SetorPerdaConsumo. An unmatched value returns
     ''' Nothing.
     ''' </summary>
     Function ObterDescricaoSetorOperacao() As String
         Try
             Select Case DadosEstoque.SetorOperacao
-                Case SetorOperacao.COMPRAS_PRODUTO
+                Case SetorOperacao.COMPRAS
                     Return "COMPRAS"
                 Case SetorOperacao.FECHAMENTO_DE_CAIXA
                     Return "FECHAMENTO DE CAIXA"
                 Case SetorOperacao.INVENTARIO
                     Return "IVENTARIO"
-                Case SetorOperacao.PERDA_CONSUMO
+                Case SetorOperacao.OUTROS
                     Return DadosEstoque.SetorPerdaConsumo
-                Case SetorOperacao.PRODUCAO_ENTRADA_SAIDA
+                Case SetorOperacao.PRODUCAO_PRODUTO
                     Return "PROCUÇÃO PRODUTO"
-                Case SetorOperacao.PRODUCAO_SAIDA
+                Case SetorOperacao.PRODUTO_PRODUCAO
                     Return "PROCUÇÃO PRODUTO"
-                Case SetorOperacao.REQUISICAO_ENTRADA
+                Case SetorOperacao.PRODUTO_TRANSFERENCIA
                     Return "TRANSFERENCIA"
-                Case SetorOperacao.REQUISICAO_PRODUTO_VENDA_COMPRA
+                Case SetorOperacao.PRODUTO_VENDA_COMPRA
                     Return "PRODUTO VENDA COMPRA"
-                Case SetorOperacao.REQUISICAO_SAIDA_ENTRADA
+                Case SetorOperacao.REQUISICAO_ENTRADA
                     Return "REQUISICAO ENTRADA"
-                Case SetorOperacao.REQUISICAO_SAIDA_PERDA
+                Case SetorOperacao.REQUISICAO_PERDA
                     Return "REQUISICAO PERDA"
-                Case SetorOperacao.REQUISICAO_SAIDA_VENDA
+                Case SetorOperacao.REQUISICAO_SAIDA
                     Return "REQUISICAO SAIDA"
                 Case SetorOperacao.ORCAMENTO_TRANSFERENCIA
                     Return "ORCAMENTO TRANSFERENCIA"
