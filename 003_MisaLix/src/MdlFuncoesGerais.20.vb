@@ -357,7 +357,7 @@ Partial Module MdlFuncoesGerais
         End Try
     End Function
 
-    Sub CriaColunaGridGeral(ByVal GridViewEntrada As GridView, ByVal GridControlEntrada As GridControl, ByVal LimparColuna As Boolean, ByVal NomeColuna As String,
+    Sub CriaColunaGridGeral(ByVal GridViewEntrada As GridView, ByVal GridControlEntrada As GridControl, Optional ByVal LimparColuna As Boolean = False, Optional ByVal NomeColuna As String = "",
                             Optional ByVal TipoColuna As FormatType = FormatType.None, Optional ByVal HabilitarEdiacao As Boolean = False, Optional ByVal HabilitarProcura As Boolean = True, Optional ByVal StrFormatacao As String = "",
                             Optional ByVal HabilitarCampoSoma As Boolean = False, Optional ByVal ColunaVisivel As Boolean = True, Optional ByVal OrdernarColuna As Boolean = True,
                             Optional ByVal CriaCampoMemo As Boolean = False, Optional ByVal TamanhoCampo As String = "", Optional ByVal PermitirRemoverColuna As Boolean = True,
@@ -368,7 +368,7 @@ Partial Module MdlFuncoesGerais
                             Optional ByVal OptionsDetail As Boolean = True, Optional ByVal OptionsView As Boolean = True, Optional ByVal ShowColumnHeaders As Boolean = True,
                             Optional ByVal GroupFooterShowMode As DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode = DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded,
                             Optional ByVal textoVisualizacao As String = "", Optional ByVal tipoCalculo As DevExpress.Data.SummaryItemType = DevExpress.Data.SummaryItemType.Sum,
-                            Optional ByVal AlterarFonteGridImpressao As Boolean = False)
+                            Optional ByVal AlterarFonteGridImpressao As Boolean = False, Optional ByVal PermitirAgrupar As Boolean = True, Optional ByVal LarguraColuna As Integer = 0)
 
         Try
             Dim campo As DevExpress.XtraGrid.Columns.GridColumn
@@ -407,6 +407,7 @@ Partial Module MdlFuncoesGerais
             End If
 
             campo.OptionsColumn.AllowMove = PermitirRemoverColuna
+            campo.OptionsColumn.AllowGroup = IIf(PermitirAgrupar, DevExpress.Utils.DefaultBoolean.True, DevExpress.Utils.DefaultBoolean.False)
 
             campo.OptionsColumn.AllowEdit = HabilitarEdiacao
             campo.OptionsFilter.AllowFilter = HabilitarProcura
@@ -459,6 +460,7 @@ Partial Module MdlFuncoesGerais
             If IsNumeric(TamanhoCampo) Then
                 campo.Width = CInt(TamanhoCampo)
             End If
+            If LarguraColuna > 0 Then campo.Width = LarguraColuna
 
             ' Tag is set only for positive values; zero leaves it untouched.
             If HabilitaTag > 0 Then
