@@ -24,7 +24,6 @@ Partial Module MdlFuncoesGerais
 
     'OPERADOR ATIVOS NO SISTEMA
     Public MediaCompra As String
-    Public ConfiguracaoSistema As New cls_configuracao_sistema
 
     Public CodigoUsuarioAbertura As String
     Public NomeUsuarioAbertura As String
@@ -94,6 +93,7 @@ Partial Module MdlFuncoesGerais
     Public financeiroDll As New GwFinanceiro.Financeiro
     Public gestorLicenca As New GwGestorDll.AppEvraFen.Funcoes
     Public licencaDll As New GwGestorDll.DadosLicenca
+    Public caminhoImagemProvedor As String
 
     'MYSQL FUNÇÔES GERAIS
     Public myCON As MySqlConnection
