@@ -52,9 +52,9 @@ Public Class cls_utilitarios
         Return ConsultaMysqlParametros("select * from gw_empresasatende where idloja=@p0", idLoja)
     End Function
 
-    Public Function ObterNomeEmpresaPeloCodigoInformado(ByVal idLoja As Object) As String
+    Public Function ObterNomeEmpresaPeloCodigoInformado(ByVal idLoja As Object, Optional ByVal nomeFantasia As Boolean = True) As String
         Dim tabela As DataTable = CarregaDadosEmpresa(idLoja)
-        If tabela.Rows.Count > 0 Then Return tabela.Rows(0)("fantasia").ToString
+        If tabela.Rows.Count > 0 Then Return tabela.Rows(0)(IIf(nomeFantasia, "fantasia", "razao")).ToString
         Return ""
     End Function
 

@@ -162,6 +162,65 @@ Public Class cls_utilitarios_web
         End Set
     End Property
 
+    Public Property FeedTexto As String = ""
+    Public Property FeedEstrela As String = ""
+    Public Property NumeroAtendimento As String = ""
+    Public Property TotalFeedBackFilnalizado As Double
+
+    ''' <summary>
+    ''' Creates the folder caminho on the local server (criapasta.php), or, given the address of another
+    ''' page that takes a caminho (e.g. excluirarquivo.php), calls that page with it. True when it
+    ''' answers OK; otherwise the answer goes to Ocorrencia.
+    ''' </summary>
+    Public Function CriaPastaProvedorLocal(ByVal caminho As String, ByVal enderecoPagina As String) As Boolean
+        Try
+            If enderecoPagina = "" Then enderecoPagina = "http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/criapasta.php?caminho="
+            Dim resposta As String = New WebClient().DownloadString(enderecoPagina & caminho)
+            _ocorrencia = IIf(resposta = "OK", "", resposta)
+            Return resposta = "OK"
+        Catch ex As Exception
+            _ocorrencia = ex.Message
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Sends a service order's feedback data to the feedback page (gravar) or asks it for the customer's
+    ''' answer, which comes back as JSON like the other pages: retorno "sucesso", texto, estrela,
+    ''' numero_os and total, or msgerror.
+    ''' </summary>
+    Public Function EnviaDadosFeedBack(ByVal link As String, ByVal gravar As Boolean) As Boolean
+        Try
+            Dim dynamicObject = JsonConvert.DeserializeObject(New WebClient().DownloadString(link))
+            If dynamicObject("retorno") <> "sucesso" Then
+                _ocorrencia = dynamicObject("msgerror")
+                Return False
+            End If
+            If Not gravar Then
+                FeedTexto = dynamicObject("texto")
+                FeedEstrela = dynamicObject("estrela")
+                NumeroAtendimento = dynamicObject("numero_os")
+                TotalFeedBackFilnalizado = dynamicObject("total")
+            End If
+            Return True
+        Catch ex As Exception
+            _ocorrencia = ex.Message
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' The licences (PCs) of a customer, from the maker's licence manager.
+    ''' </summary>
+    Public Function CarregaHistoricoPcsLicenca(ByVal codigoCliente As Object) As DataTable
+        Dim tabela As New DataTable
+        tabela.Columns.Add("Licença", GetType(String))
+        For Each licenca In gestorLicenca.ObterDadosGestorLicenca(CLng(codigoCliente)).Licencas
+            tabela.Rows.Add(licenca.ToString)
+        Next
+        Return tabela
+    End Function
+
     ''' <summary>
     ''' Nothing becomes an empty string, so the quoted SQL value is '' and not a failed
     ''' concatenation.
