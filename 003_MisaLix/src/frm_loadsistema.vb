@@ -353,9 +353,9 @@ Public Class frm_loadsistema
                 'resumos para o gestor e busca de e-mail 
                 CarregaInformacoesEmail()
 
-                ' This form is only hidden, so it stays loaded behind the main screen.
+                ' This form is only hidden, so it stays loaded behind the main screen, and the main
+                ' screen stays the one shown again by a login after a log-off.
                 form_principal_acesso.Show()
-                form_principal_acesso = Nothing
                 Me.Hide()
 
             End If
