@@ -393,28 +393,33 @@ Partial Module MdlFuncoesGerais
 
     End Sub
     '###################################################################################
+    ' myCONnew serves one query at a time, also when a background worker (the main screen's
+    ' dashboard) queries while the screen does.
+    Private ReadOnly BloqueioConexaoNew As New Object
     Public Function RealizaConecaoMysqlDataTable(ByVal SqlBanco As String) As DataTable
         Dim tabela As New DataTable
         Dim ds As New DataSet
-        Try
-            If IsNothing(myCONnew) Then
-                myCONnew = New MySql.Data.MySqlClient.MySqlConnection("server=" & ServidorBancoGw & ";user id=" & UsuarioBancoGw & ";password=" & SenhaBancoGw & ";database=evrafen")
-                myCONnew.Open()
-            ElseIf myCONnew.State <> ConnectionState.Open Then
-                myCONnew = New MySql.Data.MySqlClient.MySqlConnection("server=" & ServidorBancoGw & ";user id=" & UsuarioBancoGw & ";password=" & SenhaBancoGw & ";database=evrafen")
-                myCONnew.Open()
-            End If
+        SyncLock BloqueioConexaoNew
+            Try
+                If IsNothing(myCONnew) Then
+                    myCONnew = New MySql.Data.MySqlClient.MySqlConnection("server=" & ServidorBancoGw & ";user id=" & UsuarioBancoGw & ";password=" & SenhaBancoGw & ";database=evrafen")
+                    myCONnew.Open()
+                ElseIf myCONnew.State <> ConnectionState.Open Then
+                    myCONnew = New MySql.Data.MySqlClient.MySqlConnection("server=" & ServidorBancoGw & ";user id=" & UsuarioBancoGw & ";password=" & SenhaBancoGw & ";database=evrafen")
+                    myCONnew.Open()
+                End If
 
-            myCMDnew = New MySqlCommand(SqlBanco, myCONnew)
-            ds.Tables.Add(tabela)
-            ds.EnforceConstraints = False
-            Using rs As MySqlDataReader = myCMDnew.ExecuteReader
-                tabela.Load(rs)
-            End Using
-            ds.Tables.Remove(tabela)
-        Catch ex As Exception
-            Call GravaErroGeral(ex.Message, ex.Message, Nothing)
-        End Try
+                myCMDnew = New MySqlCommand(SqlBanco, myCONnew)
+                ds.Tables.Add(tabela)
+                ds.EnforceConstraints = False
+                Using rs As MySqlDataReader = myCMDnew.ExecuteReader
+                    tabela.Load(rs)
+                End Using
+                ds.Tables.Remove(tabela)
+            Catch ex As Exception
+                Call GravaErroGeral(ex.Message, ex.Message, Nothing)
+            End Try
+        End SyncLock
         Return tabela
     End Function
     '###################################################################################
