@@ -5745,7 +5745,7 @@ CREATE TABLE `gw_recebimento_caixa` (
   `pendura` DECIMAL(18,4) NULL DEFAULT 0,
   `pendura_bruto` DECIMAL(18,4) NULL DEFAULT 0,
   `periodo` TEXT NULL DEFAULT '',
-  `previsao_entrega` DATETIME NULL,
+  `previsao_entrega` TEXT NULL DEFAULT '',
   `sat_numero_cupom` TEXT NULL DEFAULT '',
   `sat_numero_cupom_cancelado` TEXT NULL DEFAULT '',
   `sat_numero_serie` TEXT NULL DEFAULT '',

@@ -35,6 +35,9 @@ Friend Module Sessao
                                       a()
                                   Next
                               End Sub)
+            ' The program is made for Brazilian Windows: decimal comma, day/month dates.
+            Tela.CurrentCulture = New Globalization.CultureInfo("pt-BR")
+            Tela.CurrentUICulture = Tela.CurrentCulture
             Tela.SetApartmentState(ApartmentState.STA)
             Tela.IsBackground = True
             Tela.Start()
@@ -64,9 +67,10 @@ Friend Module Sessao
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not f.Visible Then Continue For
             If f.GetType().Name.Contains("MessageBox") Then
-                Dim texto = String.Join(" ", Todos(f).OfType(Of Label)().Select(Function(l) l.Text))
-                If texto = "" Then texto = f.Text
+                ' Mono draws the text itself and keeps it in a field of its message box form.
+                Dim texto = String.Join(" ", f.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(c) c.FieldType Is GetType(String)).Select(Function(c) CStr(c.GetValue(f))).Where(Function(s) s <> ""))
                 Mensagens.Add(texto)
+                IO.File.AppendAllText("/tmp/meltano_msgs.txt", texto & vbLf)
                 Dim quer = If(Respostas.Count > 0, Respostas.Dequeue(), "")
                 Dim botoes = Todos(f).OfType(Of Button)().ToList()
                 Dim b = botoes.FirstOrDefault(Function(x) quer <> "" AndAlso x.Text.Replace("&", "").StartsWith(quer, StringComparison.OrdinalIgnoreCase))
@@ -78,7 +82,8 @@ Friend Module Sessao
             Dim roteiro = Roteiros.FirstOrDefault(Function(r) r.Key Is f.GetType())
             If roteiro.Key IsNot Nothing AndAlso f.Modal Then
                 Roteiros.Remove(roteiro)
-                roteiro.Value.Invoke(f)
+                ' Run from the message loop, not inside the tick, so boxes the dialog opens are answered too.
+                f.BeginInvoke(Sub() roteiro.Value.Invoke(f))
                 Return
             End If
         Next
@@ -111,8 +116,14 @@ Friend Module Sessao
         RealizaConsultaMysqlParametros("update gw_config_cx set modelo_ecf='EPSON',porta_serial_ecf='COM1',numero_serie_ecf='VIRTUAL0000000000001',cupom_eletronico='0',sat_habilitado='0' where numero_caixa=1")
         CriaConexaoBd()
         ObtemConfiguracaoLoja()
+        ' The device check's steps for a fiscal printer: reports, payment forms, free for sale.
         EcfConfiguraImpressora()
         EcfAtiva()
+        EcfRelatorioGerencial("Produtos")
+        EcfRelatorioGerencial("Tef")
+        EcfAcharIndiceRelatorioGerencial()
+        EcfLiberacao(True)
+        EcfGravaFormaPagamento()
         If Not VerificaAcessoSistema("1", "1", False) Then Throw New Exception("login do operador 1 recusado")
         ModuloVendaGeral = "BALCAO"
         Iniciada = True
@@ -159,6 +170,49 @@ Friend Module Sessao
         Dim t = Banco(sql, valores)
         Return If(t.Rows.Count = 0, Nothing, t.Rows(0)(0))
     End Function
+
+    ''' <summary>A product of store 1 with a code of its own, priced and sold by the unit.</summary>
+    Public Function NovoProduto(valor As Decimal, Optional extras As String = "") As String
+        Dim codigo = (900000 + New Random().Next(99999)).ToString
+        Banco("delete from gw_produto where idloja=1 and codigo=@p0", codigo)
+        Banco("insert into gw_produto (idloja,codigo,descricao,valor_venda,und_venda,grupo,subgrupo,impressao,cobrar_servico,excluido,nao_visualizar" & extras & ") values (1,@p0,@p1,@p2,'UN','TESTES','TESTES','1','1',0,0" & If(extras = "", "", ",1") & ")", codigo, "PRODUTO " & codigo, valor)
+        Return codigo
+    End Function
+
+    ''' <summary>Presses a key on a control (a form with KeyPreview hears it first), as the user would.</summary>
+    Public Sub Tecla(c As Control, k As Keys)
+        Dim alvo = If(c.FindForm() IsNot Nothing AndAlso c.FindForm().KeyPreview AndAlso TypeOf c IsNot Form, c.FindForm(), c)
+        For Each x In If(alvo Is c, {c}, {alvo, c})
+            x.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(x, {New KeyEventArgs(k)})
+        Next
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Counter sale: types the product code and quantity and presses Enter on the quantity.</summary>
+    Public Sub LancaItem(tela As frm_vendas_balcao, codigo As String, qtd As String)
+        tela.txtcodigo.Text = codigo
+        tela.txtqtd.Text = qtd
+        Tecla(tela.txtqtd, Keys.Enter)
+    End Sub
+
+    ''' <summary>Store 1's cash payment form, registered when missing.</summary>
+    Public Function FormaDinheiro() As String
+        If Valor("select id from gw_formas_recebimento where idloja=1 and excluido=0 and descricao='DINHEIRO'") Is Nothing Then
+            Banco("insert into gw_formas_recebimento (idloja,descricao,tipo,excluido,nao_visualizar_pdv,gravar_ecf) values (1,'DINHEIRO','ESPECIE',0,0,'DINHEIRO')")
+        End If
+        Return Valor("select id from gw_formas_recebimento where idloja=1 and excluido=0 and descricao='DINHEIRO'").ToString
+    End Function
+
+    ''' <summary>On the payment screen: the amount in cash (F9), then F9 with no amount closes the sale.</summary>
+    Public Sub PagaEmDinheiro(r As frm_vendas_recebimento, valor As String)
+        For i = 0 To r.gdvFormaPagamento.RowCount - 1
+            If r.gdvFormaPagamento.GetRowCellValue(i, "Descrição").ToString = "DINHEIRO" Then r.gdvFormaPagamento.FocusedRowHandle = i
+        Next
+        r.txtvalor.Text = valor
+        Tecla(r, Keys.F9)
+        r.txtvalor.Text = ""
+        Tecla(r, Keys.F9)
+    End Sub
 
     ''' <summary>Pumps the UI for the given time so timers and painting run.</summary>
     Public Sub Espera(Optional ms As Integer = 300)
