@@ -1,0 +1,387 @@
+Imports Xunit
+Imports MisaLix
+
+''' <summary>
+''' Registrations (issue 17) behind the licence: each screen of the registration menus opens inside the main screen
+''' and loads its list from evrafen; the saves write their rows; then the rules those saves rest on.
+''' </summary>
+Public Class RegistrationsTests
+
+    ''' <summary>Clicks the menu button as the operator does and answers the screen it placed in the main window.</summary>
+    Private Shared Function PeloMenu(botao As String, tela As String) As Form
+        Dim principal = Entra("1", "1")
+        CType(principal.GetType().GetProperty(botao, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(principal), DevExpress.XtraBars.BarItem).PerformClick()
+        Espera()
+        Dim aberta = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.GetType().Name = tela)
+        Assert.Same(principal, aberta.Parent)
+        Assert.True(aberta.Visible)
+        Return aberta
+    End Function
+
+    <Theory>
+    <InlineData("btnPerfil", "frm_cadastro_perfil")>
+    <InlineData("btnOperadores", "frm_cadastro_operadores")>
+    <InlineData("btnRegimeTributario", "frm_regime_tributario")>
+    <InlineData("BarButtonItem98", "frm_categoria_tributacao")>
+    <InlineData("btncfop", "frm_cfop")>
+    <InlineData("btnNcm", "frm_ncm")>
+    <InlineData("btnNaturezaOperacao", "frm_natureza_operacao")>
+    <InlineData("btnIssFederalMunicipal", "frm_cadastro_iss")>
+    <InlineData("btnCadastroSetorImpressao", "frm_cadastro_setorImpressao")>
+    <InlineData("btnCadastroUnidadeVenda", "frm_cadunidade")>
+    <InlineData("btnCadastroGrupoSubGrupo", "frm_cadastro_grupo_subgrupo")>
+    <InlineData("btnCadastroObservacao", "frm_cadastro_observacao")>
+    <InlineData("btnCadastroProdutoVenda", "frm_cadastro_produto_venda")>
+    <InlineData("btnCadastroEtiqueta", "frm_gerador_codigo_barras")>
+    <InlineData("btnTabelaPreco", "frm_produto_tabela_preco")>
+    <InlineData("btnCadastroMarkup", "frm_cadastro_markup")>
+    <InlineData("btnCadastroSetorEstoque", "frm_setor_estoque")>
+    <InlineData("btnExportacaoCadastro", "frm_exportacao_cadastro")>
+    <InlineData("btnExportacaoEcommerce", "frm_produto_exportacao_ecommerce")>
+    <InlineData("btnCadDescontos", "frm_desconto")>
+    <InlineData("btnClientes", "frm_clientes")>
+    <InlineData("btnCategoriaCliente", "frm_cadastro_categoriaclientes")>
+    <InlineData("btnSetoresContato", "frm_setores_contato")>
+    <InlineData("btnTipoContato", "frm_tipo_contato")>
+    <InlineData("btnRamoAtividade", "frm_ramo_atividade")>
+    <InlineData("btnEntregadores", "frm_cadastro_entregadores")>
+    <InlineData("btnTransportadora", "frm_transportadora_cadastro")>
+    <InlineData("btnMalaDireta", "frm_cadastro_modelo_etiqueta")>
+    <InlineData("btnFornecedor", "frm_fornecedores")>
+    <InlineData("btnBarItemFeriados", "frm_feriados")>
+    <InlineData("BarButtonItem99", "frm_cadastro_arquivo_digital")>
+    <InlineData("BarButtonItem100", "frm_inserir_arquivo")>
+    <InlineData("BarButtonItem95", "frm_bilheteiro_show")>
+    <InlineData("btnNovaRevenda", "frm_revenda")>
+    Public Sub MenuAbreATelaDoCadastro(botao As String, tela As String)
+        NaTela(Sub()
+                   Mensagens.Clear()
+                   Dim aberta = PeloMenu(botao, tela)
+                   Assert.DoesNotContain(Mensagens, Function(m) m.Contains("Acesso insuficiente") OrElse m.Contains("erro interno"))
+                   aberta.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UnidadesListaGravaEProtegeAUsada()
+        NaTela(Sub()
+                   Banco("insert into gw_estoque_unidade (idloja,unidade,descricao) values (1,'TSTL','LISTADA')")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnCadastroUnidadeVenda", "frm_cadunidade"), frm_cadunidade)
+                       Assert.Contains("TSTL", CType(tela.grdControlLista.DataSource, DataTable).AsEnumerable().Select(Function(r) r("Unidade").ToString))
+                       tela.txtUnidade.Text = "tstg" : tela.txtDescricao.Text = "gravada"
+                       Respostas.Enqueue("No")
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Assert.Equal("GRAVADA", Valor("select descricao from gw_estoque_unidade where excluido=0 and idloja=1 and unidade='TSTG'"))
+                       ' A unit a product sells in is not deleted.
+                       Banco("insert into gw_produto (idloja,codigo,descricao,und_venda) values (1,990001,'PRODUTO TSTG','TSTG')")
+                       tela.grdViewLista.FocusedRowHandle = CType(tela.grdControlLista.DataSource, DataTable).Rows.IndexOf(CType(tela.grdControlLista.DataSource, DataTable).Select("Unidade='TSTG'")(0))
+                       Mensagens.Clear() : Respostas.Enqueue("Yes")
+                       tela.btnExcluir.PerformClick()
+                       Espera()
+                       Assert.Contains(Mensagens, Function(m) m.Contains("Unidade em uso"))
+                       Assert.Equal(1, Banco("select id from gw_estoque_unidade where excluido=0 and unidade='TSTG'").Rows.Count)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_estoque_unidade where unidade in ('TSTL','TSTG')")
+                       Banco("delete from gw_produto where codigo=990001")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CfopGravaDeSaidaERecusaCodigoInvalido()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btncfop", "frm_cfop"), frm_cfop)
+                       tela.optSaida.Checked = True
+                       tela.txtCfop.Text = "5999" : tela.txtDescricao.Text = "CFOP DE TESTE"
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Assert.Equal("CFOP DE TESTE", Valor("select descricao from gw_cfop where excluido=0 and cfop='5999' and entrada=0"))
+                       Assert.True((New cls_Cfop).ConsultaCfop("5999"))
+                       Mensagens.Clear()
+                       tela.txtCfop.Text = "599"
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Assert.Contains("Cfop informado inválido!", Mensagens)
+                       Assert.Null(Valor("select id from gw_cfop where cfop='599'"))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_cfop where cfop in ('5999','599')")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CfopEmUsoNoProdutoNaoSeExclui()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_produto (idloja,codigo,descricao,cfop_dentro) values (1,990002,'PRODUTO CFOP','5998')")
+                   Try
+                       Dim cfop As New cls_Cfop With {.IdLojaCadastro = "1", .Cfop = "5998"}
+                       Assert.True(cfop.VerificaProdutoUsoCfop())
+                       cfop.Cfop = "5997"
+                       Assert.False(cfop.VerificaProdutoUsoCfop())
+                   Finally
+                       Banco("delete from gw_produto where codigo=990002")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NaturezaDaOperacaoGravaUmaVez()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnNaturezaOperacao", "frm_natureza_operacao"), frm_natureza_operacao)
+                       tela.txtDescricaoNaturezaOperacao.Text = "VENDA TESTE"
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Assert.Equal(1, Banco("select id from gw_natureza_operacao where excluido=0 and idloja=1 and descricao='VENDA TESTE'").Rows.Count)
+                       Mensagens.Clear()
+                       tela.txtDescricaoNaturezaOperacao.Text = "VENDA TESTE"
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Assert.Contains("Natureza da operação já cadastrada.", Mensagens)
+                       Assert.Equal(1, Banco("select id from gw_natureza_operacao where descricao='VENDA TESTE'").Rows.Count)
+                       Assert.Contains("VENDA TESTE", (New cls_natureza_operacao).CarregaListaNaturezaOperacao().AsEnumerable().Select(Function(r) r("Natureza da Operação").ToString))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_natureza_operacao where descricao='VENDA TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RegimeTributarioUmPorLojaLidoPelaNota()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnRegimeTributario", "frm_regime_tributario"), frm_regime_tributario)
+                       tela.cboRegimesTributarios.Text = "REGIME NORMAL"
+                       Respostas.Enqueue("No")
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       tela.cboRegimesTributarios.Text = "SIMPLES NACIONAL"
+                       Respostas.Enqueue("No")
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Assert.Equal(1, Banco("select id from gw_regime_tributario where excluido=0 and idloja=1").Rows.Count)
+                       Dim regime As New cls_regime_tributario With {.idLojaCadastro = "1"}
+                       Assert.True(regime.CarregaRegimeTributario())
+                       Assert.Equal("SIMPLES NACIONAL", regime.DescricaoRegimeTributario)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_regime_tributario where idloja=1")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DescontoGravaParaTodosOsSubgruposERecusaAcimaDe99()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnCadDescontos", "frm_desconto"), frm_desconto)
+                       tela.txtDescricaoDesconto.Text = "desconto teste"
+                       tela.chkAplicarSubGrupos.Checked = True
+                       tela.txtPercentual.Text = "10"
+                       Respostas.Enqueue("No") : Respostas.Enqueue("No")
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Dim linha = Banco("select porcentagem,todos,tipo_desconto from gw_caddesconto where excluido=0 and idloja=1 and descricao='DESCONTO TESTE'").Rows(0)
+                       Assert.Equal(10D, CDec(linha("porcentagem")))
+                       Assert.Equal("1", linha("todos").ToString)
+                       Assert.Equal("DESCONTO", linha("tipo_desconto").ToString)
+                       Mensagens.Clear()
+                       tela.txtCodigoDesconto.Text = ""
+                       tela.txtDescricaoDesconto.Text = "DESCONTO ALTO"
+                       tela.txtPercentual.Text = "100"
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Assert.Contains(Mensagens, Function(m) m.Contains("maior que 99%"))
+                       Assert.Null(Valor("select id from gw_caddesconto where descricao='DESCONTO ALTO'"))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_caddesconto where descricao in ('DESCONTO TESTE','DESCONTO ALTO')")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DescontoDeSubgrupoNaoRepeteOSubgrupo()
+        NaTela(Sub()
+                   Inicia()
+                   Dim desconto As New cls_desconto With {.IdLojaCadastro = "1", .NumeroCaixa = "1", .DescricaoDesconto = "DESCONTO SUB", .todos = False, .Percentual = 5, .SubGrupo = "BEBIDAS"}
+                   Try
+                       desconto.GravarDesconto()
+                       desconto.GravaSubGrupo()
+                       desconto.idSubGrupoDesconto = ""
+                       Assert.False(desconto.SubGrupoExisteNoDesconto())
+                       desconto.SubGrupo = "LANCHES"
+                       Assert.True(desconto.SubGrupoExisteNoDesconto())
+                       Assert.Equal(0.05, CDbl(desconto.CarregaInformacoesGridSubGrupo().Rows(0)("Porcentagem")), 4)
+                   Finally
+                       Banco("delete from gw_caddesconto_subgrupo where descricao_referencia='DESCONTO SUB'")
+                       Banco("delete from gw_caddesconto where descricao='DESCONTO SUB'")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CategoriaDeClienteGravaENaoSaiEmUso()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnCategoriaCliente", "frm_cadastro_categoriaclientes"), frm_cadastro_categoriaclientes)
+                       tela.txtCategoria.Text = "categoria teste"
+                       Respostas.Enqueue("No")
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Assert.Equal(1, Banco("select id from gw_clientes_categoria where excluido=0 and idloja=1 and categoria='CATEGORIA TESTE'").Rows.Count)
+                       tela.Close()
+                       Banco("insert into gw_clientes (idloja,nome,categoria) values (1,'CLIENTE CATEGORIA','CATEGORIA TESTE')")
+                       Dim categoria As New cls_cadastro_categoria_clientes With {.IdLojaCadastro = "1", .descricaoCategoria = "CATEGORIA TESTE"}
+                       Assert.Throws(Of Exception)(Sub() categoria.VerificaDisponibilidadeExcluir())
+                   Finally
+                       Banco("delete from gw_clientes where nome='CLIENTE CATEGORIA'")
+                       Banco("delete from gw_clientes_categoria where categoria='CATEGORIA TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClienteGravaPelaTelaEVoltaNaLista()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnClientes", "frm_clientes"), frm_clientes)
+                       tela.cboTipo.Text = "FISICA"
+                       tela.txtNomeFantasia.Text = "cliente de teste"
+                       tela.txtCidade.Text = "SAO PAULO"
+                       Respostas.Enqueue("No")
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Dim linha = Banco("select id,tipo_cliente,cidade from gw_clientes where excluido=0 and idloja=1 and nome='CLIENTE DE TESTE'").Rows(0)
+                       Assert.Equal("FISICA", linha("tipo_cliente").ToString)
+                       Assert.Equal("SAO PAULO", linha("cidade").ToString)
+                       Assert.Contains(CDbl(linha("id")), CType(tela.grdControlLista.DataSource, DataTable).AsEnumerable().Select(Function(r) CDbl(r("Código"))))
+                       Mensagens.Clear()
+                       tela.Novo()
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Assert.Contains(Mensagens, Function(m) m.Contains("nome/fantasia"))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_clientes where nome='CLIENTE DE TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SetorDeEstoquePrincipalNaoSeExclui()
+        NaTela(Sub()
+                   Dim principal = Valor("select id from gw_setores_estoque where excluido=0 and idloja=1 and principal=1")
+                   Assert.NotNull(principal)
+                   Dim tela = DirectCast(PeloMenu("btnCadastroSetorEstoque", "frm_setor_estoque"), frm_setor_estoque)
+                   Dim lista = CType(tela.grdControlLista.DataSource, DataTable)
+                   tela.grdViewLista.FocusedRowHandle = lista.Rows.IndexOf(lista.Select("Código=" & principal.ToString)(0))
+                   Mensagens.Clear() : Respostas.Enqueue("Yes")
+                   tela.btnExcluir.PerformClick()
+                   Espera()
+                   Assert.Contains(Mensagens, Function(m) m.Contains("setor principal"))
+                   Assert.Equal(0, CInt(Valor("select excluido from gw_setores_estoque where id=@p0", principal)))
+                   tela.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GrupoESubgrupoNaoRepeteOSubgrupo()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnCadastroGrupoSubGrupo", "frm_cadastro_grupo_subgrupo"), frm_cadastro_grupo_subgrupo)
+                       tela.cboGrupo.Text = "grupo teste" : tela.txtSubGrupo.Text = "sub teste"
+                       Respostas.Enqueue("No")
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Assert.Equal(1, Banco("select id from gw_grupo where excluido=0 and idloja=1 and grupo='GRUPO TESTE' and subgrupo='SUB TESTE'").Rows.Count)
+                       Mensagens.Clear()
+                       tela.cboGrupo.Text = "OUTRO GRUPO" : tela.txtSubGrupo.Text = "SUB TESTE"
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Assert.Contains(Mensagens, Function(m) m.Contains("SubGrupo já cadastrado"))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_grupo where subgrupo='SUB TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TabelaDePrecoGravaEConsultaCarregaPeloCodigo()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnTabelaPreco", "frm_produto_tabela_preco"), frm_produto_tabela_preco)
+                       tela.txtTitulo.Text = "tabela teste" : tela.cboAcrescimoDesconto.Text = "DESCONTO" : tela.cboFator.Text = "%" : tela.txtValor.Text = "10"
+                       Respostas.Enqueue("No")
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Dim id = Valor("select id from gw_produto_tabela where excluido=0 and idloja=1 and titulo='TABELA TESTE' and fator='%' and acrescimo_desconto='DESCONTO'")
+                       Assert.NotNull(id)
+                       tela.Novo()
+                       tela.txtCodigo.Text = id.ToString
+                       Assert.Equal("TABELA TESTE", tela.txtTitulo.Text)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_produto_tabela where titulo='TABELA TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ArquivoDigitalArvoreRenomeiaEProtegeComDocumentos()
+        NaTela(Sub()
+                   Inicia()
+                   Dim arquivo As New cls_cadastro_arquivo_digital With {.idlojaArquivoDigital = "1", .nomearquivo = "ARQ TESTE", .nomegaveta = "GAVETA 1", .nomepastaArquivoDigitalPasta = "PASTA A"}
+                   Try
+                       arquivo.Grava()
+                       Dim arvore = (New cls_cadastro_arquivo_digital With {.idlojaArquivoDigital = "1"}).CarregaListaArquivosGavetas()
+                       Dim idDe = Function(nome As String) arvore.Select("Arquivo='" & nome & "'")(0)
+                       Assert.Equal(0.0, CDbl(idDe("ARQ TESTE")("idFilho")))
+                       Assert.Equal(CDbl(idDe("ARQ TESTE")("idPrincipal")), CDbl(idDe("GAVETA 1")("idFilho")))
+                       Assert.Equal(CDbl(idDe("GAVETA 1")("idPrincipal")), CDbl(idDe("PASTA A")("idFilho")))
+                       Banco("insert into gw_arquivo_digital_documento (idloja,arquivo,gaveta,pasta,titulo) values (1,'ARQ TESTE','GAVETA 1','PASTA A','DOC')")
+                       Dim gaveta As New cls_cadastro_arquivo_digital With {.idlojaArquivoDigitalGaveta = "1", .nomearquivo = "ARQ TESTE", .nomegaveta = "GAVETA 1"}
+                       Assert.False(gaveta.VerificaExclusao(1))
+                       ' Renaming the drawer carries the new name to its folders and documents.
+                       gaveta.CarregaCodigoGaveta()
+                       gaveta.nomegaveta = "GAVETA 2"
+                       gaveta.Grava()
+                       Assert.Equal("GAVETA 2", Valor("select gaveta from gw_arquivo_digital where tipo=2 and pasta='PASTA A' and arquivo='ARQ TESTE'"))
+                       Assert.Equal("GAVETA 2", Valor("select gaveta from gw_arquivo_digital_documento where titulo='DOC' and arquivo='ARQ TESTE'"))
+                   Finally
+                       Banco("delete from gw_arquivo_digital where arquivo='ARQ TESTE'")
+                       Banco("delete from gw_arquivo_digital_documento where arquivo='ARQ TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SenhaDoOperadorGravadaEUsadaNoAcesso()
+        NaTela(Sub()
+                   Banco("insert into gw_usuarios (idloja,codigo,senha,nome,sobrenome,perfil) values (1,99101,'','SENHA','TESTE','ADMINISTRADOR')")
+                   Try
+                       Dim operadores = DirectCast(PeloMenu("btnOperadores", "frm_cadastro_operadores"), frm_cadastro_operadores)
+                       operadores.txtCodigoOperador.Text = "99101"
+                       QuandoAbrir(Of frm_geracao_senha)(Sub(f)
+                                                             f.txtSenha.Text = "4321" : f.txtConfirmaSenha.Text = "4321"
+                                                             f.btnGravar.PerformClick()
+                                                         End Sub)
+                       operadores.btnSenha.PerformClick()
+                       Espera()
+                       Assert.Equal("4321", Valor("select senha from gw_usuarios where codigo=99101 and idloja=1"))
+                       operadores.Close()
+                       Assert.True(VerificaAcessoSistema("99101", "4321"))
+                   Finally
+                       Banco("delete from gw_usuarios where codigo=99101")
+                   End Try
+               End Sub)
+    End Sub
+End Class
