@@ -2592,6 +2592,21 @@ CREATE TABLE `gw_financeiro_contas` (
   `datahora_excluido` DATETIME NULL
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
+CREATE TABLE `gw_financeiro_dre` (
+  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `idloja` BIGINT NULL DEFAULT 0,
+  `setor_dre` TEXT NULL DEFAULT '',
+  `setor_financeiro` TEXT NULL DEFAULT '',
+  `plano1` TEXT NULL DEFAULT '',
+  `plano2` TEXT NULL DEFAULT '',
+  `plano3` TEXT NULL DEFAULT '',
+  `plano4` TEXT NULL DEFAULT '',
+  `excluido` INT NULL DEFAULT 0,
+  `codigo_operador` BIGINT NULL DEFAULT 0,
+  `nome_operador` TEXT NULL DEFAULT '',
+  `datahora` DATETIME NULL
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
 CREATE TABLE `gw_financeiro_departamento` (
   `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `codigo_operador` BIGINT NULL DEFAULT 0,

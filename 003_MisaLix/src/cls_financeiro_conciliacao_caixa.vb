@@ -90,7 +90,7 @@ Partial Public Class cls_financeiro_conciliacao_caixa
                     Lancamento.DataVencimento = dt.Rows(i)("data_abertura")
                     If IsNumeric(FormasPagamento.DiasRecebimentos) Then
                         If FormasPagamento.DiasRecebimentos > 0 Then
-                            Lancamento.DataVencimento = DateAdd(DateInterval.Day, FormasPagamento.DiasRecebimentos, CDate(dt.Rows(i)("data_abertura")))
+                            Lancamento.DataVencimento = DateAdd(DateInterval.Day, CDbl(FormasPagamento.DiasRecebimentos), CDate(dt.Rows(i)("data_abertura")))
                             ' TICKET methods with a configured weekday take their date from
                             ' CalculaDiaRecebimentoTicket. If that result is not a date, the plain
                             ' day offset is used again.
@@ -99,7 +99,7 @@ Partial Public Class cls_financeiro_conciliacao_caixa
                                 ' is checked with IsDate below rather than trusted.
                                 Lancamento.DataVencimento = Utilitarios.CalculaDiaRecebimentoTicket(dt.Rows(i)("descricao_pag"), CDate(dt.Rows(i)("data_abertura")), True, "")
                                 If Not IsDate(Lancamento.DataVencimento) Then
-                                    Lancamento.DataVencimento = DateAdd(DateInterval.Day, FormasPagamento.DiasRecebimentos, CDate(dt.Rows(i)("data_abertura")))
+                                    Lancamento.DataVencimento = DateAdd(DateInterval.Day, CDbl(FormasPagamento.DiasRecebimentos), CDate(dt.Rows(i)("data_abertura")))
                                 End If
                             End If
                         End If
