@@ -463,4 +463,28 @@ Partial Public Class frm_principal
         End Try
     End Sub
 
+    Private Sub btnCodigoCest_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnCodigoCest.ItemClick
+        Try
+            Utilitario.AbreFormFilho(Me, frm_cadastro_imposto_cest, "cest_cadastro", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Gw")
+        End Try
+    End Sub
+
+    Private Sub btnRastreamentoProduto_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnRastreamentoProduto.ItemClick
+        Try
+            Utilitario.AbreFormFilho(Me, frm_rastreamento_produto, "rastreamento_produto", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Gw")
+        End Try
+    End Sub
+
+    Private Sub btnRastreamentoRelatorio_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnRastreamentoRelatorio.ItemClick
+        Try
+            Utilitario.AbreFormFilho(Me, frm_rastreamento_produto, "rastreamento_produto", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Gw")
+        End Try
+    End Sub
+
 End Class
