@@ -3844,6 +3844,7 @@ CREATE TABLE `gw_nota_inutilizacao` (
   `datahora` DATETIME NULL,
   `estado` TEXT NULL DEFAULT '',
   `idloja` BIGINT NULL DEFAULT 0,
+  `justificativa` TEXT NULL DEFAULT '',
   `modelo` TEXT NULL DEFAULT '',
   `msg_sefaz` MEDIUMTEXT NULL DEFAULT '',
   `nome_operador` TEXT NULL DEFAULT '',

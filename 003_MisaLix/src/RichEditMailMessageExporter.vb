@@ -15,6 +15,6 @@ Public Class RichEditMailMessageExporter
     Public Sub Export()
         _mensagem.IsBodyHtml = True
         _mensagem.BodyEncoding = System.Text.Encoding.UTF8
-        _mensagem.Body = _controle.HtmlText
+        If _controle IsNot Nothing Then _mensagem.Body = _controle.HtmlText
     End Sub
 End Class

@@ -39,6 +39,11 @@ Public Class cls_email_padrao
     Public Property Assunto As String
 
     ''' <summary>
+    ''' An HTML body given as text, sent when there is no CorpoEmail editor.
+    ''' </summary>
+    Public Property CorpoEmailSimples As String
+
+    ''' <summary>
     ''' Holds several addresses joined by ";". Each part is added to CC exactly as written.
     ''' </summary>
     Public Property EmailCopia As String
@@ -197,6 +202,7 @@ Public Class cls_email_padrao
 
             ' Add subject and body text
             message.Subject = _assunto
+            message.Body = CorpoEmailSimples
 
             If _emailCopia <> "" Then
                 Dim myEmail() As String = Strings.Split(_emailCopia, ";")

@@ -149,7 +149,7 @@ Partial Public Class frm_nfe_emissao
 
                 If Nfe.Configuracao.Hambiente = NfeHambiente.HOMOLOGACAO Then
                     lblModeloDocumento.Caption = "NFE EM HOMOLOGAÇÃO"
-                    lblModeloDocumento.Appearance.ForeColor = Drawing.Color.DarkRed
+                    lblModeloDocumento.Appearance.ForeColor = System.Drawing.Color.DarkRed
                 Else
                     lblModeloDocumento.Caption = "NFE EM PRODUÇÃO"
                 End If
