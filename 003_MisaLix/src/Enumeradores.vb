@@ -239,6 +239,8 @@ End Enum
 Public Enum OpcaoOrcamentoTransferencia
     ENTRADA = 0
     SAIDA = 1
+    EntradaOrcamento = 0
+    SaidaOrcamento = 1
 End Enum
 
 Public Enum OperadorEstoque
@@ -253,6 +255,11 @@ Public Enum OrcamentoSituacao
     FATURADO = 3
     FINANCEIRO_NFE = 4
     ORCAMENTO_TRANSFERENCIA_PRODUTO = 5
+    FINALIZADOFATURADO = 6
+    FINALIZADONAOFATURADO = 7
+    NAOFINALIZADO = 8
+    TODOS = 9
+    FINALIZADOEMABERTO = 10
 End Enum
 
 Public Enum PlanoContaSelecao
@@ -304,6 +311,8 @@ Public Enum SetorCadastro
     FUNCIONARIOS = 3
     RECEBIMENTOS = 4
     TRANSFERENCIA = 5
+    FORNECEDOR = 2
+    FORMA_RECEBIMENTO = 4
 End Enum
 
 ''' <summary>

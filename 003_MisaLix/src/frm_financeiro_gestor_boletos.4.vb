@@ -142,11 +142,11 @@ Partial Public Class frm_financeiro_gestor_boletos
                             ' cash-book entry is made. If GravaBaixa then fails, the account keeps
                             ' these new amounts. Credor/devedor and the four plano levels are sent
                             ' as single strings joined with "|".
-                            financeiroDll.SetConta(mdllicenca.Idloja, financeiroDll.DadosConta.id, SetorFinanceiro.SetorPadrao _
+                            financeiroDll.SetConta(mdllicenca.Idloja, financeiroDll.DadosConta.id, GwEnum.Enuns.SetorFinanceiro.SetorPadrao _
                                               , financeiroDll.DadosConta.codigo_credordevedor & "|" & financeiroDll.DadosConta.nome_fantasia _
                                               , financeiroDll.DadosConta.plano1 & "|" & financeiroDll.DadosConta.plano2 & "|" & financeiroDll.DadosConta.plano3 & "|" & financeiroDll.DadosConta.plano4 _
                                               , bruto, desconto, mora_multa, liquido, financeiroDll.DadosConta.data_emissao, financeiroDll.DadosConta.data_vencimento _
-                                              , CodigoUsuarioAbertura, NomeUsuarioAbertura, SetorCadastro.SetorPadrao _
+                                              , CodigoUsuarioAbertura, NomeUsuarioAbertura, GwEnum.Enuns.SetorCadastro.SetorPadrao _
                                               , financeiroDll.DadosConta.numero_lote, financeiroDll.DadosConta.numero_referencia _
                                               , SetorReferencia.NFe, financeiroDll.DadosConta.codigo_barras _
                                               , financeiroDll.DadosConta.numero_documento, financeiroDll.DadosConta.obs _

@@ -225,7 +225,7 @@ Partial Public Class frm_orcamento
                 orcamento.OpcaoProcura = Me.cmbOpcaoProcura.Text
 
                 ' Any status other than "Pendente" searches finalized quotes.
-                Me.grdControlOrcamentos.DataSource = orcamento.CarregaOrcamentoFinalizado(IIf(Me.cmbStatus.Text = "Pendente", Funcoes.OrcamentoSituacao.PENDENTE, Funcoes.OrcamentoSituacao.FINALIZADO_ORCAMENTO))
+                Me.grdControlOrcamentos.DataSource = orcamento.CarregaOrcamentoFinalizado(IIf(Me.cmbStatus.Text = "Pendente", OrcamentoSituacao.PENDENTE, OrcamentoSituacao.FINALIZADO_ORCAMENTO))
                 Me.grdViewOrcamentos.BestFitColumns()
                 orcamento = Nothing
                 ' The product and payment grids follow the focused row of the new result, and are
