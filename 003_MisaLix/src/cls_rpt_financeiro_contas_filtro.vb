@@ -1,5 +1,5 @@
-' The filter the financial reports share: the period and which date it applies to, the stores ticked on the screen,
-' the situation and sector of the accounts, the cash session and order of a receipt, and the progress bar to move.
+' The filter the financial, sales, purchase and registration reports share: the period and which date it applies to, the stores
+' ticked on the screen, the situation and sector of the accounts, the cash session and order of a receipt, the report's options and the progress bar to move.
 Public Class cls_rpt_financeiro_contas_filtro
     Public Property IdLojaCadastro As String
     Public Property DataInicial As Date
@@ -18,6 +18,9 @@ Public Class cls_rpt_financeiro_contas_filtro
     Public Property ExibirDadosAnteriores As Boolean
     Public Property IncluirContasForaResultado As Boolean
     Public Property RelatorioSelecionado As String = ""
+    Public Property CalcularPelaMedia As Boolean
+    Public Property SepararPorEmpresas As Boolean
+    Public Property ExibirDadosFiscais As Boolean
 
     ' The codes of the stores ticked on EmpresasSelecionadas.
     Public Function LojasSelecionadas() As List(Of Object)
