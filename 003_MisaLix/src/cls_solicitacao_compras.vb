@@ -1023,4 +1023,11 @@ Public Class cls_solicitacao_compras
         End Try
     End Function
 
+    ''' <summary>
+    ''' The next purchase request number: one past the highest ever used.
+    ''' </summary>
+    Private Function GeraNumeroSolicitacaoCompras() As Double
+        Return ConsultaMysqlParametros("select coalesce(max(numero_solicitacao),0)+1 as numero from gw_compras_solicitacao").Rows(0)("numero")
+    End Function
+
 End Class

@@ -1261,6 +1261,11 @@ Public Class cls_transferencia_estoque
         End Try
     End Function
 
-
+    ''' <summary>
+    ''' The next transfer number: one past the highest ever used.
+    ''' </summary>
+    Private Function GeraNumeroTransferenciaEstoque() As Double
+        Return ConsultaMysqlParametros("select coalesce(max(numero_transferencia),0)+1 as numero from gw_estoque_transferencia").Rows(0)("numero")
+    End Function
 
 End Class
