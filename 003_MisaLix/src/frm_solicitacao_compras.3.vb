@@ -16,7 +16,7 @@ Partial Public Class frm_solicitacao_compras
 
     End Sub
 
-    Private Sub btnImprimirSolicitacaoCompra_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnImprimirSolicitacaoCompra_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnImprimirSolicitacaoCompra.ItemClick
         ImprimirSolicitacoesRealizadas()
     End Sub
 
@@ -33,11 +33,11 @@ Partial Public Class frm_solicitacao_compras
         End Try
     End Sub
 
-    Private Sub btnPesquisaEstoque_Click(sender As Object, e As EventArgs)
+    Private Sub btnPesquisaEstoque_Click(sender As Object, e As EventArgs) Handles btnPesquisaEstoque.Click
         PesquisaEstoque()
     End Sub
 
-    Private Sub btnReimprimirSolicitacao_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnReimprimirSolicitacao_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnReimprimirSolicitacao.ItemClick
         Imprimir()
     End Sub
 
