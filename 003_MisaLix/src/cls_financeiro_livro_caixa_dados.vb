@@ -21,4 +21,5 @@ Public Class cls_financeiro_livro_caixa_dados
     Public Property SetorOperacao As LocalOperacaoFinanceiro
     Public Property MotivoExclusao As String
     Public Property SetorReferencia As SetorReferenciaConta
+    Public Property ContaAntecipada As Boolean
 End Class

@@ -369,15 +369,15 @@ Partial Public Class frm_financeiro_concilia_caixa
     End Sub
 
     Private Sub txtIdCredorDevedor_KeyDown(sender As Object, e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter Then grdViewLancamento.PostEditor()
+        If e.KeyCode = Keys.Enter Then grdViewLancamento.UpdateCurrentRow()
     End Sub
 
     Private Sub txtIdCredorDevedor_KeyUp(sender As Object, e As KeyEventArgs)
-        If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then grdViewLancamento.PostEditor()
+        If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then grdViewLancamento.UpdateCurrentRow()
     End Sub
 
     Private Sub txtIdCredorDevedor_EditValueChanged(sender As Object, e As EventArgs)
-        grdViewLancamento.PostEditor()
+        grdViewLancamento.UpdateCurrentRow()
     End Sub
 #End Region
 End Class

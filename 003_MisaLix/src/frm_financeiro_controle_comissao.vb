@@ -101,6 +101,7 @@ Partial Public Class frm_financeiro_controle_comissao
     ''' every WithEvents field below is Nothing. The grid structure therefore has to be built after
     ''' it, never before.
     ''' </summary>
+    Private components As System.ComponentModel.IContainer
     Public Sub New()
 
         ' This call is required by the designer.

@@ -43,7 +43,7 @@ Public Class frm_financeiro_fatanomes
 
     Private Sub CarregaListaEmpresas()
         Try
-            Dim columnView1 As ColumnView = CType(grcempresa.MainView, ColumnView)
+            Dim columnView1 As DevExpress.XtraGrid.Views.Base.ColumnView = CType(grcempresa.MainView, DevExpress.XtraGrid.Views.Base.ColumnView)
 
             columnView1.Columns.Clear()
 

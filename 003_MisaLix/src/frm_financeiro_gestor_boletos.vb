@@ -37,6 +37,7 @@ Partial Public Class frm_financeiro_gestor_boletos
     ''' CriaEstruturaGridBoletos must run after InitializeComponent, because the controls are
     ''' created there and these fields are still Nothing before that call.
     ''' </summary>
+    Private components As System.ComponentModel.IContainer
     Public Sub New()
 
         ' This call is required by the designer.
