@@ -88,11 +88,20 @@ Public Class cls_utilitarios
         Return empresas
     End Function
 
+    ''' <summary>
+    ''' Counts the ticked stores and keeps their codes in IdlojaCadastro, joined by "|".
+    ''' </summary>
     Public Sub CarregaEmpresasSelecionadas(ByVal gridEmpresas As GridView)
         TotalEmpresasSelecao = 0
+        Dim lojas As New List(Of String)
+        Dim campo As String = If(gridEmpresas.Columns("Código") IsNot Nothing, "Código", "Id")
         For i As Integer = 0 To gridEmpresas.RowCount - 1
-            If Convert.ToString(gridEmpresas.GetRowCellValue(i, "Check")) = "1" Then TotalEmpresasSelecao += 1
+            If Convert.ToString(gridEmpresas.GetRowCellValue(i, "Check")) = "1" Then
+                TotalEmpresasSelecao += 1
+                lojas.Add(Convert.ToString(gridEmpresas.GetRowCellValue(i, campo)))
+            End If
         Next
+        IdlojaCadastro = String.Join("|", lojas)
     End Sub
 
     ''' <summary>
