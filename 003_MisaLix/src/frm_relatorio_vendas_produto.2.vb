@@ -29,7 +29,7 @@ Partial Public Class frm_relatorio_vendas_produto
         Try
             ' A single 8-point bold font is shared by both grids. Its family comes from the report
             ' grid's row font.
-            Dim fon As New Font(grdViewRelatorios.Appearance.Row.Font.Name, 8, Drawing.FontStyle.Bold)
+            Dim fon As New Font(grdViewRelatorios.Appearance.Row.Font.Name, 8, System.Drawing.FontStyle.Bold)
             CriaColunaGridGeral(grdViewRelatorios, grdControlRelatorios, True, "Descrição", FormatType.None, False, True, "", False, True, True, True, "", False, 0, False, False, False, True, True, True, False, False, False, False, True, True, True, True, DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, "", Nothing, False)
             CriaColunaGridGeral(grdViewRelatorios, grdControlRelatorios, False, "Status", FormatType.None, False, True, "", False, False, True, True, "", False, 0, False, False, False, True, True, True, False, False, False, False, True, True, True, True, DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, "", Nothing, False)
             CriaColunaGridGeral(grdViewRelatorios, grdControlRelatorios, False, "Comando", FormatType.None, False, True, "", False, False, True, True, "", False, 0, False, False, False, True, True, True, False, False, False, False, True, True, True, True, DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, "", Nothing, False)

@@ -2,6 +2,7 @@ Imports ACBrNFeMonitor
 Imports DevExpress.Data.Filtering
 Imports DevExpress.XtraEditors.Filtering
 Imports DevExpress.XtraGrid.Columns
+Imports DevExpress.XtraGrid
 Imports DevExpress.Utils
 
 Partial Public Class frm_relatorio_vendas_produto

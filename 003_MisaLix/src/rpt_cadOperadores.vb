@@ -17,7 +17,7 @@ Partial Public Class rpt_cadOperadores
     Friend WithEvents XrLine6 As DevExpress.XtraReports.UI.XRLine
     Friend WithEvents subReportContatosOperadores As DevExpress.XtraReports.UI.XRSubreport
 
-    Private cadastroContato As cls_cadastro_contato
+    Private cadastroContato As New cls_cadastro_contato
 
     ''' <summary>
     ''' Runs once for each operator row the main report prints, so the contact table is rebuilt for
