@@ -5,7 +5,7 @@ Public Class frm_relatorio_cortesia
     Inherits frm_relatorio_padrao
 
     Public Sub New()
-        MyBase.New("Relatório de Cortesias", True, False)
+        MyBase.New("Relatório de Cortesias", True)
         Name = "frm_relatorio_cortesia"
         ColunaGrupo = "Data"
         ColunasMoeda = {"SubTotal", "Desconto", "Serviço", "Valor Cortesia"}

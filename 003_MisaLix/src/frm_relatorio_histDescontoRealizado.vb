@@ -5,7 +5,7 @@ Public Class frm_relatorio_histDescontoRealizado
     Inherits frm_relatorio_padrao
 
     Public Sub New()
-        MyBase.New("Histórico de Descontos Realizados", True, False)
+        MyBase.New("Histórico de Descontos Realizados", True)
         Name = "frm_relatorio_histDescontoRealizado"
         ColunaGrupo = "Data"
         ColunasMoeda = {"Valor"}

@@ -5,7 +5,7 @@ Public Class frm_relatorio_histMesasFechadas
     Inherits frm_relatorio_padrao
 
     Public Sub New()
-        MyBase.New("Histórico de Mesas/Cartões Fechados", True, False)
+        MyBase.New("Histórico de Mesas/Cartões Fechados", True)
         Name = "frm_relatorio_histMesasFechadas"
         ColunaGrupo = "Data"
         ColunasMoeda = {"Total Produtos", "Serviço", "Desconto", "Líquido"}

@@ -5,7 +5,7 @@ Public Class frm_relatorio_histProdExcluido
     Inherits frm_relatorio_padrao
 
     Public Sub New()
-        MyBase.New("Histórico de Produtos Cancelados", True, False)
+        MyBase.New("Histórico de Produtos Cancelados", True)
         Name = "frm_relatorio_histProdExcluido"
         ColunaGrupo = "Data"
         ColunasMoeda = {"Unitário", "Total"}

@@ -5,7 +5,7 @@ Public Class frm_relatorio_histProdTransferido
     Inherits frm_relatorio_padrao
 
     Public Sub New()
-        MyBase.New("Histórico de Produtos Transferidos", True, False)
+        MyBase.New("Histórico de Produtos Transferidos", True)
         Name = "frm_relatorio_histProdTransferido"
         ColunaGrupo = "Data"
         ColunasMoeda = {"Unitário", "Total"}

@@ -5,7 +5,7 @@ Public Class frm_relatorio_histTrocoextra
     Inherits frm_relatorio_padrao
 
     Public Sub New()
-        MyBase.New("Histórico de Troco Extra", True, False)
+        MyBase.New("Histórico de Troco Extra", True)
         Name = "frm_relatorio_histTrocoextra"
         ColunaGrupo = "Data"
         ColunasMoeda = {"Valor"}

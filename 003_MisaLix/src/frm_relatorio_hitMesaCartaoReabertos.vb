@@ -5,7 +5,7 @@ Public Class frm_relatorio_hitMesaCartaoReabertos
     Inherits frm_relatorio_padrao
 
     Public Sub New()
-        MyBase.New("Histórico de Mesas/Cartões Reabertos", True, False)
+        MyBase.New("Histórico de Mesas/Cartões Reabertos", True)
         Name = "frm_relatorio_hitMesaCartaoReabertos"
         ColunaGrupo = "Data"
         ColunasMoeda = {"Líquido"}

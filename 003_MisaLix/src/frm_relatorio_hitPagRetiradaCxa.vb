@@ -5,7 +5,7 @@ Public Class frm_relatorio_hitPagRetiradaCxa
     Inherits frm_relatorio_padrao
 
     Public Sub New()
-        MyBase.New("Histórico de Pagamentos e Retiradas do Caixa", True, False)
+        MyBase.New("Histórico de Pagamentos e Retiradas do Caixa", True)
         Name = "frm_relatorio_hitPagRetiradaCxa"
         ColunaGrupo = "Tipo"
         ColunasMoeda = {"Valor"}

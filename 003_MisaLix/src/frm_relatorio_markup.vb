@@ -5,7 +5,7 @@ Public Class frm_relatorio_markup
     Inherits frm_relatorio_padrao
 
     Public Sub New()
-        MyBase.New("Relatório de Markup", True, False)
+        MyBase.New("Relatório de Markup", True)
         Name = "frm_relatorio_markup"
         ColunaGrupo = "Nº Markup"
         ColunasMoeda = {"Valor Anterior", "Valor Alterado"}

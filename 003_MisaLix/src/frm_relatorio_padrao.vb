@@ -4,8 +4,8 @@ Imports DevExpress.XtraEditors
 ''' <summary>
 ''' Base of the reports written for MisaLix whose screens no part held: ribbon with Gerar (F5),
 ''' Imprimir (F7), Expandir, Contrair and Voltar (Esc); the operator's stores to tick, and the period
-''' or the ATIVO/EXCLUÍDO filter when the report asks for them; the result grid, grouped by the
-''' report's column. Each report says what it reads.
+''' when the report asks for one; the result grid, grouped by the report's column. Each report says
+''' what it reads.
 ''' </summary>
 Public Class frm_relatorio_padrao
     Inherits XtraForm
@@ -22,7 +22,6 @@ Public Class frm_relatorio_padrao
     Friend grdViewRelatorio As New DevExpress.XtraGrid.Views.Grid.GridView
     Friend dtpInicial As New DateEdit With {.Width = 100}
     Friend dtpFinal As New DateEdit With {.Width = 100}
-    Friend cboFiltrar As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Width = 110}
     Protected pnlFiltro As New FlowLayoutPanel With {.Dock = DockStyle.Top, .AutoSize = True, .Padding = New Padding(6)}
     ''' <summary>Column the result is grouped by ("" for none).</summary>
     Protected ColunaGrupo As String = ""
@@ -31,10 +30,10 @@ Public Class frm_relatorio_padrao
     Private ReadOnly usaPeriodo As Boolean
 
     Public Sub New()
-        Me.New("", True, False)
+        Me.New("", True)
     End Sub
 
-    Public Sub New(ByVal titulo As String, ByVal usaPeriodo As Boolean, ByVal usaFiltro As Boolean)
+    Public Sub New(ByVal titulo As String, ByVal usaPeriodo As Boolean)
         Text = titulo
         Me.usaPeriodo = usaPeriodo
         Dim pagina As New Ribbon.RibbonPage With {.Text = titulo}
@@ -51,7 +50,6 @@ Public Class frm_relatorio_padrao
         Next
         grdViewRelatorio.OptionsBehavior.Editable = False
         If usaPeriodo Then AdicionaFiltro("Data Inicial", dtpInicial) : AdicionaFiltro("Data Final", dtpFinal)
-        If usaFiltro Then AdicionaFiltro("Filtrar", cboFiltrar)
         Controls.Add(grdControlRelatorio)
         Controls.Add(grdControlEmpresa)
         Controls.Add(pnlFiltro)
@@ -68,7 +66,7 @@ Public Class frm_relatorio_padrao
         pnlFiltro.Controls.Add(quadro)
     End Sub
 
-    ''' <summary>What the report shows for the ticked stores, the period and the filter.</summary>
+    ''' <summary>What the report shows for the ticked stores and the period.</summary>
     Protected Overridable Function Consulta() As DataTable
         Return New DataTable
     End Function
@@ -92,20 +90,6 @@ Public Class frm_relatorio_padrao
     Protected ReadOnly Property Periodo As String
         Get
             Return If(IsDate(dtpInicial.EditValue), dtpInicial.Text & " a " & dtpFinal.Text, "")
-        End Get
-    End Property
-
-    ''' <summary>"0" for ATIVO, "1" for EXCLUÍDO: the excluido column's value.</summary>
-    Protected ReadOnly Property Filtro As String
-        Get
-            Return If(cboFiltrar.Text = "ATIVO", "0", "1")
-        End Get
-    End Property
-
-    ''' <summary>The ticked stores as the report classes take them: "(idloja='1' or idloja='2')".</summary>
-    Protected ReadOnly Property LojaPesquisa As String
-        Get
-            Return "(" & String.Join(" or ", LojasMarcadas.Select(Function(id) "idloja='" & CDbl(id) & "'")) & ")"
         End Get
     End Property
 
@@ -163,8 +147,6 @@ Public Class frm_relatorio_padrao
         Try
             dtpInicial.EditValue = New Date(Date.Now.Year, Date.Now.Month, 1)
             dtpFinal.EditValue = Date.Now.Date
-            cboFiltrar.Items.AddRange(New Object() {"ATIVO", "EXCLUÍDO"})
-            cboFiltrar.Text = "ATIVO"
             grdControlEmpresa.DataSource = New cls_utilitarios().CarregaListaEmpresaFiltro(PerfildoOperadorLogado, Idloja)
             grdViewEmpresa.Columns("Check").ColumnEdit = New DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit With {.ValueChecked = "1", .ValueUnchecked = "0", .ValueGrayed = ""}
             grdViewEmpresa.BestFitColumns()

@@ -5,7 +5,7 @@ Public Class frm_relatorio_penduras
     Inherits frm_relatorio_padrao
 
     Public Sub New()
-        MyBase.New("Relatório de Penduras", True, False)
+        MyBase.New("Relatório de Penduras", True)
         Name = "frm_relatorio_penduras"
         ColunaGrupo = "Cliente"
         ColunasMoeda = {"Total Produtos", "Serviço", "Desconto", "Valor Pendura", "Valor Pago"}

@@ -5,7 +5,7 @@ Public Class frm_relatorio_pontoesquilibrio
     Inherits frm_relatorio_padrao
 
     Public Sub New()
-        MyBase.New("Relatório Ponto de Equilíbrio", True, False)
+        MyBase.New("Relatório Ponto de Equilíbrio", True)
         Name = "frm_relatorio_pontoesquilibrio"
         ColunasMoeda = {"Vendas", "Despesas", "Resultado"}
     End Sub

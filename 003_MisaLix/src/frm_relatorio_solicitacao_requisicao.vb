@@ -5,7 +5,7 @@ Public Class frm_relatorio_solicitacao_requisicao
     Inherits frm_relatorio_padrao
 
     Public Sub New()
-        MyBase.New("Relatório de Solicitações de Mercadoria", True, False)
+        MyBase.New("Relatório de Solicitações de Mercadoria", True)
         Name = "frm_relatorio_solicitacao_requisicao"
         ColunaGrupo = "Nº Solicitação"
         ColunasMoeda = {"Total"}

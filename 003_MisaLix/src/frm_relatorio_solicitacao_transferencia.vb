@@ -5,7 +5,7 @@ Public Class frm_relatorio_solicitacao_transferencia
     Inherits frm_relatorio_padrao
 
     Public Sub New()
-        MyBase.New("Relatório de Solicitações de Transferência", True, False)
+        MyBase.New("Relatório de Solicitações de Transferência", True)
         Name = "frm_relatorio_solicitacao_transferencia"
         ColunaGrupo = "Nº Solicitação"
     End Sub

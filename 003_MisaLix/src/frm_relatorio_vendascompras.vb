@@ -5,7 +5,7 @@ Public Class frm_relatorio_vendascompras
     Inherits frm_relatorio_padrao
 
     Public Sub New()
-        MyBase.New("Relatório Vendas x Compras", True, False)
+        MyBase.New("Relatório Vendas x Compras", True)
         Name = "frm_relatorio_vendascompras"
         ColunasMoeda = {"Vendas", "Compras", "Resultado"}
     End Sub
