@@ -833,6 +833,7 @@ CREATE TABLE `gw_checkout_ocorrencia_acumulado` (
 CREATE TABLE `gw_clientes` (
   `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `aceitar_negativo` TEXT NULL DEFAULT '',
+  `arquivo_layout` TEXT NULL DEFAULT '',
   `alterar_endereco` INT NULL DEFAULT 0,
   `bairro` TEXT NULL DEFAULT '',
   `bairroentrega` TEXT NULL DEFAULT '',
@@ -1924,11 +1925,17 @@ CREATE TABLE `gw_divisao_cupom` (
 
 CREATE TABLE `gw_email_configuracao` (
   `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `assunto` TEXT NULL DEFAULT '',
+  `assunto_aviso` TEXT NULL DEFAULT '',
   `codigo_operador` BIGINT NULL DEFAULT 0,
+  `corpo` MEDIUMTEXT NULL DEFAULT '',
+  `corpo_aviso` MEDIUMTEXT NULL DEFAULT '',
   `email` TEXT NULL DEFAULT '',
+  `forma_recebimento` TEXT NULL DEFAULT '',
   `idloja` BIGINT NULL DEFAULT 0,
   `nome_operador` TEXT NULL DEFAULT '',
   `numero_caixa` BIGINT NULL DEFAULT 0,
+  `plano_conta` TEXT NULL DEFAULT '',
   `porta` TEXT NULL DEFAULT '',
   `requer_autenticacao` INT NULL DEFAULT 0,
   `senha` TEXT NULL DEFAULT '',

@@ -44,6 +44,15 @@ Public Class cls_email_padrao
     Public Property CorpoEmailSimples As String
 
     ''' <summary>
+    ''' The monthly billing's settings kept with the account: chart of accounts and payment form
+    ''' (joined by "|"), and the subject and text of the overdue notice.
+    ''' </summary>
+    Public Property PlanoConta As String
+    Public Property FormaRecebimento As String
+    Public Property AssuntoAviso As String
+    Public Property CorpoAviso As String
+
+    ''' <summary>
     ''' Holds several addresses joined by ";". Each part is added to CC exactly as written.
     ''' </summary>
     Public Property EmailCopia As String
@@ -280,6 +289,8 @@ Public Class cls_email_padrao
             ' Every field is overwritten. The flag is stored as "0"/"1" so CBool can read it back
             ' on load.
             RealizaConecaoMysqlDataTable("update gw_email_configuracao set email='" & EscapaSql(_emailRemetente) & "',senha='" & EscapaSql(senhaCrip) & "',smtp='" & EscapaSql(_smtp) & "',porta='" & EscapaSql(_portaSmtp) & "',requer_autenticacao='" & IIf(_requerAutenticacao = False, "0", "1") & "' where id='" & idConfigEmail & "'")
+            ConsultaMysqlParametros("update gw_email_configuracao set assunto=@p1,corpo=@p2,plano_conta=@p3,forma_recebimento=@p4,assunto_aviso=@p5,corpo_aviso=@p6 where id=@p0",
+                                    idConfigEmail, If(Assunto, ""), If(CorpoEmailSimples, ""), If(PlanoConta, ""), If(FormaRecebimento, ""), If(AssuntoAviso, ""), If(CorpoAviso, ""))
             utilitarios = Nothing
         Catch ex As Exception
             Throw New Exception(ex.Message)
@@ -307,6 +318,12 @@ Public Class cls_email_padrao
                 _smtp = CStr(table.Rows(0)("smtp"))
                 _portaSmtp = CStr(table.Rows(0)("porta"))
                 _requerAutenticacao = CBool(table.Rows(0)("requer_autenticacao"))
+                _assunto = table.Rows(0)("assunto").ToString
+                CorpoEmailSimples = table.Rows(0)("corpo").ToString
+                PlanoConta = table.Rows(0)("plano_conta").ToString
+                FormaRecebimento = table.Rows(0)("forma_recebimento").ToString
+                AssuntoAviso = table.Rows(0)("assunto_aviso").ToString
+                CorpoAviso = table.Rows(0)("corpo_aviso").ToString
                 Return True
 
             Else

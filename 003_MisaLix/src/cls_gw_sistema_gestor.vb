@@ -9,6 +9,7 @@ Public Class cls_gw_sistema_gestor
     Public Financeiro As New cls_financeiro_contas
 
     Public Ecommerce As New cls_gw_sistema_ecommerce
+    Public Contratos As New cls_sistema_contratos
 
     Private cadastroCliente As New cls_cadastro_cliente
     Private produto As New cls_produto_venda

@@ -124,7 +124,7 @@ Public Class cls_sistema_contratos
             Directory.CreateDirectory(Application.StartupPath & "\TempImg\" & codicoAberturaImg)
             _texto.SaveDocument(Application.StartupPath & "\TempImg\" & codicoAberturaImg & "\" & nomeArquivo, DevExpress.XtraRichEdit.DocumentFormat.Rtf)
             strImagem = Application.StartupPath & "\TempImg\" & codicoAberturaImg & "\" & nomeArquivo
-            utilDllGlobalTemp.CriaPastaProvedorIIS(lisPastas)
+            utilDllGlobal.CriaPastaProvedorIIS(lisPastas)
             ' A failed upload stops here, before any database row is inserted or changed.
             If Not utilDllGlobal.SalvaArquivoParaServidor("\Documentos\Contratos\", strImagem) Then
                 Throw New Exception(utilDllGlobal.Ocorrencia)

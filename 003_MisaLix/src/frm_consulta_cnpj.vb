@@ -390,7 +390,7 @@ Public Class frm_consulta_cnpj
                         VoltaTela()
                     Else
                         Me.Enabled = True
-                        MsgBox("Ocorreu um erro no retorno do sintegra:" & vbNewLine & ocliente.Element("STATUS"), vbCritical, "Gw")
+                        MsgBox("Ocorreu um erro no retorno do sintegra:" & vbNewLine & ocliente.Element("STATUS").Value, vbCritical, "Gw")
                         prgbarra.Visible = False
                         txtCaptcha.Text = ""
                         Atualizar()

@@ -7,6 +7,7 @@ Partial Public Class frm_suporte_atendimento
 
     Dim suporte As cls_sistema_suporte
     Dim utilitarios As cls_utilitarios
+    Dim utilitariosCalculo As cls_utilitarios
     ''' <summary>
     ''' This is kept apart from suporte, so the next-technician refresh never replaces the instance
     ''' another method is using.

@@ -358,7 +358,7 @@ Partial Public Class frm_suporte_gestor
 
             ' vbDefaultButton2 makes No the default button, so pressing Enter does not generate
             ' orders.
-            Dim resp = MsgBox("Você confirma a geração da os?", vbDefaultButton2 + VbMsgBoxStyle.YesNo, "Gw")
+            Dim resp = MsgBox("Você confirma a geração da os?", vbDefaultButton2 + MsgBoxStyle.YesNo, "Gw")
 
             If resp = vbNo Then
                 Exit Sub
@@ -522,7 +522,7 @@ Partial Public Class frm_suporte_gestor
             ' With an empty grid nothing is printed and no message is shown.
             If grdViewOs.RowCount > 0 Then
                 ' chama a função de cima do layout para impressão 
-                FormataImpressaoRelatorio(grdControlOs, "Pesquisa Os", "", True, "", Nothing, Nothing, Nothing, False, 100, 40, 0, 0, False)
+                FormataImpressaoRelatorio(grdControlOs, "Pesquisa Os", "", True, "", Nothing, Nothing, Nothing, False, 100, 40, 0, 0)
             End If
 
         Catch ex As Exception

@@ -1,6 +1,8 @@
 Partial Class frm_suporte_gestor
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private components As System.ComponentModel.IContainer
+
     'OBSERVAÇÃO: o procedimento a seguir é exigido pelo Windows Form Designer
     'Pode ser modificado utilizando o Windows Form Designer.  
     'Não o modifique usando o editor de códigos.

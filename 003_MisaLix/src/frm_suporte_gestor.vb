@@ -48,6 +48,8 @@ Partial Public Class frm_suporte_gestor
     ''' Runs InitializeComponent before CriaGrid, so every control field declared above already
     ''' exists when CriaGrid runs. Before InitializeComponent these fields are Nothing.
     ''' </summary>
+    Private operadores As cls_cadastro_operadores
+
     Public Sub New()
         Me.InitializeComponent()
         Me.CriaGrid()
