@@ -164,7 +164,7 @@ Partial Module mdlfuncoesgerais
             If System.IO.File.Exists(Caminholocalfoto) Then
                 Dim imagelogo As System.Drawing.Bitmap = New System.Drawing.Bitmap(Caminholocalfoto)
                 Dim tela As System.Drawing.Image.GetThumbnailImageAbort = New System.Drawing.Image.GetThumbnailImageAbort(AddressOf ThumbnailCallback)
-                Dim img As Drawing.Image = imagelogo.GetThumbnailImage(100, 35, tela, New IntPtr())
+                Dim img As System.Drawing.Image = imagelogo.GetThumbnailImage(100, 35, tela, New IntPtr())
                 link.Images.Add(img)
             End If
 

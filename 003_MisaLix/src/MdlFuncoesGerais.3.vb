@@ -242,8 +242,8 @@ Partial Module MdlFuncoesGerais
         pageBrick.AutoWidth = True
 
         'brick 2
-        pageBrick = e.Graph.DrawPageInfo(PageInfo.Number, NomeVersaoGw, Drawing.Color.Black, r, DevExpress.XtraPrinting.BorderSide.None)
-        pageBrick.Font = New Drawing.Font("Tahoma", 8, FontStyle.Regular)
+        pageBrick = e.Graph.DrawPageInfo(PageInfo.Number, NomeVersaoGw, System.Drawing.Color.Black, r, DevExpress.XtraPrinting.BorderSide.None)
+        pageBrick.Font = New System.Drawing.Font("Tahoma", 8, FontStyle.Regular)
         pageBrick.Alignment = BrickAlignment.Near
         pageBrick.AutoWidth = True
 

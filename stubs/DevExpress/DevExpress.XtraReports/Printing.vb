@@ -292,3 +292,20 @@ Namespace DevExpress.XtraPrinting
     End Class
 
 End Namespace
+
+Namespace DevExpress.XtraPrinting.Drawing
+
+    Public Enum DirectionMode
+        Horizontal
+        ForwardDiagonal
+        Vertical
+        BackwardDiagonal
+    End Enum
+
+    ''' <summary>The text a report prints across its pages.</summary>
+    Public Class Watermark
+        Public Property Text As String = ""
+        Public Property TextDirection As DirectionMode = DirectionMode.ForwardDiagonal
+    End Class
+
+End Namespace

@@ -68,6 +68,7 @@ Namespace DevExpress.XtraReports.UI
         Public Property ShowPrintMarginsWarning As Boolean = True
         Public Property ShowPrintStatusDialog As Boolean = True
         Public Property RequestParameters As Boolean = True
+        Public ReadOnly Property Watermark As New DevExpress.XtraPrinting.Drawing.Watermark
 
         Public Property ReportUnit As ReportUnit
             Get
