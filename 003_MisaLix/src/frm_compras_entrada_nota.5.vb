@@ -472,13 +472,13 @@ Partial Public Class frm_compras_entrada_nota
 
     End Sub
 
-    Private Sub btnVoltar_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs)
+    Private Sub btnVoltar_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnVoltar.ItemClick
 
         VoltarTela()
 
     End Sub
 
-    Private Sub cmbEmpresas_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cmbEmpresas_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbEmpresas.SelectedIndexChanged
 
         SelecionaSetorEstoque(False)
 
