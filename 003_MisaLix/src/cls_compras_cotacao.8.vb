@@ -88,7 +88,7 @@ Partial Public Class cls_compras_cotacao
                         ' The quotation number is written back to the request after each product,
                         ' not once at the end.
                         solicitacao.numero_cotacao = _numeroCotacao
-                        solicitacao.GravaNumeroCotacao()
+                        solicitacao.AtualizaStatusFinalizadoSolicitacao()
                     End If
                 Next
             Else
