@@ -64,7 +64,7 @@ Partial Public Class frm_cotacao_compras
 
 #End Region
 
-    Private Sub frm_cotacao_compras_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub frm_cotacao_compras_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         Try
             ' Pending messages are processed first, and keys are then ignored while the form is
             ' disabled during long loads (see the product lookup below).
@@ -91,7 +91,7 @@ Partial Public Class frm_cotacao_compras
             MdErroGeral.GravaErroGeral(Err.Number, Err.Description, ex)
         End Try
     End Sub
-    Private Sub frm_cotacao_compras_Load(sender As Object, e As EventArgs)
+    Private Sub frm_cotacao_compras_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
             rpGroupImportarArquivos.Visible = False
             grupoVerificaCotacao.Visible = True
