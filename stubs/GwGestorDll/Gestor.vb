@@ -115,6 +115,10 @@ Namespace GwGestorDll.AppEvraFen
         Public Function ObterPacoteGw(codigoCliente As Long) As GwUtil.Model.PacoteGwViewModel
             Throw New LicencaRecusadaException
         End Function
+
+        Public Function GravarPedidoRevenda(pedido As GwOffice.Models.gw_pedido_revenda) As Boolean
+            Throw New LicencaRecusadaException
+        End Function
     End Class
 
 End Namespace

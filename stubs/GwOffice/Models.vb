@@ -74,9 +74,18 @@ Namespace GwOffice.Models
         Public Property id As Long
         Public Property excluido As Integer
         Public Property total_geral As Decimal
+        Public Property numero_orcamento As Long
+        Public Property data As Date
+        Public Property codigo_produto As Long
+        Public Property descricao As String
+        Public Property qtd As Decimal
+        Public Property valor_unitario As Decimal
+        Public Property pc As String
     End Class
 
     Public Class gw_produto
+        Public Property codigo As Long
+        Public Property descricao As String
         Public Property valor_venda As Decimal
     End Class
 

@@ -62,6 +62,7 @@ Namespace DevExpress.XtraGrid.Views.Tile
         Public ReadOnly Property TileColumns As New List(Of TableColumnDefinition)
         Public ReadOnly Property TileRows As New List(Of TableRowDefinition)
         Public ReadOnly Property TileTemplate As New List(Of TileViewItemElement)
+        Public Event ItemClick(sender As Object, e As TileViewItemClickEventArgs)
 
         Protected Overrides ReadOnly Property ViewName As String
             Get
@@ -74,6 +75,24 @@ Namespace DevExpress.XtraGrid.Views.Tile
             grid.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
             grid.RowHeadersVisible = False
         End Sub
+
+        Friend Overrides Sub InnerCellMouseClick(e As DataGridViewCellMouseEventArgs)
+            MyBase.InnerCellMouseClick(e)
+            RaiseEvent ItemClick(Me, New TileViewItemClickEventArgs(New TileViewItem With {.RowHandle = GetVisibleRowHandle(e.RowIndex)}))
+        End Sub
+    End Class
+
+    ''' <summary>The tile clicked: its row.</summary>
+    Public Class TileViewItem
+        Public Property RowHandle As Integer
+    End Class
+
+    Public Class TileViewItemClickEventArgs
+        Inherits EventArgs
+        Public Sub New(item As TileViewItem)
+            Me.Item = item
+        End Sub
+        Public ReadOnly Property Item As TileViewItem
     End Class
 
 End Namespace
