@@ -190,7 +190,7 @@ Trata_Erro:
 
     Private Sub txtcodigoprodutoetiqueta_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtcodigoprodutoetiqueta.KeyDown
         If e.KeyCode = Keys.F5 Then
-            frm_procura_geral.ShowDialog()
+            frm_procura_geral_novo.ShowDialog()
         End If
     End Sub
 
