@@ -48,6 +48,11 @@ Namespace DevExpress.XtraRichEdit.UI
     ''' <summary>Ties the rich edit bar items to the control they work on: a click runs the item's command there.</summary>
     Public Class RichEditBarController
         Inherits Component
+        Implements System.ComponentModel.ISupportInitialize
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
         Public Sub New()
             BarItems = New OwnedCollection(Of BarItem)(AddressOf Wire)
         End Sub

@@ -446,7 +446,7 @@ Namespace DevExpress.XtraLayout
     ''' <summary>A panel that holds its controls where the designer placed them and lays captions, hidden items and tabs over them.</summary>
     Public Class LayoutControl
         Inherits Panel
-        Implements ISupportInitialize
+        Implements ISupportInitialize, DevExpress.XtraEditors.IStyleController
         Private _root As LayoutControlGroup
         Friend updating As Integer
 

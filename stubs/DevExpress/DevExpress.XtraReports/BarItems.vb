@@ -38,6 +38,11 @@ Namespace DevExpress.XtraPrinting.Native
     ''' <summary>A controller whose bar items run their command on its control when clicked.</summary>
     Public MustInherit Class BarCommandController(Of T As Control)
         Inherits Component
+        Implements System.ComponentModel.ISupportInitialize
+        Public Sub BeginInit() Implements System.ComponentModel.ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements System.ComponentModel.ISupportInitialize.EndInit
+        End Sub
         Public Sub New()
             BarItems = New XRCollection(Of BarItem)(Sub(item) AddHandler item.ItemClick, Sub(s, e) If Control IsNot Nothing Then Run(item))
         End Sub

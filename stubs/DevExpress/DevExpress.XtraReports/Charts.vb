@@ -100,6 +100,11 @@ Namespace DevExpress.XtraCharts
     End Class
 
     Public MustInherit Class SeriesLabelBase
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Public Property PointOptions As PointOptions = New PointOptions
         Public Property Font As Font = New Font("Tahoma", 8)
         Public Property TextColor As Color = Color.Black
@@ -123,6 +128,11 @@ Namespace DevExpress.XtraCharts
     End Class
 
     Public MustInherit Class SeriesViewBase
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Public Property Color As Color = Color.Empty
         Friend MustOverride ReadOnly Property Kind As ViewType
     End Class
@@ -177,6 +187,11 @@ Namespace DevExpress.XtraCharts
 
     ''' <summary>What series made from a data source share: view, label and the fields of argument and value.</summary>
     Public Class SeriesBase
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
         Private _view As SeriesViewBase = New SideBySideBarSeriesView
         Public Property ArgumentDataMember As String = ""
         Public ReadOnly Property ValueDataMembers As New ValueDataMemberCollection
@@ -293,6 +308,11 @@ Namespace DevExpress.XtraCharts
     End Class
 
     Public MustInherit Class Diagram
+        Implements ISupportInitialize
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
     End Class
 
     Public Class XYDiagram
