@@ -109,10 +109,12 @@ CREATE TABLE `gw_arquivo_digital` (
 CREATE TABLE `gw_arquivo_digital_documento` (
   `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `arquivo` TEXT NULL DEFAULT '',
+  `data_competencia` DATE NULL,
   `excluido` INT NULL DEFAULT 0,
   `gaveta` TEXT NULL DEFAULT '',
   `idloja` BIGINT NULL DEFAULT 0,
   `motivo_exclusao` TEXT NULL DEFAULT '',
+  `nome_documento` TEXT NULL DEFAULT '',
   `pasta` TEXT NULL DEFAULT '',
   `titulo` TEXT NULL DEFAULT '',
   `codigo_operador` BIGINT NULL DEFAULT 0,
