@@ -53,6 +53,10 @@ Public Class RegistrationsTests
     <InlineData("BarButtonItem100", "frm_inserir_arquivo")>
     <InlineData("BarButtonItem95", "frm_bilheteiro_show")>
     <InlineData("btnNovaRevenda", "frm_revenda")>
+    <InlineData("BarButtonItem11", "frm_relatorioCadEntregadores")>
+    <InlineData("BarButtonItem13", "frm_relatorio_setoresImpressao")>
+    <InlineData("BarButtonItem16", "frm_relatorio_cadObservacao")>
+    <InlineData("BarButtonItem18", "frm_relatorio_cadDesconto")>
     Public Sub MenuAbreATelaDoCadastro(botao As String, tela As String)
         NaTela(Sub()
                    Mensagens.Clear()
@@ -381,6 +385,134 @@ Public Class RegistrationsTests
                        Assert.True(VerificaAcessoSistema("99101", "4321"))
                    Finally
                        Banco("delete from gw_usuarios where codigo=99101")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RelatorioDeSetoresListaAtivosOuExcluidosDaLoja()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_setoresimpressao (idloja,descricao,excluido,datahora) values (1,'SETOR REL TESTE',0,now())")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem13", "frm_relatorio_setoresImpressao"), frm_relatorio_setoresImpressao)
+                       Dim lista = Function() CType(tela.grdControlRelatorio.DataSource, DataTable).AsEnumerable().Select(Function(r) r("descricao").ToString).ToList()
+                       tela.btnGerar.PerformClick()
+                       Assert.Contains("SETOR REL TESTE", lista())
+                       tela.cboFiltrar.Text = "EXCLUÍDO"
+                       tela.btnGerar.PerformClick()
+                       Assert.DoesNotContain("SETOR REL TESTE", lista())
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_setoresimpressao where descricao='SETOR REL TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RelatorioDeDescontosTrazOsSubgrupos()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_caddesconto (idloja,descricao,porcentagem,data_atualizacao,excluido) values (1,'DESC REL TESTE',5,now(),0)")
+                   Dim id = Valor("select id from gw_caddesconto where descricao='DESC REL TESTE'")
+                   Banco("insert into gw_caddesconto_subgrupo (idloja,id_referencia,subgrupo,porcentagem,data_atualizacao,excluido) values (1,@p0,'BEBIDAS',3,now(),0)", id)
+                   Try
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem18", "frm_relatorio_cadDesconto"), frm_relatorio_cadDesconto)
+                       tela.btnGerar.PerformClick()
+                       Dim desconto = CType(tela.grdControlRelatorio.DataSource, DataTable).Select("id=" & id.ToString)(0)
+                       Assert.Equal("BEBIDAS", desconto.GetChildRows("SubGrupos").Single()("Descrição").ToString)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_caddesconto_subgrupo where id_referencia=@p0", id)
+                       Banco("delete from gw_caddesconto where id=@p0", id)
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ModeloDeEtiquetaGravaExcluiEVolta()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnMalaDireta", "frm_cadastro_modelo_etiqueta"), frm_cadastro_modelo_etiqueta)
+                       tela.txtTitulo.Text = "modelo teste"
+                       tela.txtPaginaLargura.Text = "210" : tela.txtPaginaAltura.Text = "297" : tela.txtPaginaTop.Text = "13"
+                       tela.txtEtiquetaLargura.Text = "102" : tela.txtEtiquetaAltura.Text = "51" : tela.txtColunas.Text = "2" : tela.txtLinhas.Text = "5"
+                       Respostas.Enqueue("OK") : Respostas.Enqueue("No")
+                       tela.btnGrava.PerformClick()
+                       Dim linha = Banco("select id,pagina_top,etiqueta_largura,total_linhas from gw_etiqueta_modelo where excluido=0 and idloja=1 and titulo='MODELO TESTE'").Rows(0)
+                       Assert.Equal(13D, CDec(linha("pagina_top")))
+                       Assert.Equal(102D, CDec(linha("etiqueta_largura")))
+                       Assert.Equal(5, CInt(linha("total_linhas")))
+                       Respostas.Enqueue("Yes")
+                       tela.btnExclui.PerformClick()
+                       Assert.Equal(1, CInt(Valor("select excluido from gw_etiqueta_modelo where id=@p0", linha("id"))))
+                       tela.Tab_ModelosEtiquetas.SelectedTabPage = tela.Aba_Historico
+                       Dim historico = CType(tela.grdControlHistorico.DataSource, DataTable)
+                       tela.grdViewHistorico.FocusedRowHandle = historico.Rows.IndexOf(historico.Select("id=" & linha("id").ToString)(0))
+                       Respostas.Enqueue("Yes")
+                       tela.btnVoltarExcluido.PerformClick()
+                       Assert.Equal(0, CInt(Valor("select excluido from gw_etiqueta_modelo where id=@p0", linha("id"))))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_etiqueta_modelo where titulo='MODELO TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GeradorDeCodigoDeBarrasPesquisaEGravaOFavorito()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_produto (idloja,codigo,descricao) values (1,990101,'PRODUTO ETIQUETA TESTE')")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnCadastroEtiqueta", "frm_gerador_codigo_barras"), frm_gerador_codigo_barras)
+                       tela.txtCriterio.Text = "ETIQUETA TESTE"
+                       tela.btnPesquisa.PerformClick()
+                       Assert.Equal(990101.0, CDbl(CType(tela.grdControlProdutosCodigoBarras.DataSource, DataTable).Rows.Cast(Of DataRow)().Single()("Código")))
+                       tela.txtNomeFavorito.Text = "FAV TESTE"
+                       tela.btnGravarFavoritos.PerformClick()
+                       Assert.Equal(1, CInt(Valor("select qtd from gw_produto_favorito where excluido=0 and idloja=1 and nome_favorito='FAV TESTE' and codigo_produto=990101")))
+                       Assert.Contains("FAV TESTE", CType(tela.grdControlFavoritos.DataSource, DataTable).AsEnumerable().Select(Function(r) r("Titulo").ToString))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_produto_favorito where nome_favorito='FAV TESTE'")
+                       Banco("delete from gw_produto where codigo=990101")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DocumentoInseridoVaiAoServidorEPesquisaMostraOPdf()
+        Dim www = IO.Path.Combine(IO.Path.GetTempPath(), "MisaLix.Tests.www")
+        Dim porta = New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        porta.Start() : Dim numero = CType(porta.LocalEndpoint, Net.IPEndPoint).Port : porta.Stop()
+        Dim servidor = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" --porta {1} --www ""{2}""", IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "GwServer.exe"), numero, www)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        servidor.StandardOutput.ReadLine()
+        NaTela(Sub()
+                   Inicia()
+                   PortaWamp = numero.ToString
+                   Dim arquivo As New cls_cadastro_arquivo_digital With {.idlojaArquivoDigital = "1", .nomearquivo = "ARQ DOC TESTE", .nomegaveta = "GAVETA DOC"}
+                   Try
+                       arquivo.Grava()
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem100", "frm_inserir_arquivo"), frm_inserir_arquivo)
+                       tela.tlListaArquivos.FocusedNode = tela.tlListaArquivos.Nodes.Cast(Of DevExpress.XtraTreeList.Nodes.TreeListNode)().Single(Function(n) n.GetValue("Arquivo").ToString = "ARQ DOC TESTE").Nodes(0)
+                       tela.txtTituloInclusao.Text = "contrato teste"
+                       tela.recEditorTextoImagem.Text = "TEXTO DO DOCUMENTO"
+                       tela.btnGravar.PerformClick()
+                       Dim nome = Valor("select nome_documento from gw_arquivo_digital_documento where excluido=0 and idloja=1 and arquivo='ARQ DOC TESTE' and gaveta='GAVETA DOC' and titulo='CONTRATO TESTE' and data_competencia=curdate()").ToString
+                       Assert.True(IO.File.Exists(IO.Path.Combine(www, "Gwfuncoes", "arquivodigital", "1", nome)))
+                       tela.TabArquivoImagem.SelectedTabPage = tela.tab_pesquisa
+                       Dim documento = tela.tlArquivosPesquisa.Nodes.Cast(Of DevExpress.XtraTreeList.Nodes.TreeListNode)().Single(Function(n) n.GetValue("Arquivo").ToString = "ARQ DOC TESTE").Nodes(0).Nodes(0)
+                       tela.tlArquivosPesquisa.FocusedNode = documento
+                       Assert.Equal("CONTRATO TESTE", tela.DocumentoPesquisa)
+                       tela.GetType().GetMethod("tlArquivosPesquisa_DoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(tela, {tela.tlArquivosPesquisa, EventArgs.Empty})
+                       Assert.StartsWith("%PDF", IO.File.ReadAllText(tela.PdfViewerPesquisa.DocumentFilePath))
+                       tela.Close()
+                   Finally
+                       PortaWamp = "80"
+                       Banco("delete from gw_arquivo_digital where arquivo='ARQ DOC TESTE'")
+                       Banco("delete from gw_arquivo_digital_documento where arquivo='ARQ DOC TESTE'")
+                       servidor.Kill()
                    End Try
                End Sub)
     End Sub
