@@ -1,0 +1,98 @@
+Imports Xunit
+Imports MisaLix
+
+''' <summary>
+''' The start behind the licence: the login against gw_usuarios, the main screen and its menu, the
+''' permission check on gw_perfil.
+''' </summary>
+Public Class InicioTests
+
+    <Fact>
+    Public Sub OperadorEntraEMenuColocaTelaNaPrincipal()
+        NaTela(Sub()
+                   Dim principal = Entra("1", "1")
+                   Assert.NotNull(principal)
+                   Assert.True(principal.Visible)
+                   Assert.False(Telas.frm_loadsistema.Visible)
+                   Assert.Equal("ADMINISTRADOR", PerfildoOperadorLogado)
+                   Assert.Equal("Gestor Web Office - 1 | LOJA TESTE", principal.Text)
+                   Assert.Equal(NomeVersaoGw, principal.lblVersao.Caption)
+                   Assert.True(principal.RibbonControl1.Pages.Count > 0)
+                   ' A menu handler checks gw_perfil and places the screen inside the main window.
+                   principal.btnPerfil.PerformClick()
+                   Espera()
+                   Dim perfil = Application.OpenForms.OfType(Of frm_cadastro_perfil)().Single()
+                   Assert.Same(principal, perfil.Parent)
+                   Assert.True(perfil.Visible)
+                   perfil.Close()
+                   ' One opened through AbreFormFilho is also fitted below the ribbon.
+                   principal.BarButtonItem2.PerformClick()
+                   Espera()
+                   Dim relatorio = Application.OpenForms.OfType(Of frm_relatorio_cadperfil)().Single()
+                   Assert.Same(principal, relatorio.Parent)
+                   Assert.True(relatorio.Top >= principal.RibbonControl1.Bottom)
+                   relatorio.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SenhaErradaNegaAcesso()
+        NaTela(Sub()
+                   Inicia()
+                   Mensagens.Clear()
+                   Dim perfilAntes = PerfildoOperadorLogado
+                   Entra("1", "9")
+                   Assert.Contains("Acesso negado,operação cancelada!", Mensagens)
+                   Assert.Equal("", Telas.frm_loadsistema.txtoperador.Text)
+                   Assert.Equal("", Telas.frm_loadsistema.txtsenha.Text)
+                   Assert.Equal(perfilAntes, PerfildoOperadorLogado)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OperadorDesabilitadoOuExcluidoNaoEntra()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_usuarios (idloja,codigo,senha,nome,sobrenome,perfil,desabilitado) values (1,99001,'77','BLOQUEADO','','ADMINISTRADOR',1)")
+                   Banco("insert into gw_usuarios (idloja,codigo,senha,nome,sobrenome,perfil,excluido) values (1,99002,'77','EXCLUIDO','','ADMINISTRADOR',1)")
+                   Try
+                       Mensagens.Clear()
+                       Entra("99001", "77")
+                       Entra("99002", "77")
+                       Assert.Equal(2, Mensagens.Where(Function(m) m.Contains("Acesso negado")).Count())
+                       Assert.NotEqual("99001", CodigoGerente)
+                       Assert.NotEqual("99002", CodigoGerente)
+                   Finally
+                       Banco("delete from gw_usuarios where codigo in (99001,99002)")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PerfilSemPermissaoNaoAbreTela()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_perfil (idloja,perfil) values (1,'SEM ACESSO TESTE')")
+                   Banco("insert into gw_usuarios (idloja,codigo,senha,nome,sobrenome,perfil) values (1,99003,'88','LIMITADO','','SEM ACESSO TESTE')")
+                   Try
+                       Dim principal = Entra("99003", "88")
+                       Assert.Equal("SEM ACESSO TESTE", PerfildoOperadorLogado)
+                       Mensagens.Clear()
+                       principal.btnPerfil.PerformClick()
+                       principal.BarButtonItem2.PerformClick()
+                       Espera()
+                       Assert.Equal(2, Mensagens.Where(Function(m) m.Contains("Acesso insuficiente")).Count())
+                       Assert.Empty(Application.OpenForms.OfType(Of frm_cadastro_perfil)())
+                       Assert.Empty(Application.OpenForms.OfType(Of frm_relatorio_cadperfil)())
+                   Finally
+                       Banco("delete from gw_usuarios where codigo=99003")
+                       Banco("delete from gw_perfil where perfil='SEM ACESSO TESTE'")
+                   End Try
+                   ' A second login (as after a log-off) shows the same main screen again.
+                   Dim outra = Entra("1", "1")
+                   Assert.True(outra.Visible)
+                   Assert.Equal("ADMINISTRADOR", PerfildoOperadorLogado)
+               End Sub)
+    End Sub
+
+End Class

@@ -1,0 +1,150 @@
+Imports System.Collections.Concurrent
+Imports System.Threading
+Imports MisaLix
+
+''' <summary>
+''' What every MisaLix test shares: one UI thread (the program's default form instances live per
+''' thread), the state the start leaves behind the licence, an operator logged in through the login
+''' screen, and an answerer for the program's message boxes and dialogs.
+''' </summary>
+Friend Module Sessao
+
+    ''' <summary>The program's default form instances (of the UI thread).</summary>
+    Friend ReadOnly Property Telas As MisaLix.My.MyProject.MyForms
+        Get
+            Return MisaLix.My.MyProject.Forms
+        End Get
+    End Property
+
+    Private ReadOnly Fila As New BlockingCollection(Of Action)
+    Private Tela As Thread
+    Private Vigia As System.Windows.Forms.Timer
+    Private Iniciada As Boolean
+    ''' <summary>Texts of the message boxes shown, in order.</summary>
+    Public ReadOnly Mensagens As New List(Of String)
+    ''' <summary>Buttons to press on the next message boxes ("Yes", "No", "OK"); none left: OK, or Yes.</summary>
+    Public ReadOnly Respostas As New Queue(Of String)
+    ''' <summary>What to do with a dialog of the program when it opens; each runs once.</summary>
+    Public ReadOnly Roteiros As New List(Of KeyValuePair(Of Type, Action(Of Form)))
+
+    ''' <summary>Runs the action on the UI thread and waits for it.</summary>
+    Public Sub NaTela(acao As Action)
+        If Tela Is Nothing Then
+            Tela = New Thread(Sub()
+                                  For Each a In Fila.GetConsumingEnumerable()
+                                      a()
+                                  Next
+                              End Sub)
+            Tela.SetApartmentState(ApartmentState.STA)
+            Tela.IsBackground = True
+            Tela.Start()
+        End If
+        Dim erro As Exception = Nothing
+        Dim feito As New ManualResetEventSlim
+        Fila.Add(Sub()
+                     Try
+                         If Vigia Is Nothing Then
+                             Vigia = New System.Windows.Forms.Timer With {.Interval = 150}
+                             AddHandler Vigia.Tick, AddressOf Vigiar
+                             Vigia.Start()
+                         End If
+                         acao()
+                         Application.DoEvents()
+                     Catch ex As Exception
+                         erro = ex
+                     Finally
+                         feito.Set()
+                     End Try
+                 End Sub)
+        If Not feito.Wait(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("A tela não respondeu")
+        If erro IsNot Nothing Then Throw New Exception(erro.Message, erro)
+    End Sub
+
+    Private Sub Vigiar(sender As Object, e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If Not f.Visible Then Continue For
+            If f.GetType().Name.Contains("MessageBox") Then
+                Dim texto = String.Join(" ", Todos(f).OfType(Of Label)().Select(Function(l) l.Text))
+                If texto = "" Then texto = f.Text
+                Mensagens.Add(texto)
+                Dim quer = If(Respostas.Count > 0, Respostas.Dequeue(), "")
+                Dim botoes = Todos(f).OfType(Of Button)().ToList()
+                Dim b = botoes.FirstOrDefault(Function(x) quer <> "" AndAlso x.Text.Replace("&", "").StartsWith(quer, StringComparison.OrdinalIgnoreCase))
+                If b Is Nothing Then b = botoes.FirstOrDefault(Function(x) x.Text.Replace("&", "") = "OK")
+                If b Is Nothing Then b = botoes.FirstOrDefault(Function(x) x.Text.Replace("&", "").StartsWith("Y", StringComparison.OrdinalIgnoreCase))
+                If b IsNot Nothing Then b.PerformClick() Else f.Close()
+                Return
+            End If
+            Dim roteiro = Roteiros.FirstOrDefault(Function(r) r.Key Is f.GetType())
+            If roteiro.Key IsNot Nothing AndAlso f.Modal Then
+                Roteiros.Remove(roteiro)
+                roteiro.Value.Invoke(f)
+                Return
+            End If
+        Next
+    End Sub
+
+    Private Function Todos(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Todos(x)))
+    End Function
+
+    ''' <summary>When a dialog of type T opens, runs the action on it (once).</summary>
+    Public Sub QuandoAbrir(Of T As Form)(acao As Action(Of T))
+        Roteiros.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) acao(DirectCast(f, T))))
+    End Sub
+
+    ''' <summary>
+    ''' Fills what the licence and the start would fill (store 1, register 1, company data, the
+    ''' server on this machine, the stores served) and leaves the login screen ready, its start
+    ''' timer (which runs the licence checks) stopped.
+    ''' </summary>
+    Public Sub Inicia()
+        If Iniciada Then Return
+        Idloja = "1" : NumeroCaixa = "1" : NomeFantasia = "LOJA TESTE" : RazaoSocial = "LOJA TESTE LTDA"
+        EnderecoEmpresa = "RUA A" : NumeroEmpresa = "10" : BairroEmpresa = "CENTRO" : CidadeEmpresa = "SAO PAULO"
+        EstadoEmpresa = "SP" : UfEmpresa = "SP" : CnpjEmpresa = "11222333000181" : ContatoEmpresa = "TESTE"
+        ServidorBancoGw = "127.0.0.1" : UsuarioBancoGw = "root" : SenhaBancoGw = "<SENHA_BANCO>" : PortaWamp = "80"
+        IntegracaoSistemaGw = "0" : NomeVersaoGw = "Guardião Web Versão: 1.0"
+        Telas.frm_loadsistema.tmrinicio.Enabled = False
+        CarregaLojasAtendimento()
+        Iniciada = True
+    End Sub
+
+    ''' <summary>
+    ''' Types the operator and password on the login screen and confirms, as the operator does;
+    ''' answers the main screen when it is shown.
+    ''' </summary>
+    Public Function Entra(operador As String, senha As String) As frm_principal
+        Inicia()
+        Dim login = Telas.frm_loadsistema
+        login.txtoperador.Text = operador
+        login.txtsenha.Text = senha
+        login.GetType().GetMethod("pciConfirma_Click", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(login, {login.pciConfirma, EventArgs.Empty})
+        Espera()
+        Dim principal = Application.OpenForms.OfType(Of frm_principal)().FirstOrDefault()
+        If principal IsNot Nothing Then
+            While principal.bgwMaisVendidos.IsBusy
+                Espera(100)
+            End While
+        End If
+        Return principal
+    End Function
+
+    Public Function Banco(sql As String, ParamArray valores() As Object) As DataTable
+        Return ConsultaMysqlParametros(sql, valores)
+    End Function
+
+    Public Function Valor(sql As String, ParamArray valores() As Object) As Object
+        Dim t = Banco(sql, valores)
+        Return If(t.Rows.Count = 0, Nothing, t.Rows(0)(0))
+    End Function
+
+    ''' <summary>Pumps the UI for the given time so timers and painting run.</summary>
+    Public Sub Espera(Optional ms As Integer = 300)
+        Dim fim = Now.AddMilliseconds(ms)
+        While Now < fim
+            Application.DoEvents()
+            Thread.Sleep(20)
+        End While
+    End Sub
+End Module
