@@ -142,27 +142,37 @@ Partial Public Class frm_cadastro_modelo_etiqueta
     ''' </summary>
     Private Sub ImprimirExemplo()
         Try
-            Const FATOR As Double = 3.936026936026936
-            Dim exemplo As Object = If(chkTextoVertical.Checked, CObj(New relatorio_exemplo_modelo_etiqueta_vertical), New relatorio_exemplo_modelo_etiqueta)
-            exemplo.PaperKind = Drawing.Printing.PaperKind.Custom
-            exemplo.PageHeight = Valor(txtPaginaAltura) * FATOR
-            exemplo.PageWidth = Valor(txtPaginaLargura) * FATOR
-            exemplo.XrPanel1.LocationF = New Point(Valor(txtEtiquetaEsquerda) * FATOR, Valor(txtEtiquetaTop) * FATOR)
-            exemplo.XrPanel1.SizeF = New Size(Valor(txtEtiquetaLargura) * FATOR, Valor(txtEtiquetaAltura) * FATOR)
-            exemplo.XrTable1.LocationF = New Point(Valor(txtMargemEsquerdaConteudo) * FATOR, Valor(txtMargemTopoConteudo) * FATOR)
-            exemplo.XrTable1.SizeF = New Size(Valor(txtConteudoLargura) * FATOR, Valor(txtConteudoAltura) * FATOR)
-            exemplo.Detail.MultiColumn.ColumnCount = Valor(txtColunas)
-            exemplo.Detail.MultiColumn.ColumnSpacing = Valor(txtEtiquetaEspaco) * FATOR
-            exemplo.Detail.HeightF = Valor(txtEtiquetaAltura) * FATOR
-            exemplo.TopMarginBand1.HeightF = Valor(txtPaginaTop) * FATOR
-            exemplo.BottomMarginBand1.HeightF = Valor(txtPaginaRodape) * FATOR
-            exemplo.Margins.Left = Valor(txtPaginaEsquerda) * FATOR
-            exemplo.Margins.Right = Valor(txtPaginaDireita) * FATOR
-            exemplo.ReportPrintOptions.DetailCountOnEmptyDataSource = Math.Max(1, Valor(txtColunas) * Valor(txtLinhas))
-            exemplo.ShowRibbonPreviewDialog()
+            If chkTextoVertical.Checked Then
+                Dim vertical As New relatorio_exemplo_modelo_etiqueta_vertical
+                MostraExemplo(vertical, vertical.XrPanel1, vertical.XrTable1, vertical.Detail, vertical.TopMarginBand1, vertical.BottomMarginBand1)
+            Else
+                Dim horizontal As New relatorio_exemplo_modelo_etiqueta
+                MostraExemplo(horizontal, horizontal.XrPanel1, horizontal.XrTable1, horizontal.Detail, horizontal.TopMarginBand1, horizontal.BottomMarginBand1)
+            End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
+    End Sub
+
+    Private Sub MostraExemplo(exemplo As DevExpress.XtraReports.UI.XtraReport, etiqueta As DevExpress.XtraReports.UI.XRPanel, conteudo As DevExpress.XtraReports.UI.XRTable,
+                              detalhe As DevExpress.XtraReports.UI.DetailBand, topo As DevExpress.XtraReports.UI.TopMarginBand, rodape As DevExpress.XtraReports.UI.BottomMarginBand)
+        Const FATOR As Double = 3.936026936026936
+        exemplo.PaperKind = Drawing.Printing.PaperKind.Custom
+        exemplo.PageHeight = Valor(txtPaginaAltura) * FATOR
+        exemplo.PageWidth = Valor(txtPaginaLargura) * FATOR
+        etiqueta.LocationF = New Point(Valor(txtEtiquetaEsquerda) * FATOR, Valor(txtEtiquetaTop) * FATOR)
+        etiqueta.SizeF = New Size(Valor(txtEtiquetaLargura) * FATOR, Valor(txtEtiquetaAltura) * FATOR)
+        conteudo.LocationF = New Point(Valor(txtMargemEsquerdaConteudo) * FATOR, Valor(txtMargemTopoConteudo) * FATOR)
+        conteudo.SizeF = New Size(Valor(txtConteudoLargura) * FATOR, Valor(txtConteudoAltura) * FATOR)
+        detalhe.MultiColumn.ColumnCount = Valor(txtColunas)
+        detalhe.MultiColumn.ColumnSpacing = Valor(txtEtiquetaEspaco) * FATOR
+        detalhe.HeightF = Valor(txtEtiquetaAltura) * FATOR
+        topo.HeightF = Valor(txtPaginaTop) * FATOR
+        rodape.HeightF = Valor(txtPaginaRodape) * FATOR
+        exemplo.Margins.Left = Valor(txtPaginaEsquerda) * FATOR
+        exemplo.Margins.Right = Valor(txtPaginaDireita) * FATOR
+        exemplo.ReportPrintOptions.DetailCountOnEmptyDataSource = Math.Max(1, Valor(txtColunas) * Valor(txtLinhas))
+        exemplo.ShowRibbonPreviewDialog()
     End Sub
 
 #End Region
