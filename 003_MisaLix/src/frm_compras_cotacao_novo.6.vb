@@ -153,7 +153,7 @@ Partial Public Class frm_compras_cotacao_novo
             Dim drLinha As DataRow = grdViewEmpresas.GetFocusedDataRow
             If IsNothing(drLinha) = True Then Exit Sub
 
-            FormataImpressaoRelatorio(grdControlResumoEmpresas, "Resumo: " & drLinha.Item("Fantasia").ToString, "Nº Cotação:" & lblNumeroCotacao.Text & " Operador: " & NomeUsuarioAbertura, False, "", Nothing, Nothing, Nothing, False, 100, 40, 0, 0, False)
+            FormataImpressaoRelatorio(grdControlResumoEmpresas, "Resumo: " & drLinha.Item("Fantasia").ToString, "Nº Cotação:" & lblNumeroCotacao.Text & " Operador: " & NomeUsuarioAbertura, False, "", Nothing, Nothing, Nothing, False, 100, 40, 0, 0)
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
@@ -175,7 +175,7 @@ Partial Public Class frm_compras_cotacao_novo
             Dim drLinha As DataRow = grdViewEmpresas.GetFocusedDataRow
             If IsNothing(drLinha) = True Then Exit Sub
 
-            FormataImpressaoRelatorio(grdControlFornecedoresSeparacao, "Resumo: " & drLinha.Item("Fantasia").ToString, "Nº Cotação:" & lblNumeroCotacao.Text & " Operador: " & NomeUsuarioAbertura, False, "", Nothing, Nothing, Nothing, False, 100, 40, 0, 0, False)
+            FormataImpressaoRelatorio(grdControlFornecedoresSeparacao, "Resumo: " & drLinha.Item("Fantasia").ToString, "Nº Cotação:" & lblNumeroCotacao.Text & " Operador: " & NomeUsuarioAbertura, False, "", Nothing, Nothing, Nothing, False, 100, 40, 0, 0)
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
