@@ -43,6 +43,12 @@ Public Class cls_cadastro_bancos
         Return True
     End Function
 
+    ' The name of the store's account with the code typed ("" for none or no such account).
+    Public Function ObterNomeInstituicao(ByVal codigo As String) As String
+        CodigoBancoInterno = codigo
+        Return If(IsNumeric(codigo) AndAlso ConsultaBanco(), NomeInstituicao, "")
+    End Function
+
     ' Keeps the account's balance and limit.
     Public Function GravaDados() As Boolean
         ConsultaMysqlParametros("update gw_banco set saldo=@p2,limite=@p3 where idloja=@p0 and id=@p1", IdLojaCadastro, CodigoBancoInterno, SaldoBanco, LimiteBanco)

@@ -166,6 +166,33 @@ Public Class cls_financeiro_contas
                                        ObterNomeSetorReferencia(), Texto(DadosGerais.NumeroReferencia))
     End Function
 
+    ' The cash flow to come: the open accounts due in the period, account by account (DETALHADO) or by day (AGRUPADO)
+    ' with the day's balance and the balance carried on from saldoInicial.
+    Public Function CarregaFluxoCaixaPrevisto(dataInicial As Date, dataFinal As Date, saldoInicial As Double, opcao As OpcaoFluxoCaixa) As DataTable
+        Const Valores As String = "sum(if(setor_financeiro='CREDITO',liquido,0)) as `Receber`,sum(if(setor_financeiro='DEBITO',liquido,0)) as `Pagar`"
+        Const Origem As String = " from gw_financeiro_contas where excluido=0 and compensado=0 and idloja=@p0 and data_vencimento between @p1 and @p2"
+        If opcao = OpcaoFluxoCaixa.DETALHADO Then
+            Return ConsultaMysqlParametros("select data_vencimento as `Vencimento`,id as `Nº Ctrl`,setor_financeiro as `Setor`,nome_fantasia as `Credor/Devedor`,plano2 as `Plano`," &
+                                           "forma_pagamento as `Forma Pagamento`," & Valores & Origem & " group by id order by data_vencimento,id", DadosGerais.IdLojaCadastro, dataInicial, dataFinal)
+        End If
+        Dim fluxo As DataTable = ConsultaMysqlParametros("select data_vencimento as `Vencimento`," & Valores & Origem & " group by data_vencimento order by data_vencimento",
+                                                         DadosGerais.IdLojaCadastro, dataInicial, dataFinal)
+        fluxo.Columns.Add("Saldo do Dia", GetType(Double))
+        fluxo.Columns.Add("Saldo Acumulado", GetType(Double))
+        Dim saldo As Double = saldoInicial
+        For Each linha As DataRow In fluxo.Rows
+            linha("Saldo do Dia") = CDbl(linha("Receber")) - CDbl(linha("Pagar"))
+            saldo += CDbl(linha("Saldo do Dia"))
+            linha("Saldo Acumulado") = saldo
+        Next
+        Return fluxo
+    End Function
+
+    ' The balance of the store's bank accounts, where the cash flow starts.
+    Public Function ObterSaldoBancos() As Double
+        Return CDbl(ConsultaMysqlParametros("select ifnull(sum(saldo),0) as saldo from gw_banco where excluido=0 and idloja=@p0", DadosGerais.IdLojaCadastro).Rows(0)("saldo"))
+    End Function
+
     ' The customer's unpaid receivables due up to the date.
     Public Function CarregaContasPeloCodigoCliente(dataLimite As Date, codigoCliente As String) As DataTable
         Return ConsultaMysqlParametros("select id,data_vencimento,liquido from gw_financeiro_contas where excluido=0 and compensado=0 and idloja=@p0 and setor_financeiro='CREDITO'" &

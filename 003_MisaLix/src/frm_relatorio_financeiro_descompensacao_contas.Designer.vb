@@ -1,5 +1,5 @@
 Partial Class frm_relatorio_financeiro_descompensacao_contas
-    Inherits DevExpress.XtraEditors.XtraForm
+    Inherits frm_relatorio_padrao
 
     Friend WithEvents BarDockPanelsListItem1 As DevExpress.XtraReports.UserDesigner.BarDockPanelsListItem
     Friend WithEvents ScriptsCommandBarItem1 As DevExpress.XtraReports.UserDesigner.ScriptsCommandBarItem
