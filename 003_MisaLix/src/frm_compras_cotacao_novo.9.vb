@@ -105,7 +105,7 @@ Partial Public Class frm_compras_cotacao_novo
         Try
             Dim produtosLancamento As Boolean = cboSetorLancamento.Text = "PRODUTOS"
             Dim tabela As DataTable = IIf(produtosLancamento,
-                ConsultaMysqlParametros("select codigo as 'Código',descricao as 'Descrição',unidade_compra as 'Und Compra' from gw_produto where excluido=0 and idloja=@p0 order by descricao", Idloja),
+                ConsultaMysqlParametros("select codigo as 'Código',descricao as 'Descrição',und_compra as 'Und Compra' from gw_produto where excluido=0 and idloja=@p0 order by descricao", Idloja),
                 ConsultaMysqlParametros("select codigo as 'Código',fantasia as 'Fantasia',razao as 'Razão Social' from gw_fornecedores where excluido=0 order by fantasia"))
             Dim escolhido As String = SelecionaRegistro(IIf(produtosLancamento, "Produtos", "Fornecedores"), tabela)
             If escolhido <> "" Then txtCodigoProduto.Text = escolhido
