@@ -260,4 +260,29 @@ Partial Public Class cls_entrada_nota
         End Try
     End Function
 
+    ''' <summary>
+    ''' The store's finished purchase invoices for the general search (a note to reference on an NF-e):
+    ''' by supplier name ("Razão Social"), number ("Nº NFe"), CNPJ or issue date ("Data Emissão").
+    ''' </summary>
+    Public Function ConsultaPadraoNfe(ByVal opcao As String, ByVal criterio As String) As DataTable
+        Try
+            Dim filtro As String
+            Select Case opcao
+                Case "Nº NFe"
+                    filtro = " and nfe_numero=@p1"
+                Case "Cnpj"
+                    filtro = " and cnpj like concat('%',@p1,'%')"
+                Case "Data Emissão"
+                    If Not IsDate(criterio) Then Throw New Exception("Data de emissão inválida!")
+                    criterio = FormataDataMysql(criterio)
+                    filtro = " and data_base=@p1"
+                Case Else
+                    filtro = " and (nome_fornecedor like concat('%',@p1,'%') or razao_social like concat('%',@p1,'%'))"
+            End Select
+            Return ConsultaMysqlParametros("select id,nfe_numero,serie,datahora_operacao,cnpj,nome_fornecedor,chave_nfe,total_nfe from gw_compras_entrada where excluido=0 and finalizado=1 and idloja=@p0" & filtro & " order by data_base desc,id desc", _idLojaCadastro, Trim(criterio))
+        Catch ex As Exception
+            Throw New Exception(ex.Message)
+        End Try
+    End Function
+
 End Class

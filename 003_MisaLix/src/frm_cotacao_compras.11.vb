@@ -515,18 +515,20 @@ Partial Public Class frm_cotacao_compras
 
     ''' <summary>
     ''' Saves the products and suppliers of the quotation on screen as a favourite under the title
-    ''' typed (a product already in that favourite has its quantity replaced).
+    ''' typed (a product already in that favourite has its quantity replaced), then offers to save it
+    ''' in other stores. With multiEmpresa (the store selection calling back) it saves into the store
+    ''' in Idloja, silently.
     ''' </summary>
-    Private Sub GravarFavorito()
+    Public Sub GravarTituloFavorito(Optional ByVal multiEmpresa As Boolean = False)
         Try
-            Dim titulo As String = Trim(txtTituloFavorito.Text)
+            Dim titulo As String = Trim(RemoveAcentos(UCase(txtTituloFavorito.Text)))
             If titulo = "" Then
-                MsgBox("Informe o título do favorito,operação cancelada!", MsgBoxStyle.Critical, "Gw")
+                If Not multiEmpresa Then MsgBox("Informe o título do favorito,operação cancelada!", MsgBoxStyle.Critical, "Gw")
                 txtTituloFavorito.Focus()
                 Exit Sub
             End If
             If grdViewProdutosCotacao.RowCount <= 0 Then
-                MsgBox("Não existem produtos na cotação para gravar no favorito,operação cancelada!", MsgBoxStyle.Critical, "Gw")
+                If Not multiEmpresa Then MsgBox("Não existem produtos na cotação para gravar no favorito,operação cancelada!", MsgBoxStyle.Critical, "Gw")
                 Exit Sub
             End If
             cotacaoCompraFavoritos.idloja = mdllicenca.Idloja
@@ -553,8 +555,12 @@ Partial Public Class frm_cotacao_compras
                 cotacaoCompraFavoritos.razao = Convert.ToString(grdViewCotacaoFornecedores.GetRowCellValue(i, "Razão"))
                 cotacaoCompraFavoritos.GravarFornecedorFavoritos()
             Next
+            If multiEmpresa Then Exit Sub
+            If MsgBox("Favorito gravado. Deseja gravar o favorito em outras empresas ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Gw") = MsgBoxResult.Yes Then
+                FormChamaEmpresa = "frm_cotacao_compras_favoritos"
+                frm_selecao_empresas.ShowDialog()
+            End If
             CarregaInformacoesGrdFavoritos()
-            MsgBox("Favorito gravado com sucesso!", MsgBoxStyle.Information, "Gw")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
@@ -616,14 +622,24 @@ Partial Public Class frm_cotacao_compras
         End Try
     End Sub
 
-    Private Sub ExcluirFavorito()
+    ''' <summary>
+    ''' Deletes the focused favourite (after confirmation), then offers to delete the favourite of the
+    ''' same title in other stores. With multiEmpresa (the store selection calling back) it deletes
+    ''' that title in the store in Idloja, silently.
+    ''' </summary>
+    Public Sub FavoritoExcluir(Optional ByVal multiEmpresa As Boolean = False)
         Try
             Dim dr As DataRow = LinhaFocada(grdViewFavoritos)
             If IsNothing(dr) Then Exit Sub
-            If MsgBox("Deseja excluir o favorito " & dr("Titulo").ToString & " ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Gw") = MsgBoxResult.No Then Exit Sub
+            If Not multiEmpresa AndAlso MsgBox("Deseja excluir o favorito " & dr("Titulo").ToString & " ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Gw") = MsgBoxResult.No Then Exit Sub
             CotacaoCompra.IdLojaCadastro = mdllicenca.Idloja
             CotacaoCompra.titulo = dr("Titulo").ToString
             CotacaoCompra.ExcluirFavorito()
+            If multiEmpresa Then Exit Sub
+            If MsgBox("Deseja excluir o favorito em outras empresas ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Gw") = MsgBoxResult.Yes Then
+                FormChamaEmpresa = "frm_cotacao_compras_favoritos_excluir"
+                frm_selecao_empresas.ShowDialog()
+            End If
             txtTituloFavorito.Text = ""
             CarregaInformacoesGrdFavoritos()
         Catch ex As Exception
@@ -924,11 +940,11 @@ Partial Public Class frm_cotacao_compras
     End Sub
 
     Private Sub btnGravarTituloFavorito_Click(sender As Object, e As EventArgs) Handles btnGravarTituloFavorito.Click
-        GravarFavorito()
+        GravarTituloFavorito()
     End Sub
 
     Private Sub txtTituloFavorito_KeyDown(sender As Object, e As KeyEventArgs) Handles txtTituloFavorito.KeyDown
-        If e.KeyCode = Keys.Enter Then GravarFavorito()
+        If e.KeyCode = Keys.Enter Then GravarTituloFavorito()
     End Sub
 
     Private Sub btnPesquisaCotacoesPedidosRealizados_Click(sender As Object, e As EventArgs) Handles btnPesquisaCotacoesPedidosRealizados.Click
@@ -984,7 +1000,7 @@ Partial Public Class frm_cotacao_compras
 
     Private Sub grdControlFavoritos_KeyDown(sender As Object, e As KeyEventArgs) Handles grdControlFavoritos.KeyDown
         If e.KeyCode = Keys.Enter Then CarregaFavoritoCotacao()
-        If e.KeyCode = Keys.Delete Then ExcluirFavorito()
+        If e.KeyCode = Keys.Delete Then FavoritoExcluir()
     End Sub
 
     Private Sub grdControlFavoritos_KeyUp(sender As Object, e As KeyEventArgs) Handles grdControlFavoritos.KeyUp
