@@ -72,7 +72,7 @@ Public Class frm_cadastro_clientes
                 Exit Sub
             End If
             Me.Enabled = False
-            Dim IdGravado As String = FuncaoGravaCliente(IdClienteCadastro, IIf(Len(txtcpf.Text) = 14, "JURIDICA", "FISICA"), "", txtnome.Text, txtsobrenome.Text, txtcpf.Text,
+            Dim IdGravado As String = FuncaoGravaCliente(IIf(Val(IdClienteCadastro) > 0, IdClienteCadastro, ""), IIf(Len(txtcpf.Text) = 14, "JURIDICA", "FISICA"), "", txtnome.Text, txtsobrenome.Text, txtcpf.Text,
                                                          txtcep.Text, txtendereco.Text, txtnumero.Text, txtcomplemento.Text, txtreferencia.Text, txtbairro.Text,
                                                          txtcidade.Text, txtestado.Text, txtestado.Text, txtddd.Text, txttelefone.Text, txtdddcel.Text, txtcelular.Text,
                                                          txtemail.Text, txtobs.Text, txtidentificacao.Text)
@@ -102,7 +102,7 @@ Public Class frm_cadastro_clientes
                 IdClienteCadastro = ""
                 txttelefone.Text = frm_vendas_delivery.txttelefone.Text
             End If
-            If IsNumeric(IdClienteCadastro) Then ConsultaClienteProcura(False)
+            If Val(IdClienteCadastro) > 0 Then ConsultaClienteProcura(False)
             Dim teclado As New frm_teclado_completo
             teclado.TopLevel = False
             pnlteclado.Controls.Clear()
@@ -122,7 +122,7 @@ Public Class frm_cadastro_clientes
     End Sub
 
     Private Sub txtcpf_LostFocus(sender As Object, e As EventArgs) Handles txtcpf.LostFocus
-        If IsNumeric(txtcpf.Text) And Not IsNumeric(IdClienteCadastro) Then ConsultaClienteProcura(True)
+        If IsNumeric(txtcpf.Text) And Val(IdClienteCadastro) <= 0 Then ConsultaClienteProcura(True)
     End Sub
 
     Private Sub frm_cadastro_clientes_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown

@@ -52,4 +52,46 @@ Public Class JobsTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub ClienteIdentificadoNaVendaPeloF1()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   LancaItem(tela, NovoProduto(5D), "1")
+                   Dim sobrenome = "SILVA" & Now.Ticks Mod 100000
+                   QuandoAbrir(Of frm_cadastro_clientes)(Sub(c)
+                                                             c.txtnome.Text = "MARIA"
+                                                             c.txtsobrenome.Text = sobrenome
+                                                             c.txtcpf.Text = "52998224725"
+                                                             c.txttelefone.Text = "33334444"
+                                                             c.btngravar.PerformClick()
+                                                         End Sub)
+                   Tecla(tela, Keys.F1)
+                   Dim cliente = Banco("select id,cpf,telefone from gw_clientes where idloja=1 and nome='MARIA' and sobrenome=@p0", sobrenome).Rows(0)
+                   Assert.Equal("52998224725", cliente("cpf"))
+                   Assert.Equal(cliente("id").ToString, IdClienteCadastro)
+                   Assert.Equal("MARIA " & sobrenome, ConsumidorNome)
+                   Assert.Equal("52998224725", ConsumidorCpfCnpj)
+                   tela.NovaVenda(True)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DescontoPercentualNaVendaPeloF4()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   LancaItem(tela, NovoProduto(10D), "2")
+                   Dim pedido = tela.lblnumeropedido.Caption
+                   QuandoAbrir(Of frm_desconto)(Sub(d)
+                                                    d.cmbopcao.Text = "%"
+                                                    d.optdesconto.Checked = True
+                                                    d.txtvalor.Text = "10"
+                                                    Tecla(d, Keys.F5)
+                                                End Sub)
+                   Tecla(tela, Keys.F4)
+                   Assert.Equal(2D, CDec(Valor("select sum(desconto) from gw_balcao_temp where numero_pedido=@p0 and excluido=0", pedido)))
+                   Assert.Equal("18,00", tela.lbltotal.Text)
+                   tela.NovaVenda(True)
+               End Sub)
+    End Sub
+
 End Class

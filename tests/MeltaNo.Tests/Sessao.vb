@@ -157,7 +157,7 @@ Friend Module Sessao
         Inicia()
         AbreCaixa()
         ModuloVendaGeral = "BALCAO"
-        If Not Telas.frm_vendas_balcao.Visible Then Telas.frm_vendas_balcao.Show()
+        If Telas.frm_vendas_balcao.Visible Then Telas.frm_vendas_balcao.NovaVenda(True) Else Telas.frm_vendas_balcao.Show()
         Application.DoEvents()
         Return Telas.frm_vendas_balcao
     End Function
