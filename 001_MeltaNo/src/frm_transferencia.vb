@@ -11,7 +11,7 @@ Public Class frm_transferencia
         Me.Close()
     End Sub
 
-    Public Sub CarregaProdutoOrigem()
+    Public Sub CarregaProdutoOrigem(Optional ByVal Avisar As Boolean = True)
         Try
             grdControlProdutos.DataSource = Nothing
             If Not IsNumeric(txtinicio.Text) Then Exit Sub
@@ -19,7 +19,7 @@ Public Class frm_transferencia
             grdControlProdutos.DataSource = dtProdutos
             grdViewProdutos.Columns("id").Visible = False
             grdViewProdutos.Columns("numero_pedido").Visible = False
-            If dtProdutos.Rows.Count = 0 Then MsgBox("Não existe produto lançado neste numero!", MsgBoxStyle.Critical, "Cydarel")
+            If dtProdutos.Rows.Count = 0 And Avisar Then MsgBox("Não existe produto lançado neste numero!", MsgBoxStyle.Critical, "Cydarel")
         Catch ex As Exception
             GravaErroGeral(Err.Number, Err.Description, ex)
         End Try
@@ -52,7 +52,7 @@ Public Class frm_transferencia
             Next
             VendasTransferenciaImprimir(PedidoOrigem, NumeroTransferencia)
             Me.Enabled = True
-            CarregaProdutoOrigem()
+            CarregaProdutoOrigem(False)
         Catch ex As Exception
             GravaErroGeral(Err.Number, Err.Description, ex)
         End Try

@@ -26,10 +26,12 @@ Partial Public Class frm_vendas_balcao
             Dim qtdeAberta As Double = 0
             Dim qtdeTotal As Double = 0
             dtFechada = New DataTable
+            ' Runs on a thread of its own, so it keeps a connection of its own (slot 3); the UI
+            ' thread uses slots 1 and 2.
             ' One row per order number, so orders are counted rather than items. Only finished,
             ' not written-off, not deleted rows with an order number above zero for this store are
             ' included.
-            dtFechada = RealizaConecaoMysqlDinamicaDataTable("select mesa,fechada from gw_mov_mesas where excluido=0 and idloja='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString("" & Idloja) & "' and finalizado=1 and baixa=0 and numero_pedido>0 group by numero_pedido", 2, 30, True)
+            dtFechada = RealizaConecaoMysqlDinamicaDataTable("select mesa,fechada from gw_mov_mesas where excluido=0 and idloja='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString("" & Idloja) & "' and finalizado=1 and baixa=0 and numero_pedido>0 group by numero_pedido", 3, 30, True)
             If dtFechada.Rows.Count > 0 Then
                 qtdeTotal = dtFechada.Rows.Count
                 For i As Integer = 0 To dtFechada.Rows.Count - 1

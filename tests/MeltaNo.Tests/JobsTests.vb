@@ -94,4 +94,39 @@ Public Class JobsTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub LancamentoEmMesaETransferenciaPeloF6()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   Dim mesa = (7000 + New Random().Next(999)).ToString, destino = (8000 + New Random().Next(999)).ToString
+                   Dim codigo = NovoProduto(8D)
+                   ModuloBalcaoLicenca = "0"
+                   Try
+                       QuandoAbrir(Of frm_cartaomesa)(Sub(c)
+                                                          c.txtcartao.Text = mesa
+                                                          Tecla(c, Keys.F5)
+                                                      End Sub)
+                       tela.NovaVenda(False, True)
+                       Espera()
+                       LancaItem(tela, codigo, "2")
+                       Assert.Equal(2D, CDec(Valor("select sum(qtd) from gw_mov_mesas where idloja=1 and mesa=@p0 and excluido=0 and baixa=0", mesa)))
+                       tela.NovaVenda(True)
+                       QuandoAbrir(Of frm_transferencia)(Sub(f)
+                                                             f.txtinicio.Text = mesa
+                                                             Tecla(f.txtinicio, Keys.Enter)
+                                                             f.txtdestino.Text = destino
+                                                             Tecla(f, Keys.F5)
+                                                             Tecla(f, Keys.Escape)
+                                                         End Sub)
+                       Tecla(tela, Keys.F6)
+                       Assert.Null(Valor("select id from gw_mov_mesas where idloja=1 and mesa=@p0 and excluido=0 and baixa=0", mesa))
+                       Assert.Equal(2D, CDec(Valor("select sum(qtd) from gw_mov_mesas where idloja=1 and mesa=@p0 and excluido=0 and baixa=0", destino)))
+                       Assert.Equal(2D, CDec(Valor("select sum(qtd) from gw_trans_mesas where mesa_origem=@p0 and mesa_destino=@p1", mesa, destino)))
+                   Finally
+                       ModuloBalcaoLicenca = "1"
+                       tela.NovaVenda(True)
+                   End Try
+               End Sub)
+    End Sub
+
 End Class

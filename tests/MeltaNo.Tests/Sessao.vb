@@ -99,7 +99,7 @@ Friend Module Sessao
     End Sub
 
     ''' <summary>
-    ''' Fills what the licence and the start would fill (store 1, register 1, counter licence,
+    ''' Fills what the licence and the start would fill (store 1, register 1, counter and table licence,
     ''' server on this machine), then runs the program's own start steps after the licence: the
     ''' connection, the store and register settings and operator 1's login.
     ''' </summary>
@@ -108,7 +108,7 @@ Friend Module Sessao
         Idloja = "1" : NumeroCaixa = "1" : NomeFantasia = "LOJA TESTE" : RazaoSocial = "LOJA TESTE LTDA"
         EnderecoEmpresa = "RUA A" : NumeroEmpresa = "10" : BairroEmpresa = "CENTRO" : CidadeEmpresa = "SAO PAULO"
         EstadoEmpresa = "SP" : UfEmpresa = "SP" : CnpjEmpresa = "11222333000181" : ContatoEmpresa = "TESTE"
-        ModuloBalcaoLicenca = "1" : ModuloCartao = "0" : ModuloMesaLicencao = "0" : ModuloDeliveryLicenca = "0" : ModuloBilheteiro = ""
+        ModuloBalcaoLicenca = "1" : ModuloCartao = "0" : ModuloMesaLicencao = "1" : ModuloDeliveryLicenca = "0" : ModuloBilheteiro = ""
         ModuloCartaoLancamento = "0" : ModuloMesaLancamento = "0" : ModuloTerminalDeliveryLancamento = "0"
         ServidorBancoGw = "127.0.0.1" : UsuarioBancoGw = "root" : SenhaBancoGw = "SENHA_BANCO" : PortaWamp = "80"
         IntegracaoSistemaGw = "0" : TecladoVirtual = "1" : TelaTouch = True : TelasDesabilitarCodigo = "1"
@@ -157,7 +157,13 @@ Friend Module Sessao
         Inicia()
         AbreCaixa()
         ModuloVendaGeral = "BALCAO"
-        If Telas.frm_vendas_balcao.Visible Then Telas.frm_vendas_balcao.NovaVenda(True) Else Telas.frm_vendas_balcao.Show()
+        If Not Telas.frm_vendas_balcao.Visible Then
+            ' With the table licence the screen opens asking for the table; the operator leaves it for a counter sale.
+            QuandoAbrir(Of frm_cartaomesa)(Sub(c) Tecla(c, Keys.Escape))
+            Telas.frm_vendas_balcao.Show()
+            Espera()
+        End If
+        Telas.frm_vendas_balcao.NovaVenda(True)
         Application.DoEvents()
         Return Telas.frm_vendas_balcao
     End Function
