@@ -11,6 +11,9 @@ Imports GwDllEstoque.ClsRelacionamento
 Public Class frm_selecao_formas_recebimento
 
     Dim FormaPagamento As New cls_cadastro_formas_recebimento
+    ''' <summary>The description and type of the method chosen, for a caller that opened its own instance.</summary>
+    Public descricaoForma As String = ""
+    Public tipoForma As String = ""
 
     Sub Voltar()
         Me.Close()
@@ -80,6 +83,9 @@ Public Class frm_selecao_formas_recebimento
                 Exit Sub
             End If
 
+            descricaoForma = linha("Descrição").ToString
+            tipoForma = linha("Tipo").ToString
+
             ' An unrecognised FormularioSolicitadoPadrao matches no case, so nothing is passed
             ' back, but the form still closes below.
             Select Case FormularioSolicitadoPadrao
@@ -142,6 +148,8 @@ Public Class frm_selecao_formas_recebimento
     ''' The columns are built before the data is bound.
     ''' </summary>
     Private Sub frm_selecao_formas_recebimento_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        descricaoForma = ""
+        tipoForma = ""
         CriaEstruturaGrid()
         CarregaInformacaoGrid()
     End Sub
