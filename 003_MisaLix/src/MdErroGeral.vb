@@ -4,7 +4,7 @@ Module MdErroGeral
     ''' Entry point for unhandled errors. It never returns, because both branches end the process
     ''' with End.
     ''' </summary>
-    Public Sub GravaErroGeral(ByVal NumeroErro As String, ByVal DescricaoErro As String, Optional ByVal ex As Exception = Nothing)
+    Public Sub GravaErroGeral(ByVal NumeroErro As String, ByVal DescricaoErro As String, Optional ByVal ex As Exception = Nothing, Optional ByVal exibirMensagem As Boolean = True)
         ' Connection failures are recognised only by these exact English message texts, so a
         ' differently worded or translated message goes to the log-and-email branch instead.
         If InStr(DescricaoErro, "Unable to connect to any of the specified MySQL hosts") > 0 _
@@ -24,7 +24,7 @@ Module MdErroGeral
             ' Logging runs before the dialog, so the screenshot shows the screen at the time of
             ' the error, and the log and email are done before the user can close anything.
             GeraLogErro(NumeroErro, DescricaoErro, ex)
-            MsgBox("Ocorreu um erro interno no sistema segue seu Numero: " & NumeroErro & vbNewLine & "Descrição: " & DescricaoErro & vbNewLine & "O sistema será fechado, para manter a integridade das informações.", MsgBoxStyle.Critical, "Gw")
+            If exibirMensagem Then MsgBox("Ocorreu um erro interno no sistema segue seu Numero: " & NumeroErro & vbNewLine & "Descrição: " & DescricaoErro & vbNewLine & "O sistema será fechado, para manter a integridade das informações.", MsgBoxStyle.Critical, "Gw")
             End
         End If
     End Sub

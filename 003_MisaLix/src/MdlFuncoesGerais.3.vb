@@ -53,7 +53,8 @@ Partial Module MdlFuncoesGerais
                                          Optional ByVal margemSuperior As Integer = 100,
                                          Optional ByVal margemRodape As Integer = 40,
                                          Optional ByVal margemEsquerda As Integer = 0,
-                                         Optional ByVal margemDireita As Integer = 0)
+                                         Optional ByVal margemDireita As Integer = 0,
+                                         Optional ByVal imprimirDireto As Boolean = False)
 
         Try
 
@@ -206,7 +207,7 @@ Partial Module MdlFuncoesGerais
             ' The document must be built before the preview tool is given its printing system.
             linkComposto.CreateDocument()
             Dim pt As PrintTool = New PrintTool(linkComposto.PrintingSystemBase)
-            pt.ShowRibbonPreviewDialog()
+            If imprimirDireto Then pt.Print() Else pt.ShowRibbonPreviewDialog()
 
         Catch ex As Exception
             GravaErroGeral(ex.Message, ex.Message)

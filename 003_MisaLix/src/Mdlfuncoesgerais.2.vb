@@ -267,6 +267,12 @@ Partial Module MdlFuncoesGerais
         End Try
     End Function
 
+    ' The maker's own back-office permissions (its profile descriptions and form operations) are not kept
+    ' in gw_perfil: only the master user holds them.
+    Public Function VerificaPermissaoUsuario(ByVal PerfilOperadorConsulta As String, ByVal descricaoPerfil As GwOffice.EnumGw.DescricaoPerfilEnum, ByVal operacao As GwCadastro.OperacoesFormularioEnum) As Boolean
+        Return UsuarioMasterLogado = "SIM"
+    End Function
+
     '###################################################################################
     Public Sub RealizaConecaoMysql3(ByVal SqlBanco As String)
         Try
