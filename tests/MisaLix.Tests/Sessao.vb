@@ -64,7 +64,9 @@ Friend Module Sessao
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             If Not f.Visible Then Continue For
             If f.GetType().Name.Contains("MessageBox") Then
-                Dim texto = String.Join(" ", Todos(f).OfType(Of Label)().Select(Function(l) l.Text))
+                ' Mono's message box keeps its text in a field of its own, not in a label.
+                Dim campo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                Dim texto = If(campo IsNot Nothing, CStr(campo.GetValue(f)), String.Join(" ", Todos(f).OfType(Of Label)().Select(Function(l) l.Text)))
                 If texto = "" Then texto = f.Text
                 Mensagens.Add(texto)
                 Dim quer = If(Respostas.Count > 0, Respostas.Dequeue(), "")
