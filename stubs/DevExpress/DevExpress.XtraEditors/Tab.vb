@@ -97,6 +97,12 @@ Namespace DevExpress.XtraTab
                 End While
                 If pending IsNot Nothing AndAlso want.Contains(pending) Then sel = pending : pending = Nothing
                 If sel IsNot Nothing AndAlso want.Contains(sel) Then SelectedTab = sel
+                ' Taking the shown page's tab off can leave the page now selected hidden (Mono): select it anew.
+                If SelectedTab IsNot Nothing AndAlso Not SelectedTab.Visible AndAlso Visible Then
+                    Dim i = SelectedIndex
+                    SelectedIndex = -1
+                    SelectedIndex = i
+                End If
             Finally
                 syncing = False
             End Try
