@@ -129,4 +129,81 @@ Public Class JobsTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub CreditoDoClienteQuitaPenduraPeloCtrlP()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   FormaDinheiro()
+                   Banco("insert into gw_clientes (idloja,nome,sobrenome,telefone,saldo,excluido,desativado) values (1,'JOAO','PENDURA','55550000',-30,0,0)")
+                   Dim cliente = Valor("select max(id) from gw_clientes where nome='JOAO' and sobrenome='PENDURA'").ToString
+                   Banco("insert into gw_penduras (idloja,cod_cliente,nome_cliente,numero_pedido,cupom,valor_pendura,liquido_pendura,pago,data_base,modulo,periodo,numero_abertura) values (1,@p0,'JOAO PENDURA',1,1,30,30,0,curdate(),'BALCAO','TARDE',1)", cliente)
+                   QuandoAbrir(Of frm_pendura_controle)(Sub(p)
+                                                            p.lblcodigo.Text = cliente
+                                                            p.CarregaDadosExtrato()
+                                                            QuandoAbrir(Of frm_vendas_recebimento)(Sub(r) PagaEmDinheiro(r, "40,00"))
+                                                            Tecla(p, Keys.F5)
+                                                            Tecla(p, Keys.Escape)
+                                                        End Sub)
+                   Tecla(tela, Keys.P Or Keys.Control)
+                   Assert.Equal(40D, CDec(Valor("select sum(credito) from gw_penduras_credito where cod_cliente=@p0", cliente)))
+                   Assert.Equal(10D, CDec(Valor("select saldo from gw_clientes where id=@p0", cliente)))
+                   Assert.Equal(1, CInt(Valor("select pago from gw_penduras where cod_cliente=@p0", cliente)))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ConsultaSatPeloServidorLocalChegaAoArquivoDoObviVik()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   Dim pasta = IO.Path.Combine(IO.Path.GetTempPath(), "meltano_sat_" & Guid.NewGuid().ToString("N"))
+                   IO.Directory.CreateDirectory(pasta)
+                   Dim porta = 18000 + New Random().Next(2000)
+                   Dim servidor = Process.Start(New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "GwServer.exe") & """ --sat """ & pasta & """ --porta " & porta) With {.UseShellExecute = False})
+                   ' ObviVik's side: it reads the request file and writes its answer (28 status fields, state 0).
+                   Dim obvivik = Threading.Tasks.Task.Run(Sub()
+                                                              Dim pedido = IO.Path.Combine(pasta, "ObviVikReq1.ini")
+                                                              For i = 1 To 300
+                                                                  If IO.File.Exists(pedido) Then Exit For
+                                                                  Threading.Thread.Sleep(100)
+                                                              Next
+                                                              IO.File.WriteAllText(IO.Path.Combine(pasta, "ObviVikResp1.ini"), "[NumeroCaixa1]" & vbCrLf & "msg=" & String.Join("|", Enumerable.Range(0, 27).Select(Function(n) n.ToString)) & "|0" & vbCrLf)
+                                                          End Sub)
+                   Try
+                       For i = 1 To 50
+                           Try
+                               Using w As New Net.WebClient
+                                   w.DownloadString("http://127.0.0.1:" & porta & "/")
+                               End Using
+                               Exit For
+                           Catch ex As Net.WebException When ex.Response IsNot Nothing
+                               Exit For
+                           Catch ex As Exception
+                               Threading.Thread.Sleep(200)
+                           End Try
+                       Next
+                       ' Register 1 as a SAT register, read as the start reads it.
+                       Banco("update gw_config_cx set cupom_eletronico='1',sat_habilitado='1',servidor_sat='127.0.0.1' where numero_caixa=1")
+                       ObtemConfiguracaoLoja()
+                       PortaWamp = porta.ToString
+                       QuandoAbrir(Of frm_menufiscal)(Sub(m)
+                                                          m.XtraTabControl1.SelectedTabPage = m.tabSat
+                                                          Application.DoEvents()
+                                                          m.SimpleButton10.PerformClick()
+                                                          Dim estado = Enumerable.Range(0, m.grdViewLog.RowCount).FirstOrDefault(Function(i) m.grdViewLog.GetRowCellValue(i, "Campo").ToString = "ESTADO_OPERACAO")
+                                                          Mensagens.Add("ESTADO " & m.grdViewLog.GetRowCellValue(estado, "Descrição").ToString)
+                                                          m.Close()
+                                                      End Sub)
+                       tela.btnmenufiscal1.PerformClick()
+                       Dim requisicao = IO.File.ReadAllText(IO.Path.Combine(pasta, "ObviVikReq1.ini"))
+                       Assert.Contains("SOLICITACAO=CONSULTA OPERACIONAL SAT", requisicao)
+                       Assert.Contains("ESTADO DESBLOQUEADO", Mensagens)
+                   Finally
+                       PortaWamp = "80"
+                       servidor.Kill()
+                       Banco("update gw_config_cx set cupom_eletronico='0',sat_habilitado='0' where numero_caixa=1")
+                       ObtemConfiguracaoLoja()
+                   End Try
+               End Sub)
+    End Sub
+
 End Class

@@ -59,7 +59,7 @@ Friend Module Sessao
                          feito.Set()
                      End Try
                  End Sub)
-        If Not feito.Wait(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("A tela não respondeu")
+        If Not feito.Wait(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("A tela não respondeu; abertas: " & String.Join(", ", Application.OpenForms.Cast(Of Form)().Select(Function(f) f.Name & If(f.Modal, "*", ""))))
         If erro IsNot Nothing Then Throw New Exception(erro.Message, erro)
     End Sub
 
@@ -83,7 +83,15 @@ Friend Module Sessao
             If roteiro.Key IsNot Nothing AndAlso f.Modal Then
                 Roteiros.Remove(roteiro)
                 ' Run from the message loop, not inside the tick, so boxes the dialog opens are answered too.
-                f.BeginInvoke(Sub() roteiro.Value.Invoke(f))
+                f.BeginInvoke(Sub()
+                                  Try
+                                      roteiro.Value.Invoke(f)
+                                  Catch ex As Exception
+                                      ' A failed script leaves the dialog: the test sees the failure, not a hang.
+                                      Mensagens.Add("ROTEIRO " & f.Name & ": " & ex.Message)
+                                      f.Close()
+                                  End Try
+                              End Sub)
                 Return
             End If
         Next
