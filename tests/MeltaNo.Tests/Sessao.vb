@@ -70,7 +70,6 @@ Friend Module Sessao
                 ' Mono draws the text itself and keeps it in a field of its message box form.
                 Dim texto = String.Join(" ", f.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(c) c.FieldType Is GetType(String)).Select(Function(c) CStr(c.GetValue(f))).Where(Function(s) s <> ""))
                 Mensagens.Add(texto)
-                IO.File.AppendAllText("/tmp/meltano_msgs.txt", texto & vbLf)
                 Dim quer = If(Respostas.Count > 0, Respostas.Dequeue(), "")
                 Dim botoes = Todos(f).OfType(Of Button)().ToList()
                 Dim b = botoes.FirstOrDefault(Function(x) quer <> "" AndAlso x.Text.Replace("&", "").StartsWith(quer, StringComparison.OrdinalIgnoreCase))
@@ -186,10 +185,10 @@ Friend Module Sessao
     End Function
 
     ''' <summary>A product of store 1 with a code of its own, priced and sold by the unit.</summary>
-    Public Function NovoProduto(valor As Decimal, Optional extras As String = "") As String
+    Public Function NovoProduto(valor As Decimal, Optional cobraServico As String = "1") As String
         Dim codigo = (900000 + New Random().Next(99999)).ToString
         Banco("delete from gw_produto where idloja=1 and codigo=@p0", codigo)
-        Banco("insert into gw_produto (idloja,codigo,descricao,valor_venda,und_venda,grupo,subgrupo,impressao,cobrar_servico,excluido,nao_visualizar" & extras & ") values (1,@p0,@p1,@p2,'UN','TESTES','TESTES','1','1',0,0" & If(extras = "", "", ",1") & ")", codigo, "PRODUTO " & codigo, valor)
+        Banco("insert into gw_produto (idloja,codigo,descricao,valor_venda,und_venda,grupo,subgrupo,impressao,cobrar_servico,excluido,nao_visualizar) values (1,@p0,@p1,@p2,'UN','TESTES','TESTES','1',@p3,0,0)", codigo, "PRODUTO " & codigo, valor, cobraServico)
         Return codigo
     End Function
 
