@@ -201,6 +201,12 @@ Friend Module Sessao
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Clicks a control (a grid's row, a panel), as the user would.</summary>
+    Public Sub Clique(c As Control)
+        c.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>Counter sale: types the product code and quantity and presses Enter on the quantity.</summary>
     Public Sub LancaItem(tela As frm_vendas_balcao, codigo As String, qtd As String)
         tela.txtcodigo.Text = codigo
