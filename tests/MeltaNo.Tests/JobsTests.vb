@@ -261,4 +261,38 @@ Public Class JobsTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub PedidoDeliveryParaClienteNovo()
+        NaTela(Sub()
+                   Balcao()
+                   Dim produto = NovoProduto(22D)
+                   Dim telefone = (30000000 + New Random().Next(9999999)).ToString
+                   ModuloVendaGeral = "DELIVERY"
+                   Dim delivery = Telas.frm_vendas_delivery
+                   delivery.Show()
+                   Espera()
+                   Try
+                       delivery.txtddd.Text = "11"
+                       delivery.txttelefone.Text = telefone
+                       delivery.txtnome.Text = "ANA"
+                       delivery.txtsobrenome.Text = "ENTREGA"
+                       delivery.txtendereco.Text = "RUA DAS FLORES"
+                       delivery.txtnumero.Text = "100"
+                       delivery.txtbairro.Text = "CENTRO"
+                       delivery.txtCidade.Text = "SAO PAULO"
+                       delivery.txtcodigo.Text = produto
+                       delivery.txtqtd.Text = "3"
+                       Tecla(delivery.txtqtd, Keys.Enter)
+                       Dim cliente = Valor("select id from gw_clientes where idloja=1 and telefone=@p0", telefone)
+                       Assert.NotNull(cliente)
+                       Dim item = Banco("select qtd,total_produto,codigo_cliente from gw_pedidodelivery_local where idloja=1 and codigo_produto=@p0", produto).Rows(0)
+                       Assert.Equal(3D, CDec(item("qtd")))
+                       Assert.Equal(66D, CDec(item("total_produto")))
+                       Assert.Equal(cliente.ToString, item("codigo_cliente").ToString)
+                   Finally
+                       delivery.Hide()
+                   End Try
+               End Sub)
+    End Sub
+
 End Class
