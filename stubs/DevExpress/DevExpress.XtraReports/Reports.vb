@@ -284,7 +284,7 @@ Namespace DevExpress.XtraReports.UI
         Public ReadOnly Property Scripts As New XRControlScripts
         Public ReadOnly Property StylePriority As New StylePriority
         Public Property LocationFloat As PointFloat
-        Public Property SizeF As SizeF
+        Public Overridable Property SizeF As SizeF
         Public Property Dpi As Single = 100
         Public Property Visible As Boolean = True
         Public Property CanGrow As Boolean = True
@@ -480,6 +480,18 @@ Namespace DevExpress.XtraReports.UI
     Public Class XRTableCell
         Inherits XRLabel
         Public Property Weight As Double
+
+        ''' <summary>A weighted cell: its share of its row's width by weight, and the row's height.</summary>
+        Public Overrides Property SizeF As SizeF
+            Get
+                Dim row = TryCast(Parent, XRTableRow)
+                If row Is Nothing OrElse Weight <= 0 Then Return MyBase.SizeF
+                Return New SizeF(CSng(row.WidthF * Weight / row.Cells.Sum(Function(c) c.Weight)), row.HeightF)
+            End Get
+            Set(value As SizeF)
+                MyBase.SizeF = value
+            End Set
+        End Property
     End Class
 
     Public Class XRTableRow
@@ -489,6 +501,18 @@ Namespace DevExpress.XtraReports.UI
         End Sub
         Public ReadOnly Property Cells As XRCollection(Of XRTableCell)
         Public Property Weight As Double
+
+        ''' <summary>A weighted row: its table's width, and its share of the table's height by weight.</summary>
+        Public Overrides Property SizeF As SizeF
+            Get
+                Dim t = TryCast(Parent, XRTable)
+                If t Is Nothing OrElse Weight <= 0 Then Return MyBase.SizeF
+                Return New SizeF(t.WidthF, CSng(t.HeightF * Weight / t.Rows.Sum(Function(r) r.Weight)))
+            End Get
+            Set(value As SizeF)
+                MyBase.SizeF = value
+            End Set
+        End Property
     End Class
 
     Public Class XRTable
