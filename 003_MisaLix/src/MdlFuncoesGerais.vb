@@ -485,6 +485,21 @@ erro:
     End Function
 #End Region
 
+#Region "BARRA DE PROGRESSO"
+    ' The progress bar of the screens that call it without a cls_utilitarios of their own.
+    Public Function BarraProgressoInicializa(ByVal formChamada As Form) As Boolean
+        Return ConfiguracaoSistema.Utilitarios.BarraProgressoInicializa(formChamada)
+    End Function
+
+    Public Function BarraProgressoEditaValor(ByVal ValorMaximoBarra As Integer, ByVal ValorAtual As Integer, ByVal TextoBarra As String) As Boolean
+        Return ConfiguracaoSistema.Utilitarios.BarraProgressoEditaValor(ValorMaximoBarra, ValorAtual, TextoBarra)
+    End Function
+
+    Public Function BarraProgressoFecha() As Boolean
+        Return ConfiguracaoSistema.Utilitarios.BarraProgressoFecha()
+    End Function
+#End Region
+
 #Region "FUNCOES GRID"
     Public Sub PadraoFiltro(ByVal GridBase As GridView)
         Dim contador As Integer
