@@ -278,7 +278,7 @@ Public Class cls_utilitarios
             campo.ColumnEdit = New DevExpress.XtraEditors.Repository.RepositoryItemMemoEdit
             GridViewSub.OptionsView.RowAutoHeight = True
         End If
-        If HabilitarCampoSoma Then campo.SummaryItem.SetSummary(IIf(opcoes.Length > 21, opcoes(21), DevExpress.Data.SummaryItemType.Sum), StrFormatacao)
+        If HabilitarCampoSoma Then campo.SummaryItem.SetSummary(If(opcoes.Length > 21, opcoes(21), DevExpress.Data.SummaryItemType.Sum), StrFormatacao)
         If IsNumeric(TamanhoCampo) Then campo.Width = CInt(TamanhoCampo)
         If HabilitaTag > 0 Then campo.Tag = HabilitaTag
         If opcoes.Length > 0 Then GridViewSub.OptionsView.ShowGroupPanel = opcoes(0)

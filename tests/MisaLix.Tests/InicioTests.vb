@@ -18,6 +18,9 @@ Public Class InicioTests
                    Assert.Equal("Gestor Web Office - 1 | LOJA TESTE", principal.Text)
                    Assert.Equal(NomeVersaoGw, principal.lblVersao.Caption)
                    Assert.True(principal.RibbonControl1.Pages.Count > 0)
+                   ' The dashboard worker loaded the month's sales and drew its charts.
+                   Assert.Single(principal.chc_vendas_produto.Titles)
+                   Assert.StartsWith("Total R$", principal.chc_vendas_subgrupo.Titles(0).Text)
                    ' A menu handler checks gw_perfil and places the screen inside the main window.
                    principal.BarButtonItem12.PerformClick()
                    Espera()
@@ -34,6 +37,42 @@ Public Class InicioTests
                    Assert.True(rastreamento.Top >= principal.RibbonControl1.Bottom)
                    Assert.True(rastreamento.cboSetorEstoque.Properties.Items.Count > 0)
                    rastreamento.Close()
+               End Sub)
+    End Sub
+
+    ''' <summary>The ribbon buttons whose handlers the main screen lacked: each places its screen in the main window.</summary>
+    <Theory>
+    <InlineData("BarButtonItem44", "frm_solicitacao_transferencia_estoque")>
+    <InlineData("BarButtonItem6", "frm_relatorio_vendas_produto")>
+    <InlineData("btnCadastroMarkup", "frm_cadastro_markup")>
+    <InlineData("btnCodigoCest", "frm_cadastro_imposto_cest")>
+    <InlineData("btnDreConfig", "frm_financeiro_config_dre")>
+    <InlineData("btnExportacaoCadastro", "frm_exportacao_cadastro")>
+    <InlineData("btnFichaKardexRelatorio", "frm_ficha_kardex")>
+    <InlineData("btnGerarOrcamento", "frm_orcamento")>
+    <InlineData("btnGerarRps", "frm_relatorio_fiscal")>
+    <InlineData("btnLivroCaixa", "frm_financeiro_livro_caixa")>
+    <InlineData("btnMalaDiretaMenuNovo", "frm_mala_direta_novo")>
+    <InlineData("btnNFeConfig", "frm_nfe_config")>
+    <InlineData("btnNFeEmissao", "frm_nfe_emissao")>
+    <InlineData("btnNFeGestor", "frm_nfe_gestor")>
+    <InlineData("btnNovaRevenda", "frm_revenda")>
+    <InlineData("btnProdutosNaoVendidos", "frm_rpt_produto_nao_vendido")>
+    <InlineData("btnRastreamentoProduto", "frm_rastreamento_produto")>
+    <InlineData("btnReceitasDespesas", "frm_relatorio_PlanoReceitaDespesa")>
+    <InlineData("btnOrcamentoTransferencia", "frm_orcamento_transferencia")>
+    <InlineData("btnOrcamentoGestor", "frm_orcamento_gestor")>
+    Public Sub BotaoSemHandlerColocaTela(botao As String, tela As String)
+        NaTela(Sub()
+                   Dim principal = Entra("1", "1")
+                   Mensagens.Clear()
+                   CType(principal.GetType().GetProperty(botao, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(principal), DevExpress.XtraBars.BarItem).PerformClick()
+                   Espera()
+                   Dim aberta = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.GetType().Name = tela)
+                   Assert.Same(principal, aberta.Parent)
+                   Assert.True(aberta.Visible)
+                   Assert.DoesNotContain(Mensagens, Function(m) m.Contains("Acesso insuficiente"))
+                   aberta.Close()
                End Sub)
     End Sub
 
