@@ -182,10 +182,14 @@ Partial Public Class frm_requisicao_mercadoria
             Try
                 requisicao.Produto.ObsRequicao = txtObservacao.Text
                 requisicao.DadosGerais.NumeroSolicitacao = requisicao.carregaSolicitacaoRequisicao()
+                requisicao.DadosGerais.UtilitariosBarra = utilitario
+                utilitario.BarraProgressoInicializa(Me)
                 requisicao.FinalizarRequisicao()
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
                 Exit Sub
+            Finally
+                utilitario.BarraProgressoFecha()
             End Try
             MsgBox("Operação realizada com sucesso.", MsgBoxStyle.Information, "Gw")
             Novo()

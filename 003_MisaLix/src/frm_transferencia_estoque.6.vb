@@ -227,7 +227,7 @@ Partial Public Class frm_transferencia_estoque
             transferenciaMercadoria.idloja_saida = txtCodigoLojaSaida.Text
             transferenciaMercadoria.numero_transferencia = lblNumeroTranferenciaMercadoria.Text
             Try
-                If transferenciaMercadoria.VerificaPendenciaProduto() Then
+                If Not transferenciaMercadoria.VerificaPendenciaProduto() Then
                     MsgBox(transferenciaMercadoria.Ocorrencia, MsgBoxStyle.Critical, "Gw")
                     Exit Sub
                 End If
