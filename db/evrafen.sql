@@ -1286,7 +1286,7 @@ CREATE TABLE `gw_compras_duplicatas` (
   `nome_fornecedor` TEXT NULL DEFAULT '',
   `nome_operador` TEXT NULL DEFAULT '',
   `numero_caixa` BIGINT NULL DEFAULT 0,
-  `numero_conta` TEXT NULL DEFAULT '',
+  `numero_conta` BIGINT NULL DEFAULT 0,
   `vdup` DECIMAL(18,4) NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
@@ -2149,7 +2149,7 @@ CREATE TABLE `gw_estoque_producao` (
   `setor_destino` TEXT NULL DEFAULT '',
   `setor_origem` TEXT NULL DEFAULT '',
   `und` TEXT NULL DEFAULT '',
-  `validade` DATE NULL
+  `validade` TEXT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `gw_estoque_producaoinsumos` (
