@@ -443,6 +443,11 @@ Namespace DevExpress.XtraGrid.Views.Base
             Return _props.Find(fieldName, True)
         End Function
 
+        ''' <summary>An unbound column reads and keeps its own values, unless the data source has a field of its name (that field is used).</summary>
+        Private Function Desvinculada(column As GridColumn) As Boolean
+            Return column.UnboundType <> UnboundColumnType.Bound AndAlso FindProperty(column.FieldName) Is Nothing
+        End Function
+
         ''' <summary>The column of a field, or Nothing.</summary>
         Friend Function FieldColumn(fieldName As String) As GridColumn
             Return Columns.ColumnByFieldName(fieldName)
@@ -458,7 +463,7 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Private Function GetListSourceRowCellValue(index As Integer, column As GridColumn, fieldName As String) As Object
             If _list Is Nothing OrElse index < 0 OrElse index >= _list.Count Then Return Nothing
-            If column IsNot Nothing AndAlso column.UnboundType <> UnboundColumnType.Bound Then
+            If column IsNot Nothing AndAlso Desvinculada(column) Then
                 Dim key = index & ChrW(1) & column.FieldName
                 Dim stored As Object = Nothing
                 _unbound.TryGetValue(key, stored)
@@ -518,7 +523,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Sub SetRowCellValue(rowHandle As Integer, column As GridColumn, value As Object)
             Dim index = GetDataSourceRowIndex(rowHandle)
             If index < 0 OrElse column Is Nothing Then Return
-            If column.UnboundType <> UnboundColumnType.Bound Then
+            If Desvinculada(column) Then
                 _unbound(index & ChrW(1) & column.FieldName) = value
                 RaiseEvent CustomUnboundColumnData(Me, New CustomColumnDataEventArgs(column, index, value, False, _list(index)))
             Else
