@@ -1,0 +1,550 @@
+Imports System.Reflection
+Imports Xunit
+Imports MisaLix
+
+''' <summary>
+''' What the stock and purchasing jobs find in store 1 after the start: its main stock sector (the start
+''' creates one for each store it serves), a second sector, a product bought in boxes of 12 and sold by
+''' the unit, an ingredient sold by the kilo, and a supplier. All of it goes when the tests end.
+''' </summary>
+Public Class DadosEstoque
+    Implements IDisposable
+    Public Const Produto As Integer = 770101, Insumo As Integer = 770102, Produzido As Integer = 770103, Fornecedor As Integer = 770901, Cnpj As String = "11444777000161"
+    Private criouSetor, criouLoja As Boolean
+    Public Sub New()
+        NaTela(Sub()
+                   ' The regional settings of the machines MisaLix runs on: quantities and amounts with comma decimals.
+                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-BR")
+                   Inicia()
+                   ' The stores served, as the installation keeps them.
+                   criouLoja = Valor("select id from gw_empresasatende where idloja=1") Is Nothing
+                   If criouLoja Then Banco("insert into gw_empresasatende (idloja,fantasia,razao) values (1,@p0,@p1)", NomeFantasia, RazaoSocial)
+                   criouSetor = Valor("select id from gw_setores_estoque where excluido=0 and idloja=1 and descricao='ESTOQUE CENTRAL'") Is Nothing
+                   If criouSetor Then Banco("insert into gw_setores_estoque (idloja,descricao,datahora,codigo_operador,nome_operador,principal,excluido,desativado) values (1,'ESTOQUE CENTRAL',now(),9999,'USUARIO MASTER',1,0,'0')")
+                   Banco("insert into gw_setores_estoque (idloja,descricao,datahora,codigo_operador,nome_operador,principal,excluido,desativado) values (1,'ESTOQUE BAR TESTE',now(),9999,'USUARIO MASTER',0,0,'0')")
+                   Banco("insert into gw_produto (idloja,codigo,descricao,grupo,subgrupo,und_compra,und_venda,fator_conversao,preco_compra,valor_venda,excluido,datahora) values " &
+                         "(1,@p0,'PRODUTO ESTOQUE TESTE','TESTE','TESTE','CX','UN',12,24,5,0,now()),(1,@p1,'INSUMO ESTOQUE TESTE','TESTE','TESTE','KG','KG',1,10,0,0,now()),(1,@p2,'PRATO PRODUZIDO TESTE','TESTE','TESTE','UN','UN',1,0,30,0,now())", Produto, Insumo, Produzido)
+                   Banco("update gw_produto set producao=1 where idloja=1 and codigo=@p0", Produzido)
+                   ' The product screen saves every column: flags and counts as 0, texts empty (the licence flags as "0").
+                   Dim colunas = Banco("select column_name,data_type from information_schema.columns where table_schema=database() and table_name='gw_produto' and column_name<>'id'").AsEnumerable()
+                   Banco("update gw_produto set " & String.Join(",", colunas.Select(Function(c) String.Format("{0}=if(ifnull({0},'')='',{1},{0})", c(0), If(c(1).ToString.Contains("date"), "now()", If(Not c(1).ToString.Contains("text"), "0", If(c(0).ToString.StartsWith("gw_") OrElse c(0).ToString = "produto_motado", "'0'", "''")))))) & " where idloja=1 and codigo in (@p0,@p1,@p2)", Produto, Insumo, Produzido)
+                   Banco("insert into gw_fornecedores (idloja,codigo,cnpj,razao,fantasia,excluido,desativado,email_compras,uf) values (1,@p1,@p0,'FORNECEDOR TESTE LTDA','FORNECEDOR TESTE',0,0,'compras@fornecedor.test','SP')", Cnpj, Fornecedor)
+               End Sub)
+    End Sub
+    Public Sub Dispose() Implements IDisposable.Dispose
+        NaTela(Sub()
+                   For Each tabela In {"gw_historico_estoque", "gw_estoque_inventario", "gw_estoque_inventario_favorito", "gw_estoque_solicitacao", "gw_requisicaolancamento", "gw_estoque_producao",
+                                       "gw_estoque_transferencia", "gw_estoque_transferencia_solicitacao", "gw_compras_solicitacao", "gw_compras_solicitacao_favorito", "gw_compras_cotacao",
+                                       "gw_compras_cotacao_fornecedores", "gw_compras_pedido", "gw_compras_separacao", "gw_compras_produto"}
+                       Banco("delete from " & tabela & " where codigo_produto in (@p0,@p1,@p2)", Produto, Insumo, Produzido)
+                   Next
+                   Banco("delete from gw_estoque_producaoinsumos where codigo_produto_principal=@p0", Produzido)
+                   Banco("delete from gw_estoque_fichatecnica where codigo_produtomaster=@p0", Produzido)
+                   Banco("delete from gw_compras_entrada where cnpj=@p0", Cnpj)
+                   Banco("delete from gw_compras_duplicatas where cnpj=@p0", Cnpj)
+                   Banco("delete from gw_produto where codigo in (@p0,@p1,@p2)", Produto, Insumo, Produzido)
+                   Banco("delete from gw_fornecedores where cnpj=@p0", Cnpj)
+                   Banco("delete from gw_setores_estoque where idloja=1 and descricao='ESTOQUE BAR TESTE'")
+                   If criouSetor Then Banco("delete from gw_setores_estoque where idloja=1 and descricao='ESTOQUE CENTRAL'")
+                   If criouLoja Then Banco("delete from gw_empresasatende where idloja=1")
+               End Sub)
+    End Sub
+End Class
+
+''' <summary>
+''' Stock and purchasing (issue 18) behind the licence: each screen of the Estoque and Compras menus and their
+''' reports opens inside the main screen and loads from evrafen; each job saves its rows; then the rules they rest on.
+''' </summary>
+Public Class StockTests
+    Implements IClassFixture(Of DadosEstoque)
+    Private Const Produto = DadosEstoque.Produto, Insumo = DadosEstoque.Insumo, Produzido = DadosEstoque.Produzido, Fornecedor = DadosEstoque.Fornecedor
+    Private Const Central = "ESTOQUE CENTRAL", Bar = "ESTOQUE BAR TESTE"
+
+    ''' <summary>Runs the job on the UI thread; a failure carries the program's messages shown meanwhile.</summary>
+    Private Shared Sub Executa(acao As Action)
+        NaTela(Sub()
+                   Mensagens.Clear()
+                   Try
+                       acao()
+                   Catch ex As Exception
+                       Throw New Exception(ex.Message & " | Mensagens: " & String.Join(" | ", Mensagens), ex)
+                   End Try
+               End Sub)
+    End Sub
+
+    Private Shared Function PeloMenu(botao As String, tela As String) As Form
+        Dim principal = Entra("1", "1")
+        CType(principal.GetType().GetProperty(botao, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(principal), DevExpress.XtraBars.BarItem).PerformClick()
+        Espera()
+        Dim aberta = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.GetType().Name = tela)
+        Assert.Same(principal, aberta.Parent)
+        Assert.True(aberta.Visible)
+        Return aberta
+    End Function
+
+    Private Shared Function Abre(Of T As Form)(botao As String) As T
+        Return DirectCast(PeloMenu(botao, GetType(T).Name), T)
+    End Function
+
+    ''' <summary>Runs a routine or handler of the screen that no public member reaches.</summary>
+    Private Shared Function Chama(alvo As Object, metodo As String, ParamArray args() As Object) As Object
+        Return alvo.GetType().GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(alvo, args)
+    End Function
+
+    ''' <summary>Closes the next print preview shown, and answers how many pages it had (0: none shown).</summary>
+    Private Shared Function Previa() As Func(Of Integer)
+        Dim paginas = 0
+        Dim tipo = GetType(DevExpress.XtraPrinting.PrintingSystemBase).Assembly.GetType("DevExpress.XtraPrinting.PreviewForm")
+        Roteiros.Add(New KeyValuePair(Of Type, Action(Of Form))(tipo, Sub(f)
+                                                                           paginas = CType(tipo.GetField("ps", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), DevExpress.XtraPrinting.PrintingSystemBase).PageCount
+                                                                           f.Close()
+                                                                       End Sub))
+        Return Function() paginas
+    End Function
+
+    ''' <summary>The product's balance in sale units in the sector today, as the stock history gives it.</summary>
+    Private Shared Function Saldo(codigo As Integer, Optional setor As String = Central) As Double
+        Dim historico As New cls_historico_estoque
+        historico.Produto.IdLojaCadastro = "1" : historico.Produto.CodigoProduto = codigo : historico.Produto.SetorEstoque = setor
+        historico.Data.DataEstoque = Date.Today
+        historico.ObterQuantidadeProduto(True)
+        Return historico.Produto.QtdUndVenda
+    End Function
+
+    ''' <summary>Counts the product in the sector today, as an inventory does (the stock a job starts from).</summary>
+    Private Shared Sub PoeEstoque(codigo As Integer, qtdVenda As Double, Optional setor As String = Central)
+        Dim historico As New cls_historico_estoque
+        historico.Produto.IdLojaCadastro = "1" : historico.Produto.CodigoProduto = codigo : historico.Produto.SetorEstoque = setor
+        historico.Produto.NomeFantasiaEmpresaOperacao = NomeFantasia
+        historico.DadosEstoque.setorEstoque = setor : historico.DadosEstoque.SetorOperacao = SetorOperacao.INVENTARIO
+        historico.Data.DataEstoque = Date.Today
+        historico.Produto.QtdTotalVendaInformada = qtdVenda : historico.Produto.QtdTotalCompraInformada = qtdVenda
+        historico.DadosEstoque.DescricaoOperacao = "CONTAGEM DE TESTE" : historico.DadosEstoque.NumeroReferencia = 0
+        historico.GravaProdutoEstoqueNovo()
+    End Sub
+
+    Private Shared Function CodigoSetor(setor As String) As String
+        Return Valor("select id from gw_setores_estoque where excluido=0 and idloja=1 and descricao=@p0", setor).ToString
+    End Function
+
+    Private Shared Function Linhas(grade As DevExpress.XtraGrid.GridControl) As List(Of DataRow)
+        Return CType(grade.DataSource, DataTable).Rows.Cast(Of DataRow)().ToList()
+    End Function
+
+    <Theory>
+    <InlineData("BarButtonItem86", "frm_inventario")>
+    <InlineData("BarButtonItem91", "frm_estoque_solicitacao_mercadoria")>
+    <InlineData("BarButtonItem88", "frm_requisicao_mercadoria")>
+    <InlineData("BarButtonItem89", "frm_producao")>
+    <InlineData("BarButtonItem90", "frm_transferencia_estoque")>
+    <InlineData("BarButtonItem44", "frm_solicitacao_transferencia_estoque")>
+    <InlineData("btnCadastroFichaTecnica", "frm_ficha_tecnica")>
+    <InlineData("BarButtonItem92", "frm_ficha_kardex")>
+    <InlineData("btnRastreamentoProduto", "frm_rastreamento_produto")>
+    <InlineData("btnComprasSolicitacao", "frm_solicitacao_compras")>
+    <InlineData("btnComprasCotacao", "frm_cotacao_compras")>
+    <InlineData("btnComprasCalendario", "frm_compras_entrega")>
+    <InlineData("btnEntradaNotaFiscal", "frm_compras_entrada_nota")>
+    <InlineData("btnComprasGestorNfe", "frm_compras_gestor")>
+    <InlineData("BarButtonItem58", "frm_relatorio_estoque_setor_estoque")>
+    <InlineData("BarButtonItem4", "frm_relatorio_estoque_inventario")>
+    <InlineData("BarButtonItem33", "frm_relatorio_estoque_requisicao_mercadoria")>
+    <InlineData("BarButtonItem59", "frm_relatorio_estoque_producao")>
+    <InlineData("BarButtonItem34", "frm_relatorio_estoque_posicao")>
+    <InlineData("BarButtonItem35", "frm_relatorio_estoquetransferencia")>
+    <InlineData("BarButtonItem76", "frm_relatorio_solicitacao_transferencia")>
+    <InlineData("BarButtonItem96", "frm_relatorio_solicitacao_requisicao")>
+    <InlineData("BarButtonItem5", "frm_relatorio_compras")>
+    <InlineData("BarButtonItem50", "frm_relatorio_compras_cotacao")>
+    <InlineData("BarButtonItem61", "frm_relatorio_compras_solicitacao")>
+    Public Sub MenuAbreATelaDoEstoqueECompras(botao As String, tela As String)
+        Executa(Sub()
+                   Mensagens.Clear()
+                   Dim aberta = PeloMenu(botao, tela)
+                   Assert.DoesNotContain(Mensagens, Function(m) m.Contains("Acesso insuficiente") OrElse m.Contains("erro interno"))
+                   aberta.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AnaliseDeComprasAbreEmJanelaComAsLojas()
+        Executa(Sub()
+                   Dim colunas = ""
+                   QuandoAbrir(Of frm_compras_analise)(Sub(f)
+                                                           colunas = String.Join(",", f.GridView2.Columns.Cast(Of DevExpress.XtraGrid.Columns.GridColumn)().Select(Function(c) c.FieldName))
+                                                           f.Close()
+                                                       End Sub)
+                   Entra("1", "1").BarButtonItem54.PerformClick()
+                   Assert.Equal("Check,Id,Fantasia", colunas)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SolicitacaoDeCompraGravaFinalizaEImprime()
+        Executa(Sub()
+                   Dim tela = Abre(Of frm_solicitacao_compras)("btnComprasSolicitacao")
+                   tela.txtDescricaoEstoque.Text = "ESTOQUE CENTRAL"
+                   tela.txtCodigoProduto.Text = Produto.ToString
+                   Chama(tela, "PesquisaProduto")
+                   Assert.Equal("PRODUTO ESTOQUE TESTE", tela.txtDescricaoProduto.Text)
+                   Assert.Equal("CX", tela.txtTipoQtd.Text)
+                   tela.txtQuantidadeSolicitacao.Text = "3"
+                   tela.btnAdicionarProdutoSolicitacao.PerformClick()
+                   Dim numero = tela.txtNumeroSolicitacao.Text
+                   Assert.Equal(3D, CDec(Valor("select qtd from gw_compras_solicitacao where excluido=0 and finalizado=0 and idloja=1 and numero_solicitacao=@p0 and codigo_produto=@p1 and und='CX'", numero, Produto)))
+                   Assert.Single(Linhas(tela.grdControlProdutosSolicitacao))
+                   Dim paginas = Previa()
+                   Respostas.Enqueue("Yes")
+                   tela.btnFinalizarSolicitacao.PerformClick()
+                   Assert.Equal(1, CInt(Valor("select finalizado from gw_compras_solicitacao where excluido=0 and numero_solicitacao=@p0 and codigo_produto=@p1", numero, Produto)))
+                   Assert.True(paginas() > 0)
+                   Assert.Equal("", tela.txtNumeroSolicitacao.Text)
+                   tela.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub InventarioContaEFinalizaNoHistorico()
+        Executa(Sub()
+                   Dim tela = Abre(Of frm_inventario)("BarButtonItem86")
+                   tela.txtCodigoSetorEstoque.Text = CodigoSetor(Central)
+                   Assert.Equal("ESTOQUE CENTRAL", tela.txtDescricaoSetorEstoque.Text)
+                   tela.txtCodigoOperador.Text = "1"
+                   Assert.Equal("ADMINISTRADOR", tela.lblNomeOperadorInventario.Text)
+                   tela.PesquisaProduto(Produto)
+                   Assert.Equal("PRODUTO ESTOQUE TESTE", tela.lblDescricaoProduto.Text)
+                   tela.txtQtdCompra.Text = "2" : tela.txtQtdVenda.Text = "5"
+                   tela.btnAdicionarProdutoInventario.PerformClick()
+                   Dim numero = tela.lblNumeroCadastroInventario.Text
+                   Assert.Equal(29D, CDec(Valor("select qtd_total_venda from gw_estoque_inventario where excluido=0 and finalizado=0 and idloja=1 and numero_inventario=@p0 and codigo_produto=@p1", numero, Produto)))
+                   Respostas.Enqueue("Yes")
+                   Mensagens.Clear()
+                   tela.btnFinalizarInventario.PerformClick()
+                   Assert.Equal(1, CInt(Valor("select finalizado from gw_estoque_inventario where excluido=0 and numero_inventario=@p0 and idloja=1", numero)))
+                   Assert.Equal(29.0, Saldo(Produto))
+                   tela.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SolicitacaoDeMercadoriaGravaEFinaliza()
+        Executa(Sub()
+                   Dim tela = Abre(Of frm_estoque_solicitacao_mercadoria)("BarButtonItem91")
+                   tela.txtDescricaoEstoque.Text = Central
+                   Chama(tela, "CarregaSetorEstoque")
+                   Assert.True(IsNumeric(tela.txtCodigoSetorEstoque.Text))
+                   tela.txtCodigoProduto.Text = Produto.ToString
+                   Chama(tela, "PesquisaProduto")
+                   Assert.Equal("PRODUTO ESTOQUE TESTE", tela.lblDescricaoProduto.Text)
+                   tela.txtQtdCompra.Text = "1" : tela.txtQtdVenda.Text = "2" : tela.txtQuantidadeSolicitacao.Text = "14"
+                   tela.btnAdicionarProdutoSolicitacao.PerformClick()
+                   Dim numero = tela.lblNumeroSolicitacao.Text
+                   Assert.Equal(14D, CDec(Valor("select total_geral from gw_estoque_solicitacao where excluido=0 and idloja=1 and numero_solicitacao=@p0 and codigo_produto=@p1", numero, Produto)))
+                   Dim paginas = Previa()
+                   Respostas.Enqueue("Yes")
+                   tela.btnFinalizarSolicitacao.PerformClick()
+                   Assert.Equal(1, CInt(Valor("select finalizado from gw_estoque_solicitacao where excluido=0 and idloja=1 and numero_solicitacao=@p0 and codigo_produto=@p1", numero, Produto)))
+                   Assert.True(paginas() > 0)
+                   tela.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RequisicaoDeSaidaLevaDeUmSetorAoOutro()
+        Executa(Sub()
+                   PoeEstoque(Produto, 30)
+                   Dim central0 = Saldo(Produto), bar0 = Saldo(Produto, Bar)
+                   Dim tela = Abre(Of frm_requisicao_mercadoria)("BarButtonItem88")
+                   tela.txtDescricaoEstoqueSaida.Text = Central
+                   tela.cboTipoOperacao.Text = "SAIDA"
+                   tela.txtDescricaoEstoqueEntrada.Text = Bar
+                   tela.txtCodigoOperador.Text = "1"
+                   tela.txtCodigoProduto.Text = Produto.ToString
+                   Chama(tela, "PesquisaProduto")
+                   Assert.Equal("30,000", tela.lblEstoqueAtual.Text)
+                   tela.txtQtdVenda.Text = "6"
+                   tela.btnGravaProduto.PerformClick()
+                   Dim numero = tela.lblNumeroRequisicao.Text
+                   Assert.True(IsNumeric(numero))
+                   Assert.Single(Linhas(tela.grdControlProdutos))
+                   Respostas.Enqueue("Yes")
+                   tela.btnFinalizaRequisicao.PerformClick()
+                   Assert.Equal(1, CInt(Valor("select count(*) from gw_requisicaolancamento where excluido=0 and finalizado=1 and idloja=1 and numero_requisicao=@p0 and codigo_produto=@p1", numero, Produto)))
+                   Assert.Equal(central0 - 6, Saldo(Produto))
+                   Assert.Equal(bar0 + 6, Saldo(Produto, Bar))
+                   tela.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FichaTecnicaGravaInsumoEOCustoDoProduto()
+        Executa(Sub()
+                   Dim tela = Abre(Of frm_ficha_tecnica)("btnCadastroFichaTecnica")
+                   tela.txtCodigoProdutoFicha.Text = Produzido.ToString
+                   Chama(tela, "PesquisaProdutoFicha")
+                   Assert.Equal("PRATO PRODUZIDO TESTE", tela.txtDescricaoFicha.Text)
+                   tela.txtCodigoProdutoInsumo.Text = Insumo.ToString
+                   Chama(tela, "PesquisaProdutoInsumo")
+                   Assert.Equal("INSUMO ESTOQUE TESTE", tela.txtDescricaoInsumo.Text)
+                   tela.txtQtdInsumo.Text = "0,5" : tela.txtRendimentoBruto.Text = "0,5"
+                   Chama(tela, "GravaInsumo")
+                   Assert.Equal(0.5D, CDec(Valor("select qtd from gw_estoque_fichatecnica where excluido=0 and idloja=1 and codigo_produtomaster=@p0 and codigo_insumo=@p1", Produzido, Insumo)))
+                   Assert.Single(Linhas(tela.grdControlInsumoProdutoFichaTecnica))
+                   tela.btnGravar.PerformClick()
+                   Assert.Equal(5D, CDec(Valor("select preco_compra from gw_produto where excluido=0 and idloja=1 and codigo=@p0", Produzido)))
+                   tela.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ProducaoGastaOsInsumosEEntraOProduto()
+        Executa(Sub()
+                   Banco("insert into gw_estoque_fichatecnica (idloja,codigo_produtomaster,descricao_produtomaster,codigo_insumo,descricao_insumo,und_insumo,und_vendainsumo,qtd,rendimento_bruto,rendimento_liquido,rendimento_receita,fator,preco_compra,valor_custo,valor_bruto,excluido,datahora) " &
+                         "select 1,@p0,'PRATO PRODUZIDO TESTE',@p1,'INSUMO ESTOQUE TESTE','KG','KG',0.5,0.5,0.5,1,1,10,10,5,0,now() from dual where not exists (select id from gw_estoque_fichatecnica where excluido=0 and idloja=1 and codigo_produtomaster=@p0)", Produzido, Insumo)
+                   PoeEstoque(Insumo, 10)
+                   Dim insumo0 = Saldo(Insumo), prato0 = Saldo(Produzido, Bar)
+                   Dim tela = Abre(Of frm_producao)("BarButtonItem89")
+                   tela.txtDescricaoEstoqueSaida.Text = Central
+                   tela.txtDescricaoEstoqueEntrada.Text = Bar
+                   tela.txtCodigoProduto.Text = Produzido.ToString
+                   Chama(tela, "PesquisaProduto")
+                   Assert.Equal("PRATO PRODUZIDO TESTE", tela.txtDescricaoProduto.Text)
+                   tela.txtQuantidadeProducao.Text = "4"
+                   tela.btnAdicionarProdutoProducao.PerformClick()
+                   Dim numero = tela.txtNumeroProducao.Text
+                   Assert.Equal(2D, CDec(Valor("select sum(qtd) from gw_estoque_producaoinsumos where idloja=1 and numero_producao=@p0 and codigo_produto=@p1", numero, Insumo)))
+                   Dim paginas = Previa()
+                   Respostas.Enqueue("Yes")
+                   tela.btnFinalizaProducao.PerformClick()
+                   Assert.Equal(insumo0 - 2, Saldo(Insumo))
+                   Assert.Equal(prato0 + 4, Saldo(Produzido, Bar))
+                   tela.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TransferenciaLevaOEstoqueAoSetorDeEntrada()
+        Executa(Sub()
+                   PoeEstoque(Produto, 24)
+                   Dim central0 = Saldo(Produto), bar0 = Saldo(Produto, Bar)
+                   Dim tela = Abre(Of frm_transferencia_estoque)("BarButtonItem90")
+                   tela.txtCodigoLojaSaida.Text = "1" : tela.txtDescricaoLojaSaida.Text = NomeFantasia : tela.txtDescricaoEstoqueSaida.Text = Central
+                   tela.txtCodigoLojaEntrada.Text = "1" : tela.txtDescricaoLojaEntrada.Text = NomeFantasia : tela.txtDescricaoEstoqueEntrada.Text = Bar
+                   tela.txtCodigoEstoqueSaida.Text = CodigoSetor(Central) : tela.txtCodigoEstoqueEntrada.Text = CodigoSetor(Bar)
+                   tela.txtCodigoProduto.Text = Produto.ToString
+                   Chama(tela, "PesquisaProduto")
+                   Assert.Equal("PRODUTO ESTOQUE TESTE", tela.lblDescricaoProduto.Text)
+                   tela.txtQtdCompra.Text = "1"
+                   tela.btnAdicionarProdutoTranferencia.PerformClick()
+                   Dim numero = tela.lblNumeroTranferenciaMercadoria.Text
+                   Assert.Equal(12D, CDec(Valor("select qtd_geral from gw_estoque_transferencia where excluido=0 and numero_transferencia=@p0 and codigo_produto=@p1", numero, Produto)))
+                   Respostas.Enqueue("Yes")
+                   tela.btnFinalizarTransferencia.PerformClick()
+                   Assert.Equal(1, CInt(Valor("select finalizado from gw_estoque_transferencia where excluido=0 and numero_transferencia=@p0 and codigo_produto=@p1", numero, Produto)))
+                   Assert.Equal(central0 - 12, Saldo(Produto))
+                   Assert.Equal(bar0 + 12, Saldo(Produto, Bar))
+                   tela.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SolicitacaoDeTransferenciaGravaEFinaliza()
+        Executa(Sub()
+                   Dim tela = Abre(Of frm_solicitacao_transferencia_estoque)("BarButtonItem44")
+                   tela.txtCodigoLoja.Text = "1" : tela.txtLojaTransferencia.Text = NomeFantasia
+                   tela.txtDescricaoSetorEstoqueSolicitacao.Text = Bar
+                   tela.txtCodigoProduto.Text = Produto.ToString
+                   Chama(tela, "PesquisaProduto")
+                   tela.txtQtdCompra.Text = "2"
+                   Chama(tela, "CalculaQuantidade")
+                   Assert.Equal(24.0, CDbl(tela.txtQuantidade.Text))
+                   tela.btnGravarProduto.PerformClick()
+                   Dim numero = tela.lblNumeroSolicitacaoTransferencia.Text
+                   Assert.Equal(Bar, Valor("select setor_estoque from gw_estoque_transferencia_solicitacao where excluido=0 and numero_solicitacao=@p0 and codigo_produto=@p1", numero, Produto))
+                   Respostas.Enqueue("Yes")
+                   tela.btnFinalizarSolicitacao.PerformClick()
+                   Assert.Equal(1, CInt(Valor("select finalizado from gw_estoque_transferencia_solicitacao where excluido=0 and numero_solicitacao=@p0 and codigo_produto=@p1", numero, Produto)))
+                   tela.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FichaKardexERastreamentoMostramOsMovimentos()
+        Executa(Sub()
+                   PoeEstoque(Insumo, 7)
+                   Dim kardex = Abre(Of frm_ficha_kardex)("BarButtonItem92")
+                   kardex.txtDescricaoSetorEstoque.Text = Central
+                   kardex.txtCodigoProduto.Text = Insumo.ToString
+                   Assert.Equal("INSUMO ESTOQUE TESTE", kardex.lblDescricao.Text)
+                   kardex.dtpDataInicial.EditValue = Date.Today.AddDays(-1) : kardex.dtpDataFinal.EditValue = Date.Today
+                   Chama(kardex, "CarregaFichaKardex")
+                   Assert.NotEmpty(Linhas(kardex.grdControlFichaKardex))
+                   kardex.Close()
+                   Dim rastreamento = Abre(Of frm_rastreamento_produto)("btnRastreamentoProduto")
+                   Assert.Contains(Central, rastreamento.cboSetorEstoque.Properties.Items.Cast(Of Object)().Select(Function(i) i.ToString))
+                   rastreamento.cboSetorEstoque.Text = Central
+                   rastreamento.btnGerar.PerformClick()
+                   Assert.Contains(Linhas(rastreamento.grdControlRastreamento), Function(r) r.ItemArray.Any(Function(v) v.ToString = "INSUMO ESTOQUE TESTE"))
+                   rastreamento.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CotacaoComUmFornecedorViraPedido()
+        Executa(Sub()
+                   Dim tela = Abre(Of frm_cotacao_compras)("btnComprasCotacao")
+                   tela.cboFornecedorProduto.SelectedIndex = 0
+                   tela.txtCodigoProdutoFornecedor.Text = Produto.ToString
+                   Chama(tela, "PesquisaProduto")
+                   Assert.Equal("PRODUTO ESTOQUE TESTE", tela.txtDescricaoProdutoFornecedor.Text)
+                   tela.txtQuantidade.Text = "4"
+                   Chama(tela, "GravaProdutoFornecedor")
+                   Dim numero = tela.txtNumeroCotacao.Text
+                   Assert.Equal(4D, CDec(Valor("select qtd from gw_compras_cotacao where excluido=0 and idloja=1 and numero_cotacao=@p0 and codigo_produto=@p1", numero, Produto)))
+                   tela.cboFornecedorProduto.SelectedIndex = 1
+                   tela.txtCodigoProdutoFornecedor.Text = Fornecedor.ToString
+                   Chama(tela, "PesquisaFornecedor")
+                   Assert.Equal("FORNECEDOR TESTE", tela.txtDescricaoProdutoFornecedor.Text)
+                   Chama(tela, "GravaProdutoFornecedor")
+                   Assert.Equal(1, CInt(Valor("select count(*) from gw_compras_cotacao_fornecedores where excluido=0 and idloja=1 and numero_cotacao=@p0 and codigo_fornecedor=@p1", numero, Fornecedor)))
+                   Chama(tela, "AlteraValorFornecedor", numero, Produto.ToString, Fornecedor, 20.0, 80.0)
+                   Chama(tela, "CarregaInformacoesGrdProdutosCotacao", False, False)
+                   Respostas.Enqueue("Yes")
+                   Chama(tela, "FinalizaCotacaoGeraPedido")
+                   Dim pedido = Banco("select numero_pedido,codigo_vencedor,total from gw_compras_cotacao where excluido=0 and idloja=1 and numero_cotacao=@p0 and codigo_produto=@p1", numero, Produto).Rows(0)
+                   Assert.True(CDbl(pedido("numero_pedido")) > 0)
+                   Assert.Equal(CDbl(Fornecedor), CDbl(pedido("codigo_vencedor")))
+                   Assert.Equal(80D, CDec(pedido("total")))
+                   tela.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CalendarioMostraOPedidoAtrasadoEConfirmaAEntrega()
+        Executa(Sub()
+                   Dim ontem = Date.Today.AddDays(-1)
+                   Banco("insert into gw_compras_cotacao (idloja,numero_cotacao,numero_pedido,pedido_gerado,finalizado,excluido,entregue,codigo_produto,descricao_produto,qtd,unitario,total,codigo_vencedor,fantasia_vencedor,previsao,obs_estoque) values " &
+                         "(1,770001,770001,1,1,0,0,@p0,'PRODUTO ESTOQUE TESTE',2,24,48,@p1,'FORNECEDOR TESTE',@p2,'DOCA 2')", Produto, Fornecedor, ontem)
+                   Dim tela = Abre(Of frm_compras_entrega)("btnComprasCalendario")
+                   Assert.True(CInt(tela.txtTotalEntregaAtraso.Text) >= 1)
+                   tela.schlrControlCalendarioEntrega.Start = ontem
+                   Chama(tela, "CarregaDadosEntrega")
+                   Dim dia = Linhas(tela.grdControlFornecedoresEntrega)
+                   Dim linha = dia.FindIndex(Function(r) CDbl(r("Nº Pedido")) = 770001)
+                   Assert.Equal("ATRASADO", dia(linha)("Situação").ToString)
+                   tela.grdViewFornecedoresEntrega.FocusedRowHandle = linha
+                   Chama(tela, "CarregaProdutosPedido")
+                   Assert.Equal("DOCA 2", tela.txtMemoObservacao.Text)
+                   Respostas.Enqueue("Yes")
+                   tela.ConfirmaEntrega()
+                   Assert.Equal(1, CInt(Valor("select entregue from gw_compras_cotacao where idloja=1 and numero_pedido=770001")))
+                   tela.Close()
+               End Sub)
+    End Sub
+
+    ''' <summary>Types a manual invoice of the test supplier with the product (2 boxes at 24,00) on the goods-in screen.</summary>
+    Private Shared Function NotaManual(numero As String) As frm_compras_entrada_nota
+        Dim tela = Abre(Of frm_compras_entrada_nota)("btnEntradaNotaFiscal")
+        tela.txtNumeroNotaFiscal.Text = numero : tela.txtModeloNf.Text = "55" : tela.txtSerieNf.Text = "1" : tela.dtpEmissao.EditValue = Date.Today
+        tela.txtCodigoFornecedor.Text = Fornecedor.ToString : tela.txtFantasiaFornecedor.Text = "FORNECEDOR TESTE"
+        tela.txtRazaoFornecedor.Text = "FORNECEDOR TESTE LTDA" : tela.txtCnpjFornecedor.Text = DadosEstoque.Cnpj
+        tela.txtPlanoConta1Fornecedor.Text = "DESPESAS" : tela.txtPlanoConta2Fornecedor.Text = "COMPRAS"
+        tela.txtCodigoProduto.Text = Produto.ToString : tela.txtDescricaoProduto.Text = "PRODUTO ESTOQUE TESTE"
+        tela.txtQtd.Text = "2" : tela.txtValorUnitario.Text = "24" : tela.txtFator.Text = "12"
+        tela.cmbUndCompra.Text = "CX" : tela.cmbUndVenda.Text = "UN" : tela.txtGrupo.Text = "TESTE" : tela.txtSubGrupo.Text = "TESTE"
+        tela.txtPlano1.Text = "DESPESAS" : tela.txtPlano2.Text = "COMPRAS" : tela.chkEstoque.Checked = True
+        Chama(tela, "GravaItem", False)
+        tela.txtValorProduto.Text = "48" : tela.txtValorNfe.Text = "48"
+        Return tela
+    End Function
+
+    <Fact>
+    Public Sub EntradaDeNotaFinalizaComEstoqueEDuplicatas()
+        Executa(Sub()
+                   Dim central0 = Saldo(Produto)
+                   Dim tela = NotaManual("770501")
+                   Dim controle = tela.txtNumeroControle.Text
+                   Assert.Equal(2D, CDec(Valor("select qcom from gw_compras_produto where excluido=0 and idloja=1 and identradanfe=@p0 and codigo_produto=@p1", controle, Produto)))
+                   tela.txtNumeroDupliacata.Text = "1" : tela.dtpVencimento.EditValue = Date.Today.AddDays(30) : tela.txtValorDupliacata.Text = "48"
+                   Chama(tela, "GravaDuplicata")
+                   Assert.Single(Linhas(tela.grdControlDupliacata))
+                   Respostas.Enqueue("Yes")
+                   Chama(tela, "FinalizarNfe")
+                   Assert.Equal(1, CInt(Valor("select finalizado from gw_compras_entrada where excluido=0 and idloja=1 and id=@p0", controle)))
+                   Assert.Equal(central0 + 24, Saldo(Produto))
+                   tela.Close()
+                   Dim gestor = Abre(Of frm_compras_gestor)("btnComprasGestorNfe")
+                   gestor.cmbOpcaoProcura.Text = "Nº NFe" : gestor.txtCriterio.Text = "770501"
+                   gestor.btnConsultaCriterio.PerformClick()
+                   Assert.Single(Linhas(gestor.grdControlNfe))
+                   gestor.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NotaSoFinalizaComDuplicatasIguaisAoTotal()
+        Executa(Sub()
+                   Dim tela = NotaManual("770502")
+                   Dim controle = tela.txtNumeroControle.Text
+                   tela.txtNumeroDupliacata.Text = "1" : tela.dtpVencimento.EditValue = Date.Today.AddDays(30) : tela.txtValorDupliacata.Text = "40"
+                   Chama(tela, "GravaDuplicata")
+                   Mensagens.Clear()
+                   Chama(tela, "FinalizarNfe")
+                   Assert.Contains(Mensagens, Function(m) m.Contains("difere do valor da nota fiscal"))
+                   Assert.Equal(0, CInt(Valor("select finalizado from gw_compras_entrada where excluido=0 and idloja=1 and id=@p0", controle)))
+                   Respostas.Enqueue("Yes")
+                   Chama(tela, "ExcluirNfe")
+                   Assert.Null(Valor("select id from gw_compras_entrada where excluido=0 and idloja=1 and id=@p0", controle))
+                   tela.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PedidoAtrasadoSoSemEntregaEComPrevisaoVencida()
+        Dim pedidos As New DataTable
+        pedidos.Columns.Add("entregue") : pedidos.Columns.Add("previsao", GetType(Object))
+        Assert.True(frm_compras_entrega.PedidoAtrasado(pedidos.Rows.Add("0", Date.Today.AddDays(-1))))
+        Assert.False(frm_compras_entrega.PedidoAtrasado(pedidos.Rows.Add("0", Date.Today)))
+        Assert.False(frm_compras_entrega.PedidoAtrasado(pedidos.Rows.Add("1", Date.Today.AddDays(-5))))
+        Executa(Sub()
+                   Mensagens.Clear()
+                   Dim tela As New frm_compras_entrega
+                   Assert.False(tela.AlteraPrevisao(770001, Date.Today.AddDays(-1)))
+                   Assert.Contains(Mensagens, Function(m) m.Contains("anterior a hoje"))
+                   tela.Dispose()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub InventarioRecusaProdutoSemOperador()
+        Executa(Sub()
+                   Dim tela = Abre(Of frm_inventario)("BarButtonItem86")
+                   tela.txtCodigoSetorEstoque.Text = CodigoSetor(Central)
+                   tela.txtCodigoProduto.Text = Produto.ToString
+                   Mensagens.Clear()
+                   Assert.False(tela.Gravar(False))
+                   Assert.Contains(Mensagens, Function(m) m.Contains("operador da contagem"))
+                   tela.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RelatorioDePosicaoMostraOSaldoDasLojasMarcadas()
+        Executa(Sub()
+                   PoeEstoque(Produto, 15, Bar)
+                   Dim tela = Abre(Of frm_relatorio_estoque_posicao)("BarButtonItem34")
+                   tela.btnGerar.PerformClick()
+                   Dim linha = Linhas(tela.grdControlRelatorio).Single(Function(r) CDbl(r("Código")) = Produto AndAlso r("Setor").ToString = Bar)
+                   Assert.Equal(15D, CDec(linha("Qtd. Venda")))
+                   tela.grdViewEmpresa.SetRowCellValue(0, "Check", "0")
+                   tela.btnGerar.PerformClick()
+                   Assert.Contains(Mensagens, Function(m) m.Contains("pelo menos 1 empresa"))
+                   tela.Close()
+                   Dim setores = Abre(Of frm_relatorio_estoque_setor_estoque)("BarButtonItem58")
+                   setores.btnGerar.PerformClick()
+                   Assert.Contains(Linhas(setores.grdControlRelatorio), Function(r) r.ItemArray.Any(Function(v) v.ToString = Bar))
+                   setores.Close()
+               End Sub)
+    End Sub
+
+End Class
