@@ -7,17 +7,6 @@ Imports MisaLix
 ''' </summary>
 Public Class RegistrationsTests
 
-    ''' <summary>Clicks the menu button as the operator does and answers the screen it placed in the main window.</summary>
-    Private Shared Function PeloMenu(botao As String, tela As String) As Form
-        Dim principal = Entra("1", "1")
-        CType(principal.GetType().GetProperty(botao, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(principal), DevExpress.XtraBars.BarItem).PerformClick()
-        Espera()
-        Dim aberta = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.GetType().Name = tela)
-        Assert.Same(principal, aberta.Parent)
-        Assert.True(aberta.Visible)
-        Return aberta
-    End Function
-
     <Theory>
     <InlineData("btnPerfil", "frm_cadastro_perfil")>
     <InlineData("btnOperadores", "frm_cadastro_operadores")>

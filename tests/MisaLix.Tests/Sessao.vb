@@ -132,6 +132,17 @@ Friend Module Sessao
         Return principal
     End Function
 
+    ''' <summary>Clicks the menu button as the operator does and answers the screen it placed in the main window.</summary>
+    Public Function PeloMenu(botao As String, tela As String) As Form
+        Dim principal = Entra("1", "1")
+        CType(principal.GetType().GetProperty(botao, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(principal), DevExpress.XtraBars.BarItem).PerformClick()
+        Espera()
+        Dim aberta = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.GetType().Name = tela)
+        Xunit.Assert.Same(principal, aberta.Parent)
+        Xunit.Assert.True(aberta.Visible)
+        Return aberta
+    End Function
+
     Public Function Banco(sql As String, ParamArray valores() As Object) As DataTable
         Return ConsultaMysqlParametros(sql, valores)
     End Function

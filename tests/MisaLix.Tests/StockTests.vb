@@ -72,16 +72,6 @@ Public Class StockTests
                End Sub)
     End Sub
 
-    Private Shared Function PeloMenu(botao As String, tela As String) As Form
-        Dim principal = Entra("1", "1")
-        CType(principal.GetType().GetProperty(botao, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(principal), DevExpress.XtraBars.BarItem).PerformClick()
-        Espera()
-        Dim aberta = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.GetType().Name = tela)
-        Assert.Same(principal, aberta.Parent)
-        Assert.True(aberta.Visible)
-        Return aberta
-    End Function
-
     Private Shared Function Abre(Of T As Form)(botao As String) As T
         Return DirectCast(PeloMenu(botao, GetType(T).Name), T)
     End Function
@@ -159,10 +149,8 @@ Public Class StockTests
     <InlineData("BarButtonItem61", "frm_relatorio_compras_solicitacao")>
     Public Sub MenuAbreATelaDoEstoqueECompras(botao As String, tela As String)
         Executa(Sub()
-                   Mensagens.Clear()
-                   Dim aberta = PeloMenu(botao, tela)
+                   PeloMenu(botao, tela).Close()
                    Assert.DoesNotContain(Mensagens, Function(m) m.Contains("Acesso insuficiente") OrElse m.Contains("erro interno"))
-                   aberta.Close()
                End Sub)
     End Sub
 
