@@ -147,6 +147,11 @@ Public Class StockTests
     <InlineData("BarButtonItem5", "frm_relatorio_compras")>
     <InlineData("BarButtonItem50", "frm_relatorio_compras_cotacao")>
     <InlineData("BarButtonItem61", "frm_relatorio_compras_solicitacao")>
+    <InlineData("BarButtonItem93", "frm_solicitacao_compras")>
+    <InlineData("BarButtonItem94", "frm_cotacao_compras")>
+    <InlineData("BarButtonItem97", "frm_compras_entrega")>
+    <InlineData("BarButtonItem26", "frm_relatorio_cadFichaTecnica")>
+    <InlineData("btnFichaKardexRelatorio", "frm_ficha_kardex")>
     Public Sub MenuAbreATelaDoEstoqueECompras(botao As String, tela As String)
         Executa(Sub()
                    PeloMenu(botao, tela).Close()
