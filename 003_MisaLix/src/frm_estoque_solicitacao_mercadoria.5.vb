@@ -7,22 +7,7 @@ Partial Public Class frm_estoque_solicitacao_mercadoria
     ''' Groups the request's products by the option chosen: list, group, subgroup or both.
     ''' </summary>
     Private Sub AgrupamentoLista()
-        Try
-            If grdViewProdutosSolicitacao.Columns.Count = 0 Then Exit Sub
-            grdViewProdutosSolicitacao.ClearGrouping()
-            Select Case optAgrupamento.SelectedIndex
-                Case 1
-                    grdViewProdutosSolicitacao.Columns("Grupo").GroupIndex = 0
-                Case 2
-                    grdViewProdutosSolicitacao.Columns("SubGrupo").GroupIndex = 0
-                Case 3
-                    grdViewProdutosSolicitacao.Columns("Grupo").GroupIndex = 0
-                    grdViewProdutosSolicitacao.Columns("SubGrupo").GroupIndex = 1
-            End Select
-            grdViewProdutosSolicitacao.ExpandAllGroups()
-        Catch ex As Exception
-            GravaErroGeral(Err.Number, Err.Description, ex)
-        End Try
+        AgrupaGrupoSubGrupo(grdViewProdutosSolicitacao, optAgrupamento.SelectedIndex)
     End Sub
 
     ''' <summary>

@@ -401,22 +401,7 @@ Partial Public Class frm_requisicao_mercadoria
     End Sub
 
     Private Sub AgrupamentoLista()
-        Try
-            If grdViewProdutos.Columns.Count = 0 Then Exit Sub
-            grdViewProdutos.ClearGrouping()
-            Select Case optAgrupamento.SelectedIndex
-                Case 1
-                    grdViewProdutos.Columns("Grupo").GroupIndex = 0
-                Case 2
-                    grdViewProdutos.Columns("SubGrupo").GroupIndex = 0
-                Case 3
-                    grdViewProdutos.Columns("Grupo").GroupIndex = 0
-                    grdViewProdutos.Columns("SubGrupo").GroupIndex = 1
-            End Select
-            grdViewProdutos.ExpandAllGroups()
-        Catch ex As Exception
-            GravaErroGeral(Err.Number, Err.Description, ex)
-        End Try
+        AgrupaGrupoSubGrupo(grdViewProdutos, optAgrupamento.SelectedIndex)
     End Sub
 
     Private Sub GravaObservacao()

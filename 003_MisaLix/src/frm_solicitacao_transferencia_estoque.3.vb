@@ -131,22 +131,7 @@ Partial Public Class frm_solicitacao_transferencia_estoque
     End Sub
 
     Private Sub AgrupamentoLista()
-        Try
-            If grdViewProdutosSolicitacao.Columns.Count = 0 Then Exit Sub
-            grdViewProdutosSolicitacao.ClearGrouping()
-            Select Case optAgrupamento.SelectedIndex
-                Case 1
-                    grdViewProdutosSolicitacao.Columns("Grupo").GroupIndex = 0
-                Case 2
-                    grdViewProdutosSolicitacao.Columns("SubGrupo").GroupIndex = 0
-                Case 3
-                    grdViewProdutosSolicitacao.Columns("Grupo").GroupIndex = 0
-                    grdViewProdutosSolicitacao.Columns("SubGrupo").GroupIndex = 1
-            End Select
-            grdViewProdutosSolicitacao.ExpandAllGroups()
-        Catch ex As Exception
-            GravaErroGeral(Err.Number, Err.Description, ex)
-        End Try
+        AgrupaGrupoSubGrupo(grdViewProdutosSolicitacao, optAgrupamento.SelectedIndex)
     End Sub
 
     ''' <summary>

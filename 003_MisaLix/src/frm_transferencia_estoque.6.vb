@@ -77,22 +77,7 @@ Partial Public Class frm_transferencia_estoque
     ''' Groups the transfer's products as chosen: list, group, subgroup or both.
     ''' </summary>
     Private Sub CarregaModoVisualizacao()
-        Try
-            If grdViewProdutosTransferencia.Columns.Count = 0 Then Exit Sub
-            grdViewProdutosTransferencia.ClearGrouping()
-            Select Case cmbListagem.SelectedIndex
-                Case 1
-                    grdViewProdutosTransferencia.Columns("Grupo").GroupIndex = 0
-                Case 2
-                    grdViewProdutosTransferencia.Columns("SubGrupo").GroupIndex = 0
-                Case 3
-                    grdViewProdutosTransferencia.Columns("Grupo").GroupIndex = 0
-                    grdViewProdutosTransferencia.Columns("SubGrupo").GroupIndex = 1
-            End Select
-            grdViewProdutosTransferencia.ExpandAllGroups()
-        Catch ex As Exception
-            GravaErroGeral(Err.Number, Err.Description, ex)
-        End Try
+        AgrupaGrupoSubGrupo(grdViewProdutosTransferencia, cmbListagem.SelectedIndex)
     End Sub
 
     ''' <summary>
