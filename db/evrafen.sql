@@ -4152,6 +4152,7 @@ CREATE TABLE `gw_orcamento` (
   `razao` TEXT NULL DEFAULT '',
   `referencia` TEXT NULL DEFAULT '',
   `reserva` DECIMAL(18,4) NULL DEFAULT 0,
+  `selecao` INT NULL DEFAULT 0,
   `servico_servicogw` TEXT NULL DEFAULT '',
   `servico_softwaregw` TEXT NULL DEFAULT '',
   `subgrupo` TEXT NULL DEFAULT '',

@@ -1,0 +1,276 @@
+Imports Xunit
+Imports MisaLix
+
+''' <summary>
+''' NF-e, mailing, e-mail, support and reports (issue 20) behind the licence: each screen of the area opens from the
+''' main screen's menu and loads its data; the jobs save, emit or print; then the rules those jobs rest on.
+''' </summary>
+Public Class NFeReportsTests
+
+    <Theory>
+    <InlineData("btnNFeConfig", "frm_nfe_config")>
+    <InlineData("btnNFeEmissao", "frm_nfe_emissao")>
+    <InlineData("btnNFeGestor", "frm_nfe_gestor")>
+    <InlineData("btnMalaDiretaMenuNovo", "frm_mala_direta_novo")>
+    <InlineData("BarButtonItem2", "frm_relatorio_cadperfil")>
+    <InlineData("BarButtonItem10", "frm_relatorio_cadOperadores")>
+    <InlineData("BarButtonItem15", "frm_relatorio_undCompraVenda")>
+    <InlineData("BarButtonItem17", "frm_relatorio_servicoAtendimento")>
+    <InlineData("BarButtonItem20", "frm_relatorio_cadBanco")>
+    <InlineData("BarButtonItem23", "frm_relatorio_cadFornecedores")>
+    <InlineData("BarButtonItem25", "frm_relatorio_cadProdutosVenda")>
+    <InlineData("btncomissoes", "frm_relatorio_comissoes")>
+    <InlineData("btndescontos", "frm_relatorio_descontos")>
+    <InlineData("btncouvert", "frm_relatorio_couvert")>
+    <InlineData("BarButtonItem22", "frm_relatorio_cupons")>
+    <InlineData("BarButtonItem6", "frm_relatorio_vendas_produto")>
+    <InlineData("btnProdutosNaoVendidos", "frm_rpt_produto_nao_vendido")>
+    <InlineData("BarButtonItem49", "frm_relatorio_cortesia")>
+    <InlineData("BarButtonItem60", "frm_relatorio_penduras")>
+    <InlineData("BarButtonItem28", "frm_relatorio_vendascompras")>
+    <InlineData("BarButtonItem41", "frm_relatorio_pontoesquilibrio")>
+    <InlineData("BarButtonItem42", "frm_relatorio_markup")>
+    <InlineData("BarButtonItem7", "frm_relatorio_histMesasFechadas")>
+    <InlineData("BarButtonItem27", "frm_relatorio_histProdTransferido")>
+    <InlineData("BarButtonItem29", "frm_relatorio_hitMesaCartaoReabertos")>
+    <InlineData("BarButtonItem30", "frm_relatorio_histDescontoRealizado")>
+    <InlineData("BarButtonItem46", "frm_relatorio_hitPagRetiradaCxa")>
+    <InlineData("BarButtonItem47", "frm_relatorio_histTrocoextra")>
+    <InlineData("BarButtonItem48", "frm_relatorio_histProdExcluido")>
+    <InlineData("BarButtonItem76", "frm_relatorio_solicitacao_transferencia")>
+    <InlineData("BarButtonItem96", "frm_relatorio_solicitacao_requisicao")>
+    <InlineData("btnGerarRps", "frm_relatorio_fiscal")>
+    Public Sub MenuAbreATelaDaArea(botao As String, tela As String)
+        NaTela(Sub()
+                   Mensagens.Clear()
+                   Dim aberta = PeloMenu(botao, tela)
+                   Assert.DoesNotContain(Mensagens, Function(m) m.Contains("Acesso insuficiente") OrElse m.Contains("erro"))
+                   aberta.Close()
+               End Sub)
+    End Sub
+
+    ''' <summary>GwServer on a free port of this machine (its requests and answers in sat, its files in www); porta gets the port.</summary>
+    Private Shared Function ServidorLocal(sat As String, www As String, ByRef porta As String) As Process
+        Dim livre = New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        livre.Start() : Dim numero = CType(livre.LocalEndpoint, Net.IPEndPoint).Port : livre.Stop()
+        Dim servidor = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" --porta {1} --www ""{2}"" --sat ""{3}""", IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "GwServer.exe"), numero, www, sat)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        servidor.StandardOutput.ReadLine()
+        porta = numero.ToString
+        Return servidor
+    End Function
+
+    ''' <summary>Answers the next request to the fiscal manager as ObviVik does (msg in its answer file); gives the request file.</summary>
+    Private Shared Function Gerenciador(sat As String, resposta As String) As Task(Of String)
+        Return Task.Run(Function()
+                            Dim requisicao = IO.Path.Combine(sat, "ObviVikReq1.ini")
+                            Dim limite = Now.AddSeconds(60)
+                            While Not IO.File.Exists(requisicao) AndAlso Now < limite
+                                Threading.Thread.Sleep(100)
+                            End While
+                            IO.File.WriteAllText(IO.Path.Combine(sat, "ObviVikResp1.ini"), "[NumeroCaixa1]" & vbNewLine & "msg=" & resposta & vbNewLine)
+                            Return IO.File.ReadAllText(requisicao)
+                        End Function)
+    End Function
+
+    Private Shared Sub Nota(controle As Integer, chave As String)
+        Banco("insert into gw_nota_identificacao (idloja,numero_controle,numero_nota,numero_serie,numero_orcamento,natureza_operacao,data_emissao,datahora,finalizado,gerada,chnfe,caminho_provedor) values (1,@p0,@p0,1,0,'VENDA',curdate(),now(),0,0,@p1,'NFe/1')", controle, chave)
+        Banco("insert into gw_nota_destinatario (idloja,numero_controle,codigo_destinario,setor_cadastro,nome_fantasia,razao_social,cnpj_cpf,inscricao_estadual) values (1,@p0,0,'CLIENTES','CLIENTE NFE','CLIENTE NFE LTDA','11222333000181','')", controle)
+        Banco("insert into gw_nota_totais (idloja,numero_controle,vnf,vprod) values (1,@p0,100,100)", controle)
+        Banco("insert into gw_nota_produto (idloja,numero_controle,codigo_produto,descricao,qtd,valor_unitario,total,finalizado) values (1,@p0,1,'PRODUTO NFE',1,100,100,0)", controle)
+    End Sub
+
+    Private Shared Sub ApagaNota(controle As Integer)
+        For Each tabela In {"gw_nota_identificacao", "gw_nota_destinatario", "gw_nota_totais", "gw_nota_produto"}
+            Banco("delete from " & tabela & " where idloja=1 and numero_controle=@p0", controle)
+        Next
+    End Sub
+
+    Private Shared Function Pasta() As String
+        Dim caminho = IO.Path.Combine(IO.Path.GetTempPath(), "MisaLix.NFe." & Guid.NewGuid.ToString("N"))
+        IO.Directory.CreateDirectory(caminho)
+        Return caminho
+    End Function
+
+    <Fact>
+    Public Sub ConfiguracaoDaNFeGravaERecusaSequenciaEmUso()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnNFeConfig", "frm_nfe_config"), frm_nfe_config)
+                       tela.cmbModulo.Text = "ATIVO" : tela.cmbAmbiente.Text = "HOMOLOGAÇÃO" : tela.cmbVersaoNFe.Text = "3.01"
+                       tela.txtNumeroNFe.Text = "990010" : tela.txtNFeSerie.Text = "9"
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Dim linha = Banco("select ativo,numero_nota,numero_serie from gw_nota_configuracao where idloja=1 and ambiente='HOMOLOGAÇÃO'").Rows(0)
+                       Assert.Equal(990010, CInt(linha("numero_nota")))
+                       Assert.Equal(1, CInt(linha("ativo")))
+                       Assert.Contains(CType(tela.grdControlNfe.DataSource, DataTable).AsEnumerable(), Function(r) r("Próximo Numero").ToString = "990010")
+                       Nota(990010, "")
+                       Banco("update gw_nota_identificacao set numero_serie=9 where numero_controle=990010")
+                       Mensagens.Clear()
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Assert.Contains("Esta sequência já esta em uso,operação cancelada!", Mensagens)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_nota_configuracao where idloja=1")
+                       ApagaNota(990010)
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NotaPendenteEmitidaPeloGerenciadorFiscal()
+        Dim sat = Pasta()
+        Dim porta As String = ""
+        Dim servidor = ServidorLocal(sat, Pasta(), porta)
+        NaTela(Sub()
+                   Inicia()
+                   PortaWamp = porta
+                   Nota(990020, "")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnNFeEmissao", "frm_nfe_emissao"), frm_nfe_emissao)
+                       Dim pendentes = CType(tela.grdControlNfePendete.DataSource, DataTable)
+                       tela.grdViewNfePendente.FocusedRowHandle = pendentes.Rows.IndexOf(pendentes.Select("[Nº Ctrl]=990020")(0))
+                       tela.CarregaNfePendenteLancamento()
+                       Assert.Equal("990020", tela.lblNumeroControle.Text)
+                       Dim requisicao = Gerenciador(sat, "OK")
+                       Mensagens.Clear() : Respostas.Enqueue("Yes")
+                       tela.btnGerarNota.PerformClick()
+                       Espera()
+                       Assert.Contains("Nota fiscal emitida com sucesso!", Mensagens)
+                       Assert.Contains("SOLICITACAO=EMISSAO NFE", requisicao.Result)
+                       Assert.Contains("NUMERO PEDIDO=990020", requisicao.Result)
+                       Assert.Equal(1, CInt(Valor("select gerada from gw_nota_identificacao where idloja=1 and numero_controle=990020")))
+                       Assert.Equal(1, CInt(Valor("select finalizado from gw_nota_produto where idloja=1 and numero_controle=990020")))
+                       tela.Close()
+                   Finally
+                       ApagaNota(990020)
+                       PortaWamp = "80"
+                   End Try
+               End Sub)
+        servidor.Kill()
+    End Sub
+
+    <Fact>
+    Public Sub RecusaDoGerenciadorDeixaANotaPendente()
+        Dim sat = Pasta()
+        Dim porta As String = ""
+        Dim servidor = ServidorLocal(sat, Pasta(), porta)
+        NaTela(Sub()
+                   Inicia()
+                   PortaWamp = porta
+                   Nota(990030, "")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnNFeEmissao", "frm_nfe_emissao"), frm_nfe_emissao)
+                       tela.lblNumeroControle.Text = "990030"
+                       Dim requisicao = Gerenciador(sat, "Rejeicao: CNPJ do destinatario invalido")
+                       Mensagens.Clear() : Respostas.Enqueue("Yes")
+                       tela.btnGerarNota.PerformClick()
+                       Espera()
+                       requisicao.Wait()
+                       Assert.Contains("Rejeicao: CNPJ do destinatario invalido", Mensagens)
+                       Assert.Equal("Rejeicao: CNPJ do destinatario invalido", tela.lblOcorrencia.Text)
+                       Assert.Equal(0, CInt(Valor("select gerada from gw_nota_identificacao where idloja=1 and numero_controle=990030")))
+                       tela.Close()
+                   Finally
+                       ApagaNota(990030)
+                       PortaWamp = "80"
+                   End Try
+               End Sub)
+        servidor.Kill()
+    End Sub
+
+    <Fact>
+    Public Sub ItemSemOperacaoNaoEntraNaNota()
+        NaTela(Sub()
+                   Dim tela = DirectCast(PeloMenu("btnNFeEmissao", "frm_nfe_emissao"), frm_nfe_emissao)
+                   Dim antes = CInt(Valor("select count(*) from gw_nota_produto"))
+                   tela.cmbOperacao.Text = ""
+                   Mensagens.Clear()
+                   tela.btnSalvaProdutoForm.PerformClick()
+                   Espera()
+                   Assert.Contains("Necessário informar a operação!", Mensagens)
+                   Assert.Equal(antes, CInt(Valor("select count(*) from gw_nota_produto")))
+                   tela.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GestorListaANotaEEnviaDanfeEXmlPorEmail()
+        Dim www = Pasta()
+        Dim porta As String = ""
+        Dim servidor = ServidorLocal(Pasta(), www, porta)
+        Dim chave = "35261211222333000181550010009900401000000001"
+        IO.Directory.CreateDirectory(IO.Path.Combine(www, "NFe", "1"))
+        IO.File.WriteAllText(IO.Path.Combine(www, "NFe", "1", chave & ".pdf"), "%PDF-1.4 DANFE")
+        IO.File.WriteAllText(IO.Path.Combine(www, "NFe", "1", chave & "-nfe.xml"), "<nfeProc/>")
+        NaTela(Sub()
+                   Inicia()
+                   PortaWamp = porta
+                   Nota(990040, chave)
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnNFeGestor", "frm_nfe_gestor"), frm_nfe_gestor)
+                       tela.btnPesquisaData.PerformClick()
+                       Espera()
+                       Dim notas = CType(tela.grdControlNfe.DataSource, DataTable)
+                       Dim linha = notas.Select("[Nº Ctrl]=990040")(0)
+                       Assert.Equal(chave, linha("Nº Chave").ToString)
+                       linha("Check") = "1"
+                       Dim anexos As String = ""
+                       QuandoAbrir(Of frm_email_padrao)(Sub(f)
+                                                           anexos = String.Join("|", CType(f.grdControlAnexo.DataSource, IEnumerable).Cast(Of Object).Select(Function(a) a.Anexo))
+                                                           f.Close()
+                                                       End Sub)
+                       tela.btnEnviarEmail.PerformClick()
+                       Espera()
+                       Assert.EndsWith(".zip", anexos)
+                       Using zip = Ionic.Zip.ZipFile.Read(anexos)
+                           Assert.Equal({chave & "-nfe.xml", chave & ".pdf"}, zip.EntryFileNames.OrderBy(Function(n) n, StringComparer.Ordinal).ToArray)
+                       End Using
+                       tela.Close()
+                   Finally
+                       ApagaNota(990040)
+                       PortaWamp = "80"
+                   End Try
+               End Sub)
+        servidor.Kill()
+    End Sub
+
+    <Fact>
+    Public Sub InutilizacaoPedeAoGerenciadorAFaixaEOMotivo()
+        Dim sat = Pasta()
+        Dim porta As String = ""
+        Dim servidor = ServidorLocal(sat, Pasta(), porta)
+        NaTela(Sub()
+                   Inicia()
+                   PortaWamp = porta
+                   Try
+                       Dim gestor = DirectCast(PeloMenu("btnNFeGestor", "frm_nfe_gestor"), frm_nfe_gestor)
+                       Dim requisicao = Gerenciador(sat, "OK")
+                       QuandoAbrir(Of frm_nfe_inutilizacao)(Sub(f)
+                                                               f.txtInicial.Text = "990050" : f.txtFinal.Text = "990055" : f.txtSerie.Text = "1"
+                                                               f.txtMotivo.Text = "NUMERACAO PULADA POR FALHA"
+                                                               Respostas.Enqueue("Yes")
+                                                               f.BeginInvoke(Sub()
+                                                                                 f.btnGravar.PerformClick()
+                                                                                 f.Close()
+                                                                             End Sub)
+                                                           End Sub)
+                       Mensagens.Clear()
+                       gestor.btnInutilizacao.PerformClick()
+                       Espera()
+                       Assert.Contains("Operação concluída com sucesso!", Mensagens)
+                       Dim ini = requisicao.Result
+                       Assert.Contains("SOLICITACAO=INUTILIZACAO NFE", ini)
+                       Assert.Contains("NUMERO PEDIDO=990050", ini)
+                       Assert.Contains("NOME OPERADOR=990055", ini)
+                       Assert.Contains("SESSAO=NUMERACAO PULADA POR FALHA", ini)
+                       gestor.Close()
+                   Finally
+                       PortaWamp = "80"
+                   End Try
+               End Sub)
+        servidor.Kill()
+    End Sub
+
+End Class
