@@ -540,4 +540,52 @@ Public Class StockTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub RequisicaoETransferenciaRecusamMaisQueOEstoque()
+        Executa(Sub()
+                   PoeEstoque(Insumo, 1)
+                   Dim requisicao = Abre(Of frm_requisicao_mercadoria)("BarButtonItem88")
+                   requisicao.txtDescricaoEstoqueSaida.Text = Central : requisicao.cboTipoOperacao.Text = "SAIDA" : requisicao.txtDescricaoEstoqueEntrada.Text = Bar
+                   requisicao.txtCodigoProduto.Text = Insumo.ToString
+                   Chama(requisicao, "PesquisaProduto")
+                   requisicao.txtQtdVenda.Text = "5"
+                   requisicao.btnGravaProduto.PerformClick()
+                   Assert.Contains(Mensagens, Function(m) m.Contains("Quantidade insuficiente no estoque"))
+                   Assert.Equal("", requisicao.lblNumeroRequisicao.Text)
+                   requisicao.Close()
+                   Dim tela = Abre(Of frm_transferencia_estoque)("BarButtonItem90")
+                   tela.txtCodigoLojaSaida.Text = "1" : tela.txtDescricaoLojaSaida.Text = NomeFantasia : tela.txtDescricaoEstoqueSaida.Text = Central
+                   tela.txtCodigoLojaEntrada.Text = "1" : tela.txtDescricaoLojaEntrada.Text = NomeFantasia : tela.txtDescricaoEstoqueEntrada.Text = Bar
+                   tela.txtCodigoEstoqueSaida.Text = CodigoSetor(Central) : tela.txtCodigoEstoqueEntrada.Text = CodigoSetor(Bar)
+                   tela.txtCodigoProduto.Text = Insumo.ToString
+                   Chama(tela, "PesquisaProduto")
+                   tela.txtQtdVenda.Text = "5"
+                   tela.btnAdicionarProdutoTranferencia.PerformClick()
+                   Dim numero = tela.lblNumeroTranferenciaMercadoria.Text
+                   Mensagens.Clear()
+                   tela.btnFinalizarTransferencia.PerformClick()
+                   Assert.Contains(Mensagens, Function(m) m.Contains("sem quantidade suficiente no estoque"))
+                   Assert.Equal(0, CInt(Valor("select finalizado from gw_estoque_transferencia where excluido=0 and numero_transferencia=@p0 and codigo_produto=@p1", numero, Insumo)))
+                   Assert.Equal(1.0, Saldo(Insumo))
+                   tela.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CotacaoNaoFinalizaSemFornecedorVencedor()
+        Executa(Sub()
+                   Dim tela = Abre(Of frm_cotacao_compras)("btnComprasCotacao")
+                   tela.cboFornecedorProduto.SelectedIndex = 0
+                   tela.txtCodigoProdutoFornecedor.Text = Insumo.ToString
+                   Chama(tela, "PesquisaProduto")
+                   tela.txtQuantidade.Text = "3"
+                   Chama(tela, "GravaProdutoFornecedor")
+                   Dim numero = tela.txtNumeroCotacao.Text
+                   Assert.False(CBool(Chama(tela, "FinalizaCotacao")))
+                   Assert.Contains(Mensagens, Function(m) m.Contains("INSUMO ESTOQUE TESTE sem fornecedor vencedor"))
+                   Assert.Equal(0, CInt(Valor("select finalizado from gw_compras_cotacao where excluido=0 and idloja=1 and numero_cotacao=@p0 and codigo_produto=@p1", numero, Insumo)))
+                   tela.Close()
+               End Sub)
+    End Sub
+
 End Class
