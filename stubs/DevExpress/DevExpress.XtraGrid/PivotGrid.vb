@@ -164,6 +164,7 @@ Namespace DevExpress.XtraPivotGrid
     Public Class PivotGridControl
         Inherits DataGridView
         Implements DevExpress.XtraPrinting.IPrintable
+        Implements IListSource
         Private _source As Object
         Private _list As IList
         Private _props As PropertyDescriptorCollection
@@ -202,6 +203,31 @@ Namespace DevExpress.XtraPivotGrid
         Public ReadOnly Property Cells As PivotGridCells
             Get
                 Return New PivotGridCells(_cells.GetLength(1), _cells.GetLength(0))
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' What a chart bound to the pivot draws: a row per value cell, its column's values as the series, its row's as
+        ''' the argument.
+        ''' </summary>
+        Private Function ChartList() As IList Implements IListSource.GetList
+            Dim t As New DataTable
+            t.Columns.Add("Series", GetType(String))
+            t.Columns.Add("Arguments", GetType(String))
+            t.Columns.Add("Values", GetType(Object))
+            For r = 0 To _rows.Count - 1
+                For c = 0 To _cols.Count - 1
+                    If _rows(r).Type = PivotGridValueType.Value AndAlso _cols(c).Type = PivotGridValueType.Value Then
+                        t.Rows.Add(String.Join(" | ", _cols(c).Values), String.Join(" | ", _rows(r).Values), _cells(r, c))
+                    End If
+                Next
+            Next
+            Return t.DefaultView
+        End Function
+
+        Private ReadOnly Property ChartListIsCollection As Boolean Implements IListSource.ContainsListCollection
+            Get
+                Return False
             End Get
         End Property
 
