@@ -17,7 +17,7 @@ Public Class frm_financeiro_contas_baixa
             Dim total As Double = 0
             With frm_financeiro_contas.grdViewContas
                 For i As Integer = 0 To .RowCount - 1
-                    If .GetRowCellValue(i, "Check").ToString = "1" Then total += Val(Convert.ToString(.GetRowCellValue(i, "Líquido")).Replace(",", "."))
+                    If .GetRowCellValue(i, "Check").ToString = "1" Then total += CDbl(.GetDataRow(i)("Líquido"))
                 Next
             End With
             lblTotal.Text = FormataMoedaBrasil2CasasDecimais(total)

@@ -47,12 +47,7 @@ Public Class RegistrationsTests
     <InlineData("BarButtonItem16", "frm_relatorio_cadObservacao")>
     <InlineData("BarButtonItem18", "frm_relatorio_cadDesconto")>
     Public Sub MenuAbreATelaDoCadastro(botao As String, tela As String)
-        NaTela(Sub()
-                   Mensagens.Clear()
-                   Dim aberta = PeloMenu(botao, tela)
-                   Assert.DoesNotContain(Mensagens, Function(m) m.Contains("Acesso insuficiente") OrElse m.Contains("erro interno"))
-                   aberta.Close()
-               End Sub)
+        NaTela(Sub() AbreEFechaPeloMenu(botao, tela))
     End Sub
 
     <Fact>

@@ -109,6 +109,11 @@ Friend Module Sessao
         IntegracaoSistemaGw = "0" : NomeVersaoGw = "Guardião Web Versão: 1.0"
         Telas.frm_loadsistema.tmrinicio.Enabled = False
         CarregaLojasAtendimento()
+        ' What the stations have beside the program: the server and the setting for more than one program on the
+        ' machine (without it the start ends when another Mono process runs), and the Brazilian culture.
+        Dim ini = IO.Path.Combine(Application.StartupPath, "Gwconfig.ini")
+        If Not IO.File.Exists(ini) Then IO.File.WriteAllText(ini, "[SERVIDOR]" & vbCrLf & "SERVER=127.0.0.1" & vbCrLf & "MULTACESSO=1" & vbCrLf)
+        Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-BR")
         Iniciada = True
     End Sub
 
@@ -142,6 +147,14 @@ Friend Module Sessao
         Xunit.Assert.True(aberta.Visible)
         Return aberta
     End Function
+
+    ''' <summary>The screen of a menu button opens in the main window, the operator not refused, and is closed.</summary>
+    Public Sub AbreEFechaPeloMenu(botao As String, tela As String)
+        Mensagens.Clear()
+        Dim aberta = PeloMenu(botao, tela)
+        Xunit.Assert.DoesNotContain(Mensagens, Function(m) m.Contains("Acesso insuficiente") OrElse m.Contains("erro interno"))
+        aberta.Close()
+    End Sub
 
     Public Function Banco(sql As String, ParamArray valores() As Object) As DataTable
         Return ConsultaMysqlParametros(sql, valores)

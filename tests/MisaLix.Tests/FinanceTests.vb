@@ -1,0 +1,481 @@
+Imports Xunit
+Imports MisaLix
+
+''' <summary>
+''' Finance and quotations (issue 19) behind the licence: each screen of the finance and quotation menus opens
+''' inside the main screen; the jobs load their data from evrafen and save what they save; then the rules they rest on.
+''' </summary>
+Public Class FinanceTests
+
+    ''' <summary>
+    ''' Runs the action on a dialog once the dialog's own loop has it, so that the message boxes it shows are answered
+    ''' as the operator would; closes the dialog after, if the action left it open.
+    ''' </summary>
+    Private Shared Sub Depois(dialogo As Form, acao As Action)
+        dialogo.BeginInvoke(New Action(Sub()
+                                           acao()
+                                           If Not dialogo.IsDisposed AndAlso dialogo.Visible Then dialogo.Close()
+                                       End Sub))
+    End Sub
+
+    <Theory>
+    <InlineData("btnGerenciamentoConta", "frm_financeiro_contas")>
+    <InlineData("btnFinanceiro_Concilia_Caixa", "frm_financeiro_concilia_caixa")>
+    <InlineData("btnFaturamento", "frm_financeiro_faturamento")>
+    <InlineData("btnFluxoCaixa", "frm_financeiro_fluxo_caixa")>
+    <InlineData("btnLivroCaixa", "frm_financeiro_livro_caixa")>
+    <InlineData("btnDreConfig", "frm_financeiro_config_dre")>
+    <InlineData("BarButtonItem32", "frm_financeiro_dre")>
+    <InlineData("btnCarteiraBancaria", "frm_financeiro_carteira_bancaria")>
+    <InlineData("btnCadastroFinanceiroDepartamento", "frm_financeiro_departamento")>
+    <InlineData("BarButtonItem72", "frm_cadastro_banco")>
+    <InlineData("BarButtonItem73", "frm_cadastro_carteira")>
+    <InlineData("BarButtonItem74", "frm_cadastro_forma_recebimento_pagamento")>
+    <InlineData("BarButtonItem67", "Frm_plano_conta_receita_despesa")>
+    <InlineData("BarButtonItem68", "Frm_plano_conta_receita_despesa")>
+    <InlineData("BarButtonItem51", "frm_financeiro_reltaxas")>
+    <InlineData("BarButtonItem3", "frm_financeiro_conciliacao_caixa")>
+    <InlineData("BarButtonItem55", "frm_relatorio_financeiro_transferenciabancaria")>
+    <InlineData("BarButtonItem56", "frm_relatorio_financeiro_acerto_bancario")>
+    <InlineData("BarButtonItem57", "frm_relatorio_financeiro_descompensacao_contas")>
+    <InlineData("BarButtonItem14", "frm_relatorio_formaRecebimento")>
+    <InlineData("BarButtonItem19", "frm_relatorio_PlanoReceitaDespesa")>
+    <InlineData("btnReceitasDespesas", "frm_relatorio_PlanoReceitaDespesa")>
+    <InlineData("BarButtonItem39", "frm_relatorio_fatconciliado")>
+    <InlineData("BarButtonItem40", "frm_relatorio_contas")>
+    <InlineData("btnGerarOrcamento", "frm_orcamento")>
+    <InlineData("btnOrcamentoTransferencia", "frm_orcamento_transferencia")>
+    <InlineData("btnLancamentoReceitaDespesa", "frm_orcamento_receita_despesa")>
+    <InlineData("btnOrcamentoGestor", "frm_orcamento_gestor")>
+    <InlineData("btnCadastroComissaoOrcamento", "frm_orcamento_cadastro_comissao")>
+    Public Sub MenuAbreATelaDoFinanceiro(botao As String, tela As String)
+        NaTela(Sub() AbreEFechaPeloMenu(botao, tela))
+    End Sub
+
+
+    ''' <summary>The monthly billing report is the one finance screen the menu opens as a dialog.</summary>
+    <Fact>
+    Public Sub FaturamentoPorMesAbreComoDialogo()
+        NaTela(Sub()
+                   Dim visto As Boolean = False
+                   QuandoAbrir(Of frm_financeiro_fatanomes)(Sub(f)
+                                                                visto = True
+                                                                f.Close()
+                                                            End Sub)
+                   Inicia()
+                   Dim principal = Entra("1", "1")
+                   principal.BarButtonItem52.PerformClick()
+                   Assert.True(visto)
+               End Sub)
+    End Sub
+
+    Private Shared Function NovoBanco(nome As String, saldo As Decimal) As Long
+        Inicia()
+        Banco("insert into gw_banco (idloja,nome_instituicao,saldo,limite,excluido,bloqueado,desativado) values (1,@p0,@p1,0,0,0,'0')", nome, saldo)
+        Return CLng(Valor("select max(id) from gw_banco where nome_instituicao=@p0", nome))
+    End Function
+
+    Private Shared Function NovaConta(setor As String, fantasia As String, liquido As Decimal, vencimento As Date, Optional referencia As String = "", Optional numero As String = "") As Long
+        Inicia()
+        Banco("insert into gw_financeiro_contas (idloja,setor_financeiro,setor_cadastro,setor_referencia,numero_referencia,nome_fantasia,plano1,plano2,valor_bruto,liquido,data_emissao,data_vencimento,compensado,excluido) " &
+              "values (1,@p0,'FORNECEDORES',@p1,@p2,@p3,'DESPESAS','GERAIS',@p4,@p4,curdate(),@p5,0,0)", setor, referencia, numero, fantasia, liquido, vencimento)
+        Return CLng(Valor("select max(id) from gw_financeiro_contas where nome_fantasia=@p0", fantasia))
+    End Function
+
+    ''' <summary>
+    ''' Accounts: one typed on the screen is saved, found by the search and settled through the settlement dialog on
+    ''' a bank: paid, written to the cash book and taken from the bank's balance; a paid one is not settled again.
+    ''' </summary>
+    <Fact>
+    Public Sub ContaGravadaProcuradaEBaixada()
+        NaTela(Sub()
+                   Dim idBanco = NovoBanco("BANCO TESTE FIN", 100)
+                   Banco("delete from gw_financeiro_contas where nome_fantasia='CONTA BAIXA TESTE'")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnGerenciamentoConta", "frm_financeiro_contas"), frm_financeiro_contas)
+                       tela.optDebitoContas.Checked = True
+                       tela.txtSetorCadastro = SetorCadastro.RECEBIMENTOS
+                       tela.txtCodigoCredorDevedor.Text = "1"
+                       Assert.Equal("DINHEIRO", tela.lblFantasia.Text)
+                       tela.lblFantasia.Text = "CONTA BAIXA TESTE"
+                       tela.txtPlano1.Text = "DESPESAS" : tela.lblPlano2.Text = "GERAIS"
+                       tela.txtValorBruto.Text = "40"
+                       tela.dtpEmissao.EditValue = Date.Today : tela.dtpVencimento.EditValue = Date.Today
+                       tela.btnGravarConta.PerformClick()
+                       Espera()
+                       Dim conta = Banco("select id,liquido,setor_financeiro from gw_financeiro_contas where excluido=0 and nome_fantasia='CONTA BAIXA TESTE'")
+                       Assert.Equal(1, conta.Rows.Count)
+                       Assert.Equal(40D, CDec(conta.Rows(0)("liquido")))
+                       Assert.Equal("DEBITO", conta.Rows(0)("setor_financeiro").ToString)
+
+                       tela.cmbOpcaoProcura.Text = "Fantasia" : tela.txtCriterioProcura.Text = "CONTA BAIXA TESTE"
+                       tela.btnProcuraContas.PerformClick()
+                       Dim lista = CType(tela.grdControlContas.DataSource, DataTable)
+                       Assert.Equal(1, lista.Rows.Count)
+                       lista.Rows(0)("Check") = "1"
+                       Dim lido As String() = Nothing
+                       QuandoAbrir(Of frm_financeiro_contas_baixa)(Sub(d)
+                                                                       d.txtCodigoBanco.Text = idBanco.ToString
+                                                                       lido = {d.lblTotal.Text, d.lblDescricaoBanco.Text}
+                                                                       d.txtFormaPagamento.Text = "DINHEIRO" : d.lblEspecie.Text = "ESPECIE"
+                                                                       Depois(d, Sub() d.btnGravar.PerformClick())
+                                                                   End Sub)
+                       Mensagens.Clear()
+                       tela.btnBaixarConta.PerformClick()
+                       Espera()
+                       Assert.Equal({"40,00", "BANCO TESTE FIN"}, lido)
+                       Assert.Contains("Operação concluída com sucesso!", Mensagens)
+                       Assert.Equal(1, CInt(Valor("select compensado from gw_financeiro_contas where id=@p0", conta.Rows(0)("id"))))
+                       Assert.Equal(40D, CDec(Valor("select liquido_conta from gw_financeiro_livrocaixa where excluido=0 and numero_conta=@p0", conta.Rows(0)("id"))))
+                       Assert.Equal(60D, CDec(Valor("select saldo from gw_banco where id=@p0", idBanco)))
+
+                       tela.btnProcuraContas.PerformClick()
+                       CType(tela.grdControlContas.DataSource, DataTable).Rows(0)("Check") = "1"
+                       Mensagens.Clear()
+                       tela.btnBaixarConta.PerformClick()
+                       Espera()
+                       Assert.Contains("Existe conta já compensada na lista,operação cancelada!", Mensagens)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_financeiro_livrocaixa where numero_conta in (select id from gw_financeiro_contas where nome_fantasia='CONTA BAIXA TESTE')")
+                       Banco("delete from gw_financeiro_contas where nome_fantasia='CONTA BAIXA TESTE'")
+                       Banco("delete from gw_banco where id=@p0", idBanco)
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>The settlement dialog refuses a missing or unknown bank and settles nothing.</summary>
+    <Fact>
+    Public Sub BaixaSemBancoNaoCompensa()
+        NaTela(Sub()
+                   Dim conta = NovaConta("DEBITO", "CONTA SEM BANCO TESTE", 10, Date.Today)
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnGerenciamentoConta", "frm_financeiro_contas"), frm_financeiro_contas)
+                       tela.optDebitoContas.Checked = True
+                       tela.cmbOpcaoProcura.Text = "Fantasia" : tela.txtCriterioProcura.Text = "CONTA SEM BANCO TESTE"
+                       tela.btnProcuraContas.PerformClick()
+                       CType(tela.grdControlContas.DataSource, DataTable).Rows(0)("Check") = "1"
+                       QuandoAbrir(Of frm_financeiro_contas_baixa)(Sub(d) Depois(d, Sub()
+                                                                                                        d.btnGravar.PerformClick()
+                                                                                                        d.txtCodigoBanco.Text = "999999"
+                                                                                                        d.btnGravar.PerformClick()
+                                                                                                        d.Close()
+                                                                                                    End Sub))
+                       Mensagens.Clear()
+                       tela.btnBaixarConta.PerformClick()
+                       Espera()
+                       Assert.Equal(2, Mensagens.Where(Function(m) m = "Banco não informado,operação cancelada!").Count)
+                       Assert.Equal(0, CInt(Valor("select compensado from gw_financeiro_contas where id=@p0", conta)))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_financeiro_contas where id=@p0", conta)
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>Bank balance adjustment from the cash book: the balance on a date is kept and the account's balance follows it.</summary>
+    <Fact>
+    Public Sub AcertoDeSaldoGravaOSaldoDoBanco()
+        NaTela(Sub()
+                   Dim idBanco = NovoBanco("BANCO TESTE ACERTO", 10)
+                   Try
+                       Dim livro = DirectCast(PeloMenu("btnLivroCaixa", "frm_financeiro_livro_caixa"), frm_financeiro_livro_caixa)
+                       Dim lido As String() = Nothing
+                       QuandoAbrir(Of frm_financeiro_acerto_saldo)(Sub(d)
+                                                                       d.txtCodigoBanco.Text = idBanco.ToString
+                                                                       Dim antes = {d.lblNomeBanco.Text, d.lblSaldoAtual.Text}
+                                                                       d.txtSaldo.Text = "250"
+                                                                       Depois(d, Sub()
+                                                                                     d.btnGravar.PerformClick()
+                                                                                     lido = antes.Concat({d.lblSaldoAtual.Text, d.grdViewAcertos.RowCount.ToString}).ToArray
+                                                                                 End Sub)
+                                                                   End Sub)
+                       livro.btnAcertoBancario.PerformClick()
+                       Assert.Equal({"BANCO TESTE ACERTO", "10,00", "250,00", "1"}, lido)
+                       Assert.Equal(250D, CDec(Valor("select saldo from gw_financeiro_saldo where excluido=0 and codigo_banco=@p0 and data_base=curdate()", idBanco)))
+                       Assert.Equal(250D, CDec(Valor("select saldo from gw_banco where id=@p0", idBanco)))
+                       livro.Close()
+                   Finally
+                       Banco("delete from gw_financeiro_saldo where codigo_banco=@p0", idBanco)
+                       Banco("delete from gw_banco where id=@p0", idBanco)
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Cash flow: the open accounts due in the period by day, the balance carried on from the banks' balance; paid
+    ''' accounts are left out; account by account on the detailed option.
+    ''' </summary>
+    <Fact>
+    Public Sub FluxoDeCaixaSomaAsContasAbertasAoSaldoDosBancos()
+        NaTela(Sub()
+                   Dim dia = Date.Today.AddDays(3)
+                   Dim c1 = NovaConta("CREDITO", "FLUXO TESTE A", 100, dia)
+                   Dim c2 = NovaConta("DEBITO", "FLUXO TESTE B", 30, dia)
+                   Dim c3 = NovaConta("DEBITO", "FLUXO TESTE C", 500, dia)
+                   Banco("update gw_financeiro_contas set compensado=1 where id=@p0", c3)
+                   Try
+                       Dim saldoBancos = CDbl(Valor("select ifnull(sum(saldo),0) from gw_banco where excluido=0 and idloja=1"))
+                       Dim tela = DirectCast(PeloMenu("btnFluxoCaixa", "frm_financeiro_fluxo_caixa"), frm_financeiro_fluxo_caixa)
+                       tela.dtpInicial.EditValue = dia : tela.dtpFinal.EditValue = dia
+                       tela.optOpcao.SelectedIndex = 1
+                       tela.btnGerar.PerformClick()
+                       Dim fluxo = CType(tela.grdControlFluxo.DataSource, DataTable)
+                       Assert.Equal(1, fluxo.Rows.Count)
+                       Assert.True(CDec(fluxo.Rows(0)("Receber")) >= 100D)
+                       Dim saldoDia = CDbl(fluxo.Rows(0)("Receber")) - CDbl(fluxo.Rows(0)("Pagar"))
+                       Assert.Equal(saldoDia, CDbl(fluxo.Rows(0)("Saldo do Dia")), 2)
+                       Assert.Equal(saldoBancos + saldoDia, CDbl(fluxo.Rows(0)("Saldo Acumulado")), 2)
+                       tela.optOpcao.SelectedIndex = 0
+                       tela.btnGerar.PerformClick()
+                       Dim contas = CType(tela.grdControlFluxo.DataSource, DataTable).AsEnumerable.Select(Function(r) r("Credor/Devedor").ToString).ToList
+                       Assert.Contains("FLUXO TESTE A", contas)
+                       Assert.Contains("FLUXO TESTE B", contas)
+                       Assert.DoesNotContain("FLUXO TESTE C", contas)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_financeiro_contas where id in (@p0,@p1,@p2)", c1, c2, c3)
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The finance reports on the report screen list, for the stores ticked and the period, the bank transfers, the
+    ''' balances set by hand and the settlements undone.
+    ''' </summary>
+    <Fact>
+    Public Sub RelatoriosListamTransferenciasAcertosEDescompensacoes()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_financeiro_transferencia (idloja,data,bancodebito,bancocredito,valor,excluido) values (1,curdate(),'BANCO RELATORIO A','BANCO RELATORIO B',75,0)")
+                   Dim idBanco = NovoBanco("BANCO RELATORIO C", 0)
+                   Banco("insert into gw_financeiro_saldo (idloja,codigo_banco,data_base,saldo,excluido) values (1,@p0,curdate(),33,0)", idBanco)
+                   Banco("insert into gw_financeiro_livrocaixa (idloja,numero_conta,banco,setor_financeiro,nome_fantasia,liquido_conta,motivo,datahora_excluido,excluido) values (1,0,'BANCO RELATORIO C','DEBITO','DESCOMPENSADA TESTE',12,'LANCADA ERRADA',now(),1)")
+                   Try
+                       For Each caso In {({"BarButtonItem55", "frm_relatorio_financeiro_transferenciabancaria", "Banco Débito", "BANCO RELATORIO A"}),
+                                         ({"BarButtonItem56", "frm_relatorio_financeiro_acerto_bancario", "Banco", "BANCO RELATORIO C"}),
+                                         ({"BarButtonItem57", "frm_relatorio_financeiro_descompensacao_contas", "Credor/Devedor", "DESCOMPENSADA TESTE"})}
+                           Dim tela = DirectCast(PeloMenu(caso(0), caso(1)), frm_relatorio_padrao)
+                           tela.grdViewEmpresa.SetRowCellValue(0, "Check", "1")
+                           tela.btnGerar.PerformClick()
+                           Dim linhas = CType(tela.grdControlRelatorio.DataSource, DataTable)
+                           Assert.Contains(caso(3), linhas.AsEnumerable.Select(Function(r) r(caso(2)).ToString))
+                           tela.Close()
+                       Next
+                   Finally
+                       Banco("delete from gw_financeiro_transferencia where bancodebito='BANCO RELATORIO A'")
+                       Banco("delete from gw_financeiro_saldo where codigo_banco=@p0", idBanco)
+                       Banco("delete from gw_banco where id=@p0", idBanco)
+                       Banco("delete from gw_financeiro_livrocaixa where nome_fantasia='DESCOMPENSADA TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>The DRE screen builds the statement of the months chosen: every fixed line a month, in the statement's order, and the period's totals.</summary>
+    <Fact>
+    Public Sub DreMontaAsLinhasDoMes()
+        NaTela(Sub()
+                   Dim tela = DirectCast(PeloMenu("BarButtonItem32", "frm_financeiro_dre"), frm_financeiro_dre)
+                   tela.cboAno.Text = "2001"
+                   tela.cboMesInicial.SelectedIndex = 0
+                   tela.cboMesFinal.SelectedIndex = 1
+                   Mensagens.Clear()
+                   tela.btnGerar.PerformClick()
+                   Assert.True(tela.pgcDre.DataSource IsNot Nothing, String.Join(" | ", Mensagens))
+                   Dim dre = CType(tela.pgcDre.DataSource, DataTable)
+                   Assert.Equal({"Janeiro", "Fevereiro", "Total"}, dre.AsEnumerable.Select(Function(r) r("Mês").ToString).Distinct.ToArray)
+                   Dim linhas = dre.AsEnumerable.Where(Function(r) r("Mês").ToString = "Janeiro").OrderBy(Function(r) CDbl(r("Contador"))).Select(Function(r) r("Descrição").ToString).ToList
+                   Assert.Equal("RECEITA OPERACIONAL BRUTA", linhas.First)
+                   Assert.Equal("(=) RESULTADO LÍQUIDO DO EXERCÍCIO", linhas.Last)
+                   Assert.Equal(32, linhas.Count)
+                   Assert.True(linhas.IndexOf("   (-)Impostos Sobre a Venda") < linhas.IndexOf("(=) RECEITA OPERACIONAL LÍQUIDA"))
+                   tela.Close()
+               End Sub)
+    End Sub
+
+    ''' <summary>A customer and a stock product of the quotations' tests.</summary>
+    Private Shared Sub ClienteEProduto()
+        Inicia()
+        Banco("delete from gw_clientes where id=990101")
+        Banco("delete from gw_produto where codigo=990102")
+        Banco("insert into gw_clientes (id,idloja,nome,sobrenome,consumidor_final,aceitar_negativo,desativado,excluido) values (990101,1,'CLIENTE TESTE ORC','CLIENTE TESTE ORC LTDA',1,'0','0',0)")
+        Banco("insert into gw_produto (idloja,codigo,descricao,und_venda,und_compra,valor_venda,preco_compra,fator_conversao,gw_bilheteiro,gw_checkout,gw_ecommerce,gw_modulo_gerencial,gw_nfe,produto_motado,excluido) " &
+              "values (1,990102,'PRODUTO TESTE ORC','UN','UN',10,6,1,'0','0','0','0','0','0',0)")
+    End Sub
+
+    ''' <summary>
+    ''' Quotation: the first product line saved gives the quotation its number, with the line's values, and locks the
+    ''' customer; the same product saved again rewrites its line.
+    ''' </summary>
+    <Fact>
+    Public Sub OrcamentoGravaALinhaENumera()
+        NaTela(Sub()
+                   ClienteEProduto()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnGerarOrcamento", "frm_orcamento"), frm_orcamento)
+                       tela.txtCodigoCliente.Text = "990101"
+                       Assert.Equal("CLIENTE TESTE ORC", tela.lblFantasia.Text)
+                       tela.txtCodigoProduto.Text = "990102"
+                       tela.ConsultaProduto()
+                       Assert.Equal("PRODUTO TESTE ORC", tela.lblDescricao.Text)
+                       tela.txtQtd.Text = "3"
+                       tela.btnSalvaProdutoLista.PerformClick()
+                       Dim numero = tela.lblNumeroOrcamento.Text
+                       Assert.True(IsNumeric(numero), String.Join(" | ", Mensagens))
+                       Assert.False(tela.txtCodigoCliente.Enabled)
+                       Dim linha = Banco("select qtd,subtotal,total_produto,codigo_cliente,fantasia from gw_orcamento where excluido=0 and numero_orcamento=@p0", numero)
+                       Assert.Equal(1, linha.Rows.Count)
+                       Assert.Equal(30D, CDec(linha.Rows(0)("subtotal")))
+                       Assert.Equal("CLIENTE TESTE ORC", linha.Rows(0)("fantasia").ToString)
+                       Assert.Equal(1, tela.grdViewProdutos.RowCount)
+                       tela.txtCodigoProduto.Text = "990102"
+                       tela.ConsultaProduto()
+                       tela.txtQtd.Text = "5"
+                       tela.btnSalvaProdutoLista.PerformClick()
+                       Assert.Equal(5D, CDec(Valor("select sum(qtd) from gw_orcamento where excluido=0 and numero_orcamento=@p0", numero)))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_orcamento where codigo_cliente=990101")
+                       Banco("delete from gw_clientes where id=990101")
+                       Banco("delete from gw_produto where codigo=990102")
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>A finished quotation of the customer of the tests, with its number.</summary>
+    Private Shared Function OrcamentoFinalizado() As Long
+        ClienteEProduto()
+        Dim numero = 990103L
+        Banco("delete from gw_orcamento where numero_orcamento=@p0", numero)
+        Banco("insert into gw_orcamento (idloja,numero_orcamento,codigo_cliente,fantasia,codigo_produto,descricao,qtd,subtotal,total_produto,total_geral,data_orcamento,data_vencimento,data_base,previsao_entrega,dias_vencimento,codigo_vendedor,nome_vendedor,dia_vencimento_gw,servico_softwaregw,finalizado,orcamento_finalizado,excluido) " &
+              "values (1,@p0,990101,'CLIENTE TESTE ORC',990102,'PRODUTO TESTE ORC',2,20,20,20,curdate(),curdate(),curdate(),curdate(),'7',0,'','10','0',1,0,0)", numero)
+        Return numero
+    End Function
+
+    ''' <summary>
+    ''' A quotation's revenues and expenses: the finished quotation is loaded, a revenue and an expense are saved as its
+    ''' accounts and listed; an expense is removed; a paid one is not.
+    ''' </summary>
+    <Fact>
+    Public Sub OrcamentoReceitaEDespesaGravadasEExcluidas()
+        NaTela(Sub()
+                   Dim numero = OrcamentoFinalizado()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnLancamentoReceitaDespesa", "frm_orcamento_receita_despesa"), frm_orcamento_receita_despesa)
+                       tela.txtNumeroOrcamento.Text = numero.ToString
+                       tela.ConsultaOrcamento()
+                       Assert.Equal("CLIENTE TESTE ORC", tela.lblCliente.Text)
+                       For Each lancamento In {({"0", "80"}), ({"1", "15"})}
+                           tela.optSetorFinanceiro.SelectedIndex = CInt(lancamento(0))
+                           tela.SetorCadastroConta = SetorCadastro.CLIENTES
+                           tela.txtCodigoCredorDevedor.Text = "990101"
+                           Assert.Equal("CLIENTE TESTE ORC", tela.lblFantasia.Text)
+                           tela.txtPlano1.Text = "ORCAMENTO" : tela.lblPlano2.Text = "TESTE"
+                           tela.txtFormaPagamento.Text = "DINHEIRO" : tela.lblEspecie.Text = "ESPECIE"
+                           tela.txtValor.Text = lancamento(1)
+                           tela.btnGravar.PerformClick()
+                       Next
+                       Dim contas = Banco("select id,setor_financeiro,liquido from gw_financeiro_contas where excluido=0 and setor_referencia='ORCAMENTOS' and numero_referencia=@p0 order by id", numero.ToString)
+                       Assert.Equal({"CREDITO", "DEBITO"}, contas.AsEnumerable.Select(Function(r) r("setor_financeiro").ToString).ToArray)
+                       Assert.Equal(2, tela.grdViewContas.RowCount)
+                       Dim lista = CType(tela.grdControlContas.DataSource, DataTable)
+                       Banco("update gw_financeiro_contas set compensado=1 where id=@p0", contas.Rows(0)("id"))
+                       tela.CarregaContas()
+                       lista = CType(tela.grdControlContas.DataSource, DataTable)
+                       For Each id In {contas.Rows(0)("id"), contas.Rows(1)("id")}
+                           tela.grdViewContas.FocusedRowHandle = lista.Rows.IndexOf(lista.Select("id=" & id.ToString)(0))
+                           Mensagens.Clear() : Respostas.Enqueue("Yes")
+                           tela.btnExcluir.PerformClick()
+                       Next
+                       Assert.Equal(1, CInt(Valor("select count(*) from gw_financeiro_contas where excluido=0 and setor_referencia='ORCAMENTOS' and numero_referencia=@p0", numero.ToString)))
+                       Assert.Equal(1, CInt(Valor("select excluido from gw_financeiro_contas where id=@p0", contas.Rows(1)("id"))))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_financeiro_contas where setor_referencia='ORCAMENTOS' and numero_referencia=@p0", numero.ToString)
+                       Banco("delete from gw_orcamento where numero_orcamento=@p0", numero)
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Quotation transfer: a pending launch is removed with all its products; the quotation focused in the summary is
+    ''' finished, it and its transfers leaving the launch lists.
+    ''' </summary>
+    <Fact>
+    Public Sub TransferenciaExcluiLancamentoEFinalizaOrcamento()
+        NaTela(Sub()
+                   Dim numero = OrcamentoFinalizado()
+                   Banco("insert into gw_orcamento_transferencia (idloja,numero_orcamento,numero_lancamento,codigo_produto,descricao_produto,operacao,cliente_fantasia,data_orcamento,data_operacao,finalizado,lancamento_finalizado,excluido) " &
+                         "values (1,@p0,1,990102,'PRODUTO TESTE ORC','ENTRADA','CLIENTE TESTE ORC',curdate(),curdate(),0,0,0),(1,@p0,2,990102,'PRODUTO TESTE ORC','ENTRADA','CLIENTE TESTE ORC',curdate(),curdate(),1,0,0)", numero)
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnOrcamentoTransferencia", "frm_orcamento_transferencia"), frm_orcamento_transferencia)
+                       Dim pendentes = CType(tela.grdControlOrcamentoPendente.DataSource, DataTable)
+                       tela.grdViewOrcamentoPendente.FocusedRowHandle = pendentes.Rows.IndexOf(pendentes.Select("numero_orcamento=" & numero)(0))
+                       tela.CarregarOrcamentoPendenteProdutos()
+                       Respostas.Enqueue("Yes")
+                       tela.btnExcluirLancamento.PerformClick()
+                       Assert.Equal(1, CInt(Valor("select excluido from gw_orcamento_transferencia where numero_orcamento=@p0 and numero_lancamento=1", numero)))
+
+                       Dim resumo = CType(tela.grdControlOrcamentoResumo.DataSource, DataTable)
+                       tela.grdViewOrcamentoResumo.FocusedRowHandle = resumo.Rows.IndexOf(resumo.Select("numero_orcamento=" & numero)(0))
+                       Mensagens.Clear() : Respostas.Enqueue("Yes")
+                       tela.btnFinalizarOrcamento.PerformClick()
+                       Assert.Contains("Operação concluída com sucesso!", Mensagens)
+                       Assert.Equal(1, CInt(Valor("select orcamento_finalizado from gw_orcamento where numero_orcamento=@p0", numero)))
+                       Assert.Equal(1, CInt(Valor("select lancamento_finalizado from gw_orcamento_transferencia where numero_orcamento=@p0 and numero_lancamento=2", numero)))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_orcamento_transferencia where numero_orcamento=@p0", numero)
+                       Banco("delete from gw_orcamento where numero_orcamento=@p0", numero)
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The quotation summary's accounts printout: by plan with each plan's sum and the total; "grouped" hides the
+    ''' accounts and leaves the sums.
+    ''' </summary>
+    <Fact>
+    Public Sub ContasDoResumoDoOrcamentoSomamPorPlano()
+        NaTela(Sub()
+                   Inicia()
+                   Dim contas As New DataTable
+                   For Each c In {"id", "nome_fantasia", "plano1", "plano2"}
+                       contas.Columns.Add(c)
+                   Next
+                   contas.Columns.Add("data_vencimento", GetType(Date))
+                   contas.Columns.Add("liquido", GetType(Decimal))
+                   contas.Rows.Add("1", "CLIENTE A", "RECEITAS", "VENDAS", Date.Today, 50D)
+                   contas.Rows.Add("2", "CLIENTE B", "RECEITAS", "VENDAS", Date.Today, 30D)
+                   contas.Rows.Add("3", "CLIENTE C", "RECEITAS", "SERVICOS", Date.Today, 15D)
+                   Dim rpt As New rpt_orcamento_contas_receitas With {.DataSource = contas}
+                   rpt.Detail.Visible = False
+                   Dim pdf As New IO.MemoryStream
+                   rpt.ExportToPdf(pdf)
+                   Dim texto = Text.Encoding.GetEncoding(1252).GetString(pdf.ToArray)
+                   For Each esperado In {"(Plano: SERVICOS) Tj", "(15,00) Tj", "(Plano: VENDAS) Tj", "(80,00) Tj", "(95,00) Tj"}
+                       Assert.Contains(esperado, texto)
+                   Next
+                   Assert.DoesNotContain("(CLIENTE A) Tj", texto)
+               End Sub)
+    End Sub
+
+    ''' <summary>The monthly billing's postponement refuses a due date already past and changes nothing.</summary>
+    <Fact>
+    Public Sub AdiarCobrancaRecusaDataPassada()
+        NaTela(Sub()
+                   Inicia()
+                   Dim manutencao As New GwOffice.Models.gw_sistema_manutencao With {.codigo_cliente = 7, .fantasia = "CLIENTE MENSAL", .data_vencimento = Date.Today}
+                   Dim tela As New frm_financeiro_adiar_cobranca With {.lstManutencao = New List(Of GwOffice.Models.gw_sistema_manutencao) From {manutencao}}
+                   tela.Show()
+                   Assert.Equal(1, tela.grdViewManutencao.RowCount)
+                   tela.dtpNovaData.EditValue = Date.Today.AddDays(-1)
+                   Mensagens.Clear()
+                   tela.btnGravar.PerformClick()
+                   Assert.Contains("Data de vencimento inválida,operação cancelada!", Mensagens)
+                   Assert.Equal(Date.Today, manutencao.data_vencimento)
+                   tela.Close()
+               End Sub)
+    End Sub
+
+End Class
