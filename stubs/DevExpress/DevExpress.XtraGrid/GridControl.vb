@@ -147,9 +147,12 @@ Namespace DevExpress.XtraGrid
             End Get
         End Property
 
-        ''' <summary>The list the views read: DataSource resolved with DataMember.</summary>
+        ''' <summary>The list the views read: DataSource resolved with DataMember (a member the source lacks, as one a designer
+        ''' kept from another source, leaves the source's own list).</summary>
         Friend Function GetList() As IList
             If _source Is Nothing Then Return Nothing
+            If _member <> "" AndAlso ListBindingHelper.GetListItemProperties(_source).Find(_member, True) Is Nothing AndAlso
+               TypeOf ListBindingHelper.GetList(_source) Is IList AndAlso Not TypeOf _source Is DataSet Then Return TryCast(ListBindingHelper.GetList(_source), IList)
             Return TryCast(ListBindingHelper.GetList(_source, _member), IList)
         End Function
 
