@@ -273,4 +273,165 @@ Public Class NFeReportsTests
         servidor.Kill()
     End Sub
 
+    ''' <summary>A control of the screen by its field name.</summary>
+    Private Shared Function Campo(Of T)(tela As Form, nome As String) As T
+        Dim membro As Reflection.MemberInfo = tela.GetType().GetMember(nome, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.FlattenHierarchy).First
+        Return CType(If(TypeOf membro Is Reflection.PropertyInfo, CType(membro, Reflection.PropertyInfo).GetValue(tela), CType(membro, Reflection.FieldInfo).GetValue(tela)), T)
+    End Function
+
+    <Theory>
+    <InlineData("BarButtonItem7", "frm_relatorio_histMesasFechadas", "btnGerar", "grdViewEmpresa")>
+    <InlineData("BarButtonItem27", "frm_relatorio_histProdTransferido", "btnGerar", "grdViewEmpresa")>
+    <InlineData("BarButtonItem29", "frm_relatorio_hitMesaCartaoReabertos", "btnGerar", "grdViewEmpresa")>
+    <InlineData("BarButtonItem30", "frm_relatorio_histDescontoRealizado", "btnGerar", "grdViewEmpresa")>
+    <InlineData("BarButtonItem46", "frm_relatorio_hitPagRetiradaCxa", "btnGerar", "grdViewEmpresa")>
+    <InlineData("BarButtonItem47", "frm_relatorio_histTrocoextra", "btnGerar", "grdViewEmpresa")>
+    <InlineData("BarButtonItem48", "frm_relatorio_histProdExcluido", "btnGerar", "grdViewEmpresa")>
+    <InlineData("BarButtonItem49", "frm_relatorio_cortesia", "btnGerar", "grdViewEmpresa")>
+    <InlineData("BarButtonItem60", "frm_relatorio_penduras", "btnGerar", "grdViewEmpresa")>
+    <InlineData("BarButtonItem28", "frm_relatorio_vendascompras", "btnGerar", "grdViewEmpresa")>
+    <InlineData("BarButtonItem41", "frm_relatorio_pontoesquilibrio", "btnGerar", "grdViewEmpresa")>
+    <InlineData("BarButtonItem42", "frm_relatorio_markup", "btnGerar", "grdViewEmpresa")>
+    <InlineData("BarButtonItem76", "frm_relatorio_solicitacao_transferencia", "btnGerar", "grdViewEmpresa")>
+    <InlineData("BarButtonItem96", "frm_relatorio_solicitacao_requisicao", "btnGerar", "grdViewEmpresa")>
+    <InlineData("BarButtonItem6", "frm_relatorio_vendas_produto", "btnGerarRelatorio", "grdViewEmpresas")>
+    <InlineData("BarButtonItem22", "frm_relatorio_cupons", "btnGerar", "grdViewEmpresas")>
+    <InlineData("btnProdutosNaoVendidos", "frm_rpt_produto_nao_vendido", "btnGerar", "grdViewEmpresas")>
+    <InlineData("btncomissoes", "frm_relatorio_comissoes", "btnGerarRelatorio", "grdViewEmpresas")>
+    <InlineData("btncouvert", "frm_relatorio_couvert", "btnGerar", "grdViewEmpresas")>
+    <InlineData("BarButtonItem10", "frm_relatorio_cadOperadores", "btnGerar", "grdViewEmpresa")>
+    <InlineData("BarButtonItem25", "frm_relatorio_cadProdutosVenda", "btnGerar", "grdViewEmpresas")>
+    <InlineData("BarButtonItem2", "frm_relatorio_cadperfil", "btnGerar", "grdViewEmpresa")>
+    <InlineData("BarButtonItem15", "frm_relatorio_undCompraVenda", "btnGerar", "grdViewEmpresa")>
+    Public Sub RelatorioGeraComALojaMarcada(botao As String, tela As String, gerar As String, empresas As String)
+        NaTela(Sub()
+                   Inicia()
+                   Dim criouLoja = Valor("select id from gw_empresasatende where idloja=1") Is Nothing
+                   If criouLoja Then Banco("insert into gw_empresasatende (idloja,fantasia,razao) values (1,@p0,@p1)", NomeFantasia, RazaoSocial)
+                   Dim relatorio = PeloMenu(botao, tela)
+                   Dim lojas = Campo(Of DevExpress.XtraGrid.Views.Grid.GridView)(relatorio, empresas)
+                   Dim marca = If(lojas.Columns("Check"), lojas.Columns("Checar"))
+                   For i = 0 To lojas.RowCount - 1
+                       lojas.SetRowCellValue(i, marca, "1")
+                   Next
+                   Mensagens.Clear()
+                   Campo(Of DevExpress.XtraBars.BarItem)(relatorio, gerar).PerformClick()
+                   Espera()
+                   relatorio.Close()
+                   If criouLoja Then Banco("delete from gw_empresasatende where idloja=1")
+                   Assert.Empty(Mensagens.Where(Function(m) m.Contains("erro") OrElse m.Contains("Unknown") OrElse m.Contains("selecionar pelo menos")))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MesasFechadasDoPeriodoNaLista()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_fechadas_mesas (idloja,data_base,datahora,mesa,liquido,nome_operador) values (1,curdate(),now(),'M990',50,'TESTE'),(1,date_sub(curdate(),interval 2 year),now(),'M991',70,'TESTE')")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem7", "frm_relatorio_histMesasFechadas"), frm_relatorio_histMesasFechadas)
+                       tela.grdViewEmpresa.SetRowCellValue(0, "Check", "1")
+                       tela.btnGerar.PerformClick()
+                       Espera()
+                       Dim mesas = CType(tela.grdControlRelatorio.DataSource, DataTable).AsEnumerable().Select(Function(r) r("Mesa/Cartão").ToString).ToList
+                       Assert.Contains("M990", mesas)
+                       Assert.DoesNotContain("M991", mesas)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_fechadas_mesas where mesa in ('M990','M991')")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MalaDiretaGravaOGrupoDoFiltroEOReabre()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnMalaDiretaMenuNovo", "frm_mala_direta_novo"), frm_mala_direta_novo)
+                       tela.txtCidade.Text = "CIDADE MALA" : tela.txtDia.Text = "12"
+                       tela.txtNomeGrupo.Text = "GRUPO MALA TESTE"
+                       tela.btnGravaGrupo.PerformClick()
+                       Espera()
+                       Assert.Equal("12", Valor("select dia from gw_clientes_maladireta_filtro where excluido=0 and nome_grupo='GRUPO MALA TESTE' and cidade='CIDADE MALA'"))
+                       Dim grupos = CType(tela.grdControlGrupos.DataSource, DataTable)
+                       tela.txtCidade.Text = "" : tela.txtDia.Text = ""
+                       tela.grdViewGrupos.FocusedRowHandle = grupos.Rows.IndexOf(grupos.Select("nome_grupo='GRUPO MALA TESTE'")(0))
+                       tela.CarregaGrupoSelecionado()
+                       Espera()
+                       Assert.Equal("CIDADE MALA", tela.txtCidade.Text)
+                       Assert.Equal("12", tela.txtDia.Text)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_clientes_maladireta_filtro where nome_grupo='GRUPO MALA TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ControleDeLicencaMostraOClienteDoBancoECompraRecusa()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_clientes (id,idloja,nome,sobrenome) values (990070,1,'CLIENTE LICENCA','LICENCA LTDA')")
+                   Banco("insert into gw_sistema_manutencao (codigo_cliente,fantasia,razao,nome_consultor,valor,dia_vencimento) values (990070,'CLIENTE LICENCA','LICENCA LTDA','CONSULTOR',150,10)")
+                   Banco("insert into gw_sistema_licenca (codigo_cliente,pc,chave_sistema,vencimento,gw_mod_mesa) values (990070,1,'CHAVE-990070',date_add(curdate(),interval 30 day),1)")
+                   Try
+                       Dim tela = formGestorGw
+                       tela.Show()
+                       Espera()
+                       tela.txtCodigoCliente.Text = "990070"
+                       tela.PesquisaCliente()
+                       Assert.Equal("CLIENTE LICENCA", tela.lblFantasia.Text)
+                       Assert.Equal("CONSULTOR", tela.lblConsultor.Text)
+                       Assert.Equal("CHAVE-990070", tela.lblChave.Text)
+                       Assert.Equal(1.0, CDbl(CType(tela.grdControlLicenca.DataSource, DataTable).Rows(0)("Pc")))
+                       tela.Hide()
+                       Mensagens.Clear()
+                       Telas.frm_compra_software_gw.NovoFormLoad()
+                       Espera()
+                       Assert.Contains(Mensagens, Function(m) m.Contains("Licença não liberada"))
+                   Finally
+                       Banco("delete from gw_clientes where id=990070")
+                       Banco("delete from gw_sistema_manutencao where codigo_cliente=990070")
+                       Banco("delete from gw_sistema_licenca where codigo_cliente=990070")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EmailPadraoGravaAConfiguracaoDoOperadorEAvisaFalhaDoProvedor()
+        Dim porta As String = ""
+        Dim servidor = ServidorLocal(Pasta(), Pasta(), porta)
+        NaTela(Sub()
+                   Entra("1", "1")
+                   PortaWamp = porta
+                   Try
+                       ConfiguracaoSistema.Email.SetorEmail = SetorEmail.AVULSO
+                       Dim tela = Telas.frm_email_padrao
+                       QuandoAbrir(Of frm_email_padrao)(Sub(f)
+                                                           f.txtConfigEmail.Text = "loja@teste.example" : f.txtConfigSenha.Text = "segredo"
+                                                           f.txtConfigSmtp.Text = "127.0.0.1" : f.txtConfigPorta.Text = "1"
+                                                           f.BeginInvoke(Sub()
+                                                                             f.XtraTabControl1.SelectedTabPage = f.Aba_Configuração
+                                                                             f.btnConfigSalva.PerformClick()
+                                                                             f.txtDestinatario.Text = "cliente@teste.example"
+                                                                             f.btnEnviar.PerformClick()
+                                                                             f.Close()
+                                                                         End Sub)
+                                                       End Sub)
+                       Mensagens.Clear()
+                       tela.ShowDialog()
+                       Assert.Contains("Configuração gravada com sucesso!", Mensagens)
+                       Assert.Contains(Mensagens, Function(m) m.Contains("Provedor de Email"))
+                       Dim linha = Banco("select email,smtp,porta,senha from gw_email_configuracao where idloja=1 and codigo_operador=1").Rows(0)
+                       Assert.Equal("loja@teste.example", linha("email").ToString)
+                       Assert.Equal("1", linha("porta").ToString)
+                       Assert.NotEqual("segredo", linha("senha").ToString)
+                   Finally
+                       Banco("delete from gw_email_configuracao where email='loja@teste.example'")
+                       PortaWamp = "80"
+                   End Try
+               End Sub)
+        servidor.Kill()
+    End Sub
+
 End Class
