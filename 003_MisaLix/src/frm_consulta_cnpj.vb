@@ -76,7 +76,7 @@ Public Class frm_consulta_cnpj
             Me.Enabled = False
             My.Application.DoEvents()
 
-            WebBrowserCNPJCatptcha.Navigate("http://203.0.113.10/funcoes/consulta/index.php")
+            WebBrowserCNPJCatptcha.Navigate("http://" & ServidorBancoGw & ":" & PortaWamp & "/funcoes/consulta/index.php")
 
             Do While WebBrowserCNPJCatptcha.ReadyState = WebBrowserReadyState.Complete
                 System.Windows.Forms.Application.DoEvents()
@@ -167,7 +167,7 @@ Public Class frm_consulta_cnpj
             End Try
 
             Try
-                xmldocumento = XDocument.Load("http://203.0.113.10/funcoes/consulta/processa.php?sessaofile=" & sessaofile & "&sessaohttp=" & sessaohttp & "&CAPTCHA=" & txtCaptcha.Text & "&CNPJ=" & txtCNPJ.Text)
+                xmldocumento = XDocument.Load("http://" & ServidorBancoGw & ":" & PortaWamp & "/funcoes/consulta/processa.php?sessaofile=" & sessaofile & "&sessaohttp=" & sessaohttp & "&CAPTCHA=" & txtCaptcha.Text & "&CNPJ=" & txtCNPJ.Text)
             Catch ex As Exception
             End Try
 
