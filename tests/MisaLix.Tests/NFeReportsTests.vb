@@ -324,7 +324,7 @@ Public Class NFeReportsTests
     End Sub
 
     <Fact>
-    Public Sub MesasFechadasDoPeriodoNaLista()
+    Public Sub MesasFechadasDoPeriodoListadasEImpressas()
         NaTela(Sub()
                    Inicia()
                    Banco("insert into gw_fechadas_mesas (idloja,data_base,datahora,mesa,liquido,nome_operador) values (1,curdate(),now(),'M990',50,'TESTE'),(1,date_sub(curdate(),interval 2 year),now(),'M991',70,'TESTE')")
@@ -336,6 +336,10 @@ Public Class NFeReportsTests
                        Dim mesas = CType(tela.grdControlRelatorio.DataSource, DataTable).AsEnumerable().Select(Function(r) r("Mesa/Cartão").ToString).ToList
                        Assert.Contains("M990", mesas)
                        Assert.DoesNotContain("M991", mesas)
+                       Dim paginas = Previa()
+                       tela.btnImprimir.PerformClick()
+                       Espera()
+                       Assert.True(paginas() > 0)
                        tela.Close()
                    Finally
                        Banco("delete from gw_fechadas_mesas where mesa in ('M990','M991')")

@@ -156,6 +156,17 @@ Friend Module Sessao
         aberta.Close()
     End Sub
 
+    ''' <summary>Closes the next print preview shown, and answers how many pages it had (0: none shown).</summary>
+    Public Function Previa() As Func(Of Integer)
+        Dim paginas = 0
+        Dim tipo = GetType(DevExpress.XtraPrinting.PrintingSystemBase).Assembly.GetType("DevExpress.XtraPrinting.PreviewForm")
+        Roteiros.Add(New KeyValuePair(Of Type, Action(Of Form))(tipo, Sub(f)
+                                                                           paginas = CType(tipo.GetField("ps", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(f), DevExpress.XtraPrinting.PrintingSystemBase).PageCount
+                                                                           f.Close()
+                                                                       End Sub))
+        Return Function() paginas
+    End Function
+
     Public Function Banco(sql As String, ParamArray valores() As Object) As DataTable
         Return ConsultaMysqlParametros(sql, valores)
     End Function

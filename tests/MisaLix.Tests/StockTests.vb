@@ -81,17 +81,6 @@ Public Class StockTests
         Return alvo.GetType().GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(alvo, args)
     End Function
 
-    ''' <summary>Closes the next print preview shown, and answers how many pages it had (0: none shown).</summary>
-    Private Shared Function Previa() As Func(Of Integer)
-        Dim paginas = 0
-        Dim tipo = GetType(DevExpress.XtraPrinting.PrintingSystemBase).Assembly.GetType("DevExpress.XtraPrinting.PreviewForm")
-        Roteiros.Add(New KeyValuePair(Of Type, Action(Of Form))(tipo, Sub(f)
-                                                                           paginas = CType(tipo.GetField("ps", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), DevExpress.XtraPrinting.PrintingSystemBase).PageCount
-                                                                           f.Close()
-                                                                       End Sub))
-        Return Function() paginas
-    End Function
-
     ''' <summary>The product's balance in sale units in the sector today, as the stock history gives it.</summary>
     Private Shared Function Saldo(codigo As Integer, Optional setor As String = Central) As Double
         Dim historico As New cls_historico_estoque
