@@ -123,32 +123,35 @@ Public Class NFeReportsTests
         Dim sat = Pasta()
         Dim porta As String = ""
         Dim servidor = ServidorLocal(sat, Pasta(), porta)
-        NaTela(Sub()
-                   Inicia()
-                   PortaWamp = porta
-                   Nota(990020, "")
-                   Try
-                       Dim tela = DirectCast(PeloMenu("btnNFeEmissao", "frm_nfe_emissao"), frm_nfe_emissao)
-                       Dim pendentes = CType(tela.grdControlNfePendete.DataSource, DataTable)
-                       tela.grdViewNfePendente.FocusedRowHandle = pendentes.Rows.IndexOf(pendentes.Select("[Nº Ctrl]=990020")(0))
-                       tela.CarregaNfePendenteLancamento()
-                       Assert.Equal("990020", tela.lblNumeroControle.Text)
-                       Dim requisicao = Gerenciador(sat, "OK")
-                       Mensagens.Clear() : Respostas.Enqueue("Yes")
-                       tela.btnGerarNota.PerformClick()
-                       Espera()
-                       Assert.Contains("Nota fiscal emitida com sucesso!", Mensagens)
-                       Assert.Contains("SOLICITACAO=EMISSAO NFE", requisicao.Result)
-                       Assert.Contains("NUMERO PEDIDO=990020", requisicao.Result)
-                       Assert.Equal(1, CInt(Valor("select gerada from gw_nota_identificacao where idloja=1 and numero_controle=990020")))
-                       Assert.Equal(1, CInt(Valor("select finalizado from gw_nota_produto where idloja=1 and numero_controle=990020")))
-                       tela.Close()
-                   Finally
-                       ApagaNota(990020)
-                       PortaWamp = "80"
-                   End Try
-               End Sub)
-        servidor.Kill()
+        Try
+            NaTela(Sub()
+                       Inicia()
+                       PortaWamp = porta
+                       Nota(990020, "")
+                       Try
+                           Dim tela = DirectCast(PeloMenu("btnNFeEmissao", "frm_nfe_emissao"), frm_nfe_emissao)
+                           Dim pendentes = CType(tela.grdControlNfePendete.DataSource, DataTable)
+                           tela.grdViewNfePendente.FocusedRowHandle = pendentes.Rows.IndexOf(pendentes.Select("[Nº Ctrl]=990020")(0))
+                           tela.CarregaNfePendenteLancamento()
+                           Assert.Equal("990020", tela.lblNumeroControle.Text)
+                           Dim requisicao = Gerenciador(sat, "OK")
+                           Mensagens.Clear() : Respostas.Enqueue("Yes")
+                           tela.btnGerarNota.PerformClick()
+                           Espera()
+                           Assert.Contains("Nota fiscal emitida com sucesso!", Mensagens)
+                           Assert.Contains("SOLICITACAO=EMISSAO NFE", requisicao.Result)
+                           Assert.Contains("NUMERO PEDIDO=990020", requisicao.Result)
+                           Assert.Equal(1, CInt(Valor("select gerada from gw_nota_identificacao where idloja=1 and numero_controle=990020")))
+                           Assert.Equal(1, CInt(Valor("select finalizado from gw_nota_produto where idloja=1 and numero_controle=990020")))
+                           tela.Close()
+                       Finally
+                           ApagaNota(990020)
+                           PortaWamp = "80"
+                       End Try
+                   End Sub)
+        Finally
+            servidor.Kill()
+        End Try
     End Sub
 
     <Fact>
@@ -156,28 +159,31 @@ Public Class NFeReportsTests
         Dim sat = Pasta()
         Dim porta As String = ""
         Dim servidor = ServidorLocal(sat, Pasta(), porta)
-        NaTela(Sub()
-                   Inicia()
-                   PortaWamp = porta
-                   Nota(990030, "")
-                   Try
-                       Dim tela = DirectCast(PeloMenu("btnNFeEmissao", "frm_nfe_emissao"), frm_nfe_emissao)
-                       tela.lblNumeroControle.Text = "990030"
-                       Dim requisicao = Gerenciador(sat, "Rejeicao: CNPJ do destinatario invalido")
-                       Mensagens.Clear() : Respostas.Enqueue("Yes")
-                       tela.btnGerarNota.PerformClick()
-                       Espera()
-                       requisicao.Wait()
-                       Assert.Contains("Rejeicao: CNPJ do destinatario invalido", Mensagens)
-                       Assert.Equal("Rejeicao: CNPJ do destinatario invalido", tela.lblOcorrencia.Text)
-                       Assert.Equal(0, CInt(Valor("select gerada from gw_nota_identificacao where idloja=1 and numero_controle=990030")))
-                       tela.Close()
-                   Finally
-                       ApagaNota(990030)
-                       PortaWamp = "80"
-                   End Try
-               End Sub)
-        servidor.Kill()
+        Try
+            NaTela(Sub()
+                       Inicia()
+                       PortaWamp = porta
+                       Nota(990030, "")
+                       Try
+                           Dim tela = DirectCast(PeloMenu("btnNFeEmissao", "frm_nfe_emissao"), frm_nfe_emissao)
+                           tela.lblNumeroControle.Text = "990030"
+                           Dim requisicao = Gerenciador(sat, "Rejeicao: CNPJ do destinatario invalido")
+                           Mensagens.Clear() : Respostas.Enqueue("Yes")
+                           tela.btnGerarNota.PerformClick()
+                           Espera()
+                           requisicao.Wait()
+                           Assert.Contains("Rejeicao: CNPJ do destinatario invalido", Mensagens)
+                           Assert.Equal("Rejeicao: CNPJ do destinatario invalido", tela.lblOcorrencia.Text)
+                           Assert.Equal(0, CInt(Valor("select gerada from gw_nota_identificacao where idloja=1 and numero_controle=990030")))
+                           tela.Close()
+                       Finally
+                           ApagaNota(990030)
+                           PortaWamp = "80"
+                       End Try
+                   End Sub)
+        Finally
+            servidor.Kill()
+        End Try
     End Sub
 
     <Fact>
@@ -200,40 +206,43 @@ Public Class NFeReportsTests
         Dim www = Pasta()
         Dim porta As String = ""
         Dim servidor = ServidorLocal(Pasta(), www, porta)
-        Dim chave = "35261211222333000181550010009900401000000001"
-        IO.Directory.CreateDirectory(IO.Path.Combine(www, "NFe", "1"))
-        IO.File.WriteAllText(IO.Path.Combine(www, "NFe", "1", chave & ".pdf"), "%PDF-1.4 DANFE")
-        IO.File.WriteAllText(IO.Path.Combine(www, "NFe", "1", chave & "-nfe.xml"), "<nfeProc/>")
-        NaTela(Sub()
-                   Inicia()
-                   PortaWamp = porta
-                   Nota(990040, chave)
-                   Try
-                       Dim tela = DirectCast(PeloMenu("btnNFeGestor", "frm_nfe_gestor"), frm_nfe_gestor)
-                       tela.btnPesquisaData.PerformClick()
-                       Espera()
-                       Dim notas = CType(tela.grdControlNfe.DataSource, DataTable)
-                       Dim linha = notas.Select("[Nº Ctrl]=990040")(0)
-                       Assert.Equal(chave, linha("Nº Chave").ToString)
-                       linha("Check") = "1"
-                       Dim anexos As String = ""
-                       QuandoAbrir(Of frm_email_padrao)(Sub(f)
-                                                           anexos = String.Join("|", CType(f.grdControlAnexo.DataSource, IEnumerable).Cast(Of Object).Select(Function(a) a.Anexo))
-                                                           f.Close()
-                                                       End Sub)
-                       tela.btnEnviarEmail.PerformClick()
-                       Espera()
-                       Assert.EndsWith(".zip", anexos)
-                       Using zip = Ionic.Zip.ZipFile.Read(anexos)
-                           Assert.Equal({chave & "-nfe.xml", chave & ".pdf"}, zip.EntryFileNames.OrderBy(Function(n) n, StringComparer.Ordinal).ToArray)
-                       End Using
-                       tela.Close()
-                   Finally
-                       ApagaNota(990040)
-                       PortaWamp = "80"
-                   End Try
-               End Sub)
-        servidor.Kill()
+        Try
+            Dim chave = "35261211222333000181550010009900401000000001"
+            IO.Directory.CreateDirectory(IO.Path.Combine(www, "NFe", "1"))
+            IO.File.WriteAllText(IO.Path.Combine(www, "NFe", "1", chave & ".pdf"), "%PDF-1.4 DANFE")
+            IO.File.WriteAllText(IO.Path.Combine(www, "NFe", "1", chave & "-nfe.xml"), "<nfeProc/>")
+            NaTela(Sub()
+                       Inicia()
+                       PortaWamp = porta
+                       Nota(990040, chave)
+                       Try
+                           Dim tela = DirectCast(PeloMenu("btnNFeGestor", "frm_nfe_gestor"), frm_nfe_gestor)
+                           tela.btnPesquisaData.PerformClick()
+                           Espera()
+                           Dim notas = CType(tela.grdControlNfe.DataSource, DataTable)
+                           Dim linha = notas.Select("[Nº Ctrl]=990040")(0)
+                           Assert.Equal(chave, linha("Nº Chave").ToString)
+                           linha("Check") = "1"
+                           Dim anexos As String = ""
+                           QuandoAbrir(Of frm_email_padrao)(Sub(f)
+                                                               anexos = String.Join("|", CType(f.grdControlAnexo.DataSource, IEnumerable).Cast(Of Object).Select(Function(a) a.Anexo))
+                                                               f.Close()
+                                                           End Sub)
+                           tela.btnEnviarEmail.PerformClick()
+                           Espera()
+                           Assert.EndsWith(".zip", anexos)
+                           Using zip = Ionic.Zip.ZipFile.Read(anexos)
+                               Assert.Equal({chave & "-nfe.xml", chave & ".pdf"}, zip.EntryFileNames.OrderBy(Function(n) n, StringComparer.Ordinal).ToArray)
+                           End Using
+                           tela.Close()
+                       Finally
+                           ApagaNota(990040)
+                           PortaWamp = "80"
+                       End Try
+                   End Sub)
+        Finally
+            servidor.Kill()
+        End Try
     End Sub
 
     <Fact>
@@ -241,36 +250,39 @@ Public Class NFeReportsTests
         Dim sat = Pasta()
         Dim porta As String = ""
         Dim servidor = ServidorLocal(sat, Pasta(), porta)
-        NaTela(Sub()
-                   Inicia()
-                   PortaWamp = porta
-                   Try
-                       Dim gestor = DirectCast(PeloMenu("btnNFeGestor", "frm_nfe_gestor"), frm_nfe_gestor)
-                       Dim requisicao = Gerenciador(sat, "OK")
-                       QuandoAbrir(Of frm_nfe_inutilizacao)(Sub(f)
-                                                               f.txtInicial.Text = "990050" : f.txtFinal.Text = "990055" : f.txtSerie.Text = "1"
-                                                               f.txtMotivo.Text = "NUMERACAO PULADA POR FALHA"
-                                                               Respostas.Enqueue("Yes")
-                                                               f.BeginInvoke(Sub()
-                                                                                 f.btnGravar.PerformClick()
-                                                                                 f.Close()
-                                                                             End Sub)
-                                                           End Sub)
-                       Mensagens.Clear()
-                       gestor.btnInutilizacao.PerformClick()
-                       Espera()
-                       Assert.Contains("Operação concluída com sucesso!", Mensagens)
-                       Dim ini = requisicao.Result
-                       Assert.Contains("SOLICITACAO=INUTILIZACAO NFE", ini)
-                       Assert.Contains("NUMERO PEDIDO=990050", ini)
-                       Assert.Contains("NOME OPERADOR=990055", ini)
-                       Assert.Contains("SESSAO=NUMERACAO PULADA POR FALHA", ini)
-                       gestor.Close()
-                   Finally
-                       PortaWamp = "80"
-                   End Try
-               End Sub)
-        servidor.Kill()
+        Try
+            NaTela(Sub()
+                       Inicia()
+                       PortaWamp = porta
+                       Try
+                           Dim gestor = DirectCast(PeloMenu("btnNFeGestor", "frm_nfe_gestor"), frm_nfe_gestor)
+                           Dim requisicao = Gerenciador(sat, "OK")
+                           QuandoAbrir(Of frm_nfe_inutilizacao)(Sub(f)
+                                                                   f.txtInicial.Text = "990050" : f.txtFinal.Text = "990055" : f.txtSerie.Text = "1"
+                                                                   f.txtMotivo.Text = "NUMERACAO PULADA POR FALHA"
+                                                                   Respostas.Enqueue("Yes")
+                                                                   f.BeginInvoke(Sub()
+                                                                                     f.btnGravar.PerformClick()
+                                                                                     f.Close()
+                                                                                 End Sub)
+                                                               End Sub)
+                           Mensagens.Clear()
+                           gestor.btnInutilizacao.PerformClick()
+                           Espera()
+                           Assert.Contains("Operação concluída com sucesso!", Mensagens)
+                           Dim ini = requisicao.Result
+                           Assert.Contains("SOLICITACAO=INUTILIZACAO NFE", ini)
+                           Assert.Contains("NUMERO PEDIDO=990050", ini)
+                           Assert.Contains("NOME OPERADOR=990055", ini)
+                           Assert.Contains("SESSAO=NUMERACAO PULADA POR FALHA", ini)
+                           gestor.Close()
+                       Finally
+                           PortaWamp = "80"
+                       End Try
+                   End Sub)
+        Finally
+            servidor.Kill()
+        End Try
     End Sub
 
     ''' <summary>A control of the screen by its field name.</summary>
@@ -405,37 +417,40 @@ Public Class NFeReportsTests
     Public Sub EmailPadraoGravaAConfiguracaoDoOperadorEAvisaFalhaDoProvedor()
         Dim porta As String = ""
         Dim servidor = ServidorLocal(Pasta(), Pasta(), porta)
-        NaTela(Sub()
-                   Entra("1", "1")
-                   PortaWamp = porta
-                   Try
-                       ConfiguracaoSistema.Email.SetorEmail = SetorEmail.AVULSO
-                       Dim tela = Telas.frm_email_padrao
-                       QuandoAbrir(Of frm_email_padrao)(Sub(f)
-                                                           f.txtConfigEmail.Text = "loja@teste.example" : f.txtConfigSenha.Text = "segredo"
-                                                           f.txtConfigSmtp.Text = "127.0.0.1" : f.txtConfigPorta.Text = "1"
-                                                           f.BeginInvoke(Sub()
-                                                                             f.XtraTabControl1.SelectedTabPage = f.Aba_Configuração
-                                                                             f.btnConfigSalva.PerformClick()
-                                                                             f.txtDestinatario.Text = "cliente@teste.example"
-                                                                             f.btnEnviar.PerformClick()
-                                                                             f.Close()
-                                                                         End Sub)
-                                                       End Sub)
-                       Mensagens.Clear()
-                       tela.ShowDialog()
-                       Assert.Contains("Configuração gravada com sucesso!", Mensagens)
-                       Assert.Contains(Mensagens, Function(m) m.Contains("Provedor de Email"))
-                       Dim linha = Banco("select email,smtp,porta,senha from gw_email_configuracao where idloja=1 and codigo_operador=1").Rows(0)
-                       Assert.Equal("loja@teste.example", linha("email").ToString)
-                       Assert.Equal("1", linha("porta").ToString)
-                       Assert.NotEqual("segredo", linha("senha").ToString)
-                   Finally
-                       Banco("delete from gw_email_configuracao where email='loja@teste.example'")
-                       PortaWamp = "80"
-                   End Try
-               End Sub)
-        servidor.Kill()
+        Try
+            NaTela(Sub()
+                       Entra("1", "1")
+                       PortaWamp = porta
+                       Try
+                           ConfiguracaoSistema.Email.SetorEmail = SetorEmail.AVULSO
+                           Dim tela = Telas.frm_email_padrao
+                           QuandoAbrir(Of frm_email_padrao)(Sub(f)
+                                                               f.txtConfigEmail.Text = "loja@teste.example" : f.txtConfigSenha.Text = "segredo"
+                                                               f.txtConfigSmtp.Text = "127.0.0.1" : f.txtConfigPorta.Text = "1"
+                                                               f.BeginInvoke(Sub()
+                                                                                 f.XtraTabControl1.SelectedTabPage = f.Aba_Configuração
+                                                                                 f.btnConfigSalva.PerformClick()
+                                                                                 f.txtDestinatario.Text = "cliente@teste.example"
+                                                                                 f.btnEnviar.PerformClick()
+                                                                                 f.Close()
+                                                                             End Sub)
+                                                           End Sub)
+                           Mensagens.Clear()
+                           tela.ShowDialog()
+                           Assert.Contains("Configuração gravada com sucesso!", Mensagens)
+                           Assert.Contains(Mensagens, Function(m) m.Contains("Provedor de Email"))
+                           Dim linha = Banco("select email,smtp,porta,senha from gw_email_configuracao where idloja=1 and codigo_operador=1").Rows(0)
+                           Assert.Equal("loja@teste.example", linha("email").ToString)
+                           Assert.Equal("1", linha("porta").ToString)
+                           Assert.NotEqual("segredo", linha("senha").ToString)
+                       Finally
+                           Banco("delete from gw_email_configuracao where email='loja@teste.example'")
+                           PortaWamp = "80"
+                       End Try
+                   End Sub)
+        Finally
+            servidor.Kill()
+        End Try
     End Sub
 
 End Class
