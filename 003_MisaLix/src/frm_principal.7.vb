@@ -439,6 +439,14 @@ Partial Public Class frm_principal
         End Try
     End Sub
 
+    Private Sub btnControleLicenca_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnControleLicenca.ItemClick
+        Try
+            Utilitario.AbreFormFilho(Me, formGestorGw, "sistema_gestor", True)
+        Catch ex As Exception
+            MsgBox(ex.Message, vbCritical, "Gw")
+        End Try
+    End Sub
+
     Private Sub btnNovaRevenda_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnNovaRevenda.ItemClick
         Try
             Utilitario.AbreFormFilho(Me, frm_revenda, "revenda_cadastro", True)

@@ -391,9 +391,7 @@ Public Class NFeReportsTests
                    Banco("insert into gw_sistema_manutencao (codigo_cliente,fantasia,razao,nome_consultor,valor,dia_vencimento) values (990070,'CLIENTE LICENCA','LICENCA LTDA','CONSULTOR',150,10)")
                    Banco("insert into gw_sistema_licenca (codigo_cliente,pc,chave_sistema,vencimento,gw_mod_mesa) values (990070,1,'CHAVE-990070',date_add(curdate(),interval 30 day),1)")
                    Try
-                       Dim tela = formGestorGw
-                       tela.Show()
-                       Espera()
+                       Dim tela = CType(PeloMenu("btnControleLicenca", "frm_gw_controle_sistema"), frm_gw_controle_sistema)
                        tela.txtCodigoCliente.Text = "990070"
                        tela.PesquisaCliente()
                        Assert.Equal("CLIENTE LICENCA", tela.lblFantasia.Text)
