@@ -12,15 +12,14 @@ Partial Public Class frm_cadastro_perfil
 #Region "VARIAVEIS"
 
     ''' <summary>
-    ''' A Dim at class level is Private to this class. Both fields start as Nothing, so any member
-    ''' that uses CadastroPerfil or estoque must run only after they have been assigned.
+    ''' A Dim at class level is Private to this class. Both fields are created with the form.
     ''' </summary>
-    Dim CadastroPerfil As cls_cadastro_perfil
+    Dim CadastroPerfil As New cls_cadastro_perfil
     ''' <summary>
     ''' estoque is typed cls_setor_estoque and is separate from the grdControlEstoque grid.
     ''' Assigning one does not fill the other.
     ''' </summary>
-    Dim estoque As cls_setor_estoque
+    Dim estoque As New cls_setor_estoque
 
 #End Region
 
