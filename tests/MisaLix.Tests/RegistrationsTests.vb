@@ -354,14 +354,15 @@ Public Class RegistrationsTests
     <Fact>
     Public Sub SenhaDoOperadorGravadaEUsadaNoAcesso()
         NaTela(Sub()
-                   Banco("insert into gw_usuarios (idloja,codigo,senha,nome,sobrenome,perfil) values (1,99101,'','SENHA','TESTE','ADMINISTRADOR')")
+                   Banco("insert into gw_usuarios (idloja,codigo,senha,nome,sobrenome,perfil,data_atualizacao,data_nascimento,admissao,dispensa) values (1,99101,'','SENHA','TESTE','ADMINISTRADOR',now(),'1890-01-01','1890-01-01','1890-01-01')")
                    Try
                        Dim operadores = DirectCast(PeloMenu("btnOperadores", "frm_cadastro_operadores"), frm_cadastro_operadores)
                        operadores.txtCodigoOperador.Text = "99101"
-                       QuandoAbrir(Of frm_geracao_senha)(Sub(f)
-                                                             f.txtSenha.Text = "4321" : f.txtConfirmaSenha.Text = "4321"
-                                                             f.btnGravar.PerformClick()
-                                                         End Sub)
+                       ' From the message loop, not inside the answerer's tick, so the saved message is answered too.
+                       QuandoAbrir(Of frm_geracao_senha)(Sub(f) f.BeginInvoke(Sub()
+                                                                                  f.txtSenha.Text = "4321" : f.txtConfirmaSenha.Text = "4321"
+                                                                                  f.btnGravar.PerformClick()
+                                                                              End Sub))
                        operadores.btnSenha.PerformClick()
                        Espera()
                        Assert.Equal("4321", Valor("select senha from gw_usuarios where codigo=99101 and idloja=1"))
