@@ -12,14 +12,15 @@ Partial Public Class frm_cadastro_perfil
 #Region "VARIAVEIS"
 
     ''' <summary>
-    ''' A Dim at class level is Private to this class. Both fields are created with the form.
+    ''' A Dim at class level is Private to this class. CadastroPerfil is created with the form;
+    ''' estoque starts as Nothing, so any member that uses it must run only after it has been assigned.
     ''' </summary>
     Dim CadastroPerfil As New cls_cadastro_perfil
     ''' <summary>
     ''' estoque is typed cls_setor_estoque and is separate from the grdControlEstoque grid.
     ''' Assigning one does not fill the other.
     ''' </summary>
-    Dim estoque As New cls_setor_estoque
+    Dim estoque As cls_setor_estoque
 
 #End Region
 

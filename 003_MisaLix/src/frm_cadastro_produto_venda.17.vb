@@ -24,7 +24,7 @@ Partial Class frm_cadastro_produto_venda
             Produto.TabelaEcommerce = cmbTabelaEcommerce.Text
             Produto.Ecommerce = chkEcommerce.Checked
             Produto.GrupoIpi = cmbIPI.Text
-            Produto.AliquotaIpi = txtAliquotaIpi.Text
+            Produto.AliquotaIpi = If(IsNumeric(txtAliquotaIpi.Text), txtAliquotaIpi.Text, 0)
             Produto.ObsProduto = txtObservacao.Text
             Produto.Montado.Montado = chkMontado.Checked
             Produto.Licenca.Mesa = chkGwMesa.Checked
@@ -54,7 +54,7 @@ Partial Class frm_cadastro_produto_venda
             Produto.Licenca.CheckOut = chkGwCheckout.Checked
             Produto.Licenca.CheckOutQtd = txtGwCheckout.Text
             Produto.Licenca.MultEmpresa = chkGwMultEmpresa.Checked
-            Produto.Licenca.MultEmpresaQtd = txtGwMultEmpresa.Text
+            Produto.Licenca.MultEmpresaQtd = Val(txtGwMultEmpresa.Text)
             Produto.Licenca.GestorLight = chkGwGestorLight.Checked
             Produto.Licenca.GestorLightQtd = txtGwGestorLight.Text
             Produto.Licenca.GestorFull = chkGwGestorFull.Checked

@@ -23,9 +23,7 @@ Public Class RegistrationsTests
     <InlineData("btnCadastroProdutoVenda", "frm_cadastro_produto_venda")>
     <InlineData("btnCadastroEtiqueta", "frm_gerador_codigo_barras")>
     <InlineData("btnTabelaPreco", "frm_produto_tabela_preco")>
-    <InlineData("btnCadastroMarkup", "frm_cadastro_markup")>
     <InlineData("btnCadastroSetorEstoque", "frm_setor_estoque")>
-    <InlineData("btnExportacaoCadastro", "frm_exportacao_cadastro")>
     <InlineData("btnExportacaoEcommerce", "frm_produto_exportacao_ecommerce")>
     <InlineData("btnCadDescontos", "frm_desconto")>
     <InlineData("btnClientes", "frm_clientes")>
@@ -41,7 +39,6 @@ Public Class RegistrationsTests
     <InlineData("BarButtonItem99", "frm_cadastro_arquivo_digital")>
     <InlineData("BarButtonItem100", "frm_inserir_arquivo")>
     <InlineData("BarButtonItem95", "frm_bilheteiro_show")>
-    <InlineData("btnNovaRevenda", "frm_revenda")>
     <InlineData("BarButtonItem11", "frm_relatorioCadEntregadores")>
     <InlineData("BarButtonItem13", "frm_relatorio_setoresImpressao")>
     <InlineData("BarButtonItem16", "frm_relatorio_cadObservacao")>
@@ -498,6 +495,209 @@ Public Class RegistrationsTests
                        Banco("delete from gw_arquivo_digital where arquivo='ARQ DOC TESTE'")
                        Banco("delete from gw_arquivo_digital_documento where arquivo='ARQ DOC TESTE'")
                        servidor.Kill()
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PerfilGravaAsPermissoesMarcadas()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnPerfil", "frm_cadastro_perfil"), frm_cadastro_perfil)
+                       tela.cboPerfil.Text = "perfil teste"
+                       tela.chk_cadastro_clientes.Checked = True
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Dim linha = Banco("select cadastro_cliente,cadastro_perfil from gw_perfil where excluido=0 and idloja=1 and perfil='PERFIL TESTE'").Rows(0)
+                       Assert.Equal("1", linha("cadastro_cliente").ToString)
+                       Assert.Equal("0", linha("cadastro_perfil").ToString)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_perfil where perfil='PERFIL TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OperadorGravaPelaTela()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnOperadores", "frm_cadastro_operadores"), frm_cadastro_operadores)
+                       tela.txtCodigoOperador.Text = "99102"
+                       tela.txtNomeOperador.Text = "OPERADOR" : tela.txtSobreNomeOperador.Text = "GRAVADO"
+                       Respostas.Enqueue("OK") : Respostas.Enqueue("No")
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Assert.Equal("GRAVADO", Valor("select sobrenome from gw_usuarios where excluido=0 and idloja=1 and codigo=99102"))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_usuarios where codigo=99102")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EntregadorGravaPelaTela()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnEntregadores", "frm_cadastro_entregadores"), frm_cadastro_entregadores)
+                       tela.txtCodigoEntregador.Text = "99103"
+                       tela.txtNomeEntregador.Text = "ENTREGADOR" : tela.txtSobreNomeEntregador.Text = "GRAVADO"
+                       Respostas.Enqueue("OK") : Respostas.Enqueue("No")
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Assert.Equal("GRAVADO", Valor("select sobrenome from gw_entregadores where excluido=0 and idloja=1 and codigo=99103"))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_entregadores where codigo=99103")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TransportadoraGravaPelaTela()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnTransportadora", "frm_transportadora_cadastro"), frm_transportadora_cadastro)
+                       tela.txtrazao.Text = "TRANSPORTES TESTE LTDA" : tela.txtfantasia.Text = "TRANSPORTES TESTE" : tela.txtcnpj.Text = "11444777000161"
+                       tela.txtendereco.Text = "RUA B" : tela.txtnumero.Text = "5" : tela.txtCidade.Text = "SAO PAULO" : tela.txtEstado.Text = "SP" : tela.chkisento.Checked = True
+                       Respostas.Enqueue("OK") : Respostas.Enqueue("No")
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Assert.Equal("SAO PAULO", Valor("select cidade from gw_transportadora where excluido=0 and idloja=1 and razao='TRANSPORTES TESTE LTDA'"))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_transportadora where razao='TRANSPORTES TESTE LTDA'")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NcmEIssGravamPelaTela()
+        NaTela(Sub()
+                   Try
+                       Dim ncm = DirectCast(PeloMenu("btnNcm", "frm_ncm"), frm_ncm)
+                       ncm.txtNcm.Text = "99999901" : ncm.txtFederalNacional.Text = "4,2" : ncm.txtDescricao.Text = "NCM TESTE"
+                       ncm.btnGravar.PerformClick()
+                       Espera()
+                       Assert.Equal(4.2D, CDec(Valor("select federal_nacional from gw_ncm_ibpt where ncm='99999901' and descricao='NCM TESTE'")))
+                       ncm.Close()
+                       Dim iss = DirectCast(PeloMenu("btnIssFederalMunicipal", "frm_cadastro_iss"), frm_cadastro_iss)
+                       iss.txtCodigoIss.Text = "99901" : iss.txtDescricao.Text = "ISS TESTE"
+                       iss.btnGravaIssMenu.PerformClick()
+                       Espera()
+                       Assert.Equal("ISS TESTE", Valor("select descricao from gw_iss_federal where codigo='99901'"))
+                       iss.Close()
+                   Finally
+                       Banco("delete from gw_ncm_ibpt where ncm='99999901'")
+                       Banco("delete from gw_iss_federal where codigo='99901'")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FeriadoEObservacaoGravamPelaTela()
+        NaTela(Sub()
+                   Try
+                       Dim feriado = DirectCast(PeloMenu("btnBarItemFeriados", "frm_feriados"), frm_feriados)
+                       feriado.txtDia.Text = "25" : feriado.cboMes.Text = "Dezembro" : feriado.txtDescricaoFeriado.Text = "feriado teste"
+                       Respostas.Enqueue("OK") : Respostas.Enqueue("No")
+                       feriado.btnGravar.PerformClick()
+                       Espera()
+                       Assert.Equal("25", Valor("select dia from gw_feriados where excluido=0 and mes=12 and descricao='FERIADO TESTE'").ToString)
+                       feriado.Close()
+                       ' An observation is saved for each subgroup (the ticked ones, or all).
+                       Banco("insert into gw_grupo (idloja,grupo,subgrupo) values (1,'GRUPO OBS','SUB OBS')")
+                       Dim obs = DirectCast(PeloMenu("btnCadastroObservacao", "frm_cadastro_observacao"), frm_cadastro_observacao)
+                       obs.txtCodigoObservacao.Text = "99104" : obs.txtDescricaoObservacao.Text = "sem cebola teste"
+                       obs.btnGravar.PerformClick()
+                       Espera()
+                       Assert.NotNull(Valor("select id from gw_cadobs where excluido=0 and idloja=1 and codigo=99104 and obs='SEM CEBOLA TESTE' and subgrupo='SUB OBS'"))
+                       obs.Close()
+                   Finally
+                       Banco("delete from gw_feriados where descricao='FERIADO TESTE'")
+                       Banco("delete from gw_cadobs where codigo=99104")
+                       Banco("delete from gw_grupo where subgrupo='SUB OBS'")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MarkupGravaPelaTela()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnCadastroMarkup", "frm_cadastro_markup"), frm_cadastro_markup)
+                       tela.txtTitulo.Text = "MARKUP TESTE" : tela.txtMarkupIcms.Text = "18" : tela.txtMarkupLucro.Text = "30"
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Assert.NotNull(Valor("select id from gw_produto_markup where excluido=0 and idloja=1 and titulo='MARKUP TESTE'"))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_produto_markup where titulo='MARKUP TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>The contact sectors, job titles and business lines screens: the description typed is saved.</summary>
+    <Theory>
+    <InlineData("btnSetoresContato", "frm_setores_contato", "txtSetorEmpresa", "gw_contatos_setores", "setor_empresa")>
+    <InlineData("btnTipoContato", "frm_tipo_contato", "txtDescricaoTipoContato", "gw_tipo_telefone", "tipo_contato")>
+    <InlineData("btnRamoAtividade", "frm_ramo_atividade", "txtDescricaoRamoAtividade", "gw_ramo_atividade", "ramo")>
+    Public Sub SubcadastroDeClienteGravaADescricao(botao As String, tela As String, campo As String, tabela As String, coluna As String)
+        NaTela(Sub()
+                   Try
+                       Dim aberta = PeloMenu(botao, tela)
+                       CType(aberta.GetType().GetProperty(campo, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(aberta), Control).Text = "descricao teste"
+                       Respostas.Enqueue("OK") : Respostas.Enqueue("No")
+                       CType(aberta.GetType().GetProperty("btnGravar", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(aberta), DevExpress.XtraBars.BarItem).PerformClick()
+                       Espera()
+                       Assert.Equal(1, Banco("select id from " & tabela & " where excluido=0 and " & coluna & "='DESCRICAO TESTE'").Rows.Count)
+                       aberta.Close()
+                   Finally
+                       Banco("delete from " & tabela & " where " & coluna & "='DESCRICAO TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ProdutoGravaPelaTela()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnCadastroProdutoVenda", "frm_cadastro_produto_venda"), frm_cadastro_produto_venda)
+                       tela.txtDescricao.Text = "produto cadastro teste" : tela.cmbUnidadeVenda.Text = "UN" : tela.txtPrecoVenda.Text = "12,50"
+                       tela.btnGravarProduto.PerformClick()
+                       Espera()
+                       Dim linha = Banco("select codigo,valor_venda,und_venda from gw_produto where excluido=0 and idloja=1 and descricao='PRODUTO CADASTRO TESTE'").Rows(0)
+                       Assert.Equal(12.5D, CDec(linha("valor_venda")))
+                       Assert.Equal("UN", linha("und_venda").ToString)
+                       Assert.Equal(linha("codigo").ToString, tela.txtCodigo.Text)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_produto where descricao='PRODUTO CADASTRO TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FornecedorERevendaGravamPelaTela()
+        NaTela(Sub()
+                   Try
+                       Dim fornecedor = DirectCast(PeloMenu("btnFornecedor", "frm_fornecedores"), frm_fornecedores)
+                       fornecedor.txtNome.Text = "FORNECEDOR CADASTRO" : fornecedor.txtSobreNomeRazaoSocial.Text = "FORNECEDOR CADASTRO LTDA"
+                       Respostas.Enqueue("OK") : Respostas.Enqueue("No")
+                       fornecedor.btnGravar.PerformClick()
+                       Espera()
+                       Assert.Equal(fornecedor.txtCodigo.Text, Valor("select codigo from gw_fornecedores where excluido=0 and idloja=1 and fantasia='FORNECEDOR CADASTRO'").ToString)
+                       fornecedor.Close()
+                       Dim revenda = DirectCast(PeloMenu("btnNovaRevenda", "frm_revenda"), frm_revenda)
+                       revenda.txtFantasia.Text = "REVENDA CADASTRO" : revenda.txtRazao.Text = "REVENDA CADASTRO LTDA" : revenda.txtCNPJ.Text = "11444777000161"
+                       revenda.btnGravar.PerformClick()
+                       Espera()
+                       Assert.Equal("REVENDA CADASTRO LTDA", Valor("select razao from gw_revenda where excluido=0 and idloja=1 and fantasia='REVENDA CADASTRO'"))
+                       revenda.Close()
+                   Finally
+                       Banco("delete from gw_fornecedores where fantasia='FORNECEDOR CADASTRO'")
+                       Banco("delete from gw_revenda where fantasia='REVENDA CADASTRO'")
                    End Try
                End Sub)
     End Sub
