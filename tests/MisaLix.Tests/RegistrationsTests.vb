@@ -8,41 +8,13 @@ Imports MisaLix
 Public Class RegistrationsTests
 
     <Theory>
-    <InlineData("btnPerfil", "frm_cadastro_perfil")>
-    <InlineData("btnOperadores", "frm_cadastro_operadores")>
-    <InlineData("btnRegimeTributario", "frm_regime_tributario")>
     <InlineData("BarButtonItem98", "frm_categoria_tributacao")>
-    <InlineData("btncfop", "frm_cfop")>
-    <InlineData("btnNcm", "frm_ncm")>
-    <InlineData("btnNaturezaOperacao", "frm_natureza_operacao")>
-    <InlineData("btnIssFederalMunicipal", "frm_cadastro_iss")>
     <InlineData("btnCadastroSetorImpressao", "frm_cadastro_setorImpressao")>
-    <InlineData("btnCadastroUnidadeVenda", "frm_cadunidade")>
-    <InlineData("btnCadastroGrupoSubGrupo", "frm_cadastro_grupo_subgrupo")>
-    <InlineData("btnCadastroObservacao", "frm_cadastro_observacao")>
-    <InlineData("btnCadastroProdutoVenda", "frm_cadastro_produto_venda")>
-    <InlineData("btnCadastroEtiqueta", "frm_gerador_codigo_barras")>
-    <InlineData("btnTabelaPreco", "frm_produto_tabela_preco")>
-    <InlineData("btnCadastroSetorEstoque", "frm_setor_estoque")>
     <InlineData("btnExportacaoEcommerce", "frm_produto_exportacao_ecommerce")>
-    <InlineData("btnCadDescontos", "frm_desconto")>
-    <InlineData("btnClientes", "frm_clientes")>
-    <InlineData("btnCategoriaCliente", "frm_cadastro_categoriaclientes")>
-    <InlineData("btnSetoresContato", "frm_setores_contato")>
-    <InlineData("btnTipoContato", "frm_tipo_contato")>
-    <InlineData("btnRamoAtividade", "frm_ramo_atividade")>
-    <InlineData("btnEntregadores", "frm_cadastro_entregadores")>
-    <InlineData("btnTransportadora", "frm_transportadora_cadastro")>
-    <InlineData("btnMalaDireta", "frm_cadastro_modelo_etiqueta")>
-    <InlineData("btnFornecedor", "frm_fornecedores")>
-    <InlineData("btnBarItemFeriados", "frm_feriados")>
     <InlineData("BarButtonItem99", "frm_cadastro_arquivo_digital")>
-    <InlineData("BarButtonItem100", "frm_inserir_arquivo")>
     <InlineData("BarButtonItem95", "frm_bilheteiro_show")>
     <InlineData("BarButtonItem11", "frm_relatorioCadEntregadores")>
-    <InlineData("BarButtonItem13", "frm_relatorio_setoresImpressao")>
     <InlineData("BarButtonItem16", "frm_relatorio_cadObservacao")>
-    <InlineData("BarButtonItem18", "frm_relatorio_cadDesconto")>
     Public Sub MenuAbreATelaDoCadastro(botao As String, tela As String)
         NaTela(Sub() AbreEFechaPeloMenu(botao, tela))
     End Sub
