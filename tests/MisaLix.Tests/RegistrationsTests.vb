@@ -8,8 +8,6 @@ Imports MisaLix
 Public Class RegistrationsTests
 
     <Theory>
-    <InlineData("BarButtonItem98", "frm_categoria_tributacao")>
-    <InlineData("btnCadastroSetorImpressao", "frm_cadastro_setorImpressao")>
     <InlineData("btnExportacaoEcommerce", "frm_produto_exportacao_ecommerce")>
     <InlineData("BarButtonItem99", "frm_cadastro_arquivo_digital")>
     <InlineData("BarButtonItem95", "frm_bilheteiro_show")>
@@ -670,6 +668,51 @@ Public Class RegistrationsTests
                    Finally
                        Banco("delete from gw_fornecedores where fantasia='FORNECEDOR CADASTRO'")
                        Banco("delete from gw_revenda where fantasia='REVENDA CADASTRO'")
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>The print sectors, stock sectors and Cest screens: the fields typed are saved.</summary>
+    <Theory>
+    <InlineData("btnCadastroSetorImpressao", "frm_cadastro_setorImpressao", "txtDescricao=SETOR GRAVADO TESTE", "gw_setoresimpressao", "idloja=1 and descricao='SETOR GRAVADO TESTE'")>
+    <InlineData("btnCadastroSetorEstoque", "frm_setor_estoque", "txtDescricao=ESTOQUE GRAVADO TESTE", "gw_setores_estoque", "idloja=1 and descricao='ESTOQUE GRAVADO TESTE'")>
+    <InlineData("btnCodigoCest", "frm_cadastro_imposto_cest", "txtCest=9999901;txtNcm=99999902;txtDescricao=cest teste", "gw_imposto_cest", "cest='9999901' and ncm='99999902' and descricao='CEST TESTE'")>
+    Public Sub CadastroSimplesGravaOsCampos(botao As String, tela As String, campos As String, tabela As String, condicao As String)
+        NaTela(Sub()
+                   Try
+                       Dim aberta = PeloMenu(botao, tela)
+                       For Each campo In campos.Split(";"c)
+                           CType(aberta.GetType().GetField(campo.Split("="c)(0), Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(aberta), Control).Text = campo.Split("="c)(1)
+                       Next
+                       Respostas.Enqueue("OK")
+                       CType(aberta.GetType().GetProperty("btnGravar", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(aberta), DevExpress.XtraBars.BarItem).PerformClick()
+                       Espera()
+                       Assert.Equal(1, Banco("select id from " & tabela & " where excluido=0 and " & condicao).Rows.Count)
+                       aberta.Close()
+                   Finally
+                       Banco("delete from " & tabela & " where " & condicao)
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GrupoDeTributacaoGravaPelaTela()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem98", "frm_categoria_tributacao"), frm_categoria_tributacao)
+                       tela.optNFCeSat.Checked = True
+                       tela.cmbCategoria.Text = "grupo fiscal teste" : tela.cmbOrigem.Text = "SP" : tela.cmbDestino.Text = "SP"
+                       For Each combo In {tela.cmbIcms, tela.cmbPis, tela.cmbCofins}
+                           combo.Text = combo.Properties.Items(0).ToString
+                       Next
+                       tela.btnSalvar.PerformClick()
+                       Espera()
+                       Dim linha = Banco("select uf_origem,grupo_icms from gw_produto_imposto where excluido=0 and idloja=1 and categoria='GRUPO FISCAL TESTE'").Rows(0)
+                       Assert.Equal("SP", linha("uf_origem").ToString)
+                       Assert.Equal(tela.cmbIcms.Text.Split("="c)(0), linha("grupo_icms").ToString.Split("="c)(0))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_produto_imposto where categoria='GRUPO FISCAL TESTE'")
                    End Try
                End Sub)
     End Sub
