@@ -9,7 +9,6 @@ Public Class RegistrationsTests
 
     <Theory>
     <InlineData("btnExportacaoEcommerce", "frm_produto_exportacao_ecommerce")>
-    <InlineData("BarButtonItem99", "frm_cadastro_arquivo_digital")>
     <InlineData("BarButtonItem95", "frm_bilheteiro_show")>
     <InlineData("BarButtonItem11", "frm_relatorioCadEntregadores")>
     <InlineData("BarButtonItem16", "frm_relatorio_cadObservacao")>
@@ -713,6 +712,22 @@ Public Class RegistrationsTests
                        tela.Close()
                    Finally
                        Banco("delete from gw_produto_imposto where categoria='GRUPO FISCAL TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ArquivoDigitalGravaArquivoEGavetaPelaTela()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem99", "frm_cadastro_arquivo_digital"), frm_cadastro_arquivo_digital)
+                       tela.cboArquivo.Text = "ARQ TELA TESTE" : tela.cboGaveta.Text = "GAVETA TELA"
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Assert.Equal(1, Banco("select id from gw_arquivo_digital where excluido=0 and idloja=1 and arquivo='ARQ TELA TESTE' and gaveta='GAVETA TELA'").Rows.Count)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_arquivo_digital where arquivo='ARQ TELA TESTE'")
                    End Try
                End Sub)
     End Sub
