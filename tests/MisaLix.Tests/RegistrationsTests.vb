@@ -9,7 +9,6 @@ Public Class RegistrationsTests
 
     <Theory>
     <InlineData("btnExportacaoEcommerce", "frm_produto_exportacao_ecommerce")>
-    <InlineData("BarButtonItem95", "frm_bilheteiro_show")>
     <InlineData("BarButtonItem11", "frm_relatorioCadEntregadores")>
     <InlineData("BarButtonItem16", "frm_relatorio_cadObservacao")>
     Public Sub MenuAbreATelaDoCadastro(botao As String, tela As String)
@@ -728,6 +727,30 @@ Public Class RegistrationsTests
                        tela.Close()
                    Finally
                        Banco("delete from gw_arquivo_digital where arquivo='ARQ TELA TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ShowDoBilheteiroGravaPelaTela()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_bilheteiro_modelos (idloja,titulo) values (1,'MODELO SHOW TESTE')")
+                   Banco("insert into gw_bilheteiro_cobranca (idloja,titulo) values (1,'COBRANCA SHOW TESTE')")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem95", "frm_bilheteiro_show"), frm_bilheteiro_show)
+                       tela.txtDescricaoShow.Text = "show teste" : tela.cmbModelosIngresso.Text = "MODELO SHOW TESTE" : tela.cmbCobranca.Text = "COBRANCA SHOW TESTE"
+                       tela.dtpInicioVenda.Text = Today.ToString("dd/MM/yyyy") : tela.txtHoraAbertura.Text = "08:00"
+                       tela.dtpDataShow.Text = Today.AddDays(5).ToString("dd/MM/yyyy") : tela.dtpFinalVenda.Text = tela.dtpDataShow.Text : tela.txtHoraFinalVenda.Text = "22:00"
+                       tela.dtpVencimentoShow.Text = Today.AddDays(10).ToString("dd/MM/yyyy") : tela.txtHoraVencimentoShow.Text = "23:00"
+                       tela.SimpleButton1.PerformClick()
+                       Espera()
+                       Assert.Equal("MODELO SHOW TESTE", Valor("select modelo_ingresso from gw_bilheteiro_ingresso where excluido=0 and idloja=1 and descricao_show='SHOW TESTE'"))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_bilheteiro_ingresso where descricao_show='SHOW TESTE'")
+                       Banco("delete from gw_bilheteiro_modelos where titulo='MODELO SHOW TESTE'")
+                       Banco("delete from gw_bilheteiro_cobranca where titulo='COBRANCA SHOW TESTE'")
                    End Try
                End Sub)
     End Sub
