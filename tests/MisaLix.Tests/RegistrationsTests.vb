@@ -9,8 +9,6 @@ Public Class RegistrationsTests
 
     <Theory>
     <InlineData("btnExportacaoEcommerce", "frm_produto_exportacao_ecommerce")>
-    <InlineData("BarButtonItem11", "frm_relatorioCadEntregadores")>
-    <InlineData("BarButtonItem16", "frm_relatorio_cadObservacao")>
     Public Sub MenuAbreATelaDoCadastro(botao As String, tela As String)
         NaTela(Sub() AbreEFechaPeloMenu(botao, tela))
     End Sub
@@ -751,6 +749,25 @@ Public Class RegistrationsTests
                        Banco("delete from gw_bilheteiro_ingresso where descricao_show='SHOW TESTE'")
                        Banco("delete from gw_bilheteiro_modelos where titulo='MODELO SHOW TESTE'")
                        Banco("delete from gw_bilheteiro_cobranca where titulo='COBRANCA SHOW TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>The couriers' and observations' reports list the store's rows.</summary>
+    <Theory>
+    <InlineData("BarButtonItem11", "frm_relatorioCadEntregadores", "gw_entregadores", "nome", "codigo=99105")>
+    <InlineData("BarButtonItem16", "frm_relatorio_cadObservacao", "gw_cadobs", "obs", "codigo=99106")>
+    Public Sub RelatorioDeCadastroListaALinha(botao As String, tela As String, tabela As String, coluna As String, chave As String)
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into " & tabela & " (idloja," & chave.Split("="c)(0) & "," & coluna & ",datahora,excluido) values (1," & chave.Split("="c)(1) & ",'LINHA REL TESTE',now(),0)")
+                   Try
+                       Dim aberta = DirectCast(PeloMenu(botao, tela), frm_relatorio_cadastro_lista)
+                       aberta.btnGerar.PerformClick()
+                       Assert.Contains("LINHA REL TESTE", CType(aberta.grdControlRelatorio.DataSource, DataTable).AsEnumerable().Select(Function(r) r(coluna).ToString))
+                       aberta.Close()
+                   Finally
+                       Banco("delete from " & tabela & " where " & chave)
                    End Try
                End Sub)
     End Sub
