@@ -1,0 +1,87 @@
+Imports System.Reflection
+Imports Xunit
+Imports MeltaNo
+
+''' <summary>
+''' A counter sale paid on a SAT register, end to end: MeltaNo's payment asks for the SAT receipt
+''' through the local web server, which writes the request file ObviVik reads; ObviVik (in this
+''' process, behind its licence) answers it on its timer's tick by emitting the CF-e through the SAT
+''' stand-in; MeltaNo reads the answer back through the server and closes the sale on it.
+''' </summary>
+Public Class IdaEVoltaSatTests
+
+    <Fact>
+    Public Sub CupomSatDaVendaBalcaoVaiAoObviVikEVolta()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   FormaDinheiro()
+                   Dim codigo = NovoProduto(10D)
+                   ' The product's fiscal data, which the payment's SAT check and the CF-e read.
+                   Banco("update gw_produto set grupo_fiscal='IDAEVOLTA',codigo_ncm='21069090',cfop_dentro='5102',origem_produto='0' where idloja=1 and codigo=@p0", codigo)
+                   Banco("insert into gw_produto_imposto (idloja,excluido,categoria,modelo,grupo_icms,grupo_pis,grupo_cofins) values (1,0,'IDAEVOLTA','NFCE','102 - SIMPLES NACIONAL','49 - OUTRAS','49 - OUTRAS')")
+                   Dim pasta = IO.Path.Combine(IO.Path.GetTempPath(), "idaevolta_sat_" & Guid.NewGuid().ToString("N"))
+                   IO.Directory.CreateDirectory(pasta)
+                   Dim escuta As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+                   escuta.Start()
+                   Dim porta = CType(escuta.LocalEndpoint, Net.IPEndPoint).Port.ToString
+                   escuta.Stop()
+                   Dim servidor = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" --porta {1} --sat ""{2}""", IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "GwServer.exe"), porta, pasta)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                   servidor.StandardOutput.ReadLine()
+                   Dim relogio As System.Windows.Forms.Timer = Nothing
+                   Try
+                       relogio = ObviVikAberto(pasta, porta)
+                       ' Register 1 as a SAT register, read as the start reads it.
+                       Banco("update gw_config_cx set cupom_eletronico='1',sat_habilitado='1',servidor_sat='127.0.0.1' where numero_caixa=1")
+                       ObtemConfiguracaoLoja()
+                       PortaWamp = porta
+                       LancaItem(tela, codigo, "2")
+                       Dim pedido = tela.lblnumeropedido.Caption
+                       QuandoAbrir(Of frm_vendas_recebimento)(Sub(r) PagaEmDinheiro(r, "20,00"))
+                       Tecla(tela, Keys.F9)
+                       Espera()
+                       Dim cfe = Valor("select sat_numero_cfe from obvivik_cupom where idloja=1 and numero_pedido=@p0 and excluido=0", pedido)
+                       Assert.True(cfe IsNot Nothing, String.Join(" / ", Mensagens))
+                       Dim recebido = Banco("select status_ecf,sat_numero_cupom from gw_recebimento_caixa where idloja=1 and numero_pedido=@p0", pedido).Rows(0)
+                       Assert.Equal("SAT", recebido("status_ecf").ToString)
+                       Assert.Equal(cfe.ToString, recebido("sat_numero_cupom").ToString)
+                       Assert.NotNull(Valor("select id from gw_impressor where idloja=1 and setor='CUPOM SAT' and cupom=@p0", pedido))
+                       Assert.Equal("", tela.lblnumeropedido.Caption)
+                   Finally
+                       If relogio IsNot Nothing Then relogio.Enabled = False
+                       PortaWamp = "80"
+                       servidor.Kill()
+                       IO.Directory.Delete(pasta, True)
+                       ' ObviVik wrote the SAT's serial number into the register's row when it first emitted.
+                       Banco("update gw_config_cx set cupom_eletronico='0',sat_habilitado='0',numero_serie_sat='' where numero_caixa=1")
+                       ObtemConfiguracaoLoja()
+                       Banco("delete from gw_produto_imposto where idloja=1 and categoria='IDAEVOLTA'")
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' ObviVik on this register as its start leaves it behind the licence: the fields the licence
+    ''' fills (store 1, register 1, company), the settings (database server, web server port, request
+    ''' folder), then Load's last steps: the log grid, the configuration, the polling timer on.
+    ''' Returns that timer.
+    ''' </summary>
+    Private Shared Function ObviVikAberto(pasta As String, porta As String) As System.Windows.Forms.Timer
+        ObviVik.MdlLicenca.Idloja = "1" : ObviVik.MdlLicenca.NumeroCaixa = "1"
+        ObviVik.MdlLicenca.CnpjEmpresa = CnpjEmpresa : ObviVik.MdlLicenca.IeEmpresa = "111222333444"
+        ObviVik.MdlLicenca.RazaoSocial = RazaoSocial : ObviVik.MdlLicenca.NomeFantasia = NomeFantasia
+        ObviVik.MdlLicenca.EstadoEmpresa = EstadoEmpresa : ObviVik.MdlLicenca.UfEmpresa = UfEmpresa
+        ObviVik.ServidorBancoGw = "127.0.0.1" : ObviVik.UsuarioBancoGw = "root" : ObviVik.SenhaBancoGw = "SENHA_BANCO"
+        ObviVik.PortaWamp = porta : ObviVik.PastaSat = pasta
+        ObviVik.CodigoUsuarioAbertura = "9999" : ObviVik.NomeUsuarioAbertura = "GERENCIADOR" : ObviVik.GravaLogSat = True
+        IO.Directory.CreateDirectory(IO.Path.Combine(Application.StartupPath, "Sat", "Log"))
+        ' The default instance of this thread, the one its log writes to.
+        Dim formularios = GetType(ObviVik.frm_gerenciador).Assembly.GetType("ObviVik.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Dim f = CType(CallByName(formularios, "frm_gerenciador", CallType.Get), ObviVik.frm_gerenciador)
+        For Each passo In {"CriaColunasGrid", "CarregaConfiguracao"}
+            f.GetType.GetMethod(passo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
+        Next
+        Dim relogio = CType(f.GetType.GetProperty("tmrOperacoes", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), System.Windows.Forms.Timer)
+        relogio.Enabled = True
+        Return relogio
+    End Function
+End Class
