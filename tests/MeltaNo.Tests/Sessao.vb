@@ -59,7 +59,14 @@ Friend Module Sessao
                          feito.Set()
                      End Try
                  End Sub)
-        If Not feito.Wait(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("A tela não respondeu; abertas: " & String.Join(", ", Application.OpenForms.Cast(Of Form)().Select(Function(f) f.Name & If(f.Modal, "*", ""))))
+        If Not feito.Wait(TimeSpan.FromMinutes(1)) Then
+            Dim abertas = Application.OpenForms.Cast(Of Form)().ToList()
+            ' The dialogs left open are closed, so the next tests find the screen free.
+            For Each f In abertas.Where(Function(x) x.Modal)
+                f.BeginInvoke(Sub() f.Close())
+            Next
+            Throw New TimeoutException("A tela não respondeu; abertas: " & String.Join(", ", abertas.Select(Function(f) f.Name & If(f.Modal, "*", ""))))
+        End If
         If erro IsNot Nothing Then Throw New Exception(erro.Message, erro)
     End Sub
 
@@ -162,11 +169,12 @@ Friend Module Sessao
     ''' <summary>The counter sale screen as the start leaves it, a new sale on it.</summary>
     Public Function Balcao() As frm_vendas_balcao
         Inicia()
+        ' With the table licence the screen opens asking for the table; the operator leaves it for a counter sale.
+        ' (The opening screen shows it when the register was closed.)
+        If Not Telas.frm_vendas_balcao.Visible Then QuandoAbrir(Of frm_cartaomesa)(Sub(c) Tecla(c, Keys.Escape))
         AbreCaixa()
         ModuloVendaGeral = "BALCAO"
         If Not Telas.frm_vendas_balcao.Visible Then
-            ' With the table licence the screen opens asking for the table; the operator leaves it for a counter sale.
-            QuandoAbrir(Of frm_cartaomesa)(Sub(c) Tecla(c, Keys.Escape))
             Telas.frm_vendas_balcao.Show()
             Espera()
         End If
@@ -231,6 +239,21 @@ Friend Module Sessao
         Tecla(r, Keys.F9)
         r.txtvalor.Text = ""
         Tecla(r, Keys.F9)
+    End Sub
+
+    ''' <summary>The tape of the virtual fiscal printer (its file beside the exe), from the given length on.</summary>
+    Public Function Fita(Optional desde As Integer = 0) As String
+        Dim arquivo = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ECF_impressao.txt")
+        Return If(IO.File.Exists(arquivo), IO.File.ReadAllText(arquivo), "").Substring(desde)
+    End Function
+
+    ''' <summary>A counter sale of one item at the given price, paid in cash through F9.</summary>
+    Public Sub VendaEmDinheiro(tela As frm_vendas_balcao, valor As Decimal)
+        FormaDinheiro()
+        LancaItem(tela, NovoProduto(valor), "1")
+        QuandoAbrir(Of frm_vendas_recebimento)(Sub(r) PagaEmDinheiro(r, valor.ToString("0.00")))
+        Tecla(tela, Keys.F9)
+        Espera()
     End Sub
 
     ''' <summary>Pumps the UI for the given time so timers and painting run.</summary>

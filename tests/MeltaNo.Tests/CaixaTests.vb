@@ -1,0 +1,167 @@
+Imports Xunit
+Imports MeltaNo
+
+''' <summary>The register's jobs: closing and its reprint, float, payments, drawer, calculator, receipts, fiscal menu, TEF.</summary>
+Public Class CaixaTests
+
+    ''' <summary>Runs a job that ends MeltaNo in a process of its own (Programa.vb); what that process said.</summary>
+    Private Shared Function EmOutroProcesso(job As String) As String
+        Dim exe = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MeltaNo.Tests.exe")
+        Using p = Process.Start(New ProcessStartInfo("mono", """" & exe & """ " & job) With {.UseShellExecute = False, .RedirectStandardError = True})
+            Dim saida = p.StandardError.ReadToEndAsync()
+            If Not p.WaitForExit(120000) Then p.Kill()
+            Return saida.Result
+        End Using
+    End Function
+
+    ''' <summary>Ctrl+F: the cash counted goes in, F5 closes the register and MeltaNo ends.</summary>
+    Friend Shared Sub FechaCaixaComDinheiroContado()
+        Dim tela = Balcao()
+        FormaDinheiro()
+        QuandoAbrir(Of frm_fechamento_caixa)(Sub(f)
+                                                 For i = 0 To f.grdViewPagamento.RowCount - 1
+                                                     If f.grdViewPagamento.GetRowCellValue(i, "Descrição").ToString = "DINHEIRO" Then f.grdViewPagamento.FocusedRowHandle = i
+                                                 Next
+                                                 f.txtvalor.Text = "50,00"
+                                                 Tecla(f.txtvalor, Keys.Enter)
+                                                 Tecla(f, Keys.F5)
+                                             End Sub)
+        Tecla(tela, Keys.F Or Keys.Control)
+    End Sub
+
+    <Fact>
+    Public Sub FechamentoDeCaixaPeloCtrlF()
+        Dim abertura As String = Nothing
+        NaTela(Sub()
+                   Balcao()
+                   abertura = NumeroFechamentoCaixa
+               End Sub)
+        ' The store prints the closing tape.
+        Banco("update gw_configuracao set nao_imprimir_fechamento='0' where idloja=1")
+        Try
+            Assert.StartsWith("MeltaNo encerrou", EmOutroProcesso("fechamento"))
+        Finally
+            Banco("update gw_configuracao set nao_imprimir_fechamento='' where idloja=1")
+        End Try
+        Assert.Equal(1, CInt(Valor("select fechado from gw_abertura_caixa where id=@p0", abertura)))
+        Assert.Equal(50D, CDec(Valor("select valor from gw_preconciliacao where numero_abertura=@p0 and descricao_pag='DINHEIRO'", abertura)))
+        Assert.Null(Valor("select id from gw_prefechamento where numero_fechamento=@p0", abertura))
+        Assert.Contains("Fechamento n: " & abertura, Fita())
+        NaTela(Sub() Reimprime(abertura))
+    End Sub
+
+    ''' <summary>The closing of FechamentoDeCaixaPeloCtrlF, printed again through "REIMPRIMIR FECHAMENTO".</summary>
+    Private Shared Sub Reimprime(abertura As String)
+        Dim tela = Balcao()
+        Dim marca = Fita().Length
+        QuandoAbrir(Of frm_fechamento_reimprimir)(Sub(r)
+                                                      For i = 0 To r.GridView1.RowCount - 1
+                                                          If r.GridView1.GetRowCellValue(i, "Nº Fechamento").ToString = abertura Then r.GridView1.FocusedRowHandle = i
+                                                      Next
+                                                      Tecla(r, Keys.F5)
+                                                      Tecla(r, Keys.Escape)
+                                                  End Sub)
+        tela.BarButtonItem4.PerformClick()
+        Assert.Contains("Fechamento n: " & abertura, Fita(marca))
+    End Sub
+
+    <Fact>
+    Public Sub TrocoExtraIncluidoEExcluido()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   Dim troco = CDec(Valor("select troco from gw_abertura_caixa where id=@p0", NumeroFechamentoCaixa))
+                   Dim marca = Fita().Length
+                   QuandoAbrir(Of frm_controle_troco)(Sub(t)
+                                                          t.txttroco.Text = "25,00"
+                                                          Tecla(t, Keys.F5)
+                                                          Tecla(t, Keys.Escape)
+                                                      End Sub)
+                   tela.BarButtonItem13.PerformClick()
+                   Dim extra = Valor("select max(id) from gw_troco_extra where numero_abertura=@p0 and valor=25 and excluido=0", NumeroFechamentoCaixa)
+                   Assert.NotNull(extra)
+                   Assert.Equal(troco + 25D, CDec(Valor("select troco from gw_abertura_caixa where id=@p0", NumeroFechamentoCaixa)))
+                   Assert.Contains("SUPRIMENTO DINHEIRO R$ 25,00", Fita(marca))
+                   ' F8 on the row takes it back out of the drawer.
+                   QuandoAbrir(Of frm_controle_troco)(Sub(t)
+                                                          For i = 0 To t.GridView1.RowCount - 1
+                                                              If t.GridView1.GetRowCellValue(i, "id").ToString = extra.ToString Then t.GridView1.FocusedRowHandle = i
+                                                          Next
+                                                          Tecla(t, Keys.F8)
+                                                          Tecla(t, Keys.Escape)
+                                                      End Sub)
+                   tela.BarButtonItem13.PerformClick()
+                   Assert.Equal(1, CInt(Valor("select excluido from gw_troco_extra where id=@p0", extra)))
+                   Assert.Equal(troco, CDec(Valor("select troco from gw_abertura_caixa where id=@p0", NumeroFechamentoCaixa)))
+                   Assert.Contains("SANGRIA DINHEIRO R$ 25,00", Fita(marca))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RetiradaDoCaixaComMotivo()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   VendaEmDinheiro(tela, 30D)
+                   Dim marca = Fita().Length
+                   QuandoAbrir(Of frm_pagamento_retirada)(Sub(p)
+                                                              p.optretirada.Checked = True
+                                                              p.txtvalor.Text = "12,00"
+                                                              p.txtmotivo.Text = "troco do banco"
+                                                              Tecla(p, Keys.F5)
+                                                              Tecla(p, Keys.Escape)
+                                                          End Sub)
+                   tela.BarButtonItem17.PerformClick()
+                   Dim retirada = Banco("select valor,setor from gw_pagamento_caixa where numero_abertura=@p0 and descricao='TROCO DO BANCO' and excluido=0", NumeroFechamentoCaixa).Rows(0)
+                   Assert.Equal(12D, CDec(retirada("valor")))
+                   Assert.Equal("RETIRADA", retirada("setor"))
+                   Assert.Contains("SANGRIA DINHEIRO R$ 12,00", Fita(marca))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GavetaAbrePeloF2()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   Dim marca = Fita().Length
+                   Tecla(tela, Keys.F2)
+                   Assert.Equal("[gaveta aberta]", Fita(marca).Trim())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CalculadoraImprimeAFita()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   Dim marca = Fita().Length
+                   QuandoAbrir(Of frm_calculadora)(Sub(c)
+                                                       c.txtvalor.Text = "10"
+                                                       Tecla(c.txtvalor, Keys.Enter)
+                                                       c.txtvalor.Text = "3"
+                                                       Tecla(c, Keys.Multiply)
+                                                       Tecla(c, Keys.F5)
+                                                       Tecla(c, Keys.Escape)
+                                                   End Sub)
+                   Tecla(tela, Keys.Add)
+                   Dim impresso = Fita(marca)
+                   Assert.Contains("CALCULADORA", impresso)
+                   Assert.Matches("\*\(3,00\) +30,00", impresso)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ZeraSenhaSemVendaNoBalcao()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   ' The counter's receipts of earlier tests are set aside, as on a register that never sold.
+                   Banco("update gw_recebimento_caixa set modulo='BALCAO_TESTE' where modulo='BALCAO'")
+                   Try
+                       Banco("insert into gw_balcao_senha (numero_caixa,idloja) values (1,1)")
+                       tela.BarButtonItem14.PerformClick()
+                       Assert.Equal(0L, CLng(Valor("select count(*) from gw_balcao_senha")))
+                       Assert.Equal(1L, CLng(Valor("select auto_increment from information_schema.tables where table_schema='evrafen' and table_name='gw_balcao_senha'")))
+                   Finally
+                       Banco("update gw_recebimento_caixa set modulo='BALCAO' where modulo='BALCAO_TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
+End Class
