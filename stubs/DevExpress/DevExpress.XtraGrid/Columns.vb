@@ -255,7 +255,9 @@ Namespace DevExpress.XtraGrid.Columns
 
         ''' <summary>Adds a column for a field (not shown until made visible).</summary>
         Public Function AddField(fieldName As String) As GridColumn
-            Dim c As New GridColumn With {.FieldName = fieldName, .Name = "col" & fieldName}
+            ' A layout view's columns are layout view columns, each with its card field.
+            Dim c = If(TypeOf _view Is Views.Layout.LayoutView, New LayoutViewColumn With {.LayoutViewField = New Views.Layout.LayoutViewField}, New GridColumn)
+            c.FieldName = fieldName : c.Name = "col" & fieldName
             Add(c)
             Return c
         End Function
