@@ -76,7 +76,7 @@ CREATE TABLE `gw_android_lic` (
 CREATE TABLE `gw_android_msg` (
   `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `atendente` TEXT NULL DEFAULT '',
-  `checado` TEXT NULL DEFAULT '',
+  `checado` INT NULL DEFAULT 0,
   `datahora` DATETIME NULL,
   `datahorarep` DATETIME NULL,
   `msg` MEDIUMTEXT NULL DEFAULT '',

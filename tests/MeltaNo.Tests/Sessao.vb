@@ -247,6 +247,16 @@ Friend Module Sessao
         Return If(IO.File.Exists(arquivo), IO.File.ReadAllText(arquivo), "").Substring(desde)
     End Function
 
+    ''' <summary>Table sale: the screen asks for the table (frm_cartaomesa), the number is typed and confirmed.</summary>
+    Public Sub AbreMesa(tela As frm_vendas_balcao, mesa As String)
+        QuandoAbrir(Of frm_cartaomesa)(Sub(c)
+                                           c.txtcartao.Text = mesa
+                                           Tecla(c, Keys.F5)
+                                       End Sub)
+        tela.NovaVenda(False, True)
+        Espera()
+    End Sub
+
     ''' <summary>A counter sale of one item at the given price, paid in cash through F9.</summary>
     Public Sub VendaEmDinheiro(tela As frm_vendas_balcao, valor As Decimal)
         FormaDinheiro()
