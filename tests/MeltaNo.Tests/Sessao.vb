@@ -139,6 +139,8 @@ Friend Module Sessao
         EcfLiberacao(True)
         EcfGravaFormaPagamento()
         If Not VerificaAcessoSistema("1", "1", False) Then Throw New Exception("login do operador 1 recusado")
+        ' A store that sells pizza: the counter screen shows its pizza group only when one exists as it loads.
+        If CInt(Valor("select count(*) from gw_produto where idloja=1 and pizza=1 and excluido=0")) = 0 Then Banco("update gw_produto set pizza=1 where codigo=@p0", NovoProduto(30D))
         ModuloVendaGeral = "BALCAO"
         Iniciada = True
     End Sub
