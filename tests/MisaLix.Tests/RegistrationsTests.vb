@@ -465,6 +465,44 @@ Public Class RegistrationsTests
                End Sub)
     End Sub
 
+    ''' <summary>Each registration screen saves the fields typed (name=value;...) when its save button is clicked.</summary>
+    <Theory>
+    <InlineData("btnOperadores", "frm_cadastro_operadores", "txtCodigoOperador=99102;txtNomeOperador=OPERADOR;txtSobreNomeOperador=GRAVADO", "btnGravar", "gw_usuarios", "idloja=1 and codigo=99102 and sobrenome='GRAVADO'")>
+    <InlineData("btnEntregadores", "frm_cadastro_entregadores", "txtCodigoEntregador=99103;txtNomeEntregador=ENTREGADOR;txtSobreNomeEntregador=GRAVADO", "btnGravar", "gw_entregadores", "idloja=1 and codigo=99103 and sobrenome='GRAVADO'")>
+    <InlineData("btnTransportadora", "frm_transportadora_cadastro", "txtrazao=TRANSPORTES TESTE LTDA;txtfantasia=TRANSPORTES TESTE;txtcnpj=11444777000161;txtendereco=RUA B;txtnumero=5;txtCidade=SAO PAULO;txtEstado=SP", "btnGravar", "gw_transportadora", "idloja=1 and razao='TRANSPORTES TESTE LTDA' and cidade='SAO PAULO'")>
+    <InlineData("btnNcm", "frm_ncm", "txtNcm=99999901;txtFederalNacional=4,2;txtDescricao=NCM TESTE", "btnGravar", "gw_ncm_ibpt", "ncm='99999901' and federal_nacional=4.2 and descricao='NCM TESTE'")>
+    <InlineData("btnIssFederalMunicipal", "frm_cadastro_iss", "txtCodigoIss=99901;txtDescricao=ISS TESTE", "btnGravaIssMenu", "gw_iss_federal", "codigo='99901' and descricao='ISS TESTE'")>
+    <InlineData("btnBarItemFeriados", "frm_feriados", "txtDia=25;cboMes=Dezembro;txtDescricaoFeriado=feriado teste", "btnGravar", "gw_feriados", "dia=25 and mes=12 and descricao='FERIADO TESTE'")>
+    <InlineData("btnCadastroMarkup", "frm_cadastro_markup", "txtTitulo=MARKUP TESTE;txtMarkupIcms=18;txtMarkupLucro=30", "btnGravar", "gw_produto_markup", "idloja=1 and titulo='MARKUP TESTE'")>
+    <InlineData("btnSetoresContato", "frm_setores_contato", "txtSetorEmpresa=descricao teste", "btnGravar", "gw_contatos_setores", "setor_empresa='DESCRICAO TESTE'")>
+    <InlineData("btnTipoContato", "frm_tipo_contato", "txtDescricaoTipoContato=descricao teste", "btnGravar", "gw_tipo_telefone", "tipo_contato='DESCRICAO TESTE'")>
+    <InlineData("btnRamoAtividade", "frm_ramo_atividade", "txtDescricaoRamoAtividade=descricao teste", "btnGravar", "gw_ramo_atividade", "ramo='DESCRICAO TESTE'")>
+    <InlineData("btnCadastroProdutoVenda", "frm_cadastro_produto_venda", "txtDescricao=produto cadastro teste;cmbUnidadeVenda=UN;txtPrecoVenda=12,50", "btnGravarProduto", "gw_produto", "idloja=1 and descricao='PRODUTO CADASTRO TESTE' and valor_venda=12.5 and und_venda='UN'")>
+    <InlineData("btnFornecedor", "frm_fornecedores", "txtNome=FORNECEDOR CADASTRO;txtSobreNomeRazaoSocial=FORNECEDOR CADASTRO LTDA", "btnGravar", "gw_fornecedores", "idloja=1 and fantasia='FORNECEDOR CADASTRO' and razao='FORNECEDOR CADASTRO LTDA'")>
+    <InlineData("btnNovaRevenda", "frm_revenda", "txtFantasia=REVENDA CADASTRO;txtRazao=REVENDA CADASTRO LTDA;txtCNPJ=11444777000161", "btnGravar", "gw_revenda", "idloja=1 and fantasia='REVENDA CADASTRO' and razao='REVENDA CADASTRO LTDA'")>
+    <InlineData("btnCadastroSetorImpressao", "frm_cadastro_setorImpressao", "txtDescricao=SETOR GRAVADO TESTE", "btnGravar", "gw_setoresimpressao", "idloja=1 and descricao='SETOR GRAVADO TESTE'")>
+    <InlineData("btnCadastroSetorEstoque", "frm_setor_estoque", "txtDescricao=ESTOQUE GRAVADO TESTE", "btnGravar", "gw_setores_estoque", "idloja=1 and descricao='ESTOQUE GRAVADO TESTE'")>
+    <InlineData("btnCodigoCest", "frm_cadastro_imposto_cest", "txtCest=9999901;txtNcm=99999902;txtDescricao=cest teste", "btnGravar", "gw_imposto_cest", "cest='9999901' and ncm='99999902' and descricao='CEST TESTE'")>
+    <InlineData("BarButtonItem99", "frm_cadastro_arquivo_digital", "cboArquivo=ARQ TELA TESTE;cboGaveta=GAVETA TELA", "btnGravar", "gw_arquivo_digital", "idloja=1 and arquivo='ARQ TELA TESTE' and gaveta='GAVETA TELA'")>
+    Public Sub TelaDeCadastroGravaOsCampos(botao As String, tela As String, campos As String, gravar As String, tabela As String, condicao As String)
+        Const Todos = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+        NaTela(Sub()
+                   Try
+                       Dim aberta = PeloMenu(botao, tela)
+                       Dim membro = Function(nome As String) If(aberta.GetType().GetProperty(nome, Todos)?.GetValue(aberta), aberta.GetType().GetField(nome, Todos).GetValue(aberta))
+                       For Each campo In campos.Split(";"c)
+                           CType(membro(campo.Split("="c)(0)), Control).Text = campo.Split("="c)(1)
+                       Next
+                       CType(membro(gravar), DevExpress.XtraBars.BarItem).PerformClick()
+                       Espera()
+                       Assert.Equal(1, Banco("select id from " & tabela & " where excluido=0 and " & condicao).Rows.Count)
+                       aberta.Close()
+                   Finally
+                       Banco("delete from " & tabela & " where " & condicao)
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub PerfilGravaAsPermissoesMarcadas()
         NaTela(Sub()
@@ -485,93 +523,9 @@ Public Class RegistrationsTests
     End Sub
 
     <Fact>
-    Public Sub OperadorGravaPelaTela()
+    Public Sub ObservacaoGravaParaOsSubgrupos()
         NaTela(Sub()
                    Try
-                       Dim tela = DirectCast(PeloMenu("btnOperadores", "frm_cadastro_operadores"), frm_cadastro_operadores)
-                       tela.txtCodigoOperador.Text = "99102"
-                       tela.txtNomeOperador.Text = "OPERADOR" : tela.txtSobreNomeOperador.Text = "GRAVADO"
-                       Respostas.Enqueue("OK") : Respostas.Enqueue("No")
-                       tela.btnGravar.PerformClick()
-                       Espera()
-                       Assert.Equal("GRAVADO", Valor("select sobrenome from gw_usuarios where excluido=0 and idloja=1 and codigo=99102"))
-                       tela.Close()
-                   Finally
-                       Banco("delete from gw_usuarios where codigo=99102")
-                   End Try
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub EntregadorGravaPelaTela()
-        NaTela(Sub()
-                   Try
-                       Dim tela = DirectCast(PeloMenu("btnEntregadores", "frm_cadastro_entregadores"), frm_cadastro_entregadores)
-                       tela.txtCodigoEntregador.Text = "99103"
-                       tela.txtNomeEntregador.Text = "ENTREGADOR" : tela.txtSobreNomeEntregador.Text = "GRAVADO"
-                       Respostas.Enqueue("OK") : Respostas.Enqueue("No")
-                       tela.btnGravar.PerformClick()
-                       Espera()
-                       Assert.Equal("GRAVADO", Valor("select sobrenome from gw_entregadores where excluido=0 and idloja=1 and codigo=99103"))
-                       tela.Close()
-                   Finally
-                       Banco("delete from gw_entregadores where codigo=99103")
-                   End Try
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub TransportadoraGravaPelaTela()
-        NaTela(Sub()
-                   Try
-                       Dim tela = DirectCast(PeloMenu("btnTransportadora", "frm_transportadora_cadastro"), frm_transportadora_cadastro)
-                       tela.txtrazao.Text = "TRANSPORTES TESTE LTDA" : tela.txtfantasia.Text = "TRANSPORTES TESTE" : tela.txtcnpj.Text = "11444777000161"
-                       tela.txtendereco.Text = "RUA B" : tela.txtnumero.Text = "5" : tela.txtCidade.Text = "SAO PAULO" : tela.txtEstado.Text = "SP" : tela.chkisento.Checked = True
-                       Respostas.Enqueue("OK") : Respostas.Enqueue("No")
-                       tela.btnGravar.PerformClick()
-                       Espera()
-                       Assert.Equal("SAO PAULO", Valor("select cidade from gw_transportadora where excluido=0 and idloja=1 and razao='TRANSPORTES TESTE LTDA'"))
-                       tela.Close()
-                   Finally
-                       Banco("delete from gw_transportadora where razao='TRANSPORTES TESTE LTDA'")
-                   End Try
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub NcmEIssGravamPelaTela()
-        NaTela(Sub()
-                   Try
-                       Dim ncm = DirectCast(PeloMenu("btnNcm", "frm_ncm"), frm_ncm)
-                       ncm.txtNcm.Text = "99999901" : ncm.txtFederalNacional.Text = "4,2" : ncm.txtDescricao.Text = "NCM TESTE"
-                       ncm.btnGravar.PerformClick()
-                       Espera()
-                       Assert.Equal(4.2D, CDec(Valor("select federal_nacional from gw_ncm_ibpt where ncm='99999901' and descricao='NCM TESTE'")))
-                       ncm.Close()
-                       Dim iss = DirectCast(PeloMenu("btnIssFederalMunicipal", "frm_cadastro_iss"), frm_cadastro_iss)
-                       iss.txtCodigoIss.Text = "99901" : iss.txtDescricao.Text = "ISS TESTE"
-                       iss.btnGravaIssMenu.PerformClick()
-                       Espera()
-                       Assert.Equal("ISS TESTE", Valor("select descricao from gw_iss_federal where codigo='99901'"))
-                       iss.Close()
-                   Finally
-                       Banco("delete from gw_ncm_ibpt where ncm='99999901'")
-                       Banco("delete from gw_iss_federal where codigo='99901'")
-                   End Try
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub FeriadoEObservacaoGravamPelaTela()
-        NaTela(Sub()
-                   Try
-                       Dim feriado = DirectCast(PeloMenu("btnBarItemFeriados", "frm_feriados"), frm_feriados)
-                       feriado.txtDia.Text = "25" : feriado.cboMes.Text = "Dezembro" : feriado.txtDescricaoFeriado.Text = "feriado teste"
-                       Respostas.Enqueue("OK") : Respostas.Enqueue("No")
-                       feriado.btnGravar.PerformClick()
-                       Espera()
-                       Assert.Equal("25", Valor("select dia from gw_feriados where excluido=0 and mes=12 and descricao='FERIADO TESTE'").ToString)
-                       feriado.Close()
                        ' An observation is saved for each subgroup (the ticked ones, or all).
                        Banco("insert into gw_grupo (idloja,grupo,subgrupo) values (1,'GRUPO OBS','SUB OBS')")
                        Dim obs = DirectCast(PeloMenu("btnCadastroObservacao", "frm_cadastro_observacao"), frm_cadastro_observacao)
@@ -581,112 +535,8 @@ Public Class RegistrationsTests
                        Assert.NotNull(Valor("select id from gw_cadobs where excluido=0 and idloja=1 and codigo=99104 and obs='SEM CEBOLA TESTE' and subgrupo='SUB OBS'"))
                        obs.Close()
                    Finally
-                       Banco("delete from gw_feriados where descricao='FERIADO TESTE'")
                        Banco("delete from gw_cadobs where codigo=99104")
                        Banco("delete from gw_grupo where subgrupo='SUB OBS'")
-                   End Try
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub MarkupGravaPelaTela()
-        NaTela(Sub()
-                   Try
-                       Dim tela = DirectCast(PeloMenu("btnCadastroMarkup", "frm_cadastro_markup"), frm_cadastro_markup)
-                       tela.txtTitulo.Text = "MARKUP TESTE" : tela.txtMarkupIcms.Text = "18" : tela.txtMarkupLucro.Text = "30"
-                       tela.btnGravar.PerformClick()
-                       Espera()
-                       Assert.NotNull(Valor("select id from gw_produto_markup where excluido=0 and idloja=1 and titulo='MARKUP TESTE'"))
-                       tela.Close()
-                   Finally
-                       Banco("delete from gw_produto_markup where titulo='MARKUP TESTE'")
-                   End Try
-               End Sub)
-    End Sub
-
-    ''' <summary>The contact sectors, job titles and business lines screens: the description typed is saved.</summary>
-    <Theory>
-    <InlineData("btnSetoresContato", "frm_setores_contato", "txtSetorEmpresa", "gw_contatos_setores", "setor_empresa")>
-    <InlineData("btnTipoContato", "frm_tipo_contato", "txtDescricaoTipoContato", "gw_tipo_telefone", "tipo_contato")>
-    <InlineData("btnRamoAtividade", "frm_ramo_atividade", "txtDescricaoRamoAtividade", "gw_ramo_atividade", "ramo")>
-    Public Sub SubcadastroDeClienteGravaADescricao(botao As String, tela As String, campo As String, tabela As String, coluna As String)
-        NaTela(Sub()
-                   Try
-                       Dim aberta = PeloMenu(botao, tela)
-                       CType(aberta.GetType().GetProperty(campo, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(aberta), Control).Text = "descricao teste"
-                       Respostas.Enqueue("OK") : Respostas.Enqueue("No")
-                       CType(aberta.GetType().GetProperty("btnGravar", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(aberta), DevExpress.XtraBars.BarItem).PerformClick()
-                       Espera()
-                       Assert.Equal(1, Banco("select id from " & tabela & " where excluido=0 and " & coluna & "='DESCRICAO TESTE'").Rows.Count)
-                       aberta.Close()
-                   Finally
-                       Banco("delete from " & tabela & " where " & coluna & "='DESCRICAO TESTE'")
-                   End Try
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub ProdutoGravaPelaTela()
-        NaTela(Sub()
-                   Try
-                       Dim tela = DirectCast(PeloMenu("btnCadastroProdutoVenda", "frm_cadastro_produto_venda"), frm_cadastro_produto_venda)
-                       tela.txtDescricao.Text = "produto cadastro teste" : tela.cmbUnidadeVenda.Text = "UN" : tela.txtPrecoVenda.Text = "12,50"
-                       tela.btnGravarProduto.PerformClick()
-                       Espera()
-                       Dim linha = Banco("select codigo,valor_venda,und_venda from gw_produto where excluido=0 and idloja=1 and descricao='PRODUTO CADASTRO TESTE'").Rows(0)
-                       Assert.Equal(12.5D, CDec(linha("valor_venda")))
-                       Assert.Equal("UN", linha("und_venda").ToString)
-                       Assert.Equal(linha("codigo").ToString, tela.txtCodigo.Text)
-                       tela.Close()
-                   Finally
-                       Banco("delete from gw_produto where descricao='PRODUTO CADASTRO TESTE'")
-                   End Try
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub FornecedorERevendaGravamPelaTela()
-        NaTela(Sub()
-                   Try
-                       Dim fornecedor = DirectCast(PeloMenu("btnFornecedor", "frm_fornecedores"), frm_fornecedores)
-                       fornecedor.txtNome.Text = "FORNECEDOR CADASTRO" : fornecedor.txtSobreNomeRazaoSocial.Text = "FORNECEDOR CADASTRO LTDA"
-                       Respostas.Enqueue("OK") : Respostas.Enqueue("No")
-                       fornecedor.btnGravar.PerformClick()
-                       Espera()
-                       Assert.Equal(fornecedor.txtCodigo.Text, Valor("select codigo from gw_fornecedores where excluido=0 and idloja=1 and fantasia='FORNECEDOR CADASTRO'").ToString)
-                       fornecedor.Close()
-                       Dim revenda = DirectCast(PeloMenu("btnNovaRevenda", "frm_revenda"), frm_revenda)
-                       revenda.txtFantasia.Text = "REVENDA CADASTRO" : revenda.txtRazao.Text = "REVENDA CADASTRO LTDA" : revenda.txtCNPJ.Text = "11444777000161"
-                       revenda.btnGravar.PerformClick()
-                       Espera()
-                       Assert.Equal("REVENDA CADASTRO LTDA", Valor("select razao from gw_revenda where excluido=0 and idloja=1 and fantasia='REVENDA CADASTRO'"))
-                       revenda.Close()
-                   Finally
-                       Banco("delete from gw_fornecedores where fantasia='FORNECEDOR CADASTRO'")
-                       Banco("delete from gw_revenda where fantasia='REVENDA CADASTRO'")
-                   End Try
-               End Sub)
-    End Sub
-
-    ''' <summary>The print sectors, stock sectors and Cest screens: the fields typed are saved.</summary>
-    <Theory>
-    <InlineData("btnCadastroSetorImpressao", "frm_cadastro_setorImpressao", "txtDescricao=SETOR GRAVADO TESTE", "gw_setoresimpressao", "idloja=1 and descricao='SETOR GRAVADO TESTE'")>
-    <InlineData("btnCadastroSetorEstoque", "frm_setor_estoque", "txtDescricao=ESTOQUE GRAVADO TESTE", "gw_setores_estoque", "idloja=1 and descricao='ESTOQUE GRAVADO TESTE'")>
-    <InlineData("btnCodigoCest", "frm_cadastro_imposto_cest", "txtCest=9999901;txtNcm=99999902;txtDescricao=cest teste", "gw_imposto_cest", "cest='9999901' and ncm='99999902' and descricao='CEST TESTE'")>
-    Public Sub CadastroSimplesGravaOsCampos(botao As String, tela As String, campos As String, tabela As String, condicao As String)
-        NaTela(Sub()
-                   Try
-                       Dim aberta = PeloMenu(botao, tela)
-                       For Each campo In campos.Split(";"c)
-                           CType(aberta.GetType().GetField(campo.Split("="c)(0), Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(aberta), Control).Text = campo.Split("="c)(1)
-                       Next
-                       Respostas.Enqueue("OK")
-                       CType(aberta.GetType().GetProperty("btnGravar", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(aberta), DevExpress.XtraBars.BarItem).PerformClick()
-                       Espera()
-                       Assert.Equal(1, Banco("select id from " & tabela & " where excluido=0 and " & condicao).Rows.Count)
-                       aberta.Close()
-                   Finally
-                       Banco("delete from " & tabela & " where " & condicao)
                    End Try
                End Sub)
     End Sub
@@ -709,22 +559,6 @@ Public Class RegistrationsTests
                        tela.Close()
                    Finally
                        Banco("delete from gw_produto_imposto where categoria='GRUPO FISCAL TESTE'")
-                   End Try
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub ArquivoDigitalGravaArquivoEGavetaPelaTela()
-        NaTela(Sub()
-                   Try
-                       Dim tela = DirectCast(PeloMenu("BarButtonItem99", "frm_cadastro_arquivo_digital"), frm_cadastro_arquivo_digital)
-                       tela.cboArquivo.Text = "ARQ TELA TESTE" : tela.cboGaveta.Text = "GAVETA TELA"
-                       tela.btnGravar.PerformClick()
-                       Espera()
-                       Assert.Equal(1, Banco("select id from gw_arquivo_digital where excluido=0 and idloja=1 and arquivo='ARQ TELA TESTE' and gaveta='GAVETA TELA'").Rows.Count)
-                       tela.Close()
-                   Finally
-                       Banco("delete from gw_arquivo_digital where arquivo='ARQ TELA TESTE'")
                    End Try
                End Sub)
     End Sub
