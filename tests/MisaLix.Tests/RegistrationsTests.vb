@@ -517,7 +517,9 @@ Public Class RegistrationsTests
                        Assert.Equal("0", linha("cadastro_perfil").ToString)
                        tela.Close()
                    Finally
-                       Banco("delete from gw_perfil where perfil='PERFIL TESTE'")
+                       For Each tabela In {"gw_perfil", "gw_perfil_empresas", "gw_perfil_estoque"}
+                           Banco("delete from " & tabela & " where perfil='PERFIL TESTE'")
+                       Next
                    End Try
                End Sub)
     End Sub
