@@ -95,7 +95,9 @@ Public Class FinanceTests
                        Dim tela = DirectCast(PeloMenu("btnGerenciamentoConta", "frm_financeiro_contas"), frm_financeiro_contas)
                        tela.optDebitoContas.Checked = True
                        tela.txtSetorCadastro = SetorCadastro.RECEBIMENTOS
-                       tela.txtCodigoCredorDevedor.Text = "1"
+                       ' The store's cash receipt method, as its registration leaves it.
+                       If Valor("select id from gw_formas_recebimento where idloja=1 and excluido=0 and descricao='DINHEIRO'") Is Nothing Then Banco("insert into gw_formas_recebimento (idloja,descricao,tipo,excluido) values (1,'DINHEIRO','ESPECIE',0)")
+                       tela.txtCodigoCredorDevedor.Text = Valor("select id from gw_formas_recebimento where idloja=1 and excluido=0 and descricao='DINHEIRO'").ToString
                        Assert.Equal("DINHEIRO", tela.lblFantasia.Text)
                        tela.lblFantasia.Text = "CONTA BAIXA TESTE"
                        tela.txtPlano1.Text = "DESPESAS" : tela.lblPlano2.Text = "GERAIS"
