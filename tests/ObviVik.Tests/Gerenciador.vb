@@ -31,6 +31,10 @@ Public NotInheritable Class Gerenciador
         ' Gwconfig.ini's PASTASAT and PASTAWWW: the folders shared with GwServer.
         Dim pasta = Path.Combine(Path.GetTempPath(), "ObviVik.Tests")
         PastaSat = Path.Combine(pasta, "Sat") : PastaWww = Path.Combine(pasta, "www")
+        ' An earlier run's notes (the same store restarts at the same numbers) leave with its rows.
+        For Each velha In {pasta, Path.Combine(Application.StartupPath, "Sat", "NFe")}
+            If Directory.Exists(velha) Then Directory.Delete(velha, True)
+        Next
         Directory.CreateDirectory(PastaSat)
         CodigoUsuarioAbertura = "9999" : NomeUsuarioAbertura = "GERENCIADOR" : GravaLogSat = True
         For Each subpasta In {"Sat\Log", "Sat\NFeNFCe\Schemas", "Sat\NFeNFCe\Emissao"}
