@@ -5724,7 +5724,7 @@ CREATE TABLE `gw_recebimento_caixa` (
   `cortesia` DECIMAL(18,4) NULL DEFAULT 0,
   `cortesia_bruto` DECIMAL(18,4) NULL DEFAULT 0,
   `cpf` TEXT NULL DEFAULT '',
-  `cupom` TEXT NULL DEFAULT '',
+  `cupom` BIGINT AS (`id`) VIRTUAL,
   `data_base` DATE NULL,
   `datahora` DATETIME NULL,
   `datahora_comissao` DATETIME NULL,

@@ -164,4 +164,118 @@ Public Class CaixaTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub RepiqueManualLancadoEExcluidoPeloCtrlR()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   Dim marca = Fita().Length
+                   QuandoAbrir(Of frm_repique_controle)(Sub(r)
+                                                            r.txtcodigoatendente.Text = "1"
+                                                            r.txtvalor.Text = "8,00"
+                                                            Tecla(r, Keys.F5)
+                                                            Tecla(r, Keys.Escape)
+                                                        End Sub)
+                   Tecla(tela, Keys.R Or Keys.Control)
+                   Dim repique = Valor("select max(id) from gw_controle_repique where numero_abertura=@p0 and manual=1 and valor=8 and codigo_atendente=1 and nome_atendente='ADMINISTRADOR ' and excluido=0", NumeroFechamentoCaixa)
+                   Assert.NotNull(repique)
+                   Assert.Contains("REPIQUE", Fita(marca))
+                   ' Delete on its row takes it back out.
+                   QuandoAbrir(Of frm_repique_controle)(Sub(r)
+                                                            For i = 0 To r.GridView1.RowCount - 1
+                                                                If r.GridView1.GetRowCellValue(i, "id").ToString = repique.ToString Then r.GridView1.FocusedRowHandle = i
+                                                            Next
+                                                            Tecla(r, Keys.Delete)
+                                                            Tecla(r, Keys.Escape)
+                                                        End Sub)
+                   Tecla(tela, Keys.R Or Keys.Control)
+                   Assert.Equal(1, CInt(Valor("select excluido from gw_controle_repique where id=@p0", repique)))
+                   Assert.Contains("SANGRIA DINHEIRO R$ 8,00", Fita(marca))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ComissoesDoDiaImpressas()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   Dim garcom = "GARCOM " & New Random().Next(99999)
+                   Banco("insert into gw_controle_repique (idloja,numero_caixa,numero_abertura,codigo_atendente,nome_atendente,valor,manual,excluido) values (1,1,@p0,777,@p1,15,1,0)", NumeroFechamentoCaixa, garcom)
+                   Dim marca = Fita().Length
+                   Dim vistos As New List(Of String)
+                   QuandoAbrir(Of frm_comissoescontrole)(Sub(c)
+                                                             For i = 0 To c.grdViewRepique.RowCount - 1
+                                                                 vistos.Add(c.grdViewRepique.GetRowCellValue(i, "Atendente").ToString & "=" & c.grdViewRepique.GetRowCellValue(i, "Repique").ToString)
+                                                             Next
+                                                             Tecla(c, Keys.F5)
+                                                             Tecla(c, Keys.Escape)
+                                                         End Sub)
+                   tela.BarButtonItem24.PerformClick()
+                   Assert.Contains(garcom & "=15", vistos)
+                   Dim impresso = Fita(marca)
+                   Assert.Contains("RESUMO COMISSAO", impresso)
+                   Assert.Matches(garcom & " +15,00", impresso)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CupomVistoECanceladoNaListaDeCupons()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   VendaEmDinheiro(tela, 13D)
+                   Dim pedido = Valor("select numero_pedido from gw_recebimento_caixa where numero_abertura=@p0 order by cupom desc limit 1", NumeroFechamentoCaixa).ToString
+                   Dim visto As Object = Nothing
+                   ' Filling the register list reloads the grid with the form disabled: the script waits for it.
+                   Dim roteiro As Action(Of frm_visualizar_cupom) = Nothing
+                   roteiro = Sub(v)
+                                 If Not v.Enabled Then QuandoAbrir(roteiro) : Return
+                                 visto = v.GridView1.GetRowCellValue(0, "Total Venda")
+                                 Assert.Equal(pedido, v.GridView1.GetRowCellValue(0, "Nª Pedido").ToString)
+                                 QuandoAbrir(Of frm_visualiza_cupom_excluir)(Sub(x)
+                                                                                 x.txtmotivo.Text = "cliente desistiu"
+                                                                                 Tecla(x, Keys.F5)
+                                                                             End Sub)
+                                 v.BarButtonItem1.PerformClick()
+                                 Tecla(v, Keys.Escape)
+                             End Sub
+                   QuandoAbrir(roteiro)
+                   tela.btnvisualizarcupons.PerformClick()
+                   Assert.Equal(13D, CDec(visto))
+                   Dim cancelado = Banco("select excluido,motivo from gw_recebimento_caixa where numero_pedido=@p0", pedido).Rows(0)
+                   Assert.Equal("1", cancelado("excluido").ToString)
+                   Assert.Equal("CLIENTE DESISTIU", cancelado("motivo"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LeituraXPeloMenuFiscal()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   Dim marca = Fita().Length
+                   QuandoAbrir(Of frm_menufiscal)(Sub(m)
+                                                      m.SimpleButton1.PerformClick()
+                                                      m.Close()
+                                                  End Sub)
+                   tela.btnmenufiscal1.PerformClick()
+                   Dim impresso = Fita(marca)
+                   Assert.Contains("LEITURA X", impresso)
+                   Assert.Contains("Venda bruta diária R$", impresso)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TefAvulsoAprovado()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   QuandoAbrir(Of frm_tef_avulso)(Sub(t)
+                                                      t.txtvalor.Text = "45,00"
+                                                      Tecla(t.txtvalor, Keys.Enter)
+                                                      Tecla(t, Keys.F5)
+                                                      Tecla(t, Keys.Escape)
+                                                  End Sub)
+                   tela.BarButtonItem31.PerformClick()
+                   Dim tef = Banco("select tef,tef_nsu,excluido from gw_tef_avulso where numero_fechamento=@p0 and valor=45 order by id desc limit 1", NumeroFechamentoCaixa).Rows(0)
+                   Assert.Equal("1", tef("tef").ToString)
+                   Assert.NotEqual("", tef("tef_nsu").ToString)
+               End Sub)
+    End Sub
+
 End Class

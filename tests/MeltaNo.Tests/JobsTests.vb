@@ -290,6 +290,8 @@ Public Class JobsTests
                        Assert.Equal(66D, CDec(item("total_produto")))
                        Assert.Equal(cliente.ToString, item("codigo_cliente").ToString)
                    Finally
+                       ' The order is left the operator's way (its new order drops the pending items), so the screen holds none.
+                       delivery.NovaVenda()
                        delivery.Hide()
                    End Try
                End Sub)

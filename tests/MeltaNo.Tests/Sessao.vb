@@ -65,7 +65,7 @@ Friend Module Sessao
             For Each f In abertas.Where(Function(x) x.Modal)
                 f.BeginInvoke(Sub() f.Close())
             Next
-            Throw New TimeoutException("A tela não respondeu; abertas: " & String.Join(", ", abertas.Select(Function(f) f.Name & If(f.Modal, "*", ""))))
+            Throw New TimeoutException("A tela não respondeu; abertas: " & String.Join(", ", abertas.Select(Function(f) f.Name & If(f.Modal, "*", ""))) & "; mensagens: " & String.Join(" | ", Mensagens.Skip(Math.Max(0, Mensagens.Count - 4))))
         End If
         If erro IsNot Nothing Then Throw New Exception(erro.Message, erro)
     End Sub

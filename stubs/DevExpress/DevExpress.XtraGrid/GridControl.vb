@@ -246,6 +246,16 @@ Namespace DevExpress.XtraGrid
             If e.KeyCode = Keys.Enter Then Return True
             Return MyBase.ProcessDataGridViewKey(e)
         End Function
+
+        ' With no columns yet, Mono's DataGridView, when narrower than its row headers, shows a horizontal
+        ' scroll bar and reads the first column to size it: an empty grid shows just its background.
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            If ColumnCount = 0 Then
+                e.Graphics.Clear(BackgroundColor)
+                Return
+            End If
+            MyBase.OnPaint(e)
+        End Sub
     End Class
 
     Public Class ViewRepositoryCollection
