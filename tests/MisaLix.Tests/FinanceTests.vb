@@ -295,6 +295,120 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Bank transfer from the cash book: the amount leaves one bank and enters the other, both written to the cash book
+    ''' under the transfer; removing it from the list cancels the transfer and its cash book entries.
+    ''' </summary>
+    <Fact>
+    Public Sub TransferenciaEntreBancosGravadaEExcluida()
+        NaTela(Sub()
+                   Dim idA = NovoBanco("BANCO TRANSF A", 0)
+                   Dim idB = NovoBanco("BANCO TRANSF B", 0)
+                   Banco("update gw_banco set limite=500 where id=@p0", idA)
+                   Try
+                       Dim livro = DirectCast(PeloMenu("btnLivroCaixa", "frm_financeiro_livro_caixa"), frm_financeiro_livro_caixa)
+                       Dim lido As String = Nothing
+                       QuandoAbrir(Of frm_financeiro_transferencia)(Sub(d)
+                                                                        d.cmbBancoDebito.EditValue = CDbl(idA)
+                                                                        d.cmbBancoCredito.EditValue = CDbl(idB)
+                                                                        d.txtValor.Text = "40"
+                                                                        Depois(d, Sub()
+                                                                                      Respostas.Enqueue("Yes")
+                                                                                      d.btnGravar.PerformClick()
+                                                                                      Dim lista = CType(d.grdControlTransferencia.DataSource, DataTable)
+                                                                                      Dim linha = lista.Select("id=" & Valor("select max(id) from gw_financeiro_transferencia where idbancodebito=@p0", idA).ToString)
+                                                                                      lido = If(linha.Length = 0, "", linha(0)("Banco Crédito").ToString)
+                                                                                      d.grdViewTransferencia.FocusedRowHandle = lista.Rows.IndexOf(linha(0))
+                                                                                      Respostas.Enqueue("Yes")
+                                                                                      d.btnExcluir.PerformClick()
+                                                                                  End Sub)
+                                                                    End Sub)
+                       Mensagens.Clear()
+                       livro.btnTransferencia.PerformClick()
+                       Assert.Equal("BANCO TRANSF B", lido)
+                       Assert.Equal(2, Mensagens.Where(Function(m) m = "Operação concluída com sucesso!").Count)
+                       Dim transf = Banco("select id,valor,saldoatual_debito,excluido from gw_financeiro_transferencia where idbancodebito=@p0", idA)
+                       Assert.Equal(1, transf.Rows.Count)
+                       Assert.Equal(40D, CDec(transf.Rows(0)("valor")))
+                       Assert.Equal(460D, CDec(transf.Rows(0)("saldoatual_debito")))
+                       Assert.Equal(1, CInt(transf.Rows(0)("excluido")))
+                       Dim caixa = Banco("select setor_financeiro,id_banco,liquido_conta,excluido from gw_financeiro_livrocaixa where setor_referencia='TRANSFERENCIA' and numero_conta=@p0 order by setor_financeiro", transf.Rows(0)("id"))
+                       Assert.Equal({"CREDITO " & idB & " 40", "DEBITO " & idA & " 40"}, caixa.AsEnumerable.Select(Function(r) r(0).ToString & " " & r(1).ToString & " " & CDec(r(2)).ToString("0")).ToArray)
+                       Assert.All(caixa.AsEnumerable, Sub(r) Assert.Equal(1, CInt(r("excluido"))))
+                       livro.Close()
+                   Finally
+                       Banco("delete from gw_financeiro_livrocaixa where setor_referencia='TRANSFERENCIA' and numero_conta in (select id from gw_financeiro_transferencia where idbancodebito=@p0)", idA)
+                       Banco("delete from gw_financeiro_transferencia where idbancodebito=@p0", idA)
+                       Banco("delete from gw_banco where id in (@p0,@p1)", idA, idB)
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>Editing the accounts checked on the list: the values and due date typed are written to each of them.</summary>
+    <Fact>
+    Public Sub AlteracaoDeContasGravaValorEVencimento()
+        NaTela(Sub()
+                   Dim conta = NovaConta("DEBITO", "CONTA EDITA TESTE", 10, Date.Today)
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnGerenciamentoConta", "frm_financeiro_contas"), frm_financeiro_contas)
+                       tela.optDebitoContas.Checked = True
+                       tela.cmbOpcaoProcura.Text = "Fantasia" : tela.txtCriterioProcura.Text = "CONTA EDITA TESTE"
+                       tela.btnProcuraContas.PerformClick()
+                       CType(tela.grdControlContas.DataSource, DataTable).Rows(0)("Check") = "1"
+                       QuandoAbrir(Of frm_financeiro_edita_contas)(Sub(d)
+                                                                       d.txtValorBruto.Text = "30"
+                                                                       d.txtDesconto.Text = "5"
+                                                                       d.txtDataVencimento.Text = Date.Today.AddDays(9).ToString("dd/MM/yyyy")
+                                                                       Depois(d, Sub() d.btnGravar.PerformClick())
+                                                                   End Sub)
+                       Mensagens.Clear()
+                       tela.btnAlterarContas.PerformClick()
+                       Assert.Contains("Operação concluída com sucesso!", Mensagens)
+                       Dim linha = Banco("select valor_bruto,liquido,data_vencimento from gw_financeiro_contas where id=@p0", conta).Rows(0)
+                       Assert.Equal({30D, 25D}, {CDec(linha("valor_bruto")), CDec(linha("liquido"))})
+                       Assert.Equal(Date.Today.AddDays(9), CDate(linha("data_vencimento")))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_financeiro_contas where id=@p0", conta)
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>Scheduled accounts: the account shown is repeated for the months asked, each due a month after the last.</summary>
+    <Fact>
+    Public Sub ContasProgramadasGeramUmaContaPorMes()
+        NaTela(Sub()
+                   Dim conta = NovaConta("DEBITO", "CONTA PROGRAMADA TESTE", 20, Date.Today)
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnGerenciamentoConta", "frm_financeiro_contas"), frm_financeiro_contas)
+                       tela.optDebitoContas.Checked = True
+                       tela.cmbOpcaoProcura.Text = "Fantasia" : tela.txtCriterioProcura.Text = "CONTA PROGRAMADA TESTE"
+                       tela.btnProcuraContas.PerformClick()
+                       tela.grdViewContas.FocusedRowHandle = 0
+                       tela.CarregaNumeroControle()
+                       Assert.Equal(conta.ToString, tela.lblNumeroControle.Text)
+                       Dim linhas = 0
+                       QuandoAbrir(Of frm_financeiro_contas_programadas)(Sub(d)
+                                                                             d.txtQtd.Text = "3"
+                                                                             Depois(d, Sub()
+                                                                                           d.btnGerarConta.PerformClick()
+                                                                                           linhas = d.grdViewContas.RowCount
+                                                                                           Respostas.Enqueue("Yes")
+                                                                                           d.btnGerar.PerformClick()
+                                                                                       End Sub)
+                                                                         End Sub)
+                       tela.btnContaProgramada.PerformClick()
+                       Assert.Equal(3, linhas)
+                       Dim geradas = Banco("select liquido,data_vencimento from gw_financeiro_contas where excluido=0 and nome_fantasia='CONTA PROGRAMADA TESTE' and id<>@p0 order by data_vencimento", conta)
+                       Assert.Equal({1, 2, 3}.Select(Function(m) Date.Today.AddMonths(m)).ToArray, geradas.AsEnumerable.Select(Function(r) CDate(r("data_vencimento"))).ToArray)
+                       Assert.All(geradas.AsEnumerable, Sub(r) Assert.Equal(20D, CDec(r("liquido"))))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_financeiro_contas where nome_fantasia='CONTA PROGRAMADA TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>A customer and a stock product of the quotations' tests.</summary>
     Private Shared Sub ClienteEProduto()
         Inicia()
