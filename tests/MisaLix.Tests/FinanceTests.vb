@@ -7,17 +7,6 @@ Imports MisaLix
 ''' </summary>
 Public Class FinanceTests
 
-    ''' <summary>
-    ''' Runs the action on a dialog once the dialog's own loop has it, so that the message boxes it shows are answered
-    ''' as the operator would; closes the dialog after, if the action left it open.
-    ''' </summary>
-    Private Shared Sub Depois(dialogo As Form, acao As Action)
-        dialogo.BeginInvoke(New Action(Sub()
-                                           acao()
-                                           If Not dialogo.IsDisposed AndAlso dialogo.Visible Then dialogo.Close()
-                                       End Sub))
-    End Sub
-
     <Theory>
     <InlineData("btnGerenciamentoConta", "frm_financeiro_contas")>
     <InlineData("btnFinanceiro_Concilia_Caixa", "frm_financeiro_concilia_caixa")>

@@ -565,6 +565,77 @@ Public Class RegistrationsTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The NF-e tax group's rate panels: the ICMS, PIS, COFINS and IPI rates and the calculation bases typed in the panels
+    ''' the chosen situations open are saved with the group.
+    ''' </summary>
+    <Fact>
+    Public Sub GrupoDeTributacaoNFeGravaAliquotasDosPaineis()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_cfop (cfop,descricao,excluido) values ('5999','CFOP TESTE',0)")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem98", "frm_categoria_tributacao"), frm_categoria_tributacao)
+                       tela.optNFe.Checked = True
+                       tela.cmbCategoria.Text = "grupo nfe teste" : tela.cmbOrigem.Text = "SP" : tela.cmbDestino.Text = "SP"
+                       For Each escolha In {({tela.cmbIcms, "00="}), ({tela.cmbPis, "01="}), ({tela.cmbCofins, "01="}), ({tela.cmbIPI, "50="})}
+                           Dim combo = DirectCast(escolha(0), DevExpress.XtraEditors.ComboBoxEdit)
+                           combo.SelectedItem = combo.Properties.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith(CStr(escolha(1))))
+                       Next
+                       Dim icms = tela.pnlICMS.Controls.OfType(Of frm_IcmsCupomFiscal).Single
+                       icms.txtAliquota.Text = "18" : icms.cmbCfopDentro.Text = "5999" : icms.cmbNaturezaOperacao.Text = "VENDA"
+                       icms.painelBC.Controls.OfType(Of frm_nfe_bc).Single.chkFrete.Checked = True
+                       Dim pis = tela.pnlPis.Controls.OfType(Of frm_PisAliquota).Single
+                       pis.txtAliquota.Text = "1,65"
+                       pis.painelPis.Controls.OfType(Of frm_nfe_bc).Single.chkSeguro.Checked = True
+                       tela.pnlCofins.Controls.OfType(Of frm_CofinsAliquota).Single.txtAliquota.Text = "7,6"
+                       tela.pnlIPI.Controls.OfType(Of frm_ipiCupomFiscal).Single.txtAliquota.Text = "5"
+                       Mensagens.Clear()
+                       tela.btnSalvar.PerformClick()
+                       Espera()
+                       Dim linha = Banco("select icms00_picms,pis_ppis,cofins_pcofins,ipi00_pipi,bc_icms_frete,bc_pis_seguro,cfop_dentro from gw_produto_imposto where excluido=0 and idloja=1 and categoria='GRUPO NFE TESTE'").Rows
+                       Assert.True(linha.Count = 1, String.Join(" | ", Mensagens))
+                       Assert.Equal({18D, 1.65D, 7.6D, 5D}, {CDec(linha(0)(0)), CDec(linha(0)(1)), CDec(linha(0)(2)), CDec(linha(0)(3))})
+                       Assert.Equal({"1", "1", "5999"}, {CInt(linha(0)(4)).ToString, CInt(linha(0)(5)).ToString, linha(0)(6).ToString})
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_produto_imposto where categoria='GRUPO NFE TESTE'")
+                       Banco("delete from gw_cfop where cfop='5999'")
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>Renaming a drawer from the digital archive screen's change dialog: the drawer's row takes the new name.</summary>
+    <Fact>
+    Public Sub ArquivoDigitalAlteraNomeDaGavetaPeloDialogo()
+        NaTela(Sub()
+                   Inicia()
+                   Dim arquivo As New cls_cadastro_arquivo_digital With {.idlojaArquivoDigital = "1", .nomearquivo = "ARQ ALT TESTE", .nomegaveta = "GAVETA ALT 1"}
+                   Try
+                       arquivo.Grava()
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem99", "frm_cadastro_arquivo_digital"), frm_cadastro_arquivo_digital)
+                       tela.CarregaInformacoesLinha(1, "ARQ ALT TESTE", "GAVETA ALT 1", "")
+                       Dim lido As String() = Nothing
+                       QuandoAbrir(Of frm_arquivo_digital_alterar)(Sub(d)
+                                                                       lido = {d.txtnomeatualarquivo.Text, d.txtnomeatualgaveta.Text}
+                                                                       d.txtnomenovogaveta.Text = "GAVETA ALT 2"
+                                                                       Depois(d, Sub()
+                                                                                     Respostas.Enqueue("Yes")
+                                                                                     d.btnGravar.PerformClick()
+                                                                                 End Sub)
+                                                                   End Sub)
+                       Mensagens.Clear()
+                       tela.btnAlterar.PerformClick()
+                       Assert.Equal({"ARQ ALT TESTE", "GAVETA ALT 1"}, lido)
+                       Assert.Contains("Operação realizada com sucesso.", Mensagens)
+                       Assert.Equal({"GAVETA ALT 2"}, Banco("select gaveta from gw_arquivo_digital where excluido=0 and arquivo='ARQ ALT TESTE' and gaveta<>''").AsEnumerable.Select(Function(r) r(0).ToString).ToArray)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_arquivo_digital where arquivo='ARQ ALT TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub ShowDoBilheteiroGravaPelaTela()
         NaTela(Sub()

@@ -90,6 +90,17 @@ Friend Module Sessao
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Todos(x)))
     End Function
 
+    ''' <summary>
+    ''' Runs the action on a dialog once the dialog's own loop has it, so that the message boxes it shows are answered
+    ''' as the operator would; closes the dialog after, if the action left it open.
+    ''' </summary>
+    Public Sub Depois(dialogo As Form, acao As Action)
+        dialogo.BeginInvoke(New Action(Sub()
+                                           acao()
+                                           If Not dialogo.IsDisposed AndAlso dialogo.Visible Then dialogo.Close()
+                                       End Sub))
+    End Sub
+
     ''' <summary>When a dialog of type T opens, runs the action on it (once).</summary>
     Public Sub QuandoAbrir(Of T As Form)(acao As Action(Of T))
         Roteiros.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) acao(DirectCast(f, T))))
