@@ -537,6 +537,49 @@ Public Class FinanceTests
     End Sub
 
     ''' <summary>
+    ''' The quotation's own stocks, from the transfer screen: a stock typed is saved for the quotation and offered in the
+    ''' transfer's stock list; one picked from the list is removed.
+    ''' </summary>
+    <Fact>
+    Public Sub EstoqueDoOrcamentoGravadoEExcluido()
+        NaTela(Sub()
+                   Dim numero = OrcamentoFinalizado()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnOrcamentoTransferencia", "frm_orcamento_transferencia"), frm_orcamento_transferencia)
+                       tela.txtNumeroOrcamento.Text = numero.ToString
+                       tela.CarregaDadosOrcamentoForm()
+                       Assert.Equal("CLIENTE TESTE ORC", tela.lblFantasia.Text)
+                       Dim listados = -1
+                       QuandoAbrir(Of frm_orcamento_estoque)(Sub(d)
+                                                                 d.txtDescricao.Text = "ESTOQUE ORC TESTE"
+                                                                 Depois(d, Sub() d.btnSalva.PerformClick())
+                                                             End Sub)
+                       tela.btnCadastroEstoque.PerformClick()
+                       Assert.Equal(1, CInt(Valor("select count(*) from gw_orcamento_estoque where excluido=0 and idloja=1 and numero_orcamento=@p0 and descricao='ESTOQUE ORC TESTE'", numero)))
+                       Assert.Contains("ESTOQUE ORC TESTE", tela.cmbSubEstoque.Properties.Items.Cast(Of Object).Select(Function(i) i.ToString))
+                       QuandoAbrir(Of frm_orcamento_estoque)(Sub(d)
+                                                                 listados = d.grdViewEstoque.RowCount
+                                                                 d.grdViewEstoque.FocusedRowHandle = 0
+                                                                 d.CarregaDescricaoCampo()
+                                                                 Depois(d, Sub()
+                                                                               Respostas.Enqueue("Yes")
+                                                                               d.btnExcluir.PerformClick()
+                                                                           End Sub)
+                                                             End Sub)
+                       tela.btnCadastroEstoque.PerformClick()
+                       Assert.Equal(1, listados)
+                       Assert.Equal(0, CInt(Valor("select count(*) from gw_orcamento_estoque where excluido=0 and numero_orcamento=@p0", numero)))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_orcamento_estoque where numero_orcamento=@p0", numero)
+                       Banco("delete from gw_orcamento where numero_orcamento=@p0", numero)
+                       Banco("delete from gw_clientes where id=990101")
+                       Banco("delete from gw_produto where codigo=990102")
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>
     ''' The quotation summary's accounts printout: by plan with each plan's sum and the total; "grouped" hides the
     ''' accounts and leaves the sums.
     ''' </summary>
