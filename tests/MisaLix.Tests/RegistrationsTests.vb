@@ -660,6 +660,45 @@ Public Class RegistrationsTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The ticket office's charge, from the show screen: a service typed and the profiles checked are saved under the
+    ''' charge's title, which the show screen then offers.
+    ''' </summary>
+    <Fact>
+    Public Sub CobrancaDoBilheteiroGravaServicoEPerfil()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_produto (idloja,codigo,descricao,und_venda,valor_venda,servico,excluido) values (1,990201,'SERVICO COBRANCA TESTE','UN',25,1,0)")
+                   Banco("insert into gw_perfil (idloja,perfil,excluido) values (1,'PERFIL COBRANCA TESTE',0)")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem95", "frm_bilheteiro_show"), frm_bilheteiro_show)
+                       Dim lido As String = Nothing
+                       QuandoAbrir(Of frm_bilheteiro_cobranca)(Sub(d)
+                                                                   d.txttitulo.Text = "cobranca teste"
+                                                                   d.txtcodigo.Text = "990201"
+                                                                   lido = d.lbldescricao.Text
+                                                                   d.SimpleButton1.PerformClick()
+                                                                   CType(d.grdControlProdutos.DataSource, DataTable).Rows(0)("Check") = "1"
+                                                                   CType(d.grdControlPerfil.DataSource, DataTable).Select("Perfil='PERFIL COBRANCA TESTE'")(0)("Check") = "1"
+                                                                   Depois(d, Sub() d.BarButtonItem2.PerformClick())
+                                                               End Sub)
+                       Mensagens.Clear()
+                       tela.BarButtonItem4.PerformClick()
+                       Assert.Equal("SERVICO COBRANCA TESTE", lido)
+                       Assert.Contains("Operação concluída com sucesso!", Mensagens)
+                       Dim linha = Banco("select codigo_produto,valor,perfil from gw_bilheteiro_cobranca where excluido=0 and idloja=1 and titulo='COBRANCA TESTE'").Rows
+                       Assert.Equal(1, linha.Count)
+                       Assert.Equal({"990201", "25", "PERFIL COBRANCA TESTE"}, {linha(0)(0).ToString, CDec(linha(0)(1)).ToString("0"), linha(0)(2).ToString})
+                       Assert.Contains("COBRANCA TESTE", tela.cmbCobranca.Items.Cast(Of Object).Select(Function(i) i.ToString))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_bilheteiro_cobranca where titulo='COBRANCA TESTE'")
+                       Banco("delete from gw_produto where codigo=990201")
+                       Banco("delete from gw_perfil where perfil='PERFIL COBRANCA TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>The couriers' and observations' reports list the store's rows.</summary>
     <Theory>
     <InlineData("BarButtonItem11", "frm_relatorioCadEntregadores", "gw_entregadores", "nome", "codigo=99105")>
