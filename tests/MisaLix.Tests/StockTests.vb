@@ -463,6 +463,38 @@ Public Class StockTests
                End Sub)
     End Sub
 
+    ''' <summary>The invoice manager's product editor: the subgroup and cost centre typed go to the finished invoice's product line.</summary>
+    <Fact>
+    Public Sub GestorAlteraGrupoEPlanoDoProdutoDaNota()
+        Executa(Sub()
+                   Dim tela = NotaManual("770503")
+                   Dim controle = tela.txtNumeroControle.Text
+                   tela.txtNumeroDupliacata.Text = "1" : tela.dtpVencimento.EditValue = Date.Today.AddDays(30) : tela.txtValorDupliacata.Text = "48"
+                   Chama(tela, "GravaDuplicata")
+                   Respostas.Enqueue("Yes")
+                   Chama(tela, "FinalizarNfe")
+                   tela.Close()
+                   Dim gestor = Abre(Of frm_compras_gestor)("btnComprasGestorNfe")
+                   gestor.cmbOpcaoProcura.Text = "Nº NFe" : gestor.txtCriterio.Text = "770503"
+                   gestor.btnConsultaCriterio.PerformClick()
+                   gestor.grdViewNfe.FocusedRowHandle = 0
+                   Chama(gestor, "CarregaProdutoNfe")
+                   gestor.grdViewProdutos.FocusedRowHandle = 0
+                   Dim lido As String = Nothing
+                   QuandoAbrir(Of frm_compras_gestor_produto)(Sub(d)
+                                                                  lido = d.lblDescricao.Text & "|" & d.txtFator.Text
+                                                                  d.txtSubGrupo.Text = "SUB GESTOR TESTE" : d.txtPlano2.Text = "MERCADORIAS"
+                                                                  Depois(d, Sub() d.btnGravar.PerformClick())
+                                                              End Sub)
+                   gestor.btnCustoProduto.PerformClick()
+                   Assert.Equal("PRODUTO ESTOQUE TESTE|12", lido)
+                   Assert.Contains("Operação concluída com sucesso!", Mensagens)
+                   Dim linha = Banco("select subgrupo1,plano1,plano2,prod_fator from gw_compras_produto where excluido=0 and idloja=1 and identradanfe=@p0 and codigo_produto=@p1", controle, Produto).Rows(0)
+                   Assert.Equal({"SUB GESTOR TESTE", "DESPESAS", "MERCADORIAS", "12"}, {linha(0).ToString, linha(1).ToString, linha(2).ToString, CDec(linha(3)).ToString("0")})
+                   gestor.Close()
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub NotaSoFinalizaComDuplicatasIguaisAoTotal()
         Executa(Sub()
