@@ -262,6 +262,48 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The detailed receipts of a cash closing, from the reconciliation: the closing's receipts grouped by method, each of
+    ''' them written to the reconciliation's finance entries under the method's plan.
+    ''' </summary>
+    <Fact>
+    Public Sub RecebimentoDetalhadoLancaCadaRecebimentoDoFechamento()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_formas_recebimento (idloja,descricao,tipo,plano1,plano2,excluido) values (1,'CARTAO CONC TESTE','CARTAO','RECEITAS','CARTOES',0)")
+                   Banco("insert into gw_preconciliacao (idloja,numero_abertura,numero_caixa,data_abertura,data_fechamento,periodo,descricao_pag,tipo_pag,valor,total_sistema,conciliado) values (1,990301,1,curdate(),curdate(),'DIA','CARTAO CONC TESTE','CARTAO',50,50,0)")
+                   Banco("insert into gw_caixa_detalha (idloja,numero_fechamento,numero_caixa,descricao,tipo,valor,fechado,baixa,excluido) values (1,990301,1,'CARTAO CONC TESTE','CARTAO',30,1,1,0),(1,990301,1,'CARTAO CONC TESTE','CARTAO',20,1,1,0)")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnFinanceiro_Concilia_Caixa", "frm_financeiro_concilia_caixa"), frm_financeiro_concilia_caixa)
+                       Dim fechamentos = CType(tela.grdControlFechamentos.DataSource, DataTable)
+                       tela.grdViewFechamentos.FocusedRowHandle = fechamentos.Rows.IndexOf(fechamentos.Select("[Nº Fechamento]=990301")(0))
+                       tela.CarregaInformacoesLancamentoCaixa(False)
+                       Dim lido As String = Nothing
+                       QuandoAbrir(Of frm_financeiro_Recebimento_Detalhado)(Sub(d)
+                                                                                d.grdViewRecebimentos.FocusedRowHandle = 0
+                                                                                d.CarregaRecebimentoDetalhados()
+                                                                                lido = d.grdViewRecebimentos.RowCount & "|" & CDec(d.grdViewRecebimentos.GetRowCellValue(0, "valor")).ToString("0") & "|" & d.grdViewDetalhados.RowCount
+                                                                                Depois(d, Sub()
+                                                                                              Respostas.Enqueue("Yes")
+                                                                                              d.btnGravar.PerformClick()
+                                                                                          End Sub)
+                                                                            End Sub)
+                       Mensagens.Clear()
+                       tela.btnRecebimentoDetalhado.PerformClick()
+                       Assert.Equal("1|50|2", lido)
+                       Assert.Contains("Operação concluída com sucesso!", Mensagens)
+                       Dim lancados = Banco("select liquido,plano2 from gw_financeiro_preconciliacao where excluido=0 and idloja=1 and numero_fechamento=990301 and plano2='CARTOES' order by liquido")
+                       Assert.Equal({"20 CARTOES", "30 CARTOES"}, lancados.AsEnumerable.Select(Function(r) CDec(r(0)).ToString("0") & " " & r(1).ToString).ToArray)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_financeiro_preconciliacao where numero_fechamento=990301")
+                       Banco("delete from gw_caixa_detalha where numero_fechamento=990301")
+                       Banco("delete from gw_preconciliacao where numero_abertura=990301")
+                       Banco("delete from gw_formas_recebimento where descricao='CARTAO CONC TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>The DRE screen builds the statement of the months chosen: every fixed line a month, in the statement's order, and the period's totals.</summary>
     <Fact>
     Public Sub DreMontaAsLinhasDoMes()
