@@ -304,6 +304,33 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The trial balance of the stores checked: the year's accounts by plan, revenues at gross plus surcharge, expenses at
+    ''' net, and the accounts left out of it not shown.
+    ''' </summary>
+    <Fact>
+    Public Sub BalanceteSomaReceitasEDespesasDoAno()
+        NaTela(Sub()
+                   Dim receita = NovaConta("CREDITO", "BALANCETE TESTE", 100, Date.Today)
+                   Dim despesa = NovaConta("DEBITO", "BALANCETE TESTE", 40, Date.Today)
+                   Dim fora = NovaConta("DEBITO", "BALANCETE TESTE", 7, Date.Today)
+                   Banco("update gw_financeiro_contas set plano1='PLANO BALANCETE',acrescimo=10 where id=@p0", receita)
+                   Banco("update gw_financeiro_contas set plano1='PLANO BALANCETE' where id in (@p0,@p1)", despesa, fora)
+                   Banco("update gw_financeiro_contas set nao_incluir=1 where id=@p0", fora)
+                   Try
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem31", "frm_relatorio_balancete"), frm_relatorio_balancete)
+                       CType(tela.grcempresa.DataSource, DataTable).Select("Id=1")(0)("Check") = "1"
+                       tela.optanocorrente.Checked = True : tela.optvencimento.Checked = True : tela.optbruto.Checked = True
+                       tela.BarLargeButtonItem1.PerformClick()
+                       Dim linhas = CType(tela.PivotGridControl1.DataSource, DataTable).AsEnumerable.Where(Function(r) r("Plano1").ToString = "PLANO BALANCETE")
+                       Assert.Equal({"Despesas 40", "Receitas 110"}, linhas.Select(Function(r) r("Tipo").ToString & " " & CDbl(r("Valor")).ToString("0")).OrderBy(Function(t) t).ToArray)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_financeiro_contas where nome_fantasia='BALANCETE TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>The DRE screen builds the statement of the months chosen: every fixed line a month, in the statement's order, and the period's totals.</summary>
     <Fact>
     Public Sub DreMontaAsLinhasDoMes()
