@@ -401,6 +401,38 @@ Public Class StockTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Separating an authorised quotation between the stores: the quantity typed for the store is kept at the winning
+    ''' supplier's price and leaves only the rest pending.
+    ''' </summary>
+    <Fact>
+    Public Sub SeparacaoDaCotacaoAutorizadaParaALoja()
+        Executa(Sub()
+                   Banco("insert into gw_compras_cotacao (idloja,numero_cotacao,codigo_produto,descricao_produto,qtd,unitario,total,und_compra,codigo_vencedor,fantasia_vencedor,previsao,datahora,finalizado,autorizado,pendente,pedido_gerado,excluido) " &
+                         "values (1,770601,@p0,'PRODUTO ESTOQUE TESTE',5,24,120,'CX',@p1,'FORNECEDOR TESTE',curdate(),now(),1,1,0,0,0)", Produto, Fornecedor)
+                   Banco("insert into gw_compras_cotacao_fornecedores (idloja,numero_cotacao,codigo_fornecedor,codigo_produto,fantasia,razao,unitario,excluido) values (1,770601,@p0,@p1,'FORNECEDOR TESTE','FORNECEDOR TESTE LTDA',24,0)", Fornecedor, Produto)
+                   Dim tela = Abre(Of frm_cotacao_compras)("btnComprasCotacao")
+                   Chama(tela, "CarregaInformacoesGrdCotacoesAutorizadas")
+                   Dim autorizadas = Linhas(tela.grdControlCotacoesAutorizadas)
+                   tela.grdViewCotacoesAutorizadas.FocusedRowHandle = autorizadas.FindIndex(Function(r) CDbl(r("Nº da cotação")) = 770601)
+                   Dim pendente As String = Nothing
+                   QuandoAbrir(Of frm_cotacao_compras_separacao)(Sub(d)
+                                                                     d.grdViewProdutosCotacoesAutorizadas.FocusedRowHandle = 0
+                                                                     Chama(d, "CarregaProdutoPedidoAutorizado")
+                                                                     d.txtQuantidadeProdutoLancamento.Text = "2"
+                                                                     d.btnGravaSeparacao.PerformClick()
+                                                                     pendente = Linhas(d.grdControlProdutosCotacoesAutorizadas).Single()("Qtd. Pendente").ToString
+                                                                     d.Close()
+                                                                 End Sub)
+                   tela.btnSeparaEmpresa.PerformClick()
+                   Assert.Equal("3", pendente)
+                   Dim separado = Banco("select qtd,total,idloja_separada,codigo_fornecedor from gw_compras_separacao where excluido=0 and numero_cotacao=770601 and codigo_produto=@p0", Produto).Rows
+                   Assert.Equal(1, separado.Count)
+                   Assert.Equal({2D, 48D, 1D, CDec(Fornecedor)}, {CDec(separado(0)(0)), CDec(separado(0)(1)), CDec(separado(0)(2)), CDec(separado(0)(3))})
+                   tela.Close()
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub CalendarioMostraOPedidoAtrasadoEConfirmaAEntrega()
         Executa(Sub()
