@@ -135,16 +135,22 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ''' <summary>The accounts screen from the menu, the debit accounts of the name searched.</summary>
+    Private Shared Function ContasProcuradas(fantasia As String) As frm_financeiro_contas
+        Dim tela = DirectCast(PeloMenu("btnGerenciamentoConta", "frm_financeiro_contas"), frm_financeiro_contas)
+        tela.optDebitoContas.Checked = True
+        tela.cmbOpcaoProcura.Text = "Fantasia" : tela.txtCriterioProcura.Text = fantasia
+        tela.btnProcuraContas.PerformClick()
+        Return tela
+    End Function
+
     ''' <summary>The settlement dialog refuses a missing or unknown bank and settles nothing.</summary>
     <Fact>
     Public Sub BaixaSemBancoNaoCompensa()
         NaTela(Sub()
                    Dim conta = NovaConta("DEBITO", "CONTA SEM BANCO TESTE", 10, Date.Today)
                    Try
-                       Dim tela = DirectCast(PeloMenu("btnGerenciamentoConta", "frm_financeiro_contas"), frm_financeiro_contas)
-                       tela.optDebitoContas.Checked = True
-                       tela.cmbOpcaoProcura.Text = "Fantasia" : tela.txtCriterioProcura.Text = "CONTA SEM BANCO TESTE"
-                       tela.btnProcuraContas.PerformClick()
+                       Dim tela = ContasProcuradas("CONTA SEM BANCO TESTE")
                        CType(tela.grdControlContas.DataSource, DataTable).Rows(0)("Check") = "1"
                        QuandoAbrir(Of frm_financeiro_contas_baixa)(Sub(d) Depois(d, Sub()
                                                                                                         d.btnGravar.PerformClick()
@@ -408,10 +414,7 @@ Public Class FinanceTests
         NaTela(Sub()
                    Dim conta = NovaConta("DEBITO", "CONTA EDITA TESTE", 10, Date.Today)
                    Try
-                       Dim tela = DirectCast(PeloMenu("btnGerenciamentoConta", "frm_financeiro_contas"), frm_financeiro_contas)
-                       tela.optDebitoContas.Checked = True
-                       tela.cmbOpcaoProcura.Text = "Fantasia" : tela.txtCriterioProcura.Text = "CONTA EDITA TESTE"
-                       tela.btnProcuraContas.PerformClick()
+                       Dim tela = ContasProcuradas("CONTA EDITA TESTE")
                        CType(tela.grdControlContas.DataSource, DataTable).Rows(0)("Check") = "1"
                        QuandoAbrir(Of frm_financeiro_edita_contas)(Sub(d)
                                                                        d.txtValorBruto.Text = "30"
@@ -438,10 +441,7 @@ Public Class FinanceTests
         NaTela(Sub()
                    Dim conta = NovaConta("DEBITO", "CONTA PROGRAMADA TESTE", 20, Date.Today)
                    Try
-                       Dim tela = DirectCast(PeloMenu("btnGerenciamentoConta", "frm_financeiro_contas"), frm_financeiro_contas)
-                       tela.optDebitoContas.Checked = True
-                       tela.cmbOpcaoProcura.Text = "Fantasia" : tela.txtCriterioProcura.Text = "CONTA PROGRAMADA TESTE"
-                       tela.btnProcuraContas.PerformClick()
+                       Dim tela = ContasProcuradas("CONTA PROGRAMADA TESTE")
                        tela.grdViewContas.FocusedRowHandle = 0
                        tela.CarregaNumeroControle()
                        Assert.Equal(conta.ToString, tela.lblNumeroControle.Text)
