@@ -184,6 +184,8 @@ Public Class JobsTests
                        ' Register 1 as a SAT register, read as the start reads it.
                        Banco("update gw_config_cx set cupom_eletronico='1',sat_habilitado='1',servidor_sat='127.0.0.1' where numero_caixa=1")
                        ObtemConfiguracaoLoja()
+                       ' A SAT register's fiscal menu, as its start shows it (the screen shows the tab of the register's kind as it loads).
+                       Telas.frm_menufiscal = Nothing
                        PortaWamp = porta.ToString
                        QuandoAbrir(Of frm_menufiscal)(Sub(m)
                                                           m.XtraTabControl1.SelectedTabPage = m.tabSat
@@ -202,6 +204,7 @@ Public Class JobsTests
                        servidor.Kill()
                        Banco("update gw_config_cx set cupom_eletronico='0',sat_habilitado='0' where numero_caixa=1")
                        ObtemConfiguracaoLoja()
+                       Telas.frm_menufiscal = Nothing
                    End Try
                End Sub)
     End Sub

@@ -83,7 +83,12 @@ Namespace DevExpress.XtraTab
             Dim want = TabPages.Where(Function(p) p.PageVisible).ToList()
             Dim sel = SelectedTabPage
             syncing = True
+            ' Mono moves the focus into the control, reading its selected tab mid-change, when a tab taken off or moved holds the active
+            ' control of the form (or container) it lies on: that has none meanwhile.
+            Dim form = TryCast(GetContainerControl(), ContainerControl), ativo = form?.ActiveControl
+            Dim focado = ativo IsNot Nothing AndAlso Contains(ativo) AndAlso Not MyBase.TabPages.Cast(Of TabPage)().SequenceEqual(want)
             Try
+                If focado Then form.ActiveControl = Nothing
                 For Each p In TabPages
                     p.Owner = Me
                 Next
@@ -106,6 +111,7 @@ Namespace DevExpress.XtraTab
             Finally
                 syncing = False
             End Try
+            If focado AndAlso Contains(ativo) Then form.ActiveControl = ativo
             If initCount > 0 Then prev = SelectedTabPage
             If SelectedTabPage IsNot prev Then OnSelectedIndexChanged(EventArgs.Empty)
         End Sub
