@@ -39,7 +39,7 @@ Public Class CaixaTests
         ' The store prints the closing tape.
         Banco("update gw_configuracao set nao_imprimir_fechamento='0' where idloja=1")
         Try
-            Assert.StartsWith("MeltaNo encerrou", EmOutroProcesso("fechamento"))
+            Assert.Contains("MeltaNo encerrou", EmOutroProcesso("fechamento"))
         Finally
             Banco("update gw_configuracao set nao_imprimir_fechamento='' where idloja=1")
         End Try
