@@ -318,8 +318,6 @@ Public Class NFeReportsTests
     Public Sub RelatorioGeraComALojaMarcada(botao As String, tela As String, gerar As String, empresas As String)
         NaTela(Sub()
                    Inicia()
-                   Dim criouLoja = Valor("select id from gw_empresasatende where idloja=1") Is Nothing
-                   If criouLoja Then Banco("insert into gw_empresasatende (idloja,fantasia,razao) values (1,@p0,@p1)", NomeFantasia, RazaoSocial)
                    Dim relatorio = PeloMenu(botao, tela)
                    Dim lojas = Campo(Of DevExpress.XtraGrid.Views.Grid.GridView)(relatorio, empresas)
                    Dim marca = If(lojas.Columns("Check"), lojas.Columns("Checar"))
@@ -330,7 +328,6 @@ Public Class NFeReportsTests
                    Campo(Of DevExpress.XtraBars.BarItem)(relatorio, gerar).PerformClick()
                    Espera()
                    relatorio.Close()
-                   If criouLoja Then Banco("delete from gw_empresasatende where idloja=1")
                    Assert.Empty(Mensagens.Where(Function(m) m.Contains("erro") OrElse m.Contains("Unknown") OrElse m.Contains("selecionar pelo menos")))
                End Sub)
     End Sub

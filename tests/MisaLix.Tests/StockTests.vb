@@ -10,17 +10,11 @@ Imports MisaLix
 Public Class DadosEstoque
     Implements IDisposable
     Public Const Produto As Integer = 770101, Insumo As Integer = 770102, Produzido As Integer = 770103, Fornecedor As Integer = 770901, Cnpj As String = "11444777000161"
-    Private criouSetor, criouLoja As Boolean
     Public Sub New()
         NaTela(Sub()
                    ' The regional settings of the machines MisaLix runs on: quantities and amounts with comma decimals.
                    Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-BR")
                    Inicia()
-                   ' The stores served, as the installation keeps them.
-                   criouLoja = Valor("select id from gw_empresasatende where idloja=1") Is Nothing
-                   If criouLoja Then Banco("insert into gw_empresasatende (idloja,fantasia,razao) values (1,@p0,@p1)", NomeFantasia, RazaoSocial)
-                   criouSetor = Valor("select id from gw_setores_estoque where excluido=0 and idloja=1 and descricao='ESTOQUE CENTRAL'") Is Nothing
-                   If criouSetor Then Banco("insert into gw_setores_estoque (idloja,descricao,datahora,codigo_operador,nome_operador,principal,excluido,desativado) values (1,'ESTOQUE CENTRAL',now(),9999,'USUARIO MASTER',1,0,'0')")
                    Banco("insert into gw_setores_estoque (idloja,descricao,datahora,codigo_operador,nome_operador,principal,excluido,desativado) values (1,'ESTOQUE BAR TESTE',now(),9999,'USUARIO MASTER',0,0,'0')")
                    Banco("insert into gw_produto (idloja,codigo,descricao,grupo,subgrupo,und_compra,und_venda,fator_conversao,preco_compra,valor_venda,excluido,datahora) values " &
                          "(1,@p0,'PRODUTO ESTOQUE TESTE','TESTE','TESTE','CX','UN',12,24,5,0,now()),(1,@p1,'INSUMO ESTOQUE TESTE','TESTE','TESTE','KG','KG',1,10,0,0,now()),(1,@p2,'PRATO PRODUZIDO TESTE','TESTE','TESTE','UN','UN',1,0,30,0,now())", Produto, Insumo, Produzido)
@@ -45,8 +39,6 @@ Public Class DadosEstoque
                    Banco("delete from gw_produto where codigo in (@p0,@p1,@p2)", Produto, Insumo, Produzido)
                    Banco("delete from gw_fornecedores where cnpj=@p0", Cnpj)
                    Banco("delete from gw_setores_estoque where idloja=1 and descricao='ESTOQUE BAR TESTE'")
-                   If criouSetor Then Banco("delete from gw_setores_estoque where idloja=1 and descricao='ESTOQUE CENTRAL'")
-                   If criouLoja Then Banco("delete from gw_empresasatende where idloja=1")
                End Sub)
     End Sub
 End Class
