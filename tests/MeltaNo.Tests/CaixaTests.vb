@@ -19,9 +19,7 @@ Public Class CaixaTests
         Dim tela = Balcao()
         FormaDinheiro()
         QuandoAbrir(Of frm_fechamento_caixa)(Sub(f)
-                                                 For i = 0 To f.grdViewPagamento.RowCount - 1
-                                                     If f.grdViewPagamento.GetRowCellValue(i, "Descrição").ToString = "DINHEIRO" Then f.grdViewPagamento.FocusedRowHandle = i
-                                                 Next
+                                                 Foca(f.grdViewPagamento, "Descrição", "DINHEIRO")
                                                  f.txtvalor.Text = "50,00"
                                                  Tecla(f.txtvalor, Keys.Enter)
                                                  Tecla(f, Keys.F5)
@@ -55,9 +53,7 @@ Public Class CaixaTests
         Dim tela = Balcao()
         Dim marca = Fita().Length
         QuandoAbrir(Of frm_fechamento_reimprimir)(Sub(r)
-                                                      For i = 0 To r.GridView1.RowCount - 1
-                                                          If r.GridView1.GetRowCellValue(i, "Nº Fechamento").ToString = abertura Then r.GridView1.FocusedRowHandle = i
-                                                      Next
+                                                      Foca(r.GridView1, "Nº Fechamento", abertura)
                                                       Tecla(r, Keys.F5)
                                                       Tecla(r, Keys.Escape)
                                                   End Sub)
@@ -83,9 +79,7 @@ Public Class CaixaTests
                    Assert.Contains("SUPRIMENTO DINHEIRO R$ 25,00", Fita(marca))
                    ' F8 on the row takes it back out of the drawer.
                    QuandoAbrir(Of frm_controle_troco)(Sub(t)
-                                                          For i = 0 To t.GridView1.RowCount - 1
-                                                              If t.GridView1.GetRowCellValue(i, "id").ToString = extra.ToString Then t.GridView1.FocusedRowHandle = i
-                                                          Next
+                                                          Foca(t.GridView1, "id", extra.ToString)
                                                           Tecla(t, Keys.F8)
                                                           Tecla(t, Keys.Escape)
                                                       End Sub)
@@ -181,9 +175,7 @@ Public Class CaixaTests
                    Assert.Contains("REPIQUE", Fita(marca))
                    ' Delete on its row takes it back out.
                    QuandoAbrir(Of frm_repique_controle)(Sub(r)
-                                                            For i = 0 To r.GridView1.RowCount - 1
-                                                                If r.GridView1.GetRowCellValue(i, "id").ToString = repique.ToString Then r.GridView1.FocusedRowHandle = i
-                                                            Next
+                                                            Foca(r.GridView1, "id", repique.ToString)
                                                             Tecla(r, Keys.Delete)
                                                             Tecla(r, Keys.Escape)
                                                         End Sub)

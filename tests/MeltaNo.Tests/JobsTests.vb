@@ -225,9 +225,7 @@ Public Class JobsTests
                    bilheteria.Show()
                    Espera()
                    Try
-                       For i = 0 To bilheteria.grdViewShow.RowCount - 1
-                           If bilheteria.grdViewShow.GetRowCellValue(i, "Nº Show").ToString = show.ToString Then bilheteria.grdViewShow.FocusedRowHandle = i
-                       Next
+                       Foca(bilheteria.grdViewShow, "Nº Show", show.ToString)
                        Clique(bilheteria.grdControlShow)
                        bilheteria.grdViewDatas.FocusedRowHandle = 0
                        Clique(bilheteria.grdControlDatas)

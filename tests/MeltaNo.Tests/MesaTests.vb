@@ -23,9 +23,7 @@ Public Class MesaTests
                    Assert.Equal("1", Valor("select bloqueio from meltano_bloqueio where numero_cartao=@p0", cartao).ToString)
                    ' Delete on its row in the list unblocks it.
                    QuandoAbrir(Of frm_cartao_bloquear)(Sub(b)
-                                                           For i = 0 To b.grdViewCartao.RowCount - 1
-                                                               If b.grdViewCartao.GetRowCellValue(i, "Nº Cartão").ToString = cartao Then b.grdViewCartao.FocusedRowHandle = i
-                                                           Next
+                                                           Foca(b.grdViewCartao, "Nº Cartão", cartao)
                                                            Tecla(b.grdControlCartao, Keys.Delete)
                                                            Tecla(b, Keys.Escape)
                                                        End Sub)
@@ -95,9 +93,7 @@ Public Class MesaTests
                        LancaItem(tela, codigo, "3")
                        tela.NovaVenda(True)
                        QuandoAbrir(Of frm_mapa)(Sub(m)
-                                                    For i = 0 To m.lytViewCartao.RowCount - 1
-                                                        If m.lytViewCartao.GetRowCellValue(i, "cartao").ToString = mesa Then m.lytViewCartao.FocusedRowHandle = i
-                                                    Next
+                                                    Foca(m.lytViewCartao, "cartao", mesa)
                                                     Tecla(m, Keys.F5)
                                                 End Sub)
                        Tecla(tela, Keys.L Or Keys.Control)

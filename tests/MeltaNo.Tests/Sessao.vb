@@ -232,11 +232,16 @@ Friend Module Sessao
         Return Valor("select id from gw_formas_recebimento where idloja=1 and excluido=0 and descricao='DINHEIRO'").ToString
     End Function
 
+    ''' <summary>Selects the row of the view whose column holds the value.</summary>
+    Public Sub Foca(vista As DevExpress.XtraGrid.Views.Base.ColumnView, coluna As String, valor As String)
+        For i = 0 To vista.RowCount - 1
+            If vista.GetRowCellValue(i, coluna).ToString = valor Then vista.FocusedRowHandle = i
+        Next
+    End Sub
+
     ''' <summary>On the payment screen: the amount in cash (F9), then F9 with no amount closes the sale.</summary>
     Public Sub PagaEmDinheiro(r As frm_vendas_recebimento, valor As String)
-        For i = 0 To r.gdvFormaPagamento.RowCount - 1
-            If r.gdvFormaPagamento.GetRowCellValue(i, "Descrição").ToString = "DINHEIRO" Then r.gdvFormaPagamento.FocusedRowHandle = i
-        Next
+        Foca(r.gdvFormaPagamento, "Descrição", "DINHEIRO")
         r.txtvalor.Text = valor
         Tecla(r, Keys.F9)
         r.txtvalor.Text = ""

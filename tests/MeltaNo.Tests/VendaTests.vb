@@ -4,13 +4,6 @@ Imports MeltaNo
 ''' <summary>The sale screen's jobs beside item entry: hold, favourites, pizza, combo, complements, observation, quantity, messages.</summary>
 Public Class VendaTests
 
-    ''' <summary>Selects the row of the view whose column holds the value.</summary>
-    Private Shared Sub Foca(vista As DevExpress.XtraGrid.Views.Base.ColumnView, coluna As String, valor As String)
-        For i = 0 To vista.RowCount - 1
-            If vista.GetRowCellValue(i, coluna).ToString = valor Then vista.FocusedRowHandle = i
-        Next
-    End Sub
-
     <Fact>
     Public Sub VendaEmEsperaERetomadaPeloCtrlE()
         NaTela(Sub()
