@@ -56,7 +56,7 @@ REENVIA_CANCELAMENTO_PASS01:
                 ' Each 573 in the event reply resends the same cancellation with the sequence
                 ' number raised by one, so resending stops only when a status other than 573
                 ' comes back.
-                Dim retorno As RetornoRecepcaoEvento = servico.RecepcaoEventoCancelamento(idLote, numeroSequencialEvento, tabela.Rows(0).Item("nProt"), tabela.Rows(0).Item("chNFe"), "TESTE DE CANCELAMENTO DA NFE", Me.informacaoEmitente.CNPJ)
+                Dim retorno As RetornoRecepcaoEvento = servico.RecepcaoEventoCancelamento(idLote, numeroSequencialEvento, tabela.Rows(0).Item("nProt"), tabela.Rows(0).Item("chNFe"), _motivoCancelamento, Me.informacaoEmitente.CNPJ)
                 If (TrataRetornoNfe(retorno.Retorno.cStat) = True) Then
                     If (retorno.Retorno.retEvento.Count > 0) Then
                         If (retorno.Retorno.retEvento(0).infEvento.cStat = 573) Then
