@@ -5,8 +5,6 @@
 ' notes it authorised, their events and the voided number ranges.
 Imports System.IO
 Imports System.Security
-Imports System.Security.Cryptography
-Imports System.Security.Cryptography.Xml
 Imports System.Xml
 Imports NFe.Classes
 Imports NFe.Classes.Informacoes.Identificacao.Tipos
@@ -152,7 +150,8 @@ Namespace NFe.Servicos
         Friend Shared Function ReceberLote(lote As XmlDocument, cfg As ConfiguracaoServico) As retEnviNFe
             Dim retorno As New retEnviNFe With {.versao = Versao(lote), .tpAmb = cfg.tpAmb, .verAplic = Aplicacao, .cUF = cfg.cUF, .dhRecbto = Agora()}
             Dim documentos = lote.GetElementsByTagName("NFe", FuncoesXml.Ns).Cast(Of XmlElement)().ToList()
-            If documentos.Count = 0 OrElse documentos.Count > 50 Then
+            ' The layout requires each NF-e's Signature: a lot with an unsigned one fails its schema.
+            If documentos.Count = 0 OrElse documentos.Count > 50 OrElse documentos.Any(Function(d) d.GetElementsByTagName("Signature", Assinatura.XmlDsig).Count = 0) Then
                 retorno.cStat = 225
                 retorno.xMotivo = "Rejeição: Falha no Schema XML do lote de NFe"
                 Return retorno
@@ -205,17 +204,9 @@ Namespace NFe.Servicos
             Return registro
         End Function
 
-        ' digVal: the digest the signature carries, or the SHA-1 of the canonical infNFe of an unsigned note.
+        ' digVal: the digest the signature carries.
         Private Shared Function Digest(documento As XmlDocument) As String
-            Dim assinado = documento.GetElementsByTagName("DigestValue", Assinatura.XmlDsig)
-            If assinado.Count > 0 Then Return assinado(0).InnerText
-            Dim canonico As New XmlDsigC14NTransform()
-            Dim parte As New XmlDocument With {.PreserveWhitespace = True}
-            parte.AppendChild(parte.ImportNode(documento.GetElementsByTagName("infNFe", FuncoesXml.Ns)(0), True))
-            canonico.LoadInput(parte)
-            Using sha = SHA1.Create()
-                Return Convert.ToBase64String(sha.ComputeHash(CType(canonico.GetOutput(GetType(Stream)), Stream)))
-            End Using
+            Return documento.GetElementsByTagName("DigestValue", Assinatura.XmlDsig)(0).InnerText
         End Function
 
         Friend Shared Function Status(pedido As XmlDocument, cfg As ConfiguracaoServico) As retConsStatServ
