@@ -13,8 +13,8 @@ Imports ObviVik
 Public NotInheritable Class Gerenciador
     Public Const Loja As String = "901"
     Public Const ChaveSat As String = "ASSINATURA-AC-DE-TESTE"
-    ' A certificate serial the user's store does not hold: the NF-e jobs go on, unsigned.
-    Public Const SerialAusente As String = "0A1B2C3D"
+    ' The company's certificate, made by the tests and put in the user's store: the NF-e jobs sign with it.
+    Public Shared Certificado As X509Certificate2
     Public Shared ReadOnly Form As frm_gerenciador = Prepara()
     Private Shared Servidor As Process
 
@@ -42,8 +42,13 @@ Public NotInheritable Class Gerenciador
         Next
         PortaWamp = IniciaServidor()
         Limpa()
-        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Limpa()
-        Sql("insert into gw_configuracao (idloja,certificado_serial,certificado_tipo,certificado_provedor,chave_sat,nfe_modo_conexao,VersaoNFeAutorizacao) values (@0,@1,'1','',@2,'Sincrono','3.10')", Loja, SerialAusente, ChaveSat)
+        Certificado = FazCertificado()
+        Instala(Certificado)
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                             Limpa()
+                                                             Repositorio(Sub(r) r.Remove(Certificado))
+                                                         End Sub
+        Sql("insert into gw_configuracao (idloja,certificado_serial,certificado_tipo,certificado_provedor,chave_sat,nfe_modo_conexao,VersaoNFeAutorizacao) values (@0,@1,'1','',@2,'Sincrono','3.10')", Loja, Certificado.SerialNumber, ChaveSat)
         Sql("insert into gw_config_cx (numero_caixa,codigo_ativacao,numero_serie_sat) values (@0,'123456789','')", Loja)
         Sql("insert into gw_nota_configuracao (idloja,ativo,ambiente,modelo_documento,estado,versao) values (@0,1,'HOMOLOGAÇÃO','55','SP','3.01')", Loja)
         Sql("insert into gw_nota_numero_nota (idloja,ambiente,numero_nfe) values (@0,'HOMOLOGACAO',0)", Loja)
@@ -119,28 +124,30 @@ Public NotInheritable Class Gerenciador
         GetType(SatDll).GetField("CodigoAtivacao", BindingFlags.NonPublic Or BindingFlags.Static).SetValue(Nothing, Nothing)
     End Sub
 
-    ''' <summary>
-    ''' The company's certificate in the user's store, as its installer leaves it (made here with
-    ''' openssl), and its serial in the store's configuration.
-    ''' </summary>
-    Public Shared Function Certificado() As X509Certificate2
+    ''' <summary>A certificate with its private key, as the company's installer brings it (made here with openssl).</summary>
+    Private Shared Function FazCertificado() As X509Certificate2
         Dim arquivo = Path.Combine(Path.GetTempPath(), "ObviVik.Tests", "certificado")
         For Each argumentos In {"req -x509 -newkey rsa:2048 -nodes -subj /CN=EMPRESA_DE_TESTE -days 365 -keyout {0}.key -out {0}.crt",
                                 "pkcs12 -export -inkey {0}.key -in {0}.crt -out {0}.pfx -passout pass: -keypbe PBE-SHA1-3DES -certpbe PBE-SHA1-3DES -macalg sha1"}
             Process.Start(New ProcessStartInfo("openssl", String.Format(argumentos, arquivo)) With {.UseShellExecute = False, .RedirectStandardError = True}).WaitForExit()
         Next
-        Dim c As New X509Certificate2(arquivo & ".pfx", "", X509KeyStorageFlags.PersistKeySet)
-        Repositorio(Sub(r) r.Add(c))
-        Sql("update gw_configuracao set certificado_serial=@1 where idloja=@0", Loja, c.SerialNumber)
-        Return c
+        Return New X509Certificate2(arquivo & ".pfx", "", X509KeyStorageFlags.PersistKeySet)
     End Function
 
-    Public Shared Sub RetiraCertificado(c As X509Certificate2)
-        Sql("update gw_configuracao set certificado_serial=@1 where idloja=@0", Loja, SerialAusente)
-        Repositorio(Sub(r) r.Remove(c))
+    ''' <summary>
+    ''' Puts the certificate in the user's store with its private key. Mono's X509Store keeps only the
+    ''' certificate; its own store (Mono.Security) keeps the key beside it.
+    ''' </summary>
+    Public Shared Sub Instala(c As X509Certificate2)
+        Repositorio(Sub(r) r.Add(c))
+        Dim gerente = Type.GetType("Mono.Security.X509.X509StoreManager, Mono.Security, Version=4.0.0.0, Culture=neutral, PublicKeyToken=0738eb9f132ed756")
+        If gerente Is Nothing Then Return
+        Dim certificadoMono = Activator.CreateInstance(gerente.Assembly.GetType("Mono.Security.X509.X509Certificate"), c.RawData)
+        certificadoMono.RSA = c.PrivateKey
+        gerente.GetProperty("CurrentUser").GetValue(Nothing).Personal.Import(certificadoMono)
     End Sub
 
-    Private Shared Sub Repositorio(acao As Action(Of X509Store))
+    Public Shared Sub Repositorio(acao As Action(Of X509Store))
         Dim repositorio As New X509Store(StoreName.My, StoreLocation.CurrentUser)
         repositorio.Open(OpenFlags.ReadWrite)
         acao(repositorio)

@@ -55,8 +55,21 @@ Public Class RegrasTests
         Try
             Assert.Equal("Certificado não foi configurado,operação cancelada!", G.Pede("EMISSAO NFE", pedido:="90121", operador:=Loja))
         Finally
-            G.Sql("update gw_configuracao set certificado_serial=@1 where idloja=@0", Loja, G.SerialAusente)
+            G.Sql("update gw_configuracao set certificado_serial=@1 where idloja=@0", Loja, G.Certificado.SerialNumber)
+            G.Privado(G.Form, "CarregaConfiguracao")
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub Emissao_nfe_sem_o_certificado_no_repositorio_vai_sem_assinatura_e_e_recusada()
+        G.NotaFiscal("90126")
+        G.Repositorio(Sub(r) r.Remove(G.Certificado))
+        Try
+            Assert.Equal("Rejeição: Falha no Schema XML do lote de NFe", G.Pede("EMISSAO NFE", pedido:="90126", operador:=Loja))
+        Finally
+            G.Instala(G.Certificado)
+        End Try
+        Assert.Equal("", G.Sql("select concat(ifnull(chNFe,''),ifnull(nProt,'')) from gw_nota_identificacao where idloja=@0 and numero_controle=90126", Loja).Rows(0)(0))
     End Sub
 
     <Fact>
@@ -68,8 +81,8 @@ Public Class RegrasTests
     Public Sub Cancelamento_nfe_ja_cancelada_devolve_a_recusa_da_sefaz()
         G.NotaFiscal("90123")
         G.Pede("EMISSAO NFE", pedido:="90123", operador:=Loja)
-        G.Pede("CANCELAMENTO NFE", pedido:="90123", operador:=Loja)
-        Assert.Equal("Rejeição: NF-e já está cancelada na base de dados da SEFAZ", G.Pede("CANCELAMENTO NFE", pedido:="90123", operador:=Loja))
+        G.Pede("CANCELAMENTO NFE", pedido:="90123", operador:=Loja, nomeOperador:="CLIENTE DESISTIU DA COMPRA")
+        Assert.Equal("Rejeição: NF-e já está cancelada na base de dados da SEFAZ", G.Pede("CANCELAMENTO NFE", pedido:="90123", operador:=Loja, nomeOperador:="CLIENTE DESISTIU DA COMPRA"))
         Assert.Equal(1, Linhas("select id from gw_nota_evento where idloja=@0 and numero_controle=90123", Loja))
     End Sub
 

@@ -125,8 +125,12 @@ Public Class TrabalhosTests
     Public Sub Cancelamento_nfe_registra_o_evento_de_cancelamento()
         G.NotaFiscal("90112")
         G.Pede("EMISSAO NFE", pedido:="90112", operador:=Loja)
-        Assert.Equal("OK", G.Pede("CANCELAMENTO NFE", pedido:="90112", operador:=Loja))
+        Assert.Equal("OK", G.Pede("CANCELAMENTO NFE", pedido:="90112", operador:=Loja, nomeOperador:="CLIENTE DESISTIU DA COMPRA"))
         Assert.Equal("135", G.Sql("select cstat from gw_nota_evento where idloja=@0 and numero_controle=90112 and tipo_evento='110111'", Loja).Rows(0)(0))
+        ' The event sent to SEFAZ, as ObviVik saves it, carries the reason typed.
+        Dim chave = G.Sql("select chNFe from gw_nota_identificacao where idloja=@0 and numero_controle=90112", Loja).Rows(0)(0).ToString
+        Assert.Contains(Directory.GetFiles(Path.Combine(Application.StartupPath, "Sat", "NFeNFCe", "Emissao"), "*-ped-eve.xml").Select(AddressOf File.ReadAllText),
+                        Function(evento) evento.Contains("<chNFe>" & chave & "</chNFe>") AndAlso evento.Contains("<xJust>CLIENTE DESISTIU DA COMPRA</xJust>"))
     End Sub
 
     <Fact>
@@ -145,13 +149,7 @@ Public Class TrabalhosTests
 
     <Fact>
     Public Sub Consultar_certificado_devolve_a_validade_do_certificado_da_loja()
-        Dim certificado = G.Certificado()
-        Try
-            Dim validade = G.Pede("CONSULTAR CERTIFICADO")
-            Assert.Equal(certificado.GetExpirationDateString, validade)
-        Finally
-            G.RetiraCertificado(certificado)
-        End Try
+        Assert.Equal(G.Certificado.GetExpirationDateString, G.Pede("CONSULTAR CERTIFICADO"))
     End Sub
 
     <Fact>
