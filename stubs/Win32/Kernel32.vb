@@ -6,14 +6,14 @@ Imports System.Text
 ''' The INI calls with the Windows rules the callers rely on: sections and keys match whatever their
 ''' case, a value loses the blanks around it and one pair of enclosing quotes, a missing file, section
 ''' or key yields the default, and a write creates the file, the section or the key when missing (not
-''' the folder). The file is in the system's ANSI code page (1252 on Windows, UTF-8 without BOM
-''' under Mono on Linux) with CRLF line ends. On a machine whose paths are
+''' the folder). The file is in UTF-8 without BOM whatever the machine's locale (the encoding GwServer
+''' reads and writes the request and answer files in) with CRLF line ends. On a machine whose paths are
 ''' not in Windows form, a Windows path is taken over: backslashes become slashes, the drive letter
 ''' falls away (c:\EvraFen\Sat is /EvraFen/Sat) and the file name matches whatever its case.
 ''' </summary>
 Public Module Kernel32
 
-    Private ReadOnly Ansi As Encoding = If(Encoding.Default.CodePage = 65001, New UTF8Encoding(False), Encoding.Default)
+    Private ReadOnly Codificacao As Encoding = New UTF8Encoding(False)
 
     ''' <summary>
     ''' Copies the value, or the default, into lpReturnedString, cut to nSize - 1 characters, and
@@ -58,7 +58,7 @@ Public Module Kernel32
             linhas.Add("[" & lpAppName & "]")
             linhas.Add(lpKeyName & "=" & lpString)
         End If
-        File.WriteAllText(arquivo, String.Concat(linhas.Select(Function(l) l & vbCrLf)), Ansi)
+        File.WriteAllText(arquivo, String.Concat(linhas.Select(Function(l) l & vbCrLf)), Codificacao)
         Return 1
     End Function
 
@@ -76,7 +76,7 @@ Public Module Kernel32
     Private Function LerLinhas(ByVal arquivo As String) As List(Of String)
         arquivo = CaminhoLocal(arquivo)
         If Not File.Exists(arquivo) Then Return New List(Of String)
-        Return File.ReadAllLines(arquivo, Ansi).ToList()
+        Return File.ReadAllLines(arquivo, Codificacao).ToList()
     End Function
 
     Private Function LinhaSecao(ByVal linhas As List(Of String), ByVal secao As String) As Integer

@@ -59,7 +59,7 @@ Public Class NFeReportsTests
         Return servidor
     End Function
 
-    ''' <summary>Answers the next request to the fiscal manager as ObviVik does (msg in its answer file); gives the request file.</summary>
+    ''' <summary>Answers the next request to the fiscal manager as ObviVik does (msg, quoted, in its answer file, through its INI call); gives the request file.</summary>
     Private Shared Function Gerenciador(sat As String, resposta As String) As Task(Of String)
         Return Task.Run(Function()
                             Dim requisicao = IO.Path.Combine(sat, "ObviVikReq1.ini")
@@ -67,7 +67,7 @@ Public Class NFeReportsTests
                             While Not IO.File.Exists(requisicao) AndAlso Now < limite
                                 Threading.Thread.Sleep(100)
                             End While
-                            IO.File.WriteAllText(IO.Path.Combine(sat, "ObviVikResp1.ini"), "[NumeroCaixa1]" & vbNewLine & "msg=" & resposta & vbNewLine)
+                            Kernel32.WritePrivateProfileString("NumeroCaixa1", "msg", """" & resposta & """", IO.Path.Combine(sat, "ObviVikResp1.ini"))
                             Return IO.File.ReadAllText(requisicao)
                         End Function)
     End Function
@@ -167,13 +167,13 @@ Public Class NFeReportsTests
                        Try
                            Dim tela = DirectCast(PeloMenu("btnNFeEmissao", "frm_nfe_emissao"), frm_nfe_emissao)
                            tela.lblNumeroControle.Text = "990030"
-                           Dim requisicao = Gerenciador(sat, "Rejeicao: CNPJ do destinatario invalido")
+                           Dim requisicao = Gerenciador(sat, "Rejeição: Falha no Schema XML do lote de NFe")
                            Mensagens.Clear() : Respostas.Enqueue("Yes")
                            tela.btnGerarNota.PerformClick()
                            Espera()
                            requisicao.Wait()
-                           Assert.Contains("Rejeicao: CNPJ do destinatario invalido", Mensagens)
-                           Assert.Equal("Rejeicao: CNPJ do destinatario invalido", tela.lblOcorrencia.Text)
+                           Assert.Contains("Rejeição: Falha no Schema XML do lote de NFe", Mensagens)
+                           Assert.Equal("Rejeição: Falha no Schema XML do lote de NFe", tela.lblOcorrencia.Text)
                            Assert.Equal(0, CInt(Valor("select gerada from gw_nota_identificacao where idloja=1 and numero_controle=990030")))
                            tela.Close()
                        Finally
