@@ -1904,7 +1904,7 @@ CREATE TABLE `gw_desconto_produto` (
   `fechado` INT NULL DEFAULT 0,
   `iddesconto_cadastro` BIGINT NULL DEFAULT 0,
   `idloja` BIGINT NULL DEFAULT 0,
-  `mesa` TEXT NULL DEFAULT '',
+  `mesa` INT NULL DEFAULT 0,
   `modulo` TEXT NULL DEFAULT '',
   `nome_gerente` TEXT NULL DEFAULT '',
   `nome_operador` TEXT NULL DEFAULT '',
@@ -2702,8 +2702,8 @@ CREATE TABLE `gw_financeiro_preconciliacao` (
   `nome_operador` TEXT NULL DEFAULT '',
   `numero_caixa` BIGINT NULL DEFAULT 0,
   `numero_caixamov` BIGINT NULL DEFAULT 0,
-  `numero_conta_credito` TEXT NULL DEFAULT '',
-  `numero_conta_debito` TEXT NULL DEFAULT '',
+  `numero_conta_credito` BIGINT NULL DEFAULT 0,
+  `numero_conta_debito` BIGINT NULL DEFAULT 0,
   `numero_fechamento` BIGINT NULL DEFAULT 0,
   `observacao` MEDIUMTEXT NULL DEFAULT '',
   `pagamento_manual` TEXT NULL DEFAULT '',
@@ -2838,7 +2838,7 @@ CREATE TABLE `gw_fornecedores` (
   `cep` TEXT NULL DEFAULT '',
   `cidade` TEXT NULL DEFAULT '',
   `cnpj` TEXT NULL DEFAULT '',
-  `codigo` BIGINT NULL DEFAULT 0,
+  `codigo` DOUBLE AS (`id`) VIRTUAL,
   `codigo_banco` TEXT NULL DEFAULT '',
   `codigo_municipio` BIGINT NULL DEFAULT 0,
   `codigo_operador` BIGINT NULL DEFAULT 0,
@@ -4394,7 +4394,7 @@ CREATE TABLE `gw_pagamento_delivery_local` (
   `numero_portal_web` TEXT NULL DEFAULT '',
   `obsweb` MEDIUMTEXT NULL DEFAULT '',
   `pedido_web` TEXT NULL DEFAULT '',
-  `previsao_entrega` DATETIME NULL,
+  `previsao_entrega` TEXT NULL DEFAULT '',
   `retira_balcao` TEXT NULL DEFAULT '',
   `taxa_entrega` DECIMAL(18,4) NULL DEFAULT 0,
   `telefone` TEXT NULL DEFAULT '',
@@ -5010,12 +5010,12 @@ CREATE TABLE `gw_produto` (
   `grupo_fiscal_nfe` TEXT NULL DEFAULT '',
   `grupo_ipi` TEXT NULL DEFAULT '',
   `grupo_markup` TEXT NULL DEFAULT '',
-  `gw_bilheteiro` TEXT NULL DEFAULT '',
+  `gw_bilheteiro` INT NULL DEFAULT 0,
   `gw_bilheteiro_qtd` DECIMAL(18,4) NULL DEFAULT 0,
-  `gw_checkout` TEXT NULL DEFAULT '',
+  `gw_checkout` INT NULL DEFAULT 0,
   `gw_checkout_qtd` DECIMAL(18,4) NULL DEFAULT 0,
   `gw_cobrado` INT NULL DEFAULT 0,
-  `gw_ecommerce` TEXT NULL DEFAULT '',
+  `gw_ecommerce` INT NULL DEFAULT 0,
   `gw_mod_balcao` INT NULL DEFAULT 0,
   `gw_mod_cartao` INT NULL DEFAULT 0,
   `gw_mod_cartaolancamento` INT NULL DEFAULT 0,
@@ -5035,8 +5035,8 @@ CREATE TABLE `gw_produto` (
   `gw_mod_reserva` INT NULL DEFAULT 0,
   `gw_mod_suporte` INT NULL DEFAULT 0,
   `gw_mod_tablet` INT NULL DEFAULT 0,
-  `gw_modulo_gerencial` TEXT NULL DEFAULT '',
-  `gw_nfe` TEXT NULL DEFAULT '',
+  `gw_modulo_gerencial` INT NULL DEFAULT 0,
+  `gw_nfe` INT NULL DEFAULT 0,
   `gw_nfe_qtd` DECIMAL(18,4) NULL DEFAULT 0,
   `gw_per_acompanhamentoconsultor` DECIMAL(18,4) NULL DEFAULT 0,
   `gw_per_acompanhamentodemais` DECIMAL(18,4) NULL DEFAULT 0,
@@ -5113,7 +5113,7 @@ CREATE TABLE `gw_produto` (
   `preco_compra` DECIMAL(18,4) NULL DEFAULT 0,
   `producao` INT NULL DEFAULT 0,
   `produto_balanca` INT NULL DEFAULT 0,
-  `produto_motado` TEXT NULL DEFAULT '',
+  `produto_motado` INT NULL DEFAULT 0,
   `qtd_bilheteiro` INT NULL DEFAULT 0,
   `qtd_estoque_bruta` DECIMAL(18,4) NULL DEFAULT 0,
   `qtd_estoque_fator` DECIMAL(18,4) NULL DEFAULT 0,
@@ -6141,8 +6141,8 @@ CREATE TABLE `gw_sistema_licenca` (
   `gw_qtd_tablet` DECIMAL(18,4) NULL DEFAULT 0,
   `idloja` BIGINT NULL DEFAULT 0,
   `mod_web` INT NULL DEFAULT 0,
-  `modo_gerencial` TEXT NULL DEFAULT '',
-  `nfe` TEXT NULL DEFAULT '',
+  `modo_gerencial` INT NULL DEFAULT 0,
+  `nfe` INT NULL DEFAULT 0,
   `nome_operador` TEXT NULL DEFAULT '',
   `nome_vendedor` TEXT NULL DEFAULT '',
   `numero_caixa` BIGINT NULL DEFAULT 0,
@@ -6536,9 +6536,13 @@ CREATE TABLE `se` LIKE `ac`;
 CREATE TABLE `sp` LIKE `ac`;
 CREATE TABLE `to` LIKE `ac`;
 
--- Rows the programs cannot run without: store 1 with register 1, and one operator
--- (code 1, password 1) whose profile allows every action, to log in behind the licence.
+-- Rows the programs cannot run without: store 1 (its settings and its entry in the list of
+-- stores served) with register 1, and one operator (code 1, password 1) whose profile allows
+-- every action, to log in behind the licence. Register 1 shows every sale mode the module
+-- chooser lists and issues through the virtual fiscal printer (ECF) on COM1, whose serial
+-- number it records; GwEcfAux.ecf comes beside MeltaNo's exe with the build.
 INSERT INTO `gw_configuracao` (`idloja`) VALUES (1);
-INSERT INTO `gw_config_cx` (`numero_caixa`) VALUES (1);
+INSERT INTO `gw_empresasatende` (`idloja`, `fantasia`, `razao`) VALUES (1, 'LOJA 1', 'LOJA 1');
+INSERT INTO `gw_config_cx` (`numero_caixa`, `mesa_touch`, `mesa_teclador`, `cartao_touch`, `cartao_teclador`, `balcao_touch`, `balcao_teclador`, `cupom_eletronico`, `sat_habilitado`, `modelo_ecf`, `porta_serial_ecf`, `numero_serie_ecf`) VALUES (1, 1, 1, 1, 1, 1, 1, '0', '0', 'EPSON', 'COM1', 'VIRTUAL0000000000001');
 INSERT INTO `gw_usuarios` (`idloja`, `codigo`, `senha`, `nome`, `sobrenome`, `perfil`, `data_atualizacao`, `data_nascimento`, `admissao`, `dispensa`) VALUES (1, 1, '1', 'ADMINISTRADOR', '', 'ADMINISTRADOR', NOW(), '1890-01-01', '1890-01-01', '1890-01-01');
 INSERT INTO `gw_perfil` (`idloja`, `perfil`, `abertura_caixa`, `alterar_qtd`, `analisador_lucro`, `analise_compra`, `aplicar_desconto`, `arquivo_cadastro`, `arquivo_excluir_file`, `arquivo_fiscal`, `arquivo_incluir_file`, `arquivo_modificar`, `arquivo_movimentar`, `arquivo_visualizar_file`, `assistencia_agenda`, `assistencia_baixa`, `assistencia_cadocorrencia`, `assistencia_cados`, `assistencia_cadsetores`, `assistencia_central`, `assistencia_centrocusto`, `assistencia_excluir`, `assistencia_tabela`, `assistencia_tecnico`, `baixa_servicomenor`, `banco_carteira`, `bilheteiro_gerar_ingresso`, `cad_bancos`, `cad_desconto`, `cad_impostos`, `cad_obs`, `cad_setorestoque`, `cad_transportadora`, `cadastro_categoria`, `cadastro_cliente`, `cadastro_fornecedores`, `cadastro_grupo`, `cadastro_lucro`, `cadastro_perfil`, `cadastro_produto`, `cadastro_recebimento`, `cadastro_setor_contato`, `cadastro_tipo_contato`, `cadastro_tipo_ramoatividade`, `cadastro_unidade`, `cadastro_usuarios`, `caixa_delivery`, `caixa_reaberturamesa`, `cancelar_comanda`, `cancelar_ultimocupom`, `cartao_bloqueio`, `central_delivery`, `cest_cadastro`, `cfop`, `compras_autorizacao`, `compras_calendarioentrega`, `compras_cancelar_pedido`, `compras_cotacao`, `compras_emissao`, `compras_entrada`, `compras_gerenciador`, `compras_pedido_avulso`, `compras_relcotacao`, `compras_relentrada`, `compras_relsolicitacao`, `compras_requisicao`, `compras_solicitacao`, `config_dre`, `configuracoes`, `controle_poswifi`, `documentos_novo`, `documentos_todos`, `entregadores`, `estoque_expedicao`, `estoque_fichakardex`, `estoque_iventario`, `estoque_producao`, `estoque_relestoque`, `estoque_reliventario`, `estoque_relproducao`, `estoque_relrequisicao`, `estoque_relsetorestoque`, `estoque_requisicao`, `estoque_transferencia`, `excluir_produto_venda`, `exportacao`, `fechamento_caixa`, `feriados`, `ficha_tecnica`, `financeiro_antecipacao`, `financeiro_aporte`, `financeiro_compensarconta`, `financeiro_conciliarcaixa`, `financeiro_departamento`, `financeiro_excluirconta`, `financeiro_fluxocaixa`, `financeiro_gestorvendas`, `financeiro_lancarconta`, `financeiro_livrocaixa`, `financeiro_lixeira`, `financeiro_nfe`, `financeiro_previsao`, `gerar_codigo_barras`, `gerente_virtual`, `gestor_comissao`, `gestor_gerarcomissao`, `gestor_penduras`, `gestor_validade`, `gestor_visualizartodos`, `gw_sugestaoerros`, `imprimir_resumo_mov`, `incluir_troco`, `iss_federal`, `iss_municipal`, `mala_direta`, `mapa_cartao`, `markup`, `markup_cadastro`, `modelo_etiqueta`, `narureza_operacao`, `ncm`, `nfce_inutilizacao`, `nfe_cartacorrecao`, `nfe_configuracao`, `nfe_excluir`, `nfe_gestor`, `nfe_inutilizar`, `orcamento_cadcomissao`, `orcamento_calendario`, `orcamento_calendario_somenteeventos`, `orcamento_cancelar_gestor`, `orcamento_contrato`, `orcamento_controleentrada`, `orcamento_estoque`, `orcamento_excluir_transferencia`, `orcamento_gerarorcamento`, `orcamento_gestor`, `orcamento_gestoreventos`, `orcamento_gestoros`, `orcamento_local`, `orcamento_os`, `orcamento_receitasdespesas`, `orcamento_resumo`, `orcamento_transferencia`, `orcamento_visualizartodos`, `permitir_cortesia`, `plano_despesa`, `plano_receita`, `ponto_equilibrio`, `portal_alterar`, `produto_tabela_preco`, `produtos_nao_vendidos`, `rastreamento_produto`, `reajuste_preco`, `realizar_retirada`, `receita_despesas`, `regime_tributario`, `reimprimir_fechamento`, `rel_acertosbancarios`, `rel_antecipacaocontas`, `rel_aporteemprestimo`, `rel_balanco`, `rel_clientes`, `rel_conciliacao`, `rel_controlependura`, `rel_couvertmedio`, `rel_descompensacaocontas`, `rel_descontosrealizados`, `rel_entregadores`, `rel_financeiro_taxa`, `rel_formasrecebimento`, `rel_gerenciamentoconta`, `rel_grupo_subgrupo`, `rel_lista_observacoes`, `rel_lista_prod_venda`, `rel_mesasfechadas`, `rel_operadores`, `rel_pagamentoretirada`, `rel_produtoscancelados`, `rel_produtostransferidos`, `rel_reaberturamesa`, `rel_recebimentos`, `rel_servicostaxa`, `rel_transferecia_estoque`, `rel_transferenciabancaria`, `rel_trocoextra`, `rel_vendasproduto`, `rel_vendasxcompras`, `relatorio_cortesia`, `relatorio_requisicao_solicitacao`, `relatorio_transferencia_solicitacao`, `relatorio_validade`, `requisicao_setor_consumo`, `resumo_movimento`, `revenda_cadastro`, `revenda_pagamento`, `sem_servico`, `servico_atendimento`, `setores_impressao`, `sistema_adm`, `sistema_calendario`, `sistema_gestor`, `sistema_valores`, `solicitacao_mercadoria`, `status_faturamentocompras`, `status_geral`, `status_recdespesasgeral`, `status_recdespesasmespendente`, `tef_adm`, `transferencia_mesa`, `transferencia_solicitacao`, `transferir_comanda`, `transferir_movimentogarcom`, `visualizar_comissao`, `visualizar_cupons`, `visualizar_movimento`) VALUES (1, 'ADMINISTRADOR', 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1);
