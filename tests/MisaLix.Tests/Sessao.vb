@@ -119,8 +119,7 @@ Friend Module Sessao
         ServidorBancoGw = "127.0.0.1" : UsuarioBancoGw = "root" : SenhaBancoGw = "<SENHA_BANCO>" : PortaWamp = "80"
         IntegracaoSistemaGw = "0" : NomeVersaoGw = "Guardião Web Versão: 1.0"
         Telas.frm_loadsistema.tmrinicio.Enabled = False
-        ' Store 1 as its registration leaves it; the start's steps after the licence: default units and each store's main stock sector, then the stores.
-        If Valor("select id from gw_empresasatende where idloja=1") Is Nothing Then Banco("insert into gw_empresasatende (idloja,fantasia,razao) values (1,@p0,@p1)", NomeFantasia, RazaoSocial)
+        ' The start's steps after the licence: default units and each store's main stock sector, then the stores.
         Telas.frm_loadsistema.InseriUnidadesPadrao()
         CarregaLojasAtendimento()
         ' What the stations have beside the program: the server and the setting for more than one program on the

@@ -19,10 +19,11 @@ Public Class DadosEstoque
                    Banco("insert into gw_produto (idloja,codigo,descricao,grupo,subgrupo,und_compra,und_venda,fator_conversao,preco_compra,valor_venda,excluido,datahora) values " &
                          "(1,@p0,'PRODUTO ESTOQUE TESTE','TESTE','TESTE','CX','UN',12,24,5,0,now()),(1,@p1,'INSUMO ESTOQUE TESTE','TESTE','TESTE','KG','KG',1,10,0,0,now()),(1,@p2,'PRATO PRODUZIDO TESTE','TESTE','TESTE','UN','UN',1,0,30,0,now())", Produto, Insumo, Produzido)
                    Banco("update gw_produto set producao=1 where idloja=1 and codigo=@p0", Produzido)
-                   ' The product screen saves every column: flags and counts as 0, texts empty (the licence flags as "0").
+                   ' The product screen saves every column: flags and counts as 0, texts empty.
                    Dim colunas = Banco("select column_name,data_type from information_schema.columns where table_schema=database() and table_name='gw_produto' and column_name<>'id'").AsEnumerable()
-                   Banco("update gw_produto set " & String.Join(",", colunas.Select(Function(c) String.Format("{0}=if(ifnull({0},'')='',{1},{0})", c(0), If(c(1).ToString.Contains("date"), "now()", If(Not c(1).ToString.Contains("text"), "0", If(c(0).ToString.StartsWith("gw_") OrElse c(0).ToString = "produto_motado", "'0'", "''")))))) & " where idloja=1 and codigo in (@p0,@p1,@p2)", Produto, Insumo, Produzido)
-                   Banco("insert into gw_fornecedores (idloja,codigo,cnpj,razao,fantasia,excluido,desativado,email_compras,uf) values (1,@p1,@p0,'FORNECEDOR TESTE LTDA','FORNECEDOR TESTE',0,0,'compras@fornecedor.test','SP')", Cnpj, Fornecedor)
+                   Banco("update gw_produto set " & String.Join(",", colunas.Select(Function(c) String.Format("{0}=if(ifnull({0},'')='',{1},{0})", c(0), If(c(1).ToString.Contains("date"), "now()", If(Not c(1).ToString.Contains("text"), "0", "''"))))) & " where idloja=1 and codigo in (@p0,@p1,@p2)", Produto, Insumo, Produzido)
+                   ' The supplier's code is its row's number.
+                   Banco("insert into gw_fornecedores (idloja,id,cnpj,razao,fantasia,excluido,desativado,email_compras,uf) values (1,@p1,@p0,'FORNECEDOR TESTE LTDA','FORNECEDOR TESTE',0,0,'compras@fornecedor.test','SP')", Cnpj, Fornecedor)
                End Sub)
     End Sub
     Public Sub Dispose() Implements IDisposable.Dispose
