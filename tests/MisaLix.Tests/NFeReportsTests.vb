@@ -356,6 +356,29 @@ Public Class NFeReportsTests
                End Sub)
     End Sub
 
+    ''' <summary>The suppliers report lists the store's suppliers, each with its details below it, and previews them.</summary>
+    <Fact>
+    Public Sub RelatorioDeFornecedoresListaComDetalhesEVisualiza()
+        NaTela(Sub()
+                   Inicia()
+                   ' A supplier as the suppliers screen leaves it: registered and updated today.
+                   Banco("insert into gw_fornecedores (idloja,fantasia,razao,cidade,excluido,data_cadastro,data_atualizacao) values (1,'FORNECEDOR RELATORIO TESTE','FORNECEDOR RELATORIO LTDA','CIDADE RELATORIO',0,curdate(),curdate())")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem23", "frm_relatorio_cadFornecedores"), frm_relatorio_cadFornecedores)
+                       tela.btnGerar.PerformClick()
+                       Espera()
+                       Dim fornecedor = CType(tela.grdControlFornecedores.DataSource, DataTable).Select("[Nome/Fantasia]='FORNECEDOR RELATORIO TESTE'").Single()
+                       Assert.Equal("CIDADE RELATORIO", fornecedor.GetChildRows("Endereço").Single()("Cidade").ToString)
+                       Dim paginas = Previa()
+                       tela.btnImprimir.PerformClick()
+                       Assert.True(paginas() > 0)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_fornecedores where fantasia='FORNECEDOR RELATORIO TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub MalaDiretaGravaOGrupoDoFiltroEOReabre()
         NaTela(Sub()

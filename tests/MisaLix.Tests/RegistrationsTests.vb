@@ -503,6 +503,29 @@ Public Class RegistrationsTests
                End Sub)
     End Sub
 
+    ''' <summary>Two suppliers saved one after the other from the suppliers screen each keep a code of their own.</summary>
+    <Fact>
+    Public Sub DoisFornecedoresGravadosEmSeguidaFicamOsDois()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnFornecedor", "frm_fornecedores"), frm_fornecedores)
+                       For Each nome In {"PRIMEIRO FORNECEDOR TESTE", "SEGUNDO FORNECEDOR TESTE"}
+                           tela.txtNome.Text = nome : tela.txtSobreNomeRazaoSocial.Text = nome & " LTDA"
+                           ' "Operação realizada com sucesso", then "Deseja gravar mais fornecedores ?": yes, a new one.
+                           Respostas.Enqueue("OK") : Respostas.Enqueue("Yes")
+                           tela.btnGravar.PerformClick()
+                           Espera()
+                       Next
+                       Dim gravados = Banco("select codigo,razao from gw_fornecedores where excluido=0 and idloja=1 and fantasia like '% FORNECEDOR TESTE' order by codigo").AsEnumerable()
+                       Assert.Equal({"PRIMEIRO FORNECEDOR TESTE LTDA", "SEGUNDO FORNECEDOR TESTE LTDA"}, gravados.Select(Function(r) r("razao").ToString))
+                       Assert.True(CDbl(gravados.First()("codigo")) > 0)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_fornecedores where fantasia like '% FORNECEDOR TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub PerfilGravaAsPermissoesMarcadas()
         NaTela(Sub()

@@ -271,6 +271,36 @@ Public Class StockTests
                End Sub)
     End Sub
 
+    ''' <summary>A product saved from the products screen takes a technical sheet with two inputs.</summary>
+    <Fact>
+    Public Sub ProdutoGravadoPelaTelaLevaFichaTecnicaComDoisInsumos()
+        Executa(Sub()
+                   Try
+                       Dim cadastro = Abre(Of frm_cadastro_produto_venda)("btnCadastroProdutoVenda")
+                       cadastro.txtDescricao.Text = "prato da ficha teste" : cadastro.cmbUnidadeVenda.Text = "UN" : cadastro.txtPrecoVenda.Text = "32,50"
+                       cadastro.btnGravarProduto.PerformClick()
+                       Dim codigo = cadastro.txtCodigo.Text
+                       cadastro.Close()
+                       Dim tela = Abre(Of frm_ficha_tecnica)("btnCadastroFichaTecnica")
+                       tela.txtCodigoProdutoFicha.Text = codigo
+                       Chama(tela, "PesquisaProdutoFicha")
+                       Assert.Equal("PRATO DA FICHA TESTE", tela.txtDescricaoFicha.Text)
+                       For Each item In {Insumo, Produto}
+                           tela.txtCodigoProdutoInsumo.Text = item.ToString
+                           Chama(tela, "PesquisaProdutoInsumo")
+                           tela.txtQtdInsumo.Text = "0,25" : tela.txtRendimentoBruto.Text = "0,25"
+                           Chama(tela, "GravaInsumo")
+                       Next
+                       Assert.Equal(2, Linhas(tela.grdControlInsumoProdutoFichaTecnica).Count)
+                       Assert.Equal(2, CInt(Valor("select count(*) from gw_estoque_fichatecnica where excluido=0 and idloja=1 and codigo_produtomaster=@p0", codigo)))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_estoque_fichatecnica where codigo_produtomaster in (select codigo from gw_produto where descricao='PRATO DA FICHA TESTE')")
+                       Banco("delete from gw_produto where descricao='PRATO DA FICHA TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub ProducaoGastaOsInsumosEEntraOProduto()
         Executa(Sub()
@@ -517,6 +547,41 @@ Public Class StockTests
                    Dim linha = Banco("select subgrupo1,plano1,plano2,prod_fator from gw_compras_produto where excluido=0 and idloja=1 and identradanfe=@p0 and codigo_produto=@p1", controle, Produto).Rows(0)
                    Assert.Equal({"SUB GESTOR TESTE", "DESPESAS", "MERCADORIAS", "12"}, {linha(0).ToString, linha(1).ToString, linha(2).ToString, CDec(linha(3)).ToString("0")})
                    gestor.Close()
+               End Sub)
+    End Sub
+
+    ''' <summary>A goods-in NF-e XML from an issuer not registered yet adds it as a supplier and changes no other.</summary>
+    <Fact>
+    Public Sub XmlDeEmitenteNovoCadastraOFornecedorSemMudarOutros()
+        Const Emitente = "11444777000323"
+        Dim xml = IO.Path.Combine(IO.Path.GetTempPath(), "nfe-emitente-novo.xml")
+        IO.File.WriteAllText(xml, "<nfeProc xmlns=""http://www.portalfiscal.inf.br/nfe""><NFe><infNFe Id=""NFe35000011444777000323550010007706011770601010"" versao=""4.00"">" &
+            "<ide><cUF>35</cUF><cNF>77060101</cNF><natOp>VENDA</natOp><mod>55</mod><serie>1</serie><nNF>770601</nNF><dhEmi>" & Date.Today.ToString("yyyy-MM-dd") & "T10:00:00-03:00</dhEmi><tpNF>1</tpNF><idDest>1</idDest><cMunFG>3550308</cMunFG><tpImp>1</tpImp><tpEmis>1</tpEmis><cDV>0</cDV><tpAmb>1</tpAmb><finNFe>1</finNFe><indFinal>0</indFinal><indPres>0</indPres><procEmi>0</procEmi><verProc>1</verProc></ide>" &
+            "<emit><CNPJ>" & Emitente & "</CNPJ><xNome>Emitente Novo Ltda</xNome><xFant>Emitente Novo</xFant><enderEmit><xLgr>Rua X</xLgr><nro>1</nro><xBairro>Centro</xBairro><cMun>3550308</cMun><xMun>Sao Paulo</xMun><UF>SP</UF><CEP>01001000</CEP><cPais>1058</cPais><xPais>Brasil</xPais><fone>1133334444</fone></enderEmit><IE>ISENTO</IE><CRT>1</CRT></emit>" &
+            "<dest><CNPJ>" & CnpjEmpresa & "</CNPJ><xNome>" & RazaoSocial & "</xNome><enderDest><xLgr>Rua A</xLgr><nro>10</nro><xBairro>Centro</xBairro><cMun>3550308</cMun><xMun>Sao Paulo</xMun><UF>SP</UF></enderDest><indIEDest>9</indIEDest></dest>" &
+            "<det nItem=""1""><prod><cProd>X1</cProd><cEAN>SEM GTIN</cEAN><xProd>Item do xml</xProd><NCM>22021000</NCM><CFOP>5102</CFOP><uCom>UN</uCom><qCom>2.0000</qCom><vUnCom>5.00</vUnCom><vProd>10.00</vProd><cEANTrib>SEM GTIN</cEANTrib><uTrib>UN</uTrib><qTrib>2.0000</qTrib><vUnTrib>5.00</vUnTrib><indTot>1</indTot></prod>" &
+            "<imposto><ICMS><ICMSSN102><orig>0</orig><CSOSN>102</CSOSN></ICMSSN102></ICMS></imposto></det><total><ICMSTot><vBC>0.00</vBC><vICMS>0.00</vICMS><vProd>10.00</vProd><vNF>10.00</vNF></ICMSTot></total></infNFe></NFe></nfeProc>")
+        Executa(Sub()
+                   Dim fornecedores = CInt(Valor("select count(*) from gw_fornecedores"))
+                   Try
+                       Dim tela = Abre(Of frm_compras_entrada_nota)("btnEntradaNotaFiscal")
+                       ' The file dialog: the file's path typed in its name box, then Open.
+                       Dim dialogo = GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic)
+                       Roteiros.Add(New KeyValuePair(Of Type, Action(Of Form))(dialogo, Sub(f)
+                                                                                             Dim campo = Function(nome As String) GetType(FileDialog).GetField(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialogo.GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f))
+                                                                                             CType(campo("fileNameComboBox"), ComboBox).Text = xml
+                                                                                             CType(campo("openSaveButton"), Button).PerformClick()
+                                                                                         End Sub))
+                       tela.btnImportarXml.PerformClick()
+                       Assert.Equal("EMITENTE NOVO LTDA", Valor("select razao from gw_fornecedores where excluido=0 and idloja=1 and cnpj=@p0", Emitente))
+                       Assert.Equal(fornecedores + 1, CInt(Valor("select count(*) from gw_fornecedores")))
+                       Assert.Equal("FORNECEDOR TESTE LTDA", Valor("select razao from gw_fornecedores where id=@p0", Fornecedor))
+                       tela.Close()
+                   Finally
+                       For Each tabela In {"gw_compras_entrada", "gw_compras_produto", "gw_compras_duplicatas", "gw_fornecedores"}
+                           Banco("delete from " & tabela & " where cnpj=@p0", Emitente)
+                       Next
+                   End Try
                End Sub)
     End Sub
 
