@@ -5,7 +5,7 @@ Imports MeltaNo
 Public Class CaixaTests
 
     ''' <summary>Runs a job that ends MeltaNo in a process of its own (Programa.vb); what that process said.</summary>
-    Private Shared Function EmOutroProcesso(job As String) As String
+    Friend Shared Function EmOutroProcesso(job As String) As String
         Dim exe = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MeltaNo.Tests.exe")
         Using p = Process.Start(New ProcessStartInfo("mono", """" & exe & """ " & job) With {.UseShellExecute = False, .RedirectStandardError = True})
             Dim saida = p.StandardError.ReadToEndAsync()

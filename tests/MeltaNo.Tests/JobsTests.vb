@@ -4,6 +4,50 @@ Imports MeltaNo
 ''' <summary>One test per job of MeltaNo, each driven through the screen the user reaches it from.</summary>
 Public Class JobsTests
 
+    ''' <summary>
+    ''' The start after the licence on the shipped store and register alone: connection and settings, the module chooser
+    ''' (F6, counter by keyboard), operator 1 on the keypad, the device check of the fiscal printer, to the sale screen.
+    ''' </summary>
+    Friend Shared Sub IniciaAteAVenda()
+        ' Its steps run from the start screen's timer, which stops first (the licence it checks stays behind).
+        Telas.frm_loadsistema.tmrload.Enabled = False
+        Licenca()
+        CriaConexaoBd()
+        ObtemConfiguracaoLoja()
+        FormPrincipalVendas = "ABERTURA SISTEMA"
+        QuandoAbrir(Of frm_modulo_venda)(Sub(m) Tecla(m, Keys.F6))
+        Using chooser As New frm_modulo_venda
+            chooser.ShowDialog()
+        End Using
+        ' The counter chosen, as the start then sets the sale mode for a counter licence.
+        If ModuloSelecionadoVendas <> "BALCAO TECLADO(F6)" Then Throw New Exception("o seletor não listou o balcão")
+        ModuloVendaGeral = "BALCAO"
+        FormPrincipalVendas = "ABERTURA SISTEMA"
+        QuandoAbrir(Of frm_miniteclado)(Sub(l)
+                                            For Each botao In {l.SimpleButton8, l.SimpleButton7, l.SimpleButton8, l.SimpleButton7}
+                                                botao.PerformClick()
+                                            Next
+                                        End Sub)
+        ' A register not open yet opens with a float of 100,00; with the table licence the sale screen asks for a table, left for the counter.
+        QuandoAbrir(Of frm_vendas_aberturacx)(Sub(a)
+                                                  a.txtvalor.Text = "100,00"
+                                                  Respostas.Enqueue("Yes")
+                                                  a.BarButtonItem1.PerformClick()
+                                              End Sub)
+        QuandoAbrir(Of frm_cartaomesa)(Sub(c) Tecla(c, Keys.Escape))
+        Telas.frm_miniteclado.ShowDialog()
+        Dim limite = Now.AddSeconds(40)
+        While Not Telas.frm_vendas_balcao.Visible AndAlso Now < limite
+            Espera()
+        End While
+        If Not Telas.frm_vendas_balcao.Visible Then Throw New Exception("a tela de venda não abriu")
+    End Sub
+
+    <Fact>
+    Public Sub InicioPassaPeloSeletorEPelaChecagemAteAVenda()
+        Assert.StartsWith("MeltaNo não encerrou", CaixaTests.EmOutroProcesso("inicio"))
+    End Sub
+
     <Fact>
     Public Sub TelaDeVendaBalcaoAbreNoBanco()
         NaTela(Sub()
@@ -262,6 +306,73 @@ Public Class JobsTests
                End Sub)
     End Sub
 
+    ''' <summary>On the delivery screen: a new customer's phone, name and address typed, then 3 of the product launched.</summary>
+    Private Shared Sub PedidoDelivery(delivery As frm_vendas_delivery, telefone As String, produto As String)
+        delivery.txtddd.Text = "11"
+        delivery.txttelefone.Text = telefone
+        delivery.txtnome.Text = "ANA"
+        delivery.txtsobrenome.Text = "ENTREGA"
+        delivery.txtendereco.Text = "RUA DAS FLORES"
+        delivery.txtnumero.Text = "100"
+        delivery.txtbairro.Text = "CENTRO"
+        delivery.txtCidade.Text = "SAO PAULO"
+        delivery.txtcodigo.Text = produto
+        delivery.txtqtd.Text = "3"
+        Tecla(delivery.txtqtd, Keys.Enter)
+    End Sub
+
+    ''' <summary>A delivery finished in cash (F5) keeps its forecast, goes out with its courier (F8) and is listed so on the orders map (F7).</summary>
+    <Fact>
+    Public Sub DeliveryFinalizadoSaiComEntregadorEApareceNoMapa()
+        NaTela(Sub()
+                   Balcao()
+                   FormaDinheiro()
+                   Dim entregador = (990000 + New Random().Next(9999)).ToString
+                   Banco("insert into gw_entregadores (idloja,codigo,nome,sobrenome,excluido) values (1,@p0,'MOTOBOY','TESTE',0)", entregador)
+                   ModuloVendaGeral = "DELIVERY"
+                   Dim delivery = Telas.frm_vendas_delivery
+                   delivery.Show()
+                   Espera()
+                   Try
+                       PedidoDelivery(delivery, (30000000 + New Random().Next(9999999)).ToString, NovoProduto(22D))
+                       Dim pedido = delivery.lblnumeropedido.Caption, previsao = ""
+                       ' The payment in cash for the whole order (F9), then "Você confirma este pedido?".
+                       QuandoAbrir(Of frm_delivery_finaliza)(Sub(f)
+                                                                 previsao = f.lblprevisao.Text
+                                                                 Foca(f.grdViewFormas, "Descrição", "DINHEIRO")
+                                                                 Respostas.Enqueue("Yes")
+                                                                 Tecla(f, Keys.F9)
+                                                             End Sub)
+                       Tecla(delivery, Keys.F5)
+                       Espera()
+                       Assert.Equal(previsao, Valor("select previsao_entrega from gw_pagamento_delivery_local where excluido=0 and idloja=1 and numero_pedido=@p0", pedido))
+                       ' The order and its courier, F5 and "Você confirma este entregador", then out.
+                       QuandoAbrir(Of frm_delivery_expedicao)(Sub(x)
+                                                                  Foca(x.grdViewPedidos, "numero_pedido", pedido)
+                                                                  Foca(x.grdViewEntregador, "Código", entregador)
+                                                                  Respostas.Enqueue("Yes")
+                                                                  Tecla(x, Keys.F5)
+                                                                  Tecla(x, Keys.Escape)
+                                                              End Sub)
+                       Tecla(delivery, Keys.F8)
+                       Espera()
+                       Dim pedidos As DataTable = Nothing
+                       QuandoAbrir(Of frm_delivery_pedidos)(Sub(m)
+                                                                pedidos = CType(m.grdControlPedidos.DataSource, DataTable)
+                                                                Tecla(m, Keys.Escape)
+                                                            End Sub)
+                       Tecla(delivery, Keys.F7)
+                       Espera()
+                       Dim linha = pedidos.Select("[Nº Pedido]=" & pedido).Single()
+                       Assert.Equal({"MOTOBOY TESTE", previsao}, {linha("Entregador").ToString, linha("Previsão").ToString})
+                   Finally
+                       delivery.NovaVenda()
+                       delivery.Hide()
+                       Banco("delete from gw_entregadores where codigo=@p0", entregador)
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub PedidoDeliveryParaClienteNovo()
         NaTela(Sub()
@@ -273,17 +384,7 @@ Public Class JobsTests
                    delivery.Show()
                    Espera()
                    Try
-                       delivery.txtddd.Text = "11"
-                       delivery.txttelefone.Text = telefone
-                       delivery.txtnome.Text = "ANA"
-                       delivery.txtsobrenome.Text = "ENTREGA"
-                       delivery.txtendereco.Text = "RUA DAS FLORES"
-                       delivery.txtnumero.Text = "100"
-                       delivery.txtbairro.Text = "CENTRO"
-                       delivery.txtCidade.Text = "SAO PAULO"
-                       delivery.txtcodigo.Text = produto
-                       delivery.txtqtd.Text = "3"
-                       Tecla(delivery.txtqtd, Keys.Enter)
+                       PedidoDelivery(delivery, telefone, produto)
                        Dim cliente = Valor("select id from gw_clientes where idloja=1 and telefone=@p0", telefone)
                        Assert.NotNull(cliente)
                        Dim item = Banco("select qtd,total_produto,codigo_cliente from gw_pedidodelivery_local where idloja=1 and codigo_produto=@p0", produto).Rows(0)

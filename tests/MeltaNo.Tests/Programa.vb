@@ -10,6 +10,7 @@ Friend Module Programa
         Try
             Select Case args(0)
                 Case "fechamento" : NaTela(AddressOf CaixaTests.FechaCaixaComDinheiroContado)
+                Case "inicio" : NaTela(AddressOf JobsTests.IniciaAteAVenda)
             End Select
             Console.Error.WriteLine("MeltaNo não encerrou; mensagens: " & String.Join(" | ", Mensagens))
         Catch ex As Exception

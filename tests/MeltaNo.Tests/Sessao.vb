@@ -112,13 +112,8 @@ Friend Module Sessao
         Roteiros.Add(New KeyValuePair(Of Type, Action(Of Form))(GetType(T), Sub(f) acao(DirectCast(f, T))))
     End Sub
 
-    ''' <summary>
-    ''' Fills what the licence and the start would fill (store 1, register 1, counter and table licence,
-    ''' server on this machine), then runs the program's own start steps after the licence: the
-    ''' connection, the store and register settings and operator 1's login.
-    ''' </summary>
-    Public Sub Inicia()
-        If Iniciada Then Return
+    ''' <summary>What the licence and the start fill: store 1, register 1, company data, counter and table licence, server on this machine.</summary>
+    Public Sub Licenca()
         Idloja = "1" : NumeroCaixa = "1" : NomeFantasia = "LOJA TESTE" : RazaoSocial = "LOJA TESTE LTDA"
         EnderecoEmpresa = "RUA A" : NumeroEmpresa = "10" : BairroEmpresa = "CENTRO" : CidadeEmpresa = "SAO PAULO"
         EstadoEmpresa = "SP" : UfEmpresa = "SP" : CnpjEmpresa = "11222333000181" : ContatoEmpresa = "TESTE"
@@ -126,8 +121,16 @@ Friend Module Sessao
         ModuloCartaoLancamento = "0" : ModuloMesaLancamento = "0" : ModuloTerminalDeliveryLancamento = "0"
         ServidorBancoGw = "127.0.0.1" : UsuarioBancoGw = "root" : SenhaBancoGw = "SENHA_BANCO" : PortaWamp = "80"
         IntegracaoSistemaGw = "0" : TecladoVirtual = "1" : TelaTouch = True : TelasDesabilitarCodigo = "1"
-        ' Register 1 runs a fiscal printer (the virtual ECF of the stand-in), as its device check expects.
-        RealizaConsultaMysqlParametros("update gw_config_cx set modelo_ecf='EPSON',porta_serial_ecf='COM1',numero_serie_ecf='VIRTUAL0000000000001',cupom_eletronico='0',sat_habilitado='0' where numero_caixa=1")
+    End Sub
+
+    ''' <summary>
+    ''' Fills what the licence and the start would fill (store 1, register 1, counter and table licence,
+    ''' server on this machine), then runs the program's own start steps after the licence: the
+    ''' connection, the store and register settings and operator 1's login.
+    ''' </summary>
+    Public Sub Inicia()
+        If Iniciada Then Return
+        Licenca()
         CriaConexaoBd()
         ObtemConfiguracaoLoja()
         ' The device check's steps for a fiscal printer: reports, payment forms, free for sale.
