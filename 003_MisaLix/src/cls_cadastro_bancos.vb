@@ -38,8 +38,8 @@ Public Class cls_cadastro_bancos
         DigitoAgencia = r("agencia_digito").ToString
         Conta = r("conta").ToString
         DigitoConta = r("digito_verificador").ToString
-        LimiteBanco = Val(r("limite").ToString)
-        SaldoBanco = Val(r("saldo").ToString)
+        LimiteBanco = If(IsNumeric(r("limite")), CDbl(r("limite")), 0)
+        SaldoBanco = If(IsNumeric(r("saldo")), CDbl(r("saldo")), 0)
         Return True
     End Function
 

@@ -62,8 +62,8 @@ Partial Public Class cls_financeiro_conciliacao_caixa
         Fechamento.DataEmissao = CDate(t.Rows(0)("data_abertura")).ToShortDateString
         Lancamento.Periodo = t.Rows(0)("periodo").ToString
         DadosPreConciliacaoCaixa.Periodo = Lancamento.Periodo
-        _trocoAbertura = Val(t.Rows(0)("troco").ToString)
-        _trocoFechamento = Val(t.Rows(0)("troco_proximo").ToString)
+        _trocoAbertura = If(IsNumeric(t.Rows(0)("troco")), CDbl(t.Rows(0)("troco")), 0)
+        _trocoFechamento = If(IsNumeric(t.Rows(0)("troco_proximo")), CDbl(t.Rows(0)("troco_proximo")), 0)
         _trocoResultado = _trocoAbertura - _trocoFechamento
     End Sub
 
@@ -88,15 +88,15 @@ Partial Public Class cls_financeiro_conciliacao_caixa
         For Each r As DataRow In ConsultaMysqlParametros("select p.descricao_pag,p.tipo_pag,sum(p.valor) as caixa,sum(p.total_sistema) as sistema,(select ifnull(sum(f.liquido),0) from gw_financeiro_preconciliacao f" &
                                                          " where f.excluido=0 and f.idloja=p.idloja and f.numero_fechamento=p.numero_abertura and f.credito_debito='CREDITO' and f.fantasia=p.descricao_pag) as financeiro" &
                                                          " from gw_preconciliacao p where p.idloja=@p0 and p.numero_abertura=@p1 group by p.descricao_pag,p.tipo_pag order by p.descricao_pag", _idLojaCadastro, _numeroFechamento).Rows
-            Dim caixa As Double = Val(r("caixa").ToString), sistema As Double = Val(r("sistema").ToString), financeiro As Double = If(incluirFinanceiro, Val(r("financeiro").ToString), 0)
+            Dim caixa As Double = If(IsNumeric(r("caixa")), CDbl(r("caixa")), 0), sistema As Double = If(IsNumeric(r("sistema")), CDbl(r("sistema")), 0), financeiro As Double = If(incluirFinanceiro, If(IsNumeric(r("financeiro")), CDbl(r("financeiro")), 0), 0)
             resumo.Rows.Add(r("descricao_pag"), r("tipo_pag"), caixa, sistema, caixa - sistema, financeiro, financeiro - sistema)
             _borderoTotal += caixa
             _sistemaValorBruto += sistema
         Next
         For Each r As DataRow In ConsultaMysqlParametros("select credito_debito,sum(liquido) as liquido from gw_financeiro_preconciliacao where excluido=0 and idloja=@p0 and numero_fechamento=@p1 group by credito_debito", _idLojaCadastro, _numeroFechamento).Rows
-            If r("credito_debito").ToString = "CREDITO" Then _financeiroCredito = Val(r("liquido").ToString) Else _financeiroDebito = Val(r("liquido").ToString)
+            If r("credito_debito").ToString = "CREDITO" Then _financeiroCredito = If(IsNumeric(r("liquido")), CDbl(r("liquido")), 0) Else _financeiroDebito = If(IsNumeric(r("liquido")), CDbl(r("liquido")), 0)
         Next
-        _retiradas = Val(ConsultaMysqlParametros("select ifnull(sum(valor),0) as v from gw_pagamento_caixa where excluido=0 and idloja=@p0 and numero_abertura=@p1", _idLojaCadastro, _numeroFechamento).Rows(0)("v").ToString)
+        _retiradas = CDbl(ConsultaMysqlParametros("select ifnull(sum(valor),0) as v from gw_pagamento_caixa where excluido=0 and idloja=@p0 and numero_abertura=@p1", _idLojaCadastro, _numeroFechamento).Rows(0)("v"))
         _pagamentos = _financeiroDebito
         _sistemaValorLiquido = _sistemaValorBruto - _retiradas
         _resultadoFinal = _financeiroCredito - _financeiroDebito

@@ -164,7 +164,7 @@ Partial Public Class cls_financeiro_contas
             Valores.tipoPagamento = r("forma_pagamento_tipo").ToString
             DadosBanco.CodigoBanco = r("banco_codigo").ToString
             DadosBanco.NomeBanco = r("banco").ToString
-            Valores.ValorBruto = CDbl(Val(r("valor").ToString) + Val(r("adicional").ToString))
+            Valores.ValorBruto = If(IsNumeric(r("valor")), CDbl(r("valor")), 0) + If(IsNumeric(r("adicional")), CDbl(r("adicional")), 0)
             Valores.ValorLiquido = Valores.ValorBruto
             Datas.DataEmissao = Date.Today.ToShortDateString
             Datas.DataVencimento = mes.AddDays(Math.Min(CInt(Val(r("dia_vencimento").ToString)), Date.DaysInMonth(mes.Year, mes.Month)) - 1).ToShortDateString

@@ -27,8 +27,8 @@ Public Class cls_gw_sistema_cliente
                 NomeConsultor = .Item("nome_consultor").ToString
                 FantasiaRevenda = .Item("fantasia_revenda").ToString
                 StatusCliente = If(.Item("desativado").ToString = "1", "DESATIVADO", "ATIVO")
-                ValoresCliente.ValorManutencao = Val(.Item("valor").ToString)
-                ValoresCliente.ValorAdicional = Val(.Item("adicional").ToString)
+                ValoresCliente.ValorManutencao = If(IsNumeric(.Item("valor")), CDbl(.Item("valor")), 0)
+                ValoresCliente.ValorAdicional = If(IsNumeric(.Item("adicional")), CDbl(.Item("adicional")), 0)
                 ValoresCliente.NumeroParcela = Val(.Item("parcela").ToString)
                 DatasCliente.DiaVencimento = Val(.Item("dia_vencimento").ToString)
                 If IsDate(.Item("vencimento_portal")) Then DatasCliente.VencimentoPortal = CDate(.Item("vencimento_portal"))

@@ -23,7 +23,7 @@ Public Class cls_orcamento_pagamento
             ConsultaMysqlParametros("insert into gw_financeiro_prelancamento (idloja,numero_caixa,codigo_operador,nome_operador,datahora,numero_orcamento,data_base,id_especie,descricao_especie," &
                                     "tipo_especie,especie,taxa,valor,desconto,acrescimo,liquido,vencimento,plano1,plano2,plano3,plano4,id_banco,nome_banco,obs) values (@p0,@p1,@p2,@p3,now(),@p4,@p5,@p6,@p7,@p8,@p8," &
                                     "@p9,@p10,0,0,@p10,@p11,@p12,@p13,@p14,@p15,@p16,@p17,@p18)", IdLojaCadastro, NumeroCaixa, CodigoUsuarioAbertura, NomeUsuarioAbertura, NumeroOrcamento, DataBase.Date,
-                                    Val(forma.IdFormaRecebimento), DescricaoPagamento, TipoPagamento, Val(forma.TaxaDesconto), Valor, DataBase.Date.AddDays(Val(forma.DiasRecebimentos)).AddMonths(p),
+                                    Val(forma.IdFormaRecebimento), DescricaoPagamento, TipoPagamento, If(IsNumeric(forma.TaxaDesconto), CDbl(forma.TaxaDesconto), 0), Valor, DataBase.Date.AddDays(Val(forma.DiasRecebimentos)).AddMonths(p),
                                     forma.Plano1, forma.Plano2, forma.Plano3, forma.Plano4, Val(forma.IdBanco), forma.Banco, If(ObsPagamento, ""))
         Next
     End Sub

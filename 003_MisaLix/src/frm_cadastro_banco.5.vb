@@ -64,8 +64,8 @@ Partial Public Class frm_cadastro_banco
             chkAtivoBoleto.Checked = r("ativar_boleto").ToString = "1"
             txtCEP.Text = r("cep").ToString : txtEndereco.Text = r("endereco").ToString : txtNumero.Text = r("numero").ToString : txtComplemento.Text = r("complemento").ToString
             txtBairro.Text = r("bairro").ToString : txtCidade.Text = r("cidade").ToString : cboEstado.Text = r("estado").ToString : txtReferencia.Text = r("referencia").ToString
-            txtSaldo.Text = FormataMoedaBrasil2CasasDecimais(Val(r("saldo").ToString)) : txtLimite.Text = FormataMoedaBrasil2CasasDecimais(Val(r("limite").ToString))
-            txtTaxa.Text = FormataMoedaBrasil2CasasDecimais(Val(r("taxa").ToString)) : txtTaxaMensal.Text = FormataMoedaBrasil2CasasDecimais(Val(r("taxa_mensal").ToString))
+            txtSaldo.Text = FormataMoedaBrasil2CasasDecimais(If(IsNumeric(r("saldo")), CDbl(r("saldo")), 0)) : txtLimite.Text = FormataMoedaBrasil2CasasDecimais(If(IsNumeric(r("limite")), CDbl(r("limite")), 0))
+            txtTaxa.Text = FormataMoedaBrasil2CasasDecimais(If(IsNumeric(r("taxa")), CDbl(r("taxa")), 0)) : txtTaxaMensal.Text = FormataMoedaBrasil2CasasDecimais(If(IsNumeric(r("taxa_mensal")), CDbl(r("taxa_mensal")), 0))
             txtPlano1Receitas.Text = r("plano1").ToString : txtPlano2Receitas.Text = r("plano2").ToString : txtPlano3Receitas.Text = r("plano3").ToString : txtPlano4Receitas.Text = r("plano4").ToString
             txtPlano1Despesas.Text = r("plano1_despesa").ToString : txtPlano2Despesas.Text = r("plano2_despesa").ToString
             txtPlano3Despesas.Text = r("plano3_despesa").ToString : txtPlano4Despesas.Text = r("plano4_despesa").ToString
@@ -76,7 +76,7 @@ Partial Public Class frm_cadastro_banco
     End Sub
 
     Sub CalculaSaldo()
-        txtSaldoLimite.Text = FormataMoedaBrasil2CasasDecimais(Val(IIf(IsNumeric(txtSaldo.Text), CDbl(txtSaldo.Text), 0)) + Val(IIf(IsNumeric(txtLimite.Text), CDbl(txtLimite.Text), 0)))
+        txtSaldoLimite.Text = FormataMoedaBrasil2CasasDecimais(If(IsNumeric(txtSaldo.Text), CDbl(txtSaldo.Text), 0) + If(IsNumeric(txtLimite.Text), CDbl(txtLimite.Text), 0))
     End Sub
 
     Sub LimpaCampos(ByVal limparCodigo As Boolean)
@@ -159,7 +159,7 @@ Partial Public Class frm_cadastro_banco
     Private Sub GravarCarteira(ByVal codigo As String)
         Dim existente As DataTable = ConsultaMysqlParametros("select id from gw_banco_carteira where excluido=0 and idloja=@p0 and id_banco=@p1 and descricao_carteira=@p2", mdllicenca.Idloja, codigo, txtDescricaoCarteira.Text)
         Dim idCarteira As String = CadastroCarteira(IIf(existente.Rows.Count > 0, existente.Rows(0)(0).ToString, ""), CInt(codigo), txtNome.Text, cboCarteira.Text, txtDescricaoCarteira.Text, "", "",
-                                                    cboAceito.Text, Mid(cboEspDoc.Text, 1, 2), Val(txtJurasMora.Text), Val(txtMulta.Text), CInt(Val(txtProtestar.Text)), txtMensagem1.Text,
+                                                    cboAceito.Text, Mid(cboEspDoc.Text, 1, 2), If(IsNumeric(txtJurasMora.Text), CDbl(txtJurasMora.Text), 0), If(IsNumeric(txtMulta.Text), CDbl(txtMulta.Text), 0), CInt(Val(txtProtestar.Text)), txtMensagem1.Text,
                                                     txtMensagem2.Text, txtMensagem3.Text, cboCarteira.Text)
         ConsultaMysqlParametros("update gw_banco_carteira set descricao_carteira=@p1,banco_homologado=@p2,especie_documento=@p3,codigo_cedente=@p4,idloja=@p5 where id=@p0",
                                 idCarteira, txtDescricaoCarteira.Text, cboInstituicaoHomologadas.Text, cboEspDoc.Text, txtCodigoCedente.Text, mdllicenca.Idloja)

@@ -39,7 +39,7 @@ Partial Public Class frm_cadastro_forma_recebimento_pagamento
             For Each item As Object In cboTipo.Properties.Items
                 If item.ToString.Split(vbTab)(0) = r("tipo").ToString Then cboTipo.EditValue = item
             Next
-            txtDias.Text = r("dias").ToString : txtPercentualDesconto.Text = Val(r("desconto").ToString).ToString
+            txtDias.Text = r("dias").ToString : txtPercentualDesconto.Text = If(IsNumeric(r("desconto")), CDbl(r("desconto")), 0).ToString
             txtObservacao.Text = r("observacao").ToString : txtCodigoExterno.Text = r("codigo_integracao").ToString
             txtIdBanco.Text = r("idbanco").ToString : txtBancoDeposito.Text = r("banco").ToString
             cboCarteira_DiasSemana.Text = IIf(r("carteira_nome").ToString <> "", r("carteira_nome").ToString, r("dia_semanda").ToString)

@@ -58,14 +58,12 @@ Partial Public Class frm_financeiro_livro_caixa
             grdControlContas.DataSource = Nothing
             grdViewContas.Columns.Clear()
             If optLivroCaixa.SelectedIndex = 1 Then
-                grdControlContas.DataSource = livroCaixa.CarregaLivroCaixaDetalhado()
-                grdViewContas.PopulateColumns()
                 CriaEstruturaGridDetalhe()
+                grdControlContas.DataSource = livroCaixa.CarregaLivroCaixaDetalhado()
             Else
                 Dim fluxo As DataTable = livroCaixa.CarregaInformacoesLivroCaixa(CDate(dtpInicio.EditValue).ToShortDateString, CDate(dtpFinal.EditValue).ToShortDateString)
-                grdControlContas.DataSource = fluxo
-                grdViewContas.PopulateColumns()
                 CriaEstruturaGrid()
+                grdControlContas.DataSource = fluxo
                 ccGrafico.Series.Clear()
                 For Each nome As String In {"Entrada", "Saída"}
                     Dim serie As New DevExpress.XtraCharts.Series(nome, DevExpress.XtraCharts.ViewType.Bar)
@@ -92,9 +90,8 @@ Partial Public Class frm_financeiro_livro_caixa
             livroCaixa.IdlojaCadastro = Idloja
             grdControlContas.DataSource = Nothing
             grdViewContas.Columns.Clear()
-            grdControlContas.DataSource = livroCaixa.CarregaInformacoesGridProcura(cmbOpcaoProcura.Text, txtCriterio.Text)
-            grdViewContas.PopulateColumns()
             CriaEstruturaGridDetalhe()
+            grdControlContas.DataSource = livroCaixa.CarregaInformacoesGridProcura(cmbOpcaoProcura.Text, txtCriterio.Text)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try

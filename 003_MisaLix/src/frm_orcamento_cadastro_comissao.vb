@@ -43,10 +43,10 @@ Public Class frm_orcamento_cadastro_comissao
         c.PelaVenda = IIf(chkVendaLiquida.Checked, ComissaoVenda.VENDA_LIQUIDA, ComissaoVenda.VENDA_BRUTA)
         c.ModoPagamento = ComissaoModoPagamento.A_VISTA
         c.DiaPagamento = Val(txtDiaPagamento.Text)
-        c.ComissaoProduto = Val(Replace(txtProduto.Text, ",", "."))
-        c.ComissaoServico = Val(Replace(txtServico.Text, ",", "."))
-        c.ValorVendaInicial = Val(Replace(txtValorInicial.Text, ",", "."))
-        c.ValorVendaFinal = Val(Replace(txtValorFinal.Text, ",", "."))
+        c.ComissaoProduto = If(IsNumeric(txtProduto.Text), CDbl(txtProduto.Text), 0)
+        c.ComissaoServico = If(IsNumeric(txtServico.Text), CDbl(txtServico.Text), 0)
+        c.ValorVendaInicial = If(IsNumeric(txtValorInicial.Text), CDbl(txtValorInicial.Text), 0)
+        c.ValorVendaFinal = If(IsNumeric(txtValorFinal.Text), CDbl(txtValorFinal.Text), 0)
         If c.TipoComissao = ComissaoTipoComissao.PARCELADA And c.ValorVendaFinal < c.ValorVendaInicial Then Throw New Exception("Faixa de venda inválida,operação cancelada!")
         c.GravaComissao()
     End Sub

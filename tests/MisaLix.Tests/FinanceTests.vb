@@ -90,13 +90,13 @@ Public Class FinanceTests
                        Assert.Equal("DINHEIRO", tela.lblFantasia.Text)
                        tela.lblFantasia.Text = "CONTA BAIXA TESTE"
                        tela.txtPlano1.Text = "DESPESAS" : tela.lblPlano2.Text = "GERAIS"
-                       tela.txtValorBruto.Text = "40"
+                       tela.txtValorBruto.Text = "89,90"
                        tela.dtpEmissao.EditValue = Date.Today : tela.dtpVencimento.EditValue = Date.Today
                        tela.btnGravarConta.PerformClick()
                        Espera()
-                       Dim conta = Banco("select id,liquido,setor_financeiro from gw_financeiro_contas where excluido=0 and nome_fantasia='CONTA BAIXA TESTE'")
+                       Dim conta = Banco("select id,valor_bruto,liquido,setor_financeiro from gw_financeiro_contas where excluido=0 and nome_fantasia='CONTA BAIXA TESTE'")
                        Assert.Equal(1, conta.Rows.Count)
-                       Assert.Equal(40D, CDec(conta.Rows(0)("liquido")))
+                       Assert.Equal({89.9D, 89.9D}, {CDec(conta.Rows(0)("valor_bruto")), CDec(conta.Rows(0)("liquido"))})
                        Assert.Equal("DEBITO", conta.Rows(0)("setor_financeiro").ToString)
 
                        tela.cmbOpcaoProcura.Text = "Fantasia" : tela.txtCriterioProcura.Text = "CONTA BAIXA TESTE"
@@ -104,21 +104,11 @@ Public Class FinanceTests
                        Dim lista = CType(tela.grdControlContas.DataSource, DataTable)
                        Assert.Equal(1, lista.Rows.Count)
                        lista.Rows(0)("Check") = "1"
-                       Dim lido As String() = Nothing
-                       QuandoAbrir(Of frm_financeiro_contas_baixa)(Sub(d)
-                                                                       d.txtCodigoBanco.Text = idBanco.ToString
-                                                                       lido = {d.lblTotal.Text, d.lblDescricaoBanco.Text}
-                                                                       d.txtFormaPagamento.Text = "DINHEIRO" : d.lblEspecie.Text = "ESPECIE"
-                                                                       Depois(d, Sub() d.btnGravar.PerformClick())
-                                                                   End Sub)
-                       Mensagens.Clear()
-                       tela.btnBaixarConta.PerformClick()
-                       Espera()
-                       Assert.Equal({"40,00", "BANCO TESTE FIN"}, lido)
+                       Assert.Equal({"89,90", "BANCO TESTE FIN"}, Baixa(tela, idBanco))
                        Assert.Contains("Operação concluída com sucesso!", Mensagens)
                        Assert.Equal(1, CInt(Valor("select compensado from gw_financeiro_contas where id=@p0", conta.Rows(0)("id"))))
-                       Assert.Equal(40D, CDec(Valor("select liquido_conta from gw_financeiro_livrocaixa where excluido=0 and numero_conta=@p0", conta.Rows(0)("id"))))
-                       Assert.Equal(60D, CDec(Valor("select saldo from gw_banco where id=@p0", idBanco)))
+                       Assert.Equal(89.9D, CDec(Valor("select liquido_conta from gw_financeiro_livrocaixa where excluido=0 and numero_conta=@p0", conta.Rows(0)("id"))))
+                       Assert.Equal(10.1D, CDec(Valor("select saldo from gw_banco where id=@p0", idBanco)))
 
                        tela.btnProcuraContas.PerformClick()
                        CType(tela.grdControlContas.DataSource, DataTable).Rows(0)("Check") = "1"
@@ -135,6 +125,60 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ''' <summary>Settles the accounts ticked on the screen in cash on the bank, through the settlement dialog; answers its total and bank.</summary>
+    Private Shared Function Baixa(tela As frm_financeiro_contas, idBanco As Long) As String()
+        Dim lido As String() = Nothing
+        QuandoAbrir(Of frm_financeiro_contas_baixa)(Sub(d)
+                                                        d.txtCodigoBanco.Text = idBanco.ToString
+                                                        lido = {d.lblTotal.Text, d.lblDescricaoBanco.Text}
+                                                        d.txtFormaPagamento.Text = "DINHEIRO" : d.lblEspecie.Text = "ESPECIE"
+                                                        Depois(d, Sub() d.btnGravar.PerformClick())
+                                                    End Sub)
+        Mensagens.Clear()
+        tela.btnBaixarConta.PerformClick()
+        Espera()
+        Return lido
+    End Function
+
+    ''' <summary>
+    ''' Cash book: the settlement of an account is listed movement by movement for its bank; ticked and deleted with a
+    ''' reason, the settlement is undone: the account open again, its cash book entry removed.
+    ''' </summary>
+    <Fact>
+    Public Sub LivroCaixaListaABaixaEADesfaz()
+        NaTela(Sub()
+                   Dim idBanco = NovoBanco("BANCO TESTE LIVRO", 100)
+                   Dim conta = NovaConta("DEBITO", "CONTA LIVRO TESTE", 30, Date.Today)
+                   Try
+                       Dim tela = ContasProcuradas("CONTA LIVRO TESTE")
+                       CType(tela.grdControlContas.DataSource, DataTable).Rows(0)("Check") = "1"
+                       Baixa(tela, idBanco)
+                       tela.Close()
+                       Dim livro = DirectCast(PeloMenu("btnLivroCaixa", "frm_financeiro_livro_caixa"), frm_financeiro_livro_caixa)
+                       livro.cmbBancos.EditValue = CDbl(idBanco)
+                       livro.optLivroCaixa.SelectedIndex = 1
+                       livro.btnPeriodo.PerformClick()
+                       Dim movimento = CType(livro.grdControlContas.DataSource, DataTable).Select("[Nº Ctrl]=" & conta)
+                       Assert.Equal(30D, CDec(movimento.Single()("Saída")))
+                       movimento(0)("Check") = "1"
+                       QuandoAbrir(Of Form)(Sub(motivo)
+                                                motivo.Controls.OfType(Of TextBox)().Single().Text = "BAIXA ERRADA"
+                                                motivo.AcceptButton.PerformClick()
+                                            End Sub)
+                       Mensagens.Clear()
+                       livro.grdControlContas.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(livro.grdControlContas, {New KeyEventArgs(Keys.Delete)})
+                       Assert.Contains("Operação concluída com sucesso!", Mensagens)
+                       Assert.Equal(0, CInt(Valor("select compensado from gw_financeiro_contas where id=@p0", conta)))
+                       Assert.Equal(1, CInt(Valor("select excluido from gw_financeiro_livrocaixa where numero_conta=@p0", conta)))
+                       livro.Close()
+                   Finally
+                       Banco("delete from gw_financeiro_livrocaixa where numero_conta=@p0", conta)
+                       Banco("delete from gw_financeiro_contas where id=@p0", conta)
+                       Banco("delete from gw_banco where id=@p0", idBanco)
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>The accounts screen from the menu, the debit accounts of the name searched.</summary>
     Private Shared Function ContasProcuradas(fantasia As String) As frm_financeiro_contas
         Dim tela = DirectCast(PeloMenu("btnGerenciamentoConta", "frm_financeiro_contas"), frm_financeiro_contas)
@@ -143,6 +187,29 @@ Public Class FinanceTests
         tela.btnProcuraContas.PerformClick()
         Return tela
     End Function
+
+    ''' <summary>Banks: a balance typed with cents is saved and shown again with them; Novo with the bank on screen clears it.</summary>
+    <Fact>
+    Public Sub BancoGuardaOsCentavosENovoLimpaATela()
+        NaTela(Sub()
+                   Inicia()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem72", "frm_cadastro_banco"), frm_cadastro_banco)
+                       tela.btnNovo.PerformClick()
+                       tela.txtNome.Text = "BANCO CENTAVOS TESTE" : tela.txtSaldo.Text = "89,90"
+                       Mensagens.Clear()
+                       tela.btnGravar.PerformClick()
+                       Assert.Contains("Operação concluída com sucesso!", Mensagens)
+                       Assert.Equal(89.9D, CDec(Valor("select saldo from gw_banco where nome_instituicao='BANCO CENTAVOS TESTE'")))
+                       Assert.Equal({"89,90", "89,90"}, {tela.txtSaldo.Text, tela.txtSaldoLimite.Text})
+                       tela.btnNovo.PerformClick()
+                       Assert.Equal({"", "", ""}, {tela.txtCodigo.Text, tela.txtNome.Text, tela.txtSaldo.Text})
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_banco where nome_instituicao='BANCO CENTAVOS TESTE'")
+                   End Try
+               End Sub)
+    End Sub
 
     ''' <summary>The settlement dialog refuses a missing or unknown bank and settles nothing.</summary>
     <Fact>
@@ -269,26 +336,27 @@ Public Class FinanceTests
     End Sub
 
     ''' <summary>
-    ''' The detailed receipts of a cash closing, from the reconciliation: the closing's receipts grouped by method, each of
-    ''' them written to the reconciliation's finance entries under the method's plan.
+    ''' The detailed receipts of a cash closing, from the reconciliation: the closing's summary with its cents, the receipts
+    ''' grouped by method, each of them written to the reconciliation's finance entries under the method's plan.
     ''' </summary>
     <Fact>
     Public Sub RecebimentoDetalhadoLancaCadaRecebimentoDoFechamento()
         NaTela(Sub()
                    Inicia()
                    Banco("insert into gw_formas_recebimento (idloja,descricao,tipo,plano1,plano2,excluido) values (1,'CARTAO CONC TESTE','CARTAO','RECEITAS','CARTOES',0)")
-                   Banco("insert into gw_preconciliacao (idloja,numero_abertura,numero_caixa,data_abertura,data_fechamento,periodo,descricao_pag,tipo_pag,valor,total_sistema,conciliado) values (1,990301,1,curdate(),curdate(),'DIA','CARTAO CONC TESTE','CARTAO',50,50,0)")
-                   Banco("insert into gw_caixa_detalha (idloja,numero_fechamento,numero_caixa,descricao,tipo,valor,fechado,baixa,excluido) values (1,990301,1,'CARTAO CONC TESTE','CARTAO',30,1,1,0),(1,990301,1,'CARTAO CONC TESTE','CARTAO',20,1,1,0)")
+                   Banco("insert into gw_preconciliacao (idloja,numero_abertura,numero_caixa,data_abertura,data_fechamento,periodo,descricao_pag,tipo_pag,valor,total_sistema,conciliado) values (1,990301,1,curdate(),curdate(),'DIA','CARTAO CONC TESTE','CARTAO',89.9,89.9,0)")
+                   Banco("insert into gw_caixa_detalha (idloja,numero_fechamento,numero_caixa,descricao,tipo,valor,fechado,baixa,excluido) values (1,990301,1,'CARTAO CONC TESTE','CARTAO',30,1,1,0),(1,990301,1,'CARTAO CONC TESTE','CARTAO',59.9,1,1,0)")
                    Try
                        Dim tela = DirectCast(PeloMenu("btnFinanceiro_Concilia_Caixa", "frm_financeiro_concilia_caixa"), frm_financeiro_concilia_caixa)
                        Dim fechamentos = CType(tela.grdControlFechamentos.DataSource, DataTable)
                        tela.grdViewFechamentos.FocusedRowHandle = fechamentos.Rows.IndexOf(fechamentos.Select("[Nº Fechamento]=990301")(0))
                        tela.CarregaInformacoesLancamentoCaixa(False)
+                       Assert.Equal(89.9, CDbl(CType(tela.grdControlResumo.DataSource, DataTable).Select("Pagamentos='CARTAO CONC TESTE'").Single()("Caixa")), 2)
                        Dim lido As String = Nothing
                        QuandoAbrir(Of frm_financeiro_Recebimento_Detalhado)(Sub(d)
                                                                                 d.grdViewRecebimentos.FocusedRowHandle = 0
                                                                                 d.CarregaRecebimentoDetalhados()
-                                                                                lido = d.grdViewRecebimentos.RowCount & "|" & CDec(d.grdViewRecebimentos.GetRowCellValue(0, "valor")).ToString("0") & "|" & d.grdViewDetalhados.RowCount
+                                                                                lido = d.grdViewRecebimentos.RowCount & "|" & CDec(d.grdViewRecebimentos.GetRowCellValue(0, "valor")).ToString("0.00") & "|" & d.grdViewDetalhados.RowCount
                                                                                 Depois(d, Sub()
                                                                                               Respostas.Enqueue("Yes")
                                                                                               d.btnGravar.PerformClick()
@@ -296,10 +364,10 @@ Public Class FinanceTests
                                                                             End Sub)
                        Mensagens.Clear()
                        tela.btnRecebimentoDetalhado.PerformClick()
-                       Assert.Equal("1|50|2", lido)
+                       Assert.Equal("1|89,90|2", lido)
                        Assert.Contains("Operação concluída com sucesso!", Mensagens)
                        Dim lancados = Banco("select liquido,plano2 from gw_financeiro_preconciliacao where excluido=0 and idloja=1 and numero_fechamento=990301 and plano2='CARTOES' order by liquido")
-                       Assert.Equal({"20 CARTOES", "30 CARTOES"}, lancados.AsEnumerable.Select(Function(r) CDec(r(0)).ToString("0") & " " & r(1).ToString).ToArray)
+                       Assert.Equal({"30,00 CARTOES", "59,90 CARTOES"}, lancados.AsEnumerable.Select(Function(r) CDec(r(0)).ToString("0.00") & " " & r(1).ToString).ToArray)
                        tela.Close()
                    Finally
                        Banco("delete from gw_financeiro_preconciliacao where numero_fechamento=990301")
@@ -366,19 +434,20 @@ Public Class FinanceTests
     <Fact>
     Public Sub TransferenciaEntreBancosGravadaEExcluida()
         NaTela(Sub()
-                   Dim idA = NovoBanco("BANCO TRANSF A", 0)
+                   Dim idA = NovoBanco("BANCO TRANSF A", 89.9D)
                    Dim idB = NovoBanco("BANCO TRANSF B", 0)
                    Banco("update gw_banco set limite=500 where id=@p0", idA)
                    Try
                        Dim livro = DirectCast(PeloMenu("btnLivroCaixa", "frm_financeiro_livro_caixa"), frm_financeiro_livro_caixa)
-                       Dim lido As String = Nothing
+                       Dim lido As String = Nothing, saldoA As Decimal
                        QuandoAbrir(Of frm_financeiro_transferencia)(Sub(d)
                                                                         d.cmbBancoDebito.EditValue = CDbl(idA)
                                                                         d.cmbBancoCredito.EditValue = CDbl(idB)
-                                                                        d.txtValor.Text = "40"
+                                                                        d.txtValor.Text = "40,50"
                                                                         Depois(d, Sub()
                                                                                       Respostas.Enqueue("Yes")
                                                                                       d.btnGravar.PerformClick()
+                                                                                      saldoA = CDec(Valor("select saldo from gw_banco where id=@p0", idA))
                                                                                       Dim lista = CType(d.grdControlTransferencia.DataSource, DataTable)
                                                                                       Dim linha = lista.Select("id=" & Valor("select max(id) from gw_financeiro_transferencia where idbancodebito=@p0", idA).ToString)
                                                                                       lido = If(linha.Length = 0, "", linha(0)("Banco Crédito").ToString)
@@ -393,11 +462,12 @@ Public Class FinanceTests
                        Assert.Equal(2, Mensagens.Where(Function(m) m = "Operação concluída com sucesso!").Count)
                        Dim transf = Banco("select id,valor,saldoatual_debito,excluido from gw_financeiro_transferencia where idbancodebito=@p0", idA)
                        Assert.Equal(1, transf.Rows.Count)
-                       Assert.Equal(40D, CDec(transf.Rows(0)("valor")))
-                       Assert.Equal(460D, CDec(transf.Rows(0)("saldoatual_debito")))
+                       Assert.Equal(40.5D, CDec(transf.Rows(0)("valor")))
+                       Assert.Equal(459.5D, CDec(transf.Rows(0)("saldoatual_debito")))
+                       Assert.Equal(49.4D, saldoA)
                        Assert.Equal(1, CInt(transf.Rows(0)("excluido")))
                        Dim caixa = Banco("select setor_financeiro,id_banco,liquido_conta,excluido from gw_financeiro_livrocaixa where setor_referencia='TRANSFERENCIA' and numero_conta=@p0 order by setor_financeiro", transf.Rows(0)("id"))
-                       Assert.Equal({"CREDITO " & idB & " 40", "DEBITO " & idA & " 40"}, caixa.AsEnumerable.Select(Function(r) r(0).ToString & " " & r(1).ToString & " " & CDec(r(2)).ToString("0")).ToArray)
+                       Assert.Equal({"CREDITO " & idB & " 40,50", "DEBITO " & idA & " 40,50"}, caixa.AsEnumerable.Select(Function(r) r(0).ToString & " " & r(1).ToString & " " & CDec(r(2)).ToString("0.00")).ToArray)
                        Assert.All(caixa.AsEnumerable, Sub(r) Assert.Equal(1, CInt(r("excluido"))))
                        livro.Close()
                    Finally
