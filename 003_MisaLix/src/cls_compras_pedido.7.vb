@@ -153,7 +153,7 @@ Partial Public Class cls_compras_pedido
                 For i As Integer = 0 To dttabela.Rows.Count - 1
                     codigoVencedor = dttabela.Rows(i).Item("codigo_vencedor")
 
-                    dtLista.Rows.Add(dttabela.Rows(i).Item("numero_cotacao"), dttabela.Rows(i).Item("codigo_vencedor"), dttabela.Rows(i).Item("fantasia_vencedor"), dttabela.Rows(i).Item("datahora"), dttabela.Rows(i).Item("nome_operador"), dttabela.Rows(i).Item("Total"), IIf(dttabela.Rows(i).Item("autorizado") = 0, "NÂO", "SIM"), IIf(dttabela.Rows(i).Item("autorizado") = 0, "", FormatDateTime(dttabela.Rows(i).Item("data_autorizacao"), DateFormat.GeneralDate)), IIf(dttabela.Rows(i).Item("autorizado") = 0, "", dttabela.Rows(i).Item("nome_operador_autorizacao")))
+                    dtLista.Rows.Add(dttabela.Rows(i).Item("numero_cotacao"), dttabela.Rows(i).Item("codigo_vencedor"), dttabela.Rows(i).Item("fantasia_vencedor"), dttabela.Rows(i).Item("datahora"), dttabela.Rows(i).Item("nome_operador"), dttabela.Rows(i).Item("Total"), IIf(dttabela.Rows(i).Item("autorizado") = 0, "NÂO", "SIM"), If(dttabela.Rows(i).Item("autorizado") = 0, "", FormatDateTime(dttabela.Rows(i).Item("data_autorizacao"), DateFormat.GeneralDate)), IIf(dttabela.Rows(i).Item("autorizado") = 0, "", dttabela.Rows(i).Item("nome_operador_autorizacao")))
                 Next
             End If
             dttabela = Nothing

@@ -242,7 +242,7 @@ Partial Public Class frm_compras_entrega
     Private Sub btnImprimirCalendario_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnImprimirCalendario.ItemClick
         Try
             ImpressaoCalendario = True
-            If grdViewFornecedoresEntrega.RowCount > 0 Then FormataImpressaoRelatorio(grdControlFornecedoresEntrega, "Entregas de " & vDataPrevisao.ToShortDateString, cboOpcaoVisualizacao.Text)
+            FormataImpressaoRelatorio(schlrControlCalendarioEntrega, "Calendário de Entregas", cboOpcaoVisualizacao.Text, True)
         Catch ex As Exception
             GravaErroGeral(Err.Number, Err.Description, ex)
         Finally

@@ -28,8 +28,8 @@ Public Class frm_relatorio_estoque_requisicao_mercadoria
         Dim tipo As String = IIf(cboTipo.Text = "" Or cboTipo.Text = "TODAS", "", " and r.tipo_operacao=@p2")
         Return ConsultaLojas(
             "select r.numero_requisicao as `Nº Requisição`,r.data_base as `Data`,coalesce(e.fantasia,r.idloja) as Loja,r.tipo_operacao as Tipo,r.setor_origem as `Setor Saída`," &
-            "if(r.tipo_operacao='SAIDA',r.setor_destino,r.setor_consumo) as `Setor Destino`,r.codigo_produto as `Código`,r.descricao_produto as `Descrição`,r.qtd_informada as Qtd," &
-            "if(r.unidade_selecionada=0,r.unidade,r.und_venda) as Und,r.preco_compra as `Preço Compra`,r.qtd_informada*r.preco_compra as Total,r.nome_operador as Operador,r.nome_operadorsolicitante as Solicitante " &
+            "if(r.tipo_operacao='SAIDA',r.setor_destino,r.setor_consumo) as `Setor Destino`,r.codigo_produto as `Código`,r.descricao_produto as `Descrição`,r.qtd_total as Qtd," &
+            "r.und_venda as Und,r.preco_compra as `Preço Compra`,r.qtd_total*r.preco_compra/r.fator as Total,r.nome_operador as Operador,r.nome_operadorsolicitante as Solicitante " &
             "from gw_requisicaolancamento r left join gw_empresasatende e on e.idloja=r.idloja " &
             "where r.excluido=0 and r.finalizado=1 and r.data_base between @p0 and @p1" & tipo & " and r.idloja {lojas} order by r.numero_requisicao,r.descricao_produto",
             Inicio, Fim, cboTipo.Text)

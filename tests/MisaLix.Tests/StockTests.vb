@@ -247,6 +247,13 @@ Public Class StockTests
                    Assert.Equal(central0 - 6, Saldo(Produto))
                    Assert.Equal(bar0 + 6, Saldo(Produto, Bar))
                    tela.Close()
+                   ' The requisitions report shows it as typed: 6 units at the unit's share of the box's price (24 / 12).
+                   Dim relatorio = Abre(Of frm_relatorio_estoque_requisicao_mercadoria)("BarButtonItem33")
+                   relatorio.btnGerar.PerformClick()
+                   Dim linha = Linhas(relatorio.grdControlRelatorio).Single(Function(r) r("Nº Requisição").ToString = numero)
+                   Assert.Equal({6D, 12D}, {CDec(linha("Qtd")), CDec(linha("Total"))})
+                   Assert.Equal("UN", linha("Und").ToString)
+                   relatorio.Close()
                End Sub)
     End Sub
 
@@ -367,24 +374,25 @@ Public Class StockTests
     Public Sub CotacaoComUmFornecedorViraPedido()
         Executa(Sub()
                    Dim tela = Abre(Of frm_cotacao_compras)("btnComprasCotacao")
+                   tela.tabControlCotacao.SelectedTabPage = tela.aba_Cotacao
                    tela.cboFornecedorProduto.SelectedIndex = 0
                    tela.txtCodigoProdutoFornecedor.Text = Produto.ToString
-                   Chama(tela, "PesquisaProduto")
                    Assert.Equal("PRODUTO ESTOQUE TESTE", tela.txtDescricaoProdutoFornecedor.Text)
                    tela.txtQuantidade.Text = "4"
-                   Chama(tela, "GravaProdutoFornecedor")
+                   tela.btnAdicionarProdutoFornecedorCotacao.PerformClick()
                    Dim numero = tela.txtNumeroCotacao.Text
                    Assert.Equal(4D, CDec(Valor("select qtd from gw_compras_cotacao where excluido=0 and idloja=1 and numero_cotacao=@p0 and codigo_produto=@p1", numero, Produto)))
                    tela.cboFornecedorProduto.SelectedIndex = 1
                    tela.txtCodigoProdutoFornecedor.Text = Fornecedor.ToString
-                   Chama(tela, "PesquisaFornecedor")
                    Assert.Equal("FORNECEDOR TESTE", tela.txtDescricaoProdutoFornecedor.Text)
-                   Chama(tela, "GravaProdutoFornecedor")
+                   tela.btnAdicionarProdutoFornecedorCotacao.PerformClick()
                    Assert.Equal(1, CInt(Valor("select count(*) from gw_compras_cotacao_fornecedores where excluido=0 and idloja=1 and numero_cotacao=@p0 and codigo_fornecedor=@p1", numero, Fornecedor)))
                    Chama(tela, "AlteraValorFornecedor", numero, Produto.ToString, Fornecedor, 20.0, 80.0)
                    Chama(tela, "CarregaInformacoesGrdProdutosCotacao", False, False)
                    Respostas.Enqueue("Yes")
+                   Mensagens.Clear()
                    Chama(tela, "FinalizaCotacaoGeraPedido")
+                   Assert.Equal({"Deseja finalizar a cotação Nº " & numero & " ?"}, Mensagens)
                    Dim pedido = Banco("select numero_pedido,codigo_vencedor,total from gw_compras_cotacao where excluido=0 and idloja=1 and numero_cotacao=@p0 and codigo_produto=@p1", numero, Produto).Rows(0)
                    Assert.True(CDbl(pedido("numero_pedido")) > 0)
                    Assert.Equal(CDbl(Fornecedor), CDbl(pedido("codigo_vencedor")))
@@ -433,6 +441,12 @@ Public Class StockTests
                          "(1,770001,770001,1,1,0,0,@p0,'PRODUTO ESTOQUE TESTE',2,24,48,@p1,'FORNECEDOR TESTE',@p2,'DOCA 2')", Produto, Fornecedor, ontem)
                    Dim tela = Abre(Of frm_compras_entrega)("btnComprasCalendario")
                    Assert.True(CInt(tela.txtTotalEntregaAtraso.Text) >= 1)
+                   ' The calendar prints as shown, on a day with no orders too.
+                   tela.schlrControlCalendarioEntrega.Start = ontem.AddYears(-1)
+                   Chama(tela, "CarregaDadosEntrega")
+                   Dim paginas = Previa()
+                   tela.btnImprimirCalendario.PerformClick()
+                   Assert.True(paginas() > 0)
                    tela.schlrControlCalendarioEntrega.Start = ontem
                    Chama(tela, "CarregaDadosEntrega")
                    Dim dia = Linhas(tela.grdControlFornecedoresEntrega)
