@@ -311,6 +311,7 @@ Partial Public Class frm_principal
 
     Private Sub bgwMaisVendidos_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles bgwMaisVendidos.RunWorkerCompleted
         CarregaInformacoesGraficos()
+        nbcInformacoes.Visible = True
     End Sub
 
     Private Sub chc_Graficos_CustomDrawSeriesPoint(sender As Object, e As DevExpress.XtraCharts.CustomDrawSeriesPointEventArgs) Handles chc_vendas_subgrupo.CustomDrawSeriesPoint, chc_produos_modulo.CustomDrawSeriesPoint, chc_Produtos_Vendedor.CustomDrawSeriesPoint

@@ -18,9 +18,10 @@ Public Class InicioTests
                    Assert.Equal("Gestor Web Office - 1 | LOJA TESTE", principal.Text)
                    Assert.Equal(NomeVersaoGw, principal.lblVersao.Caption)
                    Assert.True(principal.RibbonControl1.Pages.Count > 0)
-                   ' The dashboard worker loaded the month's sales and drew its charts.
+                   ' The dashboard worker loaded the month's sales and drew its charts, and the panel shows them.
                    Assert.Single(principal.chc_vendas_produto.Titles)
                    Assert.StartsWith("Total R$", principal.chc_vendas_subgrupo.Titles(0).Text)
+                   Assert.True(principal.nbcInformacoes.Visible)
                    ' A menu handler checks gw_perfil and places the screen inside the main window.
                    principal.BarButtonItem12.PerformClick()
                    Espera()
