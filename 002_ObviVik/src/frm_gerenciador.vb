@@ -299,6 +299,19 @@ Public Class frm_gerenciador
             MdlLicenca.VerificacaoIdentificacaoSoftware()
             MdlLicenca.VerificacaoLicencaPerifericos()
             MdlLicenca.ObtemSenhaMasterSistema()
+            CarregaGerenciador()
+        Catch ex As Exception
+            MsgBox("Ocorreu um erro no load do sistema segue o retorno:" & vbNewLine & ex.Message, MsgBoxStyle.Critical, "Gw")
+            End
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The start's steps after the licence, run by Load: the SAT settings, the version of MeltaNoNet.exe
+    ''' beside this program, the folders, the log grid and the configuration, then the polling. Load
+    ''' shows what fails here and ends.
+    ''' </summary>
+    Private Sub CarregaGerenciador()
             ' This must be set before CarregaConfiguracao runs, because CarregaConfNFe reads it to
             ' choose the environment and the emitter name. Only the exact value "1" selects
             ' homologation.
@@ -355,10 +368,6 @@ Public Class frm_gerenciador
             ' Polling starts only after the grid and all configuration are loaded, so no request
             ' runs against empty settings.
             tmrOperacoes.Enabled = True
-        Catch ex As Exception
-            MsgBox("Ocorreu um erro no load do sistema segue o retorno:" & vbNewLine & ex.Message, MsgBoxStyle.Critical, "Gw")
-            End
-        End Try
     End Sub
 
     Private Sub SimpleButton1_Click(sender As Object, e As EventArgs) Handles SimpleButton1.Click

@@ -47,6 +47,42 @@ Public Class frm_loadsistema
             lbllicenciado.Text = "Licenciado: " & NomeFantasia
             lblvencimento.Text = "Responsável: " & ContatoEmpresa
 
+            CarregaVersaoServidor()
+
+            '-----------------------verifica data do servidor e valida a identificação---------------------
+            lblstatus.Text = "Validando data atual..."
+            ValidaDataAtual()
+
+            lblstatus.Text = "Verificando Mult-Empresa..."
+            MultEmpresaSistema()
+
+            lblstatus.Text = "Validando data de vencimento..."
+            VerificacaoValidadeSoftware()
+
+            lblstatus.Text = "Validando validador..."
+            VerificacaoIdentificacaoSoftware()
+
+            '-------------------------valida perifericos da empresa para pafecf-----------------------
+            lblstatus.Text = "Verificando Perifêricos..."
+            VerificacaoLicencaPerifericos()
+            lblstatus.Text = "Config interno..."
+            ObtemSenhaMasterSistema()
+            CarregaSistema()
+
+        Catch ex As Exception
+            ' Any failure above is logged, and the operator and password fields stay disabled.
+            ' Only Esc or the close icon are then available.
+            GravaErroGeral(CStr(Err.Number), Err.Description, ex)
+
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' The start's steps between the licence's data and its checks, run by the timer: the version of
+    ''' MeltaNoNet.exe beside this program and the server from Gwconfig.ini.
+    ''' </summary>
+    Private Sub CarregaVersaoServidor()
             Dim Vervoo As FileVersionInfo
             ' If the executable is missing, this throws and the outer Catch takes over. The login
             ' fields then stay disabled.
@@ -72,27 +108,13 @@ Public Class frm_loadsistema
             MediaCompra = "6"
             AlicotaEmpresa = "0"
             PortaWamp = "80"
+    End Sub
 
-
-            '-----------------------verifica data do servidor e valida a identificação---------------------
-            lblstatus.Text = "Validando data atual..."
-            ValidaDataAtual()
-
-            lblstatus.Text = "Verificando Mult-Empresa..."
-            MultEmpresaSistema()
-
-            lblstatus.Text = "Validando data de vencimento..."
-            VerificacaoValidadeSoftware()
-
-            lblstatus.Text = "Validando validador..."
-            VerificacaoIdentificacaoSoftware()
-
-            '-------------------------valida perifericos da empresa para pafecf-----------------------
-            lblstatus.Text = "Verificando Perifêricos..."
-            VerificacaoLicencaPerifericos()
-            lblstatus.Text = "Config interno..."
-            ObtemSenhaMasterSistema()
-
+    ''' <summary>
+    ''' The start's steps after the licence, run by the timer: the folders, the logo, the update check,
+    ''' the settings and the stores, then the login fields enabled. The timer's Catch logs what fails here.
+    ''' </summary>
+    Private Sub CarregaSistema()
             If Directory.Exists(Application.StartupPath & "\TempImg") = False Then
                 Directory.CreateDirectory(Application.StartupPath & "\TempImg")
 
@@ -257,14 +279,6 @@ Public Class frm_loadsistema
             txtsenha.Enabled = True
             txtoperador.Enabled = True
             txtoperador.Focus()
-
-        Catch ex As Exception
-            ' Any failure above is logged, and the operator and password fields stay disabled.
-            ' Only Esc or the close icon are then available.
-            GravaErroGeral(CStr(Err.Number), Err.Description, ex)
-
-        End Try
-
     End Sub
 
     Private Sub VoltaTela()
