@@ -62,8 +62,8 @@ Public Class IdaEVoltaSatTests
     ''' <summary>
     ''' ObviVik on this register as its start leaves it behind the licence: the fields the licence
     ''' fills (store 1, register 1, company), the settings (database server, web server port, request
-    ''' folder), then Load's last steps: the log grid, the configuration, the polling timer on.
-    ''' Returns that timer.
+    ''' folder), then Load's steps after the licence (MeltaNoNet.exe's version, the folders, the log grid,
+    ''' the configuration, the polling timer on). Returns that timer.
     ''' </summary>
     Private Shared Function ObviVikAberto(pasta As String, porta As String) As System.Windows.Forms.Timer
         ObviVik.MdlLicenca.Idloja = "1" : ObviVik.MdlLicenca.NumeroCaixa = "1"
@@ -72,16 +72,13 @@ Public Class IdaEVoltaSatTests
         ObviVik.MdlLicenca.EstadoEmpresa = EstadoEmpresa : ObviVik.MdlLicenca.UfEmpresa = UfEmpresa
         ObviVik.ServidorBancoGw = "127.0.0.1" : ObviVik.UsuarioBancoGw = "root" : ObviVik.SenhaBancoGw = "SENHA_BANCO"
         ObviVik.PortaWamp = porta : ObviVik.PastaSat = pasta
-        ObviVik.CodigoUsuarioAbertura = "9999" : ObviVik.NomeUsuarioAbertura = "GERENCIADOR" : ObviVik.GravaLogSat = True
-        IO.Directory.CreateDirectory(IO.Path.Combine(Application.StartupPath, "Sat", "Log"))
+        ' MeltaNoNet.exe beside ObviVik, as installed (under dotnet test the program's folder is the test host's).
+        Dim exeMeltaNo = IO.Path.Combine(Application.StartupPath, "MeltaNoNet.exe")
+        If Not IO.File.Exists(exeMeltaNo) Then IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MeltaNoNet.exe"), exeMeltaNo, True)
         ' The default instance of this thread, the one its log writes to.
         Dim formularios = GetType(ObviVik.frm_gerenciador).Assembly.GetType("ObviVik.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
         Dim f = CType(CallByName(formularios, "frm_gerenciador", CallType.Get), ObviVik.frm_gerenciador)
-        For Each passo In {"CriaColunasGrid", "CarregaConfiguracao"}
-            f.GetType.GetMethod(passo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
-        Next
-        Dim relogio = CType(f.GetType.GetProperty("tmrOperacoes", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), System.Windows.Forms.Timer)
-        relogio.Enabled = True
-        Return relogio
+        f.GetType.GetMethod("CarregaGerenciador", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, Nothing)
+        Return CType(f.GetType.GetProperty("tmrOperacoes", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), System.Windows.Forms.Timer)
     End Function
 End Class

@@ -76,6 +76,18 @@ Public Class InicioTests
                End Sub)
     End Sub
 
+    ''' <summary>The start's steps after the licence run to the end: MeltaNoNet.exe's version shown, the login open.</summary>
+    <Fact>
+    Public Sub InicioMostraVersaoDoMeltaNoNetEAbreLogin()
+        NaTela(Sub()
+                   Inicia()
+                   Dim versao = Reflection.AssemblyName.GetAssemblyName(IO.Path.Combine(Application.StartupPath, "MeltaNoNet.exe")).Version
+                   Assert.Equal("Guardião Web Versão: " & versao.ToString(2), NomeVersaoGw)
+                   Assert.True(Telas.frm_loadsistema.txtoperador.Enabled)
+                   Assert.True(Telas.frm_loadsistema.txtsenha.Enabled)
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub SenhaErradaNegaAcesso()
         NaTela(Sub()

@@ -107,9 +107,10 @@ Friend Module Sessao
     End Sub
 
     ''' <summary>
-    ''' Fills what the licence and the start would fill (store 1, register 1, company data, the
-    ''' server on this machine, the stores served) and leaves the login screen ready, its start
-    ''' timer (which runs the licence checks) stopped.
+    ''' Fills what the licence would fill (store 1, register 1, company data, days to its expiry, the
+    ''' stores served), its start timer (which runs the licence checks) stopped, then runs the start's
+    ''' own steps beside the licence's: MeltaNoNet.exe's version and the server, then the folders, the
+    ''' settings, the default units and stock sectors, the stores and the login screen ready.
     ''' </summary>
     Public Sub Inicia()
         If Iniciada Then Return
@@ -117,17 +118,21 @@ Friend Module Sessao
         EnderecoEmpresa = "RUA A" : NumeroEmpresa = "10" : BairroEmpresa = "CENTRO" : CidadeEmpresa = "SAO PAULO"
         EstadoEmpresa = "SP" : UfEmpresa = "SP" : CnpjEmpresa = "11222333000181" : ContatoEmpresa = "TESTE"
         ServidorBancoGw = "127.0.0.1" : UsuarioBancoGw = "root" : SenhaBancoGw = "<SENHA_BANCO>" : PortaWamp = "80"
-        IntegracaoSistemaGw = "0" : NomeVersaoGw = "Guardião Web Versão: 1.0"
+        DiasVencimentoSoftware = 30
         Telas.frm_loadsistema.tmrinicio.Enabled = False
-        ' Store 1 as its registration leaves it; the start's steps after the licence: default units and each store's main stock sector, then the stores.
+        ' Store 1 as its registration leaves it.
         If Valor("select id from gw_empresasatende where idloja=1") Is Nothing Then Banco("insert into gw_empresasatende (idloja,fantasia,razao) values (1,@p0,@p1)", NomeFantasia, RazaoSocial)
-        Telas.frm_loadsistema.InseriUnidadesPadrao()
-        CarregaLojasAtendimento()
         ' What the stations have beside the program: the server and the setting for more than one program on the
-        ' machine (without it the start ends when another Mono process runs), and the Brazilian culture.
+        ' machine (without it the start ends when another Mono process runs), MeltaNoNet.exe as installed, and the
+        ' Brazilian culture. Under dotnet test the program's folder is the test host's.
         Dim ini = IO.Path.Combine(Application.StartupPath, "Gwconfig.ini")
         If Not IO.File.Exists(ini) Then IO.File.WriteAllText(ini, "[SERVIDOR]" & vbCrLf & "SERVER=127.0.0.1" & vbCrLf & "MULTACESSO=1" & vbCrLf)
+        Dim exeMeltaNo = IO.Path.Combine(Application.StartupPath, "MeltaNoNet.exe")
+        If Not IO.File.Exists(exeMeltaNo) Then IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MeltaNoNet.exe"), exeMeltaNo, True)
         Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-BR")
+        For Each passo In {"CarregaVersaoServidor", "CarregaSistema"}
+            Telas.frm_loadsistema.GetType().GetMethod(passo, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Telas.frm_loadsistema, Nothing)
+        Next
         Iniciada = True
     End Sub
 

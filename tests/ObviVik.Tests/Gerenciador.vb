@@ -7,7 +7,8 @@ Imports ObviVik
 ''' <summary>
 ''' ObviVik behind its licence, as frm_gerenciador_Load leaves it: the test fills what the licence
 ''' would (store 901, register 901, company data), the settings Load reads, a store configuration of
-''' its own, then the grid and configuration Load builds. A request goes in as MeltaNo's would, in
+''' its own, then Load's steps after the licence (the version of MeltaNoNet.exe beside the tests, the
+''' folders, the grid, the configuration, the polling). A request goes in as MeltaNo's would, in
 ''' ObviVikReq1.ini of the Sat folder, and is answered by one tick of the form's timer in ObviVikResp1.ini.
 ''' </summary>
 Public NotInheritable Class Gerenciador
@@ -36,10 +37,9 @@ Public NotInheritable Class Gerenciador
             If Directory.Exists(velha) Then Directory.Delete(velha, True)
         Next
         Directory.CreateDirectory(PastaSat)
-        CodigoUsuarioAbertura = "9999" : NomeUsuarioAbertura = "GERENCIADOR" : GravaLogSat = True
-        For Each subpasta In {"Sat\Log", "Sat\NFeNFCe\Schemas", "Sat\NFeNFCe\Emissao"}
-            Directory.CreateDirectory(Path.Combine(Application.StartupPath, subpasta))
-        Next
+        ' MeltaNoNet.exe beside the program, as installed (under dotnet test the program's folder is the test host's).
+        Dim exeMeltaNo = Path.Combine(Application.StartupPath, "MeltaNoNet.exe")
+        If Not File.Exists(exeMeltaNo) Then File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MeltaNoNet.exe"), exeMeltaNo, True)
         PortaWamp = IniciaServidor()
         Limpa()
         AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Limpa()
@@ -55,8 +55,7 @@ Public NotInheritable Class Gerenciador
         ' The default instance, the one SatGravaLog writes to.
         Dim formularios = GetType(frm_gerenciador).Assembly.GetType("ObviVik.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
         Dim f = CType(CallByName(formularios, "frm_gerenciador", CallType.Get), frm_gerenciador)
-        Privado(f, "CriaColunasGrid")
-        Privado(f, "CarregaConfiguracao")
+        Privado(f, "CarregaGerenciador")
         Return f
     End Function
 

@@ -26,6 +26,13 @@ Public Class TrabalhosTests
         Assert.Equal(resposta, G.Pede(solicitacao))
     End Sub
 
+    ' The start after the licence (the session runs it) reads the version of MeltaNoNet.exe beside the program.
+    <Fact>
+    Public Sub Inicio_mostra_a_versao_do_MeltaNoNet_ao_lado()
+        Dim versao = Reflection.AssemblyName.GetAssemblyName(Path.Combine(Application.StartupPath, "MeltaNoNet.exe")).Version
+        Assert.Equal("ObviVik vr: " & versao.ToString(2), G.Form.lblversao.Caption)
+    End Sub
+
     <Fact>
     Public Sub Ativar_sat_ativa_o_equipamento_novo_com_o_codigo_do_caixa()
         G.SatNovo()
