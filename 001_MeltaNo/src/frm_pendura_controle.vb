@@ -57,9 +57,14 @@ Public Class frm_pendura_controle
     Public Sub RecebeCredito()
         Try
             If Not ClienteSelecionado() Then Exit Sub
+            ' The payment screen takes a credit under the order number it draws for it as it loads, which
+            ' it keeps in counter mode only (table and card modes read a table's order instead).
+            Dim modulo As String = ModuloVendaGeral
+            If modulo = "MESA" Or modulo = "CARTAO" Then ModuloVendaGeral = "BALCAO"
             PagamentoCreditoPendura = True
             frm_vendas_recebimento.ShowDialog()
             PagamentoCreditoPendura = False
+            ModuloVendaGeral = modulo
             CarregaDadosExtrato()
         Catch ex As Exception
             GravaErroGeral(Err.Number, Err.Description, ex)

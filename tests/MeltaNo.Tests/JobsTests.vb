@@ -130,24 +130,51 @@ Public Class JobsTests
     End Sub
 
     <Fact>
-    Public Sub CreditoDoClienteQuitaPenduraPeloCtrlP()
+    Public Sub PenduraPagaEmParteNaTelaDePenduraPeloCtrlP()
         NaTela(Sub()
                    Dim tela = Balcao()
                    FormaDinheiro()
-                   Banco("insert into gw_clientes (idloja,nome,sobrenome,telefone,saldo,excluido,desativado) values (1,'JOAO','PENDURA','55550000',-30,0,0)")
-                   Dim cliente = Valor("select max(id) from gw_clientes where nome='JOAO' and sobrenome='PENDURA'").ToString
-                   Banco("insert into gw_penduras (idloja,cod_cliente,nome_cliente,numero_pedido,cupom,valor_pendura,liquido_pendura,pago,data_base,modulo,periodo,numero_abertura) values (1,@p0,'JOAO PENDURA',1,1,30,30,0,curdate(),'BALCAO','TARDE',1)", cliente)
+                   ' A sale hung on the tab of a customer registered by F1 (found on the payment screen by its identification).
+                   Dim marca = (100000 + New Random().Next(899999)).ToString
+                   LancaItem(tela, NovoProduto(30D), "1")
+                   QuandoAbrir(Of frm_cadastro_clientes)(Sub(c)
+                                                             c.txtnome.Text = "PENDURA" & marca
+                                                             c.txtidentificacao.Text = marca
+                                                             c.btngravar.PerformClick()
+                                                         End Sub)
+                   Tecla(tela, Keys.F1)
+                   Dim cliente = IdClienteCadastro
+                   QuandoAbrir(Of frm_vendas_recebimento)(Sub(r)
+                                                              Foca(r.gdvFormaPagamento, "Descrição", "PENDURA")
+                                                              Clique(r.gdcFormaPagamento)
+                                                              r.txttelefone.Text = marca
+                                                              r.txtvalor.Text = "30,00"
+                                                              Tecla(r, Keys.F9)
+                                                              Tecla(r, Keys.F9)
+                                                          End Sub)
+                   Tecla(tela, Keys.F9)
+                   Assert.Equal(30D, CDec(Valor("select liquido_pendura from gw_penduras where cod_cliente=@p0 and pago=0", cliente)))
+                   ' The screen left for the next customer (F3, its table prompt left), then the tab screen: the customer
+                   ' searched by name (F2), 25,00 paid in cash (F5).
+                   QuandoAbrir(Of frm_cartaomesa)(Sub(c) Tecla(c, Keys.Escape))
+                   Tecla(tela, Keys.F3)
                    QuandoAbrir(Of frm_pendura_controle)(Sub(p)
-                                                            p.lblcodigo.Text = cliente
-                                                            p.CarregaDadosExtrato()
-                                                            QuandoAbrir(Of frm_vendas_recebimento)(Sub(r) PagaEmDinheiro(r, "40,00"))
+                                                            QuandoAbrir(Of frm_procura_geral)(Sub(g)
+                                                                                                  g.txtcriterio.Text = "PENDURA" & marca
+                                                                                                  Tecla(g, Keys.F2)
+                                                                                              End Sub)
+                                                            Tecla(p, Keys.F2)
+                                                            QuandoAbrir(Of frm_vendas_recebimento)(Sub(r) PagaEmDinheiro(r, "25,00"))
                                                             Tecla(p, Keys.F5)
                                                             Tecla(p, Keys.Escape)
                                                         End Sub)
                    Tecla(tela, Keys.P Or Keys.Control)
-                   Assert.Equal(40D, CDec(Valor("select sum(credito) from gw_penduras_credito where cod_cliente=@p0", cliente)))
-                   Assert.Equal(10D, CDec(Valor("select saldo from gw_clientes where id=@p0", cliente)))
-                   Assert.Equal(1, CInt(Valor("select pago from gw_penduras where cod_cliente=@p0", cliente)))
+                   Assert.Equal(-5D, CDec(Valor("select saldo from gw_clientes where id=@p0", cliente)))
+                   Assert.Equal(5D, CDec(Valor("select liquido_pendura from gw_penduras where cod_cliente=@p0 and pago=0", cliente)))
+                   Dim pedido = Valor("select numero_pedido from gw_penduras_credito where cod_cliente=@p0 and credito=25", cliente)
+                   Assert.True(pedido IsNot Nothing, String.Join(" | ", Mensagens))
+                   Assert.Equal(25D, CDec(Valor("select dinheiro from gw_recebimento_caixa where idloja=1 and numero_pedido=@p0", pedido)))
+                   Assert.Equal(25D, CDec(Valor("select valor from gw_caixa_detalha where idloja=1 and excluido=0 and numero_pedido=@p0", pedido)))
                End Sub)
     End Sub
 
