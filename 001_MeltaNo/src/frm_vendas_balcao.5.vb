@@ -237,7 +237,7 @@ Partial Public Class frm_vendas_balcao
         If e.KeyCode = Keys.Divide Then
             Call MontaPizza()
         End If
-        If e.KeyCode = Keys.None Then
+        If e.KeyCode = Keys.OemPeriod Or e.KeyCode = Keys.Decimal Then
             Call AlteracaoQtd()
         End If
         If e.KeyCode = Keys.Add Then

@@ -173,6 +173,26 @@ Public Class VendaTests
     End Sub
 
     <Fact>
+    Public Sub QuantidadeAlteradaPeloPontoNoBalcao()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   Dim codigo = NovoProduto(4D)
+                   LancaItem(tela, codigo, "1")
+                   ' "ALTERAR (.)" by the "." of the main keyboard, then of the keypad.
+                   For Each ponto In New Dictionary(Of Keys, String) From {{Keys.OemPeriod, "3"}, {Keys.Decimal, "6"}}
+                       QuandoAbrir(Of frm_alterar_qtd)(Sub(q)
+                                                           q.txtqtd.Text = ponto.Value
+                                                           Tecla(q, Keys.F5)
+                                                       End Sub)
+                       Tecla(tela, ponto.Key)
+                       Assert.Equal(CDec(ponto.Value), CDec(Valor("select qtd from gw_balcao_temp where numero_pedido=@p0 and codigo_produto=@p1 and excluido=0", tela.lblnumeropedido.Caption, codigo)))
+                   Next
+                   Assert.Equal("24,00", tela.lbltotal.Text)
+                   tela.NovaVenda(True)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MensagemParaAComandaDoGarcom()
         NaTela(Sub()
                    Dim tela = Balcao()
