@@ -21,11 +21,14 @@ Partial Module GwServer
         Return String.Equals(texto, "Licenca", StringComparison.OrdinalIgnoreCase) OrElse (partes.Length > 1 AndAlso (IsDate(partes(0)) OrElse Date.TryParse(partes(0), New Globalization.CultureInfo("pt-BR"), Globalization.DateTimeStyles.None, Nothing)))
     End Function
 
-    ' The link printed on each ticket: the ticket as MeltaNo recorded it in gw_bilheteiro_gerado.
+    ' The link printed on each ticket: the ticket as MeltaNo recorded it in gw_bilheteiro_gerado, let in once (validado).
     Private Function Validacao(ingresso As String, loja As String) As String
-        Dim t = Consulta("select descricao_show, data_show, hora_show, descricao_produto from gw_bilheteiro_gerado where excluido=0 and idloja=@p0 and numero_ingresso=@p1", loja, ingresso)
+        Dim t = Consulta("select id, validado, datahora_validado, descricao_show, data_show, horashow_extenso, descricao_produto from gw_bilheteiro_gerado where excluido=0 and idloja=@p0 and numero_ingresso=@p1", loja, ingresso)
         If t.Rows.Count = 0 Then Return "<html><body><h1>INGRESSO NAO ENCONTRADO</h1></body></html>"
-        Return "<html><body><h1>INGRESSO VALIDO</h1><p>" & WebUtility.HtmlEncode(String.Join(" - ", t.Rows(0).ItemArray.Select(Function(v) CStr(If(IsDBNull(v), "", v.ToString))))) & "</p></body></html>"
+        Dim dados = WebUtility.HtmlEncode(String.Join(" - ", t.Rows(0).ItemArray.Skip(3).Select(Function(v) CStr(If(IsDBNull(v), "", v.ToString)))))
+        If t.Rows(0)("validado").ToString = "1" Then Return "<html><body><h1>INGRESSO JA VALIDADO</h1><p>" & dados & "</p><p>" & WebUtility.HtmlEncode(t.Rows(0)("datahora_validado").ToString) & "</p></body></html>"
+        Consulta("update gw_bilheteiro_gerado set validado=1, datahora_validado=now() where id=@p0", t.Rows(0)("id").ToString)
+        Return "<html><body><h1>INGRESSO VALIDO</h1><p>" & dados & "</p></body></html>"
     End Function
 
     Private Function Clientes(ctx As Pedido) As String

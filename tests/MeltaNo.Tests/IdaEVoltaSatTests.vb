@@ -6,7 +6,8 @@ Imports MeltaNo
 ''' A counter sale paid on a SAT register, end to end: MeltaNo's payment asks for the SAT receipt
 ''' through the local web server, which writes the request file ObviVik reads; ObviVik (in this
 ''' process, behind its licence) answers it on its timer's tick by emitting the CF-e through the SAT
-''' stand-in; MeltaNo reads the answer back through the server and closes the sale on it.
+''' stand-in; MeltaNo reads the answer back through the server and closes the sale on it. The ticket
+''' office's payment takes its RPS numbers the same way.
 ''' </summary>
 Public Class IdaEVoltaSatTests
 
@@ -19,14 +20,8 @@ Public Class IdaEVoltaSatTests
                    ' The product's fiscal data, which the payment's SAT check and the CF-e read.
                    Banco("update gw_produto set grupo_fiscal='IDAEVOLTA',codigo_ncm='21069090',cfop_dentro='5102',origem_produto='0' where idloja=1 and codigo=@p0", codigo)
                    Banco("insert into gw_produto_imposto (idloja,excluido,categoria,modelo,grupo_icms,grupo_pis,grupo_cofins) values (1,0,'IDAEVOLTA','NFCE','102 - SIMPLES NACIONAL','49 - OUTRAS','49 - OUTRAS')")
-                   Dim pasta = IO.Path.Combine(IO.Path.GetTempPath(), "idaevolta_sat_" & Guid.NewGuid().ToString("N"))
-                   IO.Directory.CreateDirectory(pasta)
-                   Dim escuta As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-                   escuta.Start()
-                   Dim porta = CType(escuta.LocalEndpoint, Net.IPEndPoint).Port.ToString
-                   escuta.Stop()
-                   Dim servidor = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" --porta {1} --sat ""{2}""", IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "GwServer.exe"), porta, pasta)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-                   servidor.StandardOutput.ReadLine()
+                   Dim pasta = IO.Path.Combine(IO.Path.GetTempPath(), "idaevolta_sat_" & Guid.NewGuid().ToString("N")), porta = ""
+                   Dim servidor = ServidorLocal(pasta, porta)
                    Dim relogio As System.Windows.Forms.Timer = Nothing
                    Try
                        relogio = ObviVikAberto(pasta, porta)
@@ -58,6 +53,91 @@ Public Class IdaEVoltaSatTests
                    End Try
                End Sub)
     End Sub
+
+    ''' <summary>
+    ''' A ticket office's sale paid: the tickets' RPS numbers come from ObviVik through the local web server, the
+    ''' tickets are generated with their validation links, which the server lets in once.
+    ''' </summary>
+    <Fact>
+    Public Sub IngressosDaBilheteriaPagosGeradosEValidadosUmaVez()
+        NaTela(Sub()
+                   Balcao()
+                   FormaDinheiro()
+                   Dim show = 500000 + New Random().Next(99999)
+                   Dim produto = NovoProduto(35D)
+                   Banco("insert into gw_bilheteiro_ingresso (idloja,numero_show,descricao_show,data_show,data_inicio_venda,data_final_venda,data_vencimento_show,modelo_cobranca,numero_ingresso,hora_abertura,hora_final_ingresso,excluido) values (1,@p0,@p1,curdate()+interval 1 day,curdate(),curdate()+interval 1 day,curdate()+interval 1 day,@p1,'1','20:00:00','23:00:00',0)", show, "SHOW " & show)
+                   Banco("insert into gw_bilheteiro_cobranca (idloja,titulo,perfil,codigo_produto,excluido) values (1,@p0,'ADMINISTRADOR',@p1,0)", "SHOW " & show, produto)
+                   Dim pasta = IO.Path.Combine(IO.Path.GetTempPath(), "idaevolta_rps_" & Guid.NewGuid().ToString("N")), porta = ""
+                   Dim servidor = ServidorLocal(pasta, porta)
+                   Dim relogio As System.Windows.Forms.Timer = Nothing
+                   Try
+                       relogio = ObviVikAberto(pasta, porta)
+                       ' The ticket office's licence; its store's RPS server on this machine and register 1 selling tickets,
+                       ' read as the start reads them (the RPS server serves the SAT requests); the chooser's only module.
+                       ModuloBilheteiro = "SIM"
+                       Banco("update gw_configuracao set servidor_geral_nfe='127.0.0.1' where idloja=1")
+                       Banco("update gw_config_cx set bilheteiro_ingresso=1 where numero_caixa=1")
+                       ObtemConfiguracaoLoja()
+                       ServidorSat = ServidorCentralNfe
+                       PortaWamp = porta
+                       ModuloVendaGeral = "BILHETERIA"
+                       ' The device check makes the RPS the register's device and opens the ticket office.
+                       Telas.frm_checagemecf.Show()
+                       Dim bilheteria = Telas.frm_bilheteiro_venda
+                       For i = 1 To 50
+                           If bilheteria.Visible Then Exit For
+                           Espera(200)
+                       Next
+                       Assert.True(bilheteria.Visible, String.Join(" / ", Mensagens))
+                       Foca(bilheteria.grdViewShow, "Nº Show", show.ToString)
+                       Clique(bilheteria.grdControlShow)
+                       bilheteria.grdViewDatas.FocusedRowHandle = 0
+                       Clique(bilheteria.grdControlDatas)
+                       QuandoAbrir(Of frm_bilheteiro_qtd)(Sub(q)
+                                                              q.txtqtd.Text = "2"
+                                                              Tecla(q, Keys.F5)
+                                                          End Sub)
+                       Tecla(bilheteria.grdControlCobranca, Keys.Enter)
+                       Dim pedido = bilheteria.lblNumeroPedido.Caption
+                       QuandoAbrir(Of frm_vendas_recebimento)(Sub(r) PagaEmDinheiro(r, "70,00"))
+                       Tecla(bilheteria, Keys.F9)
+                       Espera()
+                       Dim recebido = Banco("select dinheiro,ecf_modelo from gw_recebimento_caixa where idloja=1 and numero_pedido=@p0", pedido)
+                       Assert.True(recebido.Rows.Count = 1, String.Join(" / ", Mensagens))
+                       Assert.Equal(70D, CDec(recebido.Rows(0)("dinheiro")))
+                       Assert.Equal("RPS", recebido.Rows(0)("ecf_modelo"))
+                       Dim ingressos = Banco("select g.link_provedor from gw_bilheteiro_gerado g join gw_bilheteiro_venda v on v.numero_pedido=g.numero_pedido and v.rps_numero=g.rps_numero where g.idloja=1 and g.numero_pedido=@p0 and g.rps_numero>0 and v.baixa=1", pedido)
+                       Assert.Equal(2, ingressos.Rows.Count)
+                       Using w As New Net.WebClient
+                           Assert.Contains("INGRESSO VALIDO", w.DownloadString(ingressos.Rows(0)(0).ToString))
+                           Assert.Contains("INGRESSO JA VALIDADO", w.DownloadString(ingressos.Rows(0)(0).ToString))
+                           Assert.Contains("INGRESSO VALIDO", w.DownloadString(ingressos.Rows(1)(0).ToString))
+                       End Using
+                   Finally
+                       If relogio IsNot Nothing Then relogio.Enabled = False
+                       Telas.frm_bilheteiro_venda.Hide()
+                       PortaWamp = "80"
+                       ModuloBilheteiro = ""
+                       servidor.Kill()
+                       IO.Directory.Delete(pasta, True)
+                       Banco("update gw_configuracao set servidor_geral_nfe='' where idloja=1")
+                       Banco("update gw_config_cx set bilheteiro_ingresso=0 where numero_caixa=1")
+                       ObtemConfiguracaoLoja()
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>The local web server on a free port of this machine, ObviVik's request files in the folder.</summary>
+    Private Shared Function ServidorLocal(pasta As String, ByRef porta As String) As Process
+        IO.Directory.CreateDirectory(pasta)
+        Dim escuta As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        escuta.Start()
+        porta = CType(escuta.LocalEndpoint, Net.IPEndPoint).Port.ToString
+        escuta.Stop()
+        Dim servidor = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" --porta {1} --sat ""{2}""", IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "GwServer.exe"), porta, pasta)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        servidor.StandardOutput.ReadLine()
+        Return servidor
+    End Function
 
     ''' <summary>
     ''' ObviVik on this register as its start leaves it behind the licence: the fields the licence

@@ -237,43 +237,6 @@ Public Class JobsTests
     End Sub
 
     <Fact>
-    Public Sub VendaDeIngressoDoShowNaBilheteria()
-        NaTela(Sub()
-                   Balcao()
-                   Dim show = 500000 + New Random().Next(99999)
-                   Dim produto = NovoProduto(35D)
-                   Banco("insert into gw_bilheteiro_ingresso (idloja,numero_show,descricao_show,data_show,data_inicio_venda,data_final_venda,data_vencimento_show,modelo_cobranca,numero_ingresso,hora_abertura,hora_final_ingresso,excluido) values (1,@p0,@p1,curdate()+interval 1 day,curdate(),curdate()+interval 1 day,curdate()+interval 1 day,@p1,'1','20:00:00','23:00:00',0)", show, "SHOW " & show)
-                   Banco("insert into gw_bilheteiro_cobranca (idloja,titulo,perfil,codigo_produto,excluido) values (1,@p0,'ADMINISTRADOR',@p1,0)", "SHOW " & show, produto)
-                   ' Register 1 sells show tickets, read as the start reads it.
-                   Banco("update gw_config_cx set bilheteiro_ingresso=1 where numero_caixa=1")
-                   ObtemConfiguracaoLoja()
-                   ModuloVendaGeral = "BILHETERIA"
-                   Dim bilheteria = Telas.frm_bilheteiro_venda
-                   bilheteria.Show()
-                   Espera()
-                   Try
-                       Foca(bilheteria.grdViewShow, "Nº Show", show.ToString)
-                       Clique(bilheteria.grdControlShow)
-                       bilheteria.grdViewDatas.FocusedRowHandle = 0
-                       Clique(bilheteria.grdControlDatas)
-                       QuandoAbrir(Of frm_bilheteiro_qtd)(Sub(q)
-                                                              q.txtqtd.Text = "2"
-                                                              Tecla(q, Keys.F5)
-                                                          End Sub)
-                       Tecla(bilheteria.grdControlCobranca, Keys.Enter)
-                       Dim venda = Banco("select qtd,total,numero_show from gw_bilheteiro_venda where idloja=1 and numero_pedido=@p0 and codigo_produto=@p1", bilheteria.lblNumeroPedido.Caption, produto).Rows(0)
-                       Assert.Equal(2D, CDec(venda("qtd")))
-                       Assert.Equal(70D, CDec(venda("total")))
-                       Assert.Equal(show.ToString, venda("numero_show").ToString)
-                   Finally
-                       bilheteria.Hide()
-                       Banco("update gw_config_cx set bilheteiro_ingresso=0 where numero_caixa=1")
-                       ObtemConfiguracaoLoja()
-                   End Try
-               End Sub)
-    End Sub
-
-    <Fact>
     Public Sub AberturaDeCaixaComTrocoPelaTelaDeAbertura()
         NaTela(Sub()
                    Balcao()
