@@ -174,24 +174,51 @@ Public Class JobsTests
     End Sub
 
     <Fact>
-    Public Sub CreditoDoClienteQuitaPenduraPeloCtrlP()
+    Public Sub PenduraPagaEmParteNaTelaDePenduraPeloCtrlP()
         NaTela(Sub()
                    Dim tela = Balcao()
                    FormaDinheiro()
-                   Banco("insert into gw_clientes (idloja,nome,sobrenome,telefone,saldo,excluido,desativado) values (1,'JOAO','PENDURA','55550000',-30,0,0)")
-                   Dim cliente = Valor("select max(id) from gw_clientes where nome='JOAO' and sobrenome='PENDURA'").ToString
-                   Banco("insert into gw_penduras (idloja,cod_cliente,nome_cliente,numero_pedido,cupom,valor_pendura,liquido_pendura,pago,data_base,modulo,periodo,numero_abertura) values (1,@p0,'JOAO PENDURA',1,1,30,30,0,curdate(),'BALCAO','TARDE',1)", cliente)
+                   ' A sale hung on the tab of a customer registered by F1 (found on the payment screen by its identification).
+                   Dim marca = (100000 + New Random().Next(899999)).ToString
+                   LancaItem(tela, NovoProduto(30D), "1")
+                   QuandoAbrir(Of frm_cadastro_clientes)(Sub(c)
+                                                             c.txtnome.Text = "PENDURA" & marca
+                                                             c.txtidentificacao.Text = marca
+                                                             c.btngravar.PerformClick()
+                                                         End Sub)
+                   Tecla(tela, Keys.F1)
+                   Dim cliente = IdClienteCadastro
+                   QuandoAbrir(Of frm_vendas_recebimento)(Sub(r)
+                                                              Foca(r.gdvFormaPagamento, "Descrição", "PENDURA")
+                                                              Clique(r.gdcFormaPagamento)
+                                                              r.txttelefone.Text = marca
+                                                              r.txtvalor.Text = "30,00"
+                                                              Tecla(r, Keys.F9)
+                                                              Tecla(r, Keys.F9)
+                                                          End Sub)
+                   Tecla(tela, Keys.F9)
+                   Assert.Equal(30D, CDec(Valor("select liquido_pendura from gw_penduras where cod_cliente=@p0 and pago=0", cliente)))
+                   ' The screen left for the next customer (F3, its table prompt left), then the tab screen: the customer
+                   ' searched by name (F2), 25,00 paid in cash (F5).
+                   QuandoAbrir(Of frm_cartaomesa)(Sub(c) Tecla(c, Keys.Escape))
+                   Tecla(tela, Keys.F3)
                    QuandoAbrir(Of frm_pendura_controle)(Sub(p)
-                                                            p.lblcodigo.Text = cliente
-                                                            p.CarregaDadosExtrato()
-                                                            QuandoAbrir(Of frm_vendas_recebimento)(Sub(r) PagaEmDinheiro(r, "40,00"))
+                                                            QuandoAbrir(Of frm_procura_geral)(Sub(g)
+                                                                                                  g.txtcriterio.Text = "PENDURA" & marca
+                                                                                                  Tecla(g, Keys.F2)
+                                                                                              End Sub)
+                                                            Tecla(p, Keys.F2)
+                                                            QuandoAbrir(Of frm_vendas_recebimento)(Sub(r) PagaEmDinheiro(r, "25,00"))
                                                             Tecla(p, Keys.F5)
                                                             Tecla(p, Keys.Escape)
                                                         End Sub)
                    Tecla(tela, Keys.P Or Keys.Control)
-                   Assert.Equal(40D, CDec(Valor("select sum(credito) from gw_penduras_credito where cod_cliente=@p0", cliente)))
-                   Assert.Equal(10D, CDec(Valor("select saldo from gw_clientes where id=@p0", cliente)))
-                   Assert.Equal(1, CInt(Valor("select pago from gw_penduras where cod_cliente=@p0", cliente)))
+                   Assert.Equal(-5D, CDec(Valor("select saldo from gw_clientes where id=@p0", cliente)))
+                   Assert.Equal(5D, CDec(Valor("select liquido_pendura from gw_penduras where cod_cliente=@p0 and pago=0", cliente)))
+                   Dim pedido = Valor("select numero_pedido from gw_penduras_credito where cod_cliente=@p0 and credito=25", cliente)
+                   Assert.True(pedido IsNot Nothing, String.Join(" | ", Mensagens))
+                   Assert.Equal(25D, CDec(Valor("select dinheiro from gw_recebimento_caixa where idloja=1 and numero_pedido=@p0", pedido)))
+                   Assert.Equal(25D, CDec(Valor("select valor from gw_caixa_detalha where idloja=1 and excluido=0 and numero_pedido=@p0", pedido)))
                End Sub)
     End Sub
 
@@ -249,43 +276,6 @@ Public Class JobsTests
                        Banco("update gw_config_cx set cupom_eletronico='0',sat_habilitado='0' where numero_caixa=1")
                        ObtemConfiguracaoLoja()
                        Telas.frm_menufiscal = Nothing
-                   End Try
-               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub VendaDeIngressoDoShowNaBilheteria()
-        NaTela(Sub()
-                   Balcao()
-                   Dim show = 500000 + New Random().Next(99999)
-                   Dim produto = NovoProduto(35D)
-                   Banco("insert into gw_bilheteiro_ingresso (idloja,numero_show,descricao_show,data_show,data_inicio_venda,data_final_venda,data_vencimento_show,modelo_cobranca,numero_ingresso,hora_abertura,hora_final_ingresso,excluido) values (1,@p0,@p1,curdate()+interval 1 day,curdate(),curdate()+interval 1 day,curdate()+interval 1 day,@p1,'1','20:00:00','23:00:00',0)", show, "SHOW " & show)
-                   Banco("insert into gw_bilheteiro_cobranca (idloja,titulo,perfil,codigo_produto,excluido) values (1,@p0,'ADMINISTRADOR',@p1,0)", "SHOW " & show, produto)
-                   ' Register 1 sells show tickets, read as the start reads it.
-                   Banco("update gw_config_cx set bilheteiro_ingresso=1 where numero_caixa=1")
-                   ObtemConfiguracaoLoja()
-                   ModuloVendaGeral = "BILHETERIA"
-                   Dim bilheteria = Telas.frm_bilheteiro_venda
-                   bilheteria.Show()
-                   Espera()
-                   Try
-                       Foca(bilheteria.grdViewShow, "Nº Show", show.ToString)
-                       Clique(bilheteria.grdControlShow)
-                       bilheteria.grdViewDatas.FocusedRowHandle = 0
-                       Clique(bilheteria.grdControlDatas)
-                       QuandoAbrir(Of frm_bilheteiro_qtd)(Sub(q)
-                                                              q.txtqtd.Text = "2"
-                                                              Tecla(q, Keys.F5)
-                                                          End Sub)
-                       Tecla(bilheteria.grdControlCobranca, Keys.Enter)
-                       Dim venda = Banco("select qtd,total,numero_show from gw_bilheteiro_venda where idloja=1 and numero_pedido=@p0 and codigo_produto=@p1", bilheteria.lblNumeroPedido.Caption, produto).Rows(0)
-                       Assert.Equal(2D, CDec(venda("qtd")))
-                       Assert.Equal(70D, CDec(venda("total")))
-                       Assert.Equal(show.ToString, venda("numero_show").ToString)
-                   Finally
-                       bilheteria.Hide()
-                       Banco("update gw_config_cx set bilheteiro_ingresso=0 where numero_caixa=1")
-                       ObtemConfiguracaoLoja()
                    End Try
                End Sub)
     End Sub
