@@ -268,6 +268,32 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ''' <summary>The accounts report (Relatórios, Contas) lists the pending credits due in the period typed and previews them.</summary>
+    <Fact>
+    Public Sub RelatorioDeContasMostraAsDoPeriodo()
+        NaTela(Sub()
+                   NovaConta("CREDITO", "CONTA RELATORIO TESTE", 25.5D, Date.Today.AddDays(-2))
+                   NovaConta("CREDITO", "CONTA FORA RELATORIO TESTE", 9, Date.Today.AddDays(-40))
+                   Try
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem40", "frm_relatorio_contas"), frm_relatorio_contas)
+                       tela.dtpinicial.Text = Date.Today.AddDays(-7).ToString("dd/MM/yyyy") : tela.dtpfinal.Text = Date.Today.ToString("dd/MM/yyyy")
+                       tela.grdViewEmpresas.SetRowCellValue(0, "Check", "1")
+                       Mensagens.Clear()
+                       tela.btnGeraRelatorio.PerformClick()
+                       Assert.Empty(Mensagens)
+                       Dim contas = CType(tela.grdControlContas.DataSource, DataTable).AsEnumerable.Where(Function(r) r("Devedor").ToString Like "CONTA*RELATORIO TESTE")
+                       Assert.Equal({"CONTA RELATORIO TESTE 25,50"}, contas.Select(Function(r) r("Devedor").ToString & " " & CDec(r("Líquido")).ToString("0.00")).ToArray)
+                       Dim paginas = Previa()
+                       tela.btnImprimirSemGrafico.PerformClick()
+                       Espera()
+                       Assert.True(paginas() > 0)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_financeiro_contas where nome_fantasia like 'CONTA%RELATORIO TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>
     ''' The detailed receipts of a cash closing, from the reconciliation: the closing's receipts grouped by method, each of
     ''' them written to the reconciliation's finance entries under the method's plan.

@@ -175,10 +175,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End Get
         End Property
 
-        ''' <summary>Number of detail levels under the rows (the grid's level tree).</summary>
+        ''' <summary>Number of grids that show this view: 1 while its GridControl shows it, else 0.</summary>
         Public ReadOnly Property LinkCount As Integer
             Get
-                Return If(IsShown, GridControl.LevelTree.Nodes.Count, 0)
+                Return If(IsShown, 1, 0)
             End Get
         End Property
 
