@@ -115,7 +115,9 @@ Partial Module GwServer
             Case "validacao.php" : Responde(ctx, Validacao(Decifra(Q(ctx, "in")), Decifra(Q(ctx, "id"))), 200, "text/html; charset=utf-8")
             Case "clientes.php" : Responde(ctx, Clientes(ctx), 200, "application/json; charset=utf-8")
             Case "localizacaomaps.php" : Responde(ctx, Localizacao(Q(ctx, "endereco")))
-            Case "index.php" : Responde(ctx, EmailMarketing(Q(ctx, "idloja"), Q(ctx, "modelo"), Q(ctx, "descricao")), 200, "text/html; charset=utf-8")
+            Case "index.php" : Responde(ctx, If(pastaPagina.EndsWith("/consulta/", StringComparison.OrdinalIgnoreCase), PaginaCaptcha(), EmailMarketing(Q(ctx, "idloja"), Q(ctx, "modelo"), Q(ctx, "descricao"))), 200, "text/html; charset=utf-8")
+            Case "captcha.php" : Responde(ctx, ImagemCaptcha(), 200, "image/png")
+            Case "processa.php" : Responde(ctx, ProcessaCnpj(pastaPagina, Q(ctx, "CNPJ")))
             Case "imprimirdanfe.php" : Responde(ctx, Danfe(Q(ctx, "caminho_xml")))
             Case Else
                 Dim arquivo = Local(url)

@@ -50,7 +50,7 @@ Public Class NFeReportsTests
     End Sub
 
     ''' <summary>GwServer on a free port of this machine (its requests and answers in sat, its files in www); porta gets the port.</summary>
-    Private Shared Function ServidorLocal(sat As String, www As String, ByRef porta As String) As Process
+    Friend Shared Function ServidorLocal(sat As String, www As String, ByRef porta As String) As Process
         Dim livre = New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         livre.Start() : Dim numero = CType(livre.LocalEndpoint, Net.IPEndPoint).Port : livre.Stop()
         Dim servidor = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" --porta {1} --www ""{2}"" --sat ""{3}""", IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "GwServer.exe"), numero, www, sat)) With {.UseShellExecute = False, .RedirectStandardOutput = True})

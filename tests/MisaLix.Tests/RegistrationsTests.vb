@@ -465,6 +465,51 @@ Public Class RegistrationsTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The CNPJ lookup from the suppliers screen (its ribbon's Consulta CNPJ) asks the local server: a number that the
+    ''' server's data file lacks shows the registry's not-found status; the company the file holds fills the supplier.
+    ''' </summary>
+    <Fact>
+    Public Sub ConsultaCnpjPreencheOFornecedorComAEmpresaDoArquivo()
+        Dim www = IO.Path.Combine(IO.Path.GetTempPath(), "MisaLix.Cnpj." & Guid.NewGuid.ToString("N")), porta As String = Nothing
+        IO.Directory.CreateDirectory(IO.Path.Combine(www, "funcoes", "consulta"))
+        IO.File.WriteAllText(IO.Path.Combine(www, "funcoes", "consulta", "empresas.xml"), "<empresas><cliente><NUMERO_DE_INSCRICAO>11.444.777/0001-61</NUMERO_DE_INSCRICAO>" &
+            "<NOME_EMPRESARIAL>COMÉRCIO CONSULTA LTDA</NOME_EMPRESARIAL><NOME_FANTASIA>********</NOME_FANTASIA><LOGRADOURO>RUA DAS FLORES</LOGRADOURO><NUMERO>120</NUMERO>" &
+            "<BAIRRO_DISTRITO>CENTRO</BAIRRO_DISTRITO><MUNICIPIO>CAMPINAS</MUNICIPIO><UF>SP</UF></cliente></empresas>")
+        Dim servidor = NFeReportsTests.ServidorLocal(www, www, porta)
+        NaTela(Sub()
+                   Inicia()
+                   PortaWamp = porta
+                   ' The program's own dialog looks up once its loading (which asks the server for the captcha page) is over.
+                   Dim dialogo = Telas.frm_consulta_cnpj
+                   Dim pesquisa As EventHandler = Sub() Depois(dialogo, Sub()
+                                                                            dialogo.txtCaptcha.Text = "AB12C"
+                                                                            dialogo.btnPesquisa.PerformClick()
+                                                                        End Sub)
+                   AddHandler dialogo.Shown, pesquisa
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnFornecedor", "frm_fornecedores"), frm_fornecedores)
+                       Dim consulta = Sub(cnpj As String)
+                                          tela.txtCPFCNPJ.Text = cnpj
+                                          Mensagens.Clear()
+                                          tela.BarButtonItem2.PerformClick()
+                                      End Sub
+                       consulta("11222333000181")
+                       Assert.Contains(Mensagens, Function(m) m.Contains("Não existe no Cadastro de Pessoas Jurídicas o número de CNPJ informado"))
+                       Assert.Equal("", tela.txtSobreNomeRazaoSocial.Text)
+                       consulta("11444777000161")
+                       Assert.Equal({"COMERCIO CONSULTA LTDA", "COMERCIO CONSULTA LTDA", "RUA DAS FLORES", "120", "CAMPINAS", "SP"},
+                                    {tela.txtNome.Text, tela.txtSobreNomeRazaoSocial.Text, tela.txtEndereco.Text, tela.txtNumero.Text, tela.txtCidade.Text, tela.cboEstado.Text})
+                       tela.Close()
+                   Finally
+                       RemoveHandler dialogo.Shown, pesquisa
+                       PortaWamp = "80"
+                       servidor.Kill()
+                       IO.Directory.Delete(www, True)
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>Each registration screen saves the fields typed (name=value;...) when its save button is clicked.</summary>
     <Theory>
     <InlineData("btnOperadores", "frm_cadastro_operadores", "txtCodigoOperador=99102;txtNomeOperador=OPERADOR;txtSobreNomeOperador=GRAVADO", "btnGravar", "gw_usuarios", "idloja=1 and codigo=99102 and sobrenome='GRAVADO'")>
