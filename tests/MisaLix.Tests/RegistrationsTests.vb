@@ -20,7 +20,7 @@ Public Class RegistrationsTests
                    Try
                        Dim tela = DirectCast(PeloMenu("btnCadastroUnidadeVenda", "frm_cadunidade"), frm_cadunidade)
                        Assert.Contains("TSTL", CType(tela.grdControlLista.DataSource, DataTable).AsEnumerable().Select(Function(r) r("Unidade").ToString))
-                       tela.txtUnidade.Text = "tstg" : tela.txtDescricao.Text = "gravada"
+                       Digita(tela.txtUnidade, "tstg") : Digita(tela.txtDescricao, "gravada")
                        Respostas.Enqueue("No")
                        tela.btnGravar.PerformClick()
                        Espera()
@@ -491,7 +491,7 @@ Public Class RegistrationsTests
                        Dim aberta = PeloMenu(botao, tela)
                        Dim membro = Function(nome As String) If(aberta.GetType().GetProperty(nome, Todos)?.GetValue(aberta), aberta.GetType().GetField(nome, Todos).GetValue(aberta))
                        For Each campo In campos.Split(";"c)
-                           CType(membro(campo.Split("="c)(0)), Control).Text = campo.Split("="c)(1)
+                           Digita(CType(membro(campo.Split("="c)(0)), Control), campo.Split("="c)(1))
                        Next
                        CType(membro(gravar), DevExpress.XtraBars.BarItem).PerformClick()
                        Espera()

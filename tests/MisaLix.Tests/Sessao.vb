@@ -170,6 +170,12 @@ Friend Module Sessao
         aberta.Close()
     End Sub
 
+    ''' <summary>Types into a box as the operator does: the box is seen (shown, at least a line of its text high and wide) and takes the text.</summary>
+    Public Sub Digita(caixa As Control, texto As String)
+        Xunit.Assert.True(caixa.Visible AndAlso caixa.Height >= caixa.Font.Height AndAlso caixa.Width >= caixa.Font.Height, caixa.Name & ": caixa que não se vê (" & caixa.Size.ToString & ")")
+        caixa.Text = texto
+    End Sub
+
     ''' <summary>Closes the next print preview shown, and answers how many pages it had (0: none shown).</summary>
     Public Function Previa() As Func(Of Integer)
         Dim paginas = 0

@@ -70,6 +70,13 @@ Namespace DevExpress.XtraEditors
             Return Nothing
         End Function
 
+        ''' <summary>The size of an editor whose code sets none (or only its width).</summary>
+        Protected Overrides ReadOnly Property DefaultSize As Size
+            Get
+                Return New Size(100, 20)
+            End Get
+        End Property
+
         Public ReadOnly Property Properties As RepositoryItem
             Get
                 Return _props
