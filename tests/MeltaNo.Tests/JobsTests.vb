@@ -225,6 +225,7 @@ Public Class JobsTests
                    bilheteria.Show()
                    Espera()
                    Try
+                       Assert.True(MostraTexto(bilheteria.grdViewShow, "Nº Show", show.ToString))
                        Foca(bilheteria.grdViewShow, "Nº Show", show.ToString)
                        Clique(bilheteria.grdControlShow)
                        bilheteria.grdViewDatas.FocusedRowHandle = 0

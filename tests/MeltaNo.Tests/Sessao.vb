@@ -239,8 +239,35 @@ Friend Module Sessao
         Next
     End Sub
 
+    ''' <summary>
+    ''' Whether the grid shows on screen the text of the row whose column holds the value, where the user reads it:
+    ''' the screen over the row's cells holds text pixels (dark ones, light ones on the selected row).
+    ''' </summary>
+    Public Function MostraTexto(vista As DevExpress.XtraGrid.Views.Grid.GridView, coluna As String, valor As String) As Boolean
+        Dim grade = vista.GridControl
+        Espera()
+        If Not grade.Visible OrElse grade.Width = 0 OrElse grade.Height = 0 Then Return False
+        grade.Refresh()
+        Dim imagem As New Bitmap(grade.Width, grade.Height)
+        Using g = Graphics.FromImage(imagem)
+            g.CopyFromScreen(grade.PointToScreen(Point.Empty), Point.Empty, imagem.Size)
+        End Using
+        For y = 0 To grade.Height - 1
+            For x = 0 To grade.Width - 1 Step 2
+                Dim h = vista.CalcHitInfo(New Point(x, y))
+                If Not h.InRowCell OrElse Convert.ToString(vista.GetRowCellValue(h.RowHandle, coluna)) <> valor Then Continue For
+                ' Inside the cell, off its borders.
+                If vista.CalcHitInfo(New Point(x, y - 3)).RowHandle <> h.RowHandle OrElse vista.CalcHitInfo(New Point(x, y + 3)).RowHandle <> h.RowHandle Then Continue For
+                Dim luz = imagem.GetPixel(x, y).GetBrightness()
+                If If(h.RowHandle = vista.FocusedRowHandle, luz > 0.9, luz < 0.35) Then Return True
+            Next
+        Next
+        Return False
+    End Function
+
     ''' <summary>On the payment screen: the amount in cash (F9), then F9 with no amount closes the sale.</summary>
     Public Sub PagaEmDinheiro(r As frm_vendas_recebimento, valor As String)
+        Xunit.Assert.True(MostraTexto(r.gdvFormaPagamento, "Descrição", "DINHEIRO"), "DINHEIRO não se lê na lista de formas")
         Foca(r.gdvFormaPagamento, "Descrição", "DINHEIRO")
         r.txtvalor.Text = valor
         Tecla(r, Keys.F9)

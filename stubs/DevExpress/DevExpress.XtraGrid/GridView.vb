@@ -223,9 +223,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
             grid.AutoSizeColumnsMode = If(o.ColumnAutoWidth, DataGridViewAutoSizeColumnsMode.Fill, DataGridViewAutoSizeColumnsMode.None)
             grid.AutoSizeRowsMode = If(o.RowAutoHeight, DataGridViewAutoSizeRowsMode.DisplayedCells, DataGridViewAutoSizeRowsMode.None)
             grid.ScrollBars = If(HorzScrollVisibility = ScrollVisibility.Never, ScrollBars.Vertical, ScrollBars.Both)
-            If RowHeight > 0 Then grid.RowTemplate.Height = RowHeight
             If Appearance.Row.Options.UseFont Then grid.DefaultCellStyle.Font = Appearance.Row.Font
             If Appearance.HeaderPanel.Options.UseFont Then grid.ColumnHeadersDefaultCellStyle.Font = Appearance.HeaderPanel.Font
+            ' Rows and headers are never lower than their font's text (Mono draws no text taller than its cell).
+            grid.RowTemplate.Height = Math.Max(If(RowHeight > 0, RowHeight, 22), If(grid.DefaultCellStyle.Font, grid.Font).Height + 6)
+            grid.ColumnHeadersHeight = Math.Max(23, If(grid.ColumnHeadersDefaultCellStyle.Font, grid.Font).Height + 6)
             If o.EnableAppearanceEvenRow AndAlso Appearance.EvenRow.Options.UseBackColor Then grid.AlternatingRowsDefaultCellStyle.BackColor = Appearance.EvenRow.BackColor
             If Appearance.FocusedRow.Options.UseBackColor Then grid.DefaultCellStyle.SelectionBackColor = Appearance.FocusedRow.BackColor
             If Appearance.FocusedRow.Options.UseForeColor Then grid.DefaultCellStyle.SelectionForeColor = Appearance.FocusedRow.ForeColor
