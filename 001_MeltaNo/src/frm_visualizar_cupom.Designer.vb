@@ -227,7 +227,9 @@ Partial Public Class frm_visualizar_cupom
         'GridControl1
         '
         Me.GridControl1.MainView = Me.GridView1
+        Me.GridControl1.Location = New System.Drawing.Point(2, 28)
         Me.GridControl1.Name = "GridControl1"
+        Me.GridControl1.Size = New System.Drawing.Size(1006, 495)
         Me.GridControl1.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView1})
         Me.GridView1.GridControl = Me.GridControl1
         Me.GridView1.Name = "GridView1"
@@ -235,7 +237,9 @@ Partial Public Class frm_visualizar_cupom
         'GridControl3
         '
         Me.GridControl3.MainView = Me.GridView3
+        Me.GridControl3.Location = New System.Drawing.Point(2, 28)
         Me.GridControl3.Name = "GridControl3"
+        Me.GridControl3.Size = New System.Drawing.Size(1006, 495)
         Me.GridControl3.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView3})
         Me.GridView3.GridControl = Me.GridControl3
         Me.GridView3.Name = "GridView3"
@@ -243,7 +247,9 @@ Partial Public Class frm_visualizar_cupom
         'GridControl4
         '
         Me.GridControl4.MainView = Me.GridView4
+        Me.GridControl4.Location = New System.Drawing.Point(2, 278)
         Me.GridControl4.Name = "GridControl4"
+        Me.GridControl4.Size = New System.Drawing.Size(336, 205)
         Me.GridControl4.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView4})
         Me.GridView4.GridControl = Me.GridControl4
         Me.GridView4.Name = "GridView4"
@@ -251,7 +257,9 @@ Partial Public Class frm_visualizar_cupom
         'GridControl5
         '
         Me.GridControl5.MainView = Me.GridView5
+        Me.GridControl5.Location = New System.Drawing.Point(342, 278)
         Me.GridControl5.Name = "GridControl5"
+        Me.GridControl5.Size = New System.Drawing.Size(666, 245)
         Me.GridControl5.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView5})
         Me.GridView5.GridControl = Me.GridControl5
         Me.GridView5.Name = "GridView5"
@@ -259,62 +267,98 @@ Partial Public Class frm_visualizar_cupom
         'grdControlResumo
         '
         Me.grdControlResumo.MainView = Me.grdViewResumo
+        Me.grdControlResumo.Location = New System.Drawing.Point(2, 28)
         Me.grdControlResumo.Name = "grdControlResumo"
+        Me.grdControlResumo.Size = New System.Drawing.Size(336, 246)
         Me.grdControlResumo.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.grdViewResumo})
         Me.grdViewResumo.GridControl = Me.grdControlResumo
         Me.grdViewResumo.Name = "grdViewResumo"
+        Me.ChartControl1.Location = New System.Drawing.Point(342, 28)
         Me.ChartControl1.Name = "ChartControl1"
+        Me.ChartControl1.Size = New System.Drawing.Size(331, 246)
+        Me.ChartControl2.Location = New System.Drawing.Point(677, 28)
         Me.ChartControl2.Name = "ChartControl2"
+        Me.ChartControl2.Size = New System.Drawing.Size(331, 246)
+        Me.lblvalorcouvert.Location = New System.Drawing.Point(2, 487)
         Me.lblvalorcouvert.Name = "lblvalorcouvert"
+        Me.lblnumeropessoas.Location = New System.Drawing.Point(172, 487)
         Me.lblnumeropessoas.Name = "lblnumeropessoas"
         Me.LayoutControlItem1.Control = Me.GridControl1
+        Me.LayoutControlItem1.Location = New System.Drawing.Point(0, 0)
         Me.LayoutControlItem1.Name = "LayoutControlItem1"
+        Me.LayoutControlItem1.Size = New System.Drawing.Size(1010, 499)
         Me.LayoutControlItem1.TextVisible = False
         Me.LayoutControlItem2.Control = Me.GridControl3
+        Me.LayoutControlItem2.Location = New System.Drawing.Point(0, 0)
         Me.LayoutControlItem2.Name = "LayoutControlItem2"
+        Me.LayoutControlItem2.Size = New System.Drawing.Size(1010, 499)
         Me.LayoutControlItem2.TextVisible = False
         Me.LayoutControlItem4.Control = Me.grdControlResumo
+        Me.LayoutControlItem4.Location = New System.Drawing.Point(0, 0)
         Me.LayoutControlItem4.Name = "LayoutControlItem4"
+        Me.LayoutControlItem4.Size = New System.Drawing.Size(340, 250)
         Me.LayoutControlItem4.TextVisible = False
         Me.LayoutControlItem5.Control = Me.ChartControl1
+        Me.LayoutControlItem5.Location = New System.Drawing.Point(340, 0)
         Me.LayoutControlItem5.Name = "LayoutControlItem5"
+        Me.LayoutControlItem5.Size = New System.Drawing.Size(335, 250)
         Me.LayoutControlItem5.TextVisible = False
         Me.LayoutControlItem6.Control = Me.ChartControl2
+        Me.LayoutControlItem6.Location = New System.Drawing.Point(675, 0)
         Me.LayoutControlItem6.Name = "LayoutControlItem6"
+        Me.LayoutControlItem6.Size = New System.Drawing.Size(335, 250)
         Me.LayoutControlItem6.TextVisible = False
         Me.LayoutControlItem7.Control = Me.GridControl4
+        Me.LayoutControlItem7.Location = New System.Drawing.Point(0, 250)
         Me.LayoutControlItem7.Name = "LayoutControlItem7"
+        Me.LayoutControlItem7.Size = New System.Drawing.Size(340, 209)
         Me.LayoutControlItem7.TextVisible = False
         Me.LayoutControlItem8.Control = Me.GridControl5
+        Me.LayoutControlItem8.Location = New System.Drawing.Point(340, 250)
         Me.LayoutControlItem8.Name = "LayoutControlItem8"
+        Me.LayoutControlItem8.Size = New System.Drawing.Size(670, 249)
         Me.LayoutControlItem8.TextVisible = False
         Me.LayoutControlItem9.Control = Me.lblvalorcouvert
+        Me.LayoutControlItem9.Location = New System.Drawing.Point(0, 459)
         Me.LayoutControlItem9.Name = "LayoutControlItem9"
+        Me.LayoutControlItem9.Size = New System.Drawing.Size(170, 40)
         Me.LayoutControlItem9.TextVisible = False
         Me.LayoutControlItem3.Control = Me.lblnumeropessoas
+        Me.LayoutControlItem3.Location = New System.Drawing.Point(170, 459)
         Me.LayoutControlItem3.Name = "LayoutControlItem3"
+        Me.LayoutControlItem3.Size = New System.Drawing.Size(170, 40)
         Me.LayoutControlItem3.TextVisible = False
         '
         'LayoutControlGroup1
         '
         Me.LayoutControlGroup1.GroupBordersVisible = False
         Me.LayoutControlGroup1.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.TabbedControlGroup1})
+        Me.LayoutControlGroup1.Location = New System.Drawing.Point(0, 0)
         Me.LayoutControlGroup1.Name = "LayoutControlGroup1"
+        Me.LayoutControlGroup1.Size = New System.Drawing.Size(1010, 525)
         Me.LayoutControlGroup1.TextVisible = False
         '
         'TabbedControlGroup1
         '
+        Me.TabbedControlGroup1.Location = New System.Drawing.Point(0, 0)
         Me.TabbedControlGroup1.Name = "TabbedControlGroup1"
+        Me.TabbedControlGroup1.Size = New System.Drawing.Size(1010, 525)
         Me.TabbedControlGroup1.SelectedTabPage = Me.LayoutControlGroup2
         Me.TabbedControlGroup1.TabPages.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlGroup2, Me.LayoutControlGroup3, Me.LayoutControlGroup4})
         Me.LayoutControlGroup2.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem1})
+        Me.LayoutControlGroup2.Location = New System.Drawing.Point(0, 26)
         Me.LayoutControlGroup2.Name = "LayoutControlGroup2"
+        Me.LayoutControlGroup2.Size = New System.Drawing.Size(1010, 499)
         Me.LayoutControlGroup2.Text = "Cupons"
         Me.LayoutControlGroup3.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem2})
+        Me.LayoutControlGroup3.Location = New System.Drawing.Point(0, 26)
         Me.LayoutControlGroup3.Name = "LayoutControlGroup3"
+        Me.LayoutControlGroup3.Size = New System.Drawing.Size(1010, 499)
         Me.LayoutControlGroup3.Text = "Produtos"
         Me.LayoutControlGroup4.Items.AddRange(New DevExpress.XtraLayout.BaseLayoutItem() {Me.LayoutControlItem4, Me.LayoutControlItem5, Me.LayoutControlItem6, Me.LayoutControlItem7, Me.LayoutControlItem8, Me.LayoutControlItem9, Me.LayoutControlItem3})
+        Me.LayoutControlGroup4.Location = New System.Drawing.Point(0, 26)
         Me.LayoutControlGroup4.Name = "LayoutControlGroup4"
+        Me.LayoutControlGroup4.Size = New System.Drawing.Size(1010, 499)
         Me.LayoutControlGroup4.Text = "Resumo"
         '
         'frm_visualizar_cupom

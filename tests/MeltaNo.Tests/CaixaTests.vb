@@ -215,11 +215,13 @@ Public Class CaixaTests
                    VendaEmDinheiro(tela, 13D)
                    Dim pedido = Valor("select numero_pedido from gw_recebimento_caixa where numero_abertura=@p0 order by cupom desc limit 1", NumeroFechamentoCaixa).ToString
                    Dim visto As Object = Nothing
+                   Dim lido = False
                    ' Filling the register list reloads the grid with the form disabled: the script waits for it.
                    Dim roteiro As Action(Of frm_visualizar_cupom) = Nothing
                    roteiro = Sub(v)
                                  If Not v.Enabled Then QuandoAbrir(roteiro) : Return
                                  visto = v.GridView1.GetRowCellValue(0, "Total Venda")
+                                 lido = MostraTexto(v.GridView1, "Nª Pedido", pedido)
                                  Assert.Equal(pedido, v.GridView1.GetRowCellValue(0, "Nª Pedido").ToString)
                                  QuandoAbrir(Of frm_visualiza_cupom_excluir)(Sub(x)
                                                                                  x.txtmotivo.Text = "cliente desistiu"
@@ -231,6 +233,7 @@ Public Class CaixaTests
                    QuandoAbrir(roteiro)
                    tela.btnvisualizarcupons.PerformClick()
                    Assert.Equal(13D, CDec(visto))
+                   Assert.True(lido)
                    Dim cancelado = Banco("select excluido,motivo from gw_recebimento_caixa where numero_pedido=@p0", pedido).Rows(0)
                    Assert.Equal("1", cancelado("excluido").ToString)
                    Assert.Equal("CLIENTE DESISTIU", cancelado("motivo"))

@@ -413,7 +413,8 @@ Namespace DevExpress.XtraLayout
                     strip.TabPages.Add(New TabPage(p.Text) With {.Tag = p})
                 Next
             End If
-            strip.Bounds = New Rectangle(ScreenLocation, New Size(Size.Width, strip.ItemSize.Height + 4))
+            ' Under Mono the tabs have no size until the strip is laid out: their height then follows the font.
+            strip.Bounds = New Rectangle(ScreenLocation, New Size(Size.Width, Math.Max(strip.ItemSize.Height, strip.Font.Height + 7) + 4))
             strip.Visible = shown
             Dim i = pages.IndexOf(_selected)
             If i >= 0 AndAlso strip.SelectedIndex <> i Then strip.SelectedIndex = i
@@ -489,6 +490,25 @@ Namespace DevExpress.XtraLayout
             MyBase.OnHandleCreated(e)
             ApplyLayout()
         End Sub
+
+        ''' <summary>The items place the controls: a Dock or Anchor the code gives one of them does not move it (one that sizes itself to its text still does).</summary>
+        Public Overrides ReadOnly Property LayoutEngine As System.Windows.Forms.Layout.LayoutEngine
+            Get
+                Return ItemsPlace
+            End Get
+        End Property
+
+        Private Shared ReadOnly ItemsPlace As New ItemsLayout
+
+        Private Class ItemsLayout
+            Inherits System.Windows.Forms.Layout.LayoutEngine
+            Public Overrides Function Layout(container As Object, layoutEventArgs As LayoutEventArgs) As Boolean
+                For Each c As Control In DirectCast(container, Control).Controls
+                    If c.AutoSize Then c.Size = c.GetPreferredSize(Size.Empty)
+                Next
+                Return False
+            End Function
+        End Class
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)
