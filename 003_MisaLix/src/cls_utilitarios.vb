@@ -159,18 +159,21 @@ Public Class cls_utilitarios
     End Function
 
     ''' <summary>
-    ''' Fits a child window placed inside the main window into the area the ribbon and the status bar leave free.
+    ''' Fits a child window placed inside the main window into the area the ribbon and the status bar leave free; one the designer maximizes fills it.
     ''' </summary>
     Public Sub AjusteTelaFormMdi(ByVal formPai As Form, ByVal formFilho As Form)
         Dim area As Rectangle = formPai.ClientRectangle
+        Dim baixo As Integer = area.Bottom
         For Each controle As Control In formPai.Controls
             If controle.Visible And Not controle Is formFilho Then
                 If controle.Dock = DockStyle.Top Then area.Y = Math.Max(area.Y, controle.Bottom)
-                If controle.Dock = DockStyle.Bottom Then area.Height = Math.Min(area.Bottom, controle.Top) - area.Y
+                If controle.Dock = DockStyle.Bottom Then baixo = Math.Min(baixo, controle.Top)
             End If
         Next
-        area.Height = Math.Min(area.Height, formPai.ClientRectangle.Bottom - area.Y)
+        area.Height = baixo - area.Y
+        Dim maximizado As Boolean = formFilho.WindowState = FormWindowState.Maximized
         formFilho.WindowState = FormWindowState.Normal
+        If maximizado Then formFilho.Size = area.Size
         formFilho.Size = New Size(Math.Min(formFilho.Width, area.Width), Math.Min(formFilho.Height, area.Height))
         formFilho.Location = New Point(area.X + (area.Width - formFilho.Width) \ 2, area.Y + (area.Height - formFilho.Height) \ 2)
         formFilho.BringToFront()

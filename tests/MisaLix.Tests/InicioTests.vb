@@ -37,6 +37,10 @@ Public Class InicioTests
                    Assert.True(rastreamento.Top >= principal.RibbonControl1.Bottom)
                    Assert.True(rastreamento.cboSetorEstoque.Properties.Items.Count > 0)
                    rastreamento.Close()
+                   ' One its designer maximizes fills the area the ribbon and the status bar leave free.
+                   Dim cotacao = PeloMenu("btnComprasCotacao", "frm_cotacao_compras")
+                   Assert.Equal(Rectangle.FromLTRB(0, principal.RibbonControl1.Bottom, principal.ClientSize.Width, principal.RibbonStatusBar2.Top), cotacao.Bounds)
+                   cotacao.Close()
                End Sub)
     End Sub
 
