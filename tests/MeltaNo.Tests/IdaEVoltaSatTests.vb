@@ -89,6 +89,7 @@ Public Class IdaEVoltaSatTests
                            Espera(200)
                        Next
                        Assert.True(bilheteria.Visible, String.Join(" / ", Mensagens))
+                       Assert.True(MostraTexto(bilheteria.grdViewShow, "Nº Show", show.ToString))
                        Foca(bilheteria.grdViewShow, "Nº Show", show.ToString)
                        Clique(bilheteria.grdControlShow)
                        bilheteria.grdViewDatas.FocusedRowHandle = 0
