@@ -101,6 +101,7 @@ Public Class IdaEVoltaSatTests
                        Tecla(bilheteria.grdControlCobranca, Keys.Enter)
                        Dim pedido = bilheteria.lblNumeroPedido.Caption
                        QuandoAbrir(Of frm_vendas_recebimento)(Sub(r) PagaEmDinheiro(r, "70,00"))
+                       Dim pago = Now
                        Tecla(bilheteria, Keys.F9)
                        Espera()
                        Dim recebido = Banco("select dinheiro,ecf_modelo from gw_recebimento_caixa where idloja=1 and numero_pedido=@p0", pedido)
@@ -109,6 +110,9 @@ Public Class IdaEVoltaSatTests
                        Assert.Equal("RPS", recebido.Rows(0)("ecf_modelo"))
                        Dim ingressos = Banco("select g.link_provedor from gw_bilheteiro_gerado g join gw_bilheteiro_venda v on v.numero_pedido=g.numero_pedido and v.rps_numero=g.rps_numero where g.idloja=1 and g.numero_pedido=@p0 and g.rps_numero>0 and v.baixa=1", pedido)
                        Assert.Equal(2, ingressos.Rows.Count)
+                       ' Both tickets printed: the default printer's PDF holds each one's product.
+                       Dim impresso = TextoImpresso(pago, "PRODUTO " & produto)
+                       Assert.True(Text.RegularExpressions.Regex.Matches(impresso, "PRODUTO " & produto).Count = 2, String.Join(" / ", Mensagens))
                        Using w As New Net.WebClient
                            Assert.Contains("INGRESSO VALIDO", w.DownloadString(ingressos.Rows(0)(0).ToString))
                            Assert.Contains("INGRESSO JA VALIDADO", w.DownloadString(ingressos.Rows(0)(0).ToString))
@@ -127,6 +131,23 @@ Public Class IdaEVoltaSatTests
                    End Try
                End Sub)
     End Sub
+
+    ''' <summary>The text, on one line, of the PDF holding the given text that the default printer (cups-pdf, into ~/PDF)
+    ''' wrote since the moment, waited for up to 30 s as CUPS prints in the background; "" if none comes.</summary>
+    Private Shared Function TextoImpresso(desde As Date, texto As String) As String
+        Dim pasta = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        For i = 1 To 60
+            For Each pdf In If(IO.Directory.Exists(pasta), IO.Directory.GetFiles(pasta, "*.pdf"), {})
+                If IO.File.GetLastWriteTime(pdf) < desde Then Continue For
+                Dim leitor = Process.Start(New ProcessStartInfo("pdftotext", String.Format("-q ""{0}"" -", pdf)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                Dim lido = Text.RegularExpressions.Regex.Replace(leitor.StandardOutput.ReadToEnd(), "\s+", " ")
+                leitor.WaitForExit()
+                If lido.Contains(texto) Then Return lido
+            Next
+            Espera(500)
+        Next
+        Return ""
+    End Function
 
     ''' <summary>The local web server on a free port of this machine, ObviVik's request files in the folder.</summary>
     Private Shared Function ServidorLocal(pasta As String, ByRef porta As String) As Process
