@@ -56,7 +56,14 @@ Friend Module Sessao
                          feito.Set()
                      End Try
                  End Sub)
-        If Not feito.Wait(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("A tela não respondeu")
+        If Not feito.Wait(TimeSpan.FromMinutes(3)) Then
+            Dim abertas = Application.OpenForms.Cast(Of Form)().ToList()
+            ' The dialogs left open are closed, so the next tests find the screen free.
+            For Each f In abertas.Where(Function(x) x.Modal)
+                f.BeginInvoke(Sub() f.Close())
+            Next
+            Throw New TimeoutException("A tela não respondeu; abertas: " & String.Join(", ", abertas.Select(Function(f) f.Name & If(f.Modal, "*", ""))))
+        End If
         If erro IsNot Nothing Then Throw New Exception(erro.Message, erro)
     End Sub
 
@@ -80,7 +87,8 @@ Friend Module Sessao
             Dim roteiro = Roteiros.FirstOrDefault(Function(r) r.Key Is f.GetType())
             If roteiro.Key IsNot Nothing AndAlso f.Modal Then
                 Roteiros.Remove(roteiro)
-                roteiro.Value.Invoke(f)
+                ' Run from the dialog's loop, not inside this tick, so that the message boxes the action brings are answered.
+                f.BeginInvoke(New Action(Sub() roteiro.Value.Invoke(f)))
                 Return
             End If
         Next
