@@ -132,10 +132,12 @@ Public Class IdaEVoltaSatTests
                End Sub)
     End Sub
 
-    ''' <summary>The text, on one line, of the PDF holding the given text that the default printer (cups-pdf, into ~/PDF)
-    ''' wrote since the moment, waited for up to 30 s as CUPS prints in the background; "" if none comes.</summary>
+    ''' <summary>The text, on one line, of the PDF holding the given text that the default printer (cups-pdf, into the PDF
+    ''' folder of the user's home as the system lists it, whatever HOME says) wrote since the moment, waited for up to 30 s
+    ''' as CUPS prints in the background; "" if none comes.</summary>
     Private Shared Function TextoImpresso(desde As Date, texto As String) As String
-        Dim pasta = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim usuario = IO.File.ReadAllLines("/etc/passwd").Select(Function(l) l.Split(":"c)).First(Function(c) c(0) = Environment.UserName)
+        Dim pasta = IO.Path.Combine(usuario(5), "PDF")
         For i = 1 To 60
             For Each pdf In If(IO.Directory.Exists(pasta), IO.Directory.GetFiles(pasta, "*.pdf"), {})
                 If IO.File.GetLastWriteTime(pdf) < desde Then Continue For
