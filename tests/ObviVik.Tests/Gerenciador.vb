@@ -42,8 +42,14 @@ Public NotInheritable Class Gerenciador
         If Not File.Exists(exeMeltaNo) Then File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "MeltaNoNet.exe"), exeMeltaNo, True)
         PortaWamp = IniciaServidor()
         Limpa()
-        Certificado = FazCertificado()
-        Instala(Certificado)
+        ' Mono's store gives a few of openssl's keys back without their private part: such a certificate is made again.
+        Dim comChave = False
+        Do Until comChave
+            If Certificado IsNot Nothing Then Repositorio(Sub(r) r.Remove(Certificado))
+            Certificado = FazCertificado()
+            Instala(Certificado)
+            Repositorio(Sub(r) comChave = r.Certificates.Find(X509FindType.FindBySerialNumber, Certificado.SerialNumber, False)(0).PrivateKey IsNot Nothing)
+        Loop
         AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
                                                              Limpa()
                                                              Repositorio(Sub(r) r.Remove(Certificado))
