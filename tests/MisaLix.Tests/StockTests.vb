@@ -579,12 +579,15 @@ Public Class StockTests
                    Dim fornecedores = CInt(Valor("select count(*) from gw_fornecedores"))
                    Try
                        Dim tela = Abre(Of frm_compras_entrada_nota)("btnEntradaNotaFiscal")
-                       ' The file dialog: the file's path typed in its name box, then Open.
+                       ' The file dialog: the file's folder typed in its name box and opened (a new home gives it no folder that
+                       ' exists to start in, and Open refuses any file there), then the file's path, then Open.
                        Dim dialogo = GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic)
                        Roteiros.Add(New KeyValuePair(Of Type, Action(Of Form))(dialogo, Sub(f)
                                                                                              Dim campo = Function(nome As String) GetType(FileDialog).GetField(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialogo.GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f))
-                                                                                             CType(campo("fileNameComboBox"), ComboBox).Text = xml
-                                                                                             CType(campo("openSaveButton"), Button).PerformClick()
+                                                                                             For Each texto In {IO.Path.GetDirectoryName(xml), xml}
+                                                                                                 CType(campo("fileNameComboBox"), ComboBox).Text = texto
+                                                                                                 CType(campo("openSaveButton"), Button).PerformClick()
+                                                                                             Next
                                                                                          End Sub))
                        tela.btnImportarXml.PerformClick()
                        Assert.Equal("EMITENTE NOVO LTDA", Valor("select razao from gw_fornecedores where excluido=0 and idloja=1 and cnpj=@p0", Emitente))
