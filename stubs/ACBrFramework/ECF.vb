@@ -1,4 +1,4 @@
-' Stands in for ACBrFramework's fiscal printer (ECF): a virtual printer that keeps its counters, day totals and programmed forms in ECF_estado.ini and prints to ECF_impressao.txt beside the exe.
+' Stands in for ACBrFramework's fiscal printer (ECF): a virtual printer that keeps its counters, day totals, last receipt and programmed forms in ECF_estado.ini and prints to ECF_impressao.txt beside the exe.
 Imports System.Globalization
 Imports System.IO
 Imports System.Text.RegularExpressions
@@ -100,8 +100,17 @@ Namespace ACBrFramework.ECF
         Private desconto, acrescimo, pago As Decimal
         Private pagamentos As New List(Of KeyValuePair(Of String, Decimal))
         Private legendaInmetro As Boolean
-        ' Liquid total of the last closed receipt while it can still be cancelled, else -1.
-        Private ultimoCupom As Decimal = -1
+        ' Liquid total of the last closed receipt while it can still be cancelled, else -1; kept with the state, as the
+        ' printer keeps its last document through a restart.
+        Private Property ultimoCupom As Decimal
+            Get
+                Return If(Valor("UltimoCupom") = "", -1, Num("UltimoCupom"))
+            End Get
+            Set(v As Decimal)
+                Dado("UltimoCupom") = v.ToString(Inv)
+                Grava()
+            End Set
+        End Property
 
 #Region "Estado guardado"
         Private ReadOnly Property Dado As Dictionary(Of String, String)

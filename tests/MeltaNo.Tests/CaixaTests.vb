@@ -208,36 +208,57 @@ Public Class CaixaTests
                End Sub)
     End Sub
 
+    ''' <summary>The receipts list from the sale screen: what the test reads on it, then its newest receipt cancelled (F5, a reason typed).</summary>
+    Friend Shared Sub CancelaNaListaDeCupons(Optional le As Action(Of frm_visualizar_cupom) = Nothing)
+        Dim tela = Balcao()
+        ' Filling the register list reloads the grid with the form disabled: the script waits for it.
+        Dim roteiro As Action(Of frm_visualizar_cupom) = Nothing
+        roteiro = Sub(v)
+                      If Not v.Enabled Then QuandoAbrir(roteiro) : Return
+                      If le IsNot Nothing Then le(v)
+                      QuandoAbrir(Of frm_visualiza_cupom_excluir)(Sub(x)
+                                                                      x.txtmotivo.Text = "cliente desistiu"
+                                                                      Tecla(x, Keys.F5)
+                                                                  End Sub)
+                      v.BarButtonItem1.PerformClick()
+                      Tecla(v, Keys.Escape)
+                  End Sub
+        QuandoAbrir(roteiro)
+        tela.btnvisualizarcupons.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub CupomVistoECanceladoNaListaDeCupons()
         NaTela(Sub()
-                   Dim tela = Balcao()
-                   VendaEmDinheiro(tela, 13D)
+                   VendaEmDinheiro(Balcao(), 13D)
                    Dim pedido = Valor("select numero_pedido from gw_recebimento_caixa where numero_abertura=@p0 order by cupom desc limit 1", NumeroFechamentoCaixa).ToString
                    Dim visto As Object = Nothing
                    Dim lido = False
-                   ' Filling the register list reloads the grid with the form disabled: the script waits for it.
-                   Dim roteiro As Action(Of frm_visualizar_cupom) = Nothing
-                   roteiro = Sub(v)
-                                 If Not v.Enabled Then QuandoAbrir(roteiro) : Return
-                                 visto = v.GridView1.GetRowCellValue(0, "Total Venda")
-                                 lido = MostraTexto(v.GridView1, "Nª Pedido", pedido)
-                                 Assert.Equal(pedido, v.GridView1.GetRowCellValue(0, "Nª Pedido").ToString)
-                                 QuandoAbrir(Of frm_visualiza_cupom_excluir)(Sub(x)
-                                                                                 x.txtmotivo.Text = "cliente desistiu"
-                                                                                 Tecla(x, Keys.F5)
-                                                                             End Sub)
-                                 v.BarButtonItem1.PerformClick()
-                                 Tecla(v, Keys.Escape)
-                             End Sub
-                   QuandoAbrir(roteiro)
-                   tela.btnvisualizarcupons.PerformClick()
+                   CancelaNaListaDeCupons(Sub(v)
+                                              visto = v.GridView1.GetRowCellValue(0, "Total Venda")
+                                              lido = MostraTexto(v.GridView1, "Nª Pedido", pedido)
+                                              Assert.Equal(pedido, v.GridView1.GetRowCellValue(0, "Nª Pedido").ToString)
+                                          End Sub)
                    Assert.Equal(13D, CDec(visto))
                    Assert.True(lido)
                    Dim cancelado = Banco("select excluido,motivo from gw_recebimento_caixa where numero_pedido=@p0", pedido).Rows(0)
                    Assert.Equal("1", cancelado("excluido").ToString)
                    Assert.Equal("CLIENTE DESISTIU", cancelado("motivo"))
                End Sub)
+    End Sub
+
+    ''' <summary>A receipt sold before MeltaNo was closed, cancelled from the list when it is started again (a process of its own): the printer cancels it too.</summary>
+    <Fact>
+    Public Sub CupomDaExecucaoAnteriorCanceladoNaListaDeCupons()
+        Dim pedido As String = Nothing
+        NaTela(Sub()
+                   VendaEmDinheiro(Balcao(), 17D)
+                   pedido = Valor("select numero_pedido from gw_recebimento_caixa where numero_abertura=@p0 order by cupom desc limit 1", NumeroFechamentoCaixa).ToString
+               End Sub)
+        Dim marca = Fita().Length
+        Assert.Contains("MeltaNo não encerrou", EmOutroProcesso("cancelamento"))
+        Assert.Equal("1", Valor("select excluido from gw_recebimento_caixa where numero_pedido=@p0", pedido).ToString)
+        Assert.Contains("Valor cancelado R$ 17,00", Fita(marca))
     End Sub
 
     <Fact>

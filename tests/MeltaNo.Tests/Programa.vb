@@ -11,6 +11,7 @@ Friend Module Programa
             Select Case args(0)
                 Case "fechamento" : NaTela(AddressOf CaixaTests.FechaCaixaComDinheiroContado)
                 Case "inicio" : NaTela(AddressOf JobsTests.IniciaAteAVenda)
+                Case "cancelamento" : NaTela(Sub() CaixaTests.CancelaNaListaDeCupons())
             End Select
             Console.Error.WriteLine("MeltaNo não encerrou; mensagens: " & String.Join(" | ", Mensagens))
         Catch ex As Exception
