@@ -65,7 +65,7 @@ Partial Public Class frm_cadastro_forma_recebimento_pagamento
             ' excluido is 0.
             If Not IsNumeric(txtCodigo.Text) Then
 
-                StrQuery = "SELECT id FROM gw_formas_recebimento WHERE excluido = 0 AND idloja = '" & Idloja & "' AND descricao = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Trim(RemoveAcentos(UCase(txtDescricaoRecebimento.Text)))) & "' and tipo='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(cboTipo.Text) & "'"
+                StrQuery = "SELECT id FROM gw_formas_recebimento WHERE excluido = 0 AND idloja = '" & Idloja & "' AND descricao = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Trim(RemoveAcentos(UCase(txtDescricaoRecebimento.Text)))) & "' and tipo='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Split(cboTipo.Text, vbTab)(0)) & "'"
                 dt = RealizaConecaoMysqlDataTable(StrQuery)
 
                 If dt.Rows.Count > 0 Then

@@ -58,6 +58,28 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ''' <summary>A payment form saved twice with the same description and type ("save more": yes) is refused the second time.</summary>
+    <Fact>
+    Public Sub FormaDeRecebimentoNaoSeRepeteNoMesmoTipo()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem74", "frm_cadastro_forma_recebimento_pagamento"), frm_cadastro_forma_recebimento_pagamento)
+                       Mensagens.Clear()
+                       For i = 1 To 2
+                           Digita(tela.txtDescricaoRecebimento, "ticket refeicao")
+                           tela.cboTipo.SelectedItem = tela.cboTipo.Properties.Items.Cast(Of Object).First(Function(t) t.ToString.StartsWith("TICKET"))
+                           tela.btnGravar.PerformClick()
+                           Espera()
+                       Next
+                       Assert.Contains("Já existe uma carteira: 'TICKET REFEICAO' registrada. Favor verificar, operação cancelada.", Mensagens)
+                       Assert.Equal(1, Banco("select id from gw_formas_recebimento where excluido=0 and idloja=1 and descricao='TICKET REFEICAO' and tipo='TICKET'").Rows.Count)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_formas_recebimento where descricao='TICKET REFEICAO'")
+                   End Try
+               End Sub)
+    End Sub
+
     Private Shared Function NovoBanco(nome As String, saldo As Decimal) As Long
         Inicia()
         Banco("insert into gw_banco (idloja,nome_instituicao,saldo,limite,excluido,bloqueado,desativado) values (1,@p0,@p1,0,0,0,'0')", nome, saldo)
