@@ -13,8 +13,8 @@ Partial Module mdl_sat
             Dim Decoder As String
             Decoder = Conteudo
             Dim byteconteudo As Byte() = Convert.FromBase64String(Decoder)
-            ' ASCII turns every byte above 127 into "?".
-            ConteudoRetorno = System.Text.Encoding.ASCII.GetString(byteconteudo)
+            ' The device's XML is UTF-8.
+            ConteudoRetorno = System.Text.Encoding.UTF8.GetString(byteconteudo)
             Return ConteudoRetorno
         Catch ex As Exception
             ' Invalid Base64 returns the error text instead of content, so callers cannot tell it

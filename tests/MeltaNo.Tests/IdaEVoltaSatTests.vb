@@ -17,8 +17,8 @@ Public Class IdaEVoltaSatTests
                    Dim tela = Balcao()
                    FormaDinheiro()
                    Dim codigo = NovoProduto(10D)
-                   ' The product's fiscal data, which the payment's SAT check and the CF-e read.
-                   Banco("update gw_produto set grupo_fiscal='IDAEVOLTA',codigo_ncm='21069090',cfop_dentro='5102',origem_produto='0' where idloja=1 and codigo=@p0", codigo)
+                   ' The product's name and fiscal data, which the payment's SAT check and the CF-e read.
+                   Banco("update gw_produto set descricao=@p1,grupo_fiscal='IDAEVOLTA',codigo_ncm='21069090',cfop_dentro='5102',origem_produto='0' where idloja=1 and codigo=@p0", codigo, "PÃO DE AÇÚCAR 500G")
                    Banco("insert into gw_produto_imposto (idloja,excluido,categoria,modelo,grupo_icms,grupo_pis,grupo_cofins) values (1,0,'IDAEVOLTA','NFCE','102 - SIMPLES NACIONAL','49 - OUTRAS','49 - OUTRAS')")
                    Dim pasta = IO.Path.Combine(IO.Path.GetTempPath(), "idaevolta_sat_" & Guid.NewGuid().ToString("N")), porta = ""
                    Dim servidor = ServidorLocal(pasta, porta)
@@ -41,6 +41,12 @@ Public Class IdaEVoltaSatTests
                        Assert.Equal(cfe.ToString, recebido("sat_numero_cupom").ToString)
                        Assert.NotNull(Valor("select id from gw_impressor where idloja=1 and setor='CUPOM SAT' and cupom=@p0", pedido))
                        Assert.Equal("", tela.lblnumeropedido.Caption)
+                       ' The stored CF-e, beside ObviVik and on the server, keeps the product's name as sold.
+                       Dim xml = Banco("select nome_arquivo,caminho_arquivo from obvivik_cupom where idloja=1 and numero_pedido=@p0 and excluido=0", pedido).Rows(0)
+                       Assert.Contains("PÃO DE AÇÚCAR 500G", IO.File.ReadAllText(IO.Directory.GetFiles(IO.Path.Combine(Application.StartupPath, "Sat", "Emissao"), xml("nome_arquivo").ToString, IO.SearchOption.AllDirectories)(0)))
+                       Using w As New Net.WebClient With {.Encoding = Text.Encoding.UTF8}
+                           Assert.Contains("PÃO DE AÇÚCAR 500G", w.DownloadString("http://127.0.0.1:" & porta & xml("caminho_arquivo").ToString))
+                       End Using
                    Finally
                        If relogio IsNot Nothing Then relogio.Enabled = False
                        PortaWamp = "80"
