@@ -112,7 +112,7 @@ Partial Module GwServer
                 SalvaArquivo(ctx, pastaPagina & Q(ctx, "caminho") & "/")
                 Responde(ctx, "OK")
             Case "criptografia.php" : Responde(ctx, Criptografia(Q(ctx, "opcao"), Q(ctx, "dados")))
-            Case "validacao.php" : Responde(ctx, Validacao(Decifra(Q(ctx, "in")), Decifra(Q(ctx, "id"))), 200, "text/html; charset=utf-8")
+            Case "validacao.php" : Responde(ctx, Validacao(Q(ctx, "in"), Q(ctx, "id")), 200, "text/html; charset=utf-8")
             Case "clientes.php" : Responde(ctx, Clientes(ctx), 200, "application/json; charset=utf-8")
             Case "localizacaomaps.php" : Responde(ctx, Localizacao(Q(ctx, "endereco")))
             Case "index.php" : Responde(ctx, If(pastaPagina.EndsWith("/consulta/", StringComparison.OrdinalIgnoreCase), PaginaCaptcha(), EmailMarketing(Q(ctx, "idloja"), Q(ctx, "modelo"), Q(ctx, "descricao"))), 200, "text/html; charset=utf-8")

@@ -21,11 +21,16 @@ Partial Module GwServer
         Return String.Equals(texto, "Licenca", StringComparison.OrdinalIgnoreCase) OrElse (partes.Length > 1 AndAlso (IsDate(partes(0)) OrElse Date.TryParse(partes(0), New Globalization.CultureInfo("pt-BR"), Globalization.DateTimeStyles.None, Nothing)))
     End Function
 
-    ' The link printed on each ticket: the ticket as MeltaNo recorded it in gw_bilheteiro_gerado, let in once (validado).
+    ' The link printed on each ticket: the ticket as MeltaNo recorded it in gw_bilheteiro_gerado, let in once (validado);
+    ' a code that is not hex is no ticket's.
     Private Function Validacao(ingresso As String, loja As String) As String
-        Dim t = Consulta("select id, validado, datahora_validado, descricao_show, data_show, horashow_extenso, descricao_produto from gw_bilheteiro_gerado where excluido=0 and idloja=@p0 and numero_ingresso=@p1", loja, ingresso)
+        Dim t As New DataTable
+        Try
+            t = Consulta("select id, validado, datahora_validado, descricao_show, data_show, horashow_extenso, descricao_produto from gw_bilheteiro_gerado where excluido=0 and idloja=@p0 and numero_ingresso=@p1", Decifra(loja), Decifra(ingresso))
+        Catch ex As FormatException
+        End Try
         If t.Rows.Count = 0 Then Return "<html><body><h1>INGRESSO NAO ENCONTRADO</h1></body></html>"
-        Dim dados = WebUtility.HtmlEncode(String.Join(" - ", t.Rows(0).ItemArray.Skip(3).Select(Function(v) CStr(If(IsDBNull(v), "", v.ToString)))))
+        Dim dados = WebUtility.HtmlEncode(String.Join(" - ", t.Rows(0).ItemArray.Skip(3).Select(Function(v) CStr(If(IsDBNull(v), "", If(TypeOf v Is Date, CDate(v).ToString("dd/MM/yyyy", Invariante), v.ToString))))))
         If t.Rows(0)("validado").ToString = "1" Then Return "<html><body><h1>INGRESSO JA VALIDADO</h1><p>" & dados & "</p><p>" & WebUtility.HtmlEncode(t.Rows(0)("datahora_validado").ToString) & "</p></body></html>"
         Consulta("update gw_bilheteiro_gerado set validado=1, datahora_validado=now() where id=@p0", t.Rows(0)("id").ToString)
         Return "<html><body><h1>INGRESSO VALIDO</h1><p>" & dados & "</p></body></html>"

@@ -120,7 +120,11 @@ Public Class IdaEVoltaSatTests
                        Dim impresso = TextoImpresso(pago, "PRODUTO " & produto)
                        Assert.True(Text.RegularExpressions.Regex.Matches(impresso, "PRODUTO " & produto).Count = 2, String.Join(" / ", Mensagens))
                        Using w As New Net.WebClient
-                           Assert.Contains("INGRESSO VALIDO", w.DownloadString(ingressos.Rows(0)(0).ToString))
+                           Dim pagina = w.DownloadString(ingressos.Rows(0)(0).ToString)
+                           Assert.Contains("INGRESSO VALIDO", pagina)
+                           Assert.Contains(Date.Today.AddDays(1).ToString("dd/MM/yyyy"), pagina)
+                           ' A code that is no ticket's (not hex) is not found.
+                           Assert.Contains("INGRESSO NAO ENCONTRADO", w.DownloadString(ingressos.Rows(0)(0).ToString.Replace("in=", "in=ZZ")))
                            Assert.Contains("INGRESSO JA VALIDADO", w.DownloadString(ingressos.Rows(0)(0).ToString))
                            Assert.Contains("INGRESSO VALIDO", w.DownloadString(ingressos.Rows(1)(0).ToString))
                        End Using
