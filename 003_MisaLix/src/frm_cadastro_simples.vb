@@ -47,7 +47,7 @@ Public Class frm_cadastro_simples
     ''' <summary>Põe um campo no quadro; o nome é o da coluna da lista que o preenche.</summary>
     Protected Function Campo(Of T As {BaseEdit, New})(ByVal coluna As String, ByVal titulo As String, Optional ByVal largura As Integer = 160) As T
         Dim editor As New T With {.Name = coluna, .Width = largura}
-        Dim quadro As New FlowLayoutPanel With {.FlowDirection = FlowDirection.TopDown, .AutoSize = True}
+        Dim quadro As New FlowLayoutPanel With {.FlowDirection = FlowDirection.TopDown, .AutoSize = True, .WrapContents = False}
         quadro.Controls.Add(New LabelControl With {.Text = titulo})
         quadro.Controls.Add(editor)
         pnlCampos.Controls.Add(quadro)

@@ -15,11 +15,16 @@ Public Class frm_orcamento_cadastro_comissao
     Friend txtServico As TextEdit = Campo(Of TextEdit)("Serviço %", "Serviço %", 80)
     Friend txtValorInicial As TextEdit = Campo(Of TextEdit)("Valor Inicial", "Faixa: venda de", 90)
     Friend txtValorFinal As TextEdit = Campo(Of TextEdit)("Valor Final", "até", 90)
+    Friend WithEvents btnExcluirFaixa As New SimpleButton With {.Text = "Excluir Faixa", .Name = "btnExcluirFaixa", .Width = 100, .Margin = New Padding(3, 23, 3, 3)}
+    Friend grdControlFaixas As New DevExpress.XtraGrid.GridControl With {.Dock = DockStyle.Bottom, .Height = 150}
+    Friend grdViewFaixas As New DevExpress.XtraGrid.Views.Grid.GridView
 
     Public Sub New()
         Text = "Comissão / Desconto" : Name = "frm_orcamento_cadastro_comissao"
         txtCodigo.Properties.ReadOnly = True
         cboTipo.Properties.Items.AddRange(New String() {"Fixa", "Variável"})
+        grdControlFaixas.MainView = grdViewFaixas : grdViewFaixas.GridControl = grdControlFaixas : grdViewFaixas.OptionsBehavior.Editable = False
+        pnlCampos.Controls.Add(btnExcluirFaixa) : Controls.Add(grdControlFaixas)
     End Sub
 
     Private Function Comissao() As cls_orcamento_comissao
@@ -30,9 +35,39 @@ Public Class frm_orcamento_cadastro_comissao
         Return Comissao().CarregaListagemComissao()
     End Function
 
+    ''' <summary>As porcentagens das listas vêm da classe divididas por 100, para se mostrarem em %.</summary>
+    Private Sub FormataPorcentagem(ByVal view As DevExpress.XtraGrid.Views.Grid.GridView)
+        For Each coluna As String In {"Produto %", "Serviço %"}
+            view.Columns(coluna).DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+            view.Columns(coluna).DisplayFormat.FormatString = "0.00 %"
+        Next
+    End Sub
+
+    Private Sub frm_orcamento_cadastro_comissao_Load(sender As Object, e As EventArgs) Handles Me.Load
+        FormataPorcentagem(grdViewLista)
+    End Sub
+
     Public Overrides Sub Novo()
         MyBase.Novo()
         cboTipo.Text = "Fixa"
+        grdControlFaixas.DataSource = Nothing
+    End Sub
+
+    ''' <summary>A linha clicada carrega a tabela gravada (porcentagens, dia do pagamento) e lista as suas faixas de venda.</summary>
+    Protected Overrides Sub CarregaCamposLinha()
+        MyBase.CarregaCamposLinha()
+        If IsNothing(grdViewLista.GetFocusedDataRow()) Then Exit Sub
+        Dim c As cls_orcamento_comissao = Comissao()
+        c.NumeroComissao = Val(txtCodigo.Text)
+        If Not c.CarregaVariaveisComissao() Then Exit Sub
+        chkVendaLiquida.Checked = (c.PelaVenda = ComissaoVenda.VENDA_LIQUIDA) : txtDiaPagamento.Text = c.DiaPagamento
+        txtProduto.Text = FormataMoedaBrasil2CasasDecimais(c.ComissaoProduto) : txtServico.Text = FormataMoedaBrasil2CasasDecimais(c.ComissaoServico)
+        CarregaFaixas(c)
+    End Sub
+
+    Private Sub CarregaFaixas(ByVal c As cls_orcamento_comissao)
+        grdControlFaixas.DataSource = c.CarregaListagemComissaoVariavel()
+        FormataPorcentagem(grdViewFaixas)
     End Sub
 
     Protected Overrides Sub GravaRegistro(ByVal multiEmpresa As Boolean)
@@ -55,5 +90,17 @@ Public Class frm_orcamento_cadastro_comissao
         Dim c As cls_orcamento_comissao = Comissao()
         c.NumeroComissao = Val(txtCodigo.Text)
         c.ExcluiComissao()
+    End Sub
+
+    Private Sub btnExcluirFaixa_Click(sender As Object, e As EventArgs) Handles btnExcluirFaixa.Click
+        Try
+            Dim faixa As DataRow = grdViewFaixas.GetFocusedDataRow()
+            If IsNothing(faixa) Then Exit Sub
+            Dim c As cls_orcamento_comissao = Comissao()
+            c.NumeroComissao = faixa("id") : c.ExcluiComissaoVariavel()
+            c.NumeroComissao = Val(txtCodigo.Text) : CarregaFaixas(c)
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
+        End Try
     End Sub
 End Class

@@ -791,4 +791,68 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ''' <summary>Commission tables: a fixed table is listed in %, opened again from its row with its values and saved again unchanged.</summary>
+    <Fact>
+    Public Sub ComissaoFixaListadaReabertaEGravadaIgual()
+        NaComissao("COMISSAO FIXA TESTE", Sub(tela)
+                                              Digita(tela.txtDiaPagamento, "10") : Digita(tela.txtProduto, "2,75") : Digita(tela.txtServico, "1,25")
+                                              GravaComissao(tela)
+                                              Dim linha = ClicaComissao(tela, "COMISSAO FIXA TESTE")
+                                              Assert.Equal({"2,75 %", "1,25 %"}, {"Produto %", "Serviço %"}.Select(Function(c) tela.grdViewLista.GetRowCellDisplayText(linha, tela.grdViewLista.Columns(c))))
+                                              Assert.Equal({"10", "2,75", "1,25"}, {tela.txtDiaPagamento.Text, tela.txtProduto.Text, tela.txtServico.Text})
+                                              GravaComissao(tela)
+                                              Dim gravada = Banco("select dia_pagamento,comissao_produto,comissao_servico from gw_orcamento_cadcomissao where excluido=0 and descricao='COMISSAO FIXA TESTE'")
+                                              Assert.Equal({10D, 2.75D, 1.25D}, gravada.Rows(0).ItemArray.Select(Function(v) CDec(v)))
+                                          End Sub)
+    End Sub
+
+    ''' <summary>Commission tables: a variable table takes two sales bands typed in its boxes, lists them, and one is removed.</summary>
+    <Fact>
+    Public Sub ComissaoVariavelListaEExcluiFaixas()
+        NaComissao("COMISSAO VARIAVEL TESTE", Sub(tela)
+                                                  Digita(tela.cboTipo, "Variável")
+                                                  For Each faixa In {New String() {"0,00", "1.000,00", "1,00"}, New String() {"1.000,01", "5.000,00", "2,00"}}
+                                                      Digita(tela.txtValorInicial, faixa(0)) : Digita(tela.txtValorFinal, faixa(1)) : Digita(tela.txtProduto, faixa(2))
+                                                      GravaComissao(tela)
+                                                      ClicaComissao(tela, "COMISSAO VARIAVEL TESTE")
+                                                  Next
+                                                  Dim faixas = Function() CType(tela.grdControlFaixas.DataSource, DataTable).AsEnumerable().Select(Function(r) CDec(r("Valor Inicial")) & "-" & CDec(r("Valor Final")))
+                                                  Assert.Equal({"0-1000", "1000,01-5000"}, faixas())
+                                                  tela.grdViewFaixas.FocusedRowHandle = 1
+                                                  tela.btnExcluirFaixa.PerformClick()
+                                                  Assert.Equal({"0-1000"}, faixas())
+                                                  Assert.Equal(1, Banco("select id from gw_orcamento_cadcomissaovariavel where excluido=0 and numero_comissao=@p0", tela.txtCodigo.Text).Rows.Count)
+                                              End Sub)
+    End Sub
+
+    ''' <summary>Opens the commission tables screen from the menu, types the table's title and runs the job on it; the table and its bands are removed after.</summary>
+    Private Shared Sub NaComissao(titulo As String, job As Action(Of frm_orcamento_cadastro_comissao))
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnCadastroComissaoOrcamento", "frm_orcamento_cadastro_comissao"), frm_orcamento_cadastro_comissao)
+                       Digita(tela.txtTitulo, titulo)
+                       job(tela)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_orcamento_cadcomissaovariavel where numero_comissao in (select id from gw_orcamento_cadcomissao where descricao=@p0)", titulo)
+                       Banco("delete from gw_orcamento_cadcomissao where descricao=@p0", titulo)
+                   End Try
+               End Sub)
+    End Sub
+
+    Private Shared Sub GravaComissao(tela As frm_orcamento_cadastro_comissao)
+        Mensagens.Clear() : Respostas.Enqueue("No")
+        tela.btnGravar.PerformClick()
+        Espera()
+        Assert.Contains("Operação realizada com sucesso.", Mensagens)
+    End Sub
+
+    ''' <summary>Clicks the commission table's row on the list as the operator does; answers the row.</summary>
+    Private Shared Function ClicaComissao(tela As frm_orcamento_cadastro_comissao, titulo As String) As Integer
+        Dim lista = CType(tela.grdControlLista.DataSource, DataTable)
+        tela.grdViewLista.FocusedRowHandle = lista.Rows.IndexOf(lista.Select("[Título]='" & titulo & "'")(0))
+        tela.grdControlLista.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tela.grdControlLista, {EventArgs.Empty})
+        Return tela.grdViewLista.FocusedRowHandle
+    End Function
+
 End Class

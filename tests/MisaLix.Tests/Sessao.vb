@@ -181,9 +181,16 @@ Friend Module Sessao
         aberta.Close()
     End Sub
 
-    ''' <summary>Types into a box as the operator does: the box is seen (shown, at least a line of its text high and wide) and takes the text.</summary>
+    ''' <summary>Types into a box as the operator does: the box is seen (shown, at least a line of its text high and wide, not covered) and takes the text.</summary>
     Public Sub Digita(caixa As Control, texto As String)
         Xunit.Assert.True(caixa.Visible AndAlso caixa.Height >= caixa.Font.Height AndAlso caixa.Width >= caixa.Font.Height, caixa.Name & ": caixa que não se vê (" & caixa.Size.ToString & ")")
+        ' Nothing lies over it: the control found at its middle, from its form down, is the box or inside it.
+        Dim meio = caixa.PointToScreen(New Point(caixa.Width \ 2, caixa.Height \ 2))
+        Dim achado As Control = caixa.FindForm()
+        While achado.GetChildAtPoint(achado.PointToClient(meio), GetChildAtPointSkip.Invisible) IsNot Nothing
+            achado = achado.GetChildAtPoint(achado.PointToClient(meio), GetChildAtPointSkip.Invisible)
+        End While
+        Xunit.Assert.True(achado Is caixa OrElse caixa.Contains(achado), caixa.Name & ": caixa coberta por " & achado.GetType().Name & " " & achado.Name)
         caixa.Text = texto
     End Sub
 
