@@ -363,6 +363,10 @@ Public Class JobsTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A delivery order for a new customer registers the customer with the order; the next order finds the customer
+    ''' from the phone typed (then Enter), filling in the name and address.
+    ''' </summary>
     <Fact>
     Public Sub PedidoDeliveryParaClienteNovo()
         NaTela(Sub()
@@ -381,6 +385,11 @@ Public Class JobsTests
                        Assert.Equal(3D, CDec(item("qtd")))
                        Assert.Equal(66D, CDec(item("total_produto")))
                        Assert.Equal(cliente.ToString, item("codigo_cliente").ToString)
+                       delivery.NovaVenda()
+                       Toca(delivery.txttelefone)
+                       delivery.txttelefone.Text = telefone
+                       Tecla(delivery.txttelefone, Keys.Enter)
+                       Assert.Equal({"ANA", "ENTREGA", "RUA DAS FLORES", "100"}, {delivery.txtnome.Text, delivery.txtsobrenome.Text, delivery.txtendereco.Text, delivery.txtnumero.Text})
                    Finally
                        ' The order is left the operator's way (its new order drops the pending items), so the screen holds none.
                        delivery.NovaVenda()

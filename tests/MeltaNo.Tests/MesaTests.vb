@@ -81,6 +81,80 @@ Public Class MesaTests
                End Sub)
     End Sub
 
+    ''' <summary>The sale screen made again in the mode chosen on the module chooser (Módulos, then the mode's key).</summary>
+    Private Shared Function Modulo(k As Keys) As frm_vendas_balcao
+        QuandoAbrir(Of frm_modulo_venda)(Sub(m) Tecla(m, k))
+        ' A touch screen with the table licence opens asking for the table, left for the counter (as Balcao()).
+        If k <> Keys.F2 Then QuandoAbrir(Of frm_cartaomesa)(Sub(c) Tecla(c, Keys.Escape))
+        Telas.frm_vendas_balcao.BarButtonItem29.PerformClick()
+        Espera()
+        Return Telas.frm_vendas_balcao
+    End Function
+
+    ''' <summary>
+    ''' Tables by keyboard (the chooser's MESA TECLADO(F2)): F3, the table typed in the sale screen's box, Enter, the
+    ''' attendant, Enter: the table is open and takes the item launched.
+    ''' </summary>
+    <Fact>
+    Public Sub MesaDigitadaNoModoTecladoAbertaPeloF3()
+        NaTela(Sub()
+                   Balcao()
+                   Dim mesa = Numero(1000)
+                   Dim tela = Modulo(Keys.F2)
+                   Try
+                       Tecla(tela, Keys.F3)
+                       tela.txtcartao.Text = mesa
+                       ' Enter's Tab (SendKeys) finds no active window under Xvfb without a window manager: the next box is clicked.
+                       Tecla(tela.txtcartao, Keys.Enter)
+                       Toca(tela.txtatendente)
+                       tela.txtatendente.Text = "1"
+                       Tecla(tela.txtatendente, Keys.Enter)
+                       LancaItem(tela, NovoProduto(4D), "2")
+                       Assert.Equal(2D, CDec(Valor("select sum(qtd) from gw_mov_mesas where idloja=1 and mesa=@p0 and excluido=0 and baixa=0", mesa)))
+                   Finally
+                       tela.NovaVenda(True)
+                       ModuloBalcaoLicenca = "1"
+                       Modulo(Keys.F5)
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Tables by touch: the items moved in the transfer dialog (destination and origin boxes tapped in turn, their numbers
+    ''' tapped on its keypad), then the destination's bill closed in the bill dialog (table and people alike, its Enter).
+    ''' </summary>
+    <Fact>
+    Public Sub TransferenciaEContaDaMesaPeloToque()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   Dim mesa = Numero(1000), destino = Numero(9000)
+                   ModuloBalcaoLicenca = "0"
+                   Try
+                       AbreMesa(tela, mesa)
+                       LancaItem(tela, NovoProduto(8D), "2")
+                       tela.NovaVenda(True)
+                       QuandoAbrir(Of frm_transferencia)(Sub(f)
+                                                             Toca(f.txtdestino) : NoTeclado(f.panteclado, destino)
+                                                             Toca(f.txtinicio) : NoTeclado(f.panteclado, mesa) : NoTeclado(f.panteclado, "ENTER")
+                                                             f.BarButtonItem1.PerformClick()
+                                                             f.BarButtonItem2.PerformClick()
+                                                         End Sub)
+                       tela.BarButtonItem23.PerformClick()
+                       Assert.Equal(2D, CDec(Valor("select sum(qtd) from gw_mov_mesas where idloja=1 and mesa=@p0 and excluido=0 and baixa=0", destino)))
+                       QuandoAbrir(Of frm_fechar_conta)(Sub(f)
+                                                            Toca(f.txtmesa) : NoTeclado(f.panteclado, destino)
+                                                            Toca(f.txtpessoas) : NoTeclado(f.panteclado, "2") : NoTeclado(f.panteclado, "ENTER")
+                                                            f.BarButtonItem3.PerformClick()
+                                                        End Sub)
+                       tela.BarButtonItem18.PerformClick()
+                       Assert.Equal("1", Valor("select min(fechada) from gw_mov_mesas where idloja=1 and mesa=@p0 and excluido=0", destino).ToString)
+                   Finally
+                       ModuloBalcaoLicenca = "1"
+                       tela.NovaVenda(True)
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub MesaEscolhidaNoMapaPeloCtrlL()
         NaTela(Sub()

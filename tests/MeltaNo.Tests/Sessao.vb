@@ -220,6 +220,23 @@ Friend Module Sessao
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Taps (or clicks) the middle of a control, as the user would: what lies under the finger takes the focus, the control the click.</summary>
+    Public Sub Toca(c As Control)
+        Dim alvo = c
+        While alvo.GetChildAtPoint(New Point(alvo.Width \ 2, alvo.Height \ 2)) IsNot Nothing
+            alvo = alvo.GetChildAtPoint(New Point(alvo.Width \ 2, alvo.Height \ 2))
+        End While
+        If Not alvo.Focused Then alvo.Focus()
+        Clique(c)
+    End Sub
+
+    ''' <summary>Taps on a dialog's touch keypad (in its panel) the digits of the number, or the one key named ("ENTER").</summary>
+    Public Sub NoTeclado(painel As Control, teclas As String)
+        For Each t In If(teclas = "ENTER", {teclas}, teclas.Select(Function(c) CStr(c)).ToArray())
+            Toca(Todos(painel).OfType(Of Button)().First(Function(b) CStr(b.Tag) = t))
+        Next
+    End Sub
+
     ''' <summary>Counter sale: types the product code and quantity and presses Enter on the quantity.</summary>
     Public Sub LancaItem(tela As frm_vendas_balcao, codigo As String, qtd As String)
         tela.txtcodigo.Text = codigo

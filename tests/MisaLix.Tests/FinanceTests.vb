@@ -335,7 +335,10 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
-    ''' <summary>The accounts report (Relatórios, Contas) lists the pending credits due in the period typed and previews them.</summary>
+    ''' <summary>
+    ''' The accounts report (Relatórios, Contas) lists the pending credits due in the period typed and previews them; its
+    ''' filters, folded away by Gerar, are opened again by the pane's button for another period.
+    ''' </summary>
     <Fact>
     Public Sub RelatorioDeContasMostraAsDoPeriodo()
         NaTela(Sub()
@@ -354,6 +357,10 @@ Public Class FinanceTests
                        tela.btnImprimirSemGrafico.PerformClick()
                        Espera()
                        Assert.True(paginas() > 0)
+                       tela.nbcFiltro.Controls.OfType(Of Button)().Single(Function(b) b.Visible).PerformClick()
+                       Digita(tela.dtpinicial, Date.Today.AddDays(-60).ToString("dd/MM/yyyy"))
+                       tela.btnGeraRelatorio.PerformClick()
+                       Assert.Equal(2, CType(tela.grdControlContas.DataSource, DataTable).AsEnumerable.Count(Function(r) r("Devedor").ToString Like "CONTA*RELATORIO TESTE"))
                        tela.Close()
                    Finally
                        Banco("delete from gw_financeiro_contas where nome_fantasia like 'CONTA%RELATORIO TESTE'")

@@ -181,9 +181,10 @@ Friend Module Sessao
         aberta.Close()
     End Sub
 
-    ''' <summary>Types into a box as the operator does: the box is seen (shown, at least a line of its text high and wide) and takes the text.</summary>
+    ''' <summary>Types into a box as the operator does: the box is seen (shown, at least a line of its text high and wide), takes the focus and the text.</summary>
     Public Sub Digita(caixa As Control, texto As String)
         Xunit.Assert.True(caixa.Visible AndAlso caixa.Height >= caixa.Font.Height AndAlso caixa.Width >= caixa.Font.Height, caixa.Name & ": caixa que não se vê (" & caixa.Size.ToString & ")")
+        If Not caixa.ContainsFocus Then caixa.Focus()
         caixa.Text = texto
     End Sub
 

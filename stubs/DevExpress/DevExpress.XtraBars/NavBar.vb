@@ -36,7 +36,7 @@ Namespace DevExpress.XtraNavBar
         Public Property ShowOverflowPanel As Boolean = True
         Public Property ShowSplitter As Boolean = True
 
-        ''' <summary>Collapsed leaves a narrow strip of the pane; Expanded gives it back its width.</summary>
+        ''' <summary>Collapsed leaves a narrow strip of the pane with a button that expands it; Expanded gives it back its width.</summary>
         Public Property NavPaneState As NavPaneState
             Get
                 Return _state
@@ -128,16 +128,20 @@ Namespace DevExpress.XtraNavBar
 
     ''' <summary>
     ''' Groups stacked top down, each a header button over its container. As a navigation pane only the active
-    ''' group's container shows (a header click makes its group active); otherwise a header click expands or collapses its group.
+    ''' group's container shows (a header click makes its group active), and a collapsed pane shows only its expand button;
+    ''' otherwise a header click expands or collapses its group.
     ''' </summary>
     Public Class NavBarControl
         Inherits Panel
         Implements ISupportInitialize
         Private _active As NavBarGroup
+        Private ReadOnly Expander As New Button With {.FlatStyle = FlatStyle.Flat, .Text = "»", .Visible = False}
 
         Public Sub New()
             OptionsNavPane = New NavPaneOptions(Me)
             Groups = New XtraBars.OwnedCollection(Of NavBarGroup)(Sub(g) g.Owner = Me, AddressOf PerformLayout)
+            AddHandler Expander.Click, Sub(s, e) OptionsNavPane.NavPaneState = NavPaneState.Expanded
+            Controls.Add(Expander)
         End Sub
 
         Public ReadOnly Property OptionsNavPane As NavPaneOptions
@@ -165,6 +169,8 @@ Namespace DevExpress.XtraNavBar
             Dim visible = Groups.Where(Function(g) g.Visible).ToList()
             Dim w = ClientSize.Width, y = 0
             Dim rest = ClientSize.Height - visible.Count * 24
+            Expander.Visible = collapsed
+            Expander.SetBounds(0, 0, w, 24)
             For Each g In Groups
                 Dim shown = g.Visible AndAlso Not collapsed
                 g.Header.Visible = shown

@@ -33,6 +33,7 @@ Namespace DevExpress.XtraEditors
         Private ReadOnly _props As RepositoryItem
         Private _value As Object
         Private _focused As Boolean
+        Private _passing As Boolean
         Protected ReadOnly Inner As Control
         Protected Showing As Boolean
         Public Event EditValueChanged As EventHandler
@@ -56,8 +57,8 @@ Namespace DevExpress.XtraEditors
                 AddHandler Inner.MouseDown, Sub(s, e) OnMouseDown(e)
                 AddHandler Inner.MouseUp, Sub(s, e) OnMouseUp(e)
                 AddHandler Inner.TextChanged, Sub(s, e) OnTextChanged(e)
-                AddHandler Inner.GotFocus, Sub(s, e) SetFocused(True)
-                AddHandler Inner.LostFocus, Sub(s, e) SetFocused(False)
+                AddHandler Inner.GotFocus, Sub(s, e) SetFocused(True, e)
+                AddHandler Inner.LostFocus, Sub(s, e) SetFocused(False, e)
             End If
             AddHandler _props.Appearance.Changed, Sub(s, e) ApplyAppearance()
         End Sub
@@ -192,10 +193,28 @@ Namespace DevExpress.XtraEditors
             If e.Cancel Then RaiseEvent InvalidValue(Me, New InvalidValueExceptionEventArgs(ErrorText, EditValue))
         End Sub
 
+        ''' <summary>The editor's own focus passes to its box, whose focus raises the editor's GotFocus and LostFocus.</summary>
         Protected Overrides Sub OnGotFocus(e As EventArgs)
-            MyBase.OnGotFocus(e)
-            If Inner IsNot Nothing AndAlso Inner.CanFocus Then Inner.Focus()
+            If Inner Is Nothing OrElse Not Inner.CanFocus Then MyBase.OnGotFocus(e) : Return
+            _passing = True
+            Inner.Focus()
+            _passing = False
         End Sub
+
+        ''' <summary>The editor was entered as it took the focus it passes to its box: not entered again.</summary>
+        Protected Overrides Sub OnEnter(e As EventArgs)
+            If Not _passing Then MyBase.OnEnter(e)
+        End Sub
+
+        Protected Overrides Sub OnLostFocus(e As EventArgs)
+            If Inner Is Nothing OrElse Not Inner.CanFocus Then MyBase.OnLostFocus(e)
+        End Sub
+
+        ''' <summary>Focuses the editor's box (an editor whose box has focus stays as it is).</summary>
+        Public Shadows Function Focus() As Boolean
+            If Inner Is Nothing OrElse Not Inner.CanFocus Then Return MyBase.Focus()
+            Return Inner.Focused OrElse Inner.Focus()
+        End Function
 
         Protected Overrides Sub [Select](directed As Boolean, forward As Boolean)
             If Inner IsNot Nothing Then Inner.Select() Else MyBase.Select(directed, forward)
@@ -211,9 +230,11 @@ Namespace DevExpress.XtraEditors
             End If
         End Sub
 
-        Private Sub SetFocused(value As Boolean)
+        Private Sub SetFocused(value As Boolean, e As EventArgs)
+            If _focused = value Then Return
             _focused = value
             ApplyAppearance()
+            If value Then MyBase.OnGotFocus(e) Else MyBase.OnLostFocus(e)
         End Sub
 
         ''' <summary>Called when Properties change: applies them to the inner control.</summary>
