@@ -181,7 +181,7 @@ Friend Module Sessao
         aberta.Close()
     End Sub
 
-    ''' <summary>Types into a box as the operator does: the box is seen (shown, at least a line of its text high and wide, not covered) and takes the text.</summary>
+    ''' <summary>Types into a box as the operator does: the box is seen (shown, at least a line of its text high and wide, not covered), takes the focus and the text.</summary>
     Public Sub Digita(caixa As Control, texto As String)
         Xunit.Assert.True(caixa.Visible AndAlso caixa.Height >= caixa.Font.Height AndAlso caixa.Width >= caixa.Font.Height, caixa.Name & ": caixa que não se vê (" & caixa.Size.ToString & ")")
         ' Nothing lies over it: the control found at its middle, from its form down, is the box or inside it.
@@ -191,6 +191,7 @@ Friend Module Sessao
             achado = achado.GetChildAtPoint(achado.PointToClient(meio), GetChildAtPointSkip.Invisible)
         End While
         Xunit.Assert.True(achado Is caixa OrElse caixa.Contains(achado), caixa.Name & ": caixa coberta por " & achado.GetType().Name & " " & achado.Name)
+        If Not caixa.ContainsFocus Then caixa.Focus()
         caixa.Text = texto
     End Sub
 
