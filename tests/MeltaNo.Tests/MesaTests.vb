@@ -8,6 +8,63 @@ Public Class MesaTests
         Return (base + New Random().Next(999)).ToString
     End Function
 
+    ''' <summary>A table job on the counter screen (table licence alone), the screen left with a new sale.</summary>
+    Private Shared Sub NaMesa(tela As frm_vendas_balcao, acao As Action)
+        ModuloBalcaoLicenca = "0"
+        Try
+            acao()
+        Finally
+            ModuloBalcaoLicenca = "1"
+            tela.NovaVenda(True)
+        End Try
+    End Sub
+
+    ''' <summary>Table sale: one unit of a new product at each price launched on the table, then sent (a new sale finalizes the order).</summary>
+    Private Shared Sub MesaComItens(tela As frm_vendas_balcao, mesa As String, ParamArray valores() As Decimal)
+        AbreMesa(tela, mesa)
+        For Each v In valores
+            LancaItem(tela, NovoProduto(v), "1")
+        Next
+        tela.NovaVenda(True)
+    End Sub
+
+    ''' <summary>Ctrl+G: the two tables typed on the grouping screen and grouped with F5.</summary>
+    Private Shared Sub Agrupa(tela As frm_vendas_balcao, mesa1 As String, mesa2 As String)
+        QuandoAbrir(Of frm_agrupar)(Sub(a)
+                                        For Each m In {mesa1, mesa2}
+                                            a.txtcartao.Text = m
+                                            Tecla(a.txtcartao, Keys.Enter)
+                                        Next
+                                        Tecla(a, Keys.F5)
+                                    End Sub)
+        Tecla(tela, Keys.G Or Keys.Control)
+    End Sub
+
+    ''' <summary>F7 bills the table on screen (2 people, with service); F9 takes the table typed on the payment screen, pays it in cash and leaves.</summary>
+    Private Shared Sub FechaERecebe(tela As frm_vendas_balcao, mesa As String, valor As String)
+        QuandoAbrir(Of frm_fechar_conta)(Sub(f)
+                                             f.txtpessoas.Text = "2"
+                                             Tecla(f, Keys.F7)
+                                             Tecla(f, Keys.Escape)
+                                         End Sub)
+        Tecla(tela, Keys.F7)
+        QuandoAbrir(Of frm_vendas_recebimento)(Sub(r)
+                                                   r.txtNumeroPedido.Text = mesa
+                                                   Tecla(r.txtNumeroPedido, Keys.Enter)
+                                                   PagaEmDinheiro(r, valor)
+                                                   Tecla(r, Keys.Escape)
+                                               End Sub)
+        ' Received, the screen starts a new table sale: it asks for the table again.
+        QuandoAbrir(Of frm_cartaomesa)(Sub(c) Tecla(c, Keys.Escape))
+        Tecla(tela, Keys.F9)
+        Espera()
+    End Sub
+
+    ''' <summary>The amounts of the receipts that took the two tables' orders.</summary>
+    Private Shared Function Recebido(mesa1 As String, mesa2 As String) As Decimal()
+        Return Banco("select total_recebimento from gw_recebimento_caixa where idloja=1 and numero_pedido in (select numero_pedido from gw_mov_mesas where idloja=1 and mesa in (@p0,@p1))", mesa1, mesa2).Rows.Cast(Of DataRow).Select(Function(r) CDec(r(0))).ToArray()
+    End Function
+
     <Fact>
     Public Sub CartaoPerdidoBloqueadoEDesbloqueado()
         NaTela(Sub()
@@ -53,14 +110,7 @@ Public Class MesaTests
         NaTela(Sub()
                    Dim tela = Balcao()
                    Dim mesa1 = Numero(3000), mesa2 = Numero(4000)
-                   QuandoAbrir(Of frm_agrupar)(Sub(a)
-                                                   For Each m In {mesa1, mesa2}
-                                                       a.txtcartao.Text = m
-                                                       Tecla(a.txtcartao, Keys.Enter)
-                                                   Next
-                                                   Tecla(a, Keys.F5)
-                                               End Sub)
-                   Tecla(tela, Keys.G Or Keys.Control)
+                   Agrupa(tela, mesa1, mesa2)
                    Dim grupo = Valor("select numero from gw_cartaoagrupado where cartao=@p0", mesa1)
                    Assert.NotNull(grupo)
                    Assert.Equal(grupo, Valor("select numero from gw_cartaoagrupado where cartao=@p0", mesa2))
@@ -77,6 +127,72 @@ Public Class MesaTests
                    Finally
                        ModuloBalcaoLicenca = "1"
                        tela.NovaVenda(True)
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MesasAgrupadasPeloCtrlGFechadasERecebidasComoUma()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   FormaDinheiro()
+                   Dim mesa1 = Numero(3000), mesa2 = Numero(4000)
+                   NaMesa(tela, Sub()
+                                    MesaComItens(tela, mesa1, 10D)
+                                    MesaComItens(tela, mesa2, 6.5D)
+                                    Agrupa(tela, mesa1, mesa2)
+                                    ' The first table shows both tables' items.
+                                    AbreMesa(tela, mesa1)
+                                    Assert.Equal(2, tela.GridView1.RowCount)
+                                    Assert.Equal("16,50", tela.lbltotal.Text)
+                                    FechaERecebe(tela, mesa2, "16,50")
+                                    Assert.Null(Valor("select id from gw_mov_mesas where idloja=1 and mesa in (@p0,@p1) and excluido=0 and baixa=0", mesa1, mesa2))
+                                    Assert.Equal({16.5D}, Recebido(mesa1, mesa2))
+                                End Sub)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GwFastCarregaAsMesasDoAtendenteNumaVendaRecebidaDeUmaVez()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   FormaDinheiro()
+                   Dim garcom = Numero(100)
+                   Banco("insert into gw_usuarios (idloja,codigo,senha,nome,sobrenome,perfil,excluido) values (1,@p0,@p0,'GARCOM',@p0,'ADMINISTRADOR',0)", garcom)
+                   ' The store's service product, which a payment with service needs.
+                   If Valor("select id from gw_produto where idloja=1 and codigo='9999'") Is Nothing Then Banco("insert into gw_produto (idloja,codigo,descricao,valor_venda,und_venda,grupo,subgrupo,cobrar_servico,excluido,nao_visualizar) values (1,'9999','SERVICO',0,'UN','SERVICO','SERVICO','0',0,1)")
+                   Banco("update gw_configuracao set cobrar_servico='1',valor_servico=10 where idloja=1")
+                   ObtemConfiguracaoLoja()
+                   Try
+                       NaMesa(tela, Sub()
+                                        ' The waiter logs in and sends his tables 41 and 42; then operator 1 is back at the register.
+                                        PerfildoOperadorLogado = ""
+                                        Assert.True(VerificaAcessoSistema(garcom, garcom, False))
+                                        Try
+                                            MesaComItens(tela, "41", 25D, 25.5D, 18.2D)
+                                            MesaComItens(tela, "42", 20D, 15.25D)
+                                        Finally
+                                            PerfildoOperadorLogado = ""
+                                            VerificaAcessoSistema("1", "1", False)
+                                        End Try
+                                        ' The cashier: GW FAST on the Mobile page, the waiter's row, F5 and Yes.
+                                        Assert.True(tela.RibbonPage4.Visible)
+                                        Respostas.Enqueue("Yes")
+                                        QuandoAbrir(Of frm_gw_fast)(Sub(f)
+                                                                        Foca(f.grdViewAtendentes, "Código", garcom)
+                                                                        Tecla(f, Keys.F5)
+                                                                    End Sub)
+                                        tela.BarButtonItem28.PerformClick()
+                                        Assert.Equal(5, tela.GridView1.RowCount)
+                                        Assert.Equal("10,40", tela.lblservico.Text)
+                                        Assert.Equal("114,35", tela.lbltotal.Text)
+                                        FechaERecebe(tela, "41", "114,35")
+                                        Assert.Null(Valor("select id from gw_mov_mesas where idloja=1 and mesa in ('41','42') and excluido=0 and baixa=0"))
+                                        Assert.Equal({114.35D}, Recebido("41", "42"))
+                                    End Sub)
+                   Finally
+                       Banco("update gw_configuracao set cobrar_servico='0',valor_servico=0 where idloja=1")
+                       ObtemConfiguracaoLoja()
                    End Try
                End Sub)
     End Sub

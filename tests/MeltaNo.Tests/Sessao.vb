@@ -144,6 +144,8 @@ Friend Module Sessao
         If Not VerificaAcessoSistema("1", "1", False) Then Throw New Exception("login do operador 1 recusado")
         ' A store that sells pizza: the counter screen shows its pizza group only when one exists as it loads.
         If CInt(Valor("select count(*) from gw_produto where idloja=1 and pizza=1 and excluido=0")) = 0 Then Banco("update gw_produto set pizza=1 where codigo=@p0", NovoProduto(30D))
+        ' The store's GW FAST licence row, as the licence would have it: the counter screen shows its Mobile page as it loads.
+        If Valor("select id from gw_androidgwfast where idloja=1") Is Nothing Then Banco("insert into gw_androidgwfast (idloja,qtd) values (1,1)")
         ModuloVendaGeral = "BALCAO"
         Iniciada = True
     End Sub
