@@ -232,7 +232,7 @@ Public Class MesaTests
                    Dim tela = Balcao()
                    FormaDinheiro()
                    Dim garcom = Numero(100)
-                   Banco("insert into gw_usuarios (idloja,codigo,senha,nome,sobrenome,perfil,excluido) values (1,@p0,@p0,'GARCOM',@p0,'ADMINISTRADOR',0)", garcom)
+                   Banco("insert into gw_usuarios (idloja,codigo,senha,nome,sobrenome,perfil,excluido,data_atualizacao) values (1,@p0,@p0,'GARCOM',@p0,'ADMINISTRADOR',0,now())", garcom)
                    ' The store's service product, which a payment with service needs.
                    If Valor("select id from gw_produto where idloja=1 and codigo='9999'") Is Nothing Then Banco("insert into gw_produto (idloja,codigo,descricao,valor_venda,und_venda,grupo,subgrupo,cobrar_servico,excluido,nao_visualizar) values (1,'9999','SERVICO',0,'UN','SERVICO','SERVICO','0',0,1)")
                    Banco("update gw_configuracao set cobrar_servico='1',valor_servico=10 where idloja=1")
