@@ -55,8 +55,10 @@ Public Class cls_nfe
             End With
             Emitente.ValidaEmitente()
             Destinatario.ValidaDadosDestinatario()
-            Produto.EstadoOrigem = EstadoEmpresa
-            Produto.EstadoDestinatario = Destinatario.UF
+            ' The tax groups are kept by the states' full names, as the tax group screen saves them.
+            Dim estados As New cls_utilitarios
+            Produto.EstadoOrigem = estados.CarregaNomeEstadoPelaUf(EstadoEmpresa)
+            Produto.EstadoDestinatario = estados.CarregaNomeEstadoPelaUf(Destinatario.UF)
             Produto.ConsumidorFinal = Indentificacao.consumidorFinal
             Produto.ValidaProduto()
 

@@ -145,7 +145,9 @@ Partial Class frm_financeiro_fluxo_caixa
         '
         'grdControlFluxo
         '
+        Me.grdControlFluxo.Location = New System.Drawing.Point(0, 195)
         Me.grdControlFluxo.Name = "grdControlFluxo"
+        Me.grdControlFluxo.Size = New System.Drawing.Size(900, 405)
         Me.grdControlFluxo.MainView = Me.grdViewFluxo
         Me.grdControlFluxo.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.grdViewFluxo})
         Me.grdControlFluxo.Dock = System.Windows.Forms.DockStyle.Fill

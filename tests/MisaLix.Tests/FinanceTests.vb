@@ -286,6 +286,7 @@ Public Class FinanceTests
                        tela.btnGerar.PerformClick()
                        Dim fluxo = CType(tela.grdControlFluxo.DataSource, DataTable)
                        Assert.Equal(1, fluxo.Rows.Count)
+                       Assert.Equal(1, LinhasVistas(tela.grdControlFluxo))
                        Assert.True(CDec(fluxo.Rows(0)("Receber")) >= 100D)
                        Dim saldoDia = CDbl(fluxo.Rows(0)("Receber")) - CDbl(fluxo.Rows(0)("Pagar"))
                        Assert.Equal(saldoDia, CDbl(fluxo.Rows(0)("Saldo do Dia")), 2)
@@ -296,6 +297,7 @@ Public Class FinanceTests
                        Assert.Contains("FLUXO TESTE A", contas)
                        Assert.Contains("FLUXO TESTE B", contas)
                        Assert.DoesNotContain("FLUXO TESTE C", contas)
+                       Assert.Equal(contas.Count, LinhasVistas(tela.grdControlFluxo))
                        tela.Close()
                    Finally
                        Banco("delete from gw_financeiro_contas where id in (@p0,@p1,@p2)", c1, c2, c3)
@@ -696,6 +698,44 @@ Public Class FinanceTests
                        tela.Close()
                    Finally
                        Banco("delete from gw_orcamento_transferencia where numero_orcamento=@p0", numero)
+                       Banco("delete from gw_orcamento where numero_orcamento=@p0", numero)
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Quotation transfer typed on the Lançamento page: the quotation, the operation's date and the store's stock sector in
+    ''' their boxes (the page scrolled to those past its right edge), the product and quantity; the line is saved with that
+    ''' date and sector.
+    ''' </summary>
+    <Fact>
+    Public Sub TransferenciaLancadaComDataESetor()
+        NaTela(Sub()
+                   Dim numero = OrcamentoFinalizado()
+                   Dim dia = Date.Today.AddDays(-1)
+                   Banco("insert into gw_orcamento_estoque (idloja,numero_orcamento,descricao,excluido) values (1,@p0,'ESTOQUE ORC TESTE',0)", numero)
+                   Banco("insert into gw_historico_estoque (idloja,codigo_produto,setor_estoque,data,estoque_fator_venda_atual,estoque_fator_compra_atual) values (1,990102,'ESTOQUE CENTRAL',@p0,10,10)", dia.AddDays(-1))
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnOrcamentoTransferencia", "frm_orcamento_transferencia"), frm_orcamento_transferencia)
+                       tela.tabcontrol.SelectedTabPage = tela.abaLancamento
+                       Digita(tela.txtNumeroOrcamento, numero.ToString)
+                       tela.CarregaDadosOrcamentoForm()
+                       Digita(tela.dtpDataOperacao, dia.ToString("dd/MM/yyyy"))
+                       Digita(tela.txtCodigoEmpresa, "1")
+                       Digita(tela.txtSetorEstoque, "ESTOQUE CENTRAL")
+                       Digita(tela.txtCodigoProduto, "990102")
+                       tela.ConsultaProdutoCadadstro()
+                       Digita(tela.txtQtdVenda, "2")
+                       Mensagens.Clear()
+                       Assert.True(tela.GravaProduto(), String.Join(" | ", Mensagens))
+                       Dim linha = Banco("select data_operacao,setor_estoque,qtd_venda_total from gw_orcamento_transferencia where excluido=0 and numero_orcamento=@p0", numero).Rows
+                       Assert.Equal(1, linha.Count)
+                       Assert.Equal({dia, CObj("ESTOQUE CENTRAL"), CObj(2D)}, {CDate(linha(0)(0)).Date, linha(0)(1), CDec(linha(0)(2))})
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_orcamento_transferencia where numero_orcamento=@p0", numero)
+                       Banco("delete from gw_historico_estoque where codigo_produto=990102")
+                       Banco("delete from gw_orcamento_estoque where numero_orcamento=@p0", numero)
                        Banco("delete from gw_orcamento where numero_orcamento=@p0", numero)
                    End Try
                End Sub)

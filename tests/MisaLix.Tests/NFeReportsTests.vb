@@ -59,6 +59,29 @@ Public Class NFeReportsTests
         Return servidor
     End Function
 
+    ''' <summary>
+    ''' Runs the job on the UI thread behind the licence with GwServer up on a free port, the program pointed at it; gives
+    ''' the job the folders of the fiscal manager's requests and answers and of the server's files.
+    ''' </summary>
+    Private Shared Sub ComServidor(acao As Action(Of String, String))
+        Dim sat = Pasta(), www = Pasta()
+        Dim porta As String = ""
+        Dim servidor = ServidorLocal(sat, www, porta)
+        Try
+            NaTela(Sub()
+                       Inicia()
+                       PortaWamp = porta
+                       Try
+                           acao(sat, www)
+                       Finally
+                           PortaWamp = "80"
+                       End Try
+                   End Sub)
+        Finally
+            servidor.Kill()
+        End Try
+    End Sub
+
     ''' <summary>Answers the next request to the fiscal manager as ObviVik does (msg, quoted, in its answer file, through its INI call); gives the request file.</summary>
     Private Shared Function Gerenciador(sat As String, resposta As String) As Task(Of String)
         Return Task.Run(Function()
@@ -120,70 +143,107 @@ Public Class NFeReportsTests
 
     <Fact>
     Public Sub NotaPendenteEmitidaPeloGerenciadorFiscal()
-        Dim sat = Pasta()
-        Dim porta As String = ""
-        Dim servidor = ServidorLocal(sat, Pasta(), porta)
-        Try
-            NaTela(Sub()
-                       Inicia()
-                       PortaWamp = porta
-                       Nota(990020, "")
-                       Try
-                           Dim tela = DirectCast(PeloMenu("btnNFeEmissao", "frm_nfe_emissao"), frm_nfe_emissao)
-                           Dim pendentes = CType(tela.grdControlNfePendete.DataSource, DataTable)
-                           tela.grdViewNfePendente.FocusedRowHandle = pendentes.Rows.IndexOf(pendentes.Select("[Nº Ctrl]=990020")(0))
-                           tela.CarregaNfePendenteLancamento()
-                           Assert.Equal("990020", tela.lblNumeroControle.Text)
-                           Dim requisicao = Gerenciador(sat, "OK")
-                           Mensagens.Clear() : Respostas.Enqueue("Yes")
-                           tela.btnGerarNota.PerformClick()
-                           Espera()
-                           Assert.Contains("Nota fiscal emitida com sucesso!", Mensagens)
-                           Assert.Contains("SOLICITACAO=EMISSAO NFE", requisicao.Result)
-                           Assert.Contains("NUMERO PEDIDO=990020", requisicao.Result)
-                           Assert.Equal(1, CInt(Valor("select gerada from gw_nota_identificacao where idloja=1 and numero_controle=990020")))
-                           Assert.Equal(1, CInt(Valor("select finalizado from gw_nota_produto where idloja=1 and numero_controle=990020")))
-                           tela.Close()
-                       Finally
-                           ApagaNota(990020)
-                           PortaWamp = "80"
-                       End Try
-                   End Sub)
-        Finally
-            servidor.Kill()
-        End Try
+        ComServidor(Sub(sat, www)
+                        Nota(990020, "")
+                        Try
+                            Dim tela = DirectCast(PeloMenu("btnNFeEmissao", "frm_nfe_emissao"), frm_nfe_emissao)
+                            Dim pendentes = CType(tela.grdControlNfePendete.DataSource, DataTable)
+                            tela.grdViewNfePendente.FocusedRowHandle = pendentes.Rows.IndexOf(pendentes.Select("[Nº Ctrl]=990020")(0))
+                            tela.CarregaNfePendenteLancamento()
+                            Assert.Equal("990020", tela.lblNumeroControle.Text)
+                            Dim requisicao = Gerenciador(sat, "OK")
+                            Mensagens.Clear() : Respostas.Enqueue("Yes")
+                            tela.btnGerarNota.PerformClick()
+                            Espera()
+                            Assert.Contains("Nota fiscal emitida com sucesso!", Mensagens)
+                            Assert.Contains("SOLICITACAO=EMISSAO NFE", requisicao.Result)
+                            Assert.Contains("NUMERO PEDIDO=990020", requisicao.Result)
+                            Assert.Equal(1, CInt(Valor("select gerada from gw_nota_identificacao where idloja=1 and numero_controle=990020")))
+                            Assert.Equal(1, CInt(Valor("select finalizado from gw_nota_produto where idloja=1 and numero_controle=990020")))
+                            tela.Close()
+                        Finally
+                            ApagaNota(990020)
+                        End Try
+                    End Sub)
     End Sub
 
     <Fact>
     Public Sub RecusaDoGerenciadorDeixaANotaPendente()
-        Dim sat = Pasta()
-        Dim porta As String = ""
-        Dim servidor = ServidorLocal(sat, Pasta(), porta)
-        Try
-            NaTela(Sub()
-                       Inicia()
-                       PortaWamp = porta
-                       Nota(990030, "")
-                       Try
-                           Dim tela = DirectCast(PeloMenu("btnNFeEmissao", "frm_nfe_emissao"), frm_nfe_emissao)
-                           tela.lblNumeroControle.Text = "990030"
-                           Dim requisicao = Gerenciador(sat, "Rejeição: Falha no Schema XML do lote de NFe")
-                           Mensagens.Clear() : Respostas.Enqueue("Yes")
-                           tela.btnGerarNota.PerformClick()
-                           Espera()
-                           requisicao.Wait()
-                           Assert.Contains("Rejeição: Falha no Schema XML do lote de NFe", Mensagens)
-                           Assert.Equal("Rejeição: Falha no Schema XML do lote de NFe", tela.lblOcorrencia.Text)
-                           Assert.Equal(0, CInt(Valor("select gerada from gw_nota_identificacao where idloja=1 and numero_controle=990030")))
-                           tela.Close()
-                       Finally
-                           ApagaNota(990030)
-                           PortaWamp = "80"
-                       End Try
-                   End Sub)
-        Finally
-            servidor.Kill()
-        End Try
+        ComServidor(Sub(sat, www)
+                        Nota(990030, "")
+                        Try
+                            Dim tela = DirectCast(PeloMenu("btnNFeEmissao", "frm_nfe_emissao"), frm_nfe_emissao)
+                            tela.lblNumeroControle.Text = "990030"
+                            Dim requisicao = Gerenciador(sat, "Rejeição: Falha no Schema XML do lote de NFe")
+                            Mensagens.Clear() : Respostas.Enqueue("Yes")
+                            tela.btnGerarNota.PerformClick()
+                            Espera()
+                            requisicao.Wait()
+                            Assert.Contains("Rejeição: Falha no Schema XML do lote de NFe", Mensagens)
+                            Assert.Equal("Rejeição: Falha no Schema XML do lote de NFe", tela.lblOcorrencia.Text)
+                            Assert.Equal(0, CInt(Valor("select gerada from gw_nota_identificacao where idloja=1 and numero_controle=990030")))
+                            tela.Close()
+                        Finally
+                            ApagaNota(990030)
+                        End Try
+                    End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A note typed on the Lançamento page: the customer and then a product by their codes in the page's boxes (the
+    ''' product brings its fiscal group and price) and a quantity; the product saved enters the note, which the fiscal
+    ''' manager then emits.
+    ''' </summary>
+    <Fact>
+    Public Sub ProdutoDigitadoPeloCodigoEntraNaNotaEmitida()
+        ComServidor(Sub(sat, www)
+                        Banco("insert into gw_nota_configuracao (idloja,ambiente,ativo,numero_nota,numero_serie,natureza_operacao,versao) values (1,'HOMOLOGAÇÃO',1,990060,1,'VENDA','3.10')")
+                        Banco("insert into gw_regime_tributario (idloja,regime_tributario,excluido) values (1,'SIMPLES NACIONAL',0)")
+                        Banco("insert into gw_cadastro_municipio (codigo,municipio,uf) values (3550308,'SAO PAULO','SP')")
+                        Banco("insert into gw_clientes (id,idloja,nome,sobrenome,cpf,uf,cidade,endereco,numero,numeroentrega,bairro,cep,dddfixo,telefone,indicador_ie,email,excluido) " &
+                              "values (990060,1,'CLIENTE DIGITADO','CLIENTE DIGITADO LTDA','11222333000181','SP','SAO PAULO','RUA B','20','20','CENTRO','01001000','11','33334444','9','cliente@digitado.test',0)")
+                        Banco("insert into gw_produto (idloja,codigo,descricao,und_venda,und_compra,valor_venda,fator_conversao,grupo_fiscal_nfe,origem_produto,codigo_ncm,ipi_codigoenquadramento,gw_bilheteiro,gw_checkout,gw_ecommerce,gw_modulo_gerencial,gw_nfe,produto_motado,excluido) " &
+                              "values (1,990060,'PRODUTO DIGITADO','UN','UN',12.5,1,'GRUPO NFE DIGITADO','0 - NACIONAL','99999960','999','0','0','0','0','1','0',0)")
+                        Banco("insert into gw_ncm_ibpt (ncm,descricao,excluido) values ('99999960','NCM DIGITADO',0)")
+                        Banco("insert into gw_cfop (cfop,descricao,excluido) values ('5998','CFOP DIGITADO',0)")
+                        Banco("insert into gw_produto_imposto (idloja,categoria,modelo,uf_origem,uf_destino,cfop_dentro,grupo_icms,grupo_pis,grupo_cofins,excluido) values (1,'GRUPO NFE DIGITADO','NFE','SAO PAULO','SAO PAULO','5998',@p0,@p1,@p1,0)",
+                              "102=Tributada pelo Simples Nacional sem permissão de crédito", "07=Operação Isenta da Contribuição")
+                        Try
+                            Dim tela = DirectCast(PeloMenu("btnNFeEmissao", "frm_nfe_emissao"), frm_nfe_emissao)
+                            tela.XtraTabControl1.SelectedTabPage = tela.aba_Lancamento
+                            Digita(tela.txtCodigoDestinatario, "990060")
+                            Digita(tela.txtCodigoProduto, "990060")
+                            Assert.True(Visto(tela.cmbGrupoFiscal), "cmbGrupoFiscal: caixa coberta")
+                            Assert.Equal({"GRUPO NFE DIGITADO", "5998", "12,50"}, {tela.cmbGrupoFiscal.Text, tela.lblCfop.Text, tela.txtValorUnitario.Text})
+                            Digita(tela.txtQtd, "2")
+                            Mensagens.Clear()
+                            tela.btnSalvaProdutoForm.PerformClick()
+                            Dim controle = tela.lblNumeroControle.Text
+                            Assert.True(IsNumeric(controle), String.Join(" | ", Mensagens))
+                            Assert.Equal(25D, CDec(Valor("select total from gw_nota_produto where idloja=1 and numero_controle=@p0 and codigo_produto=990060", controle)))
+                            Dim requisicao = Gerenciador(sat, "OK")
+                            Respostas.Enqueue("Yes")
+                            tela.btnGerarNota.PerformClick()
+                            Espera()
+                            Assert.Contains("Nota fiscal emitida com sucesso!", Mensagens)
+                            Assert.Contains("NUMERO PEDIDO=" & controle, requisicao.Result)
+                            tela.Close()
+                        Finally
+                            Banco("delete from gw_nota_configuracao where idloja=1")
+                            Banco("delete from gw_regime_tributario where idloja=1")
+                            Banco("delete from gw_clientes where id=990060")
+                            Banco("delete from gw_cadastro_municipio where codigo=3550308")
+                            Banco("delete from gw_produto where codigo=990060")
+                            Banco("delete from gw_produto_imposto where categoria='GRUPO NFE DIGITADO'")
+                            Banco("delete from gw_ncm_ibpt where ncm='99999960'")
+                            Banco("delete from gw_cfop where cfop='5998'")
+                            For Each numero In Banco("select distinct numero_controle from gw_nota_produto where codigo_produto=990060").AsEnumerable().Select(Function(r) r(0)).ToList()
+                                For Each tabela In Banco("select table_name from information_schema.columns where table_schema=database() and column_name='numero_controle' and table_name like 'gw_nota%'").AsEnumerable()
+                                    Banco("delete from " & tabela(0).ToString & " where idloja=1 and numero_controle=@p0", numero)
+                                Next
+                            Next
+                        End Try
+                    End Sub)
     End Sub
 
     <Fact>
@@ -203,86 +263,63 @@ Public Class NFeReportsTests
 
     <Fact>
     Public Sub GestorListaANotaEEnviaDanfeEXmlPorEmail()
-        Dim www = Pasta()
-        Dim porta As String = ""
-        Dim servidor = ServidorLocal(Pasta(), www, porta)
-        Try
-            Dim chave = "35261211222333000181550010009900401000000001"
-            IO.Directory.CreateDirectory(IO.Path.Combine(www, "NFe", "1"))
-            IO.File.WriteAllText(IO.Path.Combine(www, "NFe", "1", chave & ".pdf"), "%PDF-1.4 DANFE")
-            IO.File.WriteAllText(IO.Path.Combine(www, "NFe", "1", chave & "-nfe.xml"), "<nfeProc/>")
-            NaTela(Sub()
-                       Inicia()
-                       PortaWamp = porta
-                       Nota(990040, chave)
-                       Try
-                           Dim tela = DirectCast(PeloMenu("btnNFeGestor", "frm_nfe_gestor"), frm_nfe_gestor)
-                           tela.btnPesquisaData.PerformClick()
-                           Espera()
-                           Dim notas = CType(tela.grdControlNfe.DataSource, DataTable)
-                           Dim linha = notas.Select("[Nº Ctrl]=990040")(0)
-                           Assert.Equal(chave, linha("Nº Chave").ToString)
-                           linha("Check") = "1"
-                           Dim anexos As String = ""
-                           QuandoAbrir(Of frm_email_padrao)(Sub(f)
-                                                               anexos = String.Join("|", CType(f.grdControlAnexo.DataSource, IEnumerable).Cast(Of Object).Select(Function(a) a.Anexo))
-                                                               f.Close()
-                                                           End Sub)
-                           tela.btnEnviarEmail.PerformClick()
-                           Espera()
-                           Assert.EndsWith(".zip", anexos)
-                           Using zip = Ionic.Zip.ZipFile.Read(anexos)
-                               Assert.Equal({chave & "-nfe.xml", chave & ".pdf"}, zip.EntryFileNames.OrderBy(Function(n) n, StringComparer.Ordinal).ToArray)
-                           End Using
-                           tela.Close()
-                       Finally
-                           ApagaNota(990040)
-                           PortaWamp = "80"
-                       End Try
-                   End Sub)
-        Finally
-            servidor.Kill()
-        End Try
+        ComServidor(Sub(sat, www)
+                        Dim chave = "35261211222333000181550010009900401000000001"
+                        IO.Directory.CreateDirectory(IO.Path.Combine(www, "NFe", "1"))
+                        IO.File.WriteAllText(IO.Path.Combine(www, "NFe", "1", chave & ".pdf"), "%PDF-1.4 DANFE")
+                        IO.File.WriteAllText(IO.Path.Combine(www, "NFe", "1", chave & "-nfe.xml"), "<nfeProc/>")
+                        Nota(990040, chave)
+                        Try
+                            Dim tela = DirectCast(PeloMenu("btnNFeGestor", "frm_nfe_gestor"), frm_nfe_gestor)
+                            tela.btnPesquisaData.PerformClick()
+                            Espera()
+                            Dim notas = CType(tela.grdControlNfe.DataSource, DataTable)
+                            Dim linha = notas.Select("[Nº Ctrl]=990040")(0)
+                            Assert.Equal(chave, linha("Nº Chave").ToString)
+                            linha("Check") = "1"
+                            Dim anexos As String = ""
+                            QuandoAbrir(Of frm_email_padrao)(Sub(f)
+                                                                anexos = String.Join("|", CType(f.grdControlAnexo.DataSource, IEnumerable).Cast(Of Object).Select(Function(a) a.Anexo))
+                                                                f.Close()
+                                                            End Sub)
+                            tela.btnEnviarEmail.PerformClick()
+                            Espera()
+                            Assert.EndsWith(".zip", anexos)
+                            Using zip = Ionic.Zip.ZipFile.Read(anexos)
+                                Assert.Equal({chave & "-nfe.xml", chave & ".pdf"}, zip.EntryFileNames.OrderBy(Function(n) n, StringComparer.Ordinal).ToArray)
+                            End Using
+                            tela.Close()
+                        Finally
+                            ApagaNota(990040)
+                        End Try
+                    End Sub)
     End Sub
 
     <Fact>
     Public Sub InutilizacaoPedeAoGerenciadorAFaixaEOMotivo()
-        Dim sat = Pasta()
-        Dim porta As String = ""
-        Dim servidor = ServidorLocal(sat, Pasta(), porta)
-        Try
-            NaTela(Sub()
-                       Inicia()
-                       PortaWamp = porta
-                       Try
-                           Dim gestor = DirectCast(PeloMenu("btnNFeGestor", "frm_nfe_gestor"), frm_nfe_gestor)
-                           Dim requisicao = Gerenciador(sat, "OK")
-                           QuandoAbrir(Of frm_nfe_inutilizacao)(Sub(f)
-                                                                   f.txtInicial.Text = "990050" : f.txtFinal.Text = "990055" : f.txtSerie.Text = "1"
-                                                                   f.txtMotivo.Text = "NUMERACAO PULADA POR FALHA"
-                                                                   Respostas.Enqueue("Yes")
-                                                                   f.BeginInvoke(Sub()
-                                                                                     f.btnGravar.PerformClick()
-                                                                                     f.Close()
-                                                                                 End Sub)
-                                                               End Sub)
-                           Mensagens.Clear()
-                           gestor.btnInutilizacao.PerformClick()
-                           Espera()
-                           Assert.Contains("Operação concluída com sucesso!", Mensagens)
-                           Dim ini = requisicao.Result
-                           Assert.Contains("SOLICITACAO=INUTILIZACAO NFE", ini)
-                           Assert.Contains("NUMERO PEDIDO=990050", ini)
-                           Assert.Contains("NOME OPERADOR=990055", ini)
-                           Assert.Contains("SESSAO=NUMERACAO PULADA POR FALHA", ini)
-                           gestor.Close()
-                       Finally
-                           PortaWamp = "80"
-                       End Try
-                   End Sub)
-        Finally
-            servidor.Kill()
-        End Try
+        ComServidor(Sub(sat, www)
+                        Dim gestor = DirectCast(PeloMenu("btnNFeGestor", "frm_nfe_gestor"), frm_nfe_gestor)
+                        Dim requisicao = Gerenciador(sat, "OK")
+                        QuandoAbrir(Of frm_nfe_inutilizacao)(Sub(f)
+                                                                f.txtInicial.Text = "990050" : f.txtFinal.Text = "990055" : f.txtSerie.Text = "1"
+                                                                f.txtMotivo.Text = "NUMERACAO PULADA POR FALHA"
+                                                                Respostas.Enqueue("Yes")
+                                                                f.BeginInvoke(Sub()
+                                                                                  f.btnGravar.PerformClick()
+                                                                                  f.Close()
+                                                                              End Sub)
+                                                            End Sub)
+                        Mensagens.Clear()
+                        gestor.btnInutilizacao.PerformClick()
+                        Espera()
+                        Assert.Contains("Operação concluída com sucesso!", Mensagens)
+                        Dim ini = requisicao.Result
+                        Assert.Contains("SOLICITACAO=INUTILIZACAO NFE", ini)
+                        Assert.Contains("NUMERO PEDIDO=990050", ini)
+                        Assert.Contains("NOME OPERADOR=990055", ini)
+                        Assert.Contains("SESSAO=NUMERACAO PULADA POR FALHA", ini)
+                        gestor.Close()
+                    End Sub)
     End Sub
 
     ''' <summary>A control of the screen by its field name.</summary>
@@ -433,42 +470,34 @@ Public Class NFeReportsTests
 
     <Fact>
     Public Sub EmailPadraoGravaAConfiguracaoDoOperadorEAvisaFalhaDoProvedor()
-        Dim porta As String = ""
-        Dim servidor = ServidorLocal(Pasta(), Pasta(), porta)
-        Try
-            NaTela(Sub()
-                       Entra("1", "1")
-                       PortaWamp = porta
-                       Try
-                           ConfiguracaoSistema.Email.SetorEmail = SetorEmail.AVULSO
-                           Dim tela = Telas.frm_email_padrao
-                           QuandoAbrir(Of frm_email_padrao)(Sub(f)
-                                                               f.txtConfigEmail.Text = "loja@teste.example" : f.txtConfigSenha.Text = "segredo"
-                                                               f.txtConfigSmtp.Text = "127.0.0.1" : f.txtConfigPorta.Text = "1"
-                                                               f.BeginInvoke(Sub()
-                                                                                 f.XtraTabControl1.SelectedTabPage = f.Aba_Configuração
-                                                                                 f.btnConfigSalva.PerformClick()
-                                                                                 f.txtDestinatario.Text = "cliente@teste.example"
-                                                                                 f.btnEnviar.PerformClick()
-                                                                                 f.Close()
-                                                                             End Sub)
-                                                           End Sub)
-                           Mensagens.Clear()
-                           tela.ShowDialog()
-                           Assert.Contains("Configuração gravada com sucesso!", Mensagens)
-                           Assert.Contains(Mensagens, Function(m) m.Contains("Provedor de Email"))
-                           Dim linha = Banco("select email,smtp,porta,senha from gw_email_configuracao where idloja=1 and codigo_operador=1").Rows(0)
-                           Assert.Equal("loja@teste.example", linha("email").ToString)
-                           Assert.Equal("1", linha("porta").ToString)
-                           Assert.NotEqual("segredo", linha("senha").ToString)
-                       Finally
-                           Banco("delete from gw_email_configuracao where email='loja@teste.example'")
-                           PortaWamp = "80"
-                       End Try
-                   End Sub)
-        Finally
-            servidor.Kill()
-        End Try
+        ComServidor(Sub(sat, www)
+                        Entra("1", "1")
+                        Try
+                            ConfiguracaoSistema.Email.SetorEmail = SetorEmail.AVULSO
+                            Dim tela = Telas.frm_email_padrao
+                            QuandoAbrir(Of frm_email_padrao)(Sub(f)
+                                                                f.txtConfigEmail.Text = "loja@teste.example" : f.txtConfigSenha.Text = "segredo"
+                                                                f.txtConfigSmtp.Text = "127.0.0.1" : f.txtConfigPorta.Text = "1"
+                                                                f.BeginInvoke(Sub()
+                                                                                  f.XtraTabControl1.SelectedTabPage = f.Aba_Configuração
+                                                                                  f.btnConfigSalva.PerformClick()
+                                                                                  f.txtDestinatario.Text = "cliente@teste.example"
+                                                                                  f.btnEnviar.PerformClick()
+                                                                                  f.Close()
+                                                                              End Sub)
+                                                            End Sub)
+                            Mensagens.Clear()
+                            tela.ShowDialog()
+                            Assert.Contains("Configuração gravada com sucesso!", Mensagens)
+                            Assert.Contains(Mensagens, Function(m) m.Contains("Provedor de Email"))
+                            Dim linha = Banco("select email,smtp,porta,senha from gw_email_configuracao where idloja=1 and codigo_operador=1").Rows(0)
+                            Assert.Equal("loja@teste.example", linha("email").ToString)
+                            Assert.Equal("1", linha("porta").ToString)
+                            Assert.NotEqual("segredo", linha("senha").ToString)
+                        Finally
+                            Banco("delete from gw_email_configuracao where email='loja@teste.example'")
+                        End Try
+                    End Sub)
     End Sub
 
 End Class

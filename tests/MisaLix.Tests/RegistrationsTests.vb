@@ -571,6 +571,33 @@ Public Class RegistrationsTests
                End Sub)
     End Sub
 
+    ''' <summary>A supplier's two contacts typed on the Dados Financeiro/Contatos page and added are both seen in the page's grid.</summary>
+    <Fact>
+    Public Sub DoisContatosDoFornecedorVistosNaGrade()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_tipo_telefone (idloja,tipo_contato,excluido) values (1,'COMPRADOR TESTE',0)")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnFornecedor", "frm_fornecedores"), frm_fornecedores)
+                       Digita(tela.txtNome, "FORNECEDOR CONTATOS TESTE") : Digita(tela.txtSobreNomeRazaoSocial, "FORNECEDOR CONTATOS TESTE LTDA")
+                       tela.tabControlFornecedor.SelectedTabPage = tela.tabDadosFinanceiroContatos
+                       For Each contato In {"ANA TESTE", "BRUNO TESTE"}
+                           Digita(tela.txtNomeContato, contato) : Digita(tela.cboTipoContato, "COMPRADOR TESTE")
+                           Digita(tela.txtDDContato, "11") : Digita(tela.txtTelefoneContato, "33334444")
+                           tela.btnAdicionarContato.PerformClick()
+                           Espera()
+                       Next
+                       Assert.Equal(2, tela.grdViewContatosFornecedores.RowCount)
+                       Assert.Equal(2, LinhasVistas(tela.grdControlContatosFornecedores))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_contatos_gerais where descricao_setor='Cadastro Fornecedores' and nome_contato in ('ANA TESTE','BRUNO TESTE')")
+                       Banco("delete from gw_fornecedores where fantasia='FORNECEDOR CONTATOS TESTE'")
+                       Banco("delete from gw_tipo_telefone where tipo_contato='COMPRADOR TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub PerfilGravaAsPermissoesMarcadas()
         NaTela(Sub()

@@ -125,6 +125,7 @@ Friend Module Sessao
         Idloja = "1" : NumeroCaixa = "1" : NomeFantasia = "LOJA TESTE" : RazaoSocial = "LOJA TESTE LTDA"
         EnderecoEmpresa = "RUA A" : NumeroEmpresa = "10" : BairroEmpresa = "CENTRO" : CidadeEmpresa = "SAO PAULO"
         EstadoEmpresa = "SP" : UfEmpresa = "SP" : CnpjEmpresa = "11222333000181" : ContatoEmpresa = "TESTE"
+        CepEmpresa = "01001000" : DddFixoEmpresa = "11" : TelefoneEmpresa = "33334444" : IeEmpresa = "ISENTO"
         ServidorBancoGw = "127.0.0.1" : UsuarioBancoGw = "root" : SenhaBancoGw = "<SENHA_BANCO>" : PortaWamp = "80"
         DiasVencimentoSoftware = 30
         Telas.frm_loadsistema.tmrinicio.Enabled = False
@@ -181,11 +182,37 @@ Friend Module Sessao
         aberta.Close()
     End Sub
 
-    ''' <summary>Types into a box as the operator does: the box is seen (shown, at least a line of its text high and wide) and takes the text.</summary>
+    ''' <summary>
+    ''' Types into a box as the operator does: the box is reached (its panel scrolled to it, where the panel scrolls) and
+    ''' seen (shown, at least a line of its text high and wide, not covered) and takes the text.
+    ''' </summary>
     Public Sub Digita(caixa As Control, texto As String)
+        Dim painel = TryCast(caixa.Parent, ScrollableControl)
+        If painel IsNot Nothing AndAlso painel.AutoScroll Then painel.ScrollControlIntoView(caixa)
         Xunit.Assert.True(caixa.Visible AndAlso caixa.Height >= caixa.Font.Height AndAlso caixa.Width >= caixa.Font.Height, caixa.Name & ": caixa que não se vê (" & caixa.Size.ToString & ")")
+        Xunit.Assert.True(Visto(caixa), caixa.Name & ": caixa coberta")
         caixa.Text = texto
     End Sub
+
+    ''' <summary>What the window shows at the middle of the control is the control (or a part of it).</summary>
+    Public Function Visto(controle As Control) As Boolean
+        Dim achado = controle.TopLevelControl
+        Dim ponto = achado.PointToClient(controle.PointToScreen(New Point(controle.Width \ 2, controle.Height \ 2)))
+        Dim filho = achado.GetChildAtPoint(ponto, GetChildAtPointSkip.Invisible)
+        While filho IsNot Nothing
+            ponto = filho.PointToClient(achado.PointToScreen(ponto))
+            achado = filho
+            filho = achado.GetChildAtPoint(ponto, GetChildAtPointSkip.Invisible)
+        End While
+        Return achado Is controle OrElse controle.Contains(achado)
+    End Function
+
+    ''' <summary>How many rows the grid shows whole once drawn, the grid seen uncovered.</summary>
+    Public Function LinhasVistas(grade As DevExpress.XtraGrid.GridControl) As Integer
+        Espera()
+        Xunit.Assert.True(Visto(grade), grade.Name & ": grade coberta")
+        Return grade.Controls.OfType(Of DataGridView)().Single().DisplayedRowCount(False)
+    End Function
 
     ''' <summary>Closes the next print preview shown, and answers how many pages it had (0: none shown).</summary>
     Public Function Previa() As Func(Of Integer)

@@ -1,5 +1,5 @@
 ' Stand-in for DevExpress (XtraEditors library): DevExpress.XtraLayout, a panel holding its controls where the designer put them,
-' with item captions, hidden items and tabbed groups that show the selected page's controls.
+' with item captions, hidden items (the room they leave closed) and tabbed groups that show the selected page's controls.
 Imports System.ComponentModel
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Controls
@@ -95,6 +95,10 @@ Namespace DevExpress.XtraLayout
         Private _text As String = ""
         Private initCount As Integer
         Friend Parent As BaseLayoutItem
+        ''' <summary>How far its group's closing of gaps moves the item down (up: negative) and lengthens it, in the designer's units.</summary>
+        Friend Lift, Stretch As Integer
+        Friend liftShown As Integer
+        Private stretchShown As Integer
         Public Property Name As String
         Public Property CustomizationFormText As String
         Public Property Location As Point
@@ -154,7 +158,7 @@ Namespace DevExpress.XtraLayout
             End If
             Dim delta As New Size(p.X - ScreenLocation.X, p.Y - ScreenLocation.Y)
             Location += delta
-            Shift(delta)
+            Shift(Owner.ToScreen(New Rectangle(Point.Empty, delta)).Size)
             Relayout()
             Return True
         End Function
@@ -162,6 +166,34 @@ Namespace DevExpress.XtraLayout
         ''' <summary>Moves what this item shows on screen by delta.</summary>
         Friend Overridable Sub Shift(delta As Size)
         End Sub
+
+        Friend Overridable Sub Lengthen(by As Integer)
+        End Sub
+
+        ''' <summary>Moves and lengthens what the item shows by what the closing of gaps asks beyond what it shows.</summary>
+        Friend Sub Settle(owner As LayoutControl)
+            Shift(owner.ToScreen(New Rectangle(0, 0, 0, Lift - liftShown)).Size)
+            Lengthen(owner.ToScreen(New Rectangle(0, 0, 0, Stretch - stretchShown)).Height)
+            liftShown = Lift : stretchShown = Stretch
+        End Sub
+
+        Friend ReadOnly Property Right As Integer
+            Get
+                Return Location.X + Size.Width
+            End Get
+        End Property
+
+        Friend ReadOnly Property Bottom As Integer
+            Get
+                Return Location.Y + Size.Height
+            End Get
+        End Property
+
+        Friend ReadOnly Property HasMaxHeight As Boolean
+            Get
+                Return SizeConstraintsType = SizeConstraintsType.Custom AndAlso MaxSize.Height > 0
+            End Get
+        End Property
 
         Public Overridable Property Text As String
             Get
@@ -195,11 +227,19 @@ Namespace DevExpress.XtraLayout
             End Get
         End Property
 
+        ''' <summary>Where the item lies on the layout control, in the designer's units.</summary>
         Friend ReadOnly Property ScreenLocation As Point
             Get
-                Dim p = Location
-                If Parent IsNot Nothing Then p.Offset(Parent.ScreenLocation)
+                Dim p = Location + New Size(0, liftShown)
+                If Parent IsNot Nothing Then p.Offset(Parent.ClientOrigin)
                 Return p
+            End Get
+        End Property
+
+        ''' <summary>Where the items inside this one begin, in the designer's units.</summary>
+        Friend Overridable ReadOnly Property ClientOrigin As Point
+            Get
+                Return ScreenLocation
             End Get
         End Property
 
@@ -248,6 +288,10 @@ Namespace DevExpress.XtraLayout
             If Control IsNot Nothing Then Control.Location += delta
         End Sub
 
+        Friend Overrides Sub Lengthen(by As Integer)
+            If Control IsNot Nothing Then Control.Height += by
+        End Sub
+
         Friend Overrides Sub Apply(owner As LayoutControl, shown As Boolean)
             If Control Is Nothing Then Return
             If lastShown <> shown OrElse Not lastShown.HasValue Then Control.Visible = shown
@@ -264,13 +308,28 @@ Namespace DevExpress.XtraLayout
             Dim app = If(AppearanceItemCaption.Options.UseFont, AppearanceItemCaption, If(Parent IsNot Nothing, Parent.AppearanceItemCaption, AppearanceItemCaption))
             app.ApplyTo(caption)
             Dim c = Control.Bounds
-            If TextLocation = Locations.Top Then
+            Dim w = If(TextSize.Width > 0, TextSize.Width, caption.PreferredWidth)
+            Dim place = owner.ToScreen(New Rectangle(ScreenLocation, Size))
+            ' A caption set beside its control lies above it where the designer left it no room beside.
+            Dim side = TextLocation
+            If side <> Locations.Top AndAlso If(side = Locations.Right, place.Right - c.Right, c.Left - place.Left) < w + TextToControlDistance Then side = Locations.Top
+            If side = Locations.Top Then
                 caption.Location = New Point(c.Left, c.Top - caption.PreferredHeight - 2)
+            ElseIf side = Locations.Right Then
+                caption.Location = New Point(c.Right + TextToControlDistance, c.Top + (c.Height - caption.PreferredHeight) \ 2)
             Else
-                Dim w = If(TextSize.Width > 0, TextSize.Width, caption.PreferredWidth)
                 caption.Location = New Point(Math.Max(0, c.Left - TextToControlDistance - w), c.Top + (c.Height - caption.PreferredHeight) \ 2)
             End If
         End Sub
+
+        ''' <summary>Where the item begins in the designer's units, found back from its control's place: within its padding (2),
+        ''' under its caption if that is above; none where its caption is set beside it (it may lie above).</summary>
+        Friend Function FoundLocation(owner As LayoutControl) As Point?
+            Dim p = owner.ToDesigner(Control.Location) - New Size(2, 2 + liftShown)
+            If Not TextVisible OrElse Text = "" Then Return p
+            If TextLocation = Locations.Top Then Return p - New Size(0, TextSize.Height + 3)
+            Return Nothing
+        End Function
     End Class
 
     Public Class EmptySpaceItem
@@ -311,6 +370,20 @@ Namespace DevExpress.XtraLayout
             Next
         End Sub
 
+        ''' <summary>Where its items begin: found back from where the designer put their controls (borders, caption and
+        ''' padding move them by the skin's sizes), else under its caption.</summary>
+        Friend Overrides ReadOnly Property ClientOrigin As Point
+            Get
+                Dim o = Owner
+                Dim found = (From i In Items.OfType(Of LayoutControlItem)() Where i.Control IsNot Nothing AndAlso o IsNot Nothing
+                             Let p = i.FoundLocation(o) Where p.HasValue Select p.Value - New Size(i.Location)).ToList()
+                If found.Count > 0 Then Return New Point(found.Min(Function(p) p.X), found.Min(Function(p) p.Y))
+                Dim s = ScreenLocation
+                If GroupBordersVisible AndAlso Parent IsNot Nothing Then s.Offset(3, 22)
+                Return s
+            End Get
+        End Property
+
         Public Sub New()
             AddHandler Items.Changed, Sub(s, e)
                                           For Each i In Items
@@ -321,15 +394,37 @@ Namespace DevExpress.XtraLayout
         End Sub
 
         Friend Overrides Sub Apply(owner As LayoutControl, shown As Boolean)
+            If shown Then CloseGaps(owner)
             For Each i In Items
                 i.Apply(owner, shown AndAlso Expanded AndAlso (i.Visibility = LayoutVisibility.Always OrElse i.Visibility = LayoutVisibility.OnlyInRuntime))
+            Next
+        End Sub
+
+        ''' <summary>Closes gaps as the layout does: a control that sizes (no editor or label, no maximum height) takes the room in
+        ''' its column that hidden items leave above or below it, and that the items above it, taller than their maximum, give up
+        ''' as they close up over it.</summary>
+        Private Sub CloseGaps(owner As LayoutControl)
+            Dim shown = Items.Where(Function(i) i.Visibility = LayoutVisibility.Always OrElse i.Visibility = LayoutVisibility.OnlyInRuntime).OrderBy(Function(i) i.Location.Y).ToList()
+            Dim sizing = shown.OfType(Of LayoutControlItem)().Where(Function(i) i.Control IsNot Nothing AndAlso Not TypeOf i.Control Is XtraEditors.BaseEdit AndAlso Not TypeOf i.Control Is Label AndAlso Not i.HasMaxHeight).ToList()
+            Dim across = Function(a As BaseLayoutItem, b As BaseLayoutItem) a.Location.X < b.Right AndAlso b.Location.X < a.Right
+            Dim bottom As New Dictionary(Of BaseLayoutItem, Integer)
+            For Each x In shown
+                Dim grows = sizing.Contains(TryCast(x, LayoutControlItem))
+                Dim column = sizing.Any(Function(c) c Is x OrElse (x.Bottom <= c.Location.Y AndAlso x.Location.X >= c.Location.X AndAlso x.Right <= c.Right))
+                Dim t = If(column, bottom.Where(Function(p) across(p.Key, x) AndAlso p.Key.Bottom <= x.Location.Y).Select(Function(p) p.Value).DefaultIfEmpty(0).Max(), x.Location.Y)
+                Dim b = If(column, t + If(x.HasMaxHeight, Math.Min(x.Height, x.MaxSize.Height), x.Height), x.Bottom)
+                If grows Then b = shown.Where(Function(q) across(q, x) AndAlso q.Location.Y >= x.Bottom).Select(Function(q) q.Location.Y).DefaultIfEmpty(Items.Max(Function(i) i.Bottom)).Min()
+                bottom(x) = b
+                x.Lift = t - x.Location.Y
+                x.Stretch = If(grows, b - t - x.Height, 0)
+                x.Settle(owner)
             Next
         End Sub
 
         Friend Sub Paint(g As Graphics, font As Font)
             If Visibility = LayoutVisibility.Never Then Return
             If GroupBordersVisible AndAlso Parent IsNot Nothing AndAlso Not TypeOf Parent Is TabbedControlGroup Then
-                Dim r As New Rectangle(ScreenLocation, Size)
+                Dim r = Owner.ToScreen(New Rectangle(ScreenLocation, Size))
                 r.Width -= 1 : r.Height -= 1
                 g.DrawRectangle(SystemPens.ControlDark, r)
                 If TextVisible Then g.DrawString(Text, If(AppearanceGroup.Options.UseFont, AppearanceGroup.Font, font), SystemBrushes.ControlText, r.X + 4, r.Y + 2)
@@ -368,6 +463,12 @@ Namespace DevExpress.XtraLayout
         Public ReadOnly Property AppearanceGroup As New AppearanceObject
         Public ReadOnly Property AppearanceTabPage As New XtraTab.PageAppearance
 
+        Friend Overrides Sub Shift(delta As Size)
+            For Each p In TabPages
+                p.Shift(delta)
+            Next
+        End Sub
+
         Public Sub New()
             AddHandler TabPages.Changed, Sub(s, e)
                                              For Each p In TabPages
@@ -401,10 +502,12 @@ Namespace DevExpress.XtraLayout
 
         Friend Overrides Sub Apply(owner As LayoutControl, shown As Boolean)
             If _selected Is Nothing AndAlso TabPages.Count > 0 Then _selected = TabPages(0)
-            Dim pages = TabPages.Where(Function(p) p.Visibility <> LayoutVisibility.Never).ToList()
+            ' A page added twice (by two parts of a designer) has one tab.
+            Dim pages = TabPages.Distinct().Where(Function(p) p.Visibility <> LayoutVisibility.Never).ToList()
             If strip Is Nothing Then
                 strip = New TabControl
                 owner.Controls.Add(strip)
+                strip.BringToFront() ' in front of the items' controls, as it is drawn
                 AddHandler strip.SelectedIndexChanged, Sub(s, e) If strip.SelectedTab IsNot Nothing Then SelectedTabPage = DirectCast(strip.SelectedTab.Tag, LayoutControlGroup)
             End If
             If Not strip.TabPages.Cast(Of TabPage).Select(Function(t) t.Tag).SequenceEqual(pages) Then
@@ -414,7 +517,8 @@ Namespace DevExpress.XtraLayout
                 Next
             End If
             ' Under Mono the tabs have no size until the strip is laid out: their height then follows the font.
-            strip.Bounds = New Rectangle(ScreenLocation, New Size(Size.Width, Math.Max(strip.ItemSize.Height, strip.Font.Height + 7) + 4))
+            Dim r = owner.ToScreen(New Rectangle(ScreenLocation, Size))
+            strip.Bounds = New Rectangle(r.Location, New Size(r.Width, Math.Max(strip.ItemSize.Height, strip.Font.Height + 7) + 4))
             strip.Visible = shown
             Dim i = pages.IndexOf(_selected)
             If i >= 0 AndAlso strip.SelectedIndex <> i Then strip.SelectedIndex = i
@@ -444,11 +548,13 @@ Namespace DevExpress.XtraLayout
         Public ReadOnly Property ControlDisabled As New AppearanceObject
     End Class
 
-    ''' <summary>A panel that holds its controls where the designer placed them and lays captions, hidden items and tabs over them.</summary>
+    ''' <summary>A panel that holds its controls where the designer placed them and lays captions, hidden items and tabs over them;
+    ''' it scrolls to the items it is too small for.</summary>
     Public Class LayoutControl
         Inherits Panel
         Implements ISupportInitialize, DevExpress.XtraEditors.IStyleController
         Private _root As LayoutControlGroup
+        Private scaleFactor As New SizeF(1, 1)
         Friend updating As Integer
 
         Public Property AllowCustomization As Boolean = True
@@ -486,6 +592,24 @@ Namespace DevExpress.XtraLayout
             Invalidate()
         End Sub
 
+        ''' <summary>Mono's font scaling moves and sizes the controls: the items' places follow it.</summary>
+        Protected Overrides Sub ScaleControl(factor As SizeF, specified As BoundsSpecified)
+            MyBase.ScaleControl(factor, specified)
+            scaleFactor = New SizeF(scaleFactor.Width * factor.Width, scaleFactor.Height * factor.Height)
+        End Sub
+
+        ''' <summary>A place in the designer's units as it shows on the control, scaled and scrolled.</summary>
+        Friend Function ToScreen(r As Rectangle) As Rectangle
+            Dim p As New Point(CInt(r.X * scaleFactor.Width), CInt(r.Y * scaleFactor.Height))
+            Dim q As New Point(CInt(r.Right * scaleFactor.Width), CInt(r.Bottom * scaleFactor.Height))
+            Return New Rectangle(p + New Size(AutoScrollPosition), New Size(q.X - p.X, q.Y - p.Y))
+        End Function
+
+        Friend Function ToDesigner(p As Point) As Point
+            p -= New Size(AutoScrollPosition)
+            Return New Point(CInt(p.X / scaleFactor.Width), CInt(p.Y / scaleFactor.Height))
+        End Function
+
         Protected Overrides Sub OnHandleCreated(e As EventArgs)
             MyBase.OnHandleCreated(e)
             ApplyLayout()
@@ -503,9 +627,13 @@ Namespace DevExpress.XtraLayout
         Private Class ItemsLayout
             Inherits System.Windows.Forms.Layout.LayoutEngine
             Public Overrides Function Layout(container As Object, layoutEventArgs As LayoutEventArgs) As Boolean
-                For Each c As Control In DirectCast(container, Control).Controls
+                Dim owner = DirectCast(container, LayoutControl)
+                For Each c As Control In owner.Controls
                     If c.AutoSize Then c.Size = c.GetPreferredSize(Size.Empty)
                 Next
+                ' A layout larger than the control scrolls to its items; one larger by a twentieth at most gives that up as its items shrink.
+                Dim need = If(owner._root Is Nothing, Size.Empty, owner.ToScreen(New Rectangle(Point.Empty, owner._root.Size)).Size)
+                owner.AutoScroll = need.Width * 20 > owner.Width * 21 OrElse need.Height * 20 > owner.Height * 21
                 Return False
             End Function
         End Class
