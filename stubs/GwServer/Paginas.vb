@@ -31,7 +31,7 @@ Partial Module GwServer
         End Try
         If t.Rows.Count = 0 Then Return "<html><body><h1>INGRESSO NAO ENCONTRADO</h1></body></html>"
         Dim dados = WebUtility.HtmlEncode(String.Join(" - ", t.Rows(0).ItemArray.Skip(3).Select(Function(v) CStr(If(IsDBNull(v), "", If(TypeOf v Is Date, CDate(v).ToString("dd/MM/yyyy", Invariante), v.ToString))))))
-        If t.Rows(0)("validado").ToString = "1" Then Return "<html><body><h1>INGRESSO JA VALIDADO</h1><p>" & dados & "</p><p>" & WebUtility.HtmlEncode(t.Rows(0)("datahora_validado").ToString) & "</p></body></html>"
+        If t.Rows(0)("validado").ToString = "1" Then Return "<html><body><h1>INGRESSO JA VALIDADO</h1><p>" & dados & "</p><p>" & CDate(t.Rows(0)("datahora_validado")).ToString("dd/MM/yyyy HH:mm:ss", Invariante) & "</p></body></html>"
         Consulta("update gw_bilheteiro_gerado set validado=1, datahora_validado=now() where id=@p0", t.Rows(0)("id").ToString)
         Return "<html><body><h1>INGRESSO VALIDO</h1><p>" & dados & "</p></body></html>"
     End Function

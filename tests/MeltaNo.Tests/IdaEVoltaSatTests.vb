@@ -125,7 +125,11 @@ Public Class IdaEVoltaSatTests
                            Assert.Contains(Date.Today.AddDays(1).ToString("dd/MM/yyyy"), pagina)
                            ' A code that is no ticket's (not hex) is not found.
                            Assert.Contains("INGRESSO NAO ENCONTRADO", w.DownloadString(ingressos.Rows(0)(0).ToString.Replace("in=", "in=ZZ")))
-                           Assert.Contains("INGRESSO JA VALIDADO", w.DownloadString(ingressos.Rows(0)(0).ToString))
+                           Dim segunda = w.DownloadString(ingressos.Rows(0)(0).ToString)
+                           Assert.Contains("INGRESSO JA VALIDADO", segunda)
+                           ' With its validation time, written as the show's date is.
+                           Dim validado = CDate(Banco("select datahora_validado from gw_bilheteiro_gerado where link_provedor=@p0", ingressos.Rows(0)(0)).Rows(0)(0))
+                           Assert.Contains("<p>" & validado.ToString("dd/MM/yyyy HH:mm:ss") & "</p>", segunda)
                            Assert.Contains("INGRESSO VALIDO", w.DownloadString(ingressos.Rows(1)(0).ToString))
                        End Using
                    Finally
@@ -168,7 +172,10 @@ Public Class IdaEVoltaSatTests
         escuta.Start()
         porta = CType(escuta.LocalEndpoint, Net.IPEndPoint).Port.ToString
         escuta.Stop()
-        Dim servidor = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" --porta {1} --sat ""{2}""", IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "GwServer.exe"), porta, pasta)) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim inicio As New ProcessStartInfo("mono", String.Format("""{0}"" --porta {1} --sat ""{2}""", IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "GwServer.exe"), porta, pasta)) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        ' In a culture that writes dates month first, whatever the machine's: the pages must not take it.
+        inicio.EnvironmentVariables("LC_ALL") = "en_US.UTF-8"
+        Dim servidor = Process.Start(inicio)
         servidor.StandardOutput.ReadLine()
         Return servidor
     End Function
