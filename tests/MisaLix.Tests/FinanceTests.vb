@@ -120,6 +120,10 @@ Public Class FinanceTests
                        Assert.Equal(1, conta.Rows.Count)
                        Assert.Equal({89.9D, 89.9D}, {CDec(conta.Rows(0)("valor_bruto")), CDec(conta.Rows(0)("liquido"))})
                        Assert.Equal("DEBITO", conta.Rows(0)("setor_financeiro").ToString)
+                       ' The calendar shows the account on its due day alone: a click there lists it, a click on the next day does not.
+                       Dim amanha = ClicaNoDia(tela, Date.Today.AddDays(1))
+                       Assert.True(amanha Is Nothing OrElse amanha.Select("Fantasia='CONTA BAIXA TESTE'").Length = 0)
+                       Assert.Single(ClicaNoDia(tela, Date.Today).Select("Fantasia='CONTA BAIXA TESTE'"))
 
                        tela.cmbOpcaoProcura.Text = "Fantasia" : tela.txtCriterioProcura.Text = "CONTA BAIXA TESTE"
                        tela.btnProcuraContas.PerformClick()
@@ -146,6 +150,18 @@ Public Class FinanceTests
                    End Try
                End Sub)
     End Sub
+
+    ''' <summary>Clicks the calendar of the accounts screen in the day's cell, under its number, as the operator does; answers the accounts then listed.</summary>
+    Private Shared Function ClicaNoDia(tela As frm_financeiro_contas, dia As Date) As DataTable
+        Espera()
+        Dim primeiro = tela.calendario.Start.Date.AddDays(-CInt(tela.calendario.Start.DayOfWeek))
+        Dim i = (dia - primeiro).Days, tamanho = tela.calendario.ClientSize
+        Dim ponto As New Point(CInt((i Mod 7 + 0.5) * tamanho.Width / 7), CInt((i \ 7) * tamanho.Height / 6) + tela.calendario.Appearance.HeaderCaptionLine.Font.Height + 6)
+        For Each evento In {"OnMouseDown", "OnClick"}
+            tela.calendario.GetType().GetMethod(evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tela.calendario, {If(evento = "OnClick", EventArgs.Empty, New MouseEventArgs(MouseButtons.Left, 1, ponto.X, ponto.Y, 0))})
+        Next
+        Return CType(tela.grdControlContas.DataSource, DataTable)
+    End Function
 
     ''' <summary>Settles the accounts ticked on the screen in cash on the bank, through the settlement dialog; answers its total and bank.</summary>
     Private Shared Function Baixa(tela As frm_financeiro_contas, idBanco As Long) As String()

@@ -291,7 +291,7 @@ Namespace DevExpress.XtraScheduler
                 g.DrawString(If(rows > 1, ds(i).Day.ToString(), ds(i).ToString("ddd dd/MM")), headFont, If(ds(i).Month = Start.Month, Brushes.Black, Brushes.Gray), cell.X + 2, cell.Y + 1)
                 If _storage Is Nothing Then Continue For
                 Dim y = cell.Y + headFont.GetHeight(g) + 2
-                For Each a In _storage.Appointments.Where(Function(x) x.Start.Date <= ds(i) AndAlso (x.End.Date >= ds(i) OrElse x.Start.Date = ds(i)))
+                For Each a In _storage.Appointments.Where(Function(x) x.Start.Date <= ds(i) AndAlso (x.End > ds(i) OrElse x.Start.Date = ds(i)))
                     Dim info As New AppointmentViewInfo(a)
                     info.Appearance.BackColor = Color.LightSteelBlue : info.Appearance.ForeColor = Color.Black
                     RaiseEvent AppointmentViewInfoCustomizing(Me, New AppointmentViewInfoCustomizingEventArgs(info))
