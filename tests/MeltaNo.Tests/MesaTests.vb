@@ -219,6 +219,9 @@ Public Class MesaTests
                                     AbreMesa(tela, mesa1)
                                     Assert.Equal(2, tela.GridView1.RowCount)
                                     Assert.Equal("16,50", tela.lbltotal.Text)
+                                    ' Its card box shows the two tables' numbers.
+                                    Assert.True(MostraNaGrade(tela.grdControlCartao, mesa1), "a mesa não se lê no quadro de cartões")
+                                    Assert.True(MostraNaGrade(tela.grdControlCartao, mesa2), "a mesa agrupada não se lê no quadro de cartões")
                                     FechaERecebe(tela, mesa2, "16,50")
                                     Assert.Null(Valor("select id from gw_mov_mesas where idloja=1 and mesa in (@p0,@p1) and excluido=0 and baixa=0", mesa1, mesa2))
                                     Assert.Equal({16.5D}, Recebido(mesa1, mesa2))

@@ -287,6 +287,30 @@ Friend Module Sessao
         Return False
     End Function
 
+    ''' <summary>
+    ''' Whether the grid shows on screen a cell with the text (a card view's field on its card), where the user reads it:
+    ''' inside the cell, off its borders, pixels stand apart in brightness from its background (its commonest one).
+    ''' </summary>
+    Public Function MostraNaGrade(grade As DevExpress.XtraGrid.GridControl, texto As String) As Boolean
+        Espera()
+        If Not grade.Visible Then Return False
+        Dim g = grade.Controls.OfType(Of DataGridView)().Single()
+        g.Refresh()
+        For Each c In From r In g.Rows.Cast(Of DataGridViewRow)() Where r.Displayed From x In r.Cells.Cast(Of DataGridViewCell)()
+                      Where x.OwningColumn.Displayed AndAlso Convert.ToString(x.FormattedValue) = texto Select x
+            Dim area = g.RectangleToScreen(g.GetCellDisplayRectangle(c.ColumnIndex, c.RowIndex, True))
+            area.Inflate(-2, -2)
+            Dim imagem As New Bitmap(area.Width, area.Height)
+            Using gr = Graphics.FromImage(imagem)
+                gr.CopyFromScreen(area.Location, Point.Empty, area.Size)
+            End Using
+            Dim luzes = (From x In Enumerable.Range(0, area.Width) From y In Enumerable.Range(0, area.Height) Select imagem.GetPixel(x, y).GetBrightness()).ToList()
+            Dim fundo = luzes.GroupBy(Function(l) l).OrderByDescending(Function(l) l.Count()).First().Key
+            If luzes.Any(Function(l) Math.Abs(l - fundo) > 0.25) Then Return True
+        Next
+        Return False
+    End Function
+
     ''' <summary>On the payment screen: the amount in cash (F9), then F9 with no amount closes the sale.</summary>
     Public Sub PagaEmDinheiro(r As frm_vendas_recebimento, valor As String)
         Xunit.Assert.True(MostraTexto(r.gdvFormaPagamento, "Descrição", "DINHEIRO"), "DINHEIRO não se lê na lista de formas")

@@ -785,9 +785,14 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Public ReadOnly Property VisibleColumns As List(Of GridColumn)
             Get
-                Return Columns.Where(Function(c) c.Visible).OrderBy(Function(c) c.RawVisibleIndex).ThenByDescending(Function(c) c.VisibleOrder).ToList()
+                Return Columns.Where(AddressOf Shows).OrderBy(Function(c) c.RawVisibleIndex).ThenByDescending(Function(c) c.VisibleOrder).ToList()
             End Get
         End Property
+
+        ''' <summary>Whether the view shows the column.</summary>
+        Friend Overridable Function Shows(c As GridColumn) As Boolean
+            Return c.Visible
+        End Function
 
         Friend Overridable ReadOnly Property Editable As Boolean
             Get
@@ -992,7 +997,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                 e.Handled = True
             ElseIf args.DisplayText <> text OrElse a.Options.UseBackColor OrElse a.Options.UseForeColor OrElse a.TextOptions.HAlignment <> HorzAlignment.Default Then
                 Dim selected = (e.State And DataGridViewElementStates.Selected) <> 0
-                If a.Options.UseBackColor AndAlso Not selected Then e.CellStyle.BackColor = a.BackColor
+                e.CellStyle.BackColor = If(selected, e.CellStyle.SelectionBackColor, If(a.Options.UseBackColor, a.BackColor, e.CellStyle.BackColor))
                 e.PaintBackground(e.CellBounds, selected)
                 Dim flags = TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis Or
                     If(a.TextOptions.HAlignment = HorzAlignment.Center, TextFormatFlags.HorizontalCenter, If(a.TextOptions.HAlignment = HorzAlignment.Far, TextFormatFlags.Right, TextFormatFlags.Left))

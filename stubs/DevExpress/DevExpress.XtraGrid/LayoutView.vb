@@ -115,6 +115,16 @@ Namespace DevExpress.XtraGrid.Views.Layout
             End Get
         End Property
 
+        ''' <summary>A card shows the columns made visible and those whose field is on the template card, not hidden.</summary>
+        Friend Overrides Function Shows(c As GridColumn) As Boolean
+            Return c.Visible OrElse (TypeOf c Is LayoutViewColumn AndAlso OnCard(TemplateCard, DirectCast(c, LayoutViewColumn).LayoutViewField))
+        End Function
+
+        ''' <summary>Whether the item is in the group or in a group within it, none of them among the hidden items.</summary>
+        Private Function OnCard(group As LayoutControlGroup, item As BaseLayoutItem) As Boolean
+            Return group IsNot Nothing AndAlso group.Items.Any(Function(i) Not HiddenItems.Contains(i) AndAlso (i Is item OrElse OnCard(TryCast(i, LayoutControlGroup), item)))
+        End Function
+
         Friend Overrides Sub ApplyOptions(grid As DataGridView)
             MyBase.ApplyOptions(grid)
             grid.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
