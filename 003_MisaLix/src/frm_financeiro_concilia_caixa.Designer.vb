@@ -734,11 +734,6 @@ Partial Class frm_financeiro_concilia_caixa
         InitializeComponentPart3()
         InitializeComponentPart4()
         InitializeComponentPart5()
-        '
-        'frm_financeiro_concilia_caixa
-        '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
 
     End Sub
 End Class

@@ -393,7 +393,7 @@ Public Class FinanceTests
     End Sub
 
     ''' <summary>
-    ''' The detailed receipts of a cash closing, from the reconciliation: the closing's summary with its cents, the receipts
+    ''' The detailed receipts of a cash closing, from the reconciliation (its summary inside the screen as it opens): the closing's summary with its cents, the receipts
     ''' grouped by method, each of them written to the reconciliation's finance entries under the method's plan.
     ''' </summary>
     <Fact>
@@ -405,6 +405,10 @@ Public Class FinanceTests
                    Banco("insert into gw_caixa_detalha (idloja,numero_fechamento,numero_caixa,descricao,tipo,valor,fechado,baixa,excluido) values (1,990301,1,'CARTAO CONC TESTE','CARTAO',30,1,1,0),(1,990301,1,'CARTAO CONC TESTE','CARTAO',59.9,1,1,0)")
                    Try
                        Dim tela = DirectCast(PeloMenu("btnFinanceiro_Concilia_Caixa", "frm_financeiro_concilia_caixa"), frm_financeiro_concilia_caixa)
+                       ' The summary (system values, slip, final result, tips) is inside the screen as it opens.
+                       For Each rotulo In {tela.lblSistemaValorLiquido, tela.lblBorderoTotal, tela.lblResultadoFinal, tela.lblRepiqueTotal}
+                           Assert.True(Visto(rotulo) AndAlso tela.RectangleToScreen(tela.ClientRectangle).Contains(rotulo.RectangleToScreen(rotulo.ClientRectangle)), rotulo.Name & " fora da tela")
+                       Next
                        Dim fechamentos = CType(tela.grdControlFechamentos.DataSource, DataTable)
                        tela.grdViewFechamentos.FocusedRowHandle = fechamentos.Rows.IndexOf(fechamentos.Select("[Nº Fechamento]=990301")(0))
                        tela.CarregaInformacoesLancamentoCaixa(False)

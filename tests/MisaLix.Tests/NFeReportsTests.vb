@@ -369,6 +369,31 @@ Public Class NFeReportsTests
                End Sub)
     End Sub
 
+    ''' <summary>The products sold report, once generated (its filters folded away), shows its grid across the room beside the
+    ''' folded pane, the product's description whole.</summary>
+    <Fact>
+    Public Sub ProdutosVendidosOcupamALarguraDaTela()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_produto_mov (idloja,data_base,datahora_pedido,codigo_produto,descricao,qtd,unitario,subtotal,total_produto,excluido) values (1,curdate(),now(),990401,'PIZZA GRANDE DE CALABRESA COM CATUPIRY',2,45.5,91,91,0)")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem6", "frm_relatorio_vendas_produto"), frm_relatorio_vendas_produto)
+                       tela.grdViewEmpresas.SetRowCellValue(0, "Check", "1")
+                       tela.btnGerarRelatorio.PerformClick()
+                       Espera()
+                       Dim grade = tela.grdControlProdutos.Controls.OfType(Of DataGridView)().Single()
+                       Assert.True(tela.grdControlProdutos.Right > tela.LayoutControl2.ClientSize.Width - 20, "grade de " & tela.grdControlProdutos.Width & " px em " & tela.LayoutControl2.ClientSize.Width)
+                       Dim linha = grade.Rows.Cast(Of DataGridViewRow)().Single(Function(r) r.Cells("colDescrição").FormattedValue.ToString = "PIZZA GRANDE DE CALABRESA COM CATUPIRY")
+                       Dim celula = linha.Cells("colDescrição")
+                       Dim texto = TextRenderer.MeasureText(celula.FormattedValue.ToString, celula.InheritedStyle.Font).Width
+                       Assert.True(celula.Size.Width >= texto, "descrição de " & texto & " px cortada em " & celula.Size.Width)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_produto_mov where codigo_produto=990401")
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub MesasFechadasDoPeriodoListadasEImpressas()
         NaTela(Sub()

@@ -99,6 +99,8 @@ Namespace DevExpress.XtraLayout
         Friend Lift, Stretch As Integer
         Friend liftShown As Integer
         Private stretchShown As Integer
+        ''' <summary>What the item gains of the room the layout control has beyond the designer's size, in pixels.</summary>
+        Friend Grown, grownShown As Size
         Public Property Name As String
         Public Property CustomizationFormText As String
         Public Property Location As Point
@@ -170,12 +172,24 @@ Namespace DevExpress.XtraLayout
         Friend Overridable Sub Lengthen(by As Integer)
         End Sub
 
-        ''' <summary>Moves and lengthens what the item shows by what the closing of gaps asks beyond what it shows.</summary>
+        Friend Overridable Sub Widen(by As Integer)
+        End Sub
+
+        ''' <summary>Moves, lengthens and widens what the item shows by what the closing of gaps and the room ask beyond what it shows.</summary>
         Friend Sub Settle(owner As LayoutControl)
             Shift(owner.ToScreen(New Rectangle(0, 0, 0, Lift - liftShown)).Size)
-            Lengthen(owner.ToScreen(New Rectangle(0, 0, 0, Stretch - stretchShown)).Height)
-            liftShown = Lift : stretchShown = Stretch
+            Lengthen(owner.ToScreen(New Rectangle(0, 0, 0, Stretch - stretchShown)).Height + Grown.Height - grownShown.Height)
+            Widen(Grown.Width - grownShown.Width)
+            liftShown = Lift : stretchShown = Stretch : grownShown = Grown
         End Sub
+
+        ''' <summary>Whether an edge of the item (right or bottom) that lies at 'at' in its group is where its group's items end,
+        ''' and so on up to the root: there it takes the room the layout control has beyond the designer's size.</summary>
+        Friend Function Reaches(edge As Func(Of BaseLayoutItem, Integer), at As Integer) As Boolean
+            If Parent Is Nothing Then Return True
+            Dim sisters = If(TryCast(Parent, LayoutControlGroup)?.Items, CType(DirectCast(Parent, TabbedControlGroup).TabPages, IEnumerable(Of BaseLayoutItem)))
+            Return at >= sisters.Max(edge) AndAlso Parent.Reaches(edge, edge(Parent))
+        End Function
 
         Friend ReadOnly Property Right As Integer
             Get
@@ -192,6 +206,12 @@ Namespace DevExpress.XtraLayout
         Friend ReadOnly Property HasMaxHeight As Boolean
             Get
                 Return SizeConstraintsType = SizeConstraintsType.Custom AndAlso MaxSize.Height > 0
+            End Get
+        End Property
+
+        Friend ReadOnly Property HasMaxWidth As Boolean
+            Get
+                Return SizeConstraintsType = SizeConstraintsType.Custom AndAlso MaxSize.Width > 0
             End Get
         End Property
 
@@ -290,6 +310,10 @@ Namespace DevExpress.XtraLayout
 
         Friend Overrides Sub Lengthen(by As Integer)
             If Control IsNot Nothing Then Control.Height += by
+        End Sub
+
+        Friend Overrides Sub Widen(by As Integer)
+            If Control IsNot Nothing Then Control.Width += by
         End Sub
 
         Friend Overrides Sub Apply(owner As LayoutControl, shown As Boolean)
@@ -402,12 +426,14 @@ Namespace DevExpress.XtraLayout
 
         ''' <summary>Closes gaps as the layout does: a control that sizes (no editor or label, no maximum height) takes the room in
         ''' its column that hidden items leave above or below it, and that the items above it, taller than their maximum, give up
-        ''' as they close up over it.</summary>
+        ''' as they close up over it. An item at the root's right edge (no maximum width), and one that sizes at its bottom edge,
+        ''' take the room the layout control has beyond the designer's size.</summary>
         Private Sub CloseGaps(owner As LayoutControl)
             Dim shown = Items.Where(Function(i) i.Visibility = LayoutVisibility.Always OrElse i.Visibility = LayoutVisibility.OnlyInRuntime).OrderBy(Function(i) i.Location.Y).ToList()
             Dim sizing = shown.OfType(Of LayoutControlItem)().Where(Function(i) i.Control IsNot Nothing AndAlso Not TypeOf i.Control Is XtraEditors.BaseEdit AndAlso Not TypeOf i.Control Is Label AndAlso Not i.HasMaxHeight).ToList()
             Dim across = Function(a As BaseLayoutItem, b As BaseLayoutItem) a.Location.X < b.Right AndAlso b.Location.X < a.Right
             Dim bottom As New Dictionary(Of BaseLayoutItem, Integer)
+            Dim room = owner.Room
             For Each x In shown
                 Dim grows = sizing.Contains(TryCast(x, LayoutControlItem))
                 Dim column = sizing.Any(Function(c) c Is x OrElse (x.Bottom <= c.Location.Y AndAlso x.Location.X >= c.Location.X AndAlso x.Right <= c.Right))
@@ -417,6 +443,8 @@ Namespace DevExpress.XtraLayout
                 bottom(x) = b
                 x.Lift = t - x.Location.Y
                 x.Stretch = If(grows, b - t - x.Height, 0)
+                x.Grown = New Size(If(Not x.HasMaxWidth AndAlso x.Reaches(Function(i) i.Right, x.Right), room.Width, 0),
+                                   If((grows OrElse Not TypeOf x Is LayoutControlItem) AndAlso x.Reaches(Function(i) i.Bottom, If(grows, b, x.Bottom)), room.Height, 0))
                 x.Settle(owner)
             Next
         End Sub
@@ -425,7 +453,7 @@ Namespace DevExpress.XtraLayout
             If Visibility = LayoutVisibility.Never Then Return
             If GroupBordersVisible AndAlso Parent IsNot Nothing AndAlso Not TypeOf Parent Is TabbedControlGroup Then
                 Dim r = Owner.ToScreen(New Rectangle(ScreenLocation, Size))
-                r.Width -= 1 : r.Height -= 1
+                r.Width += Grown.Width - 1 : r.Height += Grown.Height - 1
                 g.DrawRectangle(SystemPens.ControlDark, r)
                 If TextVisible Then g.DrawString(Text, If(AppearanceGroup.Options.UseFont, AppearanceGroup.Font, font), SystemBrushes.ControlText, r.X + 4, r.Y + 2)
             End If
@@ -518,7 +546,7 @@ Namespace DevExpress.XtraLayout
             End If
             ' Under Mono the tabs have no size until the strip is laid out: their height then follows the font.
             Dim r = owner.ToScreen(New Rectangle(ScreenLocation, Size))
-            strip.Bounds = New Rectangle(r.Location, New Size(r.Width, Math.Max(strip.ItemSize.Height, strip.Font.Height + 7) + 4))
+            strip.Bounds = New Rectangle(r.Location, New Size(r.Width + Grown.Width, Math.Max(strip.ItemSize.Height, strip.Font.Height + 7) + 4))
             strip.Visible = shown
             Dim i = pages.IndexOf(_selected)
             If i >= 0 AndAlso strip.SelectedIndex <> i Then strip.SelectedIndex = i
@@ -598,6 +626,23 @@ Namespace DevExpress.XtraLayout
             scaleFactor = New SizeF(scaleFactor.Width * factor.Width, scaleFactor.Height * factor.Height)
         End Sub
 
+        ''' <summary>The room the control has beyond the root's designer size, in pixels, beside the scroll bar it shows (none where it is smaller).</summary>
+        Friend Function Room() As Size
+            Dim need = ToScreen(New Rectangle(Point.Empty, _root.Size)).Size
+            Dim bars As New Size(If(TooSmall(need.Height, Height), SystemInformation.VerticalScrollBarWidth, 0), If(TooSmall(need.Width, Width), SystemInformation.HorizontalScrollBarHeight, 0))
+            Return If(_root.Size.IsEmpty, Size.Empty, New Size(Math.Max(0, Width - bars.Width - need.Width), Math.Max(0, Height - bars.Height - need.Height)))
+        End Function
+
+        ''' <summary>A layout larger than the control scrolls to its items; one larger by a twentieth at most gives that up as its items shrink.</summary>
+        Private Shared Function TooSmall(need As Integer, has As Integer) As Boolean
+            Return need * 20 > has * 21
+        End Function
+
+        Protected Overrides Sub OnSizeChanged(e As EventArgs)
+            MyBase.OnSizeChanged(e)
+            If IsHandleCreated Then ApplyLayout()
+        End Sub
+
         ''' <summary>A place in the designer's units as it shows on the control, scaled and scrolled.</summary>
         Friend Function ToScreen(r As Rectangle) As Rectangle
             Dim p As New Point(CInt(r.X * scaleFactor.Width), CInt(r.Y * scaleFactor.Height))
@@ -631,9 +676,8 @@ Namespace DevExpress.XtraLayout
                 For Each c As Control In owner.Controls
                     If c.AutoSize Then c.Size = c.GetPreferredSize(Size.Empty)
                 Next
-                ' A layout larger than the control scrolls to its items; one larger by a twentieth at most gives that up as its items shrink.
                 Dim need = If(owner._root Is Nothing, Size.Empty, owner.ToScreen(New Rectangle(Point.Empty, owner._root.Size)).Size)
-                owner.AutoScroll = need.Width * 20 > owner.Width * 21 OrElse need.Height * 20 > owner.Height * 21
+                owner.AutoScroll = TooSmall(need.Width, owner.Width) OrElse TooSmall(need.Height, owner.Height)
                 Return False
             End Function
         End Class

@@ -770,6 +770,13 @@ Namespace DevExpress.XtraGrid.Views.Base
             BuildRows()
         End Sub
 
+        ''' <summary>Shows now the columns and rows that wait for the current changes to be done.</summary>
+        Friend Sub DisplayPendingNow()
+            If Not _displayPending Then Return
+            LayoutColumns()
+            ShowRows()
+        End Sub
+
         ''' <summary>Shows columns and rows on the inner grid once the current changes are done (it has a window).</summary>
         Private Sub ScheduleDisplay()
             Dim grid = Me.Grid

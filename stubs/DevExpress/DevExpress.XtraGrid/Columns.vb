@@ -226,8 +226,16 @@ Namespace DevExpress.XtraGrid.Columns
         Public Sub BestFit()
             Dim g = If(View Is Nothing, Nothing, View.Grid)
             If g Is Nothing OrElse Not g.Columns.Contains(Name) Then Return
-            g.AutoResizeColumn(g.Columns(Name).Index, DataGridViewAutoSizeColumnMode.AllCells)
-            _width = g.Columns(Name).Width
+            Dim dc = g.Columns(Name)
+            If g.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill Then
+                ' Columns that fill the grid share its width as the widths of their texts.
+                _width = g.Rows.Cast(Of DataGridViewRow).Select(Function(r) TextRenderer.MeasureText(CStr(r.Cells(dc.Index).FormattedValue), r.Cells(dc.Index).InheritedStyle.Font).Width).
+                    Concat({TextRenderer.MeasureText(dc.HeaderText, dc.HeaderCell.InheritedStyle.Font).Width}).Max() + 8
+                dc.FillWeight = _width
+                Return
+            End If
+            g.AutoResizeColumn(dc.Index, DataGridViewAutoSizeColumnMode.AllCells)
+            _width = dc.Width
         End Sub
     End Class
 

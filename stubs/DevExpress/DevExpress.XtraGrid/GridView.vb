@@ -313,7 +313,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Public Sub BestFitColumns()
             Dim grid = Me.Grid
-            If grid Is Nothing OrElse grid.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill Then Return
+            If grid Is Nothing Then Return
+            DisplayPendingNow() ' the columns and rows to measure
             For Each c In VisibleColumns
                 c.BestFit()
             Next
