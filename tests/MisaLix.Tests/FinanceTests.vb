@@ -425,6 +425,8 @@ Public Class FinanceTests
                        For Each rotulo In {tela.lblSistemaValorLiquido, tela.lblBorderoTotal, tela.lblResultadoFinal, tela.lblRepiqueTotal}
                            Assert.True(Visto(rotulo) AndAlso tela.RectangleToScreen(tela.ClientRectangle).Contains(rotulo.RectangleToScreen(rotulo.ClientRectangle)), rotulo.Name & " fora da tela")
                        Next
+                       ' The layout ends at the status bar, and scrolls to what lies below (hanging bills, change).
+                       Assert.True(tela.LayoutControl1.Bottom <= tela.RibbonStatusBar1.Top, "layout até " & tela.LayoutControl1.Bottom & " sob a barra em " & tela.RibbonStatusBar1.Top)
                        Dim fechamentos = CType(tela.grdControlFechamentos.DataSource, DataTable)
                        tela.grdViewFechamentos.FocusedRowHandle = fechamentos.Rows.IndexOf(fechamentos.Select("[Nº Fechamento]=990301")(0))
                        tela.CarregaInformacoesLancamentoCaixa(False)

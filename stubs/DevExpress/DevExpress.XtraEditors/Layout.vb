@@ -641,6 +641,8 @@ Namespace DevExpress.XtraLayout
         Protected Overrides Sub OnSizeChanged(e As EventArgs)
             MyBase.OnSizeChanged(e)
             If IsHandleCreated Then ApplyLayout()
+            ' Under Mono the window of a docked layout can report a size that its parent gave it before: the parent docks it again.
+            If IsHandleCreated AndAlso Dock <> DockStyle.None Then BeginInvoke(Sub() Parent?.PerformLayout())
         End Sub
 
         ''' <summary>A place in the designer's units as it shows on the control, scaled and scrolled.</summary>
