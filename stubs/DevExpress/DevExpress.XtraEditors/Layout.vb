@@ -427,7 +427,7 @@ Namespace DevExpress.XtraLayout
         ''' <summary>Closes gaps as the layout does: a control that sizes (no editor or label, no maximum height) takes the room in
         ''' its column that hidden items leave above or below it, and that the items above it, taller than their maximum, give up
         ''' as they close up over it. An item at the root's right edge (no maximum width), and one that sizes at its bottom edge,
-        ''' take the room the layout control has beyond the designer's size.</summary>
+        ''' take the room the layout control has beyond the designer's size, where their control has no maximum size that way.</summary>
         Private Sub CloseGaps(owner As LayoutControl)
             Dim shown = Items.Where(Function(i) i.Visibility = LayoutVisibility.Always OrElse i.Visibility = LayoutVisibility.OnlyInRuntime).OrderBy(Function(i) i.Location.Y).ToList()
             Dim sizing = shown.OfType(Of LayoutControlItem)().Where(Function(i) i.Control IsNot Nothing AndAlso Not TypeOf i.Control Is XtraEditors.BaseEdit AndAlso Not TypeOf i.Control Is Label AndAlso Not i.HasMaxHeight).ToList()
@@ -443,8 +443,9 @@ Namespace DevExpress.XtraLayout
                 bottom(x) = b
                 x.Lift = t - x.Location.Y
                 x.Stretch = If(grows, b - t - x.Height, 0)
-                x.Grown = New Size(If(Not x.HasMaxWidth AndAlso x.Reaches(Function(i) i.Right, x.Right), room.Width, 0),
-                                   If((grows OrElse Not TypeOf x Is LayoutControlItem) AndAlso x.Reaches(Function(i) i.Bottom, If(grows, b, x.Bottom)), room.Height, 0))
+                Dim most = If(TryCast(x, LayoutControlItem)?.Control?.MaximumSize, Size.Empty)
+                x.Grown = New Size(If(Not x.HasMaxWidth AndAlso most.Width = 0 AndAlso x.Reaches(Function(i) i.Right, x.Right), room.Width, 0),
+                                   If((grows OrElse Not TypeOf x Is LayoutControlItem) AndAlso most.Height = 0 AndAlso x.Reaches(Function(i) i.Bottom, If(grows, b, x.Bottom)), room.Height, 0))
                 x.Settle(owner)
             Next
         End Sub
