@@ -629,9 +629,14 @@ Namespace DevExpress.XtraLayout
 
         ''' <summary>The room the control has beyond the root's designer size, in pixels, beside the scroll bar it shows (none where it is smaller).</summary>
         Friend Function Room() As Size
-            Dim need = ToScreen(New Rectangle(Point.Empty, _root.Size)).Size
+            Dim need = Needed()
             Dim bars As New Size(If(TooSmall(need.Height, Height), SystemInformation.VerticalScrollBarWidth, 0), If(TooSmall(need.Width, Width), SystemInformation.HorizontalScrollBarHeight, 0))
             Return If(_root.Size.IsEmpty, Size.Empty, New Size(Math.Max(0, Width - bars.Width - need.Width), Math.Max(0, Height - bars.Height - need.Height)))
+        End Function
+
+        ''' <summary>The root's designer size as it shows on the control, in pixels.</summary>
+        Private Function Needed() As Size
+            Return If(_root Is Nothing, Size.Empty, ToScreen(New Rectangle(Point.Empty, _root.Size)).Size)
         End Function
 
         ''' <summary>A layout larger than the control scrolls to its items; one larger by a twentieth at most gives that up as its items shrink.</summary>
@@ -641,9 +646,10 @@ Namespace DevExpress.XtraLayout
 
         Protected Overrides Sub OnSizeChanged(e As EventArgs)
             MyBase.OnSizeChanged(e)
-            If IsHandleCreated Then ApplyLayout()
+            If Not IsHandleCreated Then Return
+            ApplyLayout()
             ' Under Mono the window of a docked layout can report a size that its parent gave it before: the parent docks it again.
-            If IsHandleCreated AndAlso Dock <> DockStyle.None Then BeginInvoke(Sub() Parent?.PerformLayout())
+            If Dock <> DockStyle.None Then BeginInvoke(Sub() Parent?.PerformLayout())
         End Sub
 
         ''' <summary>A place in the designer's units as it shows on the control, scaled and scrolled.</summary>
@@ -679,7 +685,7 @@ Namespace DevExpress.XtraLayout
                 For Each c As Control In owner.Controls
                     If c.AutoSize Then c.Size = c.GetPreferredSize(Size.Empty)
                 Next
-                Dim need = If(owner._root Is Nothing, Size.Empty, owner.ToScreen(New Rectangle(Point.Empty, owner._root.Size)).Size)
+                Dim need = owner.Needed()
                 owner.AutoScroll = TooSmall(need.Width, owner.Width) OrElse TooSmall(need.Height, owner.Height)
                 Return False
             End Function
