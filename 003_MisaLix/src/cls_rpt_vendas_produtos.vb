@@ -208,13 +208,13 @@ Public Class cls_rpt_vendas_produtos
 
     ''' <summary>
     ''' The customer of the order Filtro.NumeroPedido of the cash session Filtro.NumeroAbertura; empty
-    ''' when the order has none.
+    ''' when the order has none (the code Nothing: an empty cell of the reconciliation's numeric column).
     ''' </summary>
     Public Sub ObterDadosCliente()
         Try
             Dim tabela As DataTable = ConsultaMysqlParametros("select codigo_cliente,fantasia,concat(ddd,telefone) as telefone from gw_produto_mov where idloja=@p0 and numero_pedido=@p1 and numero_abertura=@p2 and codigo_cliente>0 limit 1",
                                                               IdLojaCadastro, Filtro.NumeroPedido, Filtro.NumeroAbertura)
-            CodigoCliente = "" : NomeCliente = "" : TelefoneCliente = ""
+            CodigoCliente = Nothing : NomeCliente = "" : TelefoneCliente = ""
             If tabela.Rows.Count > 0 Then
                 CodigoCliente = tabela.Rows(0)("codigo_cliente").ToString
                 NomeCliente = tabela.Rows(0)("fantasia").ToString

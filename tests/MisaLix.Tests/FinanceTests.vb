@@ -409,8 +409,9 @@ Public Class FinanceTests
     End Sub
 
     ''' <summary>
-    ''' The detailed receipts of a cash closing, from the reconciliation (its summary inside the screen as it opens): the closing's summary with its cents, the receipts
-    ''' grouped by method, each of them written to the reconciliation's finance entries under the method's plan.
+    ''' The detailed receipts of a cash closing, from the reconciliation (its summary inside the screen as it opens): the closing, as MeltaNo's sale and register
+    ''' close leave it, opened by a double click with its entry, receipts and withdrawal; the receipts grouped by method, each of them written to the
+    ''' reconciliation's finance entries under the method's plan, beside the method's total the opening wrote.
     ''' </summary>
     <Fact>
     Public Sub RecebimentoDetalhadoLancaCadaRecebimentoDoFechamento()
@@ -419,6 +420,10 @@ Public Class FinanceTests
                    Banco("insert into gw_formas_recebimento (idloja,descricao,tipo,plano1,plano2,excluido) values (1,'CARTAO CONC TESTE','CARTAO','RECEITAS','CARTOES',0)")
                    Banco("insert into gw_preconciliacao (idloja,numero_abertura,numero_caixa,data_abertura,data_fechamento,periodo,descricao_pag,tipo_pag,valor,total_sistema,conciliado) values (1,990301,1,curdate(),curdate(),'DIA','CARTAO CONC TESTE','CARTAO',89.9,89.9,0)")
                    Banco("insert into gw_caixa_detalha (idloja,numero_fechamento,numero_caixa,descricao,tipo,valor,fechado,baixa,excluido) values (1,990301,1,'CARTAO CONC TESTE','CARTAO',30,1,1,0),(1,990301,1,'CARTAO CONC TESTE','CARTAO',59.9,1,1,0)")
+                   ' The sale as MeltaNo's counter and register close leave it: no customer, previsao_entrega '' as the sale wrote it; a withdrawal.
+                   Banco("insert into gw_recebimento_mov (idloja,numero_abertura,numero_caixa,numero_pedido,cupom,modulo,mesa,cartao,cartao_bruto,total_recebimento_bruto,liquido,liquido_bruto,previsao_entrega,datahora,data_base,periodo) values (1,990301,1,990302,'990302','BALCAO','0',89.9,89.9,89.9,89.9,89.9,'',now(),curdate(),'DIA')")
+                   Banco("insert into gw_produto_mov (idloja,numero_abertura,numero_caixa,numero_pedido,codigo_produto,descricao,qtd,unitario,total_produto,datahora_pedido,data_base,modulo) values (1,990301,1,990302,1,'PRODUTO CONC TESTE',1,89.9,89.9,now(),curdate(),'BALCAO')")
+                   Banco("insert into gw_pagamento_caixa (idloja,numero_abertura,numero_caixa,valor,tipo,descricao,setor,nome_operador,datahora,data_base) values (1,990301,1,10,'1','RETIRADA CONC TESTE','RETIRADA','CAIXA TESTE',now(),curdate())")
                    Try
                        Dim tela = DirectCast(PeloMenu("btnFinanceiro_Concilia_Caixa", "frm_financeiro_concilia_caixa"), frm_financeiro_concilia_caixa)
                        ' The summary (system values, slip, final result, tips) is inside the screen as it opens.
@@ -429,8 +434,16 @@ Public Class FinanceTests
                        Assert.True(tela.LayoutControl1.Bottom <= tela.RibbonStatusBar1.Top, "layout até " & tela.LayoutControl1.Bottom & " sob a barra em " & tela.RibbonStatusBar1.Top)
                        Dim fechamentos = CType(tela.grdControlFechamentos.DataSource, DataTable)
                        tela.grdViewFechamentos.FocusedRowHandle = fechamentos.Rows.IndexOf(fechamentos.Select("[Nº Fechamento]=990301")(0))
-                       tela.CarregaInformacoesLancamentoCaixa(False)
+                       ' A double click on the closing opens it for reconciliation.
+                       Dim grade = tela.grdControlFechamentos.Controls.OfType(Of DataGridView)().Single()
+                       Mensagens.Clear()
+                       grade.GetType().GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grade, {EventArgs.Empty})
+                       Assert.True(Mensagens.Count = 0, String.Join(" | ", Mensagens))
+                       Assert.Same(tela.Aba_Conciliacao, tela.tabGeral.SelectedTabPage)
                        Assert.Equal(89.9, CDbl(CType(tela.grdControlResumo.DataSource, DataTable).Select("Pagamentos='CARTAO CONC TESTE'").Single()("Caixa")), 2)
+                       Assert.Equal(1, tela.grdViewLancamento.RowCount)
+                       Assert.Equal("990302 89,90", String.Join(";", CType(tela.grdControlCupons.DataSource, DataTable).AsEnumerable.Select(Function(r) r("N° Pedido").ToString & " " & CDec(r("Total Recebimento")).ToString("0.00"))))
+                       Assert.Equal("RETIRADA CONC TESTE 10,00", String.Join(";", CType(tela.grdControlRetiradas.DataSource, DataTable).AsEnumerable.Select(Function(r) r("Descrição").ToString & " " & CDec(r("Valor")).ToString("0.00"))))
                        Dim lido As String = Nothing
                        QuandoAbrir(Of frm_financeiro_Recebimento_Detalhado)(Sub(d)
                                                                                 d.grdViewRecebimentos.FocusedRowHandle = 0
@@ -446,11 +459,14 @@ Public Class FinanceTests
                        Assert.Equal("1|89,90|2", lido)
                        Assert.Contains("Operação concluída com sucesso!", Mensagens)
                        Dim lancados = Banco("select liquido,plano2 from gw_financeiro_preconciliacao where excluido=0 and idloja=1 and numero_fechamento=990301 and plano2='CARTOES' order by liquido")
-                       Assert.Equal({"30,00 CARTOES", "59,90 CARTOES"}, lancados.AsEnumerable.Select(Function(r) CDec(r(0)).ToString("0.00") & " " & r(1).ToString).ToArray)
+                       Assert.Equal({"30,00 CARTOES", "59,90 CARTOES", "89,90 CARTOES"}, lancados.AsEnumerable.Select(Function(r) CDec(r(0)).ToString("0.00") & " " & r(1).ToString).ToArray)
                        tela.Close()
                    Finally
                        Banco("delete from gw_financeiro_preconciliacao where numero_fechamento=990301")
                        Banco("delete from gw_caixa_detalha where numero_fechamento=990301")
+                       Banco("delete from gw_recebimento_mov where numero_abertura=990301")
+                       Banco("delete from gw_produto_mov where numero_abertura=990301")
+                       Banco("delete from gw_pagamento_caixa where numero_abertura=990301")
                        Banco("delete from gw_preconciliacao where numero_abertura=990301")
                        Banco("delete from gw_formas_recebimento where descricao='CARTAO CONC TESTE'")
                    End Try
