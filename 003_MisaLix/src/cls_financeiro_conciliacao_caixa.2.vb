@@ -1,7 +1,7 @@
 Imports MySql.Data.MySqlClient
 Partial Public Class cls_financeiro_conciliacao_caixa
-    Dim _pagamentos As Double
-    Dim _sistemaValorLiquido As Double
+    Public ReadOnly Property Pagamentos As Double
+    Public ReadOnly Property SistemaValorLiquido As Double
     Public Function CarregaInformacoesGridLancamentoDebitos() As DataTable
         Try
             Dim cont, pos As Integer

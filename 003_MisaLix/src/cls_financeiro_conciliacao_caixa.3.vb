@@ -4,14 +4,15 @@ Partial Public Class cls_financeiro_conciliacao_caixa
 
     Public Fechamento As cls_financeiro_conciliacao_fechamento
     Private livroCaixa As cls_financeiro_livro_caixa
-    Private _sistemaValorBruto As Double
-    Private _retiradas As Double
-    Private _borderoTotal As Double
+    Public ReadOnly Property SistemaValorBruto As Double
+    Public ReadOnly Property Retiradas As Double
+    Public ReadOnly Property BorderoValor As Double
+    Public ReadOnly Property BorderoTotal As Double
     Private _resultadoFinal As Double
-    Private _repiqueTotal As Double
-    Private _trocoAbertura As Double
-    Private _trocoFechamento As Double
-    Private _trocoResultado As Double
+    Public ReadOnly Property RepiqueTotal As Double
+    Public ReadOnly Property TrocoAbertura As Double
+    Public ReadOnly Property TrocoFechamento As Double
+    Public ReadOnly Property TrocoResultado As Double
     Private _financeiroCredito As Double
     Private _financeiroDebito As Double
     Private _diferencaFinanceiro As Double

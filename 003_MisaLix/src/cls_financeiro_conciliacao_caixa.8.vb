@@ -4,11 +4,12 @@ Imports DevExpress.XtraReports.UI
 Partial Public Class cls_financeiro_conciliacao_caixa
     Public DadosPreConciliacaoCaixa As cls_sub_financeiro_pre_conciliacao_caixa
     Public DadosAberturaCaixa As cls_sub_financeiro_abertura_caixa
-    Dim _repiqueCartao As Double
-    Dim _repiqueCheque As Double
-    Dim _repiqueManual As Double
-    Dim _pendurasPenduradas As Double
-    Dim _pendurasPagas As Double
+    Public ReadOnly Property RepiqueCartao As Double
+    Public ReadOnly Property RepiqueCheque As Double
+    Public ReadOnly Property RepiqueManual As Double
+    Public ReadOnly Property PendurasPenduradas As Double
+    Public ReadOnly Property PendurasPagas As Double
+    Public ReadOnly Property Cortesia As Double
 
     ''' <summary>
     ''' Nothing is passed through as Nothing, and VB concatenation turns it into an empty string, so

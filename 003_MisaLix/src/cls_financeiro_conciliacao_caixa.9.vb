@@ -54,9 +54,11 @@ Partial Public Class cls_financeiro_conciliacao_caixa
         End Set
     End Property
 
-    ' The session's opening date, change and period, from the register's pre-reconciliation of it.
+    ' The session's opening date, change and period, from the register's pre-reconciliation of it (each of its rows, one a
+    ' payment method, repeats the change); its tips by kind (cheque 0 manual, 1 cheque, 2 card), the tabs hung and the
+    ' courtesy in its receipts, and the tabs paid in it.
     Public Sub CarregaVariaveisFechamento()
-        Dim t As DataTable = ConsultaMysqlParametros("select data_abertura,data_fechamento,periodo,sum(troco) as troco,sum(troco_proximo) as troco_proximo from gw_preconciliacao where idloja=@p0 and numero_abertura=@p1" &
+        Dim t As DataTable = ConsultaMysqlParametros("select data_abertura,data_fechamento,periodo,max(troco) as troco,max(troco_proximo) as troco_proximo from gw_preconciliacao where idloja=@p0 and numero_abertura=@p1" &
                                                      " group by data_abertura,data_fechamento,periodo", _idLojaCadastro, _numeroFechamento)
         If t.Rows.Count = 0 Then Throw New Exception("Não foi possível selecionar o fechamento nº " & _numeroFechamento & ",operação cancelada!")
         Fechamento.DataEmissao = CDate(t.Rows(0)("data_abertura")).ToShortDateString
@@ -65,6 +67,14 @@ Partial Public Class cls_financeiro_conciliacao_caixa
         _trocoAbertura = If(IsNumeric(t.Rows(0)("troco")), CDbl(t.Rows(0)("troco")), 0)
         _trocoFechamento = If(IsNumeric(t.Rows(0)("troco_proximo")), CDbl(t.Rows(0)("troco_proximo")), 0)
         _trocoResultado = _trocoAbertura - _trocoFechamento
+        Dim s As DataRow = ConsultaMysqlParametros("select (select ifnull(sum(valor),0) from gw_controle_repique where excluido=0 and cheque=0 and idloja=@p0 and numero_abertura=@p1) as manual," &
+                                                   "(select ifnull(sum(valor),0) from gw_controle_repique where excluido=0 and cheque=1 and idloja=@p0 and numero_abertura=@p1) as cheque," &
+                                                   "(select ifnull(sum(valor),0) from gw_controle_repique where excluido=0 and cheque=2 and idloja=@p0 and numero_abertura=@p1) as cartao," &
+                                                   "(select ifnull(sum(pendura),0) from gw_recebimento_mov where excluido=0 and idloja=@p0 and numero_abertura=@p1) as pendura," &
+                                                   "(select ifnull(sum(cortesia),0) from gw_recebimento_mov where excluido=0 and idloja=@p0 and numero_abertura=@p1) as cortesia," &
+                                                   "(select ifnull(sum(valor_pago),0) from gw_penduras_pagas where idloja=@p0 and numero_fechamento_pago=@p1) as pagas", _idLojaCadastro, _numeroFechamento).Rows(0)
+        _repiqueManual = CDbl(s("manual")) : _repiqueCheque = CDbl(s("cheque")) : _repiqueCartao = CDbl(s("cartao")) : _repiqueTotal = _repiqueManual + _repiqueCheque + _repiqueCartao
+        _pendurasPenduradas = CDbl(s("pendura")) : _cortesia = CDbl(s("cortesia")) : _pendurasPagas = CDbl(s("pagas"))
     End Sub
 
     ' The register sessions closed and not yet reconciled, with their counted total.
@@ -75,7 +85,9 @@ Partial Public Class cls_financeiro_conciliacao_caixa
     End Function
 
     ' One line per payment method of the session: counted at the register, taken by the sales and entered in finance;
-    ' the totals are kept for the reconciliation's closing.
+    ' the totals are kept for the reconciliation's closing and its summary: the sales' gross (what they took, each row
+    ' repeating the session's, with the tabs hung and the courtesy) less these plus the manual tips, against the slip
+    ' (counted) plus what left the register (payments entered in finance, withdrawals).
     Public Function CarregaInformacoesGridResumo(incluirFinanceiro As Boolean) As DataTable
         Dim resumo As New DataTable
         For Each c As String In {"Pagamentos", "Espécie"}
@@ -84,21 +96,23 @@ Partial Public Class cls_financeiro_conciliacao_caixa
         For Each c As String In {"Caixa", "Sistema", "Caixa (-) Sistema", "Financeiro", "Financeiro (-) Sistema"}
             resumo.Columns.Add(c, GetType(Double))
         Next
-        _sistemaValorBruto = 0 : _borderoTotal = 0 : _financeiroCredito = 0 : _financeiroDebito = 0
+        _sistemaValorBruto = 0 : _borderoValor = 0 : _financeiroCredito = 0 : _financeiroDebito = 0
         For Each r As DataRow In ConsultaMysqlParametros("select p.descricao_pag,p.tipo_pag,sum(p.valor) as caixa,sum(p.total_sistema) as sistema,(select ifnull(sum(f.liquido),0) from gw_financeiro_preconciliacao f" &
                                                          " where f.excluido=0 and f.idloja=p.idloja and f.numero_fechamento=p.numero_abertura and f.credito_debito='CREDITO' and f.fantasia=p.descricao_pag) as financeiro" &
                                                          " from gw_preconciliacao p where p.idloja=@p0 and p.numero_abertura=@p1 group by p.descricao_pag,p.tipo_pag order by p.descricao_pag", _idLojaCadastro, _numeroFechamento).Rows
             Dim caixa As Double = If(IsNumeric(r("caixa")), CDbl(r("caixa")), 0), sistema As Double = If(IsNumeric(r("sistema")), CDbl(r("sistema")), 0), financeiro As Double = If(incluirFinanceiro, If(IsNumeric(r("financeiro")), CDbl(r("financeiro")), 0), 0)
             resumo.Rows.Add(r("descricao_pag"), r("tipo_pag"), caixa, sistema, caixa - sistema, financeiro, financeiro - sistema)
-            _borderoTotal += caixa
-            _sistemaValorBruto += sistema
+            _borderoValor += caixa
+            _sistemaValorBruto = sistema
         Next
         For Each r As DataRow In ConsultaMysqlParametros("select credito_debito,sum(liquido) as liquido from gw_financeiro_preconciliacao where excluido=0 and idloja=@p0 and numero_fechamento=@p1 group by credito_debito", _idLojaCadastro, _numeroFechamento).Rows
             If r("credito_debito").ToString = "CREDITO" Then _financeiroCredito = If(IsNumeric(r("liquido")), CDbl(r("liquido")), 0) Else _financeiroDebito = If(IsNumeric(r("liquido")), CDbl(r("liquido")), 0)
         Next
-        _retiradas = CDbl(ConsultaMysqlParametros("select ifnull(sum(valor),0) as v from gw_pagamento_caixa where excluido=0 and idloja=@p0 and numero_abertura=@p1", _idLojaCadastro, _numeroFechamento).Rows(0)("v"))
+        _retiradas = CDbl(ConsultaMysqlParametros("select ifnull(sum(valor),0) as v from gw_pagamento_caixa where excluido=0 and setor='RETIRADA' and idloja=@p0 and numero_abertura=@p1", _idLojaCadastro, _numeroFechamento).Rows(0)("v"))
         _pagamentos = _financeiroDebito
-        _sistemaValorLiquido = _sistemaValorBruto - _retiradas
+        _sistemaValorBruto += _pendurasPenduradas + _cortesia
+        _sistemaValorLiquido = _sistemaValorBruto - _pendurasPenduradas - _cortesia + _repiqueManual
+        _borderoTotal = _borderoValor + _pagamentos + _retiradas
         _resultadoFinal = _financeiroCredito - _financeiroDebito
         _diferencaFinanceiro = _resultadoFinal - _sistemaValorLiquido
         Return resumo

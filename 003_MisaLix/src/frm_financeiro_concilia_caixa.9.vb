@@ -109,8 +109,19 @@ Partial Public Class frm_financeiro_concilia_caixa
     Sub CarregaInformacoesGridResumoFinanceiro()
         Try
             Dim resumo As New cls_financeiro_conciliacao_caixa With {.IdLojaCadastro = Idloja, .NumeroFechamento = lblNumeroFechamento.Text}
+            resumo.CarregaVariaveisFechamento()
             grdControlResumoFinanceiro.DataSource = resumo.CarregaInformacoesGridResumo(True)
             grdViewResumoFinanceiro.BestFitColumns()
+            With resumo
+                For Each total In New Dictionary(Of DevExpress.XtraEditors.LabelControl, Double) From {
+                        {lblSistemaValorBruto, .SistemaValorBruto}, {lblPendurasPenduradas, .PendurasPenduradas}, {lblCortesia, .Cortesia}, {lblSistemaRepiqueManual, .RepiqueManual}, {lblSistemaValorLiquido, .SistemaValorLiquido},
+                        {lblBorderoValor, .BorderoValor}, {lblBorderoPagamentos, .Pagamentos}, {lblBorderoRetiradas, .Retiradas}, {lblBorderoTotal, .BorderoTotal},
+                        {lblResultadoTotalBordero, .BorderoTotal}, {lblResultadoTotalSistema, .SistemaValorLiquido}, {lblResultadoFinal, .BorderoTotal - .SistemaValorLiquido},
+                        {lblRepiqueManual, .RepiqueManual}, {lblRepiqueCheque, .RepiqueCheque}, {lblRepiqueCartao, .RepiqueCartao}, {lblRepiqueTotal, .RepiqueTotal},
+                        {lblPendurasPagas, .PendurasPagas}, {lblTrocoAbertura, .TrocoAbertura}, {lblTrocoFechamento, .TrocoFechamento}, {lblTrocoResultado, .TrocoResultado}}
+                    total.Key.Text = FormataMoedaBrasil2CasasDecimais(total.Value)
+                Next
+            End With
         Catch ex As Exception
             GravaErroGeral(Err.Number, Err.Description, ex)
         End Try

@@ -418,12 +418,16 @@ Public Class FinanceTests
         NaTela(Sub()
                    Inicia()
                    Banco("insert into gw_formas_recebimento (idloja,descricao,tipo,plano1,plano2,excluido) values (1,'CARTAO CONC TESTE','CARTAO','RECEITAS','CARTOES',0)")
-                   Banco("insert into gw_preconciliacao (idloja,numero_abertura,numero_caixa,data_abertura,data_fechamento,periodo,descricao_pag,tipo_pag,valor,total_sistema,conciliado) values (1,990301,1,curdate(),curdate(),'DIA','CARTAO CONC TESTE','CARTAO',89.9,89.9,0)")
+                   Banco("insert into gw_preconciliacao (idloja,numero_abertura,numero_caixa,data_abertura,data_fechamento,periodo,descricao_pag,tipo_pag,valor,total_sistema,troco,troco_proximo,conciliado) values (1,990301,1,curdate(),curdate(),'DIA','CARTAO CONC TESTE','CARTAO',89.9,89.9,100,50,0)")
                    Banco("insert into gw_caixa_detalha (idloja,numero_fechamento,numero_caixa,descricao,tipo,valor,fechado,baixa,excluido) values (1,990301,1,'CARTAO CONC TESTE','CARTAO',30,1,1,0),(1,990301,1,'CARTAO CONC TESTE','CARTAO',59.9,1,1,0)")
                    ' The sale as MeltaNo's counter and register close leave it: no customer, previsao_entrega '' as the sale wrote it; a withdrawal.
                    Banco("insert into gw_recebimento_mov (idloja,numero_abertura,numero_caixa,numero_pedido,cupom,modulo,mesa,cartao,cartao_bruto,total_recebimento_bruto,liquido,liquido_bruto,previsao_entrega,datahora,data_base,periodo) values (1,990301,1,990302,'990302','BALCAO','0',89.9,89.9,89.9,89.9,89.9,'',now(),curdate(),'DIA')")
                    Banco("insert into gw_produto_mov (idloja,numero_abertura,numero_caixa,numero_pedido,codigo_produto,descricao,qtd,unitario,total_produto,datahora_pedido,data_base,modulo) values (1,990301,1,990302,1,'PRODUTO CONC TESTE',1,89.9,89.9,now(),curdate(),'BALCAO')")
                    Banco("insert into gw_pagamento_caixa (idloja,numero_abertura,numero_caixa,valor,tipo,descricao,setor,nome_operador,datahora,data_base) values (1,990301,1,10,'1','RETIRADA CONC TESTE','RETIRADA','CAIXA TESTE',now(),curdate())")
+                   ' Tips (manual, on card), a sale hung on a tab and an older tab paid in the session, as MeltaNo writes them.
+                   Banco("insert into gw_controle_repique (idloja,numero_abertura,numero_caixa,numero_pedido,valor,cheque,manual,datahora,data_base) values (1,990301,1,990302,5,0,1,now(),curdate()),(1,990301,1,990302,2.5,2,0,now(),curdate())")
+                   Banco("insert into gw_recebimento_mov (idloja,numero_abertura,numero_caixa,numero_pedido,cupom,modulo,mesa,pendura,pendura_bruto,total_recebimento_bruto,liquido,liquido_bruto,codigo_cliente,nome_cliente,previsao_entrega,datahora,data_base,periodo) values (1,990301,1,990303,'990303','BALCAO','0',20,20,20,20,20,1,'CLIENTE CONC TESTE','',now(),curdate(),'DIA')")
+                   Banco("insert into gw_penduras_pagas (idloja,numero_caixa,numero_fechamento_pendurado,numero_fechamento_pago,numero_pedido_pendurado,codigo_cliente,valor_pago,datahora,data_base) values (1,1,990201,990301,990202,1,15,now(),curdate())")
                    Try
                        Dim tela = DirectCast(PeloMenu("btnFinanceiro_Concilia_Caixa", "frm_financeiro_concilia_caixa"), frm_financeiro_concilia_caixa)
                        ' The summary (system values, slip, final result, tips) is inside the screen as it opens.
@@ -440,9 +444,15 @@ Public Class FinanceTests
                        grade.GetType().GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grade, {EventArgs.Empty})
                        Assert.True(Mensagens.Count = 0, String.Join(" | ", Mensagens))
                        Assert.Same(tela.Aba_Conciliacao, tela.tabGeral.SelectedTabPage)
+                       ' The summary: system (gross with the tab hung, less it and the courtesy, plus the manual tip), slip (counted, payments, withdrawal),
+                       ' slip less system, tips by kind, tabs paid, change.
+                       Assert.Equal("109,90 20,00 0,00 5,00 94,90 89,90 0,00 10,00 99,90 99,90 94,90 5,00 5,00 0,00 2,50 7,50 15,00 100,00 50,00 50,00",
+                                    String.Join(" ", {tela.lblSistemaValorBruto, tela.lblPendurasPenduradas, tela.lblCortesia, tela.lblSistemaRepiqueManual, tela.lblSistemaValorLiquido, tela.lblBorderoValor, tela.lblBorderoPagamentos,
+                                                      tela.lblBorderoRetiradas, tela.lblBorderoTotal, tela.lblResultadoTotalBordero, tela.lblResultadoTotalSistema, tela.lblResultadoFinal, tela.lblRepiqueManual,
+                                                      tela.lblRepiqueCheque, tela.lblRepiqueCartao, tela.lblRepiqueTotal, tela.lblPendurasPagas, tela.lblTrocoAbertura, tela.lblTrocoFechamento, tela.lblTrocoResultado}.Select(Function(l) l.Text)))
                        Assert.Equal(89.9, CDbl(CType(tela.grdControlResumo.DataSource, DataTable).Select("Pagamentos='CARTAO CONC TESTE'").Single()("Caixa")), 2)
                        Assert.Equal(1, tela.grdViewLancamento.RowCount)
-                       Assert.Equal("990302 89,90", String.Join(";", CType(tela.grdControlCupons.DataSource, DataTable).AsEnumerable.Select(Function(r) r("N° Pedido").ToString & " " & CDec(r("Total Recebimento")).ToString("0.00"))))
+                       Assert.Equal("990302 89,90;990303 20,00", String.Join(";", CType(tela.grdControlCupons.DataSource, DataTable).AsEnumerable.Select(Function(r) r("N° Pedido").ToString & " " & CDec(r("Total Recebimento")).ToString("0.00"))))
                        Assert.Equal("RETIRADA CONC TESTE 10,00", String.Join(";", CType(tela.grdControlRetiradas.DataSource, DataTable).AsEnumerable.Select(Function(r) r("Descrição").ToString & " " & CDec(r("Valor")).ToString("0.00"))))
                        Dim lido As String = Nothing
                        QuandoAbrir(Of frm_financeiro_Recebimento_Detalhado)(Sub(d)
@@ -467,6 +477,8 @@ Public Class FinanceTests
                        Banco("delete from gw_recebimento_mov where numero_abertura=990301")
                        Banco("delete from gw_produto_mov where numero_abertura=990301")
                        Banco("delete from gw_pagamento_caixa where numero_abertura=990301")
+                       Banco("delete from gw_controle_repique where numero_abertura=990301")
+                       Banco("delete from gw_penduras_pagas where numero_fechamento_pago=990301")
                        Banco("delete from gw_preconciliacao where numero_abertura=990301")
                        Banco("delete from gw_formas_recebimento where descricao='CARTAO CONC TESTE'")
                    End Try
