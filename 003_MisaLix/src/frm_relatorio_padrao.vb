@@ -56,7 +56,7 @@ Public Class frm_relatorio_padrao
         Controls.Add(RibbonControl1)
         KeyPreview = True
         Size = New Size(1000, 600)
-        StartPosition = FormStartPosition.CenterScreen
+        WindowState = FormWindowState.Maximized
     End Sub
 
     Private Sub AdicionaFiltro(ByVal titulo As String, ByVal controle As Control)
@@ -117,6 +117,9 @@ Public Class frm_relatorio_padrao
 
     Public Sub Gerar()
         Try
+            ' Moving focus off the stores grid ends any tick still being edited there, so the ticks
+            ' read below are the ones shown.
+            grdControlRelatorio.Focus()
             If LojasMarcadas.Count = 0 Then
                 MsgBox("Necessário selecionar pelo menos 1 empresa,operação cancelada!", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Gw")
                 Exit Sub

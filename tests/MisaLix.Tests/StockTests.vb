@@ -654,10 +654,19 @@ Public Class StockTests
         Executa(Sub()
                    PoeEstoque(Produto, 15, Bar)
                    Dim tela = Abre(Of frm_relatorio_estoque_posicao)("BarButtonItem34")
+                   ' It fills the area the main screen's ribbon and status bar leave free.
+                   Dim principal = CType(tela.Parent, frm_principal)
+                   Assert.Equal(Rectangle.FromLTRB(0, principal.RibbonControl1.Bottom, principal.ClientSize.Width, principal.RibbonStatusBar2.Top), tela.Bounds)
                    tela.btnGerar.PerformClick()
                    Dim linha = Linhas(tela.grdControlRelatorio).Single(Function(r) CDbl(r("Código")) = Produto AndAlso r("Setor").ToString = Bar)
                    Assert.Equal(15D, CDec(linha("Qtd. Venda")))
-                   tela.grdViewEmpresa.SetRowCellValue(0, "Check", "0")
+                   ' The store unticked with a click, Gerar pressed with the focus still on the stores grid.
+                   Dim lojas = tela.grdControlEmpresa.Controls.OfType(Of DataGridView)().Single()
+                   Dim marca = lojas.GetCellDisplayRectangle(lojas.Columns.OfType(Of DataGridViewCheckBoxColumn)().First().Index, 0, False)
+                   lojas.Focus()
+                   For Each evento In {"OnMouseDown", "OnMouseClick", "OnMouseUp"}
+                       Chama(lojas, evento, New MouseEventArgs(MouseButtons.Left, 1, marca.X + marca.Width \ 2, marca.Y + marca.Height \ 2, 0))
+                   Next
                    tela.btnGerar.PerformClick()
                    Assert.Contains(Mensagens, Function(m) m.Contains("pelo menos 1 empresa"))
                    tela.Close()
