@@ -77,10 +77,11 @@ Partial Public Class cls_financeiro_conciliacao_caixa
         _pendurasPenduradas = CDbl(s("pendura")) : _cortesia = CDbl(s("cortesia")) : _pendurasPagas = CDbl(s("pagas"))
     End Sub
 
-    ' The register sessions closed and not yet reconciled, with their counted total.
+    ' The register sessions closed and not yet reconciled, with their counted total against the system's (each row, one a
+    ' payment method, repeats it).
     Public Function CarregaFechamentosPendentes() As DataTable
         Return ConsultaMysqlParametros("select numero_abertura as `Nº Fechamento`,numero_caixa as `Nº Caixa`,sum(valor) as `Valor`,data_abertura as `Data Abertura`,data_fechamento as `Data Fechamento`," &
-                                       "nome_operador as `Operador (AB)`,nome_gerente as `Gerente`,periodo as `Periodo`,if(sum(valor)<>sum(total_sistema),'DIFERENÇA ENTRE CAIXA E SISTEMA','') as `Ocorrência`" &
+                                       "nome_operador as `Operador (AB)`,nome_gerente as `Gerente`,periodo as `Periodo`,if(sum(valor)<>max(total_sistema),'DIFERENÇA ENTRE CAIXA E SISTEMA','') as `Ocorrência`" &
                                        " from gw_preconciliacao where conciliado=0 and idloja=@p0 group by numero_abertura,numero_caixa,data_abertura,data_fechamento,nome_operador,nome_gerente,periodo order by numero_abertura", _idLojaCadastro)
     End Function
 

@@ -44,6 +44,7 @@ Partial Public Class frm_financeiro_concilia_caixa
                                                                       grdControlProdutosCancelados, grdControlBalcaoDesistencia, grdControlAlertas, grdControlPedidos}
                     grade.DataSource = Nothing
                 Next
+                CarregaInformacoesGridResumoFinanceiro()
                 tabGeral.SelectedTabPage = Aba_Fechamentos
             End If
         Catch ex As Exception
@@ -105,13 +106,15 @@ Partial Public Class frm_financeiro_concilia_caixa
         ParaEventoGridLancamento = False
     End Sub
 
-    ' Counted, system and finance side by side for the session, with the session's totals on the labels.
+    ' Counted, system and finance side by side for the session, with the session's totals on the labels (zero with no session).
     Sub CarregaInformacoesGridResumoFinanceiro()
         Try
             Dim resumo As New cls_financeiro_conciliacao_caixa With {.IdLojaCadastro = Idloja, .NumeroFechamento = lblNumeroFechamento.Text}
-            resumo.CarregaVariaveisFechamento()
-            grdControlResumoFinanceiro.DataSource = resumo.CarregaInformacoesGridResumo(True)
-            grdViewResumoFinanceiro.BestFitColumns()
+            If IsNumeric(lblNumeroFechamento.Text) Then
+                resumo.CarregaVariaveisFechamento()
+                grdControlResumoFinanceiro.DataSource = resumo.CarregaInformacoesGridResumo(True)
+                grdViewResumoFinanceiro.BestFitColumns()
+            End If
             With resumo
                 For Each total In New Dictionary(Of DevExpress.XtraEditors.LabelControl, Double) From {
                         {lblSistemaValorBruto, .SistemaValorBruto}, {lblPendurasPenduradas, .PendurasPenduradas}, {lblCortesia, .Cortesia}, {lblSistemaRepiqueManual, .RepiqueManual}, {lblSistemaValorLiquido, .SistemaValorLiquido},
@@ -300,11 +303,13 @@ Partial Public Class frm_financeiro_concilia_caixa
                 MsgBox("Necessário selecionar o fechamento,operação cancelada!", MsgBoxStyle.Critical, "Gw")
                 Exit Sub
             End If
+            ' The session's totals first: the check of the pending entries runs only when the session has any.
             Conciliacao = NovaConciliacaoDoFechamento()
+            Conciliacao.CarregaVariaveisFechamento()
+            Conciliacao.CarregaInformacoesGridResumo(True)
             Conciliacao.VerificaPendeciaConciliacao()
             If MsgBox("Você confirma a conciliação do fechamento nº " & lblNumeroFechamento.Text & "?", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Gw") = MsgBoxResult.No Then Exit Sub
             Me.Enabled = False
-            Conciliacao.CarregaInformacoesGridResumo(True)
             Conciliacao.FinalizaConciliacao()
             Me.Enabled = True
             MsgBox("Operação concluída com sucesso!", MsgBoxStyle.Information, "Gw")

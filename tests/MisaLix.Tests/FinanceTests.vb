@@ -411,14 +411,17 @@ Public Class FinanceTests
     ''' <summary>
     ''' The detailed receipts of a cash closing, from the reconciliation (its summary inside the screen as it opens): the closing, as MeltaNo's sale and register
     ''' close leave it, opened by a double click with its entry, receipts and withdrawal; the receipts grouped by method, each of them written to the
-    ''' reconciliation's finance entries under the method's plan, beside the method's total the opening wrote.
+    ''' reconciliation's finance entries under the method's plan, beside the method's total the opening wrote. Finishing (F5) stops at an entry with no
+    ''' account plan; once the total is given in detail, it is confirmed: record, accounts and cash book written, the session gone from the pending list.
     ''' </summary>
     <Fact>
     Public Sub RecebimentoDetalhadoLancaCadaRecebimentoDoFechamento()
         NaTela(Sub()
-                   Inicia()
-                   Banco("insert into gw_formas_recebimento (idloja,descricao,tipo,plano1,plano2,excluido) values (1,'CARTAO CONC TESTE','CARTAO','RECEITAS','CARTOES',0)")
-                   Banco("insert into gw_preconciliacao (idloja,numero_abertura,numero_caixa,data_abertura,data_fechamento,periodo,descricao_pag,tipo_pag,valor,total_sistema,troco,troco_proximo,conciliado) values (1,990301,1,curdate(),curdate(),'DIA','CARTAO CONC TESTE','CARTAO',89.9,89.9,100,50,0)")
+                   Dim idBanco = NovoBanco("BANCO CONC TESTE", 0)
+                   ' The card registered with no account plan yet, cash with its own; one row a method, each repeating the system total, as MeltaNo's close writes them.
+                   Banco("insert into gw_formas_recebimento (idloja,descricao,tipo,plano1,plano2,idbanco,banco,excluido) values (1,'CARTAO CONC TESTE','CARTAO','','',@p0,'BANCO CONC TESTE',0),(1,'DINHEIRO CONC TESTE','ESPECIE','RECEITAS','DINHEIRO',@p0,'BANCO CONC TESTE',0)", idBanco)
+                   Banco("insert into gw_preconciliacao (idloja,numero_abertura,numero_caixa,data_abertura,data_fechamento,data_base,periodo,id_pag,descricao_pag,tipo_pag,valor,total_sistema,troco,troco_proximo,conciliado) " &
+                         "select 1,990301,1,curdate(),curdate(),curdate(),'DIA',id,descricao,tipo,if(tipo='CARTAO',89.9,10),99.9,100,50,0 from gw_formas_recebimento where descricao like '% CONC TESTE' order by id")
                    Banco("insert into gw_caixa_detalha (idloja,numero_fechamento,numero_caixa,descricao,tipo,valor,fechado,baixa,excluido) values (1,990301,1,'CARTAO CONC TESTE','CARTAO',30,1,1,0),(1,990301,1,'CARTAO CONC TESTE','CARTAO',59.9,1,1,0)")
                    ' The sale as MeltaNo's counter and register close leave it: no customer, previsao_entrega '' as the sale wrote it; a withdrawal.
                    Banco("insert into gw_recebimento_mov (idloja,numero_abertura,numero_caixa,numero_pedido,cupom,modulo,mesa,cartao,cartao_bruto,total_recebimento_bruto,liquido,liquido_bruto,previsao_entrega,datahora,data_base,periodo) values (1,990301,1,990302,'990302','BALCAO','0',89.9,89.9,89.9,89.9,89.9,'',now(),curdate(),'DIA')")
@@ -437,6 +440,8 @@ Public Class FinanceTests
                        ' The layout ends at the status bar, and scrolls to what lies below (hanging bills, change).
                        Assert.True(tela.LayoutControl1.Bottom <= tela.RibbonStatusBar1.Top, "layout até " & tela.LayoutControl1.Bottom & " sob a barra em " & tela.RibbonStatusBar1.Top)
                        Dim fechamentos = CType(tela.grdControlFechamentos.DataSource, DataTable)
+                       ' Counted as the system took, over two methods: no difference flagged.
+                       Assert.Equal("", fechamentos.Select("[Nº Fechamento]=990301")(0)("Ocorrência").ToString)
                        tela.grdViewFechamentos.FocusedRowHandle = fechamentos.Rows.IndexOf(fechamentos.Select("[Nº Fechamento]=990301")(0))
                        ' A double click on the closing opens it for reconciliation.
                        Dim grade = tela.grdControlFechamentos.Controls.OfType(Of DataGridView)().Single()
@@ -446,12 +451,17 @@ Public Class FinanceTests
                        Assert.Same(tela.Aba_Conciliacao, tela.tabGeral.SelectedTabPage)
                        ' The summary: system (gross with the tab hung, less it and the courtesy, plus the manual tip), slip (counted, payments, withdrawal),
                        ' slip less system, tips by kind, tabs paid, change.
-                       Assert.Equal("109,90 20,00 0,00 5,00 94,90 89,90 0,00 10,00 99,90 99,90 94,90 5,00 5,00 0,00 2,50 7,50 15,00 100,00 50,00 50,00",
-                                    String.Join(" ", {tela.lblSistemaValorBruto, tela.lblPendurasPenduradas, tela.lblCortesia, tela.lblSistemaRepiqueManual, tela.lblSistemaValorLiquido, tela.lblBorderoValor, tela.lblBorderoPagamentos,
-                                                      tela.lblBorderoRetiradas, tela.lblBorderoTotal, tela.lblResultadoTotalBordero, tela.lblResultadoTotalSistema, tela.lblResultadoFinal, tela.lblRepiqueManual,
-                                                      tela.lblRepiqueCheque, tela.lblRepiqueCartao, tela.lblRepiqueTotal, tela.lblPendurasPagas, tela.lblTrocoAbertura, tela.lblTrocoFechamento, tela.lblTrocoResultado}.Select(Function(l) l.Text)))
+                       Dim rotulos = {tela.lblSistemaValorBruto, tela.lblPendurasPenduradas, tela.lblCortesia, tela.lblSistemaRepiqueManual, tela.lblSistemaValorLiquido, tela.lblBorderoValor, tela.lblBorderoPagamentos,
+                                      tela.lblBorderoRetiradas, tela.lblBorderoTotal, tela.lblResultadoTotalBordero, tela.lblResultadoTotalSistema, tela.lblResultadoFinal, tela.lblRepiqueManual,
+                                      tela.lblRepiqueCheque, tela.lblRepiqueCartao, tela.lblRepiqueTotal, tela.lblPendurasPagas, tela.lblTrocoAbertura, tela.lblTrocoFechamento, tela.lblTrocoResultado}
+                       Assert.Equal("119,90 20,00 0,00 5,00 104,90 99,90 0,00 10,00 109,90 109,90 104,90 5,00 5,00 0,00 2,50 7,50 15,00 100,00 50,00 50,00", String.Join(" ", rotulos.Select(Function(l) l.Text)))
                        Assert.Equal(89.9, CDbl(CType(tela.grdControlResumo.DataSource, DataTable).Select("Pagamentos='CARTAO CONC TESTE'").Single()("Caixa")), 2)
-                       Assert.Equal(1, tela.grdViewLancamento.RowCount)
+                       Assert.Equal(2, tela.grdViewLancamento.RowCount)
+                       ' The card's entry has no account plan: finishing stops at it; the plan is then given in the method's registration.
+                       Mensagens.Clear()
+                       tela.btnFinalizarConciliacao.PerformClick()
+                       Assert.Equal({"Plano de conta não informado,operação cancelada!"}, Mensagens)
+                       Banco("update gw_formas_recebimento set plano1='RECEITAS',plano2='CARTOES' where descricao='CARTAO CONC TESTE'")
                        Assert.Equal("990302 89,90;990303 20,00", String.Join(";", CType(tela.grdControlCupons.DataSource, DataTable).AsEnumerable.Select(Function(r) r("N° Pedido").ToString & " " & CDec(r("Total Recebimento")).ToString("0.00"))))
                        Assert.Equal("RETIRADA CONC TESTE 10,00", String.Join(";", CType(tela.grdControlRetiradas.DataSource, DataTable).AsEnumerable.Select(Function(r) r("Descrição").ToString & " " & CDec(r("Valor")).ToString("0.00"))))
                        Dim lido As String = Nothing
@@ -469,7 +479,20 @@ Public Class FinanceTests
                        Assert.Equal("1|89,90|2", lido)
                        Assert.Contains("Operação concluída com sucesso!", Mensagens)
                        Dim lancados = Banco("select liquido,plano2 from gw_financeiro_preconciliacao where excluido=0 and idloja=1 and numero_fechamento=990301 and plano2='CARTOES' order by liquido")
-                       Assert.Equal({"30,00 CARTOES", "59,90 CARTOES", "89,90 CARTOES"}, lancados.AsEnumerable.Select(Function(r) CDec(r(0)).ToString("0.00") & " " & r(1).ToString).ToArray)
+                       Assert.Equal({"30,00 CARTOES", "59,90 CARTOES"}, lancados.AsEnumerable.Select(Function(r) CDec(r(0)).ToString("0.00") & " " & r(1).ToString).ToArray)
+                       ' The card's total, now in detail, is removed and the reconciliation finished: the screen blank, the record, an account
+                       ' an entry (cash paid through the cash book into the bank).
+                       Dim lancamentos = CType(tela.grdControlLancamento.DataSource, DataTable)
+                       tela.grdViewLancamento.FocusedRowHandle = lancamentos.Rows.IndexOf(lancamentos.Select("[Plano 1]=''").Single())
+                       Mensagens.Clear()
+                       tela.btnLancamentoExcluir.PerformClick()
+                       tela.btnFinalizarConciliacao.PerformClick()
+                       Assert.Equal({"Você confirma a exclusão deste lançamento?", "Você confirma a conciliação do fechamento nº 990301?", "Operação concluída com sucesso!"}, Mensagens)
+                       Assert.Empty(CType(tela.grdControlFechamentos.DataSource, DataTable).Select("[Nº Fechamento]=990301"))
+                       Assert.All(rotulos, Sub(l) Assert.Equal("0,00", l.Text))
+                       Assert.Equal("109,90 104,90 99,90", String.Join(" ", Banco("select bordero_total,sistema_resultadofinal,lancamento_receitas from gw_financeiro_conciliacao where numero_fechamento=990301").Rows(0).ItemArray.Select(Function(v) CDec(v).ToString("0.00"))))
+                       Assert.Equal({"10,00 1", "30,00 0", "59,90 0"}, Banco("select liquido,compensado from gw_financeiro_contas where excluido=0 and numero_referencia='990301' order by liquido").AsEnumerable.Select(Function(r) CDec(r(0)).ToString("0.00") & " " & r(1).ToString).ToArray)
+                       Assert.Equal(10D, CDec(Valor("select saldo from gw_banco where id=@p0", idBanco)))
                        tela.Close()
                    Finally
                        Banco("delete from gw_financeiro_preconciliacao where numero_fechamento=990301")
@@ -480,7 +503,11 @@ Public Class FinanceTests
                        Banco("delete from gw_controle_repique where numero_abertura=990301")
                        Banco("delete from gw_penduras_pagas where numero_fechamento_pago=990301")
                        Banco("delete from gw_preconciliacao where numero_abertura=990301")
-                       Banco("delete from gw_formas_recebimento where descricao='CARTAO CONC TESTE'")
+                       Banco("delete from gw_financeiro_livrocaixa where nome_fantasia='DINHEIRO CONC TESTE'")
+                       Banco("delete from gw_financeiro_contas where numero_referencia='990301'")
+                       Banco("delete from gw_financeiro_conciliacao where numero_fechamento=990301")
+                       Banco("delete from gw_formas_recebimento where descricao like '% CONC TESTE'")
+                       Banco("delete from gw_banco where id=@p0", idBanco)
                    End Try
                End Sub)
     End Sub
