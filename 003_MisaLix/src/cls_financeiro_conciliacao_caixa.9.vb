@@ -85,10 +85,10 @@ Partial Public Class cls_financeiro_conciliacao_caixa
                                        " from gw_preconciliacao where conciliado=0 and idloja=@p0 group by numero_abertura,numero_caixa,data_abertura,data_fechamento,nome_operador,nome_gerente,periodo order by numero_abertura", _idLojaCadastro)
     End Function
 
-    ' One line per payment method of the session: counted at the register, taken by the sales and entered in finance;
-    ' the totals are kept for the reconciliation's closing and its summary: the sales' gross (what they took, each row
-    ' repeating the session's, with the tabs hung and the courtesy) less these plus the manual tips, against the slip
-    ' (counted) plus what left the register (payments entered in finance, withdrawals).
+    ' One line per payment method of the session: counted at the register, taken by the sales (their receipts settled
+    ' in it) and entered in finance; the totals are kept for the reconciliation's closing and its summary: the sales'
+    ' gross (what they took, each row repeating the session's, with the tabs hung and the courtesy) less these plus the
+    ' manual tips, against the slip (counted) plus what left the register (payments entered in finance, withdrawals).
     Public Function CarregaInformacoesGridResumo(incluirFinanceiro As Boolean) As DataTable
         Dim resumo As New DataTable
         For Each c As String In {"Pagamentos", "Espécie"}
@@ -98,13 +98,14 @@ Partial Public Class cls_financeiro_conciliacao_caixa
             resumo.Columns.Add(c, GetType(Double))
         Next
         _sistemaValorBruto = 0 : _borderoValor = 0 : _financeiroCredito = 0 : _financeiroDebito = 0
-        For Each r As DataRow In ConsultaMysqlParametros("select p.descricao_pag,p.tipo_pag,sum(p.valor) as caixa,sum(p.total_sistema) as sistema,(select ifnull(sum(f.liquido),0) from gw_financeiro_preconciliacao f" &
+        For Each r As DataRow In ConsultaMysqlParametros("select p.descricao_pag,p.tipo_pag,sum(p.valor) as caixa,max(p.total_sistema) as total_sistema,(select ifnull(sum(d.valor),0) from gw_caixa_detalha d where d.excluido=0 and d.fechado=1 and d.baixa=1" &
+                                                         " and d.idloja=p.idloja and d.numero_fechamento=p.numero_abertura and d.descricao=p.descricao_pag and d.tipo=p.tipo_pag) as sistema,(select ifnull(sum(f.liquido),0) from gw_financeiro_preconciliacao f" &
                                                          " where f.excluido=0 and f.idloja=p.idloja and f.numero_fechamento=p.numero_abertura and f.credito_debito='CREDITO' and f.fantasia=p.descricao_pag) as financeiro" &
                                                          " from gw_preconciliacao p where p.idloja=@p0 and p.numero_abertura=@p1 group by p.descricao_pag,p.tipo_pag order by p.descricao_pag", _idLojaCadastro, _numeroFechamento).Rows
             Dim caixa As Double = If(IsNumeric(r("caixa")), CDbl(r("caixa")), 0), sistema As Double = If(IsNumeric(r("sistema")), CDbl(r("sistema")), 0), financeiro As Double = If(incluirFinanceiro, If(IsNumeric(r("financeiro")), CDbl(r("financeiro")), 0), 0)
             resumo.Rows.Add(r("descricao_pag"), r("tipo_pag"), caixa, sistema, caixa - sistema, financeiro, financeiro - sistema)
             _borderoValor += caixa
-            _sistemaValorBruto = sistema
+            _sistemaValorBruto = If(IsNumeric(r("total_sistema")), CDbl(r("total_sistema")), 0)
         Next
         For Each r As DataRow In ConsultaMysqlParametros("select credito_debito,sum(liquido) as liquido from gw_financeiro_preconciliacao where excluido=0 and idloja=@p0 and numero_fechamento=@p1 group by credito_debito", _idLojaCadastro, _numeroFechamento).Rows
             If r("credito_debito").ToString = "CREDITO" Then _financeiroCredito = If(IsNumeric(r("liquido")), CDbl(r("liquido")), 0) Else _financeiroDebito = If(IsNumeric(r("liquido")), CDbl(r("liquido")), 0)

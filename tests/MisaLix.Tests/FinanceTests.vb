@@ -455,7 +455,8 @@ Public Class FinanceTests
                                       tela.lblBorderoRetiradas, tela.lblBorderoTotal, tela.lblResultadoTotalBordero, tela.lblResultadoTotalSistema, tela.lblResultadoFinal, tela.lblRepiqueManual,
                                       tela.lblRepiqueCheque, tela.lblRepiqueCartao, tela.lblRepiqueTotal, tela.lblPendurasPagas, tela.lblTrocoAbertura, tela.lblTrocoFechamento, tela.lblTrocoResultado}
                        Assert.Equal("119,90 20,00 0,00 5,00 104,90 99,90 0,00 10,00 109,90 109,90 104,90 5,00 5,00 0,00 2,50 7,50 15,00 100,00 50,00 50,00", String.Join(" ", rotulos.Select(Function(l) l.Text)))
-                       Assert.Equal(89.9, CDbl(CType(tela.grdControlResumo.DataSource, DataTable).Select("Pagamentos='CARTAO CONC TESTE'").Single()("Caixa")), 2)
+                       ' The card: counted, taken by its receipts, no difference.
+                       Assert.Equal("89,90 89,90 0,00", String.Join(" ", {"Caixa", "Sistema", "Caixa (-) Sistema"}.Select(Function(c) CDec(CType(tela.grdControlResumo.DataSource, DataTable).Select("Pagamentos='CARTAO CONC TESTE'").Single()(c)).ToString("0.00"))))
                        Assert.Equal(2, tela.grdViewLancamento.RowCount)
                        ' The card's entry has no account plan: finishing stops at it; the plan is then given in the method's registration.
                        Mensagens.Clear()
