@@ -182,6 +182,11 @@ Namespace DevExpress.XtraEditors
                 TextAlign = CType(1 << (row * 4 + col), ContentAlignment)
             End If
         End Sub
+
+        ''' <summary>Mono draws no line of text that a label cuts: a label is never lower than its font's line.</summary>
+        Protected Overrides Sub SetBoundsCore(x As Integer, y As Integer, width As Integer, height As Integer, specified As BoundsSpecified)
+            MyBase.SetBoundsCore(x, y, width, Math.Max(height, FontHeight), specified)
+        End Sub
     End Class
 
     Public Class PanelControl
