@@ -161,6 +161,10 @@ Public Class MesaTests
                        Tecla(tela.txtatendente, Keys.Enter)
                        LancaItem(tela, NovoProduto(4D), "2")
                        Assert.Equal(2D, CDec(Valor("select sum(qtd) from gw_mov_mesas where idloja=1 and mesa=@p0 and excluido=0 and baixa=0", mesa)))
+                       ' The items grid ends above the status bar, the totals panel beside it, not over it.
+                       Dim grade = tela.Panel8.RectangleToScreen(tela.Panel8.ClientRectangle)
+                       Assert.True(grade.Bottom <= tela.RibbonStatusBar1.PointToScreen(Point.Empty).Y, "grade até " & grade.Bottom & " sob a barra de status")
+                       Assert.False(grade.IntersectsWith(tela.Panel9.RectangleToScreen(tela.Panel9.ClientRectangle)), "totais sobre a grade")
                    Finally
                        tela.NovaVenda(True)
                        ModuloBalcaoLicenca = "1"

@@ -153,14 +153,21 @@ Namespace DevExpress.XtraLayout
         Public Function Move(controller As LayoutItemDragController) As Boolean
             Dim t = controller.Target
             Dim p = t.ScreenLocation
+            ' After the target as it shows where its control is larger than the designer's size (a MinimumSize the code gave it).
+            Dim c = TryCast(t, LayoutControlItem)?.Control
+            Dim shows = If(c Is Nothing, Point.Empty, Owner.ToDesigner(New Point(c.Right, c.Bottom)) + New Size(2, 2))
+            Dim ends As New Point(Math.Max(p.X + t.Width, shows.X), Math.Max(p.Y + t.Height, shows.Y))
             If controller.LayoutType = LayoutType.Horizontal Then
-                p.X += If(controller.InsertLocation = InsertLocation.After, t.Size.Width, -Size.Width)
+                p.X = If(controller.InsertLocation = InsertLocation.After, ends.X, p.X - Size.Width)
             Else
-                p.Y += If(controller.InsertLocation = InsertLocation.After, t.Size.Height, -Size.Height)
+                p.Y = If(controller.InsertLocation = InsertLocation.After, ends.Y, p.Y - Size.Height)
             End If
             Dim delta As New Size(p.X - ScreenLocation.X, p.Y - ScreenLocation.Y)
             Location += delta
             Shift(Owner.ToScreen(New Rectangle(Point.Empty, delta)).Size)
+            ' The root holds the item where it now lies: a layout too small for it scrolls.
+            Dim root = Owner.Root
+            root.Size = New Size(Math.Max(root.Width, ScreenLocation.X + Width), Math.Max(root.Height, ScreenLocation.Y + Height))
             Relayout()
             Return True
         End Function
@@ -308,12 +315,23 @@ Namespace DevExpress.XtraLayout
             If Control IsNot Nothing Then Control.Location += delta
         End Sub
 
+        ''' <summary>The control's size as the layout last gave it: one the code holds larger (a MinimumSize) grows and shrinks from this, not from what it shows.</summary>
+        Private given As Size
+
+        Private Shared Function From(shows As Integer, gave As Integer, least As Integer) As Integer
+            Return If(gave > 0 AndAlso shows = Math.Max(gave, least), gave, shows)
+        End Function
+
         Friend Overrides Sub Lengthen(by As Integer)
-            If Control IsNot Nothing Then Control.Height += by
+            If Control Is Nothing Then Return
+            given.Height = From(Control.Height, given.Height, Control.MinimumSize.Height) + by
+            Control.Height = given.Height
         End Sub
 
         Friend Overrides Sub Widen(by As Integer)
-            If Control IsNot Nothing Then Control.Width += by
+            If Control Is Nothing Then Return
+            given.Width = From(Control.Width, given.Width, Control.MinimumSize.Width) + by
+            Control.Width = given.Width
         End Sub
 
         Friend Overrides Sub Apply(owner As LayoutControl, shown As Boolean)
