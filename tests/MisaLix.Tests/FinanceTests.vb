@@ -204,7 +204,7 @@ Public Class FinanceTests
                                                 motivo.AcceptButton.PerformClick()
                                             End Sub)
                        Mensagens.Clear()
-                       livro.grdControlContas.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(livro.grdControlContas, {New KeyEventArgs(Keys.Delete)})
+                       Chama(livro.grdControlContas, "OnKeyDown", New KeyEventArgs(Keys.Delete))
                        Assert.Contains("Operação concluída com sucesso!", Mensagens)
                        Assert.Equal(0, CInt(Valor("select compensado from gw_financeiro_contas where id=@p0", conta)))
                        Assert.Equal(1, CInt(Valor("select excluido from gw_financeiro_livrocaixa where numero_conta=@p0", conta)))
@@ -446,7 +446,7 @@ Public Class FinanceTests
                        ' A double click on the closing opens it for reconciliation.
                        Dim grade = tela.grdControlFechamentos.Controls.OfType(Of DataGridView)().Single()
                        Mensagens.Clear()
-                       grade.GetType().GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grade, {EventArgs.Empty})
+                       Chama(grade, "OnDoubleClick", EventArgs.Empty)
                        Assert.True(Mensagens.Count = 0, String.Join(" | ", Mensagens))
                        Assert.Same(tela.Aba_Conciliacao, tela.tabGeral.SelectedTabPage)
                        ' The summary: system (gross with the tab hung, less it and the courtesy, plus the manual tip), slip (counted, payments, withdrawal),
@@ -998,7 +998,7 @@ Public Class FinanceTests
     Private Shared Function ClicaComissao(tela As frm_orcamento_cadastro_comissao, titulo As String) As Integer
         Dim lista = CType(tela.grdControlLista.DataSource, DataTable)
         tela.grdViewLista.FocusedRowHandle = lista.Rows.IndexOf(lista.Select("[Título]='" & titulo & "'")(0))
-        tela.grdControlLista.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tela.grdControlLista, {EventArgs.Empty})
+        Chama(tela.grdControlLista, "OnClick", EventArgs.Empty)
         Return tela.grdViewLista.FocusedRowHandle
     End Function
 

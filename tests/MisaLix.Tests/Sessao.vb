@@ -163,6 +163,11 @@ Friend Module Sessao
         Return principal
     End Function
 
+    ''' <summary>Runs a routine or handler of the screen that no public member reaches.</summary>
+    Public Function Chama(alvo As Object, metodo As String, ParamArray args() As Object) As Object
+        Return alvo.GetType().GetMethod(metodo, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).Invoke(alvo, args)
+    End Function
+
     ''' <summary>Clicks the menu button as the operator does and answers the screen it placed in the main window.</summary>
     Public Function PeloMenu(botao As String, tela As String) As Form
         Dim principal = Entra("1", "1")

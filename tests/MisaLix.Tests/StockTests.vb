@@ -69,11 +69,6 @@ Public Class StockTests
         Return DirectCast(PeloMenu(botao, GetType(T).Name), T)
     End Function
 
-    ''' <summary>Runs a routine or handler of the screen that no public member reaches.</summary>
-    Private Shared Function Chama(alvo As Object, metodo As String, ParamArray args() As Object) As Object
-        Return alvo.GetType().GetMethod(metodo, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(alvo, args)
-    End Function
-
     ''' <summary>The product's balance in sale units in the sector today, as the stock history gives it.</summary>
     Private Shared Function Saldo(codigo As Integer, Optional setor As String = Central) As Double
         Dim historico As New cls_historico_estoque
