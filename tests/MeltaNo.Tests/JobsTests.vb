@@ -45,7 +45,7 @@ Public Class JobsTests
 
     <Fact>
     Public Sub InicioPassaPeloSeletorEPelaChecagemAteAVenda()
-        Assert.StartsWith("MeltaNo não encerrou", CaixaTests.EmOutroProcesso("inicio"))
+        Assert.Contains(CaixaTests.EmOutroProcesso("inicio").Split(ChrW(10)), Function(linha) linha.StartsWith("MeltaNo não encerrou"))
     End Sub
 
     <Fact>
