@@ -49,6 +49,8 @@ Public Class frm_relatorio_padrao
             par.View.GridControl = par.Grid
         Next
         grdViewRelatorio.OptionsBehavior.Editable = False
+        ' The columns keep the width BestFitColumns gives them and the grid scrolls sideways, as in the designer's reports.
+        grdViewRelatorio.OptionsView.ColumnAutoWidth = False
         If usaPeriodo Then AdicionaFiltro("Data Inicial", dtpInicial) : AdicionaFiltro("Data Final", dtpFinal)
         Controls.Add(grdControlRelatorio)
         Controls.Add(grdControlEmpresa)

@@ -237,6 +237,13 @@ Public Class StockTests
                    Dim numero = tela.lblNumeroRequisicao.Text
                    Assert.True(IsNumeric(numero))
                    Assert.Single(Linhas(tela.grdControlProdutos))
+                   ' And 9,5 kg of the ingredient: its R$ 95,00 and the product's R$ 12,00 make a total at the foot wider than every cell.
+                   PoeEstoque(Insumo, 10)
+                   tela.txtCodigoProduto.Text = Insumo.ToString
+                   Chama(tela, "PesquisaProduto")
+                   tela.txtQtdVenda.Text = "9,5"
+                   tela.btnGravaProduto.PerformClick()
+                   Assert.Equal(2, Linhas(tela.grdControlProdutos).Count)
                    Respostas.Enqueue("Yes")
                    tela.btnFinalizaRequisicao.PerformClick()
                    Assert.Equal(1, CInt(Valor("select count(*) from gw_requisicaolancamento where excluido=0 and finalizado=1 and idloja=1 and numero_requisicao=@p0 and codigo_produto=@p1", numero, Produto)))
@@ -246,9 +253,20 @@ Public Class StockTests
                    ' The requisitions report shows it as typed: 6 units at the unit's share of the box's price (24 / 12).
                    Dim relatorio = Abre(Of frm_relatorio_estoque_requisicao_mercadoria)("BarButtonItem33")
                    relatorio.btnGerar.PerformClick()
-                   Dim linha = Linhas(relatorio.grdControlRelatorio).Single(Function(r) r("Nº Requisição").ToString = numero)
+                   Dim linha = Linhas(relatorio.grdControlRelatorio).Single(Function(r) r("Nº Requisição").ToString = numero AndAlso CInt(r("Código")) = Produto)
                    Assert.Equal({6D, 12D}, {CDec(linha("Qtd")), CDec(linha("Total"))})
                    Assert.Equal("UN", linha("Und").ToString)
+                   ' Every cell and the total at the foot read whole: the columns keep their fitted width and the grid scrolls sideways.
+                   Espera()
+                   Dim grade = relatorio.grdControlRelatorio.Controls.OfType(Of DataGridView)().Single()
+                   Dim rodape = String.Format("{0:c2}", Linhas(relatorio.grdControlRelatorio).Sum(Function(r) CDec(r("Total"))))
+                   For Each coluna As DataGridViewColumn In grade.Columns
+                       Dim textos = grade.Rows.Cast(Of DataGridViewRow).Select(Function(r) TextRenderer.MeasureText(r.Cells(coluna.Index).FormattedValue.ToString, New Font(r.Cells(coluna.Index).InheritedStyle.Font,
+                                        If(relatorio.grdViewRelatorio.IsGroupRow(relatorio.grdViewRelatorio.GetVisibleRowHandle(r.Index)), FontStyle.Bold, FontStyle.Regular))).Width).ToList()
+                       If coluna.HeaderText = "Total" Then textos.Add(TextRenderer.MeasureText(rodape, grade.Font).Width)
+                       Assert.True(textos.Max() < coluna.Width, coluna.HeaderText & ": " & textos.Max() & " px em " & coluna.Width)
+                   Next
+                   Assert.Equal(grade.Columns.Cast(Of DataGridViewColumn).Sum(Function(c) c.Width) > grade.ClientSize.Width, grade.Controls.OfType(Of HScrollBar)().Single().Visible)
                    relatorio.Close()
                End Sub)
     End Sub

@@ -235,6 +235,10 @@ Namespace DevExpress.XtraGrid.Columns
                 Return
             End If
             g.AutoResizeColumn(dc.Index, DataGridViewAutoSizeColumnMode.AllCells)
+            ' AllCells reads group rows in the cells' font, not in bold as they are drawn, and not the total at the foot.
+            Dim textos = g.Rows.Cast(Of DataGridViewRow).Where(Function(r) View.IsGroupRow(View.GetVisibleRowHandle(r.Index))).Select(Function(r) TextRenderer.MeasureText(CStr(r.Cells(dc.Index).FormattedValue), New Font(r.Cells(dc.Index).InheritedStyle.Font, FontStyle.Bold)).Width)
+            If View.FooterShown AndAlso Summary.Count > 0 Then textos = textos.Concat({TextRenderer.MeasureText(Summary(0).GetDisplayText(Summary(0).SummaryValue), g.Font).Width})
+            dc.Width = Math.Max(dc.Width, textos.DefaultIfEmpty().Max() + 2)
             _width = dc.Width
         End Sub
     End Class
