@@ -62,7 +62,7 @@ Public Class BinaIdentificador
                                 If RETORNO > 0 Then
                                     SetText(DddTelefone & RETORNO)
                                 Else
-                                    SetText("Não Identificado")
+                                    Me.FormBase.Invoke(New MethodInvoker(Sub() Me.FormBase.lblbina.Caption = "Não Identificado"))
                                 End If
 
                             End If
@@ -135,7 +135,7 @@ Public Class BinaIdentificador
             End If
 
         Catch ex As Exception
-
+            If Me.FormBase.IsHandleCreated AndAlso Not Me.FormBase.InvokeRequired Then MessageBox.Show(ex.Message)
         End Try
 
     End Sub
