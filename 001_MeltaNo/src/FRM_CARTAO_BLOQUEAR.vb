@@ -355,9 +355,9 @@ Public Class frm_cartao_bloquear
 
             Else
 
-                ' The filter matches every row for this card in this store, not only the open one,
-                ' and sets bloqueio to 0 on all of them.
-                Dim ComandoUpdate As String = "update meltano_bloqueio set bloqueio=0,codigo_gerente='" & EscapaSql(CodigoGerente) & "',nome_gerente='" & EscapaSql(NomeGerente) & "',datadesbloqueio='" & ObterDataHoraPadraoMysql() & "' where idloja='" & EscapaSql(Idloja) & "' and numero_cartao='" & txtcartao.Text & "'"
+                ' The filter matches only the open rows for this card in this store, and sets
+                ' bloqueio to 0 on them.
+                Dim ComandoUpdate As String = "update meltano_bloqueio set bloqueio=0,codigo_gerente='" & EscapaSql(CodigoGerente) & "',nome_gerente='" & EscapaSql(NomeGerente) & "',datadesbloqueio='" & ObterDataHoraPadraoMysql() & "' where idloja='" & EscapaSql(Idloja) & "' and numero_cartao='" & txtcartao.Text & "' and bloqueio=1"
 
                 RealizaConecaoMysqlDinamicaDataTable(ComandoUpdate, 1, 30, True)
 
