@@ -44,6 +44,8 @@ Partial Public Class frm_menufiscal
 
         Catch ex As Exception
             MsgBox("Ocorreu um erro na operação segue o retorno:" & vbNewLine & ex.Message, vbCritical, "Cydarel")
+            Me.Enabled = True
+            prgbarraSat.Visible = False
         End Try
     End Sub
 
@@ -71,6 +73,8 @@ Partial Public Class frm_menufiscal
 
         Catch ex As Exception
             MsgBox("Ocorreu um erro na operação segue o retorno:" & vbNewLine & ex.Message, vbCritical, "Cydarel")
+            Me.Enabled = True
+            prgbarraSat.Visible = False
         End Try
     End Sub
 
@@ -112,6 +116,7 @@ Partial Public Class frm_menufiscal
             Me.Enabled = True
         Catch ex As Exception
             MsgBox("Ocorreu um erro na operação segue o retorno:" & vbNewLine & ex.Message, vbCritical, "Cydarel")
+            Me.Enabled = True
         End Try
     End Sub
 
@@ -263,6 +268,8 @@ Partial Public Class frm_menufiscal
 
         Catch ex As Exception
             MsgBox("Ocorreu um erro na operação segue o retorno:" & vbNewLine & ex.Message, vbCritical, "Cydarel")
+            Me.Enabled = True
+            prgbarraSat.Visible = False
         End Try
     End Sub
 
@@ -383,6 +390,8 @@ Partial Public Class frm_menufiscal
             Me.Enabled = True
         Catch ex As Exception
             MsgBox("Ocorreu um erro na operação segue o retorno:" & vbNewLine & ex.Message, vbCritical, "Cydarel")
+            prgbarra.Visible = False
+            Me.Enabled = True
         End Try
     End Sub
 
