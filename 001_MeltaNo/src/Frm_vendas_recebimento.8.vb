@@ -578,7 +578,7 @@ Partial Public Class frm_vendas_recebimento
                 End If
             End If
         Catch ex As Exception
-
+            GravaErroGeral(Err.Number, Err.Description, ex)
         End Try
     End Sub
 
