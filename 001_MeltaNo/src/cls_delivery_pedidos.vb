@@ -276,7 +276,12 @@ Public Class cls_delivery_pedidos
             DtPedidos = RealizaConecaoMysqlDinamicaDataTable("select sum(total_produto) as total,numero_pedido,numero_controle,nome_cliente,telefone,datahora_pedido,codigo_cliente,taxa_entrega,nome_operador,numero_caixa,baixa from gw_pedidodelivery_local where excluido=0 and idloja='" & Idloja & "' and finalizado=1 group by numero_pedido order by datahora_pedido desc", 1, 30, True)
             For i As Integer = 0 To DtPedidos.Rows.Count - 1
                 _numeroPedido = DtPedidos.Rows(i).Item("numero_pedido")
-                CarregaVariaveisPedido()
+                If Not CarregaVariaveisPedido() Then
+                    _taxaEntrega = 0
+                    _nomeEntregador = ""
+                    _horaSaida = ""
+                    _horaPrevisao = ""
+                End If
                 clientes.CodigoCliente = DtPedidos.Rows(i).Item("codigo_cliente")
                 clientes.CarregaVariaveisCliente()
                 DtPedidosGrid.Rows.Add(DtPedidos.Rows(i).Item("numero_pedido"), _
@@ -428,7 +433,7 @@ Public Class cls_delivery_pedidos
             Dim acrescimo As Double = 0
             Dim total As Double = 0
             Dim strtaxaentrega As String = ""
-            dt = RealizaConecaoMysqlDinamicaDataTable("select * from gw_produto_mov where idloja='" & Idloja & "' and numero_pedido='" & _numeroPedidoSelecionado & "' and idmaster=0 and pizza_master=0 and id_combo=0", 1, 30, True)
+            dt = RealizaConecaoMysqlDinamicaDataTable("select * from gw_produto_mov where excluido=0 and idloja='" & Idloja & "' and numero_pedido='" & _numeroPedidoSelecionado & "' and idmaster=0 and pizza_master=0 and id_combo=0", 1, 30, True)
             If dt.Rows.Count > 0 Then
                 For i As Integer = 0 To dt.Rows.Count - 1
                     StrObsProdutoLancamento = dt.Rows(i).Item("obs_produto")
@@ -484,6 +489,7 @@ Public Class cls_delivery_pedidos
                         End If
 
                         frm.FinalizaPizza()
+                        frm.Dispose()
                         frm = Nothing
 
                     ElseIf dt.Rows(i).Item("combo") <> "0" Then
@@ -631,15 +637,15 @@ Public Class cls_delivery_pedidos
                     strclocaltime = strclocaltime + CInt(Arr(1))
                 End If
 
-                difdate = dt.Rows(i).Item("previsao_entrega")
+                difdate = If(IsDBNull(dt.Rows(i).Item("previsao_entrega")), Date.MaxValue, dt.Rows(i).Item("previsao_entrega"))
                 If difdate < Date.Now Then
-                    If dt.Rows(i).Item("entregador") <> "" Then
+                    If dt.Rows(i).Item("entregador").ToString <> "" Then
                         _totalExpedido += 1
                     Else
                         _totalAtrasado += 1
                     End If
                 Else
-                    If dt.Rows(i).Item("entregador") <> "" Then
+                    If dt.Rows(i).Item("entregador").ToString <> "" Then
                         _totalExpedido += 1
                     Else
                         'verifica o tempo limite
