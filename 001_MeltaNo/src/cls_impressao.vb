@@ -34,10 +34,12 @@ Public Class cls_impressao
                         End If
 
                         If Not EcfRelatorioImprime(Conteudo(i).Conteudo) Then
+                            EcfRelatorioFecha()
                             Throw New Exception("Não foi possível abrir o relatório não fiscal no ecf,operação cancelada!")
                         End If
                     Else
                         If Not EcfRelatorioImprime(Conteudo(i).Conteudo) Then
+                            EcfRelatorioFecha()
                             Throw New Exception("Não foi possível abrir o relatório não fiscal no ecf,operação cancelada!")
                         End If
                     End If
