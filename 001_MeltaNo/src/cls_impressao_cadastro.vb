@@ -118,7 +118,7 @@ Public Class cls_impressao_cadastro
                                                        Mid(dtProduto.Rows(p)("descricao"), 1, 23) & _
                                                        Space(24 - Len(Mid(dtProduto.Rows(p)("descricao"), 1, 23))) & _
                                                        Space(8 - Len(Mid(FormataMoedaBrasil2CasasDecimais(dtProduto.Rows(p)("valor_venda")), 1, 7))) & _
-                                                       Mid(FormataMoedaBrasil2CasasDecimais(dtProduto.Rows(p)("valor_venda")), 1, 7) & "</e>" & vbCrLf
+                                                       Mid(FormataMoedaBrasil2CasasDecimais(dtProduto.Rows(p)("valor_venda")), 1, 7) & vbCrLf
                                 Else
                                     textoImpressao = textoImpressao & Mid(dtProduto.Rows(p)("codigo"), 1, 6) & _
                                                         Space(7 - Len(Mid(dtProduto.Rows(p)("codigo"), 1, 6))) & _
@@ -261,6 +261,7 @@ Public Class cls_impressao_cadastro
         Catch ex As Exception
             ' Only the message is kept. Callers receive a plain Exception without the original
             ' type or stack trace.
+            If ModeloEmissorCupomFiscal = "ECF" Then EcfRelatorioFecha()
             Throw New Exception(ex.Message)
         End Try
     End Sub
