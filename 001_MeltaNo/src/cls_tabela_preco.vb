@@ -158,8 +158,10 @@ Public Class cls_tabela_preco
                 Throw New Exception("Produto não encontrado!")
             End If
             ' Loads the table matching the current title and number; the adjustment below uses
-            ' whatever operator, factor and value the fields hold after this call.
-            CarregaVariavelTabela()
+            ' the operator, factor and value loaded by this call.
+            If Not CarregaVariavelTabela() Then
+                Throw New Exception("Tabela não encontrada!")
+            End If
 
             CalculaValorUnitario = produto.ValorUnitario
 
