@@ -136,7 +136,7 @@ Public Class cls_utilitarios_consulta
     Public Function VerificaAreaAtendimento() As Boolean
 
         Try
-            Dim request As System.Net.HttpWebRequest = System.Net.WebRequest.Create("http://" & ServidorBancoGw & ":" & PortaWamp & "/GwMapDeliveryPhp/clientes.php?acao=VERIFICA ATENDIMENTO CLIENTE&idloja=" & Idloja & "&endereco=" & _endereco & "&numero=" & _enderecoNumero & "&bairro=" & _bairro & "&cidade=" & _cidade & "&enderecoEmpresa=" & EnderecoEmpresa & " " & NumeroEmpresa & "," & BairroEmpresa & "," & CidadeEmpresa)
+            Dim request As System.Net.HttpWebRequest = System.Net.WebRequest.Create("http://" & ServidorBancoGw & ":" & PortaWamp & "/GwMapDeliveryPhp/clientes.php?acao=VERIFICA ATENDIMENTO CLIENTE&idloja=" & Idloja & "&endereco=" & System.Net.WebUtility.UrlEncode(_endereco) & "&numero=" & System.Net.WebUtility.UrlEncode(_enderecoNumero) & "&bairro=" & System.Net.WebUtility.UrlEncode(_bairro) & "&cidade=" & System.Net.WebUtility.UrlEncode(_cidade) & "&enderecoEmpresa=" & EnderecoEmpresa & " " & NumeroEmpresa & "," & BairroEmpresa & "," & CidadeEmpresa)
             request.ContentType = "application/json; charset=utf-8"
             request.Accept = "application/json, text/javascript, */*"
             request.Method = "POST"
