@@ -109,7 +109,7 @@ Public Class cls_vendas
                 End If
 
 
-                RealizaConecaoMysqlDinamicaDataTable("update gw_mov_mesas set excluido=1,datahora_exclusao='" & ObterDataHoraPadraoMysql() & "',motivo='" & MySqlHelper.EscapeString(If(motivoExclusao, "")) & "',cod_gerente='" & CodigoGerente & "',nome_gerente='" & NomeGerente & "',numero_caixa='" & NumeroCaixa & "',numero_abertura='" & NumeroFechamentoCaixa & "',data_base='" & DataBaseMovimentoCaixa & "' where id='" & dtMesa.Rows(i)("id") & "'", 1, 30, True)
+                RealizaConecaoMysqlDinamicaDataTable("update gw_mov_mesas set excluido=1,datahora_exclusao='" & ObterDataHoraPadraoMysql() & "',motivo='" & MySqlHelper.EscapeString(If(motivoExclusao, "")) & "',cod_gerente='" & CodigoGerente & "',nome_gerente='" & MySqlHelper.EscapeString(If(NomeGerente, "")) & "',numero_caixa='" & NumeroCaixa & "',numero_abertura='" & NumeroFechamentoCaixa & "',data_base='" & DataBaseMovimentoCaixa & "' where id='" & dtMesa.Rows(i)("id") & "'", 1, 30, True)
 
 
                 totalProduto = totalProduto + dtMesa.Rows(i)("total")
@@ -132,7 +132,7 @@ Public Class cls_vendas
             mensagem = mensagem & "Operador: " & NomeUsuarioAbertura & vbCrLf
             mensagem = mensagem & "Gerente: " & NomeGerente & vbCrLf
             mensagem = mensagem & "Qtd Solicitada: " & _qtdProduto & vbCrLf
-            mensagem = mensagem & "Qtd Excluida: " & controleExcluido & vbCrLf
+            mensagem = mensagem & "Qtd Excluida: " & (controle - 1) & vbCrLf
             mensagem = mensagem & "Produto: " & produto.Descricao & vbCrLf
             mensagem = mensagem & "Total: " & FormataMoedaBrasil2CasasDecimais(totalProduto) & vbCrLf
             mensagem = mensagem & vbCrLf
@@ -232,6 +232,12 @@ Public Class cls_vendas
                         End If
 
                         If Not SatOperacoes("/Gwfuncoes/sat/requisicao.php?numero_caixa=" & NumeroCaixa & "&solicitacao=CUPOM SAT&numero_pedido=" & numeroCupom & "&numero_caixa=" & NumeroCaixa & "&setor_venda=" & ModuloVendaGeral & "&servico=" & totalServico, True, "OK", True, True, 0, "CUPOM SAT", "RECEBIMENTO") Then
+                            If dtCartaoAgrupado.Rows.Count > 0 Then
+                                For ii = 0 To dtCartaoAgrupado.Rows.Count - 1
+                                    RealizaConecaoMysqlDinamicaDataTable("insert into gw_cartaoagrupado (numero,cartao) values ('" & dtCartaoAgrupado.Rows(ii)("numero") & "','" & dtCartaoAgrupado.Rows(ii)("cartao") & "')", 1, 30, True)
+                                Next
+                            End If
+
                             Throw New Exception("Erro ao gerar o cupom fiscal!")
                         End If
 
@@ -647,6 +653,7 @@ Public Class cls_vendas
 
 
         Catch ex As Exception
+            If ModeloEmissorCupomFiscal = "ECF" Then EcfRelatorioFecha()
             Throw New Exception(ex.Message)
         End Try
     End Function
@@ -722,7 +729,7 @@ Public Class cls_vendas
             aux2 = 20 - (Len(aux3) + 5)
 
             If aux2 > 0 Then
-                msgMovimento = msgMovimento & "<e>Total<e>" & Space(aux2) & "<e>" & aux3 & "</e>" & vbCrLf
+                msgMovimento = msgMovimento & "<e>Total</e>" & Space(aux2) & "<e>" & aux3 & "</e>" & vbCrLf
             Else
                 msgMovimento = msgMovimento & "Total<e>" & aux3 & "</e>" & vbCrLf
             End If
@@ -740,6 +747,7 @@ Public Class cls_vendas
             End If
 
         Catch ex As Exception
+            If ModeloEmissorCupomFiscal = "ECF" Then EcfRelatorioFecha()
             Throw New Exception(ex.Message)
         End Try
     End Function
