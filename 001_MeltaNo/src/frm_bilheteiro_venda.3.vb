@@ -133,9 +133,9 @@ Partial Public Class frm_bilheteiro_venda
 
     Private Sub Calculadora()
         Try
-            Dim frmformcalc As New frm_calculadora
-
-            frmformcalc.ShowDialog()
+            Using frmformcalc As New frm_calculadora
+                frmformcalc.ShowDialog()
+            End Using
         Catch ex As Exception
             GravaErroGeral(Err.Number, Err.Description, ex)
         End Try
@@ -307,7 +307,7 @@ Partial Public Class frm_bilheteiro_venda
             TefOperacoes("ADM", "")
 
         Catch ex As Exception
-
+            GravaErroGeral(Err.Number, Err.Description, ex)
         End Try
     End Sub
     Private Sub BarButtonItem13_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem13.ItemClick
