@@ -60,7 +60,7 @@ Partial Public Class frm_bilheteiro_venda
                 If tabvendas.SelectedTabPageIndex = 0 Then : Return False : End If
                 ' Switching to tickets warns when the services grid still holds rows, so lines on
                 ' the tab being left are not dropped without notice.
-                If IsNumeric(lblNumeroPedido.TextAlignment) And grdViewServico.RowCount > 0 Then
+                If IsNumeric(lblNumeroPedido.Caption) And grdViewServico.RowCount > 0 Then
                     MsgBox("Venda em aberto!", vbCritical, "Cydarel")
                     If AcaoDaAba = False Then : Return False : End If
                     Return True
@@ -77,7 +77,7 @@ Partial Public Class frm_bilheteiro_venda
             Else
                 If Not tabservicos.PageVisible Then : Return False : End If
                 If tabvendas.SelectedTabPageIndex = 1 Then : Return False : End If
-                If IsNumeric(lblNumeroPedido.TextAlignment) And grdViewLancados.RowCount > 0 Then
+                If IsNumeric(lblNumeroPedido.Caption) And grdViewLancados.RowCount > 0 Then
                     MsgBox("Venda em aberto!", vbCritical, "Cydarel")
                     If AcaoDaAba = False Then : Return False : End If
                     Return True
