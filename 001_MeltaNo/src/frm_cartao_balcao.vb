@@ -69,6 +69,7 @@ Public Class frm_cartao_balcao
             ' stops the loop.
             Dim img As Image = Image.FromFile(System.Windows.Forms.Application.StartupPath & "\TempImg\" & "23.jpg")
             Dim thumb As Image = img.GetThumbnailImage(108, 50, Nothing, IntPtr.Zero)
+            img.Dispose()
 
             buttonproduto.Image = thumb
 
