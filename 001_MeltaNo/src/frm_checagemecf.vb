@@ -110,7 +110,7 @@ Public Class frm_checagemecf
                 Else
                     lblstatus.Caption = "Numero de Série Ecf: " & CStr(NumeroSerieEcf) & " Porta: " & EcfBase.Device.Porta
                     Application.DoEvents()
-                    If NumeroSerieEcf <> StrNumeroSerieEcf Then
+                    If NumeroSerieEcf <> StrNumeroSerieRegistrado Then
                         MsgBox("O numero de série registrado não coíncide com o numero de série da impressora fiscal,operação cancelada!", vbCritical, "Cydarel") : VoltaTela() : Exit Sub
                     End If
                     Application.DoEvents()
