@@ -169,10 +169,9 @@ Partial Public Class frm_combo
                         Exit Sub
                     End If
                 ElseIf FormularioSolicitadoPadrao = "BALCAO" Then
-                    ' This select does not filter on product code, but the update below does. If
-                    ' the newest open line of the order is a different product, the update changes
-                    ' no row and no message is shown.
-                    dtver = RealizaConecaoMysqlDinamicaDataTable("select id from gw_balcao_temp where excluido=0 and idloja='" & Idloja & "' and baixa=0 and numero_pedido='" & EscapaTextoSql(ExtControle) & "' order by id desc limit 0,1", 1, TIMEOUT_sqls, True)
+                    ' Both this select and the update below filter on product code, so the newest
+                    ' open line of the order for the combo product is the one updated.
+                    dtver = RealizaConecaoMysqlDinamicaDataTable("select id from gw_balcao_temp where codigo_produto='" & EscapaTextoSql(CodigoProdutoCombo) & "' and excluido=0 and idloja='" & Idloja & "' and baixa=0 and numero_pedido='" & EscapaTextoSql(ExtControle) & "' order by id desc limit 0,1", 1, TIMEOUT_sqls, True)
                     If dtver.Rows.Count > 0 Then
                         RealizaConecaoMysqlDinamicaDataTable("update gw_balcao_temp set combo='" & IdProdutoCombo & _
                                                              "',desconto='" & FormataMoedaMysql(valor_desconto) & _
@@ -445,11 +444,10 @@ Partial Public Class frm_combo
                                                                                  "')", 1, TIMEOUT_sqls, True)
                             End Select
                         Else
-                            ' Exit For leaves this pending row and every later one in
-                            ' gw_combo_temp. Execution still reaches the close below with
-                            ' AutorizacaoGeralOperacao set to True.
+                            ' Exit Sub leaves this pending row and every later one in
+                            ' gw_combo_temp, and the form stays open.
                             MsgBox("Produto não encontrado no cadastro,operação cancelada!", vbCritical, "Gw")
-                            Exit For
+                            Exit Sub
                         End If
                         ' Each pending row is deleted only after its own insert has been issued. A
                         ' stop partway through therefore leaves exactly the rows that were not yet
