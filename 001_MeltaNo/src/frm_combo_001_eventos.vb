@@ -32,7 +32,7 @@ Partial Public Class frm_combo
 
 
                     ' Delete removes the focused row by its Id. Any error during removal is
-                    ' silently ignored.
+                    ' recorded like the other handlers.
                     Dim Dr As DataRow = grdViewLancado.GetFocusedDataRow()
 
                     If IsNothing(Dr) = False Then
@@ -40,7 +40,7 @@ Partial Public Class frm_combo
                     End If
                 End If
             Catch ex As Exception
-
+                GravaErroGeral(Err.Number, Err.Description, ex)
             End Try
 
 
