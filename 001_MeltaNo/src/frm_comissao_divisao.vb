@@ -135,7 +135,7 @@ Public Class frm_comissao_divisao
             ' Each attendant code may appear only once in the list. ExcluiRegistroLancado relies
             ' on this when it deletes by code.
             For i As Integer = 0 To dtGridAtendente.Rows.Count - 1
-                If grdViewAtendente.GetRowCellValue(i, "Código").ToString = txtCodigoAtendente.Text Then
+                If CDbl(grdViewAtendente.GetRowCellValue(i, "Código")) = CDbl(txtCodigoAtendente.Text) Then
                     MsgBox("Este atendente já esta na lista,operação cancelada!", MsgBoxStyle.Critical, "Cydarel")
                     txtValor.Text = ""
                     txtCodigoAtendente.Text = ""
