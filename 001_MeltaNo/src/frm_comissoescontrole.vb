@@ -466,8 +466,8 @@ Public Class frm_comissoescontrole
             CarregaFaturamento = Nothing
 
             ' Delivery fees: rows of module DELIVERY with servico>0, one row per courier code.
-            ' Unlike the tip query, no register or store filter applies here.
-            CarregaFaturamento = RealizaConecaoMysqlDinamicaDataTable("select cod_entregador,nome_entregador,sum(servico) as servico,comissao_paga from gw_recebimento_caixa where modulo='DELIVERY' and excluido=0 and servico>0 group by cod_entregador order by cod_entregador asc", 1, 30, True)
+            ' Like the chart's delivery part, only this register's rows are read.
+            CarregaFaturamento = RealizaConecaoMysqlDinamicaDataTable("select cod_entregador,nome_entregador,sum(servico) as servico,comissao_paga from gw_recebimento_caixa where modulo='DELIVERY' and excluido=0 and servico>0 and numero_caixa='" & SqlTexto(NumeroCaixa) & "' group by cod_entregador order by cod_entregador asc", 1, 30, True)
             If CarregaFaturamento.Rows.Count > 0 Then
                 For ControIndice = 0 To CarregaFaturamento.Rows.Count - 1
                     If Not IsDBNull(CarregaFaturamento.Rows(ControIndice)("servico")) Then
@@ -490,7 +490,7 @@ Public Class frm_comissoescontrole
 
             ' Chart data: the three sources are summed per name, not per code. An attendant who
             ' also appears as a courier under the same name therefore gets one bar. The delivery
-            ' part here is limited to this register, so a courier's bar can differ from the fee
+            ' part here is limited to this register, as in the fee
             ' grid.
             CarregaFaturamento = RealizaConecaoMysqlDinamicaDataTable("select codigo_atendente,nome_atendente,sum(servico) as servico from ( select codigo_atendente,nome_atendente,sum(servico) as servico from gw_mov_mesas where servico>0 and excluido=0 and baixa=1 and finalizado=1 and idloja='" & SqlTexto(Idloja) & "' group by nome_atendente union all select codigo_atendente,nome_atendente,sum(valor) as servico from gw_controle_repique where excluido=0 and numero_caixa='" & SqlTexto(NumeroCaixa) & "' and numero_abertura='" & SqlTexto(NumeroFechamentoCaixa) & "' group by nome_atendente union all select cod_entregador as codigo_atendente,nome_entregador as nome_atendente,sum(servico) as servico from gw_recebimento_caixa where  modulo='DELIVERY' and excluido=0 and numero_caixa='" & SqlTexto(NumeroCaixa) & "' group by nome_entregador ) src group by nome_atendente", 1, 30, True)
 
@@ -527,6 +527,7 @@ Public Class frm_comissoescontrole
             GraficoFaturamento.SeriesTemplate.ValueDataMembers.AddRange(New String() {"Comissão"})
             GraficoFaturamento.SeriesNameTemplate.BeginText = ""
             GraficoFaturamento.Legend.Visible = False
+            GraficoFaturamento.SeriesTemplate.LabelsVisibility = DefaultBoolean.True
             For indorden = 0 To ChartControl1.Series.Count - 1
                 ChartControl1.Series(indorden).LabelsVisibility = DefaultBoolean.True
             Next indorden
