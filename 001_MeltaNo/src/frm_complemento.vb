@@ -319,7 +319,7 @@ Public Class frm_complemento
             e.Appearance.ForeColor = Color.White
             ' Alpha 80 of 255 gives a black shade about 31 percent opaque over the card.
             e.Appearance.BackColor = Color.FromArgb(80, 0, 0, 0)
-            e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+            e.Appearance.FontStyleDelta = FontStyle.Bold
         Catch ex As Exception
 
         End Try
@@ -384,7 +384,7 @@ Public Class frm_complemento
             Dim View As DevExpress.XtraGrid.Views.Layout.LayoutView = TryCast(sender, DevExpress.XtraGrid.Views.Layout.LayoutView)
             e.Appearance.ForeColor = Color.White
             e.Appearance.BackColor = Color.FromArgb(80, 0, 0, 0)
-            e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+            e.Appearance.FontStyleDelta = FontStyle.Bold
         Catch ex As Exception
 
         End Try
@@ -834,6 +834,8 @@ Public Class frm_complemento
                         ' The first failing item stops the loop, and items already sent stay in
                         ' the order.
                         MsgBox("Ocorreu um erro na gravação do complemento,operação cancelada!", MsgBoxStyle.Critical, "Gw")
+                        StrObsProdutoLancamento = ""
+                        AuteracaoCombo = False
                         VoltaTela()
                         Exit Sub
                     End If
