@@ -317,6 +317,8 @@ Public Class frm_controle_espera
 
             End If
         Catch ex as exception
+             Me.prgbarra.Visible=false
+             Me.Enabled = True
              call gravaerrogeral(err.Number, err.Description,ex)
         End Try
 
