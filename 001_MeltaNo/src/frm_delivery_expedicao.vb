@@ -72,9 +72,11 @@ Public Class frm_delivery_expedicao
                         IdClienteCadastro = StrCodigoClienteDelivery
                         dtmotoguagem = RealizaConecaoMysqlDinamicaDataTable("select cpf from gw_clientes where id='" & MySqlHelper.EscapeString(StrCodigoClienteDelivery) & "'", 1, 30, True)
                         If dtmotoguagem.Rows.Count > 0 Then
-                            ' ConsumidorCpfCnpj is assigned only when the client row exists.
-                            ' Otherwise it keeps its previous value.
+                            ' ConsumidorCpfCnpj takes the client row's CPF when the row exists.
+                            ' Otherwise it is cleared.
                             ConsumidorCpfCnpj = dtmotoguagem.Rows(0)("cpf")
+                        Else
+                            ConsumidorCpfCnpj = ""
                         End If
                         If Not VendasIdentificacaoCliente(drPedido("numero_controle").ToString) Then
 
