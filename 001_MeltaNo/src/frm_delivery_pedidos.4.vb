@@ -108,20 +108,20 @@ Partial Public Class frm_delivery_pedidos
                                 If qtd_dias(0) > 0 Then
                                     total_minutos = CInt(qtd_dias(0)) * 60
                                 End If
+                                total_minutos += CInt(qtd_dias(1))
                             Else
                                 total_minutos = 0
                             End If
-                            total_minutos += CInt(qtd_dias(1))
                         End If
-                        data_entrega = TabelaLista.Rows(indice)("previsao_entrega")
+                        data_entrega = If(IsDBNull(TabelaLista.Rows(indice)("previsao_entrega")), Date.MaxValue, TabelaLista.Rows(indice)("previsao_entrega"))
                         If data_entrega < Date.Now Then
-                            If TabelaLista.Rows(indice)("entregador") <> "" Then
+                            If TabelaLista.Rows(indice)("entregador").ToString <> "" Then
                                 EmTransito += 1
                             Else
                                 Atrasados += 1
                             End If
                         Else
-                            If TabelaLista.Rows(indice)("entregador") <> "" Then
+                            If TabelaLista.Rows(indice)("entregador").ToString <> "" Then
                                 EmTransito += 1
                             Else
                                 If ConfiguracaoSistema.Geral.LimiteEntregaDelivery > 0 Then
