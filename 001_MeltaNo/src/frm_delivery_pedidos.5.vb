@@ -172,7 +172,7 @@ Partial Public Class frm_delivery_pedidos
                 objects.Markers.Add(markerPara)
 
                 gmcMapa.ZoomAndCenterRoute(r)
-                gmcMapa.Overlays.Add(routes)
+                If Not gmcMapa.Overlays.Contains(routes) Then gmcMapa.Overlays.Add(routes)
 
 
                 Dim TESTEGOOGLE As GMap.NET.Placemark = Nothing
@@ -234,7 +234,7 @@ Partial Public Class frm_delivery_pedidos
                     objects.Markers.Add(markerPara)
 
                     gmcMapa.ZoomAndCenterRoute(r)
-                    gmcMapa.Overlays.Add(routes)
+                    If Not gmcMapa.Overlays.Contains(routes) Then gmcMapa.Overlays.Add(routes)
 
                     For n As Integer = 0 To route.Points.Count - 1
 
@@ -368,6 +368,7 @@ Partial Public Class frm_delivery_pedidos
             End If
 
         Catch ex As Exception
+            Me.Enabled = True
             MsgBox(ex.Message)
         End Try
     End Sub
