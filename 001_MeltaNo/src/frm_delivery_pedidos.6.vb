@@ -29,10 +29,10 @@ Partial Public Class frm_delivery_pedidos
                     If splitData(0) > 0 Then
                         segundosdesdepedido = CInt(splitData(0)) * 60
                     End If
+                    segundosdesdepedido += CInt(splitData(1))
                 Else
                     segundosdesdepedido = 0
                 End If
-                segundosdesdepedido += CInt(splitData(1))
             End If
             ' The deadline is checked only when the row is painted, so the colour changes only
             ' when the grid repaints, for example after the timer refresh.
@@ -40,17 +40,17 @@ Partial Public Class frm_delivery_pedidos
                 If entregador <> "" Then
                     e.Appearance.BackColor = Color.DarkGreen
                     e.Appearance.ForeColor = Color.White
-                    e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+                    e.Appearance.FontStyleDelta = FontStyle.Bold
                 Else
                     e.Appearance.BackColor = Color.DarkRed
                     e.Appearance.ForeColor = Color.White
-                    e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+                    e.Appearance.FontStyleDelta = FontStyle.Bold
                 End If
             Else
                 If entregador <> "" Then
                     e.Appearance.BackColor = Color.DarkGreen
                     e.Appearance.ForeColor = Color.White
-                    e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+                    e.Appearance.FontStyleDelta = FontStyle.Bold
                 Else
                     ' A limit of zero or less turns the orange warning off, so rows without a
                     ' courier stay slate blue until the deadline.
@@ -61,16 +61,16 @@ Partial Public Class frm_delivery_pedidos
                         If lLimiteAcima <= ConfiguracaoSistema.Geral.LimiteEntregaDelivery Then
                             e.Appearance.BackColor = Color.DarkOrange
                             e.Appearance.ForeColor = Color.White
-                            e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+                            e.Appearance.FontStyleDelta = FontStyle.Bold
                         Else
                             e.Appearance.BackColor = Color.DarkSlateBlue
                             e.Appearance.ForeColor = Color.White
-                            e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+                            e.Appearance.FontStyleDelta = FontStyle.Bold
                         End If
                     Else
                         e.Appearance.BackColor = Color.DarkSlateBlue
                         e.Appearance.ForeColor = Color.White
-                        e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+                        e.Appearance.FontStyleDelta = FontStyle.Bold
                     End If
                 End If
             End If

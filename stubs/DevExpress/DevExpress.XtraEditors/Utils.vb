@@ -107,7 +107,7 @@ Namespace DevExpress.Utils
 
     ''' <summary>Font, colours and text options of an element; Changed tells the owner to repaint.</summary>
     Public Class AppearanceObject
-        Private _font As Font, _back, _fore As Color
+        Private _font, _styled As Font, _back, _fore As Color, _delta As FontStyle
         Public Event Changed As EventHandler
         Public ReadOnly Property Options As New AppearanceOptions
         Public ReadOnly Property TextOptions As New TextOptions
@@ -119,10 +119,23 @@ Namespace DevExpress.Utils
 
         Public Property Font As Font
             Get
-                Return If(_font, Control.DefaultFont)
+                Dim f = If(_font, Control.DefaultFont)
+                If _delta = FontStyle.Regular Then Return f
+                If _styled Is Nothing Then _styled = New Font(f, f.Style Or _delta)
+                Return _styled
             End Get
             Set(value As Font)
-                _font = value : Options.UseFont = value IsNot Nothing : OnChanged()
+                _font = value : _styled = Nothing : Options.UseFont = value IsNot Nothing : OnChanged()
+            End Set
+        End Property
+
+        ''' <summary>A style added to the font (Bold); Font then gives the font in that style, made once.</summary>
+        Public Property FontStyleDelta As FontStyle
+            Get
+                Return _delta
+            End Get
+            Set(value As FontStyle)
+                _delta = value : _styled = Nothing : Options.UseFont = True : OnChanged()
             End Set
         End Property
 
