@@ -654,8 +654,10 @@ Public Class frm_desconto
                                 valortotalacremanual = CalculaPorcentagemValorReal(valortotal, porcentagemcalculo, False)
                                 valortotalacremanual = FormataMoedaBrasil2CasasDecimais(valortotalacremanual)
                                 valortotalacreautomatico = valortotalacremanual + valortotalacreautomatico
-                                valortotal = valortotal + valortotalacreautomatico
-                                valortotal = valortotal - valordescontoautomatico
+                                valortotal = valortotal + valortotalacremanual
+                                If ModuloVendaGeral = "CARTAO" OrElse ModuloVendaGeral = "MESA" Then
+                                    ServicoGeral = FormataMoedaBrasil2CasasDecimais(CalculaPorcentagemValorReal(valortotal, ValorServicoCobrar, False))
+                                End If
                             End If
 
                             If descontobusca.Rows(0)("todos") = "1" Then
@@ -757,8 +759,10 @@ Public Class frm_desconto
                                         valortotalacremanual = CalculaPorcentagemValorReal(valortotal, porcentagemcalculo, False)
                                         valortotalacremanual = FormataMoedaBrasil2CasasDecimais(valortotalacremanual)
                                         valortotalacreautomatico = valortotalacremanual + valortotalacreautomatico
-                                        valortotal = valortotal + valortotalacreautomatico
-                                        valortotal = valortotal - valordescontoautomatico
+                                        valortotal = valortotal + valortotalacremanual
+                                        If ModuloVendaGeral = "CARTAO" OrElse ModuloVendaGeral = "MESA" Then
+                                            ServicoGeral = FormataMoedaBrasil2CasasDecimais(CalculaPorcentagemValorReal(valortotal, ValorServicoCobrar, False))
+                                        End If
                                     End If
                                     Dim moduloatual24 As String = ModuloVendaGeral
                                     If moduloatual24 = "BALCAO" Then
