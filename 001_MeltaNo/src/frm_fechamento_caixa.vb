@@ -606,7 +606,7 @@ Public Class frm_fechamento_caixa
                 End If
 
                 Dim dtpagamento As New DataTable
-                dtpagamento = RealizaConecaoMysqlDinamicaDataTable("select sum(valor) as valor  from gw_pagamento_caixa where numero_caixa='" & NumeroCaixa & "' and fechado=0", 1, 30, True)
+                dtpagamento = RealizaConecaoMysqlDinamicaDataTable("select sum(valor) as valor  from gw_pagamento_caixa where numero_caixa='" & NumeroCaixa & "' and fechado=0 and idloja='" & Idloja & "'", 1, 30, True)
 
                 If dtpagamento.Rows.Count > 0 Then
                     ' A NULL sum means there are no payments out.
@@ -774,7 +774,7 @@ Public Class frm_fechamento_caixa
                 End Try
                 'FIM
 
-                dtfaturamento = RealizaConecaoMysqlDinamicaDataTable("select sum(dinheiro) as dinheiro,sum(cheque) as cheque,sum(cartao) as cartao,sum(ticket) as ticket from gw_recebimento_caixa where numero_abertura='" & NumeroFechamentoCaixa & "' and numero_caixa='" & NumeroCaixa & "' and idloja='" & Idloja & "'", 1, 30, True)
+                dtfaturamento = RealizaConecaoMysqlDinamicaDataTable("select sum(dinheiro) as dinheiro,sum(cheque) as cheque,sum(cartao) as cartao,sum(ticket) as ticket from gw_recebimento_caixa where numero_abertura='" & NumeroFechamentoCaixa & "' and numero_caixa='" & NumeroCaixa & "' and excluido=0 and idloja='" & Idloja & "'", 1, 30, True)
 
                 ' System total of the shift, summed from cash, cheque, card and ticket in
                 ' gw_recebimento_caixa. It is read before those rows are moved and deleted further
@@ -1300,8 +1300,9 @@ Public Class frm_fechamento_caixa
                 FormCalculadora = "FECHAMENTO DE CAIXA"
             End If
 
-            Dim frm As New frm_calculadora
-            frm.ShowDialog()
+            Using frm As New frm_calculadora
+                frm.ShowDialog()
+            End Using
 
             FormCalculadora = ""
 
