@@ -310,9 +310,9 @@ Public Class frm_loadsistema
 
 
             Dim resolucao As Integer = My.Computer.Screen.Bounds.Width
-            ' Widths of 1024 and below show the resolution note; for example, 1024 shows it and
-            ' 1280 does not.
-            If CDbl(resolucao.ToString) <= 1024 Then
+            ' Widths below 1024 show the resolution note; for example, 800 shows it and
+            ' 1024 does not.
+            If CDbl(resolucao.ToString) < 1024 Then
                 lblstatus.Text = "(Sua Resolução é " & My.Computer.Screen.Bounds.Width.ToString & " o Recomendável é igual ou superior a 1024x768px)"
             Else
                 lblstatus.Text = "Confirmação de operador e senha"
