@@ -252,6 +252,8 @@ Public Class frm_mapa
                     ' The image is drawn at 108x60, the same as CardMinSize, so it fills the
                     ' smallest card.
                     e.Graphics.DrawImage(childimagem, e.Bounds.Location.X, e.Bounds.Location.Y, 108, 60)
+                    reduzida.Dispose()
+                    childimagem.Dispose()
                     ' Alpha 80 out of 255 gives about 31% opaque black behind the white text.
                     e.Appearance.BackColor = System.Drawing.Color.FromArgb(80, 0, 0, 0)
 
@@ -259,20 +261,24 @@ Public Class frm_mapa
                     Dim childimagem As System.Drawing.Image = My.Resources.Resources.kteatime
                     Dim reduzida As System.Drawing.Image = childimagem.GetThumbnailImage(108, 60, Nothing, IntPtr.Zero)
                     e.Graphics.DrawImage(childimagem, e.Bounds.Location.X, e.Bounds.Location.Y, 108, 60)
+                    reduzida.Dispose()
+                    childimagem.Dispose()
                     e.Appearance.BackColor = System.Drawing.Color.FromArgb(80, 0, 0, 0)
                 End If
             End If
 
             e.Appearance.ForeColor = Color.White
-            ' The size is set first; the next line keeps that 14-point size and only adds bold.
-            e.Appearance.Font = New Font(e.Appearance.Font.Name, 14)
-            e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+            ' The bold 14-point font is created once and reused.
+            If fonteCartao Is Nothing Then fonteCartao = New Font(e.Appearance.Font.Name, 14, FontStyle.Bold)
+            e.Appearance.Font = fonteCartao
 
         Catch ex As Exception
 
         End Try
     End Sub
 #End Region
+
+    Private fonteCartao As Font
 
 #Region "Criar coluna cartao"
     Private Sub CriaColunaCartao()
