@@ -241,7 +241,7 @@ Partial Public Class frm_menufiscal
                     prgbarra.Visible = True
                     My.Application.DoEvents()
 
-                    EcfBase.PafMF_LMFS_Espelho(CDate(dtpinicio.Text), _
+                    EcfBase.PafMF_LMFC_Espelho(CDate(dtpinicio.Text), _
                                                CDate(dtpfinal.Text), _
                                                txtlocal.Text & nome_arquivo)
                     prgbarra.Visible = False

@@ -574,6 +574,10 @@ Namespace ACBrFramework.ECF
             File.WriteAllLines(arquivo, MemoriaFiscal("LEITURA DA MEMÓRIA FISCAL COMPLETA", PorNumero(crzInicial, crzFinal)))
         End Sub
 
+        Public Sub PafMF_LMFC_Espelho(inicio As Date, fim As Date, arquivo As String)
+            File.WriteAllLines(arquivo, MemoriaFiscal("LEITURA DA MEMÓRIA FISCAL COMPLETA", PorData(inicio, fim)))
+        End Sub
+
         Public Sub PafMF_LMFS_Espelho(inicio As Date, fim As Date, arquivo As String)
             File.WriteAllLines(arquivo, MemoriaFiscal("LEITURA DA MEMÓRIA FISCAL SIMPLIFICADA", PorData(inicio, fim)))
         End Sub
