@@ -342,7 +342,7 @@ Public Class frm_mini_teclado_geral
                         Case "ALTERCAO QTD"
                             frm_alterar_qtd.GravarQtd()
 
-                        Case "FAVORITO PRODUTO"
+                        Case "FAVORITO PRODUTO", "FECHAMENTO DE CAIXA TROCO"
 
                         Case "FECHAMENTO DE CAIXA VALOR"
                             frm_fechamento_caixa.GravaLancamento()
