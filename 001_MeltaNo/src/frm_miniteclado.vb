@@ -109,6 +109,9 @@ Public Class frm_miniteclado
             ' TRATAMENTO DAS TECLAS FUNÇÃO
             ' ****************************************************************************************************************************************************
 
+            CodigoInformado = txtcodigo.Text
+            SenhaInformada = txtsenha.Text
+
             Select Case ValorTecla
                 Case "VOLTAR"
                     If CampoCodigoOperacao = True Then
