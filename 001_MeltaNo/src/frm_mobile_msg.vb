@@ -245,8 +245,8 @@ Public Class frm_mobile_msg
             dt_temp.Columns.Add("Atendente", GetType(String))
             dt_temp.Columns.Add("Data", GetType(String))
 
-            ' Grouping by pc gives one row per device.
-            dt = RealizaConecaoMysqlDinamicaDataTable("select pc,operador,datahora from gw_android_aut where tipo='COMANDA' group by pc order by datahora desc", 1, 30, True)
+            ' The newest login row of each pc gives one row per device.
+            dt = RealizaConecaoMysqlDinamicaDataTable("select a.pc,a.operador,a.datahora from gw_android_aut a where a.tipo='COMANDA' and a.id=(select max(b.id) from gw_android_aut b where b.tipo='COMANDA' and b.pc=a.pc) order by a.datahora desc", 1, 30, True)
 
             'carrega dt com as informações
             If dt.Rows.Count > 0 Then
