@@ -153,6 +153,7 @@ Partial Class frm_modulo_venda
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(443, 430)
         Me.ControlBox = False
+        Me.Controls.Add(Me.RibbonStatusBar1)
         Me.Controls.Add(Me.RibbonStatusBar2)
         Me.Controls.Add(Me.GridControl1)
         Me.Controls.Add(Me.RibbonControl1)
