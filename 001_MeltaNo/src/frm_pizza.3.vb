@@ -182,11 +182,13 @@ Partial Public Class frm_pizza
             grdViewComplemento.Appearance.FooterPanel.Font = colFont
             grdViewComplemento.Appearance.Row.Font = colFont
 
-            grdViewListaVendidos.OptionsView.ColumnAutoWidth = True
+            grdViewComplemento.OptionsView.ColumnAutoWidth = False
 
             grdViewComplemento.OptionsView.ShowFooter = False
             grdViewComplemento.OptionsView.ShowGroupPanel = False
             grdViewComplemento.BestFitColumns()
+            grdViewComplemento.Columns("Obs").Width = 0
+            grdViewComplemento.Columns("Código").Width = 0
 
         Catch ex As Exception
             GravaErroGeral(Err.Number, Err.Description, ex)
