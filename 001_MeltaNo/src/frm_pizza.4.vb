@@ -99,10 +99,10 @@ Partial Public Class frm_pizza
                 Dim frac As String = ""
 
 
-                If grdViewListaVendidos.RowCount = 1 Or grdViewListaVendidos.RowCount = 0 Then v = 1 : frac = "1"
-                If grdViewListaVendidos.RowCount = 2 Then v = 2 : frac = "0.5"
-                If grdViewListaVendidos.RowCount = 3 Then v = 3 : frac = "0.333"
-                If grdViewListaVendidos.RowCount = 4 Then v = 4 : frac = "0.250"
+                If grdViewListaVendidos.RowCount = 0 Then v = 1 : frac = "1"
+                If grdViewListaVendidos.RowCount = 1 Then v = 2 : frac = "0.5"
+                If grdViewListaVendidos.RowCount = 2 Then v = 3 : frac = "0.333"
+                If grdViewListaVendidos.RowCount = 3 Then v = 4 : frac = "0.250"
 
 
                 Dim valorpizza As Double = lblunitario.Text
