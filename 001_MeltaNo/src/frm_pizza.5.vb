@@ -14,7 +14,7 @@ Partial Public Class frm_pizza
         Dim Tempo, P, Tempo2, sql, Situacao, Controle, ObsSabor, Sabor, valor2, Param, Acrescimop, Valor1, Sabor2, Time, Sabor1, idlojapedido As String
         Dim Quantidadex, Quantidade, Quantidade1, TotalPizza, TotalBordas, TotalAdicionais, Diferenca, Total, unitario, Acrescimo As Double
         Dim valor, ValorServico, ValorPizza As Double
-        Dim MaiorValorxxTtotal, ValorDiferenca As Double
+        Dim MaiorValorxxTtotal, ValorDiferenca, TotalBaseServico As Double
         Dim dtpizza1, dtpizza2 As DataTable
         Dim i, k, n, f, e As Integer
 
@@ -287,6 +287,7 @@ Partial Public Class frm_pizza
                                             ' service can be checked against it after the loop.
                                             valor2 = FormataMoedaBrasil2CasasDecimais(CalculaPorcentagemValorReal(ValorServicoCobrar, CStr(Quantidade1 * CDbl(Replace(Tempo, ".", ",")) + Acrescimo), True))
                                             TotalAdicionais += CDbl(valor2)
+                                            TotalBaseServico += MaiorValorxxTtotal
                                         Else
                                             valor2 = "0"
                                         End If
@@ -349,6 +350,7 @@ soma:
                                             ' service for the later settlement.
                                             valor2 = FormataMoedaBrasil2CasasDecimais(CalculaPorcentagemValorReal(ValorServicoCobrar, CStr(Quantidade1 * CDbl(Replace(Tempo, ".", ","))), True))
                                             TotalAdicionais += CDbl(valor2)
+                                            TotalBaseServico += ValorPizza
                                         Else
                                             valor2 = "0"
                                         End If
@@ -393,7 +395,7 @@ proximo:
             ' against 3,00 on the whole pizza add 0,01 to the master row.
             If PizzaCobranca = "1" And (ModuloVendaGeral = "CARTAO" Or ModuloVendaGeral = "MESA") Then
                 If StrCobrarServico = "1" Then
-                    ValorServico = FormataMoedaBrasil2CasasDecimais(CalculaPorcentagemValorReal(FormataMoedaBrasil2CasasDecimais(TotalBordas), ValorServicoCobrar, True))
+                    ValorServico = FormataMoedaBrasil2CasasDecimais(CalculaPorcentagemValorReal(FormataMoedaBrasil2CasasDecimais(TotalBaseServico), ValorServicoCobrar, True))
                     If FormataMoedaBrasil2CasasDecimais(ValorServico) <> FormataMoedaBrasil2CasasDecimais(TotalAdicionais) Then
                         If ValorServico > TotalAdicionais Then
                             ValorServico = FormataMoedaBrasil2CasasDecimais(ValorServico - TotalAdicionais)
