@@ -35,6 +35,7 @@ Partial Public Class frm_teclado_completo
                             frm_pagamento_retirada.txtmotivo.Text = frm_pagamento_retirada.txtmotivo.Text & " "
                         Case "CANCELA CUPOM"
                             frm_visualiza_cupom_excluir.txtmotivo.Text &= " "
+                        Case "PAGAMENTO/RETIRADA FOCO VALOR"
                         Case Else
                             frm_procura_geral.txtcriterio.Text = frm_procura_geral.txtcriterio.Text & " "
                     End Select
