@@ -511,7 +511,7 @@ Public Class frm_tef
 
     Private Sub TefAcbr_OnAntesCancelarTransacao(sender As Object, e As AntesCancelarTransacaoEventArgs) Handles TefAcbr.OnAntesCancelarTransacao
         Try
-            RealizaConecaoMysqlDinamicaDataTable("update gw_caixa_detalha set tef=0 where id='" + TextoSql(TefIdPagamento) + "'", 1, 30, True)
+            RealizaConecaoMysqlDinamicaDataTable("update " + IIf(TefParametroOperacao = "TEF AVULSO", "gw_tef_avulso", "gw_caixa_detalha") + " set tef=0 where id='" + TextoSql(TefIdPagamento) + "'", 1, 30, True)
             TefPagamentoConcluido = False
         Catch ex As Exception
             TefPagamentoConcluido = False
@@ -553,7 +553,6 @@ Public Class frm_tef
                         TefIdPagamento = dt.Rows(0)("id")
 
                         If TefAcbr.CNC(dt.Rows(0)("tef_rede"), dt.Rows(0)("tef_nsu"), dt.Rows(0)("tef_DataHoraTransacaoHost"), ValorTef) Then
-                            TefPagamentoConcluido = False
                             Me.Close()
 
                         Else
