@@ -1,6 +1,7 @@
 Imports DevExpress.XtraEditors.Controls
 
 Public Class frm_tef_avulso
+    Private fonteNegritoTef As System.Drawing.Font
     Private Sub frm_tef_avulso_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Every handler that waits on the terminal, the calculator or the database sets Me.Enabled
         ' to False first. With KeyPreview on, this check keeps F5, F8, plus and Esc from starting
@@ -160,7 +161,10 @@ Public Class frm_tef_avulso
             If grdViewTef.GetRowCellValue(e.RowHandle, "Tef Excluido") = "1" Then
                 e.Appearance.BackColor = Color.Red
                 e.Appearance.ForeColor = Color.White
-                e.Appearance.Font = New System.Drawing.Font(e.Appearance.Font, FontStyle.Bold)
+                If fonteNegritoTef Is Nothing Then
+                    fonteNegritoTef = New System.Drawing.Font(e.Appearance.Font, FontStyle.Bold)
+                End If
+                e.Appearance.Font = fonteNegritoTef
             End If
         Catch ex As Exception
 
@@ -300,8 +304,9 @@ Public Class frm_tef_avulso
         Try
             Me.Enabled = False
             FormCalculadora = "TEF AVULSO"
-            Dim frm As New frm_calculadora
-            frm.ShowDialog()
+            Using frm As New frm_calculadora
+                frm.ShowDialog()
+            End Using
             Me.Enabled = True
         Catch ex As Exception
             GravaErroGeral(Err.Number, Err.Description, ex)
