@@ -31,13 +31,13 @@ Public Class frm_vendas_aberturacx
     Private Sub CarregaPeriodos()
         Try
             ' TimeOfDay and these CDate values share the same base date, so only the times are
-            ' compared. A time between whole minutes at a range end, such as 11:59:30, matches no
-            ' range and falls to Case Else.
+            ' compared. A time between whole minutes at some range ends, such as 11:59:30, matches
+            ' no range and falls to Case Else.
             Select Case TimeOfDay
                 Case CDate("6:00 ") To CDate("11:59")
                     cboperiodo.Text = "MANHA"
 
-                Case CDate("12:00") To CDate("17:59")
+                Case CDate("12:00") To CDate("17:59:59")
                     cboperiodo.Text = "TARDE"
 
                 Case Is >= CDate("18:00"), Is <= CDate("5:59")
@@ -153,12 +153,14 @@ Public Class frm_vendas_aberturacx
                                 prgbarra.Visible = False
                                 If MsgBox("Ocorreu um erro no ecf, segue o retorno:" & vbNewLine & LeituraCupomECF & vbNewLine & "Você deseja operador em modo de contingência?", MsgBoxStyle.YesNo + vbDefaultButton2, "Cydarel") = vbNo Then
                                     Exit Sub
+                                Else
+                                    ModoContingenciaEcf = True
                                 End If
                             End If
                         End If
                     End If
                     ' The string is converted to a number for this comparison.
-                    If ValorTrocoAdicionar > 0 Then
+                    If ValorTrocoAdicionar > 0 AndAlso ModoContingenciaEcf = False Then
                         If ModeloEmissorCupomFiscal = "ECF" Then
                             EcfAdicionaTroco(ValorTrocoAdicionar, "ABERTURA DE CAIXA")
                         Else
@@ -173,7 +175,7 @@ Public Class frm_vendas_aberturacx
                             GravaImpressaoProducao(NumeroCaixa, Idloja, "TROCO EXTRA", ModuloVendaGeral, "0", "")
                         End If
                     End If
-                    If ModeloEmissorCupomFiscal = "ECF" Then
+                    If ModeloEmissorCupomFiscal = "ECF" AndAlso ModoContingenciaEcf = False Then
                         If ConfiguracaoSistema.Geral.NaoImprimirRepique = False Then
                             EcfEmitirLeituraX()
                         End If
