@@ -46,6 +46,7 @@ Partial Public Class frm_vendas_balcao
                 End If
             End If
         Catch ex As Exception
+            MdlErroGeral.GravaErroGeral(Err.Number, Err.Description, ex)
         End Try
     End Sub
 
@@ -61,16 +62,15 @@ Partial Public Class frm_vendas_balcao
             ' TryCast yields Nothing if the view info is not a LayoutViewInfo, so .Count then
             ' throws into the empty Catch.
             ItensNaTela = TryCast(layViewProdutos.GetViewInfo, LayoutViewInfo).VisibleCards.Count
-            ' VB "/" divides as Double, and assigning to Integer rounds half to even. With 25
-            ' products and 10 per page this gives 2 (2.5 rounds down); with 35 it gives 4 (3.5
-            ' rounds up). If totalPorPaginaProdutos is 0, the conversion throws, the empty Catch
-            ' swallows it, and the arrow buttons keep their previous state.
-            Dim rowCount As Integer = TotalRegistros / totalPorPaginaProdutos
+            ' This is the index of the last page: with 25 products and 10 per page it gives 2;
+            ' with 35 it gives 3. If totalPorPaginaProdutos is 0, the division throws, the empty
+            ' Catch swallows it, and the arrow buttons keep their previous state.
+            Dim rowCount As Integer = (TotalRegistros - 1) \ totalPorPaginaProdutos
 
             Dim rowindex As Integer = e.PrevVisibleRecordIndex
             Dim newrowindex As Integer = e.VisibleRecordIndex
             Dim total As Integer = layViewProdutos.RowCount
-            ' This rounds the same way: first visible record 12 with 6 cards on screen gives page
+            ' VB "/" divides as Double and rounds half to even: first visible record 12 with 6 cards on screen gives page
             ' 2. A layout showing no cards divides by zero and falls into the silent Catch.
             Dim posicao As Integer = newrowindex / ItensNaTela
 
@@ -268,7 +268,7 @@ Partial Public Class frm_vendas_balcao
                 End If
             End If
         Catch ex As Exception
-
+            MdlErroGeral.GravaErroGeral(Err.Number, Err.Description, ex)
         End Try
 
     End Sub
