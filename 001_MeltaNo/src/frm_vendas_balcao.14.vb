@@ -19,6 +19,8 @@ Imports DevExpress.XtraLayout.Utils
 Partial Public Class frm_vendas_balcao
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private fonteCartao As Font
+
     Sub ResumoVendas()
         Try
             Dim dtFechada As DataTable
@@ -79,19 +81,27 @@ Partial Public Class frm_vendas_balcao
                     Dim img = My.Resources.assistant
                     imageGrid = img.GetThumbnailImage(108, 40, Nothing, IntPtr.Zero)
                     e.Graphics.DrawImage(img, e.Bounds.Location.X, e.Bounds.Location.Y, 108, 40)
+                    imageGrid.Dispose()
+                    img.Dispose()
                     e.Appearance.BackColor = Color.FromArgb(80, 0, 0, 0)
                 Else
                     Dim img = My.Resources.kteatime
                     imageGrid = img.GetThumbnailImage(108, 60, Nothing, IntPtr.Zero)
                     e.Graphics.DrawImage(img, e.Bounds.Location.X, e.Bounds.Location.Y, 108, 60)
+                    imageGrid.Dispose()
+                    img.Dispose()
                     e.Appearance.BackColor = Color.FromArgb(80, 0, 0, 0)
                 End If
             End If
             e.Appearance.ForeColor = Color.White
             ' The font is built in two steps: first the size is set to 14 from the family name,
             ' then bold is applied to that font.
-            e.Appearance.Font = New Font(e.Appearance.Font.Name, 14)
-            e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+            If fonteCartao Is Nothing Then
+                Using fonteBase As New Font(e.Appearance.Font.Name, 14)
+                    fonteCartao = New Font(fonteBase, FontStyle.Bold)
+                End Using
+            End If
+            e.Appearance.Font = fonteCartao
 
         Catch ex As Exception
 
@@ -137,7 +147,7 @@ Partial Public Class frm_vendas_balcao
             End If
 
         Catch ex As Exception
-
+            GravaErroGeral(Err.Number, Err.Description, ex)
         End Try
     End Sub
     Private Sub TefFormAvulso()
