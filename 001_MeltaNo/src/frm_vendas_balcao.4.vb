@@ -48,6 +48,12 @@ Partial Public Class frm_vendas_balcao
                             End If
                         End If
 
+                        dataTable = MeltaNo.mdlfuncoesgerais.RealizaConecaoMysqlDinamicaDataTable("select * from gw_balcao_temp where id='" & IdBalcao & "'", 1, 30, True)
+                        If dataTable.Rows.Count > 0 AndAlso Not (dataTable.Rows(0).Item("combo") > 0) AndAlso dataTable.Rows(0).Item("id_combo") > 0 Then
+                            MsgBox("Não é possível excluir apenas 1 item do combo,operação cancelada!", MsgBoxStyle.Critical, "Gw")
+                            Exit Sub
+                        End If
+
                         ' The cancel log is read and written before any delete, while the row
                         ' still exists. Only rows of this store that are not already excluded are
                         ' read, with qtd and total summed per codigo_produto.
