@@ -228,7 +228,7 @@ Partial Public Class frm_vendas_balcao
         If e.KeyCode = Keys.V And e.Modifiers = Keys.Control Then
             Call ImprimirResumoMesaCartao()
         End If
-        If e.KeyCode = Keys.S And e.Modifiers = Keys.Control Then
+        If e.KeyCode = Keys.S And e.Modifiers = Keys.Control And lytViewCartao.RowCount <= 1 Then
             Call ImprimirResumoGeralMovimento()
         End If
         If e.KeyCode = Keys.L And e.Modifiers = Keys.Control Then
