@@ -91,9 +91,9 @@ Partial Public Class frm_vendas_balcao
             Valormonetario = ValidaValorMonetarioDigitacao(e, txtqtd.Text)
 
             ' The check sees the text before this key is applied, so once three digits follow the
-            ' comma (for example "2,125"), every key but Backspace is dropped and the decimal part
-            ' stays at three digits.
-            If TrataVirgula() Then
+            ' comma (for example "2,125"), every key but Backspace typed after the comma with no
+            ' text selected is dropped and the decimal part stays at three digits.
+            If TrataVirgula() AndAlso txtqtd.SelectionLength = 0 AndAlso txtqtd.SelectionStart > txtqtd.Text.IndexOf(",") Then
                 If Not e.KeyChar = ChrW(Keys.Back) Then
                     Valormonetario = ""
                 End If
