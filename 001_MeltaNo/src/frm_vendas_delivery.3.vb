@@ -224,6 +224,7 @@ Partial Public Class frm_vendas_delivery
             If VendasIncluiProduto(txtcodigo.Text, txtqtd.Text, lblsubtotal.Text, lblnumeropedido.Caption, DtFornecedorLoteVendido, ModuloVendaGeral, lbldesconto.Text, "0", "0", lblnumerocontrole.Caption) = False Then
                 MsgBox("Ocorreu um erro na gravação deste item,operação cancelada!", MsgBoxStyle.Critical, "Cydarel")
                 Me.Enabled = True
+                BloquearTecladoMouse(False)
                 txtqtd.Select()
                 Exit Sub
             End If
