@@ -68,9 +68,9 @@ Partial Public Class frm_vendas_delivery
     Private Sub Calculadora()
         Try
             If ExisteVendaAberta() = True Then Exit Sub
-            Dim frm As New frm_calculadora
-            frm.ShowDialog()
-            frm = Nothing
+            Using frm As New frm_calculadora
+                frm.ShowDialog()
+            End Using
         Catch ex As Exception
             GravaErroGeral(Err.Number, Err.Description, ex)
         End Try
@@ -361,15 +361,15 @@ Partial Public Class frm_vendas_delivery
                     ' Background threads don't keep the process alive, so a listener still waiting
                     ' on its port can't block the application from exiting.
                     thRodaTela.IsBackground = True
-                    thRodaTela.Start()
-
-                    lblbina.Visibility = DevExpress.XtraBars.BarItemVisibility.Always
-                    lblbina.Caption = "Bina Aguardando..."
 
                     ' Clears the stop flag that ModulosSistemaVendas sets before closing. It is
                     ' cleared only when at least one slot is configured, so with no listeners the
                     ' flag keeps its previous value.
                     PararTheardsBina = False
+                    thRodaTela.Start()
+
+                    lblbina.Visibility = DevExpress.XtraBars.BarItemVisibility.Always
+                    lblbina.Caption = "Bina Aguardando..."
                 End If
             Next i
 
