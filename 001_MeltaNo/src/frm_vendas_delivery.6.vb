@@ -249,7 +249,7 @@ Partial Public Class frm_vendas_delivery
             If txtemail.Text <> "" Then
                 If Not FuncaoValidaEmail(txtemail.Text) Then
                     MsgBox("Email informado inválido!", vbCritical, "Cydarel")
-                    txtobs.Focus()
+                    txtemail.Focus()
                     Return False
                 End If
             End If
@@ -272,7 +272,7 @@ Partial Public Class frm_vendas_delivery
 
                         If txtCidade.Text = "" Then
                             MsgBox("Para verificação da área de atendimento, é necessário informar a cidade!", vbCritical, "Cydarel")
-                            txtbairro.Focus()
+                            txtCidade.Focus()
                             Return False
                         End If
 
