@@ -360,6 +360,7 @@ Partial Public Class frm_vendas_recebimento
                     txtNumeroPedido.Text = ""
                     Me.Enabled = True
                     txtNumeroPedido.Select()
+                    Return True
                 Else
                     Return False
                 End If
