@@ -385,6 +385,8 @@ Partial Public Class frm_vendas_recebimento
                     ' below is skipped.
                     If EcfLiberacao(True) = False Then
                         ModoContingenciaEcf = True
+                    Else
+                        ModoContingenciaEcf = False
                     End If
                 End If
 
