@@ -324,12 +324,12 @@ Public Class frm_visualiza_cupom_excluir
                             If CancelamentoTodoCartao = True Then
                                 dataTable.Rows.Add(dt.Rows(i).Item("codigo_produto"), dt.Rows(i).Item("descricao_produto"), dt.Rows(i).Item("qtd"), "ESTOQUE", dt.Rows(i).Item("id"))
                             Else
-                                If dt.Rows(0).Item("combo") > 0 Or dt.Rows(0).Item("id_combo") > 0 Then
+                                If dt.Rows(i).Item("combo") > 0 Or dt.Rows(i).Item("id_combo") > 0 Then
                                     Dim resultadoCombo As Double = 0
-                                    If dt.Rows(0).Item("combo") > 0 Then
-                                        resultadoCombo = dt.Rows(0).Item("combo")
+                                    If dt.Rows(i).Item("combo") > 0 Then
+                                        resultadoCombo = dt.Rows(i).Item("combo")
                                     Else
-                                        resultadoCombo = dt.Rows(0).Item("id_combo")
+                                        resultadoCombo = dt.Rows(i).Item("id_combo")
                                     End If
 
                                     If resultadoCombo > 0 Then
@@ -348,8 +348,8 @@ Public Class frm_visualiza_cupom_excluir
                                         VoltaTela()
                                         Exit Sub
                                     End If
-                                ElseIf dt.Rows(0).Item("complemento") = "1" Then
-                                    dtTabelaInterna = RealizaConecaoMysqlDinamicaDataTable("select * from gw_mov_mesas where id='" & IdExclusaoGeral & "' or id_master='" & IdExclusaoGeral & "'")
+                                ElseIf dt.Rows(i).Item("complemento") = "1" Then
+                                    dtTabelaInterna = RealizaConecaoMysqlDinamicaDataTable("select * from gw_mov_mesas where id='" & dt.Rows(i).Item("id") & "' or id_master='" & dt.Rows(i).Item("id") & "'")
                                     If dtTabelaInterna.Rows.Count > 0 Then
                                         For primeira = 0 To dtTabelaInterna.Rows.Count - 1
                                             dataTable.Rows.Add(dtTabelaInterna.Rows(primeira).Item("codigo_produto"), dtTabelaInterna.Rows(primeira).Item("descricao_produto"), dtTabelaInterna.Rows(primeira).Item("qtd"), "ESTOQUE", dtTabelaInterna.Rows(primeira).Item("id"))
@@ -359,13 +359,13 @@ Public Class frm_visualiza_cupom_excluir
                                         VoltaTela()
                                         Exit Sub
                                     End If
-                                ElseIf CDbl(dt.Rows(0).Item("id_pizza_master")) > 0 Or CDbl(dt.Rows(0).Item("pizza_master")) > 0 Then
-                                    If dt.Rows(0).Item("borda") = "0" Then
+                                ElseIf CDbl(dt.Rows(i).Item("id_pizza_master")) > 0 Or CDbl(dt.Rows(i).Item("pizza_master")) > 0 Then
+                                    If dt.Rows(i).Item("borda") = "0" Then
                                         Dim idmaster As Integer = 0
-                                        If CDbl(dt.Rows(0).Item("id_pizza_master")) > 0 Then
-                                            idmaster = dt.Rows(0).Item("id_pizza_master")
+                                        If CDbl(dt.Rows(i).Item("id_pizza_master")) > 0 Then
+                                            idmaster = dt.Rows(i).Item("id_pizza_master")
                                         Else
-                                            idmaster = dt.Rows(0).Item("pizza_master")
+                                            idmaster = dt.Rows(i).Item("pizza_master")
                                         End If
                                         dtTabelaInterna = RealizaConecaoMysqlDinamicaDataTable("select * from gw_mov_mesas where baixa=0 and excluido=0 and idloja='" & Idloja & "' and id_pizza_master='" & idmaster & "'")
                                         If dtTabelaInterna.Rows.Count <= 0 Then
@@ -447,14 +447,14 @@ Public Class frm_visualiza_cupom_excluir
                         If GridView1.GetRowCellValue(i, "Destino") = "PERDA" Then
                             Call GravaProdutoPerda(GridView1.GetRowCellValue(i, "Código").ToString, GridView1.GetRowCellValue(i, "Qtd").ToString, txtmotivo.Text, codigo)
                         End If
-                        RealizaConecaoMysqlDinamicaDataTable("update gw_mov_mesas set excluido=1,cod_gerente='" & CodigoGerente & "',nome_gerente='" & NomeGerente & "',motivo='" & TextoSql(txtmotivo.Text) & "',baixa=0,datahora_exclusao='" & ObterDataHoraPadraoMysql() & "',numero_caixa='" & NumeroCaixa & "',numero_abertura='" & NumeroFechamentoCaixa & "',periodo='" & PeriodoCaixa & "' where id='" & GridView1.GetRowCellValue(i, "id").ToString & "'")
+                        RealizaConecaoMysqlDinamicaDataTable("update gw_mov_mesas set excluido=1,cod_gerente='" & CodigoGerente & "',nome_gerente='" & TextoSql(NomeGerente) & "',motivo='" & TextoSql(txtmotivo.Text) & "',baixa=0,datahora_exclusao='" & ObterDataHoraPadraoMysql() & "',numero_caixa='" & NumeroCaixa & "',numero_abertura='" & NumeroFechamentoCaixa & "',periodo='" & PeriodoCaixa & "' where id='" & GridView1.GetRowCellValue(i, "id").ToString & "'")
                     Case "DELIVERY"
                         If GridView1.GetRowCellValue(i, "Destino") = "PERDA" Then
                             Call GravaProdutoPerda(GridView1.GetRowCellValue(i, "Código").ToString, GridView1.GetRowCellValue(i, "Qtd").ToString, txtmotivo.Text, codigo)
                         End If
 
                         '' grava quando deliverry
-                        RealizaConecaoMysqlDinamicaDataTable("update gw_pedidodelivery_local set excluido=1,cod_gerente='" & CodigoGerente & "',nome_gerente='" & NomeGerente & "',motivo='" & TextoSql(txtmotivo.Text) & "',baixa=0,datahora_excluido='" & ObterDataHoraPadraoMysql() & "' where id='" & GridView1.GetRowCellValue(i, "id").ToString & "'")
+                        RealizaConecaoMysqlDinamicaDataTable("update gw_pedidodelivery_local set excluido=1,cod_gerente='" & CodigoGerente & "',nome_gerente='" & TextoSql(NomeGerente) & "',motivo='" & TextoSql(txtmotivo.Text) & "',baixa=0,datahora_excluido='" & ObterDataHoraPadraoMysql() & "' where id='" & GridView1.GetRowCellValue(i, "id").ToString & "'")
 
                 End Select
             Next
@@ -556,7 +556,7 @@ Public Class frm_visualiza_cupom_excluir
                                         Enabled = True
                                         MsgBox("Ocorreu um erro no ecf segue o retorno:" & vbCrLf & EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Cydarel")
                                         VoltaTela()
-                                        Exit For
+                                        Exit Sub
                                     End If
                                 End If
                             Case "DELIVERY"
@@ -566,7 +566,7 @@ Public Class frm_visualiza_cupom_excluir
                                         Enabled = True
                                         MsgBox("Ocorreu um erro no ecf segue o retorno:" & vbCrLf & EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Cydarel")
                                         VoltaTela()
-                                        Exit For
+                                        Exit Sub
                                     End If
                                 End If
                         End Select
@@ -603,8 +603,8 @@ GravaGercom:
             RealizaConecaoMysqlDinamicaDataTable("delete from gw_calculadora where numero_caixa='" & NumeroCaixa & "'")
             RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','<e>CANCELAMENTO</e>')")
             RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','Cartao: <e>" & TextoSql(MesaCartaoInformadoTeclado) & "</e>')")
-            RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','Op cx: " & NomeUsuarioAbertura & "')")
-            RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','Gerente: " & NomeGerente & "')")
+            RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','Op cx: " & TextoSql(NomeUsuarioAbertura) & "')")
+            RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','Gerente: " & TextoSql(NomeGerente) & "')")
             RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','Data: " & Date.Now() & "')")
             RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','N.Caixa: " & NumeroCaixa & "')")
             RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','Motivo :" & TextoSql(UCase(txtmotivo.Text)) & "')")
@@ -757,7 +757,7 @@ GravaGercom:
                         End If
                         If dtsat.Rows.Count > 0 Then
                             For primeira As Integer = 0 To dtsat.Rows.Count - 1
-                                RealizaConecaoMysqlDinamicaDataTable("update obvivik_cupom set excluido=1,codigo_operador_exclusao='" & CodigoUsuarioAbertura & "',nome_operador_exclusao='" & NomeUsuarioAbertura & "',datahora_exclusao='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & Idloja & "' and numero_pedido='" & dtsat.Rows(primeira).Item("numero_pedido") & "' and id='" & dtsat.Rows(primeira).Item("id") & "'")
+                                RealizaConecaoMysqlDinamicaDataTable("update obvivik_cupom set excluido=1,codigo_operador_exclusao='" & CodigoUsuarioAbertura & "',nome_operador_exclusao='" & TextoSql(NomeUsuarioAbertura) & "',datahora_exclusao='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & Idloja & "' and numero_pedido='" & dtsat.Rows(primeira).Item("numero_pedido") & "' and id='" & dtsat.Rows(primeira).Item("id") & "'")
                                 If NFCeAtivo = False Then
                                     GravaImpressaoProducao(NumeroCaixa, Idloja, "CANCELAMENTO SAT", "MESA", dtsat.Rows(primeira).Item("numero_pedido"), "PEDIDO")
                                 Else
@@ -776,7 +776,7 @@ GravaGercom:
                     dt = RealizaConecaoMysqlDinamicaDataTable("update gw_cortesia set excluido=1 where idloja='" & Idloja & "' and numero_cupom='" & Cupom & "'")
 
                     ''''''''' exclui o cupom
-                    RealizaConecaoMysqlDinamicaDataTable("update gw_recebimento_caixa set excluido=1,datahora_excluido='" & ObterDataHoraPadraoMysql() & "',cod_gerente='" & CodigoGerente & "',nome_gerente='" & NomeGerente & "',motivo='" & TextoSql(txtmotivo.Text) & "' where excluido=0 and cupom='" & Cupom & "'")
+                    RealizaConecaoMysqlDinamicaDataTable("update gw_recebimento_caixa set excluido=1,datahora_excluido='" & ObterDataHoraPadraoMysql() & "',cod_gerente='" & CodigoGerente & "',nome_gerente='" & TextoSql(NomeGerente) & "',motivo='" & TextoSql(txtmotivo.Text) & "' where excluido=0 and cupom='" & Cupom & "'")
 
                     '' excluiu cartao recebido
                     rpta = ""
@@ -790,7 +790,7 @@ GravaGercom:
                             NovoDtVendas = RealizaConecaoMysqlDinamicaDataTable("select numero_pedido from gw_cartao_recebido where numero_agrupamento='" & NovoDtVendas.Rows(0).Item("numero_agrupamento") & "'")
                             If NovoDtVendas.Rows.Count > 0 Then
                                 For i As Integer = 0 To NovoDtVendas.Rows.Count - 1
-                                    RealizaConecaoMysqlDinamicaDataTable("update gw_mov_mesas set excluido=1,cod_gerente='" & CodigoGerente & "',nome_gerente='" & NomeGerente & "',motivo='" & TextoSql(txtmotivo.Text) & "',baixa=0,datahora_exclusao='" & ObterDataHoraPadraoMysql() & "' where numero_pedido='" & NovoDtVendas.Rows(i).Item("numero_pedido") & "' and idloja='" & Idloja & "' and excluido=0")
+                                    RealizaConecaoMysqlDinamicaDataTable("update gw_mov_mesas set excluido=1,cod_gerente='" & CodigoGerente & "',nome_gerente='" & TextoSql(NomeGerente) & "',motivo='" & TextoSql(txtmotivo.Text) & "',baixa=0,datahora_exclusao='" & ObterDataHoraPadraoMysql() & "' where numero_pedido='" & NovoDtVendas.Rows(i).Item("numero_pedido") & "' and idloja='" & Idloja & "' and excluido=0")
                                 Next
                             End If
                             '' fim cartao recebido
@@ -801,14 +801,14 @@ GravaGercom:
                         GridView1.SelectRow(i)
                         Select Case modulo
                             Case "BILHETERIA"
-                                RealizaConecaoMysqlDinamicaDataTable("update gw_bilheteiro_venda set excluido=1,codigo_gerente='" & CodigoGerente & "',nome_gerente='" & NomeGerente & "',motivo='" & TextoSql(txtmotivo.Text) & "',baixa=0,datahora_excluido='" & ObterDataHoraPadraoMysql() & "' where numero_pedido='" & NumeroPedido & "'")
-                                RealizaConecaoMysqlDinamicaDataTable("update gw_bilheteiro_gerado set excluido=1,codigo_gerente='" & CodigoGerente & "',nome_gerente='" & NomeGerente & "',motivo='" & TextoSql(txtmotivo.Text) & "',datahora_excluido='" & ObterDataHoraPadraoMysql() & "' where numero_pedido='" & NumeroPedido & "'")
+                                RealizaConecaoMysqlDinamicaDataTable("update gw_bilheteiro_venda set excluido=1,codigo_gerente='" & CodigoGerente & "',nome_gerente='" & TextoSql(NomeGerente) & "',motivo='" & TextoSql(txtmotivo.Text) & "',baixa=0,datahora_excluido='" & ObterDataHoraPadraoMysql() & "' where numero_pedido='" & NumeroPedido & "'")
+                                RealizaConecaoMysqlDinamicaDataTable("update gw_bilheteiro_gerado set excluido=1,codigo_gerente='" & CodigoGerente & "',nome_gerente='" & TextoSql(NomeGerente) & "',motivo='" & TextoSql(txtmotivo.Text) & "',datahora_excluido='" & ObterDataHoraPadraoMysql() & "' where numero_pedido='" & NumeroPedido & "'")
                             Case "MESA", "CARTAO"
                                 If GridView1.GetRowCellValue(i, "Destino") = "PERDA" Then
                                     dt = Nothing
                                     Call GravaProdutoPerda(GridView1.GetRowCellValue(i, "Código").ToString, GridView1.GetRowCellValue(i, "Qtd").ToString, txtmotivo.Text, rpta)
                                 End If
-                                RealizaConecaoMysqlDinamicaDataTable("update gw_mov_mesas set excluido=1,cod_gerente='" & CodigoGerente & "',nome_gerente='" & NomeGerente & "',motivo='" & TextoSql(txtmotivo.Text) & "',baixa=0,datahora_exclusao='" & ObterDataHoraPadraoMysql() & "' where numero_pedido='" & NumeroPedido & "'")
+                                RealizaConecaoMysqlDinamicaDataTable("update gw_mov_mesas set excluido=1,cod_gerente='" & CodigoGerente & "',nome_gerente='" & TextoSql(NomeGerente) & "',motivo='" & TextoSql(txtmotivo.Text) & "',baixa=0,datahora_exclusao='" & ObterDataHoraPadraoMysql() & "' where numero_pedido='" & NumeroPedido & "'")
                             Case "DELIVERY"
                                 If GridView1.GetRowCellValue(i, "Destino") = "PERDA" Then
                                     dt = Nothing
@@ -816,7 +816,7 @@ GravaGercom:
                                 End If
 
                                 '' grava quando deliverry
-                                RealizaConecaoMysqlDinamicaDataTable("update gw_pedidodelivery_local set excluido=1,cod_gerente='" & CodigoGerente & "',nome_gerente='" & NomeGerente & "',datahora_excluido='" & ObterDataHoraPadraoMysql() & "',motivo='" & TextoSql(txtmotivo.Text) & "',baixa=0 where numero_pedido='" & NumeroPedido & "'", numero)
+                                RealizaConecaoMysqlDinamicaDataTable("update gw_pedidodelivery_local set excluido=1,cod_gerente='" & CodigoGerente & "',nome_gerente='" & TextoSql(NomeGerente) & "',datahora_excluido='" & ObterDataHoraPadraoMysql() & "',motivo='" & TextoSql(txtmotivo.Text) & "',baixa=0 where numero_pedido='" & NumeroPedido & "'", numero)
                             Case "BALCAO"
                                 If GridView1.GetRowCellValue(i, "Destino") = "PERDA" Then
                                     Call GravaProdutoPerda(GridView1.GetRowCellValue(i, "Código").ToString, GridView1.GetRowCellValue(i, "Qtd").ToString, txtmotivo.Text, rpta)
@@ -830,13 +830,13 @@ GravaGercom:
                     ''' exclui o ticket
                     If modulo = "BALCAO" Then
                         If Ticket1a1Balcao = "1" Then
-                            RealizaConecaoMysqlDinamicaDataTable("update gw_controleticket set excluido=1,data_excluido='" & ObterDataHoraPadraoMysql() & "',codigo_gerente='" & CodigoGerente & "',nome_gerente='" & NomeGerente & "' where numero_pedido='" & NumeroPedido & "'")
+                            RealizaConecaoMysqlDinamicaDataTable("update gw_controleticket set excluido=1,data_excluido='" & ObterDataHoraPadraoMysql() & "',codigo_gerente='" & CodigoGerente & "',nome_gerente='" & TextoSql(NomeGerente) & "' where numero_pedido='" & NumeroPedido & "'")
                         End If
                     End If
                     '' exluiu a comissão
                     RealizaConecaoMysqlDinamicaDataTable("update gw_comissao_realizadas set excluido=1 where numero_pedido='" & NumeroPedido & "'")
-                    RealizaConecaoMysqlDinamicaDataTable("update gw_caixa_detalha set excluido=1,codigo_operador='" & CodigoGerente & "',nome_operador='" & NomeUsuarioAbertura & "' where numero_pedido='" & NumeroPedido & "'")
-                    RealizaConecaoMysqlDinamicaDataTable("update gw_controle_repique set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',datahora='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & Idloja & "' and numero_pedido='" & NumeroPedido & "'")
+                    RealizaConecaoMysqlDinamicaDataTable("update gw_caixa_detalha set excluido=1,codigo_operador='" & CodigoGerente & "',nome_operador='" & TextoSql(NomeUsuarioAbertura) & "' where numero_pedido='" & NumeroPedido & "'")
+                    RealizaConecaoMysqlDinamicaDataTable("update gw_controle_repique set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & TextoSql(NomeUsuarioAbertura) & "',datahora='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & Idloja & "' and numero_pedido='" & NumeroPedido & "'")
                     '' atualiza
                     Dim dtMarcha As New DataTable
                     dt = Nothing
@@ -869,7 +869,7 @@ GravaGercom:
                                 sqlInsert = FormataMoedaMysql(sqlInsert)
                                 RealizaConecaoMysqlDinamicaDataTable("update gw_clientes set saldo='" & sqlInsert & "' where id='" & codigoCliente & "'", numero)
                                 RealizaConecaoMysqlDinamicaDataTable("insert into gw_penduras_excluidas (idloja,cod_cliente,nome_cliente,telefone,datahora,data_base,codigo_operador,nome_operador,numero_caixa,periodo,modulo,numero_abertura,cupom,total_produto,servico,desconto,liquido,pago,numero_pedido,valor_pendura,fechado) select idloja,cod_cliente,nome_cliente,telefone,datahora,data_base,codigo_operador,nome_operador,numero_caixa,periodo,modulo,numero_abertura,cupom,total_produto,servico,desconto,liquido,pago,numero_pedido,valor_pendura,fechado from gw_penduras where numero_pedido='" & NumeroPedido & "' and cod_cliente='" & codigoCliente & "'", numero)
-                                RealizaConecaoMysqlDinamicaDataTable("update gw_penduras_excluidas set motivo='" & TextoSql(UCase(txtmotivo.Text)) & "',codigo_gerente='" & CodigoGerente & "',nome_gerente='" & NomeGerente & "',datahora_excluido='" & ObterDataHoraPadraoMysql() & "' where numero_pedido='" & NumeroPedido & "' and cod_cliente='" & codigoCliente & "'", numero)
+                                RealizaConecaoMysqlDinamicaDataTable("update gw_penduras_excluidas set motivo='" & TextoSql(UCase(txtmotivo.Text)) & "',codigo_gerente='" & CodigoGerente & "',nome_gerente='" & TextoSql(NomeGerente) & "',datahora_excluido='" & ObterDataHoraPadraoMysql() & "' where numero_pedido='" & NumeroPedido & "' and cod_cliente='" & codigoCliente & "'", numero)
                                 RealizaConecaoMysqlDinamicaDataTable("delete from gw_penduras where numero_pedido='" & NumeroPedido & "' and cod_cliente='" & codigoCliente & "'", numero)
                             Else
                                 MsgBox("Não foi possível selecionar este cliente no cadastro!", MsgBoxStyle.Critical, "Cydarel")
@@ -906,6 +906,7 @@ GravaGercom:
                                 MsgBox("Ocorreu um erro na abertura do comprovante de cancelamento segue o retorno:" & vbCrLf & EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Cydarel")
                             Else
                                 If EcfRelatorioImprime(sob) = False Then
+                                    EcfRelatorioFecha()
                                     MsgBox("Ocorreu um erro na abertura do comprovante de cancelamento segue o retorno:" & vbCrLf & EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Cydarel")
                                 Else
                                     If EcfRelatorioFecha() = False Then
