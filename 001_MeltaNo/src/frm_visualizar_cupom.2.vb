@@ -38,7 +38,8 @@ Partial Public Class frm_visualizar_cupom
 
             ' One Font instance keeps the current row font family at size 10 and is shared by
             ' header, rows and footer.
-            Dim fonte = New Font(GridView1.Appearance.Row.Font.Name, 10)
+            Dim fonte = GridView1.Appearance.Row.Font
+            If fonte.Size <> 10 Then fonte = New Font(fonte.Name, 10)
             GridView1.Appearance.HeaderPanel.Font = fonte
             GridView1.Appearance.Row.Font = fonte
             GridView1.Appearance.FooterPanel.Font = fonte
@@ -95,7 +96,7 @@ Partial Public Class frm_visualizar_cupom
             data.Columns.Add("Nº Caixa", GetType(Double))
             data.Columns.Add("Cupom", GetType(Double))
             data.Columns.Add("Operador", GetType(String))
-            data.Columns.Add("Data", GetType(String))
+            data.Columns.Add("Data", GetType(DateTime))
             data.Columns.Add("Nª Pedido", GetType(Double))
             data.Columns.Add("Total Venda", GetType(Double))
             data.Columns.Add("Dinheiro", GetType(Double))
@@ -237,6 +238,7 @@ Partial Public Class frm_visualizar_cupom
             For i As Integer = 0 To ChartControl1.Series.Count - 1
                 ChartControl1.Series(i).LabelsVisibility = DevExpress.Utils.DefaultBoolean.True
             Next
+            ChartControl1.SeriesTemplate.LabelsVisibility = DevExpress.Utils.DefaultBoolean.True
 
             ChartControl1.ToolTipEnabled = DevExpress.Utils.DefaultBoolean.False
 
