@@ -23,7 +23,7 @@ Partial Public Class frm_visualizar_cupom
 
 
             data4 = New DataTable
-            data4.Columns.Add("Data", GetType(String))
+            data4.Columns.Add("Data", GetType(DateTime))
             data4.Columns.Add("Atendente", GetType(String))
             data4.Columns.Add("Terminal", GetType(Double))
             data4.Columns.Add("Código", GetType(Double))
@@ -216,6 +216,7 @@ Partial Public Class frm_visualizar_cupom
 
                 .Legend.Visible = False
                 .Dock = DockStyle.Fill
+                .SeriesTemplate.LabelsVisibility = DevExpress.Utils.DefaultBoolean.True
                 For i = 0 To ChartControl2.Series.Count - 1
                     ChartControl2.Series.Item(i).LabelsVisibility = DevExpress.Utils.DefaultBoolean.True
                 Next
