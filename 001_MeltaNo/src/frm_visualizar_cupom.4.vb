@@ -122,7 +122,7 @@ Partial Public Class frm_visualizar_cupom
                         dtperdas = Nothing
                         ' Losses are matched by opening number and the CAIXA sector and grouped
                         ' per product. Null totals are skipped.
-                        dtperdas = RealizaConecaoMysqlDinamicaDataTable("select descricao,sum(qtdinformada_fator_venda) as qtd,preco_venda,(qtdinformada_fator_venda * preco_venda) as total from gw_estoque_perdas where numero_operacao='" & TextoSqlSeguro(dttotais.Rows(i).Item("numero_abertura")) & "' and setor_operacao='" & "CAIXA" & "' and idloja='" & TextoSqlSeguro(Idloja) & "' group by codigo_produto", 1, 30, True)
+                        dtperdas = RealizaConecaoMysqlDinamicaDataTable("select descricao,sum(qtdinformada_fator_venda) as qtd,preco_venda,sum(qtdinformada_fator_venda * preco_venda) as total from gw_estoque_perdas where numero_operacao='" & TextoSqlSeguro(dttotais.Rows(i).Item("numero_abertura")) & "' and setor_operacao='" & "CAIXA" & "' and idloja='" & TextoSqlSeguro(Idloja) & "' group by codigo_produto", 1, 30, True)
                         If dtperdas.Rows.Count > 0 Then
                             For p As Integer = 0 To dtperdas.Rows.Count - 1
                                 If Not IsDBNull(dtperdas.Rows(p).Item("total")) Then
@@ -150,7 +150,7 @@ Partial Public Class frm_visualizar_cupom
                         dtb = Nothing
                         ' Payments and withdrawals are matched by both register and opening, so
                         ' they stay tied to the same shift as the takings.
-                        dtb = RealizaConecaoMysqlDinamicaDataTable("select sum(valor) as valor,setor from gw_pagamento_caixa where numero_caixa='" & TextoSqlSeguro(dttotais.Rows(i).Item("numero_caixa")) & "' and numero_abertura='" & TextoSqlSeguro(dttotais.Rows(i).Item("numero_abertura")) & "' and excluido=0 group by setor", 1, 30, True)
+                        dtb = RealizaConecaoMysqlDinamicaDataTable("select sum(valor) as valor,setor from gw_pagamento_caixa where numero_caixa='" & TextoSqlSeguro(dttotais.Rows(i).Item("numero_caixa")) & "' and numero_abertura='" & TextoSqlSeguro(dttotais.Rows(i).Item("numero_abertura")) & "' and excluido=0 and idloja='" & TextoSqlSeguro(Idloja) & "' group by setor", 1, 30, True)
 
                         If dtb.Rows.Count > 0 Then
                             ' These are reset for each register because the variables live outside
@@ -170,9 +170,7 @@ Partial Public Class frm_visualizar_cupom
                                 Else
 
                                     If Not IsDBNull(dtb.Rows(r).Item("Valor")) Then
-                                        pagtos = dtb.Rows(r).Item("Valor")
-                                    Else
-                                        pagtos = 0
+                                        pagtos = pagtos + CDbl(dtb.Rows(r).Item("Valor"))
                                     End If
                                 End If
                             Next
