@@ -10,6 +10,8 @@ Imports MeltaNo.MdlLicenca
 Partial Public Class frm_visualizar_cupom
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private fonteNegrito As Font
+
     ''' <summary>
     ''' Gives Nothing back as an empty string and escapes everything else, because every SQL
     ''' statement in this form is built by concatenating values inside single-quoted literals.
@@ -26,6 +28,7 @@ Partial Public Class frm_visualizar_cupom
     ''' rows in gw_calculadora for this register, and the print is queued at the end.
     ''' </summary>
     Private Sub ImprimirResumoProduto()
+        Dim RelatorioAberto As Boolean = False
         Try
 
             ' An empty grid returns before the confirmation prompt, so nothing is cleared or
@@ -61,6 +64,7 @@ Partial Public Class frm_visualizar_cupom
                     MsgBox("Ocorreu um erro no retorno do ecf:" + Chr(13) + Chr(10) + EcfMensagemErroRetorno, vbCritical, "Cydarel")
                     Exit Sub
                 End If
+                RelatorioAberto = True
             Else
 
                 ' Clears this register's earlier queue rows so the queued print holds only this
@@ -97,9 +101,9 @@ Partial Public Class frm_visualizar_cupom
             Dim rowhandle As Integer = GridView5.GetVisibleRowHandle(x)
             Do While Not rowhandle = DevExpress.XtraGrid.GridControl.InvalidRowHandle
                 If GridView5.IsGroupRow(rowhandle) Then
-                    ' The subtotal and the new group's heading are written together. This happens
-                    ' only when product rows were written since the last group row. The group
-                    ' counters then restart.
+                    ' The subtotal and the new group's heading are written together when product
+                    ' rows were written since the last group row; otherwise only the heading is
+                    ' written. The group counters then restart.
                     If gravou = True Then
 
                         ' Twenty spaces put the subtotal under the quantity column of the product
@@ -130,6 +134,18 @@ Partial Public Class frm_visualizar_cupom
                         total_qtd = 0
                         total_valor = 0
                         gravou = False
+                    Else
+                        nome_grupo = "<e>" & GridView5.GetGroupRowValue(rowhandle).ToString & "</e>"
+
+                        If ModeloEmissorCupomFiscal = "ECF" Then
+                            If EcfRelatorioImprime(nome_grupo) = False Then
+                                Me.Enabled = True
+                                MsgBox("Ocorreu um erro no retorno do ecf:" + Chr(13) + Chr(10) + EcfMensagemErroRetorno, vbCritical, "Cydarel")
+                                Exit Sub
+                            End If
+                        Else
+                            RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & TextoSql(NumeroCaixa) & "','" & TextoSql(nome_grupo) & "')", 1, 30, True)
+                        End If
                     End If
 
 
@@ -239,6 +255,7 @@ Partial Public Class frm_visualizar_cupom
 
             If ModeloEmissorCupomFiscal = "ECF" Then
 
+                RelatorioAberto = False
                 If EcfRelatorioFecha() = False Then
                     Me.Enabled = True
                     MsgBox("Ocorreu um erro no retorno do ecf:" + Chr(13) + Chr(10) + EcfMensagemErroRetorno, vbCritical, "Cydarel")
@@ -255,6 +272,10 @@ Partial Public Class frm_visualizar_cupom
 
         Catch ex As Exception
             GravaErroGeral(Err.Number, Err.Description, ex)
+        Finally
+            If RelatorioAberto = True Then
+                EcfRelatorioFecha()
+            End If
         End Try
 
     End Sub
@@ -274,7 +295,10 @@ Partial Public Class frm_visualizar_cupom
             If GridView1.GetRowCellValue(e.RowHandle, "Excluido") = "SIM" Then
                 e.Appearance.BackColor = Color.Red
                 e.Appearance.ForeColor = Color.White
-                e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+                If fonteNegrito Is Nothing Then
+                    fonteNegrito = New Font(e.Appearance.Font, FontStyle.Bold)
+                End If
+                e.Appearance.Font = fonteNegrito
 
             End If
 
@@ -293,5 +317,12 @@ Partial Public Class frm_visualizar_cupom
 
     Private Sub BarButtonItem5_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem5.ItemClick
         VoltaTela()
+    End Sub
+
+    Private Sub frm_visualizar_cupom_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        If fonteNegrito IsNot Nothing Then
+            fonteNegrito.Dispose()
+            fonteNegrito = Nothing
+        End If
     End Sub
 End Class
