@@ -213,12 +213,12 @@ Partial Module mdlfuncoesgerais
             Dim strHorasPassagemAux As Double
             Dim strHorasPassagem As String
             If strMinutosPassagem >= 60 Then
-                strHorasPassagemAux = strMinutosPassagem - 59
-                strHorasPassagem = "01:" & Format(strHorasPassagemAux, "00")
+                strHorasPassagemAux = strMinutosPassagem Mod 60
+                strHorasPassagem = Format(Int(strMinutosPassagem / 60), "00") & ":" & Format(strHorasPassagemAux, "00")
             Else
                 strHorasPassagem = "00:" & Format(minutos, "00")
             End If
-            Return Date.Now & CDate(strHorasPassagem)
+            Return CStr(Date.Now.AddMinutes(strMinutosPassagem))
         Catch ex As Exception
             GravaErroGeral(Err().Number, Err().Description, ex)
         End Try
@@ -242,6 +242,7 @@ Partial Module mdlfuncoesgerais
                     mod2NotaFiscal = Nothing
                 Catch ex As Exception
                     mod2NotaFiscal = Nothing
+                    Return False
                 End Try
             End If
             Return True
