@@ -104,6 +104,7 @@ Partial Module mdlfuncoesgerais
 
             End If
         Catch ex As Exception
+            GravaErroGeral(CStr(Err.Number), Err.Description, ex)
             Return False
         End Try
 
@@ -168,6 +169,7 @@ Partial Module mdlfuncoesgerais
                 Return 0
             End If
         Catch ex As Exception
+            GravaErroGeral(CStr(Err.Number), Err.Description, ex)
             Return 0
         End Try
     End Function
@@ -215,7 +217,7 @@ Partial Module mdlfuncoesgerais
                                         If RsTabela3.HasRows = True Then
                                             RsTabela3.Read()
                                             If CDbl(RsTabela3!preco_compra) > 0 Then
-                                                ValorUnitario = CDbl(RsTabela3!preco_compra) / CDbl(RsTabela3!fator_conversao)
+                                                ValorUnitario = CDbl(RsTabela3!preco_compra) / IIf(CDbl(RsTabela3!fator_conversao) = 0, 1, CDbl(RsTabela3!fator_conversao))
                                             Else
                                                 ValorUnitario = 0
                                             End If
