@@ -71,7 +71,7 @@ Module mdlTef
 
         Try
 
-            Dim Data As Decimal = 2
+            Dim Data As Decimal = CDec(ValorTransacao)
             Dim Documento As String = "0"
             Dim Resposta As Boolean = False
             TefAcbr.ExibirMsgAutenticacao = True
