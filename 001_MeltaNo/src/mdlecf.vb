@@ -578,7 +578,7 @@ Partial Module mdlecf
                 If dtrg.Rows.Count > 0 Then
                     For i As Integer = 0 To dtrg.Rows.Count - 1
                         If ProdutoLancado = False Then
-                            ' Code 9999 bypasses the fraction check in both passes.
+                            ' Code 9999 bypasses the fraction check and is sold in the first pass only.
                             If dtrg.Rows(i).Item("codigo_produto") <> "9999" Then
                                 If ProdutoEFracionado(dtrg.Rows(i).Item("codigo_produto")) = True Then
                                     Continue For
@@ -589,6 +589,8 @@ Partial Module mdlecf
                                 If ProdutoEFracionado(dtrg.Rows(i).Item("codigo_produto")) = False Then
                                     Continue For
                                 End If
+                            Else
+                                Continue For
                             End If
                         End If
                         frm_vendas_recebimento.prgbarra.Caption = "Imprimindo Produto: " & dtrg.Rows(i).Item("codigo_produto")
