@@ -176,11 +176,7 @@ Partial Module mdlfuncoesgerais
             End If
 
             If ModoContingenciaEcf = False Then
-                If VendasImprimirReciboPendura(NumeroPedidoBaixa) = False Then
-                    If EcfSangriaIncluir(TotalPendura, "PENDURA") = False Then
-                        MsgBox("Ocorreu um erro na sandria da Pendura segue o retorno do ECF:" & vbNewLine & EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Cydarel")
-                    End If
-                End If
+                VendasImprimirReciboPendura(NumeroPedidoBaixa)
             Else
                 ' In contingency mode the receipt is printed as many times as configured, and no
                 ' withdrawal is logged on the fiscal printer. A non-numeric setting raises an
