@@ -13,8 +13,9 @@ Partial Module mdlfuncoesgerais
 
     ''' <summary>
     ''' Prints one credit receipt per configured copy for the order's pendura. Returns False when
-    ''' the customer row is missing, when the ECF report cannot be opened or printed, or when an
-    ''' exception occurs. It returns True without printing when the order has no pendura rows.
+    ''' the customer row is missing, when the ECF report or the non-fiscal receipt cannot be
+    ''' printed, or when an exception occurs. It returns True without printing when the order has
+    ''' no pendura rows.
     ''' </summary>
     Public Function VendasImprimirReciboPendura(ByVal NumeroPedidoPendura As String) As Boolean
 
@@ -31,6 +32,7 @@ Partial Module mdlfuncoesgerais
         Dim CodCliente As String
         Dim numerolinha As Integer
         Dim DescOBS As String
+        Dim NumeroImpressaoPendura As String
         Try
             Cont = 0
             'Gera o número randomico para o pedido
@@ -43,13 +45,13 @@ Partial Module mdlfuncoesgerais
             If TabelaPenduras.Rows.Count > 0 Then
                 For Cont = 0 To TabelaPenduras.Rows.Count - 1
                     CodCliente = TabelaPenduras.Rows(Cont).Item("cod_cliente")
-                    TabelaCliente = RealizaConecaoMysqlDinamicaDataTable("select * from gw_clientes where id='" & TextoSqlSeguro(TabelaPenduras.Rows(0).Item("cod_cliente")) & "'", 1, 30, True)
+                    TabelaCliente = RealizaConecaoMysqlDinamicaDataTable("select * from gw_clientes where id='" & TextoSqlSeguro(TabelaPenduras.Rows(Cont).Item("cod_cliente")) & "'", 1, 30, True)
                     If TabelaCliente.Rows.Count > 0 Then
                         ' Stored saldo is already the balance after this charge, so the previous
                         ' balance is rebuilt by adding valor_pendura back: saldo 50,00 and pendura
                         ' 20,00 print Saldo Anterior 70,00, Total Pendurado 20,00 and Saldo Atual
                         ' 50,00.
-                        SaldoAtualPlusPendura = CDbl(TabelaCliente.Rows(0).Item("saldo")) + CDbl(TabelaPenduras.Rows(0).Item("valor_pendura"))
+                        SaldoAtualPlusPendura = CDbl(TabelaCliente.Rows(0).Item("saldo")) + CDbl(TabelaPenduras.Rows(Cont).Item("valor_pendura"))
                         SaldoLiquidoCliente = TabelaCliente.Rows(0).Item("saldo")
                         SaldoLiquidoClienteStr = FormataMoedaBrasil2CasasDecimais(SaldoLiquidoCliente)
                         SaldoAtualStr = FormataMoedaBrasil2CasasDecimais(SaldoAtualPlusPendura)
@@ -79,8 +81,8 @@ Partial Module mdlfuncoesgerais
                             numerolinha = 48 - (15 + Len(SaldoAtualStr))
                             DescOBS = DescOBS & "Saldo Anterior:" & Space(numerolinha) & SaldoAtualStr & Chr(13) + Chr(10)
                             ' Same right alignment, with 16 for the width of "Total Pendurado:".
-                            numerolinha = 48 - (16 + Len(FormataMoedaBrasil2CasasDecimais(TabelaPenduras.Rows(0).Item("valor_pendura"))))
-                            DescOBS = DescOBS & "Total Pendurado:" & Space(numerolinha) & FormataMoedaBrasil2CasasDecimais(TabelaPenduras.Rows(0).Item("valor_pendura")) & Chr(13) + Chr(10)
+                            numerolinha = 48 - (16 + Len(FormataMoedaBrasil2CasasDecimais(TabelaPenduras.Rows(Cont).Item("valor_pendura"))))
+                            DescOBS = DescOBS & "Total Pendurado:" & Space(numerolinha) & FormataMoedaBrasil2CasasDecimais(TabelaPenduras.Rows(Cont).Item("valor_pendura")) & Chr(13) + Chr(10)
                             ' Same right alignment, with 12 for the width of "Saldo Atual:".
                             numerolinha = 48 - (12 + Len(SaldoLiquidoClienteStr))
                             DescOBS = DescOBS & "Saldo Atual:" & Space(numerolinha) & SaldoLiquidoClienteStr & Chr(13) + Chr(10)
@@ -96,16 +98,25 @@ Partial Module mdlfuncoesgerais
                                     End If
                                     'Imprime a via avulsa
                                     If EcfRelatorioImprime(DescOBS) = False Then
+                                        EcfRelatorioFecha()
                                         MsgBox("Não foi possível selecionar o cliente com o Código: " & CodCliente & ",operação cancelada!", MsgBoxStyle.Critical, "Cydarel")
                                         Return False
                                     End If
                                     EcfRelatorioFecha()
                                 Else
                                     'Caso esteja em contingência temos que emitir pela impressora não fiscal
-                                    Call ImpressaoGeralNaoFiscal(GeraNumeroImpressao, DescOBS, True)
+                                    NumeroImpressaoPendura = GeraNumeroImpressao()
+                                    If IsNumeric(NumeroImpressaoPendura) = False OrElse ImpressaoGeralNaoFiscal(NumeroImpressaoPendura, DescOBS, True) = False Then
+                                        MsgBox("Ocorreu um erro na impressão do Comprovante de Pendura!", MsgBoxStyle.Critical, "Cydarel")
+                                        Return False
+                                    End If
                                 End If
                             Else
-                                Call ImpressaoGeralNaoFiscal(GeraNumeroImpressao, DescOBS, True)
+                                NumeroImpressaoPendura = GeraNumeroImpressao()
+                                If IsNumeric(NumeroImpressaoPendura) = False OrElse ImpressaoGeralNaoFiscal(NumeroImpressaoPendura, DescOBS, True) = False Then
+                                    MsgBox("Ocorreu um erro na impressão do Comprovante de Pendura!", MsgBoxStyle.Critical, "Cydarel")
+                                    Return False
+                                End If
                             End If
                             DescOBS = ""
                         Next
@@ -327,6 +338,7 @@ Partial Module mdlfuncoesgerais
                             DescOBS = DescOBS & "------------------------------------------------" & Chr(13) + Chr(10)
                             If ModeloEmissorCupomFiscal = "ECF" Then
                                 If EcfRelatorioImprime(DescOBS) = False Then
+                                    EcfRelatorioFecha()
                                     MsgBox("Ocorreu um erro na impressão do documento segue o retorno do ecf:" & Chr(13) & Chr(10) & EcfMensagemErroRetorno & Chr(13) & Chr(10) & "Operação cancelada!", MsgBoxStyle.Critical, "Cydarel")
                                     Return False
                                 End If
