@@ -162,6 +162,7 @@ Partial Module mdlfuncoesgerais
                 Else
                     ImpressaoGeralNaoFiscal(GeraNumeroImpressao(), TextoImpressao & vbNewLine, True)
                 End If
+                Return True
             End If
 
 
@@ -194,7 +195,7 @@ Partial Module mdlfuncoesgerais
                                 ' Ticket amounts are counted with credit further down.
                                 ValorTicket = TableControleRepique.Rows(i).Item("valor")
                             Case "CREDITO", "DEBITO", "CARTAO"
-                                ValorCredito = TableControleRepique.Rows(i).Item("valor")
+                                ValorCredito = ValorCredito + TableControleRepique.Rows(i).Item("valor")
                             Case "CHEQUE"
                                 ' Cheque amounts are held in ValorDinheiro.
                                 ValorDinheiro = TableControleRepique.Rows(i).Item("valor")
