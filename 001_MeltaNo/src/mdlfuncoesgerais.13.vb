@@ -297,6 +297,7 @@ Partial Module mdlfuncoesgerais
                         End If
 
                         If EcfRelatorioImprime(Mensagem) = False Then
+                            EcfRelatorioFecha()
                             MsgBox("Ocorreu um erro na impressora fiscal segue o retorno:" & vbNewLine & mdlecf.EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Cydarel")
                             Return False
                         End If
@@ -348,10 +349,11 @@ Partial Module mdlfuncoesgerais
 
                             If ModeloEmissorCupomFiscal = "ECF" Then
 
-                                Mensagem = Mensagem & VariavelTabela.Rows(LinhaHistorico)("descricao") & Space(TotalLinhaNaoFiscal) & mdlFuncoesGerais.FormataMoedaBrasil2CasasDecimais(VariavelTabela.Rows(LinhaHistorico)("valor"))
+                                Mensagem = Mensagem & VariavelTabela.Rows(LinhaHistorico)("descricao") & Space(TotalLinhaNaoFiscal) & mdlFuncoesGerais.FormataMoedaBrasil2CasasDecimais(VariavelTabela.Rows(LinhaHistorico)("valor")) & vbNewLine
 
 
                                 If EcfRelatorioImprime(Mensagem) = False Then
+                                    EcfRelatorioFecha()
                                     MsgBox("Ocorreu um erro na impressora fiscal segue o retorno:" & vbNewLine & mdlecf.EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Cydarel")
                                     Return False
                                 End If
@@ -396,6 +398,7 @@ Partial Module mdlfuncoesgerais
                         If ModeloEmissorCupomFiscal = "ECF" Then
 
                             If EcfRelatorioImprime(Mensagem) = False Then
+                                EcfRelatorioFecha()
                                 MsgBox("Ocorreu um erro na impressora fiscal segue o retorno:" & vbNewLine & mdlecf.EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Cydarel")
                                 Return False
                             End If
@@ -415,6 +418,12 @@ Partial Module mdlfuncoesgerais
                     End If
 
                 Else
+
+                    If UsouImpressoraNaoFiscal = False And ModeloEmissorCupomFiscal = "ECF" Then
+                        EcfRelatorioFecha()
+                    Else
+                        ImpressaoGeralNaoFiscal(CupomNaoFiscal, Mensagem, True)
+                    End If
 
                     MsgBox("Ocorreu um erro na impressora fiscal segue o retorno:" & vbNewLine & mdlecf.EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Cydarel")
                     Return False
