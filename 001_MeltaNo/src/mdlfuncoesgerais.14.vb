@@ -321,7 +321,7 @@ Partial Module mdlfuncoesgerais
 
                     ' One log row per product, with qtd and total summed across that product's
                     ' lines.
-                    dtbItens = RealizaConecaoMysqlDinamicaDataTable("select codigo_produto,descricao_produto,sum(qtd) as qtd,unitario,sum(total) as total from gw_balcao_temp where idloja='" & TextoMysql(Idloja) & "' and numero_pedido='" & TextoMysql(NumeroPedidoCancela) & "' and excluido=0 group by codigo_produto", 1, 30, True)
+                    dtbItens = RealizaConecaoMysqlDinamicaDataTable("select codigo_produto,descricao_produto,sum(qtd) as qtd,unitario,sum(total) as total from gw_balcao_temp where idloja='" & TextoMysql(Idloja) & "' and numero_pedido='" & TextoMysql(NumeroPedidoCancela) & "' and excluido=0 and baixa=0 and espera=0 group by codigo_produto", 1, 30, True)
 
                     If dtbItens.Rows.Count > 0 Then
                         For lngCont As Integer = 0 To dtbItens.Rows.Count - 1
