@@ -56,7 +56,7 @@ Partial Module mdlfuncoesgerais
                 End If
 
                 If HabilitarCampoSoma = True Then
-                    coluna.UnboundType = UnboundColumnType.Decimal
+                    coluna.UnboundType = UnboundColumnType.Bound
                     ' When tipoSoma is left as Nothing it becomes the enum's zero value, which in
                     ' SummaryItemType is Sum. The footer total only shows if ExibirRodape was True
                     ' on the call that cleared the grid.
