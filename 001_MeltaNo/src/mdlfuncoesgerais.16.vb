@@ -65,7 +65,7 @@ Partial Module mdlfuncoesgerais
                         ' paid in full, leaving 10.00. The second gets valor_pago 10.00 and a
                         ' liquido_pendura of 5.00.
                         If LimiteRecebimento >= ValorLinha Then 'pagamento integral
-                            LimiteRecebimento = LimiteRecebimento - ValorLinha
+                            LimiteRecebimento = Math.Round(LimiteRecebimento - ValorLinha, 2)
                             'grava o pagamento da penduras
                             RealizaConecaoMysqlDinamicaDataTable("update gw_penduras set pago=1,datahora_pag='" & ObterDataAtualPadraoMysql() & "',database_pag='" & MySqlHelper.EscapeString(DataBaseMovimentoCaixa & "") & "',valor_pago='" & FormataMoedaMysql(ValorLinha) & "',numero_abertura_pag='" & MySqlHelper.EscapeString(NumeroFechamentoCaixa & "") & "',liquido_pendura='" & "0" & "' where id='" & MySqlHelper.EscapeString(TablePendura.Rows(contador).Item("id") & "") & "'", 1, 30, True)
                             'gravar histórico
@@ -236,15 +236,15 @@ Partial Module mdlfuncoesgerais
 
 
                         StringImpressao = "Comprovante de Crédito Pendura" & vbNewLine
-                        StringImpressao = StringImpressao & "Cód: " & TableImpressao.Rows(0).Item("cod_cliente") & vbNewLine
-                        StringImpressao = StringImpressao & "Nome Cliente: " & TableImpressao.Rows(0).Item("nome_cliente") & vbNewLine
-                        StringImpressao = StringImpressao & "Telefone: " & TableImpressao.Rows(0).Item("Telefone") & vbNewLine
-                        StringImpressao = StringImpressao & "Data Hora: " & TableImpressao.Rows(0).Item("DataHora") & vbNewLine
-                        StringImpressao = StringImpressao & "Nº Caixa: " & TableImpressao.Rows(0).Item("numero_caixa") & vbNewLine
-                        StringImpressao = StringImpressao & "Op: " & TableImpressao.Rows(0).Item("nome_operador") & vbNewLine
+                        StringImpressao = StringImpressao & "Cód: " & TableImpressao.Rows(contador).Item("cod_cliente") & vbNewLine
+                        StringImpressao = StringImpressao & "Nome Cliente: " & TableImpressao.Rows(contador).Item("nome_cliente") & vbNewLine
+                        StringImpressao = StringImpressao & "Telefone: " & TableImpressao.Rows(contador).Item("Telefone") & vbNewLine
+                        StringImpressao = StringImpressao & "Data Hora: " & TableImpressao.Rows(contador).Item("DataHora") & vbNewLine
+                        StringImpressao = StringImpressao & "Nº Caixa: " & TableImpressao.Rows(contador).Item("numero_caixa") & vbNewLine
+                        StringImpressao = StringImpressao & "Op: " & TableImpressao.Rows(contador).Item("nome_operador") & vbNewLine
                         StringImpressao = StringImpressao & "Nº Pedido: " & NumeroPedidoRecibo & vbNewLine
                         StringImpressao = StringImpressao & "------------------------------------------------" & vbNewLine
-                        SaldoAnteriorConvert = FormataMoedaBrasil2CasasDecimais(TableImpressao.Rows(0).Item("saldo_anterior"))
+                        SaldoAnteriorConvert = FormataMoedaBrasil2CasasDecimais(TableImpressao.Rows(contador).Item("saldo_anterior"))
                         ' Lines are padded to 48 columns, and 15 is the length of "Saldo
                         ' Anterior:". Example: a value of "1.234,56" (8 chars) gets 25 spaces. If
                         ' a value is longer than 33 chars, Space gets a negative count and throws,
@@ -252,12 +252,12 @@ Partial Module mdlfuncoesgerais
                         EspacoImpressao = 48 - (15 + Len(SaldoAnteriorConvert))
                         StringImpressao = StringImpressao & "Saldo Anterior:" & Space(EspacoImpressao) & SaldoAnteriorConvert & vbNewLine
 
-                        CreditoConvert = FormataMoedaBrasil2CasasDecimais(TableImpressao.Rows(0).Item("credito"))
+                        CreditoConvert = FormataMoedaBrasil2CasasDecimais(TableImpressao.Rows(contador).Item("credito"))
                         ' 8 is the length of "Crédito:".
                         EspacoImpressao = 48 - (8 + Len(CreditoConvert))
                         StringImpressao = StringImpressao & "Crédito:" & Space(EspacoImpressao) & CreditoConvert & vbNewLine
 
-                        SaldoAtualConvert = FormataMoedaBrasil2CasasDecimais(TableImpressao.Rows(0).Item("saldo_atual"))
+                        SaldoAtualConvert = FormataMoedaBrasil2CasasDecimais(TableImpressao.Rows(contador).Item("saldo_atual"))
                         ' 12 is the length of "Saldo Atual:".
                         EspacoImpressao = 48 - (12 + Len(SaldoAtualConvert))
                         StringImpressao = StringImpressao & "Saldo Atual:" & Space(EspacoImpressao) & SaldoAtualConvert & vbNewLine
@@ -266,6 +266,7 @@ Partial Module mdlfuncoesgerais
 
                         If ModeloEmissorCupomFiscal = "ECF" And Not ModoContingenciaEcf Then ''rotina nova para abrir o relatório gerencial e jogar as mensagens
                             If Not EcfRelatorioImprime(StringImpressao) Then
+                                EcfRelatorioFecha()
                                 MsgBox("Ocorreu um no ecf segue o retorno:" & vbNewLine & EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Cydarel")
                                 Return False
                             End If
