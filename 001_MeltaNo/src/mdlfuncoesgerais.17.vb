@@ -73,8 +73,8 @@ Partial Module mdlfuncoesgerais
             AddHandler compositeLink1.CreateMarginalHeaderArea, AddressOf PrintableComponentLink1_CreateInnerPageHeaderArea
 
             Dim caminho As String = System.Environment.CurrentDirectory
-            If Not Directory.Exists(Environment.CurrentDirectory + "\TempImg") Then
-                Directory.CreateDirectory(Environment.CurrentDirectory + "\TempImg")
+            If Not Directory.Exists(Application.StartupPath + "\TempImg") Then
+                Directory.CreateDirectory(Application.StartupPath + "\TempImg")
             End If
 
             ' The logo is cached per store as Idloja.jpg. Once the file exists it is reused and
@@ -98,12 +98,13 @@ Partial Module mdlfuncoesgerais
             ' If no logo file exists, Images stays empty and the [Image 0] placeholder in the
             ' header has nothing to show.
             If System.IO.File.Exists(caminho) Then
-                Dim tempImage As New System.Drawing.Bitmap(caminho)
+                Using tempImage As New System.Drawing.Bitmap(caminho)
                 Dim myCallback As New System.Drawing.Image.GetThumbnailImageAbort(AddressOf ThumbnailCallback)
                 ' The thumbnail is a fixed 100 by 35 pixels, so the logo's aspect ratio is not
                 ' kept. The abort delegate is required by GetThumbnailImage.
                 Dim myThumbnail As System.Drawing.Image = tempImage.GetThumbnailImage(100, 35, myCallback, System.IntPtr.Zero)
                 compositeLink1.Images.Add(myThumbnail)
+                End Using
             End If
 
             If Grafico <> "" Then
