@@ -112,7 +112,7 @@ Partial Module mdlfuncoesgerais
                 ' e.g. 24 / 12 = 2. A purchase price of zero or less gives a cost of 0.
                 If CDbl(TabelaProduto.Rows(0)("preco_compra")) > 0 Then
                     ' calcula preço por pra rede
-                    ValorCusto = CDbl(TabelaProduto.Rows(0)("preco_compra")) / CDbl(TabelaProduto.Rows(0)("fator_conversao"))
+                    ValorCusto = CDbl(TabelaProduto.Rows(0)("preco_compra")) / FatorConversao
                 Else
                     ValorCusto = 0
                 End If
@@ -227,7 +227,7 @@ Partial Module mdlfuncoesgerais
                                     ' The quantity travels as a string and is read back as a
                                     ' Double in AlteracaoEstoqueProdutoDireto, using the current
                                     ' culture both ways.
-                                    Qtd = QtdInsumo * QtdProdutoFT
+                                    Qtd = QtdInsumo * QtdProdutoFT * CDbl(QtdBaixaEstoque)
 
                                     ' A failed reduction is handed to AlteracaoEstoqueErro and the
                                     ' loop continues, so the other components are still reduced.
