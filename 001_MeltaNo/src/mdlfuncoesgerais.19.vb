@@ -9,6 +9,7 @@ Partial Module mdlfuncoesgerais
     ''' without a check, or a negative Space count, also ends up in the Catch.
     ''' </summary>
     Public Function VendasImprimirFitaFechamento(ByVal NumeroFechamentoImpressao As String) As Boolean
+        Dim RelatorioAberto As Boolean
         Try
             Dim dtFechamentoTemp As New DataTable
             Dim dtFechamento As New DataTable
@@ -72,7 +73,6 @@ Partial Module mdlfuncoesgerais
             Dim strCartaoTotal As String
             Dim AtivaEcf As Boolean
             Dim Impressora_Liberada As Boolean
-            Dim RelatorioAberto As Boolean
             Dim RelatorioFechado As Boolean
             Dim ImpressoraLigada As Boolean
             Dim GLAtiv As Boolean
@@ -195,8 +195,8 @@ ImpressaoProducao_inicial:
                 GLInst = "Fechamento n: " + "<e>" + NumeroFechamentoImpressao + "</e>"
 
                 ' Every printed line follows the same pattern. On failure the driver message is
-                ' shown and the method returns False at once. Later lines are not printed and
-                ' EcfRelatorioFecha is not called on that path.
+                ' shown and the method returns False at once. Later lines are not printed, and
+                ' the Finally closes the report.
                 GLAtiv = EcfRelatorioImprime(GLInst)
                 If GLAtiv = False Then
                     MsgBox("Ocorreu um erro na impressão do fechamento segue o retorno:" + EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Cydarel")
@@ -1495,7 +1495,7 @@ ImpressaoProducao_inicial:
                 GLInst = ""
                 ' All payment lines, their total and the separator are joined with CR LF and sent
                 ' in a single print call. One failure therefore drops the whole block.
-                dtpagamento = RealizaConecaoMysqlDinamicaDataTable("select descricao,valor from gw_pagamento_caixa where excluido=0 and numero_abertura='" & NumeroFechamentoSql & "' and setor='PAGAMENTO'", 1, 30, True)
+                dtpagamento = RealizaConecaoMysqlDinamicaDataTable("select descricao,valor from gw_pagamento_caixa where excluido=0 and numero_abertura='" & NumeroFechamentoSql & "' and setor='PAGAMENTO' and idloja='" & Idloja & "'", 1, 30, True)
                 If dtpagamento.Rows.Count > 0 Then
                     For Contador = 0 To dtpagamento.Rows.Count - 1
                         StrValorFormatado = dtpagamento.Rows(Contador)("Valor")
@@ -1528,7 +1528,7 @@ ImpressaoProducao_inicial:
                 dtpagamento = Nothing
                 ' Same single-call layout for withdrawals. Each description is cut to 30 chars and
                 ' right-aligned against TamanhoLinha.
-                dtpagamento = RealizaConecaoMysqlDinamicaDataTable("select descricao,valor from gw_pagamento_caixa where excluido=0 and numero_abertura='" & NumeroFechamentoSql & "' and setor='RETIRADA'", 1, 30, True)
+                dtpagamento = RealizaConecaoMysqlDinamicaDataTable("select descricao,valor from gw_pagamento_caixa where excluido=0 and numero_abertura='" & NumeroFechamentoSql & "' and setor='RETIRADA' and idloja='" & Idloja & "'", 1, 30, True)
                 If dtpagamento.Rows.Count > 0 Then
                     For Contador = 0 To dtpagamento.Rows.Count - 1
                         StrValorFormatado = dtpagamento.Rows(Contador)("Valor")
@@ -2042,6 +2042,7 @@ ImpressaoProducao_inicial:
                 mensagemVenda = ""
                 ' The management report is closed only after every line above succeeded. Paper is
                 ' cut only after a successful close, and only when CorteManualEcf is set.
+                RelatorioAberto = False
                 RelatorioFechado = EcfRelatorioFecha()
                 If RelatorioFechado = False Then
                     MsgBox("Ocorreu um erro na impressão do fechamento segue o retorno:" + EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Cydarel")
@@ -2060,6 +2061,10 @@ ImpressaoProducao_inicial:
             ' printer is left wherever the last successful line put it.
             GravaErroGeral(Err.Number, Err.Description, ex)
             Return False
+        Finally
+            If RelatorioAberto = True Then
+                EcfRelatorioFecha()
+            End If
         End Try
     End Function
 
