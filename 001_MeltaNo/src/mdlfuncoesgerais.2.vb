@@ -99,6 +99,7 @@ Partial Module mdlfuncoesgerais
                 ObterVendasMes = 0
             End If
         Catch ex As Exception
+            GravaErroGeral(Err.Number, Err.Description, ex)
             ObterVendasMes = 0
         End Try
     End Function
@@ -168,7 +169,7 @@ Partial Module mdlfuncoesgerais
         Try
             Dim ValorSistema As String
 
-            ValorSistema = CSng(Valor).ToString("#,###.0000")
+            ValorSistema = CDbl(Valor).ToString("#,###.0000")
 
             FormataMoedaBrasil4CasasDecimais = ValorSistema
         Catch ex As Exception
@@ -180,7 +181,7 @@ Partial Module mdlfuncoesgerais
         Try
             Dim ValorSistema As String
 
-            ValorSistema = CSng(Valor).ToString("#,###.000")
+            ValorSistema = CDbl(Valor).ToString("#,###.000")
 
             FormataMoedaBrasil3CasasDecimais = ValorSistema
         Catch ex As Exception
@@ -219,10 +220,10 @@ Partial Module mdlfuncoesgerais
                 Valor = "0"
             End If
 
-            ' Single precision keeps about seven significant digits, so large codes change:
-            ' 123456789 becomes "000123456792". Fractions are rounded by the format, e.g. 4.6
+            ' Double precision keeps every digit of a twelve-digit code. Fractions are rounded
+            ' by the format, e.g. 4.6
             ' gives "000000000005".
-            ValorSistema = CSng(Valor).ToString("000000000000")
+            ValorSistema = CDbl(Valor).ToString("000000000000")
 
             FormataZeros12Dig = ValorSistema
         Catch ex As Exception
@@ -257,7 +258,7 @@ Partial Module mdlfuncoesgerais
             End If
             ' Five decimals are produced first so TruncaValor has digits to cut. ArredondarValor
             ' picks truncation (False) or rounding (True), e.g. 12.3456 gives "12,34" or "12,35".
-            ValorSistema = CSng(Valor).ToString("#,##0.00000")
+            ValorSistema = CDbl(Valor).ToString("#,##0.00000")
 
             If Not ArredondarValor Then
                 ValorSistema = TruncaValor(ValorSistema)
@@ -268,7 +269,7 @@ Partial Module mdlfuncoesgerais
                 ValorSistema = Math.Round(CDbl(ValorSistema), 2)
             End If
 
-            ValorSistema = CSng(ValorSistema).ToString("#,##0.00")
+            ValorSistema = CDbl(ValorSistema).ToString("#,##0.00")
 
             FormataMoedaBrasil2CasasDecimais = ValorSistema
         Catch ex As Exception
@@ -281,7 +282,7 @@ Partial Module mdlfuncoesgerais
         Try
             Dim ValorSistema As String
 
-            ValorSistema = CSng(Valor).ToString("#,###.0000000000")
+            ValorSistema = CDec(Valor).ToString("#,###.0000000000")
 
             ' Assumes a culture whose group separator is "." and decimal separator is ",".
             ' Removing the dots and turning the comma into a dot gives a MySQL literal, e.g.
@@ -301,7 +302,7 @@ Partial Module mdlfuncoesgerais
         Try
             Dim ValorSistema As String
 
-            ValorSistema = CSng(Valor).ToString("#,###.0000")
+            ValorSistema = CDbl(Valor).ToString("#,###.0000")
 
             ValorSistema = ValorSistema.Replace(".", "")
             ValorSistema = ValorSistema.Replace(",", ".")
@@ -317,7 +318,7 @@ Partial Module mdlfuncoesgerais
         Try
             Dim ValorSistema As String
 
-            ValorSistema = CSng(Valor).ToString("#,###.000")
+            ValorSistema = CDbl(Valor).ToString("#,###.000")
 
             ValorSistema = ValorSistema.Replace(".", "")
             ValorSistema = ValorSistema.Replace(",", ".")
@@ -334,7 +335,7 @@ Partial Module mdlfuncoesgerais
             Dim ValorSistema As String
 
             ' Same separator swap with two decimals; 0 comes out as ".00".
-            ValorSistema = CSng(Valor).ToString("#,###.00")
+            ValorSistema = CDbl(Valor).ToString("#,###.00")
 
             ValorSistema = ValorSistema.Replace(".", "")
             ValorSistema = ValorSistema.Replace(",", ".")
@@ -371,9 +372,10 @@ Partial Module mdlfuncoesgerais
     Public Function ObterDataHoraPadraoMysql()
         Try
             Dim ValorSistema As String
-            ValorSistema = Date.Now.Date.ToString("yyyy-MM-dd")
+            Dim Agora As Date = Date.Now
+            ValorSistema = Agora.Date.ToString("yyyy-MM-dd")
             ' Hour, minute and second are not zero-padded, e.g. 9:05:03 comes out as "9:5:3".
-            ValorSistema = ValorSistema & " " & CStr(Date.Now.Hour) & ":" & CStr(Date.Now.Minute) & ":" & CStr(Date.Now.Second)
+            ValorSistema = ValorSistema & " " & CStr(Agora.Hour) & ":" & CStr(Agora.Minute) & ":" & CStr(Agora.Second)
             ObterDataHoraPadraoMysql = ValorSistema
         Catch ex As Exception
             ObterDataHoraPadraoMysql = ""
