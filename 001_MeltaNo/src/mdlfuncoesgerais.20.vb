@@ -297,10 +297,14 @@ Partial Module mdlfuncoesgerais
 
                         End If
 
+                        Return False
+
                     End If
 
                     ' Cleared again so the next caller starts from False.
                     AutorizacaoGeralOperacao = False
+
+                    Return True
 
                 Else
 
@@ -343,6 +347,8 @@ Partial Module mdlfuncoesgerais
                         End If
 
                     End If
+
+                    Return True
 
                 Else
                     Return False
@@ -444,6 +450,8 @@ Partial Module mdlfuncoesgerais
             objBMP.Dispose()
             Return strImageDesPath
         Catch
+            If objBMP IsNot Nothing Then objBMP.Dispose()
+            If objImage IsNot Nothing Then objImage.Dispose()
             ' Any failure, including a negative size or an unreadable file, returns "". A missing
             ' source exits earlier and returns Nothing.
             Return ""
