@@ -311,9 +311,7 @@ Partial Module mdlfuncoesgerais
             If CondicaoComando <> "" Then
                 dtServico = RealizaConecaoMysqlDinamicaDataTable("select sum(total) as total,sum(servico) as servico,mesa from gw_mov_mesas where " & CondicaoComando & " group by mesa", 1, 30, True)
             Else
-                ' Without GROUP BY this aggregate always returns exactly one row. When nothing
-                ' matches, that row has NULL sums, so a zero row is still inserted.
-                dtServico = RealizaConecaoMysqlDinamicaDataTable("select sum(total) as total,sum(servico) as servico,mesa from gw_mov_mesas where excluido=0 and baixa=0 and finalizado=1 and mesa='" & MySqlHelper.EscapeString(If(NumeroMesaCartao, "")) & "'", 1, 30, True)
+                dtServico = RealizaConecaoMysqlDinamicaDataTable("select sum(total) as total,sum(servico) as servico,mesa from gw_mov_mesas where excluido=0 and baixa=0 and finalizado=1 and idloja='" & Idloja & "' and mesa='" & MySqlHelper.EscapeString(If(NumeroMesaCartao, "")) & "' group by mesa", 1, 30, True)
 
             End If
             If dtServico.Rows.Count > 0 Then
