@@ -87,6 +87,7 @@ Partial Module mdlfuncoesgerais
                     RealizaConecaoMysqlDinamicaDataTable("insert into gw_fechadas_mesas (idloja,numero_caixa,numero_pedido,numero_abertura,codigo_operador,nome_operador,datahora,data_base,periodo,mesa,cooecf,status_ecf,qtd_pessoas,modo,total_produto,servico,desconto,liquido) values ('" & Idloja & "','" & NumeroCaixa & "','" & MySqlHelper.EscapeString(Convert.ToString(DtPedidoAux.Rows(i).Item("numero_pedido"))) & "','" & MySqlHelper.EscapeString(If(NumeroFechamentoCaixa, "")) & "','" & MySqlHelper.EscapeString(If(CodigoUsuarioAbertura, "")) & "','" & MySqlHelper.EscapeString(If(NomeUsuarioAbertura, "")) & "','" & ObterDataHoraPadraoMysql() & "','" & MySqlHelper.EscapeString(If(DataBaseMovimentoCaixa, "")) & "','" & MySqlHelper.EscapeString(If(PeriodoCaixa, "")) & "','" & MySqlHelper.EscapeString(Convert.ToString(DtPedidoAux.Rows(i).Item("mesa"))) & "','" & "0" & "','" & "0" & "','" & MySqlHelper.EscapeString(If(NumeroPessoas, "")) & "','" & "" & "','" & FormataMoedaMysql(SubTotal) & "','" & FormataMoedaMysql(TotalServico) & "','" & FormataMoedaMysql(Desconto) & "','" & FormataMoedaMysql(Total) & "')", 1, 30, True)
                 Next
             End If
+            Return True
 
         Catch ex As Exception
             ' Errors are logged and swallowed. Records inserted before a failure stay written.
