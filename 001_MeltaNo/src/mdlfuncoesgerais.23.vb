@@ -17,6 +17,7 @@ Partial Module mdlfuncoesgerais
         Dim servico, total, desconto, acrescimo As Double
         Dim x, z, c As Integer
         Dim DivisaoPorPessoa As Double
+        Dim RelatorioAberto As Boolean = False
         Try
 
             ' Rejects a non-numeric number before anything is sent to the printer.
@@ -43,6 +44,7 @@ Partial Module mdlfuncoesgerais
                     Return False
                 End If
             Loop
+            RelatorioAberto = True
 
             TxtReimpresConta = ""
 
@@ -423,6 +425,7 @@ lbRepetir:
                 MsgBox("Ocorreu um erro no ecf segue o retorno:" & vbNewLine & EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Gw")
                 Return False
             End If
+            RelatorioAberto = False
             ' Reached only after the report has closed. The account is edited first, then recorded
             ' as closed.
             VendasEditaMesaCartaoFechado(NumeroMesaCartao, NumeroPessoas)
@@ -432,6 +435,7 @@ lbRepetir:
             FechaContaSemServico = False
             Return True
         Catch ex As Exception
+            If RelatorioAberto Then EcfLiberacao(True)
             GravaErroGeral(Err.Number, Err.Description, ex)
             Return False
         End Try
