@@ -142,6 +142,8 @@ Partial Module mdlfuncoesgerais
 
             Else
 
+                Horas = Dias * 24 + Horas
+
                 If RetornaSegundo Then
                     Return Segundos
                 ElseIf SomenteAHora Then
