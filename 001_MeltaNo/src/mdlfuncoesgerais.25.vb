@@ -9,6 +9,7 @@ Partial Module mdlfuncoesgerais
     ''' non-numeric order, no rows, or any fiscal printer error.
     ''' </summary>
     Function VendasTransferenciaImprimir(ByVal NumeroPedido As String, ByVal NumeroSequencia As String) As Boolean
+        Dim RelatorioAberto As Boolean = False
         Try
             If IsNumeric(NumeroPedido) = True Then
                 Dim dtTransfer As New DataTable
@@ -28,6 +29,7 @@ Partial Module mdlfuncoesgerais
                             MsgBox("Ocorreu um erro no retorno do ecf:" + vbNewLine + EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Cydarel")
                             Return False
                         End If
+                        RelatorioAberto = True
                     Else
                         ' The queued slip is built from this cashier's gw_calculadora rows in
                         ' insert order. Clearing them first keeps lines from an earlier slip out
@@ -178,6 +180,7 @@ Partial Module mdlfuncoesgerais
                             MsgBox("Ocorreu um erro no retorno do ecf:" + vbNewLine + EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Cydarel")
                             Return False
                         End If
+                        RelatorioAberto = False
                         If EcfRelatorioFecha() = False Then
                             MsgBox("Ocorreu um erro no retorno do ecf:" + vbNewLine + EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Cydarel")
                             Return False
@@ -208,6 +211,10 @@ Partial Module mdlfuncoesgerais
             ' After the error is logged, the function falls through and returns False, the default
             ' for Boolean.
             GravaErroGeral(Err.Number, Err.Description, ex)
+        Finally
+            If RelatorioAberto = True Then
+                EcfRelatorioFecha()
+            End If
         End Try
 
     End Function
@@ -273,7 +280,9 @@ Partial Module mdlfuncoesgerais
             Next
 
             ' All cards are settled in one UPDATE, so a single query covers the whole grid.
-            RealizaConecaoMysqlDinamicaDataTable("update gw_mov_mesas set baixa=1 where " & strCondicao, 1, 30, True)
+            If strCondicao <> "" Then
+                RealizaConecaoMysqlDinamicaDataTable("update gw_mov_mesas set baixa=1 where " & strCondicao, 1, 30, True)
+            End If
 
             Return True
         Catch ex As Exception
