@@ -107,21 +107,21 @@ Partial Module mdlfuncoesgerais
                     SQL = "Compl: " & dadoscliente.Rows(0)("Complemento")
 
                     If EcfRelatorioImprime(SQL) = False Then
-
+                        EcfLiberacao(False)
                         Return False
                     End If
 
                     SQL = "Ref: " & dadoscliente.Rows(0)("referencia") & vbNewLine
 
                     If EcfRelatorioImprime(SQL) = False Then
-
+                        EcfLiberacao(False)
                         Return False
                     End If
 
                     SQL = "Bairro: " & dadoscliente.Rows(0)("Bairro") & " " & "Cidade: " & dadoscliente.Rows(0)("Cidade")
 
                     If EcfRelatorioImprime(SQL) = False Then
-
+                        EcfLiberacao(False)
                         Return False
                     End If
 
@@ -129,7 +129,7 @@ Partial Module mdlfuncoesgerais
                     SQL = "Obs: " & dadoscliente.Rows(0)("observacao")
 
                     If EcfRelatorioImprime(SQL) = False Then
-
+                        EcfLiberacao(False)
                         Return False
                     End If
 
@@ -140,7 +140,7 @@ Partial Module mdlfuncoesgerais
 
                         SQL = "Pedido Realizado pela Internet"
                         If EcfRelatorioImprime(SQL) = False Then
-
+                            EcfLiberacao(False)
                             Return False
                         End If
 
@@ -149,7 +149,7 @@ Partial Module mdlfuncoesgerais
                     SQL = "----------------------------------------"
 
                     If EcfRelatorioImprime(SQL) = False Then
-
+                        EcfLiberacao(False)
                         Return False
                     End If
 
@@ -177,6 +177,7 @@ Partial Module mdlfuncoesgerais
                                 SQL = "               ----------"
 
                                 If EcfRelatorioImprime(SQL) = False Then
+                                    EcfLiberacao(False)
                                     Return False
                                 End If
 
@@ -216,6 +217,7 @@ Partial Module mdlfuncoesgerais
 
                                 SQL = Mid(Tabela.Rows(xy)("Descricao"), 1, 35) & Space(xyyx) & TamanhoPedaco
                                 If EcfRelatorioImprime(SQL) = False Then
+                                    EcfLiberacao(False)
                                     Return False
                                 End If
 
@@ -239,7 +241,7 @@ Partial Module mdlfuncoesgerais
                                         End If
 
                                         If Tabela_pizza.Rows(c_xy)("borda") = 0 Then
-                                            SQL = Mid(Tabela_pizza.Rows(c_xy)("Descricao"), 1, 40) & Space(xyyx) & TamanhoPedaco
+                                            SQL = Mid(Tabela_pizza.Rows(c_xy)("Descricao"), 1, 35) & Space(xyyx) & TamanhoPedaco
                                         Else
 
                                             ' Crust rows print only their description, with no
@@ -250,6 +252,7 @@ Partial Module mdlfuncoesgerais
 
 
                                         If EcfRelatorioImprime(SQL) = False Then
+                                            EcfLiberacao(False)
                                             Return False
                                         End If
 
@@ -258,6 +261,7 @@ Partial Module mdlfuncoesgerais
 
                                     SQL = "               ----------"
                                     If EcfRelatorioImprime(SQL) = False Then
+                                        EcfLiberacao(False)
                                         Return False
                                     End If
                                     SQL = ""
@@ -279,6 +283,7 @@ Partial Module mdlfuncoesgerais
                                     SQL = Mid(Tabela.Rows(xy)("Descricao"), 1, 35) & Space(xyyx) & Tabela.Rows(xy)("Qtd")
 
                                     If EcfRelatorioImprime(SQL) = False Then
+                                        EcfLiberacao(False)
                                         Return False
                                     End If
 
@@ -296,6 +301,7 @@ Partial Module mdlfuncoesgerais
                                             SQL = Mid(">> " & Tabela_combo.Rows(c_xy)("Descricao"), 1, 35) & Space(xyyx) & Tabela_combo.Rows(c_xy)("Qtd")
 
                                             If EcfRelatorioImprime(SQL) = False Then
+                                                EcfLiberacao(False)
                                                 Return False
                                             End If
                                         Next
@@ -303,6 +309,7 @@ Partial Module mdlfuncoesgerais
                                         SQL = "----------------------------------------"
 
                                         If EcfRelatorioImprime(SQL) = False Then
+                                            EcfLiberacao(False)
                                             Return False
                                         End If
                                         SQL = ""
@@ -326,8 +333,9 @@ Partial Module mdlfuncoesgerais
                                         c_xy = 1
                                     End If
 
-                                    SQL = Mid(Tabela.Rows(xy)("Descricao"), 1, 35) & Space(xyyx) & Tabela.Rows(xy)("Qtd") & Space(c_xy) & FormataMoedaBrasil2CasasDecimais(Tabela.Rows(xy)("total"))
+                                    SQL = Mid(Tabela.Rows(xy)("Descricao"), 1, 26) & Space(xyyx) & Tabela.Rows(xy)("Qtd") & Space(c_xy) & FormataMoedaBrasil2CasasDecimais(Tabela.Rows(xy)("total"))
                                     If EcfRelatorioImprime(SQL) = False Then
+                                        EcfLiberacao(False)
                                         Return False
                                     End If
 
@@ -335,6 +343,7 @@ Partial Module mdlfuncoesgerais
                                     If Tabela.Rows(xy)("obs_produto") <> "" Then
 
                                         If EcfRelatorioImprime("OBS>>" & Tabela.Rows(xy)("obs_produto")) = False Then
+                                            EcfLiberacao(False)
                                             Return False
                                         End If
 
@@ -351,7 +360,7 @@ Partial Module mdlfuncoesgerais
                         SQL = "----------------------------------------"
 
                         If EcfRelatorioImprime(SQL) = False Then
-
+                            EcfLiberacao(False)
                             Return False
                         End If
 
@@ -366,6 +375,7 @@ Partial Module mdlfuncoesgerais
                         SQL = "Total Produto: " & Space(xyyx) & frm_vendas_delivery.lbltotalprodutos.Text
 
                         If EcfRelatorioImprime(SQL) = False Then
+                            EcfLiberacao(False)
                             Return False
                         End If
 
@@ -378,6 +388,7 @@ Partial Module mdlfuncoesgerais
                         SQL = "Servico: " & Space(xyyx) & frm_vendas_delivery.lbltaxa.Text & ""
 
                         If EcfRelatorioImprime(SQL) = False Then
+                            EcfLiberacao(False)
                             Return False
                         End If
 
@@ -389,6 +400,7 @@ Partial Module mdlfuncoesgerais
                         SQL = "Acrescimo: " & Space(xyyx) & frm_vendas_delivery.lblacrescimo.Text & ""
 
                         If EcfRelatorioImprime(SQL) = False Then
+                            EcfLiberacao(False)
                             Return False
                         End If
 
@@ -403,6 +415,7 @@ Partial Module mdlfuncoesgerais
                         SQL = "Desconto: " & Space(xyyx) & frm_vendas_delivery.lbldesconto.Text & ""
 
                         If EcfRelatorioImprime(SQL) = False Then
+                            EcfLiberacao(False)
                             Return False
                         End If
 
@@ -416,6 +429,7 @@ Partial Module mdlfuncoesgerais
                         SQL = "Liquido: " & Space(xyyx) & "<e>" & frm_vendas_delivery.lbltotal.Text & "</e>"
 
                         If EcfRelatorioImprime(SQL) = False Then
+                            EcfLiberacao(False)
                             Return False
                         End If
 
@@ -424,7 +438,7 @@ Partial Module mdlfuncoesgerais
                         ' This line goes through EcfRelatorioGerencial, not EcfRelatorioImprime
                         ' like every other line.
                         If EcfRelatorioGerencial(SQL) = False Then
-
+                            EcfLiberacao(False)
                             Return False
                         End If
 
@@ -441,6 +455,7 @@ Partial Module mdlfuncoesgerais
 
                                 SQL = Mid(tabelabaixapgto.Rows(e)("Descricao"), 1, 35) & Space(xyyx) & "<e>" & FormataMoedaBrasil2CasasDecimais(tabelabaixapgto.Rows(e)("Valor")) & "</e>"
                                 If EcfRelatorioImprime(SQL) = False Then
+                                    EcfLiberacao(False)
                                     Return False
                                 End If
 
@@ -467,6 +482,7 @@ Partial Module mdlfuncoesgerais
                                 SQL = Mid("Leva Troco de:", 1, 35) & Space(xyyx) & "<e>" & FormataMoedaBrasil2CasasDecimais(falta) & "</e>"
 
                                 If EcfRelatorioImprime(SQL) = False Then
+                                    EcfLiberacao(False)
                                     Return False
                                 End If
 
@@ -482,7 +498,7 @@ Partial Module mdlfuncoesgerais
 
                             SQL = TabelaImpressao.Rows(0)("obsweb")
                             If EcfRelatorioImprime(SQL) = False Then
-
+                                EcfLiberacao(False)
                                 Return False
                             End If
 
@@ -491,7 +507,7 @@ Partial Module mdlfuncoesgerais
                         End If
 
 
-                        ' The report is closed only here, after every line has printed.
+                        ' The report is closed here, after every line has printed.
                         EcfRelatorioFecha()
 
 
@@ -502,6 +518,7 @@ Partial Module mdlfuncoesgerais
                     End If
 
                     ' Returns False when the order has no top-level items.
+                    EcfRelatorioFecha()
                     Return False
 
                 End If
