@@ -101,6 +101,7 @@ Module mdlfuncoesgerais
                     ConexaoBd(NumeroBaseTabela).Open()
                 Else
                     If ConexaoBd(NumeroBaseTabela).State <> ConnectionState.Open Then
+                        ConexaoBd(NumeroBaseTabela).Dispose()
                         ConexaoBd(NumeroBaseTabela) = Nothing
                         ConexaoBd(NumeroBaseTabela) = New MySqlConnection("server=" & ServidorBancoGw & ";user id=" & UsuarioBancoGw & ";password=" & SenhaBancoGw & ";database=evrafen")
                         ConexaoBd(NumeroBaseTabela).Open()
@@ -119,6 +120,9 @@ Module mdlfuncoesgerais
             Catch ex As Exception
                 Erro = (UCase(Err.Description))
                 ActSQL = Erro
+                If rsDados IsNot Nothing Then
+                    rsDados.Close()
+                End If
                 Select Case ActSQL
                     Case UCase("Falha ao ativar restrições. Uma ou mais linhas contêm valores que violam as restrições non-null, unique ou foreign-key."),
                          "FAILED TO ENABLE CONSTRAINTS. ONE OR MORE ROWS CONTAIN VALUES VIOLATING NON-NULL, UNIQUE, OR FOREIGN-KEY CONSTRAINTS."
@@ -130,11 +134,15 @@ Module mdlfuncoesgerais
                         If Tentativas <= 2 Then
                             Tentativas = Tentativas + 1
                             Continue While
+                        ElseIf TratarErro = True Then
+                            GravaErroGeral(Err.Number, ex.Message + Chr(13) + Chr(10) + " COMANDO SQL: " + Sql, ex)
                         End If
                     Case "FATAL ERROR ENCOUNTERED DURING COMMAND EXECUTION."
                         If Tentativas <= 2 Then
                             Tentativas = Tentativas + 1
                             Continue While
+                        ElseIf TratarErro = True Then
+                            GravaErroGeral(Err.Number, ex.Message + Chr(13) + Chr(10) + " COMANDO SQL: " + Sql, ex)
                         End If
                     Case UCase("Invalid attempt to Read when reader is closed.")
                         If Tentativas <= 2 Then
@@ -144,6 +152,13 @@ Module mdlfuncoesgerais
                     Case "THERE IS ALREADY AN OPEN DATAREADER ASSOCIATED WITH THIS CONNECTION WHICH MUST BE CLOSED FIRST."
                         If rsDados IsNot Nothing Then
                             rsDados.Close()
+                        End If
+                        If Tentativas <= 2 Then
+                            Tentativas = Tentativas + 1
+                            Continue While
+                        End If
+                        If TratarErro = True Then
+                            GravaErroGeral(Err.Number, ex.Message + Chr(13) + Chr(10) + " COMANDO SQL: " + Sql, ex)
                         End If
                         Return tabela
                     Case Else
