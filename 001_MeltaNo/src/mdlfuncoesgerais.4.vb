@@ -45,11 +45,13 @@ Partial Module mdlfuncoesgerais
             ModoPaisagemImpressao = ModoPaisagem
 
             'EVENTO PARA IDENTIFICAR CONTROLE DE PAGINAÇÃO, CABEÇALHOS E RODAPE
+            RemoveHandler link.CreateMarginalFooterArea, AddressOf PrintableComponentLink1_CreateMarginalFooterArea
+            RemoveHandler link.CreateMarginalHeaderArea, AddressOf PrintableComponentLink1_CreateInnerPageHeaderArea
             AddHandler link.CreateMarginalFooterArea, AddressOf PrintableComponentLink1_CreateMarginalFooterArea
             AddHandler link.CreateMarginalHeaderArea, AddressOf PrintableComponentLink1_CreateInnerPageHeaderArea
             caminho = System.Environment.CurrentDirectory
-            If System.IO.Directory.Exists(System.Environment.CurrentDirectory + "\TempImg") = False Then
-                Dim NovoDiretorio As String = System.Environment.CurrentDirectory + "\TempImg"
+            If System.IO.Directory.Exists(System.Windows.Forms.Application.StartupPath + "\TempImg") = False Then
+                Dim NovoDiretorio As String = System.Windows.Forms.Application.StartupPath + "\TempImg"
                 System.IO.Directory.CreateDirectory(NovoDiretorio)
             End If
             ' The store logo is cached under TempImg by store id and is downloaded only when that
@@ -70,14 +72,18 @@ Partial Module mdlfuncoesgerais
                 myCallBack = New System.Drawing.Image.GetThumbnailImageAbort(AddressOf ThumbnailCallback)
                 ' The logo is forced to 100x35 whatever its original proportions are.
                 myThumbnail = img.GetThumbnailImage(100, 35, myCallBack, New System.IntPtr())
+                img.Dispose()
                 link.Images.Add(myThumbnail)
             End If
 
             'ADICIONA IMAGEM AO GRAFICO
 
+            RemoveHandler link.CreateReportHeaderArea, AddressOf PrintableComponentLink1_CreateReportHeaderArea
             If Not Grafico = "" Then
                 If System.IO.File.Exists(Grafico) Then
-                    ImgGrafico.Image = Image.FromFile(Grafico)
+                    Using ImagemArquivo As Image = Image.FromFile(Grafico)
+                        ImgGrafico.Image = New Bitmap(ImagemArquivo)
+                    End Using
                     ' The report header handler is attached only when the chart file exists, so a
                     ' bad path prints the report without the chart instead of failing.
                     AddHandler link.CreateReportHeaderArea, AddressOf PrintableComponentLink1_CreateReportHeaderArea
@@ -214,6 +220,8 @@ Partial Module mdlfuncoesgerais
                     Else
                         If Plano1 <> "" Then
                             Sql = "select sum(liquido) as liquido from gw_financeiro_contas where excluido=0 and idloja='" & _IdLojaConsulta & "'" & _Compensado & " and setor_financeiro='" & _SetorFinanceiro & "' and plano1='" & _Plano1 & "' and " & DataBaseProcura & ">='" & FormataDataMysql(DataInicial) & "' and " & DataBaseProcura & "<='" & FormataDataMysql(DataFinal) & "'"
+                        Else
+                            Sql = "select sum(liquido) as liquido from gw_financeiro_contas where excluido=0 and idloja='" & _IdLojaConsulta & "'" & _Compensado & " and setor_financeiro='" & _SetorFinanceiro & "' and " & DataBaseProcura & ">='" & FormataDataMysql(DataInicial) & "' and " & DataBaseProcura & "<='" & FormataDataMysql(DataFinal) & "'"
                         End If
                     End If
                 End If
