@@ -29,10 +29,11 @@ Partial Module mdlfuncoesgerais
     Public Function GoogleIncluiMarcasMapa(ByVal IdentificacaoMarca As String, ByVal LatitudeCliente As String, ByVal LongitudeCliente As String, ByVal ContadorMarcas As Double)
         Try
             Dim ValorRetorno As String = ""
+            Dim TituloMarca As String = If(IdentificacaoMarca, "").Replace("\", "\\").Replace("'", "\'")
             If ContadorMarcas = 1 Then
-                ValorRetorno = "['" & IdentificacaoMarca & "'," & LatitudeCliente & "," & LongitudeCliente & "," & ContadorMarcas & " ]" & vbNewLine
+                ValorRetorno = "['" & TituloMarca & "'," & LatitudeCliente & "," & LongitudeCliente & "," & ContadorMarcas & " ]" & vbNewLine
             Else
-                ValorRetorno = ",['" & IdentificacaoMarca & "'," & LatitudeCliente & "," & LongitudeCliente & "," & ContadorMarcas & " ]" & vbNewLine
+                ValorRetorno = ",['" & TituloMarca & "'," & LatitudeCliente & "," & LongitudeCliente & "," & ContadorMarcas & " ]" & vbNewLine
             End If
             Return ValorRetorno
         Catch Ex As Exception
@@ -91,7 +92,7 @@ Partial Module mdlfuncoesgerais
             End If
             If CampoBaseTexto = True Then
                 ValorRetorno = ValorRetorno & "<div id=" & Chr(34) & "panel" & Chr(34) & ">" & vbNewLine
-                ValorRetorno = ValorRetorno & "<input id=" & Chr(34) & "address" & Chr(34) & " type=" & Chr(34) & "textbox" & Chr(34) & " value=" & Chr(34) & EnderecoCliente & Chr(34) & ">" & vbNewLine
+                ValorRetorno = ValorRetorno & "<input id=" & Chr(34) & "address" & Chr(34) & " type=" & Chr(34) & "textbox" & Chr(34) & " value=" & Chr(34) & System.Net.WebUtility.HtmlEncode(EnderecoCliente) & Chr(34) & ">" & vbNewLine
                 ValorRetorno = ValorRetorno & "<input type=" & Chr(34) & "button" & Chr(34) & " id=" & Chr(34) & "geocode" & Chr(34) & " value=" & Chr(34) & "Geocode" & Chr(34) & " onclick=" & Chr(34) & "codeAddress()" & Chr(34) & ">" & vbNewLine
                 ValorRetorno = ValorRetorno & "</div>" & vbNewLine
                 ValorRetorno = ValorRetorno & "<div id=" & Chr(34) & "panel2" & Chr(34) & ">" & vbNewLine
@@ -130,7 +131,7 @@ Partial Module mdlfuncoesgerais
             ' fetched.
             Local.XmlResolver = Nothing
             Dim Caminho As String
-            Caminho = "http://" & ServidorBancoGw & ":" & PortaWamp & "/gwfuncoes/localizacaomaps.php?endereco=" & EnderecoProcura
+            Caminho = "http://" & ServidorBancoGw & ":" & PortaWamp & "/gwfuncoes/localizacaomaps.php?endereco=" & Uri.EscapeDataString(If(EnderecoProcura, ""))
             Local.Load(Caminho)
             Dim buscaStatus As XmlNodeList = Local.GetElementsByTagName("status")
             If buscaStatus.Count > 0 Then
