@@ -14,7 +14,7 @@ Partial Module mdlfuncoesgerais
             Dim dv1 As Integer, dv2 As Integer
             ' These repeated-digit numbers satisfy the checksum, so they are rejected before it
             ' runs.
-            Dim CPFSequencia() As String = {"11111111111", "22222222222", "33333333333", "44444444444", "55555555555", "66666666666", "77777777777", "88888888888", "99999999999"}
+            Dim CPFSequencia() As String = {"00000000000", "11111111111", "22222222222", "33333333333", "44444444444", "55555555555", "66666666666", "77777777777", "88888888888", "99999999999"}
             ' Only spaces are trimmed, so the input must be digits only. A masked CPF is 14
             ' characters long, enters the CNPJ branch and fails there.
             CpfCnpj = CpfCnpj.Trim
@@ -43,9 +43,8 @@ Partial Module mdlfuncoesgerais
                         ' weights digits 0 to 9 by 11 down to 2, so the first check digit takes
                         ' part in the second.
                         For i = 0 To (8 + Somatorio)
-                            ' Val gives 0 for a non-digit instead of throwing, so a CPF with
-                            ' letters is checked as if those were zeros.
-                            Soma = CInt(Soma + Val(CpfCnpj.Substring(i, 1)) * (10 + Somatorio - i))
+                            ' CInt throws on a non-digit, and the Catch turns that into False.
+                            Soma = CInt(Soma + CInt(CpfCnpj.Substring(i, 1)) * (10 + Somatorio - i))
                         Next
                         ' Resto is 11 minus the remainder of Soma by 11. For example, Soma 210
                         ' leaves remainder 1, so Resto is 10, which is then stored as 0.
@@ -54,7 +53,7 @@ Partial Module mdlfuncoesgerais
                             Resto = 0
                         End If
 
-                        If Resto <> Val(CpfCnpj.Substring(9 + Somatorio, 1)) Then
+                        If Resto <> CInt(CpfCnpj.Substring(9 + Somatorio, 1)) Then
                             Return False
                         End If
                     Next
