@@ -70,7 +70,7 @@ Partial Module mdlfuncoesgerais
                             ChaveIbpt = dtNcmIbpt.Rows(0)("chave")
                         End If
                     Else
-                        MsgBox("Não foi possível selecionar o produto: " & RsTab(NumeroRandomImpostoF)("codigo_produto") & ", para geração do imposto DE OLHO NO IMPOSTO,operação cancelada!", MsgBoxStyle.Critical, "Cydarel")
+                        MsgBox("Não foi possível selecionar o produto: " & dtDadosNF.Rows(i)("codigo_produto").ToString & ", para geração do imposto DE OLHO NO IMPOSTO,operação cancelada!", MsgBoxStyle.Critical, "Cydarel")
                         Return False
                     End If
 
