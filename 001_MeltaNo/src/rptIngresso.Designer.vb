@@ -98,7 +98,7 @@ Partial Class rptIngresso
         Me.XrBarCode1.ShowText = False
         Me.XrBarCode1.SizeF = New System.Drawing.SizeF(142.0!, 131.08!)
         QrCodeGenerator1.CompactionMode = DevExpress.XtraPrinting.BarCode.QRCodeCompactionMode.Byte
-        QrCodeGenerator1.Version = DevExpress.XtraPrinting.BarCode.QRCodeVersion.Version1
+        QrCodeGenerator1.Version = DevExpress.XtraPrinting.BarCode.QRCodeVersion.AutoVersion
         Me.XrBarCode1.Symbology = QrCodeGenerator1
         Me.XrBarCode1.Text = "XrBarCode1"
         '
