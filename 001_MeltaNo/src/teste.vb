@@ -191,7 +191,7 @@ Public Class cls_utilitarios
             formBarraProgresso.Show()
             Return True
         Catch ex As Exception
-            Return ex.Message
+            Return False
         End Try
     End Function
     Public Function BarraProgressoEditaValor(ByVal ValorMaximoBarra As Integer, ByVal ValorAtual As Integer, ByVal TextoBarra As String) As Boolean
