@@ -276,12 +276,13 @@ REFAZ_CONSULTA_NFE_00:
 
                 Else
                     ' tentativas allows exactly one more query when protNFe comes back empty;
-                    ' a second empty reply goes straight to the protocol check.
+                    ' a second empty reply ends the process with a message.
                     If (autorizacao.Retorno.protNFe.Count <= 0) Then 'CASO O WEBSERVICE AUTORIZE, ESTE NODULO DO XML E CRIADO
 
                         ' se já tentou e não conseguiu listar a nota,aborta o processo
                         If (tentativas <> 0) Then
-                            GoTo VERIFICA_PROTOCOLO_NFE
+                            _ocorrencia = "NÃO FOI POSSÍVEL OBTER O PROTOCOLO DE AUTORIZAÇÃO DA NOTA FISCAL"
+                            Return False
                         End If
                         ' se é a primeira tentativa de consultar a nota,repete o processo 
                         tentativas += 1
@@ -357,10 +358,8 @@ VERIFICA_PROTOCOLO_NFE:
 
                 If AcionaPaginaPhp("GERA DANFE NFE", "http://" & ServidorBancoGw & ":" & PortaWamp & "/NFePHP/imprimirDanfe.php?caminho_xml=" & diretorioDepois & "&caminho_logo=" & Application.StartupPath & "\GwServer\wamp\www\Gwfuncoes\imagens\logo\" & CInt(_idLojaCadastro) & ".jpg") <> "OK" Then
                     _ocorrencia = "NOTA GERADA, MAS NÃO FOI POSSÍVEL GERAR A DANFE"
-                    ' This early return also skips the file copies and the
-                    ' gw_nota_identificacao update below, so the protocol data is not written
-                    ' for this note.
-                    Return True
+                    ' The process continues so the gw_nota_identificacao update below still
+                    ' writes the protocol data for this note.
                 End If
 
                 ' NO SERIDOR TEM-SE UM DIRETÓRIO ONDE O CRON VERIFICA A EXISTENCIA DE UM NOVO ARQUIVO E COPIA A PASTA DO ROCEDOR PARA A PASTA ONDE A PRÓXIMA LINHA COPIA
