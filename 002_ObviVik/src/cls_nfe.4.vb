@@ -156,6 +156,7 @@ Partial Public Class cls_nfe
                     NFeNFCe._NfeNFCe.infNFe.ide.NFref = listaRef
                 End If
             End If
+            Return True
         Catch ex As Exception
             _ocorrencia = ex.Message
             Return False
@@ -286,8 +287,9 @@ Partial Public Class cls_nfe
     End Function
 
     ''' <summary>
-    ''' Returns True only when a row for this store, number and series is both finalized and
-    ''' generated. In that case _ocorrencia carries its issue date and access key.
+    ''' Returns True when a row for this store, number and series is both finalized and
+    ''' generated, or when the check itself fails. In the first case _ocorrencia carries its
+    ''' issue date and access key, in the second the error message.
     ''' </summary>
     Private Function VerificaNotaJaUsada(numeroNotaFiscal As Double, numeroSerieNota As Double) As Boolean
         Try
@@ -303,7 +305,7 @@ Partial Public Class cls_nfe
 
         Catch ex As Exception
             _ocorrencia = ex.Message
-            Return False
+            Return True
         End Try
     End Function
 
