@@ -157,11 +157,11 @@ Public Class frm_gerenciador
                 End If
             End If
 
-            ' A failure here is swallowed, so ServicoNfe keeps its previous value.
+            ' A failure here is logged, and ServicoNfe keeps its previous value.
             Try
                 NFeDoc.ServicoNfe = New NFe.Servicos.ServicosNFe(NFeDoc.Configuracao)
             Catch ex As Exception
-
+                SatGravaLog("ERRO NA CRIAÇÃO DO SERVIÇO NFE: " & ex.Message)
             End Try
             Try
                 ' A new infNFe is created only when none is present, so an existing one is reused.
@@ -821,6 +821,7 @@ Public Class frm_gerenciador
             ' An exception ends this pass, so registers after the failing one are not checked in
             ' it.
             SatGravaLog("ERRO NA CHECAGEM DA SOLICITAÇÃO: " & ex.Message)
+            tmrOperacoes.Enabled = True
         End Try
     End Sub
 
