@@ -32,7 +32,7 @@ Partial Module mdl_sat
             End If
             If Retorno <> "" Then
                 Retunr = Split(Retorno, "|")
-                If Retunr.Length > 0 Then
+                If Retunr.Length > 4 Then
                     Chave = "NumeroCaixa" & NumeroCaixaSat
                     msgsefaz = "msgsefaz"
                     mdlfuncoesgerais.WritePrivateProfileString(Chave, msgsefaz, Retunr(4), Application.StartupPath & "\Sat\ObviVikResp" & NumeroCaixaSat & ".ini")
@@ -55,7 +55,8 @@ Partial Module mdl_sat
                             RetornoSat = "ERRO DESCONHECIDO: " & Retunr(1)
                     End Select
                 Else
-                    RetornoSat = "ERRO DESCONHECIDO SEM RETORNO DO SAT"
+                    mdlfuncoesgerais.WritePrivateProfileString("NumeroCaixa" & NumeroCaixaSat, "msgsefaz", Retorno, Application.StartupPath & "\Sat\ObviVikResp" & NumeroCaixaSat & ".ini")
+                    RetornoSat = Retorno
                 End If
             Else
                 RetornoSat = "ERRO DESCONHECIDO SEM RETORNO DO SAT"
@@ -158,7 +159,7 @@ Partial Module mdl_sat
             End If
             If Retorno <> "" Then
                 Retunr = Split(Retorno, "|")
-                If Retunr.Length > 0 Then
+                If Retunr.Length > 2 Then
                     Chave = "NumeroCaixa" & NumeroCaixaSat
                     msgsefaz = "msgsefaz"
                     ' This function stores field 2 of the reply as the message, while the other
@@ -187,7 +188,8 @@ Partial Module mdl_sat
                             RetornoSat = "ERRO DESCONHECIDO: " & Retunr(2)
                     End Select
                 Else
-                    RetornoSat = "ERRO DESCONHECIDO SEM RETORNO DO SAT"
+                    mdlfuncoesgerais.WritePrivateProfileString("NumeroCaixa" & NumeroCaixaSat, "msgsefaz", Retorno, Application.StartupPath & "\Sat\ObviVikResp" & NumeroCaixaSat & ".ini")
+                    RetornoSat = Retorno
                 End If
             Else
                 RetornoSat = "ERRO DESCONHECIDO SEM RETORNO DO SAT"
@@ -389,7 +391,7 @@ TENTAR:     retorno = SatConsultarStatusOperacional(CInt(GeraNumeroSesssao()), C
             If Retorno <> "" Then
 
                 Retunr = Split(Retorno, "|")
-                If Retunr.Length > 0 Then
+                If Retunr.Length > 4 Then
                     Chave = "NumeroCaixa" & NumeroCaixaSat
                     msgsefaz = "msgsefaz"
 
@@ -411,7 +413,8 @@ TENTAR:     retorno = SatConsultarStatusOperacional(CInt(GeraNumeroSesssao()), C
                             RetornoSat = "ERRO DESCONHECIDO: " & Retunr(1)
                     End Select
                 Else
-                    RetornoSat = "ERRO DESCONHECIDO SEM RETORNO DO SAT"
+                    mdlfuncoesgerais.WritePrivateProfileString("NumeroCaixa" & NumeroCaixaSat, "msgsefaz", Retorno, Application.StartupPath & "\Sat\ObviVikResp" & NumeroCaixaSat & ".ini")
+                    RetornoSat = Retorno
                 End If
             Else
                 RetornoSat = "ERRO DESCONHECIDO SEM RETORNO DO SAT"
@@ -558,7 +561,7 @@ TENTARNOVAMENTE:
 
             If Retorno2 <> "" Then
                 Retorno = Split(Retorno2, "|")
-                If Retorno.Length > 0 Then
+                If Retorno.Length > 1 Then
                     Select Case Retorno(1)
                         Case "08000"
                             Return "SAT em operação."
@@ -570,7 +573,7 @@ TENTARNOVAMENTE:
                             Return "ERRO DESCONHECIDO: " & Retorno(1)
                     End Select
                 Else
-                    Return "ERRO DESCONHECIDO SEM RETORNO DO SAT"
+                    Return Retorno2
                 End If
             Else
                 Return "ERRO DESCONHECIDO SEM RETORNO DO SAT"
