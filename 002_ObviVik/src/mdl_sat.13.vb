@@ -30,15 +30,15 @@ Partial Module mdl_sat
 
             If lcrRetorno <> "" Then
                 lcrRespotaSplitA = Split(lcrRetorno, "|")
-                If lcrRespotaSplitA.Length > 0 Then
+                If lcrRespotaSplitA.Length > 1 Then
                     lcrRespotaSplit = lcrRespotaSplitA(1)
                     crIniNomeSecao = "NumeroCaixa" & NumeroCaixaSat
                     crIniNomeChave = "msgsefaz"
-                    crIniValorChave = lcrRespotaSplitA(4)
+                    crIniValorChave = If(lcrRespotaSplitA.Length > 4, lcrRespotaSplitA(4), "")
                     crIniNomeArquivo = Application.StartupPath & "\Sat\ObviVikResp" & NumeroCaixaSat & ".ini"
                     ' Keeps one ini file per register. For register "01" this writes key msgsefaz
                     ' in section NumeroCaixa01 of Sat\ObviVikResp01.ini.
-                    WritePrivateProfileString(crIniNomeSecao, crIniNomeChave, crIniValorChave, crIniNomeArquivo)
+                    If lcrRespotaSplitA.Length > 4 Then WritePrivateProfileString(crIniNomeSecao, crIniNomeChave, crIniValorChave, crIniNomeArquivo)
 
                     Select Case lcrRespotaSplit
                         Case "04000"
@@ -278,7 +278,9 @@ Partial Module mdl_sat
                         RealizaConecaoMysqlDinamicaDataTable("insert into gw_nfce_serie (idloja) values ('" & EscapaSql(Idloja) & "')", 1)
                         dtRetornoSerie = RealizaConecaoMysqlDinamicaDataTable("select id from gw_nfce_serie where idloja='" & EscapaSql(Idloja) & "' order by id desc", 1)
                         If dtRetornoSerie.Rows.Count > 0 Then
-                            RealizaConecaoMysqlDinamicaDataTable("delete from gw_nfce_serie where idloja='" & EscapaSql(Idloja) & "' and id<'" & EscapaSql(dtRetornoSerie.Rows(0)("id")) & "'", 1)
+                            ' The ids are shared by all stores, so every store's older series and all
+                            ' numbers go: each store restarts from 1 under a new series.
+                            RealizaConecaoMysqlDinamicaDataTable("delete from gw_nfce_serie where id<'" & EscapaSql(dtRetornoSerie.Rows(0)("id")) & "'", 1)
                             RealizaConecaoMysqlDinamicaDataTable("delete from gw_nfce_numero", 1)
                             RealizaConecaoMysqlDinamicaDataTable("ALTER TABLE gw_nfce_numero AUTO_INCREMENT = 1", 1)
                         Else
@@ -292,7 +294,7 @@ Partial Module mdl_sat
                 End If
             Loop
             RealizaConecaoMysqlDinamicaDataTable("delete from gw_nfce_numero where idloja='" & EscapaSql(Idloja) & "' and id<'" & EscapaSql(dtRetorno.Rows(0)("id")) & "'", 1)
-            If GravaLogSat Then SatGravaLog("RETORNO: " & dtRetorno.Rows(0)("id") & "|" & RpsGeraSerie())
+            If GravaLogSat Then SatGravaLog("RETORNO: " & dtRetorno.Rows(0)("id") & "|" & NFCeGeraSerie())
             ' The series is not appended here, so callers obtain it from NFCeGeraSerie.
             Return dtRetorno.Rows(0)("id")
         Catch ex As Exception
