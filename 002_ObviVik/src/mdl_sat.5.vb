@@ -45,8 +45,8 @@ Partial Module mdl_sat
                         Dest.CNPJ = TbCliente.Rows(0).Item("cpf_cnpj")
                     End If
                     ' A blank name is replaced by "NAO INFORMADO".
-                    If TbCliente.Rows(0).Item("nome_cliente") <> "" Then
-                        StrXML = StrXML & "<xNome>" & TbCliente.Rows(0).Item("nome_cliente") & "</xNome>" & vbCrLf
+                    If Not IsDBNull(TbCliente.Rows(0).Item("nome_cliente")) AndAlso TbCliente.Rows(0).Item("nome_cliente") <> "" Then
+                        StrXML = StrXML & "<xNome>" & System.Security.SecurityElement.Escape(CStr(TbCliente.Rows(0).Item("nome_cliente"))) & "</xNome>" & vbCrLf
                         Dest.xNome = TbCliente.Rows(0).Item("nome_cliente")
                     Else
                         StrXML = StrXML & "<xNome>NAO INFORMADO</xNome>" & vbCrLf
@@ -75,8 +75,8 @@ Partial Module mdl_sat
                         TipoPessoa = "<CNPJ>" & TbCliente.Rows(0).Item("cpf_cnpj") & "</CNPJ>"
                         StrXML = StrXML & "<CNPJ>" & TbCliente.Rows(0).Item("cpf_cnpj") & "</CNPJ>" & vbCrLf
                     End If
-                    If TbCliente.Rows(0).Item("nome_cliente") <> "" Then
-                        StrXML = StrXML & "<xNome>" & TbCliente.Rows(0).Item("nome_cliente") & "</xNome>" & vbCrLf
+                    If Not IsDBNull(TbCliente.Rows(0).Item("nome_cliente")) AndAlso TbCliente.Rows(0).Item("nome_cliente") <> "" Then
+                        StrXML = StrXML & "<xNome>" & System.Security.SecurityElement.Escape(CStr(TbCliente.Rows(0).Item("nome_cliente"))) & "</xNome>" & vbCrLf
                     Else
                         StrXML = StrXML & "<xNome>NAO INFORMADO</xNome>" & vbCrLf
                     End If
