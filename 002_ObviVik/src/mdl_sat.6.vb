@@ -143,11 +143,14 @@ Repeteservico:
                             End If
                         Else
                             If tabelaitem.Rows(i).Item("codigo_produto") <> "9999" Then
-                                ' Pass two keeps the opposite set from pass one, so every product
-                                ' other than 9999 lands in exactly one of the two passes.
+                                ' Pass two keeps the opposite set from pass one, and rows coded
+                                ' 9999 only in the service pass, so every product lands in
+                                ' exactly one pass.
                                 If ProdutoEFracionado(tabelaitem.Rows(i).Item("codigo_produto")) <> True Then
                                     GoTo pulaprod
                                 End If
+                            ElseIf veriricaservrec = False Then
+                                GoTo pulaprod
                             End If
                         End If
                         ' The count is taken before the lookups below. A failing lookup returns at
@@ -183,7 +186,7 @@ Repeteservico:
                             If tabela.Rows(0).Item("ean") <> "" Then
                                 linha = linha & "<cEAN>" & tabela.Rows(0).Item("ean") & "</cEAN>" & vbNewLine
                             End If
-                            linha = linha & "<xProd>" & tabelaitem.Rows(i).Item("descricao_produto") & "</xProd>" & vbNewLine
+                            linha = linha & "<xProd>" & System.Security.SecurityElement.Escape("" & tabelaitem.Rows(i).Item("descricao_produto")) & "</xProd>" & vbNewLine
                             linha = linha & "<NCM>" & tabela.Rows(0).Item("codigo_ncm") & "</NCM>" & vbNewLine
                             linha = linha & "<CFOP>" & tabela.Rows(0).Item("cfop_dentro") & "</CFOP>" & vbNewLine
                             ' The text form keeps only the first two characters of the sales unit,
@@ -576,8 +579,9 @@ Repeteservico:
                                         .qBCProd = tabelaitem.Rows(i).Item("qtd")
                                         .vAliqProd = tabelaicms.Rows(0).Item("pis_pPIS")
 
-                                        ' The quantity, not the total, is passed as the base here.
-                                        .vPIS = CalculaPorcentagemValorReal(tabelaitem.Rows(i).Item("qtd"), tabelaicms.Rows(0).Item("pis_pPIS"))
+                                        ' The quantity, not the total, is the base here, times the
+                                        ' value per unit.
+                                        .vPIS = CDec(tabelaitem.Rows(i).Item("qtd")) * CDec(tabelaicms.Rows(0).Item("pis_pPIS"))
                                         TotalPIS = TotalPIS + CDbl(.vPIS)
 
                                     End With
@@ -703,7 +707,7 @@ Repeteservico:
                                         .qBCProd = tabelaitem.Rows(i).Item("qtd")
                                         .vAliqProd = tabelaicms.Rows(0).Item("cofins_pCOFINS")
                                         ' As with PIS 03, the quantity is the base.
-                                        .vCOFINS = CalculaPorcentagemValorReal(tabelaitem.Rows(i).Item("qtd"), tabelaicms.Rows(0).Item("cofins_pCOFINS"))
+                                        .vCOFINS = CDec(tabelaitem.Rows(i).Item("qtd")) * CDec(tabelaicms.Rows(0).Item("cofins_pCOFINS"))
                                         TotalCOFINS = TotalCOFINS + CDbl(.vCOFINS)
                                     End With
 
