@@ -246,9 +246,8 @@ Partial Module mdl_sat
 
             Return infoFormaPagamento
         Catch ex As Exception
-            ' On failure the exception message is returned in place of the XML, so callers receive
-            ' plain text.
-            Return ex.Message
+            ' On failure the exception is passed on to the caller.
+            Throw
         End Try
     End Function
     ''' <summary>
