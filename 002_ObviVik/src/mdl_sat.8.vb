@@ -209,19 +209,19 @@ Partial Module mdl_sat
                     InformacoesComplementares = InformacoesComplementares & Ctrfcartao & " \n\r "
                 End If
 
-                nodeStr = nodeStr & "EvraFen vr " & NomeVersaoGw & " www.sistemapdv.example \n\r "
+                nodeStr = nodeStr & "EvraFen vr " & SecurityElement.Escape(NomeVersaoGw) & " www.sistemapdv.example \n\r "
                 InformacoesComplementares = InformacoesComplementares & "EvraFen vr " & NomeVersaoGw & " www.sistemapdv.example \n\r "
 
                 If MensagemPromocionalEcfLinha1 <> "" Then
-                    nodeStr = nodeStr & MensagemPromocionalEcfLinha1 & " \n\r "
+                    nodeStr = nodeStr & SecurityElement.Escape(MensagemPromocionalEcfLinha1) & " \n\r "
                     InformacoesComplementares = InformacoesComplementares & MensagemPromocionalEcfLinha1 & " \n\r "
                 End If
                 If MensagemPromocionalEcfLinha2 <> "" Then
-                    nodeStr = nodeStr & MensagemPromocionalEcfLinha2 & " \n\r "
+                    nodeStr = nodeStr & SecurityElement.Escape(MensagemPromocionalEcfLinha2) & " \n\r "
                     InformacoesComplementares = InformacoesComplementares & MensagemPromocionalEcfLinha2 & " \n\r "
                 End If
                 If MensagemPromocionalEcfLinha3 <> "" Then
-                    nodeStr = nodeStr & MensagemPromocionalEcfLinha3 & " \n\r "
+                    nodeStr = nodeStr & SecurityElement.Escape(MensagemPromocionalEcfLinha3) & " \n\r "
                     InformacoesComplementares = InformacoesComplementares & MensagemPromocionalEcfLinha3 & " \n\r "
                 End If
 
