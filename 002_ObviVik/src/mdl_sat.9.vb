@@ -28,14 +28,14 @@ Partial Module mdl_sat
                         _xmlEndereco = "<entrega>" & vbNewLine
                         ' Mid truncates to 60 characters, so a 75-character street keeps its first
                         ' 60; shorter values pass unchanged.
-                        _xmlEndereco = _xmlEndereco & "<xLgr>" & Mid(tabelatemp.Rows(0).Item("endereco"), 1, 60) & "</xLgr>" & vbNewLine
-                        _xmlEndereco = _xmlEndereco & "<nro>" & Mid(tabelatemp.Rows(0).Item("numero"), 1, 60) & "</nro>" & vbNewLine
-                        If tabelatemp.Rows(0).Item("complemento") <> "" Then
-                            _xmlEndereco = _xmlEndereco & "<xCpl>" & Mid(tabelatemp.Rows(0).Item("complemento"), 1, 60) & "</xCpl>" & vbNewLine
+                        _xmlEndereco = _xmlEndereco & "<xLgr>" & System.Security.SecurityElement.Escape(Mid(tabelatemp.Rows(0).Item("endereco"), 1, 60)) & "</xLgr>" & vbNewLine
+                        _xmlEndereco = _xmlEndereco & "<nro>" & System.Security.SecurityElement.Escape(Mid(tabelatemp.Rows(0).Item("numero"), 1, 60)) & "</nro>" & vbNewLine
+                        If tabelatemp.Rows(0).Item("complemento").ToString() <> "" Then
+                            _xmlEndereco = _xmlEndereco & "<xCpl>" & System.Security.SecurityElement.Escape(Mid(tabelatemp.Rows(0).Item("complemento"), 1, 60)) & "</xCpl>" & vbNewLine
                         End If
-                        _xmlEndereco = _xmlEndereco & "<xBairro>" & Mid(tabelatemp.Rows(0).Item("bairro"), 1, 60) & "</xBairro>" & vbNewLine
-                        _xmlEndereco = _xmlEndereco & "<xMun>" & Mid(tabelatemp.Rows(0).Item("cidade"), 1, 60) & "</xMun>" & vbNewLine
-                        _xmlEndereco = _xmlEndereco & "<UF>" & Mid(tabelatemp.Rows(0).Item("uf"), 1, 2) & "</UF>" & vbNewLine
+                        _xmlEndereco = _xmlEndereco & "<xBairro>" & System.Security.SecurityElement.Escape(Mid(tabelatemp.Rows(0).Item("bairro"), 1, 60)) & "</xBairro>" & vbNewLine
+                        _xmlEndereco = _xmlEndereco & "<xMun>" & System.Security.SecurityElement.Escape(Mid(tabelatemp.Rows(0).Item("cidade"), 1, 60)) & "</xMun>" & vbNewLine
+                        _xmlEndereco = _xmlEndereco & "<UF>" & System.Security.SecurityElement.Escape(Mid(tabelatemp.Rows(0).Item("uf"), 1, 2)) & "</UF>" & vbNewLine
                         _xmlEndereco = _xmlEndereco & "</entrega>" & vbNewLine
                         Return _xmlEndereco
                     Else
