@@ -286,7 +286,8 @@ Partial Module mdlecf
             EcfBase.ProgramaRelatoriosGerenciais(StrDescricaoRelatorio) 'cadastra o relatorio gerencial
             Return True
         Catch ex As Exception
-            Return True
+            EcfMensagemErroRetorno = Err.Description
+            Return False
         End Try
     End Function
     ''' <summary>
