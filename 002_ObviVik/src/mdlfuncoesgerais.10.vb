@@ -268,16 +268,16 @@ Partial Module mdlfuncoesgerais
                         End If
                         Dim TextoImprimir As String
                         TextoImprimir = "Comprovante de Crédito Pendura" & vbNewLine
-                        TextoImprimir = TextoImprimir & "Cód: " & dttemp3.Rows(0).Item("cod_cliente") & vbNewLine
-                        TextoImprimir = TextoImprimir & "Nome Cliente: " & dttemp3.Rows(0).Item("nome_cliente") & vbNewLine
-                        TextoImprimir = TextoImprimir & "Telefone: " & dttemp3.Rows(0).Item("Telefone") & vbNewLine
-                        TextoImprimir = TextoImprimir & "Data Hora: " & dttemp3.Rows(0).Item("DataHora") & vbNewLine
-                        TextoImprimir = TextoImprimir & "Nº Caixa: " & dttemp3.Rows(0).Item("numero_caixa") & vbNewLine
-                        TextoImprimir = TextoImprimir & "Op: " & dttemp3.Rows(0).Item("nome_operador") & vbNewLine
+                        TextoImprimir = TextoImprimir & "Cód: " & dttemp3.Rows(i).Item("cod_cliente") & vbNewLine
+                        TextoImprimir = TextoImprimir & "Nome Cliente: " & dttemp3.Rows(i).Item("nome_cliente") & vbNewLine
+                        TextoImprimir = TextoImprimir & "Telefone: " & dttemp3.Rows(i).Item("Telefone") & vbNewLine
+                        TextoImprimir = TextoImprimir & "Data Hora: " & dttemp3.Rows(i).Item("DataHora") & vbNewLine
+                        TextoImprimir = TextoImprimir & "Nº Caixa: " & dttemp3.Rows(i).Item("numero_caixa") & vbNewLine
+                        TextoImprimir = TextoImprimir & "Op: " & dttemp3.Rows(i).Item("nome_operador") & vbNewLine
                         TextoImprimir = TextoImprimir & "Nº Pedido: " & NumeroPedidoRecibo & vbNewLine
                         TextoImprimir = TextoImprimir & "------------------------------------------------" & vbNewLine
                         Dim ValorSalvo As String
-                        ValorSalvo = FormataMoedaBrasil2CasasDecimais(dttemp3.Rows(0).Item("saldo_anterior"))
+                        ValorSalvo = FormataMoedaBrasil2CasasDecimais(dttemp3.Rows(i).Item("saldo_anterior"))
                         ' Right-aligns each amount in a 48-column line: the label width plus the
                         ' value length is taken from 48. "Saldo Anterior:" is 15 characters, so an
                         ' 8-character value gets 48 - 23 = 25 spaces before it.
@@ -285,13 +285,13 @@ Partial Module mdlfuncoesgerais
                         qtdespacos = 48 - qtdespacos
                         TextoImprimir = TextoImprimir & "Saldo Anterior:" & Space(qtdespacos) & ValorSalvo & vbNewLine
                         Dim ValorSalvo1 As String
-                        ValorSalvo1 = FormataMoedaBrasil2CasasDecimais(dttemp3.Rows(0).Item("credito"))
+                        ValorSalvo1 = FormataMoedaBrasil2CasasDecimais(dttemp3.Rows(i).Item("credito"))
                         ' "Crédito:" is 8 characters, so the padding is 48 - 8 - the value length.
                         qtdespacos = (8 + Len(ValorSalvo1))
                         qtdespacos = 48 - qtdespacos
                         TextoImprimir = TextoImprimir & "Crédito:" & Space(qtdespacos) & ValorSalvo1 & vbNewLine
                         Dim ValorSalvo3 As String
-                        ValorSalvo3 = FormataMoedaBrasil2CasasDecimais(dttemp3.Rows(0).Item("saldo_atual"))
+                        ValorSalvo3 = FormataMoedaBrasil2CasasDecimais(dttemp3.Rows(i).Item("saldo_atual"))
                         ' "Saldo Atual:" is 12 characters, so the padding is 48 - 12 - the value
                         ' length.
                         qtdespacos = (12 + Len(ValorSalvo3))
@@ -300,6 +300,7 @@ Partial Module mdlfuncoesgerais
                         TextoImprimir = TextoImprimir & vbNewLine & vbNewLine & vbNewLine
                         TextoImprimir = TextoImprimir & "Ass Cx:-----------------------------------------"
                         If Not EcfRelatorioImprime(TextoImprimir) Then
+                            EcfRelatorioFecha()
                             MsgBox("Ocorreu um no ecf segue o retorno:" & vbNewLine & EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Cydarel")
                             Return False
                         End If
