@@ -53,8 +53,8 @@ Partial Module mdlfuncoesgerais
             Dim ImgLogo As String = Environment.CurrentDirectory
             Dim DownloadSucess As Boolean
 
-            If Not IO.Directory.Exists(Environment.CurrentDirectory & "\TempImg") Then
-                IO.Directory.CreateDirectory(Environment.CurrentDirectory & "\TempImg")
+            If Not IO.Directory.Exists(Application.StartupPath & "\TempImg") Then
+                IO.Directory.CreateDirectory(Application.StartupPath & "\TempImg")
             End If
 
             ' The logo is cached per store id and downloaded only when the cached file is missing.
@@ -81,6 +81,7 @@ Partial Module mdlfuncoesgerais
                 ' The thumbnail is forced to 100 x 35 whatever the source proportions are. A 400 x
                 ' 100 logo, for example, is squeezed to 100 x 35.
                 myThumbnail = myBitmap.GetThumbnailImage(100, 35, myCallBack, IntPtr.Zero)
+                myBitmap.Dispose()
 
                 ' "[Image 0]" in the header text refers to the first entry of composite.Images, so
                 ' the logo must stay the first image added.
