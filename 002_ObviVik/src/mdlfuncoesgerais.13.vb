@@ -94,6 +94,7 @@ Partial Module mdlfuncoesgerais
                         ' The name is escaped because client names can contain quotes. MESA and
                         ' CARTAO orders are not updated.
                         RealizaConecaoMysqlDinamicaDataTable("update gw_balcao_temp set codigo_cliente='" & CodigoCliente & "',nome_cliente='" & MySqlHelper.EscapeString(NomeCliente) & "' where excluido=0 and idloja='" & Idloja & "' and numero_pedido='" & NumeroPedidoCliente & "'", 1)
+                        Return True
                     Case "MESA", "CARTAO"
                 End Select
             Else
@@ -139,6 +140,7 @@ Partial Module mdlfuncoesgerais
                         End If
                     End If
                     AutorizacaoGeralOperacao = False
+                    Return True
                 Else
                     Return False
                 End If
@@ -295,11 +297,12 @@ Partial Module mdlfuncoesgerais
       , ByVal strImageDesPath As String _
       , Optional ByVal intWidth As Integer = 0 _
       , Optional ByVal intHeight As Integer = 0) As String
+        Dim imageSrc As System.Drawing.Image = Nothing
+        Dim bitmapSrc As System.Drawing.Bitmap = Nothing
         Try
             ' A missing source file returns Nothing, while an exception returns "".
             If File.Exists(strImageSrcPath) = False Then Exit Function
 
-            Dim imageSrc As System.Drawing.Image
             imageSrc = System.Drawing.Image.FromFile(strImageSrcPath)
 
             ' Requested sizes are clamped to the source, so the image is never enlarged.
@@ -322,7 +325,7 @@ Partial Module mdlfuncoesgerais
 
             End If
 
-            Dim bitmapSrc As New System.Drawing.Bitmap(imageSrc, intWidth, intHeight)
+            bitmapSrc = New System.Drawing.Bitmap(imageSrc, intWidth, intHeight)
             ' The format is captured before the source is disposed. The source must be disposed
             ' first because Image.FromFile keeps the file locked, which would block the delete and
             ' an overwrite of the same path.
@@ -339,6 +342,8 @@ Partial Module mdlfuncoesgerais
 
             ImageResize = strImageDesPath
         Catch ex As Exception
+            If imageSrc IsNot Nothing Then imageSrc.Dispose()
+            If bitmapSrc IsNot Nothing Then bitmapSrc.Dispose()
             Return ""
         End Try
     End Function
