@@ -195,7 +195,7 @@ Partial Module mdlfuncoesgerais
             If ComandoSqlCartaoAgrupado <> "" Then
                 dttshow = RealizaConecaoMysqlDinamicaDataTable("select sum(total) as total,sum(servico) as servico,mesa from gw_mov_mesas where " & ComandoSqlCartaoAgrupado & " group by mesa", 1)
             Else
-                dttshow = RealizaConecaoMysqlDinamicaDataTable("select sum(total) as total,sum(servico) as servico,mesa from gw_mov_mesas where excluido=0 and baixa=0 and finalizado=1 and mesa='" & EscapaTextoSql(NumeroMesaCartao) & "'", 1)
+                dttshow = RealizaConecaoMysqlDinamicaDataTable("select sum(total) as total,sum(servico) as servico,mesa from gw_mov_mesas where excluido=0 and idloja='" & Idloja & "' and baixa=0 and finalizado=1 and mesa='" & EscapaTextoSql(NumeroMesaCartao) & "' group by mesa", 1)
             End If
             If dttshow.Rows.Count > 0 Then
 
