@@ -87,8 +87,10 @@ Partial Module mdlfuncoesgerais
                     RealizaConecaoMysqlDinamicaDataTable("insert into gw_fechadas_mesas (idloja,numero_caixa,numero_pedido,numero_abertura,codigo_operador,nome_operador,datahora,data_base,periodo,mesa,cooecf,status_ecf,qtd_pessoas,modo,total_produto,servico,desconto,liquido) values ('" & Idloja & "','" & NumeroCaixa & "','" & EscapaValorSql(Convert.ToString(dt.Rows(i)("numero_pedido"))) & "','" & EscapaValorSql(MdlFuncoesGerais.NumeroFechamentoCaixa) & "','" & EscapaValorSql(MdlFuncoesGerais.CodigoUsuarioAbertura) & "','" & EscapaValorSql(MdlFuncoesGerais.NomeUsuarioAbertura) & "','" & ObterDataHoraPadraoMysql() & "','" & EscapaValorSql(MdlFuncoesGerais.DataBaseMovimentoCaixa) & "','" & EscapaValorSql(MdlFuncoesGerais.PeriodoCaixa) & "','" & EscapaValorSql(Convert.ToString(dt.Rows(i)("mesa"))) & "','" & "0" & "','" & "0" & "','" & EscapaValorSql(NumeroPessoas) & "','" & "" & "','" & FormataMoedaMysql(Subtotal) & "','" & FormataMoedaMysql(Servico) & "','" & FormataMoedaMysql(Desconto) & "','" & FormataMoedaMysql(Total) & "')", 1)
                 Next
             End If
+            Return True
         Catch ex As Exception
             GravaErroGeral(Err.Number, Err.Description)
+            Return False
         End Try
     End Function
     ''' <summary>
