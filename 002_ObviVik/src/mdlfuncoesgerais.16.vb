@@ -4,6 +4,7 @@ Partial Module mdlfuncoesgerais
     ''' True only when every line printed, the report closed and both close calls ran.
     ''' </summary>
     Public Function VendasImprimeContaMesaCartao(ByVal NumeroMesaCartao As String, ByVal NumeroPessoas As String) As Boolean
+        Dim blnRelatorioAberto As Boolean = False
         Try
             ' The number must be numeric even in card mode, because the same value is used as mesa
             ' in the fallback query.
@@ -22,6 +23,7 @@ Partial Module mdlfuncoesgerais
                 MsgBox("Ocorreu um erro no ecf segue o retorno:" & vbCrLf & EcfMensagemErroRetorno, vbCritical, "Gw")
                 Return False
             End If
+            blnRelatorioAberto = True
             Dim strmodulo As String = ""
             'InicioModulo VendaGeral
             If EcfRelatorioImprime("<e>PRÉ CONTA</e>") = False Then
@@ -266,6 +268,7 @@ Partial Module mdlfuncoesgerais
             ' The 20-character label, the person count, the padding and the value make 48. For 4
             ' people and "25,00": 20 + 1 + (28-6) + 5 = 48.
             If EcfRelatorioImprime("Divisao por Pessoa: " & NumeroPessoas & Space(28 - (Len(FormataMoedaBrasil2CasasDecimais(dblDivisaoPessoa)) + Len(NumeroPessoas))) & FormataMoedaBrasil2CasasDecimais(dblDivisaoPessoa)) = False Then
+                ArredondarValor = False
                 EcfLiberacao(True)
                 MsgBox("Ocorreu um erro no ecf segue o retorno:" & vbCrLf & EcfMensagemErroRetorno, vbCritical, "Gw")
                 Return False
@@ -299,6 +302,7 @@ Partial Module mdlfuncoesgerais
                 MsgBox("Ocorreu um erro no ecf segue o retorno:" & vbCrLf & EcfMensagemErroRetorno, vbCritical, "Gw")
                 Return False
             End If
+            blnRelatorioAberto = False
             ' The table or card is marked closed only after the report has closed. A failure at
             ' any earlier step returns before this, so it stays open.
             VendasEditaMesaCartaoFechado(NumeroMesaCartao, NumeroPessoas)
@@ -306,7 +310,12 @@ Partial Module mdlfuncoesgerais
             Return True
             'Fim Modulo VendasGeral--
         Catch ex As Exception
+            ArredondarValor = False
             GravaErroGeral(Err.Number, Err.Description)
+            If blnRelatorioAberto = True Then
+                EcfLiberacao(True)
+                MsgBox("Ocorreu um erro no ecf segue o retorno:" & vbCrLf & ex.Message, vbCritical, "Gw")
+            End If
             Return False
         End Try
     End Function
