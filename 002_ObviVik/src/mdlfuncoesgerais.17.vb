@@ -115,6 +115,7 @@ Partial Module mdlfuncoesgerais
     End Function
 
     Public Function VendasTransferenciaImprimir(ByVal NumeroPedido As String, ByVal NumeroSequencia As String) As Boolean
+        Dim RelatorioAberto As Boolean = False
         Try
 
             If IsNumeric(NumeroPedido) = True Then
@@ -134,6 +135,7 @@ Partial Module mdlfuncoesgerais
                         MsgBox("Ocorreu um erro no retorno do ecf:" & vbNewLine & EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Gw")
                         Return False
                     End If
+                    RelatorioAberto = True
                     If EcfRelatorioImprime("<e>TRANSFERENCIA</e>") = False Then
                         MsgBox("Ocorreu um erro no retorno do ecf:" & vbNewLine & EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Gw")
                         Return False
@@ -211,6 +213,7 @@ Partial Module mdlfuncoesgerais
                         MsgBox("Ocorreu um erro no retorno do ecf:" & vbNewLine & EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Gw")
                         Return False
                     End If
+                    RelatorioAberto = False
                     If EcfRelatorioFecha() = False Then
                         MsgBox("Ocorreu um erro no retorno do ecf:" & vbNewLine & EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Gw")
                         Return False
@@ -226,6 +229,10 @@ Partial Module mdlfuncoesgerais
             End If
         Catch ex As Exception
             GravaErroGeral(Err.Number, Err.Description)
+        Finally
+            If RelatorioAberto = True Then
+                EcfRelatorioFecha()
+            End If
         End Try
     End Function
 
@@ -316,7 +323,9 @@ Partial Module mdlfuncoesgerais
         Dim IdsListados As String
         Try
             IdsListados = ""
-            RealizaConecaoMysqlDinamicaDataTable("update gw_mov_mesas set baixa=1 where " & IdsListados, 1)
+            If IdsListados <> "" Then
+                RealizaConecaoMysqlDinamicaDataTable("update gw_mov_mesas set baixa=1 where " & IdsListados, 1)
+            End If
             Return True
         Catch ex As Exception
             GravaErroGeral(Err.Number, Err.Description)
