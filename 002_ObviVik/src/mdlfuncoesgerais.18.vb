@@ -318,8 +318,8 @@ Partial Module mdlfuncoesgerais
         End Try
     End Function
     ''' <summary>
-    ''' Returns the first matching Codigo, or "" when none is found. After an error it returns the
-    ''' exception message, which is text just like a code.
+    ''' Returns the first matching Codigo, or "" when none is found. After an error it logs the
+    ''' error and returns "".
     ''' </summary>
     Public Function ObterCodigoMunicipio7Digitos(ByVal Municipio As String, ByVal UfConsulta As String) As String
         Try
@@ -331,7 +331,8 @@ Partial Module mdlfuncoesgerais
                 Return ""
             End If
         Catch ex As Exception
-            Return ex.Message
+            GravaErroGeral(Err.Number, Err.Description)
+            Return ""
         End Try
     End Function
 End Module
