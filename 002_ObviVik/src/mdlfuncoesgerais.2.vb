@@ -89,7 +89,7 @@ Partial Module mdlfuncoesgerais
     ''' </summary>
     Public Function FormataMoedaBrasil4CasasDecimais(Valor)
         Try
-            Dim vlr As String = CType(Valor, Single).ToString("#,###.0000")
+            Dim vlr As String = CType(Valor, Decimal).ToString("#,###.0000")
             Return vlr
         Catch ex As Exception
             Return ""
@@ -98,7 +98,7 @@ Partial Module mdlfuncoesgerais
 
     Public Function FormataMoedaBrasil3CasasDecimais(Valor)
         Try
-            Dim vlr As String = CType(Valor, Single).ToString("#,###.000")
+            Dim vlr As String = CType(Valor, Decimal).ToString("#,###.000")
             Return vlr
         Catch ex As Exception
             GravaErroGeral(ex.Message, ex.Message)
@@ -136,12 +136,12 @@ Partial Module mdlfuncoesgerais
     Public Function FormataMoedaBrasil2CasasDecimais(Valor)
         Try
             Dim sValorFormatadoFinalize As String
-            sValorFormatadoFinalize = CType(Valor, Single).ToString("#,##0.00000")
+            sValorFormatadoFinalize = CType(Valor, Decimal).ToString("#,##0.00000")
             If ArredondarValor = True Then
             Else
                 sValorFormatadoFinalize = CStr(TruncaValor(sValorFormatadoFinalize))
             End If
-            sValorFormatadoFinalize = CType(sValorFormatadoFinalize, Single).ToString("#,##0.00")
+            sValorFormatadoFinalize = CType(sValorFormatadoFinalize, Decimal).ToString("#,##0.00")
 
             Return sValorFormatadoFinalize
         Catch ex As Exception
@@ -151,13 +151,9 @@ Partial Module mdlfuncoesgerais
     End Function
 
 
-    ''' <summary>
-    ''' The value passes through Single, which holds about seven significant digits, so most of the
-    ''' ten places carry no real precision.
-    ''' </summary>
     Public Function FormataMoedaMysql10Casas(Valor)
         Try
-            Dim vlr As String = CType(Valor, Single).ToString("#,###.0000000000")
+            Dim vlr As String = CType(Valor, Decimal).ToString("#,###.0000000000")
             vlr = vlr.Replace(".", "")
             vlr = vlr.Replace(",", ".")
             Return vlr
@@ -173,7 +169,7 @@ Partial Module mdlfuncoesgerais
     ''' </summary>
     Public Function FormataMoedaMysql4Casas(Valor)
         Try
-            Dim vlr As String = CType(Valor, Single).ToString("#,##0.0000")
+            Dim vlr As String = CType(Valor, Decimal).ToString("#,##0.0000")
             vlr = vlr.Replace(".", "")
             vlr = vlr.Replace(",", ".")
             Return vlr
@@ -185,7 +181,7 @@ Partial Module mdlfuncoesgerais
 
     Public Function FormataMoedaMysql3Casas(Valor)
         Try
-            Dim vlr As String = CType(Valor, Single).ToString("#,###.000")
+            Dim vlr As String = CType(Valor, Decimal).ToString("#,###.000")
             vlr = vlr.Replace(".", "")
             vlr = vlr.Replace(",", ".")
             Return vlr
@@ -234,7 +230,7 @@ Partial Module mdlfuncoesgerais
 
     Public Function FormataMoedaMysql(Valor)
         Try
-            Dim vlr As String = CType(Valor, Single).ToString("#,##0.00")
+            Dim vlr As String = CType(Valor, Decimal).ToString("#,##0.00")
             vlr = vlr.Replace(".", "")
             vlr = vlr.Replace(",", ".")
             Return vlr
@@ -278,8 +274,9 @@ Partial Module mdlfuncoesgerais
     End Function
     Public Function ObterDataHoraPadraoMysql()
         Try
+            Dim Agora As Date = System.DateTime.Now
             ' Hour, minute and second are not zero-padded, so 09:05:03 yields "9:5:3".
-            Dim vdat As String = System.DateTime.Now.Date.ToString("yyyy-MM-dd") & " " & System.DateTime.Now.Hour & ":" & System.DateTime.Now.Minute & ":" & System.DateTime.Now.Second
+            Dim vdat As String = Agora.Date.ToString("yyyy-MM-dd") & " " & Agora.Hour & ":" & Agora.Minute & ":" & Agora.Second
             Return vdat
         Catch ex As Exception
 
@@ -460,6 +457,9 @@ Reexecuta:
             Return TabRegistro
         Catch ex As Exception
             MsgRetorno = UCase(Err.Description)
+            If Not IsNothing(Rs) AndAlso Not Rs.IsClosed Then
+                Rs.Close()
+            End If
             Select Case MsgRetorno
                 ' This is the constraint failure raised by DataTable.Load under a Portuguese
                 ' framework. The rows loaded so far are returned and nothing is logged.
@@ -476,6 +476,7 @@ Reexecuta:
                 Case UCase("Invalid attempt to Read when reader is closed.")
                     If Tentativa <= 2 Then
                         Tentativa += 1
+                        TabRegistro = New DataTable
                         GoTo Reexecuta
                     End If
                 Case Else
