@@ -58,6 +58,8 @@ Partial Module mdlfuncoesgerais
         Else
             If Plano1 <> "" Then
                 Sql = "select sum(liquido) as liquido from gw_financeiro_contas where excluido=0 and idloja='" & TextoSql(IdLojaConsulta) & "'" & validaconta & " and setor_financeiro='" & TextoSql(SetorFinanceiro) & "' and plano1='" & TextoSql(Plano1) & "' and " & DataBaseProcura & ">='" & FormataDataMysql(DataInicial) & "' and " & DataBaseProcura & "<='" & FormataDataMysql(DataFinal) & "'"
+            Else
+                Sql = "select sum(liquido) as liquido from gw_financeiro_contas where excluido=0 and idloja='" & TextoSql(IdLojaConsulta) & "'" & validaconta & " and setor_financeiro='" & TextoSql(SetorFinanceiro) & "' and " & DataBaseProcura & ">='" & FormataDataMysql(DataInicial) & "' and " & DataBaseProcura & "<='" & FormataDataMysql(DataFinal) & "'"
             End If
 
         End If
@@ -78,8 +80,13 @@ Partial Module mdlfuncoesgerais
         RsTabela3.Close()
 
         Return ValorReturn
-' Any error returns 0, the same value as an empty period.
+' Any error is logged, the reader is closed and the error is raised to the caller.
 trata:
+        Dim ErroNumero As Integer = Err.Number
+        Dim ErroDescricao As String = Err.Description
+        GravaErroGeral(ErroNumero, ErroDescricao)
+        If RsTabela3 IsNot Nothing AndAlso Not RsTabela3.IsClosed Then RsTabela3.Close()
+        Err.Raise(ErroNumero, , ErroDescricao)
         Return 0
     End Function
 
@@ -113,6 +120,7 @@ trata:
         Exit Function
 trata:
         GravaErroGeral(Err.Number, Err.Description)
+        Return "Erro ao gerar o id"
     End Function
 
     ''' <summary>
@@ -251,9 +259,9 @@ trata:
         Dim ScriptFrame As String = ""
 
         If ContadorMarcas = 1 Then
-            ScriptFrame = "['" & IdentificacaoMarca & "'," & LatitudeCliente & "," & LongitudeCliente & "," & ContadorMarcas & " ]" & vbCrLf
+            ScriptFrame = "['" & TextoJavaScript(IdentificacaoMarca) & "'," & LatitudeCliente & "," & LongitudeCliente & "," & ContadorMarcas & " ]" & vbCrLf
         Else
-            ScriptFrame = ",['" & IdentificacaoMarca & "'," & LatitudeCliente & "," & LongitudeCliente & "," & ContadorMarcas & " ]" & vbCrLf
+            ScriptFrame = ",['" & TextoJavaScript(IdentificacaoMarca) & "'," & LatitudeCliente & "," & LongitudeCliente & "," & ContadorMarcas & " ]" & vbCrLf
         End If
 
         Return ScriptFrame
@@ -313,7 +321,7 @@ trata:
         End If
         If CampoBaseTexto = True Then
             ScriptFrame = ScriptFrame & "<div id=""panel"">" & vbCrLf
-            ScriptFrame = ScriptFrame & "<input id=""address"" type=""textbox"" value=""" & EnderecoCliente & """>" & vbCrLf
+            ScriptFrame = ScriptFrame & "<input id=""address"" type=""textbox"" value=""" & System.Net.WebUtility.HtmlEncode(EnderecoCliente) & """>" & vbCrLf
             ScriptFrame = ScriptFrame & "<input type=""button"" id=""geocode"" value=""Geocode"" onclick=""codeAddress()"">" & vbCrLf
             ScriptFrame = ScriptFrame & "</div>" & vbCrLf
             ScriptFrame = ScriptFrame & "<div id=""panel2"">" & vbCrLf
@@ -344,8 +352,7 @@ trata:
     ''' <summary>
     ''' This asks the store server's localizacaomaps.php for the location and returns "lat,lng" from
     ''' the first lat and lng elements. It returns "ERROR" for a missing status, a status other than
-    ''' OK, or any load or parse failure. EnderecoProcura goes into the query string unchanged, so
-    ''' it must already be URL-encoded.
+    ''' OK, or any load or parse failure. EnderecoProcura is URL-encoded into the query string.
     ''' </summary>
     Function GoogleObtermLatitudeLongitude(ByVal EnderecoProcura As String)
         On Error GoTo trata
@@ -354,7 +361,7 @@ trata:
         Dim ValorLatitude As XmlNodeList
         Dim ValorLogitude As XmlNodeList
         Dim LinkGoogle As String
-        LinkGoogle = "http://" & ServidorBancoGw & ":" & PortaWamp & "/gwfuncoes/localizacaomaps.php?endereco=" & EnderecoProcura
+        LinkGoogle = "http://" & ServidorBancoGw & ":" & PortaWamp & "/gwfuncoes/localizacaomaps.php?endereco=" & Uri.EscapeDataString(If(EnderecoProcura, ""))
         ConsultaExecutada = New XmlDocument
         ' Clearing the resolver stops DTDs and external entities named inside the reply from being
         ' fetched.
@@ -494,6 +501,13 @@ trata:
     ''' </summary>
     Private Function TextoSql(ByVal Valor As Object) As String
         Return MySqlHelper.EscapeString(Convert.ToString(Valor))
+    End Function
+
+    ''' <summary>
+    ''' This escapes text for use inside a single-quoted JavaScript string within a script block.
+    ''' </summary>
+    Private Function TextoJavaScript(ByVal Valor As String) As String
+        Return Convert.ToString(Valor).Replace("\", "\\").Replace("'", "\'").Replace(vbCr, "\r").Replace(vbLf, "\n").Replace("<", "\x3C")
     End Function
 
     ''' <summary>
