@@ -190,7 +190,7 @@ Partial Module mdlfuncoesgerais
             Dim d2 As Integer
             Dim rg As Integer
             Dim Num(13) As Integer
-            Dim cpfsInvalidos() As String = {"11111111111", "22222222222", "33333333333", "44444444444", "55555555555", "66666666666", "77777777777", "88888888888", "99999999999"}
+            Dim cpfsInvalidos() As String = {"00000000000", "11111111111", "22222222222", "33333333333", "44444444444", "55555555555", "66666666666", "77777777777", "88888888888", "99999999999"}
 
             CpfCnpj = CpfCnpj.Trim()
 
@@ -212,9 +212,8 @@ Partial Module mdlfuncoesgerais
                         d1 = 0
 
                         For Nloop As Integer = 0 To 8 + (nCount)
-                            ' Val turns a non-digit into 0 instead of throwing, so a letter in a
-                            ' CPF only fails on the check digits.
-                            d1 = d1 + ((Val(CpfCnpj.Substring(Nloop, 1)) * ((10 + nCount) - Nloop)))
+                            ' CInt throws on a non-digit, and the Catch turns that into False.
+                            d1 = d1 + ((CInt(CpfCnpj.Substring(Nloop, 1)) * ((10 + nCount) - Nloop)))
                         Next
 
                         dg1 = 11 - (d1 - (Int(d1 / 11) * 11))
@@ -223,7 +222,7 @@ Partial Module mdlfuncoesgerais
                             dg1 = 0
                         End If
 
-                        If (dg1 <> Val(CpfCnpj.Substring((9 + nCount), 1))) Then
+                        If (dg1 <> CInt(CpfCnpj.Substring((9 + nCount), 1))) Then
                             Return False
                         End If
                     Next
