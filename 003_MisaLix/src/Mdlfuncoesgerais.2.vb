@@ -127,11 +127,9 @@ Partial Module MdlFuncoesGerais
     Public Function FormataMoedaMysql(ByVal Valor)
         Try
             ' Relies on the current culture using "." to group thousands and "," for decimals, as
-            ' pt-BR does. 1234.5 becomes "1.234,50", then "1234,50", then "1234.50". The value
-            ' passes through Single, which keeps about seven significant digits, so 12345678.9
-            ' comes out as "12345679.00". The pattern has no leading zero, so 0.5 gives ".50" and
-            ' zero gives ".00".
-            Dim ValorFormatacao As String = CType(Valor, Single).ToString("#,###.00")
+            ' pt-BR does. 1234.5 becomes "1.234,50", then "1234,50", then "1234.50". The pattern
+            ' has no leading zero, so 0.5 gives ".50" and zero gives ".00".
+            Dim ValorFormatacao As String = CType(Valor, Decimal).ToString("#,###.00")
             ValorFormatacao = ValorFormatacao.Replace(".", "")
             ValorFormatacao = ValorFormatacao.Replace(",", ".")
             FormataMoedaMysql = ValorFormatacao
@@ -146,7 +144,7 @@ Partial Module MdlFuncoesGerais
         Try
             ' Same conversion as FormataMoedaMysql with three decimals. There is no leading zero,
             ' so 0.25 gives ".250".
-            Dim ValorFormatacao As String = CType(Valor, Single).ToString("#,###.000")
+            Dim ValorFormatacao As String = CType(Valor, Decimal).ToString("#,###.000")
             ValorFormatacao = ValorFormatacao.Replace(".", "")
             ValorFormatacao = ValorFormatacao.Replace(",", ".")
             FormataMoedaMysql3CasasDecimais = ValorFormatacao
@@ -159,10 +157,9 @@ Partial Module MdlFuncoesGerais
     '###################################################################################
     Public Function FormataMoedaMysql4CasasDecimais(ByVal Valor)
         Try
-            ' Same culture rule and Single range as FormataMoedaMysql. With four decimals the
-            ' Single digits run out sooner. The "0" before the point keeps a leading zero, so 0.5
-            ' gives "0.5000".
-            Dim ValorFormatacao As String = CType(Valor, Single).ToString("#,##0.0000")
+            ' Same culture rule as FormataMoedaMysql. The "0" before the point keeps a leading
+            ' zero, so 0.5 gives "0.5000".
+            Dim ValorFormatacao As String = CType(Valor, Decimal).ToString("#,##0.0000")
             ValorFormatacao = ValorFormatacao.Replace(".", "")
             ValorFormatacao = ValorFormatacao.Replace(",", ".")
             FormataMoedaMysql4CasasDecimais = ValorFormatacao
@@ -202,9 +199,10 @@ Partial Module MdlFuncoesGerais
     Public Function ObterDataHoraPadraoMysql()
         Try
             Dim DataAtual As String
-            DataAtual = Date.Now.Date.ToString("yyyy-MM-dd")
+            Dim Agora As Date = Date.Now
+            DataAtual = Agora.Date.ToString("yyyy-MM-dd")
 
-            DataAtual = DataAtual & " " & Date.Now().Hour & ":" & Date.Now().Minute & ":" & Date.Now().Second
+            DataAtual = DataAtual & " " & Agora.Hour & ":" & Agora.Minute & ":" & Agora.Second
             ObterDataHoraPadraoMysql = DataAtual
         Catch ex As Exception
             ObterDataHoraPadraoMysql = ""
