@@ -145,12 +145,14 @@ Partial Module mdlfuncoesgerais
             link.Landscape = ModoPaisagem
             ModoPaisagemImpressao = ModoPaisagem
 
+            RemoveHandler link.CreateMarginalFooterArea, AddressOf PrintableComponentLink1_CreateMarginalFooterArea
+            RemoveHandler link.CreateMarginalHeaderArea, AddressOf PrintableComponentLink1_CreateInnerPageHeaderArea
             AddHandler link.CreateMarginalFooterArea, AddressOf PrintableComponentLink1_CreateMarginalFooterArea
             AddHandler link.CreateMarginalHeaderArea, AddressOf PrintableComponentLink1_CreateInnerPageHeaderArea
 
             Dim Caminholocalfoto As String = Environment.CurrentDirectory
-            If Not System.IO.Directory.Exists(Environment.CurrentDirectory & "\TempImg") Then
-                System.IO.Directory.CreateDirectory(Environment.CurrentDirectory & "\TempImg")
+            If Not System.IO.Directory.Exists(Application.StartupPath & "\TempImg") Then
+                System.IO.Directory.CreateDirectory(Application.StartupPath & "\TempImg")
             End If
             If Not System.IO.File.Exists(Application.StartupPath & "\TempImg\" & Idloja & ".jpg") Then
                 If BaixaArquivoWeb("http://" & ServidorBancoGw & ":" & PortaWamp & "/gwfuncoes/imagens/logo/" & Idloja & ".jpg", "\" & Idloja & ".jpg", Application.StartupPath & "\TempImg") = True Then
@@ -165,12 +167,16 @@ Partial Module mdlfuncoesgerais
                 Dim imagelogo As System.Drawing.Bitmap = New System.Drawing.Bitmap(Caminholocalfoto)
                 Dim tela As System.Drawing.Image.GetThumbnailImageAbort = New System.Drawing.Image.GetThumbnailImageAbort(AddressOf ThumbnailCallback)
                 Dim img As System.Drawing.Image = imagelogo.GetThumbnailImage(100, 35, tela, New IntPtr())
+                imagelogo.Dispose()
                 link.Images.Add(img)
             End If
 
+            RemoveHandler link.CreateReportHeaderArea, AddressOf PrintableComponentLink1_CreateReportHeaderArea
             If Not Grafico = "" Then
                 If System.IO.File.Exists(Grafico) Then
-                    ImgGrafico.Image = System.Drawing.Image.FromFile(Grafico)
+                    Using ImagemArquivo As System.Drawing.Image = System.Drawing.Image.FromFile(Grafico)
+                        ImgGrafico.Image = New System.Drawing.Bitmap(ImagemArquivo)
+                    End Using
                     AddHandler link.CreateReportHeaderArea, AddressOf PrintableComponentLink1_CreateReportHeaderArea
                 End If
             End If
