@@ -119,8 +119,8 @@ Partial Module MdlFuncoesGerais
             Dim localarquivoimg As String
             localarquivoimg = Environment.CurrentDirectory
 
-            If Directory.Exists(Environment.CurrentDirectory & "\TempImg") = False Then
-                Directory.CreateDirectory(Environment.CurrentDirectory & "\TempImg")
+            If Directory.Exists(Application.StartupPath & "\TempImg") = False Then
+                Directory.CreateDirectory(Application.StartupPath & "\TempImg")
             End If
 
             ' The logo is cached under TempImg by store id and downloaded only when absent; if the
@@ -150,16 +150,20 @@ Partial Module MdlFuncoesGerais
                 ' The logo is scaled to 100x35 to fit the header; GetThumbnailImage requires an
                 ' abort callback even though it returns False.
                 Dim Imgx As Image = newBitmap.GetThumbnailImage(100, 35, myCallBackFunction, IntPtr.Zero)
+                newBitmap.Dispose()
                 linkComposto.Images.Add(Imgx)
 
             End If
 
             'configurando grafico
 
+            RemoveHandler link.CreateReportHeaderArea, AddressOf PrintableComponentLink1_CreateReportHeaderArea
             If Not Grafico = "" Then
 
                 If File.Exists(Grafico) Then
-                    ImgGrafico.Image = Image.FromFile(Grafico)
+                    Using ImagemArquivo As Image = Image.FromFile(Grafico)
+                        ImgGrafico.Image = New Bitmap(ImagemArquivo)
+                    End Using
                     AddHandler link.CreateReportHeaderArea, AddressOf PrintableComponentLink1_CreateReportHeaderArea
                 End If
             End If
