@@ -83,6 +83,16 @@ Public Class TrabalhosTests
         Assert.Equal(cupom("chave_xml").ToString.Substring(3), G.Sql("select sat_numero_cupom from gw_caixa_detalha where idloja=@0 and numero_pedido=901101", Loja).Rows(0)(0))
     End Sub
 
+    ' An amount with cents above 131 thousand keeps its cents in the sale sent to the SAT.
+    <Fact>
+    Public Sub Cupom_sat_de_valor_alto_leva_os_centavos()
+        G.Pedido("901105", 150000.55D)
+        Assert.Equal("EMITIDO COM SUCESSO", G.Pede("CUPOM SAT", pedido:="901105", setor:="BALCAO"))
+        Dim chave = G.Sql("select chave_xml from obvivik_cupom where idloja=@0 and numero_pedido=901105 and excluido=0", Loja).Rows(0)(0).ToString
+        Dim cfe = Directory.GetFiles(Application.StartupPath, "*AD" & chave.Substring(3) & ".xml", SearchOption.AllDirectories).First()
+        Assert.Equal("150000.55", Xml.Linq.XDocument.Load(cfe).Descendants("vCFe").First().Value)
+    End Sub
+
     <Fact>
     Public Sub Cancelamento_cupom_sat_cancela_o_ultimo_cfe()
         G.Pedido("901102")
