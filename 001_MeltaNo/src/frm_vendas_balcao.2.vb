@@ -28,8 +28,8 @@ Partial Public Class frm_vendas_balcao
 
                     e.Appearance.BackColor = Color.Red
                     e.Appearance.ForeColor = Color.White
-                    ' Building from the current font keeps its family and size and only adds bold.
-                    e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+                    ' Bold is added as a style, keeping the font's family and size.
+                    e.Appearance.FontStyleDelta = FontStyle.Bold
                 End If
 
             End If
