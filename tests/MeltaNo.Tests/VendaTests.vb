@@ -93,6 +93,10 @@ Public Class VendaTests
                    Dim mestre = Banco("select id,combo from gw_balcao_temp where numero_pedido=@p0 and codigo_produto=@p1 and excluido=0", pedido, combo).Rows(0)
                    Assert.Equal(mestre("combo").ToString, Valor("select id_combo from gw_balcao_temp where numero_pedido=@p0 and codigo_produto=@p1 and excluido=0", pedido, bebida).ToString)
                    Assert.NotEqual("0", mestre("combo").ToString)
+                   ' "-" cancels the last item, the drink: a member alone is refused, and no cancellation is logged for it.
+                   Tecla(tela, Keys.Subtract)
+                   Assert.NotNull(Valor("select id from gw_balcao_temp where numero_pedido=@p0 and codigo_produto=@p1", pedido, bebida))
+                   Assert.Null(Valor("select id from gw_balcao_cancelado where numero_pedido=@p0 and codigo_produto=@p1", pedido, bebida))
                    tela.NovaVenda(True)
                End Sub)
     End Sub
