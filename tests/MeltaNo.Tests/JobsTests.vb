@@ -212,8 +212,11 @@ Public Class JobsTests
                                                             Tecla(p, Keys.F5)
                                                             Tecla(p, Keys.Escape)
                                                         End Sub)
+                   Dim antes = Fita().Length
                    Tecla(tela, Keys.P Or Keys.Control)
                    Assert.Equal(-5D, CDec(Valor("select saldo from gw_clientes where id=@p0", cliente)))
+                   ' The fiscal printer, which answers, takes the amount paid as a supply.
+                   Assert.Contains("SUPRIMENTO DINHEIRO R$ 25,00", Fita(antes))
                    Assert.Equal(5D, CDec(Valor("select liquido_pendura from gw_penduras where cod_cliente=@p0 and pago=0", cliente)))
                    Dim pedido = Valor("select numero_pedido from gw_penduras_credito where cod_cliente=@p0 and credito=25", cliente)
                    Assert.True(pedido IsNot Nothing, String.Join(" | ", Mensagens))
