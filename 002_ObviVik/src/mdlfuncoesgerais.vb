@@ -359,7 +359,7 @@ Partial Module mdlfuncoesgerais
                                         If RsTabela3.HasRows = True Then
                                             RsTabela3.Read()
                                             If RsTabela3("preco_compra") > 0 Then
-                                                PrecoCompra = RsTabela3("preco_compra") / RsTabela3("fator_conversao")
+                                                PrecoCompra = RsTabela3("preco_compra") / IIf(RsTabela3("fator_conversao") = 0, 1, RsTabela3("fator_conversao"))
                                             Else
                                                 PrecoCompra = 0
                                             End If
