@@ -319,7 +319,7 @@ Partial Module MdlFuncoesGerais
 
                     If DtDadosProduto.Rows.Count > 0 Then
                         If DtDadosProduto.Rows(0)("preco_compra") > 0 Then
-                            Custo_do_produto = DtDadosProduto.Rows(0)("preco_compra") / DtDadosProduto.Rows(0)("fator_conversao")
+                            Custo_do_produto = DtDadosProduto.Rows(0)("preco_compra") / IIf(DtDadosProduto.Rows(0)("fator_conversao") = 0, 1, DtDadosProduto.Rows(0)("fator_conversao"))
                         Else
                             Custo_do_produto = 0
                         End If
