@@ -188,32 +188,38 @@ Public Class JobsTests
                                                          End Sub)
                    Tecla(tela, Keys.F1)
                    Dim cliente = IdClienteCadastro
-                   QuandoAbrir(Of frm_vendas_recebimento)(Sub(r)
-                                                              Foca(r.gdvFormaPagamento, "Descrição", "PENDURA")
-                                                              Clique(r.gdcFormaPagamento)
-                                                              r.txttelefone.Text = marca
-                                                              r.txtvalor.Text = "30,00"
-                                                              Tecla(r, Keys.F9)
-                                                              Tecla(r, Keys.F9)
-                                                          End Sub)
-                   Tecla(tela, Keys.F9)
+                   Dim penduraNaVenda = Sub(valor As String)
+                                            QuandoAbrir(Of frm_vendas_recebimento)(Sub(r)
+                                                                                       Foca(r.gdvFormaPagamento, "Descrição", "PENDURA")
+                                                                                       Clique(r.gdcFormaPagamento)
+                                                                                       r.txttelefone.Text = marca
+                                                                                       r.txtvalor.Text = valor
+                                                                                       Tecla(r, Keys.F9)
+                                                                                       Tecla(r, Keys.F9)
+                                                                                   End Sub)
+                                            Tecla(tela, Keys.F9)
+                                        End Sub
+                   penduraNaVenda("30,00")
                    Assert.Equal(30D, CDec(Valor("select liquido_pendura from gw_penduras where cod_cliente=@p0 and pago=0", cliente)))
                    ' The screen left for the next customer (F3, its table prompt left), then the tab screen: the customer
                    ' searched by name (F2), 25,00 paid in cash (F5).
                    QuandoAbrir(Of frm_cartaomesa)(Sub(c) Tecla(c, Keys.Escape))
                    Tecla(tela, Keys.F3)
-                   QuandoAbrir(Of frm_pendura_controle)(Sub(p)
-                                                            QuandoAbrir(Of frm_procura_geral)(Sub(g)
-                                                                                                  g.txtcriterio.Text = "PENDURA" & marca
-                                                                                                  Tecla(g, Keys.F2)
-                                                                                              End Sub)
-                                                            Tecla(p, Keys.F2)
-                                                            QuandoAbrir(Of frm_vendas_recebimento)(Sub(r) PagaEmDinheiro(r, "25,00"))
-                                                            Tecla(p, Keys.F5)
-                                                            Tecla(p, Keys.Escape)
-                                                        End Sub)
+                   Dim pagaNaTelaDePendura = Sub(valor As String)
+                                                 QuandoAbrir(Of frm_pendura_controle)(Sub(p)
+                                                                                          QuandoAbrir(Of frm_procura_geral)(Sub(g)
+                                                                                                                                g.txtcriterio.Text = "PENDURA" & marca
+                                                                                                                                Tecla(g, Keys.F2)
+                                                                                                                            End Sub)
+                                                                                          Tecla(p, Keys.F2)
+                                                                                          QuandoAbrir(Of frm_vendas_recebimento)(Sub(r) PagaEmDinheiro(r, valor))
+                                                                                          Tecla(p, Keys.F5)
+                                                                                          Tecla(p, Keys.Escape)
+                                                                                      End Sub)
+                                                 Tecla(tela, Keys.P Or Keys.Control)
+                                             End Sub
                    Dim antes = Fita().Length
-                   Tecla(tela, Keys.P Or Keys.Control)
+                   pagaNaTelaDePendura("25,00")
                    Assert.Equal(-5D, CDec(Valor("select saldo from gw_clientes where id=@p0", cliente)))
                    ' The fiscal printer, which answers, takes the amount paid as a supply.
                    Assert.Contains("SUPRIMENTO DINHEIRO R$ 25,00", Fita(antes))
@@ -222,6 +228,14 @@ Public Class JobsTests
                    Assert.True(pedido IsNot Nothing, String.Join(" | ", Mensagens))
                    Assert.Equal(25D, CDec(Valor("select dinheiro from gw_recebimento_caixa where idloja=1 and numero_pedido=@p0", pedido)))
                    Assert.Equal(25D, CDec(Valor("select valor from gw_caixa_detalha where idloja=1 and excluido=0 and numero_pedido=@p0", pedido)))
+                   ' A new tab of 7,70 beside the 5,00 left: 12,70 paid settles both.
+                   QuandoAbrir(Of frm_cartaomesa)(Sub(c) Tecla(c, Keys.Escape))
+                   Tecla(tela, Keys.F3)
+                   LancaItem(tela, NovoProduto(7.7D), "1")
+                   penduraNaVenda("7,70")
+                   pagaNaTelaDePendura("12,70")
+                   Assert.Equal(0D, CDec(Valor("select saldo from gw_clientes where id=@p0", cliente)))
+                   Assert.Equal(0, Banco("select id from gw_penduras where cod_cliente=@p0 and pago=0", cliente).Rows.Count)
                End Sub)
     End Sub
 
