@@ -79,7 +79,7 @@ Public Class RulesTests
                    Dim tela = Balcao()
                    Dim mesa = (6000 + New Random().Next(999)).ToString
                    Dim comServico = NovoProduto(10D), semServico = NovoProduto(5D, "0")
-                   Banco("update gw_configuracao set cobrar_servico='1',valor_servico=10 where idloja=1")
+                   Banco("update gw_configuracao set cobrar_servico='1',valor_servico=10,pizza_maiorpreco='1' where idloja=1")
                    ObtemConfiguracaoLoja()
                    ModuloBalcaoLicenca = "0"
                    Try
@@ -92,9 +92,21 @@ Public Class RulesTests
                        LancaItem(tela, semServico, "1")
                        Assert.Equal(2D, CDec(Valor("select sum(servico) from gw_mov_mesas where mesa=@p0 and codigo_produto=@p1", mesa, comServico)))
                        Assert.Equal(0D, CDec(Valor("select sum(servico) from gw_mov_mesas where mesa=@p0 and codigo_produto=@p1", mesa, semServico)))
+                       ' A pizza priced at its dearer flavour (40,00): 10% only on that flavour's half and the gap (25,00).
+                       Dim calabresa = NovoProduto(40D), mussarela = NovoProduto(30D, "0")
+                       Banco("update gw_produto set pizza=1 where codigo in (@p0,@p1)", calabresa, mussarela)
+                       QuandoAbrir(Of frm_pizza)(Sub(p)
+                                                     For Each sabor In {calabresa, mussarela}
+                                                         p.txtcodigo.Text = sabor
+                                                         Tecla(p.txtcodigo, Keys.Enter)
+                                                     Next
+                                                     Tecla(p, Keys.F5)
+                                                 End Sub)
+                       Tecla(tela, Keys.Divide)
+                       Assert.Equal(2.5D, CDec(Valor("select sum(servico) from gw_mov_mesas where mesa=@p0 and codigo_produto in (@p1,@p2)", mesa, calabresa, mussarela)))
                    Finally
                        ModuloBalcaoLicenca = "1"
-                       Banco("update gw_configuracao set cobrar_servico='0',valor_servico=0 where idloja=1")
+                       Banco("update gw_configuracao set cobrar_servico='0',valor_servico=0,pizza_maiorpreco='' where idloja=1")
                        ObtemConfiguracaoLoja()
                        tela.NovaVenda(True)
                    End Try

@@ -56,20 +56,40 @@ Public Class VendaTests
                    Dim tela = Balcao()
                    Dim calabresa = NovoProduto(40D), mussarela = NovoProduto(30D)
                    Banco("update gw_produto set pizza=1 where codigo in (@p0,@p1)", calabresa, mussarela)
+                   Dim segundo As Decimal
                    QuandoAbrir(Of frm_pizza)(Sub(p)
                                                  For Each sabor In {calabresa, mussarela}
                                                      p.txtcodigo.Text = sabor
                                                      Tecla(p.txtcodigo, Keys.Enter)
                                                  Next
+                                                 segundo = CDec(Valor("select qtd from gw_pizzatemp where numero_caixa=1 and codigo=@p0", mussarela))
                                                  Tecla(p, Keys.F5)
                                              End Sub)
                    Tecla(tela, Keys.Divide)
+                   ' The second flavour entered is half the pizza.
+                   Assert.Equal(0.5D, segundo)
                    Dim sabores = Banco("select codigo_produto,qtd,total from gw_balcao_temp where numero_pedido=@p0 and excluido=0 order by codigo_produto", tela.lblnumeropedido.Caption)
                    Assert.Equal(2, sabores.Rows.Count)
                    Assert.All(sabores.Rows.Cast(Of DataRow), Sub(r) Assert.Equal(0.5D, CDec(r("qtd"))))
                    ' Each half at half its own price (the store does not charge the dearest flavour).
                    Assert.Equal("35,00", tela.lbltotal.Text)
                    tela.NovaVenda(True)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TecladoDaProcuraDeProdutosEscreveOCriterio()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   Dim criterio = ""
+                   ' A letter typed in the code field opens the product search; its on-screen keyboard adds to the criterion.
+                   QuandoAbrir(Of frm_procura_geral)(Sub(g)
+                                                         NoTeclado(g.pnlteclado, "AB")
+                                                         criterio = g.txtcriterio.Text
+                                                         Tecla(g, Keys.Escape)
+                                                     End Sub)
+                   tela.txtcodigo.Text = "C"
+                   Assert.Equal("CAB", criterio)
                End Sub)
     End Sub
 
