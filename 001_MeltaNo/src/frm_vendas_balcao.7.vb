@@ -12,6 +12,7 @@ Imports DevExpress.XtraEditors.Repository
 #End Region
 Partial Public Class frm_vendas_balcao
     Inherits DevExpress.XtraEditors.XtraForm
+    Private fonteNegritoCategoria, fonteNegritoProdutos As Font
 
 
 #Region "Subs da Tela de Vendas"
@@ -250,7 +251,8 @@ Partial Public Class frm_vendas_balcao
 
 
             e.Appearance.ForeColor = Color.White
-            e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+            If fonteNegritoCategoria Is Nothing Then fonteNegritoCategoria = New Font(e.Appearance.Font, FontStyle.Bold)
+            e.Appearance.Font = fonteNegritoCategoria
 
 
 
@@ -297,7 +299,8 @@ Partial Public Class frm_vendas_balcao
 
             End If
             e.Appearance.ForeColor = Color.White
-            e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+            If fonteNegritoProdutos Is Nothing Then fonteNegritoProdutos = New Font(e.Appearance.Font, FontStyle.Bold)
+            e.Appearance.Font = fonteNegritoProdutos
         Catch ex As Exception
         End Try
     End Sub
