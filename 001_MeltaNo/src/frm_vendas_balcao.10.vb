@@ -485,8 +485,9 @@ Partial Class frm_vendas_balcao
             If ExisteVendaAberta() Then
                 Exit Sub
             End If
-            Dim Formulario As New frm_calculadora
-            Formulario.ShowDialog()
+            Using Formulario As New frm_calculadora
+                Formulario.ShowDialog()
+            End Using
         Catch ex As Exception
             GravaErroGeral(Err.Number, Err.Description, ex)
         End Try
