@@ -20,6 +20,16 @@ Public Class RegrasTests
         Assert.False(File.Exists(Path.Combine(PastaSat, "ObviVikResp1.ini")))
     End Sub
 
+    ' A request whose job fails leaves the polling on for the requests after it.
+    <Fact>
+    Public Sub Pedido_que_falha_nao_para_os_seguintes()
+        Try
+            G.Pede("CONSULTAR SESSAO")
+        Catch ex As FileNotFoundException
+        End Try
+        Assert.True(G.Form.tmrOperacoes.Enabled)
+    End Sub
+
     ' SAT replies: the result code of the device's answer picks the text sent back.
     <Fact>
     Public Sub Cupom_sat_com_codigo_de_ativacao_errado_e_recusado()
