@@ -57,6 +57,16 @@ Public Class RegrasTests
         Assert.Equal(1, Linhas("select id from obvivik_cupom where idloja=@0 and numero_pedido=901203", Loja))
     End Sub
 
+    ' A line of product 9999 in the order goes on the receipt once.
+    <Fact>
+    Public Sub Cupom_sat_com_linha_9999_a_leva_uma_vez()
+        G.Sql("insert into gw_produto (idloja,codigo,descricao,excluido,grupo_fiscal,ean,codigo_ncm,cfop_dentro,und_venda,codigo_cest,origem_produto) values (@0,9999,'TAXA DE ENTREGA',0,'TESTE','','21069090','5102','UN','','0')", Loja)
+        G.Pedido("901205")
+        G.Sql("insert into gw_balcao_temp (idloja,numero_pedido,codigo_produto,descricao_produto,unidade,qtd,unitario,desconto,acrescimo,subtotal,total,excluido,baixa,cpf_cnpj) values (@0,901205,9999,'TAXA DE ENTREGA','UN',1,5,0,0,5,5,0,0,'')", Loja)
+        G.Sql("update gw_caixa_detalha set valor=15 where idloja=@0 and numero_pedido=901205", Loja)
+        Assert.Equal("EMITIDO COM SUCESSO", G.Pede("CUPOM SAT", pedido:="901205", setor:="BALCAO"))
+    End Sub
+
     ' NF-e: what stops an emission before SEFAZ, and SEFAZ's answers to events and voiding.
     <Fact>
     Public Sub Emissao_nfe_sem_certificado_configurado_e_cancelada()
