@@ -93,6 +93,21 @@ Public Class RegrasTests
     End Sub
 
     <Fact>
+    Public Sub Emissao_nfe_sem_a_danfe_grava_o_protocolo()
+        G.NotaFiscal("90127")
+        ' The DANFE page cannot write its PDF where a file stands in for its folder.
+        Dim pdfs = Path.Combine(PastaWww, "NFePHP")
+        If Directory.Exists(pdfs) Then Directory.Delete(pdfs, True)
+        File.WriteAllText(pdfs, "")
+        Try
+            G.Pede("EMISSAO NFE", pedido:="90127", operador:=Loja)
+        Finally
+            File.Delete(pdfs)
+        End Try
+        Assert.Equal(44, G.Sql("select chNFe from gw_nota_identificacao where idloja=@0 and numero_controle=90127", Loja).Rows(0)(0).ToString.Length)
+    End Sub
+
+    <Fact>
     Public Sub Emissao_nfe_sem_produtos_e_cancelada()
         Assert.Equal("Não foi possível obter o numero de controle,operação cancelada!", G.Pede("EMISSAO NFE", pedido:="90122", operador:=Loja))
     End Sub
