@@ -124,11 +124,11 @@ Partial Module mdl_sat
 
                 Dim conteudoRetorno() As String
                 ' The reply is pipe-separated: field 0 is the session, field 1 the return code and
-                ' field 4 is written to the ini file. A reply with fewer than five fields throws
-                ' on index 4, and the Catch then returns the exception text.
+                ' field 4 is written to the ini file. A reply with fewer than five fields, such as
+                ' a port error text, is returned as it came.
                 conteudoRetorno = Split(Resultado, "|")
 
-                If conteudoRetorno.Length > 0 Then
+                If conteudoRetorno.Length > 4 Then
 
                     'RN - GRAVA RESPOSTA DO SAT NO ARQUIVO PARA ACHAR ULTIMA RESPOSTA REFERENTE A CAIXA 
                     WritePrivateProfileString("NumeroCaixa" & NumeroCaixaSat, "msgsefaz", conteudoRetorno(4), Application.StartupPath & "\Sat\" & "ObviVikResp" & NumeroCaixaSat & ".ini")
@@ -152,7 +152,7 @@ Partial Module mdl_sat
 
                     Return Erro
                 Else
-                    Erro = "ERRO DESCONHECIDO SEM RETORNO DO SAT"
+                    Erro = Resultado
                     Return Erro
                 End If
             Else
@@ -198,7 +198,7 @@ Partial Module mdl_sat
                 Dim conteudoRetorno() As String
                 conteudoRetorno = Split(resultado, "|")
 
-                If conteudoRetorno.Length > 0 Then
+                If conteudoRetorno.Length > 4 Then
 
                     'RN - GRAVA RESPOSTA DO SAT NO ARQUIVO PARA ACHAR ULTIMA RESPOSTA REFERENTE A CAIXA 
                     WritePrivateProfileString("NumeroCaixa" & NumeroCaixaSat, "msgsefaz", conteudoRetorno(4), Application.StartupPath & "\Sat\" & "ObviVikResp" & NumeroCaixaSat & ".ini")
@@ -223,7 +223,7 @@ Partial Module mdl_sat
 
                     Return erro
                 Else
-                    erro = "ERRO DESCONHECIDO SEM RETORNO DO SAT"
+                    erro = resultado
                     Return erro
                 End If
             Else
@@ -262,7 +262,7 @@ Partial Module mdl_sat
                 Dim conteudoRetorno() As String
                 conteudoRetorno = Split(resultado, "|")
 
-                If conteudoRetorno.Length > 0 Then
+                If conteudoRetorno.Length > 4 Then
 
                     'RN - GRAVA RESPOSTA DO SAT NO ARQUIVO PARA ACHAR ULTIMA RESPOSTA REFERENTE A CAIXA 
                     WritePrivateProfileString("NumeroCaixa" & NumeroCaixaSat, "msgsefaz", conteudoRetorno(4), Application.StartupPath & "\Sat\" & "ObviVikResp" & NumeroCaixaSat & ".ini")
@@ -357,7 +357,7 @@ Partial Module mdl_sat
                     End Select
 
                 Else
-                    Return "ERRO DESCONHECIDO SEM RETORNO DO SAT"
+                    Return resultado
                 End If
             Else
                 Return "ERRO DESCONHECIDO SEM RETORNO DO SAT"
@@ -394,7 +394,7 @@ Partial Module mdl_sat
                 Dim conteudoRetorno() As String
                 conteudoRetorno = Split(resultado, "|")
 
-                If conteudoRetorno.Length > 0 Then
+                If conteudoRetorno.Length > 1 Then
 
                     ' Codes for this operation start with 14, and unknown codes are echoed raw.
                     Select Case conteudoRetorno(1)
@@ -418,7 +418,7 @@ Partial Module mdl_sat
 
                     Return erro
                 Else
-                    erro = "ERRO DESCONHECIDO SEM RETORNO DO SAT"
+                    erro = resultado
                     Return erro
                 End If
             Else
@@ -457,7 +457,7 @@ Partial Module mdl_sat
                 Dim conteudoRetorno() As String
                 conteudoRetorno = Split(resultado, "|")
 
-                If conteudoRetorno.Length > 0 Then
+                If conteudoRetorno.Length > 4 Then
 
                     'RN - GRAVA RESPOSTA DO SAT NO ARQUIVO PARA ACHAR ULTIMA RESPOSTA REFERENTE A CAIXA 
                     WritePrivateProfileString("NumeroCaixa" & NumeroCaixaSat, "msgsefaz", conteudoRetorno(4), Application.StartupPath & "\Sat\" & "ObviVikResp" & NumeroCaixaSat & ".ini")
@@ -480,7 +480,7 @@ Partial Module mdl_sat
                             Return "ERRO DESCONHECIDO: " & conteudoRetorno(1)
                     End Select
                 Else
-                    Return "ERRO DESCONHECIDO SEM RETORNO DO SAT"
+                    Return resultado
                 End If
             Else
                 Return "ERRO DESCONHECIDO SEM RETORNO DO SAT"
@@ -516,7 +516,7 @@ Partial Module mdl_sat
                 Dim conteudoRetorno() As String
                 conteudoRetorno = Split(resultado, "|")
 
-                If conteudoRetorno.Length > 0 Then
+                If conteudoRetorno.Length > 4 Then
 
                     'RN - GRAVA RESPOSTA DO SAT NO ARQUIVO PARA ACHAR ULTIMA RESPOSTA REFERENTE A CAIXA 
                     WritePrivateProfileString("NumeroCaixa" & NumeroCaixaSat, "msgsefaz", conteudoRetorno(4), Application.StartupPath & "\Sat\" & "ObviVikResp" & NumeroCaixaSat & ".ini")
@@ -541,7 +541,7 @@ Partial Module mdl_sat
                             Return "ERRO DESCONHECIDO: " & conteudoRetorno(1)
                     End Select
                 Else
-                    Return "ERRO DESCONHECIDO SEM RETORNO DO SAT"
+                    Return resultado
                 End If
             Else
                 Return "ERRO DESCONHECIDO SEM RETORNO DO SAT"
