@@ -33,6 +33,8 @@ Public Class CaixaTests
         NaTela(Sub()
                    Balcao()
                    abertura = NumeroFechamentoCaixa
+                   ' A receipt of the shift cancelled before the closing.
+                   Banco("insert into gw_recebimento_caixa (idloja,numero_caixa,numero_abertura,modulo,dinheiro,total_recebimento,excluido) values (1,1,@p0,'BALCAO',30,30,1)", abertura)
                End Sub)
         ' The store prints the closing tape.
         Banco("update gw_configuracao set nao_imprimir_fechamento='0' where idloja=1")
@@ -43,6 +45,8 @@ Public Class CaixaTests
         End Try
         Assert.Equal(1, CInt(Valor("select fechado from gw_abertura_caixa where id=@p0", abertura)))
         Assert.Equal(50D, CDec(Valor("select valor from gw_preconciliacao where numero_abertura=@p0 and descricao_pag='DINHEIRO'", abertura)))
+        Assert.Equal(CDec(Valor("select coalesce(sum(dinheiro),0)+coalesce(sum(cheque),0)+coalesce(sum(cartao),0)+coalesce(sum(ticket),0) from gw_recebimento_mov where numero_abertura=@p0 and excluido=0", abertura)),
+                     CDec(Valor("select total_sistema from gw_preconciliacao where numero_abertura=@p0 and descricao_pag='DINHEIRO'", abertura)))
         Assert.Null(Valor("select id from gw_prefechamento where numero_fechamento=@p0", abertura))
         Assert.Contains("Fechamento n: " & abertura, Fita())
         NaTela(Sub() Reimprime(abertura))
