@@ -74,6 +74,29 @@ Public Class RulesTests
     End Sub
 
     <Fact>
+    Public Sub AcrescimoCadastradoSobreItemComDesconto()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   LancaItem(tela, NovoProduto(10D), "2")
+                   Dim regra = "ACRESCIMO TESTE " & New Random().Next(99999)
+                   Banco("insert into gw_caddesconto (idloja,descricao,porcentagem,tipo_desconto,todos,excluido) values (1,@p0,10,'ACRESCIMO','1',0)", regra)
+                   ' The item already carries a discount of its own (not a manual one, which F4 clears).
+                   Banco("update gw_balcao_temp set desconto=2,total=18 where numero_pedido=@p0 and excluido=0", tela.lblnumeropedido.Caption)
+                   Try
+                       QuandoAbrir(Of frm_desconto)(Sub(d)
+                                                        Foca(d.GridView1, "Descrição", regra)
+                                                        Tecla(d, Keys.F5)
+                                                    End Sub)
+                       Tecla(tela, Keys.F4)
+                       Assert.Equal(19.8D, CDec(Valor("select sum(total) from gw_balcao_temp where numero_pedido=@p0 and excluido=0", tela.lblnumeropedido.Caption)))
+                   Finally
+                       Banco("delete from gw_caddesconto where descricao=@p0", regra)
+                       tela.NovaVenda(True)
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ServicoDaMesaSoNosProdutosQueCobram()
         NaTela(Sub()
                    Dim tela = Balcao()
