@@ -43,6 +43,23 @@ Public Class RulesTests
     End Sub
 
     <Fact>
+    Public Sub CodigoDoGerenteCorrigidoPeloBackspace()
+        NaTela(Sub()
+                   Dim corrigido As String = Nothing
+                   Assert.Equal(2D, DescontoComPerfil("CAIXA TESTE", Sub(m)
+                                                                         m.txtcodigo.Text = "12"
+                                                                         Tecla(m.txtcodigo, Keys.Back)
+                                                                         corrigido = m.txtcodigo.Text
+                                                                         m.SimpleButton7.PerformClick()
+                                                                         m.txtsenha.Text = "1"
+                                                                         m.SimpleButton7.PerformClick()
+                                                                         If m.Visible Then Tecla(m, Keys.Escape)
+                                                                     End Sub))
+                   Assert.Equal("1", corrigido)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SenhaErradaDoGerenteNaoLibera()
         NaTela(Sub()
                    Assert.Equal(0D, DescontoComPerfil("CAIXA TESTE", Sub(m)
