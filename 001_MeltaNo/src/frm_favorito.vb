@@ -66,13 +66,14 @@ Public Class frm_favorito
                 Dim img As Image = Image.FromFile(local)
                 ' 90x40 matches the field MinSize used for every card view on this form.
                 Dim img2 As Image = img.GetThumbnailImage(90, 40, Nothing, System.IntPtr.Zero)
+                img.Dispose()
                 e.Appearance.Image = img2
             End If
             e.Appearance.ForeColor = Color.White
             ' Alpha 70 gives a translucent black band, so the white bold text stays readable over
             ' the image.
             e.Appearance.BackColor = Color.FromArgb(70, 0, 0, 0)
-            e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+            e.Appearance.FontStyleDelta = FontStyle.Bold
 
             tbimagem = Nothing
         Catch EX As Exception
