@@ -450,11 +450,11 @@ Public Class frm_relatorio_balancete
                 If Convert.ToDecimal(e.Value) > 0 Then
                     e.Appearance.ForeColor = Color.White
                     e.Appearance.BackColor = Color.Green
-                    e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+                    e.Appearance.FontStyleDelta = FontStyle.Bold
                 Else
                     e.Appearance.ForeColor = Color.White
                     e.Appearance.BackColor = Color.Red
-                    e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+                    e.Appearance.FontStyleDelta = FontStyle.Bold
                 End If
 
             End If
