@@ -1075,7 +1075,7 @@ Partial Public Class frm_cotacao_compras
                 e.Appearance.ForeColor = Color.Black
             End If
             If Convert.ToString(grdViewProdutosCotacao.GetRowCellValue(e.RowHandle, "Vencedor")) = e.Column.FieldName Then
-                e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+                e.Appearance.FontStyleDelta = FontStyle.Bold
             End If
         Catch ex As Exception
         End Try
