@@ -417,17 +417,17 @@ Public Class frm_relatorio_compras_cotacao
       e.RowIndex) = True Then
                     e.Appearance.ForeColor = Color.White
                     e.Appearance.BackColor = Color.Green
-                    e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+                    e.Appearance.FontStyleDelta = FontStyle.Bold
                 Else
                     e.Appearance.ForeColor = Color.Black
                     e.Appearance.BackColor = Color.White
-                    e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+                    e.Appearance.FontStyleDelta = FontStyle.Bold
                 End If
             Else
 
                 e.Appearance.ForeColor = Color.Black
                 e.Appearance.BackColor = Color.White
-                e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+                e.Appearance.FontStyleDelta = FontStyle.Bold
             End If
         End If
 
