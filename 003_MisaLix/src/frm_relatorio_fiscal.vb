@@ -39,7 +39,7 @@ Public Class frm_relatorio_fiscal
             If grdViewLancamento.GetRowCellValue(e.RowHandle, "Situação") = "C" Then
                 e.Appearance.BackColor = Color.DarkRed
                 e.Appearance.ForeColor = Color.White
-                e.Appearance.Font = New Font(e.Appearance.Font, FontStyle.Bold)
+                e.Appearance.FontStyleDelta = FontStyle.Bold
             End If
         Catch ex As Exception
 
