@@ -563,9 +563,12 @@ Partial Public Class frm_financeiro_contas
 
     End Sub
 
+    Private fonteCompromisso As Font
+
     Private Sub calendario_AppointmentViewInfoCustomizing(ByVal sender As Object, ByVal e As AppointmentViewInfoCustomizingEventArgs) Handles calendario.AppointmentViewInfoCustomizing
 
         Try
+            If fonteCompromisso Is Nothing Then fonteCompromisso = New Font(calendario.Font.FontFamily, 8.25, FontStyle.Bold)
 
             ' Only a start before today's midnight counts as past, so any appointment today
             ' stays green. Past ones turn dark red unless the account filter is "COMPENSADA".
@@ -575,13 +578,13 @@ Partial Public Class frm_financeiro_contas
 
                     e.ViewInfo.Appearance.BackColor = Color.DarkRed
                     e.ViewInfo.Appearance.ForeColor = Color.White
-                    e.ViewInfo.Appearance.Font = New Font(calendario.Font.FontFamily, 8.25, FontStyle.Bold)
+                    e.ViewInfo.Appearance.Font = fonteCompromisso
 
                 Else
 
                     e.ViewInfo.Appearance.BackColor = Color.DarkGreen
                     e.ViewInfo.Appearance.ForeColor = Color.White
-                    e.ViewInfo.Appearance.Font = New Font(calendario.Font.FontFamily, 8.25, FontStyle.Bold)
+                    e.ViewInfo.Appearance.Font = fonteCompromisso
 
                 End If
 
@@ -589,7 +592,7 @@ Partial Public Class frm_financeiro_contas
 
                 e.ViewInfo.Appearance.BackColor = Color.DarkGreen
                 e.ViewInfo.Appearance.ForeColor = Color.White
-                e.ViewInfo.Appearance.Font = New Font(calendario.Font.FontFamily, 8.25, FontStyle.Bold)
+                e.ViewInfo.Appearance.Font = fonteCompromisso
 
             End If
 
