@@ -225,7 +225,7 @@ GoogleFinalizaPagina_Error:
         Dim lat As XmlNodeList
         Dim lng As XmlNodeList
 
-        caminho = "http://" & ServidorBancoGw & ":" & PortaWamp & "/gwfuncoes/localizacaomaps.php?endereco=" & EnderecoProcura
+        caminho = "http://" & ServidorBancoGw & ":" & PortaWamp & "/gwfuncoes/localizacaomaps.php?endereco=" & Uri.EscapeDataString(EnderecoProcura)
 
         Dim leitor As XmlReader = XmlReader.Create(caminho, New XmlReaderSettings With {.DtdProcessing = DtdProcessing.Ignore})
         doc.Load(leitor)
