@@ -49,7 +49,11 @@ Public Class CaixaTests
                      CDec(Valor("select total_sistema from gw_preconciliacao where numero_abertura=@p0 and descricao_pag='DINHEIRO'", abertura)))
         Assert.Null(Valor("select id from gw_prefechamento where numero_fechamento=@p0", abertura))
         Assert.Contains("Fechamento n: " & abertura, Fita())
+        ' A payment of another store under the same opening number stays off this store's tape.
+        Banco("insert into gw_pagamento_caixa (idloja,numero_abertura,setor,descricao,valor,excluido) values (2,@p0,'PAGAMENTO','PAGO NA LOJA 2',7,0)", abertura)
+        Dim marca = Fita().Length
         NaTela(Sub() Reimprime(abertura))
+        Assert.DoesNotContain("PAGO NA LOJA 2", Fita(marca))
     End Sub
 
     ''' <summary>The closing of FechamentoDeCaixaPeloCtrlF, printed again through "REIMPRIMIR FECHAMENTO".</summary>
