@@ -63,7 +63,7 @@ Public Class frm_pagamento_retirada
             End If
             TotalValorAbertura = 0
             dttotal = Nothing
-            dttotal = RealizaConecaoMysqlDinamicaDataTable("select sum(valor) as valor  from gw_pagamento_caixa where excluido=0 and numero_caixa='" & NumeroCaixa & "' and fechado=0 and numero_abertura='" & NumeroFechamentoCaixa & "'", 1, 30, True)
+            dttotal = RealizaConecaoMysqlDinamicaDataTable("select sum(valor) as valor  from gw_pagamento_caixa where excluido=0 and idloja='" & Idloja & "' and numero_caixa='" & NumeroCaixa & "' and fechado=0 and numero_abertura='" & NumeroFechamentoCaixa & "'", 1, 30, True)
             If dttotal.Rows.Count > 0 Then
                 If IsDBNull(dttotal.Rows(0)("Valor")) = True Then
                     totalsangria = 0
