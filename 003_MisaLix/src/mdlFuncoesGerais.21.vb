@@ -211,7 +211,7 @@ Partial Module MdlFuncoesGerais
                     For k = 0 To 1
                         soma = 0
                         For I As Integer = 0 To (8 + k)
-                            soma = soma + (Val(CpfCnpj.Substring(I, 1)) * ((10 + k) - I))
+                            soma = soma + (CInt(CpfCnpj.Substring(I, 1)) * ((10 + k) - I))
                         Next
                         ' (soma - Int(soma / 11) * 11) is soma mod 11. A result of 10 or 11 maps
                         ' to check digit 0.
@@ -219,7 +219,7 @@ Partial Module MdlFuncoesGerais
                         If resto = 10 Or resto = 11 Then
                             resto = 0
                         End If
-                        If resto <> Val(CpfCnpj.Substring((9 + k), 1)) Then
+                        If resto <> CInt(CpfCnpj.Substring((9 + k), 1)) Then
                             Return False
                         End If
                     Next
