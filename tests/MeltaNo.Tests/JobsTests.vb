@@ -102,6 +102,18 @@ Public Class JobsTests
                    Dim tela = Balcao()
                    LancaItem(tela, NovoProduto(5D), "1")
                    Dim sobrenome = "SILVA" & Now.Ticks Mod 100000
+                   ' Eleven zeros typed as the CPF are refused as invalid: nothing is saved, the form is left with Esc.
+                   Dim marca = Mensagens.Count
+                   QuandoAbrir(Of frm_cadastro_clientes)(Sub(c)
+                                                             c.txtnome.Text = "MARIA"
+                                                             c.txtsobrenome.Text = sobrenome
+                                                             c.txtcpf.Text = "00000000000"
+                                                             c.btngravar.PerformClick()
+                                                             If c.Visible Then Tecla(c, Keys.Escape)
+                                                         End Sub)
+                   Tecla(tela, Keys.F1)
+                   Assert.Contains(Mensagens.Skip(marca), Function(m) m.Contains("CPF/CNPJ inválido"))
+                   Assert.Null(Valor("select id from gw_clientes where idloja=1 and nome='MARIA' and sobrenome=@p0", sobrenome))
                    QuandoAbrir(Of frm_cadastro_clientes)(Sub(c)
                                                              c.txtnome.Text = "MARIA"
                                                              c.txtsobrenome.Text = sobrenome
