@@ -348,12 +348,15 @@ Public Class JobsTests
                    FormaDinheiro()
                    Dim entregador = (990000 + New Random().Next(9999)).ToString
                    Banco("insert into gw_entregadores (idloja,codigo,nome,sobrenome,excluido) values (1,@p0,'MOTOBOY','TESTE',0)", entregador)
+                   ' A long-named item: the dispatch slip printed with the courier keeps it within its 40 columns.
+                   Dim produto = NovoProduto(22D)
+                   Banco("update gw_produto set descricao='REFRIGERANTE GUARANA LATA 350ML' where idloja=1 and codigo=@p0", produto)
                    ModuloVendaGeral = "DELIVERY"
                    Dim delivery = Telas.frm_vendas_delivery
                    delivery.Show()
                    Espera()
                    Try
-                       PedidoDelivery(delivery, (30000000 + New Random().Next(9999999)).ToString, NovoProduto(22D))
+                       PedidoDelivery(delivery, (30000000 + New Random().Next(9999999)).ToString, produto)
                        Dim pedido = delivery.lblnumeropedido.Caption, previsao = ""
                        ' The payment in cash for the whole order (F9), then "Você confirma este pedido?".
                        QuandoAbrir(Of frm_delivery_finaliza)(Sub(f)
@@ -373,8 +376,11 @@ Public Class JobsTests
                                                                   Tecla(x, Keys.F5)
                                                                   Tecla(x, Keys.Escape)
                                                               End Sub)
+                       Dim marca = Fita().Length
                        Tecla(delivery, Keys.F8)
                        Espera()
+                       Dim linhaItem = Fita(marca).Split({vbCrLf, vbLf}, StringSplitOptions.None).Single(Function(l) l.StartsWith("REFRIGERANTE GUARANA"))
+                       Assert.True(linhaItem.Length <= 40, "linha do item com " & linhaItem.Length & " colunas: " & linhaItem)
                        Dim pedidos As DataTable = Nothing
                        QuandoAbrir(Of frm_delivery_pedidos)(Sub(m)
                                                                 pedidos = CType(m.grdControlPedidos.DataSource, DataTable)
