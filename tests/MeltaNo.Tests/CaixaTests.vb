@@ -255,6 +255,34 @@ Public Class CaixaTests
                End Sub)
     End Sub
 
+    ''' <summary>The summary of the receipts list: a payment of another store under this register and opening stays off this shift's payments.</summary>
+    <Fact>
+    Public Sub PagamentoDeOutraLojaForaDoResumoDaListaDeCupons()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   VendaEmDinheiro(tela, 11D)
+                   Dim caixa = Valor("select numero_caixa from gw_recebimento_caixa where numero_abertura=@p0 and excluido=0 limit 1", NumeroFechamentoCaixa)
+                   Banco("insert into gw_pagamento_caixa (idloja,numero_caixa,numero_abertura,setor,descricao,valor,excluido) values (2,@p0,@p1,'PAGAMENTO','PAGO NA LOJA 2',7000.13,0)", caixa, NumeroFechamentoCaixa)
+                   Dim pagos As New List(Of Decimal)
+                   Try
+                       Dim roteiro As Action(Of frm_visualizar_cupom) = Nothing
+                       roteiro = Sub(v)
+                                     If Not v.Enabled Then QuandoAbrir(roteiro) : Return
+                                     For i = 0 To v.grdViewResumo.RowCount - 1
+                                         pagos.Add(CDec(v.grdViewResumo.GetRowCellValue(i, "Pagamentos(-)")))
+                                     Next
+                                     Tecla(v, Keys.Escape)
+                                 End Sub
+                       QuandoAbrir(roteiro)
+                       tela.btnvisualizarcupons.PerformClick()
+                   Finally
+                       Banco("delete from gw_pagamento_caixa where idloja=2 and descricao='PAGO NA LOJA 2' and valor=7000.13")
+                   End Try
+                   Assert.NotEmpty(pagos)
+                   Assert.DoesNotContain(pagos, Function(p) p >= 7000D)
+               End Sub)
+    End Sub
+
     ''' <summary>A receipt sold before MeltaNo was closed, cancelled from the list when it is started again (a process of its own): the printer cancels it too.</summary>
     <Fact>
     Public Sub CupomDaExecucaoAnteriorCanceladoNaListaDeCupons()
