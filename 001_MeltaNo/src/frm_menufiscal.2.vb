@@ -263,9 +263,9 @@ Partial Public Class frm_menufiscal
             End If
 
         Catch Err1 As Exception
-            ' This Catch shows only the error text and does not touch the form or the progress
-            ' panel.
             MsgBox(Err.Description, MsgBoxStyle.Critical, "Cydarel")
+            prgbarra.Visible = False
+            Me.Enabled = True
         End Try
     End Sub
 
@@ -354,11 +354,13 @@ Partial Public Class frm_menufiscal
                 prgbarraSat.Visible = False
             End If
             ' These two lines run on both outcomes, so the form is re-enabled whatever
-            ' SatOperacoes returned. Only the Catch path skips them.
+            ' SatOperacoes returned.
             prgbarraSat.Visible = False
             Me.Enabled = True
         Catch ex As Exception
             MsgBox("Ocorreu um erro na operação segue o retorno:" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Cydarel")
+            Me.Enabled = True
+            prgbarraSat.Visible = False
         End Try
 
     End Sub
@@ -385,6 +387,8 @@ Partial Public Class frm_menufiscal
             Me.Enabled = True
         Catch ex As Exception
             MsgBox("Ocorreu um erro na operação segue o retorno:" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Cydarel")
+            Me.Enabled = True
+            prgbarraSat.Visible = False
         End Try
 
     End Sub
@@ -415,6 +419,8 @@ Partial Public Class frm_menufiscal
             Me.Enabled = True
         Catch ex As Exception
             MsgBox("Ocorreu um erro na operação segue o retorno:" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Cydarel")
+            Me.Enabled = True
+            prgbarraSat.Visible = False
         End Try
 
     End Sub
@@ -442,6 +448,8 @@ Partial Public Class frm_menufiscal
             Me.Enabled = True
         Catch ex As Exception
             MsgBox("Ocorreu um erro na operação segue o retorno:" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Cydarel")
+            Me.Enabled = True
+            prgbarraSat.Visible = False
         End Try
 
     End Sub
@@ -472,6 +480,8 @@ Partial Public Class frm_menufiscal
             Me.Enabled = True
         Catch ex As Exception
             MsgBox("Ocorreu um erro na operação segue o retorno:" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Cydarel")
+            Me.Enabled = True
+            prgbarraSat.Visible = False
         End Try
 
     End Sub
