@@ -86,6 +86,19 @@ Public Class MesaTests
                                                        End Sub)
                    tela.BarButtonItem22.PerformClick()
                    Assert.Equal("0", Valor("select bloqueio from meltano_bloqueio where numero_cartao=@p0", cartao).ToString)
+                   ' Lost again another day, then found: the first block keeps the date it was unblocked.
+                   Banco("update meltano_bloqueio set datadesbloqueio='2020-01-02 10:00:00' where numero_cartao=@p0", cartao)
+                   QuandoAbrir(Of frm_cartao_bloquear)(Sub(b)
+                                                           b.optbloquear.Checked = True
+                                                           b.txtcartao.Text = cartao
+                                                           Tecla(b, Keys.F5)
+                                                           Foca(b.grdViewCartao, "Nº Cartão", cartao)
+                                                           Tecla(b.grdControlCartao, Keys.Delete)
+                                                           Tecla(b, Keys.Escape)
+                                                       End Sub)
+                   tela.BarButtonItem22.PerformClick()
+                   Assert.Equal("2", Valor("select count(*) from meltano_bloqueio where numero_cartao=@p0 and bloqueio=0", cartao).ToString)
+                   Assert.Equal(New Date(2020, 1, 2, 10, 0, 0), Valor("select datadesbloqueio from meltano_bloqueio where numero_cartao=@p0 order by id limit 1", cartao))
                End Sub)
     End Sub
 
