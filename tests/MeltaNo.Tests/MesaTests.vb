@@ -118,6 +118,34 @@ Public Class MesaTests
                End Sub)
     End Sub
 
+    ''' <summary>The split of a received table's service among attendants: the same attendant typed again with a leading zero is refused.</summary>
+    <Fact>
+    Public Sub DivisaoDaComissaoSemAtendenteRepetido()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   Dim pedido = Numero(8000000)
+                   Banco("insert into gw_recebimento_caixa (idloja,numero_pedido,mesa,servico,liquido_bruto,modulo,excluido) values (1,@p0,@p1,10,100,'MESA',0)", pedido, Numero(7000))
+                   Dim lancados = -1
+                   QuandoAbrir(Of frm_comissoescontrole)(Sub(c)
+                                                             QuandoAbrir(Of frm_comissao_divisao)(Sub(d)
+                                                                                                      Foca(d.grdViewPedidos, "Nº Pedido", pedido)
+                                                                                                      Clique(d.grdControlPedidos)
+                                                                                                      For Each codigo In {"1", "01"}
+                                                                                                          d.txtCodigoAtendente.Text = codigo
+                                                                                                          d.txtValor.Text = "1,00"
+                                                                                                          Tecla(d.txtValor, Keys.Enter)
+                                                                                                      Next
+                                                                                                      lancados = d.grdViewAtendente.RowCount
+                                                                                                      Tecla(d, Keys.Escape)
+                                                                                                  End Sub)
+                                                             c.btnDivisaoComissao.PerformClick()
+                                                             Tecla(c, Keys.Escape)
+                                                         End Sub)
+                   tela.BarButtonItem24.PerformClick()
+                   Assert.Equal(1, lancados)
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub MesasAgrupadasPeloCtrlGEDesagrupadasPeloCtrlS()
         NaTela(Sub()
