@@ -382,6 +382,7 @@ Public Class frm_calculadora
                     End If
                     '
                     If EcfRelatorioImprime("<e>CALCULADORA</e>") = False Then
+                        EcfRelatorioFecha()
                         prgbarra.Visible = False
                         Me.Enabled = True
                         MsgBox("Ocorreu um erro no ecf segue o retorno:" & vbNewLine & EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Gw")
@@ -408,6 +409,7 @@ Public Class frm_calculadora
                     '
                     If ModeloEmissorCupomFiscal = "ECF" Then
                         If EcfRelatorioImprime(LinhaSelecionadaString) = False Then
+                            EcfRelatorioFecha()
                             prgbarra.Visible = False
                             Me.Enabled = True
                             MsgBox("Ocorreu um erro no ecf segue o retorno:" & vbNewLine & EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Gw")
@@ -421,6 +423,7 @@ Public Class frm_calculadora
                 If ModeloEmissorCupomFiscal = "ECF" Then
                     '
                     If EcfRelatorioImprime("EvraFen") = False Then
+                        EcfRelatorioFecha()
                         prgbarra.Visible = False
                         Me.Enabled = True
                         MsgBox("Ocorreu um erro no ecf segue o retorno:" & vbNewLine & EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Gw")
