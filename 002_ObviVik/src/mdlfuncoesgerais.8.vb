@@ -103,6 +103,7 @@ Partial Module mdlfuncoesgerais
                             End If
 
                             If Not EcfRelatorioImprime(conts) Then
+                                EcfRelatorioFecha()
                                 MsgBox("Não foi possível selecionar o cliente com o Código: " & CodigoCliente & ",operação cancelada!", MsgBoxStyle.Critical, "Gw")
                                 Return False
                             End If
@@ -200,6 +201,7 @@ Partial Module mdlfuncoesgerais
                             ConsultaTabelas = ConsultaTabelas & "------------------------------------------------" & vbNewLine
 
                             If Not EcfRelatorioImprime(ConsultaTabelas) Then
+                                EcfRelatorioFecha()
                                 MsgBox("Ocorreu um erro na impressão do documento segue o retorno do ecf:" & vbNewLine & EcfMensagemErroRetorno & vbNewLine & "Operação cancelada!", MsgBoxStyle.Critical, "Gw")
                                 Return False
                             End If
