@@ -320,6 +320,43 @@ Public Class MesaTests
     End Sub
 
     <Fact>
+    Public Sub GwFastExcluiOItemDoAtendentePorGerenteComApostrofoNoNome()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   Dim garcom = Numero(100)
+                   Banco("insert into gw_usuarios (idloja,codigo,senha,nome,sobrenome,perfil,excluido,data_atualizacao) values (1,@p0,@p0,'JOANA',@p1,'ADMINISTRADOR',0,now())", garcom, "D'ARC")
+                   Dim mesa = Numero(3000)
+                   Dim codigo = NovoProduto(9D)
+                   NaMesa(tela, Sub()
+                                    ' Joana D'Arc logs in, sends a table and cancels its item on GW FAST.
+                                    PerfildoOperadorLogado = ""
+                                    Assert.True(VerificaAcessoSistema(garcom, garcom, False))
+                                    Try
+                                        AbreMesa(tela, mesa)
+                                        LancaItem(tela, codigo, "1")
+                                        tela.NovaVenda(True)
+                                        Respostas.Enqueue("Yes")
+                                        QuandoAbrir(Of frm_gw_fast)(Sub(f)
+                                                                        Foca(f.grdViewAtendentes, "Código", garcom)
+                                                                        Clique(f.grdControlAtendentes)
+                                                                        Foca(f.grdViewProdutos, "codigo_produto", codigo)
+                                                                        Clique(f.grdControlProdutos)
+                                                                        f.txtQtd.Text = "1"
+                                                                        f.txtMotivo.Text = "ENGANO"
+                                                                        f.btnExcluirGrid.PerformClick()
+                                                                        Tecla(f, Keys.Escape)
+                                                                    End Sub)
+                                        tela.BarButtonItem28.PerformClick()
+                                    Finally
+                                        PerfildoOperadorLogado = ""
+                                        VerificaAcessoSistema("1", "1", False)
+                                    End Try
+                                    Assert.Equal("JOANA D'ARC", Valor("select nome_gerente from gw_mov_mesas where idloja=1 and mesa=@p0 and codigo_produto=@p1 and excluido=1", mesa, codigo))
+                                End Sub)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub MesaEscolhidaNoMapaPeloCtrlL()
         NaTela(Sub()
                    Dim tela = Balcao()
