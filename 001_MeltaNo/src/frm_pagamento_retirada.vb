@@ -63,7 +63,7 @@ Public Class frm_pagamento_retirada
             End If
             TotalValorAbertura = 0
             dttotal = Nothing
-            dttotal = RealizaConecaoMysqlDinamicaDataTable("select sum(valor) as valor  from gw_pagamento_caixa where excluido=0 and numero_caixa='" & NumeroCaixa & "' and fechado=0 and numero_abertura='" & NumeroFechamentoCaixa & "'", 1, 30, True)
+            dttotal = RealizaConecaoMysqlDinamicaDataTable("select sum(valor) as valor  from gw_pagamento_caixa where excluido=0 and idloja='" & Idloja & "' and numero_caixa='" & NumeroCaixa & "' and fechado=0 and numero_abertura='" & NumeroFechamentoCaixa & "'", 1, 30, True)
             If dttotal.Rows.Count > 0 Then
                 If IsDBNull(dttotal.Rows(0)("Valor")) = True Then
                     totalsangria = 0
@@ -226,7 +226,7 @@ Public Class frm_pagamento_retirada
                     cupomnumero = "0"
                 End If
                 Dim numerovenda As Integer = GeraNumeroRandow()
-                RealizaConecaoMysqlDinamicaDataTable("insert into gw_pagamento_caixa (idloja,cod_gerente,nome_gerente,datahora,data_base,codigo_operador,nome_operador,numero_caixa,valor,tipo,descricao,numero_abertura,setor,numero_pedido,codigo_cliente,nome_cliente) values ('" & Idloja & "','" & CodigoGerente & "','" & NomeGerente & "','" & ObterDataHoraPadraoMysql() & "','" & DataBaseMovimentoCaixa & "','" & CodigoUsuarioAbertura & "','" & NomeUsuarioAbertura & "','" & NumeroCaixa & "','" & FormataMoedaMysql(txtvalor.Text) & "','" & IIf(optpagamento.Checked = True, "0", "1") & "','" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(txtmotivo.Text) & "','" & NumeroFechamentoCaixa & "','" & IIf(optpagamento.Checked = True, "PAGAMENTO", "RETIRADA") & "','" & cupomnumero & "','" & codigopendura & "','" & nomependura & "')", numerovenda, 30, True)
+                RealizaConecaoMysqlDinamicaDataTable("insert into gw_pagamento_caixa (idloja,cod_gerente,nome_gerente,datahora,data_base,codigo_operador,nome_operador,numero_caixa,valor,tipo,descricao,numero_abertura,setor,numero_pedido,codigo_cliente,nome_cliente) values ('" & Idloja & "','" & CodigoGerente & "','" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeGerente & "") & "','" & ObterDataHoraPadraoMysql() & "','" & DataBaseMovimentoCaixa & "','" & CodigoUsuarioAbertura & "','" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeUsuarioAbertura & "") & "','" & NumeroCaixa & "','" & FormataMoedaMysql(txtvalor.Text) & "','" & IIf(optpagamento.Checked = True, "0", "1") & "','" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(txtmotivo.Text) & "','" & NumeroFechamentoCaixa & "','" & IIf(optpagamento.Checked = True, "PAGAMENTO", "RETIRADA") & "','" & cupomnumero & "','" & codigopendura & "','" & nomependura & "')", numerovenda, 30, True)
                 If InserirDebitoPendura = True Then
                     Dim tPendura As New DataTable
                     Dim valorpago As Double = 0
@@ -265,7 +265,7 @@ Public Class frm_pagamento_retirada
                         totalpendura = valorpagototal
                         totalpendura = FormataMoedaMysql(totalpendura)
                         RealizaConecaoMysqlDinamicaDataTable("update gw_clientes set saldo='" & totalpendura & "' where excluido=0 and id='" & frm_pendura_controle.lblcodigo.Text & "'", 1, 30, True)
-                        RealizaConecaoMysqlDinamicaDataTable("insert into gw_penduras (idloja,cod_cliente,nome_cliente,telefone,datahora,data_base,codigo_operador,nome_operador,numero_caixa,periodo,modulo,numero_abertura,cupom,total_produto,servico,desconto,liquido,numero_pedido,valor_pendura,liquido_pendura,valor_pago,pago,id_empresa_convenio,razao_empresa_convenio,modo_selecao) values ('" & Idloja & "','" & frm_pendura_controle.lblcodigo.Text & "','" & tPendura.Rows(0)("nome") & " " & tPendura.Rows(0)("sobrenome") & "','" & tPendura.Rows(0)("telefone") & "','" & ObterDataHoraPadraoMysql() & "','" & DataBaseMovimentoCaixa & "','" & CodigoUsuarioAbertura & "','" & NomeUsuarioAbertura & "','" & NumeroCaixa & "','" & PeriodoCaixa & "','" & ModuloVendaGeral & "','" & NumeroFechamentoCaixa & "','" & "0" & "','" & FormataMoedaMysql(txtvalor.Text) & "','" & FormataMoedaMysql("0") & "','" & FormataMoedaMysql("0") & "','" & FormataMoedaMysql(txtvalor.Text) & "','" & cupomnumero & "','" & FormataMoedaMysql(txtvalor.Text) & "','" & FormataMoedaMysql(pagamentototal) & "','" & FormataMoedaMysql(valorcliente) & "','" & valorgravouhistorico & "','" & codigoempresa & "','" & razaoempresa & "','" & ModoSelecaoPendura & "')", 1, 30, True)
+                        RealizaConecaoMysqlDinamicaDataTable("insert into gw_penduras (idloja,cod_cliente,nome_cliente,telefone,datahora,data_base,codigo_operador,nome_operador,numero_caixa,periodo,modulo,numero_abertura,cupom,total_produto,servico,desconto,liquido,numero_pedido,valor_pendura,liquido_pendura,valor_pago,pago,id_empresa_convenio,razao_empresa_convenio,modo_selecao) values ('" & Idloja & "','" & frm_pendura_controle.lblcodigo.Text & "','" & tPendura.Rows(0)("nome") & " " & tPendura.Rows(0)("sobrenome") & "','" & tPendura.Rows(0)("telefone") & "','" & ObterDataHoraPadraoMysql() & "','" & DataBaseMovimentoCaixa & "','" & CodigoUsuarioAbertura & "','" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeUsuarioAbertura & "") & "','" & NumeroCaixa & "','" & PeriodoCaixa & "','" & ModuloVendaGeral & "','" & NumeroFechamentoCaixa & "','" & "0" & "','" & FormataMoedaMysql(txtvalor.Text) & "','" & FormataMoedaMysql("0") & "','" & FormataMoedaMysql("0") & "','" & FormataMoedaMysql(txtvalor.Text) & "','" & cupomnumero & "','" & FormataMoedaMysql(txtvalor.Text) & "','" & FormataMoedaMysql(pagamentototal) & "','" & FormataMoedaMysql(valorcliente) & "','" & valorgravouhistorico & "','" & codigoempresa & "','" & razaoempresa & "','" & ModoSelecaoPendura & "')", 1, 30, True)
                         If VendasImprimirReciboPendura(cupomnumero) = False Then
                             MsgBox("Ocorreu um erro no retorno do ecf:" & vbCrLf & EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Cydarel")
                         End If
@@ -280,8 +280,8 @@ Public Class frm_pagamento_retirada
                 Else
                     RealizaConecaoMysqlDinamicaDataTable("delete from gw_calculadora where numero_caixa='" & NumeroCaixa & "'", 1, 30, True)
                     RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','" & "<ce>" & IIf(optpagamento.Checked = True, "PAGAMENTO", "RETIRADA") & "</ce>" & "')", 1, 30, True)
-                    RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','Operador: " & NomeUsuarioAbertura & "')", 1, 30, True)
-                    RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','Gerente: " & NomeGerente & "')", 1, 30, True)
+                    RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','Operador: " & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeUsuarioAbertura & "") & "')", 1, 30, True)
+                    RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','Gerente: " & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeGerente & "") & "')", 1, 30, True)
                     RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','Data: " & Date.Now & "')", 1, 30, True)
                     RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','Motivo: " & MySql.Data.MySqlClient.MySqlHelper.EscapeString(txtmotivo.Text) & "')", 1, 30, True)
                     RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','" & "<ce><da>Valor " & FormataMoedaBrasil2CasasDecimais(txtvalor.Text) & "</da></ce>" & "')", 1, 30, True)
@@ -332,7 +332,7 @@ Public Class frm_pagamento_retirada
                             CodigoGerente = CodigoUsuarioAbertura
                             NomeGerente = NomeUsuarioAbertura
                         End If
-                        RealizaConecaoMysqlDinamicaDataTable("update gw_pagamento_caixa set excluido=1,cod_gerente='" & CodigoGerente & "',nome_gerente='" & NomeGerente & "',datahora='" & ObterDataHoraPadraoMysql() & "' where id='" & dr.Item("id").ToString & "'", t, 30, True)
+                        RealizaConecaoMysqlDinamicaDataTable("update gw_pagamento_caixa set excluido=1,cod_gerente='" & CodigoGerente & "',nome_gerente='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeGerente & "") & "',datahora='" & ObterDataHoraPadraoMysql() & "' where id='" & dr.Item("id").ToString & "'", t, 30, True)
                         If CDbl(dr.Item("Código Cliente").ToString) > 0 Then
 
                             Dim tPendura As New DataTable
@@ -385,8 +385,8 @@ Public Class frm_pagamento_retirada
 
                             RealizaConecaoMysqlDinamicaDataTable("delete from gw_calculadora where numero_caixa='" & NumeroCaixa & "'", 1, 30, True)
                             RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','<ce>" & "EXCLUSAO " & dr.Item("Tipo").ToString & "</ce>" & "')", 1, 30, True)
-                            RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','Operador: " & NomeUsuarioAbertura & "')", 1, 30, True)
-                            RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','Gerente: " & NomeGerente & "')", 1, 30, True)
+                            RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','Operador: " & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeUsuarioAbertura & "") & "')", 1, 30, True)
+                            RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','Gerente: " & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeGerente & "") & "')", 1, 30, True)
                             RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','Data: " & Date.Now & "')", 1, 30, True)
                             RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','Motivo: " & "EXCLUSAO" & "')", 1, 30, True)
                             RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & NumeroCaixa & "','" & "<ce><da>Valor " & FormataMoedaBrasil2CasasDecimais(dr.Item("Valor").ToString) & "</da></ce>" & "')", 1, 30, True)

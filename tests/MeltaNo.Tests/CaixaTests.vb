@@ -33,6 +33,8 @@ Public Class CaixaTests
         NaTela(Sub()
                    Balcao()
                    abertura = NumeroFechamentoCaixa
+                   ' A receipt of the shift cancelled before the closing.
+                   Banco("insert into gw_recebimento_caixa (idloja,numero_caixa,numero_abertura,modulo,dinheiro,total_recebimento,excluido) values (1,1,@p0,'BALCAO',30,30,1)", abertura)
                End Sub)
         ' The store prints the closing tape.
         Banco("update gw_configuracao set nao_imprimir_fechamento='0' where idloja=1")
@@ -43,9 +45,15 @@ Public Class CaixaTests
         End Try
         Assert.Equal(1, CInt(Valor("select fechado from gw_abertura_caixa where id=@p0", abertura)))
         Assert.Equal(50D, CDec(Valor("select valor from gw_preconciliacao where numero_abertura=@p0 and descricao_pag='DINHEIRO'", abertura)))
+        Assert.Equal(CDec(Valor("select coalesce(sum(dinheiro),0)+coalesce(sum(cheque),0)+coalesce(sum(cartao),0)+coalesce(sum(ticket),0) from gw_recebimento_mov where numero_abertura=@p0 and excluido=0", abertura)),
+                     CDec(Valor("select total_sistema from gw_preconciliacao where numero_abertura=@p0 and descricao_pag='DINHEIRO'", abertura)))
         Assert.Null(Valor("select id from gw_prefechamento where numero_fechamento=@p0", abertura))
         Assert.Contains("Fechamento n: " & abertura, Fita())
+        ' A payment of another store under the same opening number stays off this store's tape.
+        Banco("insert into gw_pagamento_caixa (idloja,numero_abertura,setor,descricao,valor,excluido) values (2,@p0,'PAGAMENTO','PAGO NA LOJA 2',7,0)", abertura)
+        Dim marca = Fita().Length
         NaTela(Sub() Reimprime(abertura))
+        Assert.DoesNotContain("PAGO NA LOJA 2", Fita(marca))
     End Sub
 
     ''' <summary>The closing of FechamentoDeCaixaPeloCtrlF, printed again through "REIMPRIMIR FECHAMENTO".</summary>
@@ -244,6 +252,34 @@ Public Class CaixaTests
                    Dim cancelado = Banco("select excluido,motivo from gw_recebimento_caixa where numero_pedido=@p0", pedido).Rows(0)
                    Assert.Equal("1", cancelado("excluido").ToString)
                    Assert.Equal("CLIENTE DESISTIU", cancelado("motivo"))
+               End Sub)
+    End Sub
+
+    ''' <summary>The summary of the receipts list: a payment of another store under this register and opening stays off this shift's payments.</summary>
+    <Fact>
+    Public Sub PagamentoDeOutraLojaForaDoResumoDaListaDeCupons()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   VendaEmDinheiro(tela, 11D)
+                   Dim caixa = Valor("select numero_caixa from gw_recebimento_caixa where numero_abertura=@p0 and excluido=0 limit 1", NumeroFechamentoCaixa)
+                   Banco("insert into gw_pagamento_caixa (idloja,numero_caixa,numero_abertura,setor,descricao,valor,excluido) values (2,@p0,@p1,'PAGAMENTO','PAGO NA LOJA 2',7000.13,0)", caixa, NumeroFechamentoCaixa)
+                   Dim pagos As New List(Of Decimal)
+                   Try
+                       Dim roteiro As Action(Of frm_visualizar_cupom) = Nothing
+                       roteiro = Sub(v)
+                                     If Not v.Enabled Then QuandoAbrir(roteiro) : Return
+                                     For i = 0 To v.grdViewResumo.RowCount - 1
+                                         pagos.Add(CDec(v.grdViewResumo.GetRowCellValue(i, "Pagamentos(-)")))
+                                     Next
+                                     Tecla(v, Keys.Escape)
+                                 End Sub
+                       QuandoAbrir(roteiro)
+                       tela.btnvisualizarcupons.PerformClick()
+                   Finally
+                       Banco("delete from gw_pagamento_caixa where idloja=2 and descricao='PAGO NA LOJA 2' and valor=7000.13")
+                   End Try
+                   Assert.NotEmpty(pagos)
+                   Assert.DoesNotContain(pagos, Function(p) p >= 7000D)
                End Sub)
     End Sub
 

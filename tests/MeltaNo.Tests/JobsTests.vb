@@ -102,6 +102,18 @@ Public Class JobsTests
                    Dim tela = Balcao()
                    LancaItem(tela, NovoProduto(5D), "1")
                    Dim sobrenome = "SILVA" & Now.Ticks Mod 100000
+                   ' Eleven zeros typed as the CPF are refused as invalid: nothing is saved, the form is left with Esc.
+                   Dim marca = Mensagens.Count
+                   QuandoAbrir(Of frm_cadastro_clientes)(Sub(c)
+                                                             c.txtnome.Text = "MARIA"
+                                                             c.txtsobrenome.Text = sobrenome
+                                                             c.txtcpf.Text = "00000000000"
+                                                             c.btngravar.PerformClick()
+                                                             If c.Visible Then Tecla(c, Keys.Escape)
+                                                         End Sub)
+                   Tecla(tela, Keys.F1)
+                   Assert.Contains(Mensagens.Skip(marca), Function(m) m.Contains("CPF/CNPJ inválido"))
+                   Assert.Null(Valor("select id from gw_clientes where idloja=1 and nome='MARIA' and sobrenome=@p0", sobrenome))
                    QuandoAbrir(Of frm_cadastro_clientes)(Sub(c)
                                                              c.txtnome.Text = "MARIA"
                                                              c.txtsobrenome.Text = sobrenome
@@ -188,37 +200,54 @@ Public Class JobsTests
                                                          End Sub)
                    Tecla(tela, Keys.F1)
                    Dim cliente = IdClienteCadastro
-                   QuandoAbrir(Of frm_vendas_recebimento)(Sub(r)
-                                                              Foca(r.gdvFormaPagamento, "Descrição", "PENDURA")
-                                                              Clique(r.gdcFormaPagamento)
-                                                              r.txttelefone.Text = marca
-                                                              r.txtvalor.Text = "30,00"
-                                                              Tecla(r, Keys.F9)
-                                                              Tecla(r, Keys.F9)
-                                                          End Sub)
-                   Tecla(tela, Keys.F9)
+                   Dim penduraNaVenda = Sub(valor As String)
+                                            QuandoAbrir(Of frm_vendas_recebimento)(Sub(r)
+                                                                                       Foca(r.gdvFormaPagamento, "Descrição", "PENDURA")
+                                                                                       Clique(r.gdcFormaPagamento)
+                                                                                       r.txttelefone.Text = marca
+                                                                                       r.txtvalor.Text = valor
+                                                                                       Tecla(r, Keys.F9)
+                                                                                       Tecla(r, Keys.F9)
+                                                                                   End Sub)
+                                            Tecla(tela, Keys.F9)
+                                        End Sub
+                   penduraNaVenda("30,00")
                    Assert.Equal(30D, CDec(Valor("select liquido_pendura from gw_penduras where cod_cliente=@p0 and pago=0", cliente)))
                    ' The screen left for the next customer (F3, its table prompt left), then the tab screen: the customer
                    ' searched by name (F2), 25,00 paid in cash (F5).
                    QuandoAbrir(Of frm_cartaomesa)(Sub(c) Tecla(c, Keys.Escape))
                    Tecla(tela, Keys.F3)
-                   QuandoAbrir(Of frm_pendura_controle)(Sub(p)
-                                                            QuandoAbrir(Of frm_procura_geral)(Sub(g)
-                                                                                                  g.txtcriterio.Text = "PENDURA" & marca
-                                                                                                  Tecla(g, Keys.F2)
-                                                                                              End Sub)
-                                                            Tecla(p, Keys.F2)
-                                                            QuandoAbrir(Of frm_vendas_recebimento)(Sub(r) PagaEmDinheiro(r, "25,00"))
-                                                            Tecla(p, Keys.F5)
-                                                            Tecla(p, Keys.Escape)
-                                                        End Sub)
-                   Tecla(tela, Keys.P Or Keys.Control)
+                   Dim pagaNaTelaDePendura = Sub(valor As String)
+                                                 QuandoAbrir(Of frm_pendura_controle)(Sub(p)
+                                                                                          QuandoAbrir(Of frm_procura_geral)(Sub(g)
+                                                                                                                                g.txtcriterio.Text = "PENDURA" & marca
+                                                                                                                                Tecla(g, Keys.F2)
+                                                                                                                            End Sub)
+                                                                                          Tecla(p, Keys.F2)
+                                                                                          QuandoAbrir(Of frm_vendas_recebimento)(Sub(r) PagaEmDinheiro(r, valor))
+                                                                                          Tecla(p, Keys.F5)
+                                                                                          Tecla(p, Keys.Escape)
+                                                                                      End Sub)
+                                                 Tecla(tela, Keys.P Or Keys.Control)
+                                             End Sub
+                   Dim antes = Fita().Length
+                   pagaNaTelaDePendura("25,00")
                    Assert.Equal(-5D, CDec(Valor("select saldo from gw_clientes where id=@p0", cliente)))
+                   ' The fiscal printer, which answers, takes the amount paid as a supply.
+                   Assert.Contains("SUPRIMENTO DINHEIRO R$ 25,00", Fita(antes))
                    Assert.Equal(5D, CDec(Valor("select liquido_pendura from gw_penduras where cod_cliente=@p0 and pago=0", cliente)))
                    Dim pedido = Valor("select numero_pedido from gw_penduras_credito where cod_cliente=@p0 and credito=25", cliente)
                    Assert.True(pedido IsNot Nothing, String.Join(" | ", Mensagens))
                    Assert.Equal(25D, CDec(Valor("select dinheiro from gw_recebimento_caixa where idloja=1 and numero_pedido=@p0", pedido)))
                    Assert.Equal(25D, CDec(Valor("select valor from gw_caixa_detalha where idloja=1 and excluido=0 and numero_pedido=@p0", pedido)))
+                   ' A new tab of 7,70 beside the 5,00 left: 12,70 paid settles both.
+                   QuandoAbrir(Of frm_cartaomesa)(Sub(c) Tecla(c, Keys.Escape))
+                   Tecla(tela, Keys.F3)
+                   LancaItem(tela, NovoProduto(7.7D), "1")
+                   penduraNaVenda("7,70")
+                   pagaNaTelaDePendura("12,70")
+                   Assert.Equal(0D, CDec(Valor("select saldo from gw_clientes where id=@p0", cliente)))
+                   Assert.Equal(0, Banco("select id from gw_penduras where cod_cliente=@p0 and pago=0", cliente).Rows.Count)
                End Sub)
     End Sub
 
@@ -319,12 +348,15 @@ Public Class JobsTests
                    FormaDinheiro()
                    Dim entregador = (990000 + New Random().Next(9999)).ToString
                    Banco("insert into gw_entregadores (idloja,codigo,nome,sobrenome,excluido) values (1,@p0,'MOTOBOY','TESTE',0)", entregador)
+                   ' A long-named item: the dispatch slip printed with the courier keeps it within its 40 columns.
+                   Dim produto = NovoProduto(22D)
+                   Banco("update gw_produto set descricao='REFRIGERANTE GUARANA LATA 350ML' where idloja=1 and codigo=@p0", produto)
                    ModuloVendaGeral = "DELIVERY"
                    Dim delivery = Telas.frm_vendas_delivery
                    delivery.Show()
                    Espera()
                    Try
-                       PedidoDelivery(delivery, (30000000 + New Random().Next(9999999)).ToString, NovoProduto(22D))
+                       PedidoDelivery(delivery, (30000000 + New Random().Next(9999999)).ToString, produto)
                        Dim pedido = delivery.lblnumeropedido.Caption, previsao = ""
                        ' The payment in cash for the whole order (F9), then "Você confirma este pedido?".
                        QuandoAbrir(Of frm_delivery_finaliza)(Sub(f)
@@ -344,8 +376,11 @@ Public Class JobsTests
                                                                   Tecla(x, Keys.F5)
                                                                   Tecla(x, Keys.Escape)
                                                               End Sub)
+                       Dim marca = Fita().Length
                        Tecla(delivery, Keys.F8)
                        Espera()
+                       Dim linhaItem = Fita(marca).Split({vbCrLf, vbLf}, StringSplitOptions.None).Single(Function(l) l.StartsWith("REFRIGERANTE GUARANA"))
+                       Assert.True(linhaItem.Length <= 40, "linha do item com " & linhaItem.Length & " colunas: " & linhaItem)
                        Dim pedidos As DataTable = Nothing
                        QuandoAbrir(Of frm_delivery_pedidos)(Sub(m)
                                                                 pedidos = CType(m.grdControlPedidos.DataSource, DataTable)

@@ -86,6 +86,19 @@ Public Class MesaTests
                                                        End Sub)
                    tela.BarButtonItem22.PerformClick()
                    Assert.Equal("0", Valor("select bloqueio from meltano_bloqueio where numero_cartao=@p0", cartao).ToString)
+                   ' Lost again another day, then found: the first block keeps the date it was unblocked.
+                   Banco("update meltano_bloqueio set datadesbloqueio='2020-01-02 10:00:00' where numero_cartao=@p0", cartao)
+                   QuandoAbrir(Of frm_cartao_bloquear)(Sub(b)
+                                                           b.optbloquear.Checked = True
+                                                           b.txtcartao.Text = cartao
+                                                           Tecla(b, Keys.F5)
+                                                           Foca(b.grdViewCartao, "Nº Cartão", cartao)
+                                                           Tecla(b.grdControlCartao, Keys.Delete)
+                                                           Tecla(b, Keys.Escape)
+                                                       End Sub)
+                   tela.BarButtonItem22.PerformClick()
+                   Assert.Equal("2", Valor("select count(*) from meltano_bloqueio where numero_cartao=@p0 and bloqueio=0", cartao).ToString)
+                   Assert.Equal(New Date(2020, 1, 2, 10, 0, 0), Valor("select datadesbloqueio from meltano_bloqueio where numero_cartao=@p0 order by id limit 1", cartao))
                End Sub)
     End Sub
 
@@ -102,6 +115,34 @@ Public Class MesaTests
                                                               End Sub)
                    tela.BarButtonItem21.PerformClick()
                    Assert.Null(Valor("select id from gw_mesa_bloqueio where mesa=@p0", mesa))
+               End Sub)
+    End Sub
+
+    ''' <summary>The split of a received table's service among attendants: the same attendant typed again with a leading zero is refused.</summary>
+    <Fact>
+    Public Sub DivisaoDaComissaoSemAtendenteRepetido()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   Dim pedido = Numero(8000000)
+                   Banco("insert into gw_recebimento_caixa (idloja,numero_pedido,mesa,servico,liquido_bruto,modulo,excluido) values (1,@p0,@p1,10,100,'MESA',0)", pedido, Numero(7000))
+                   Dim lancados = -1
+                   QuandoAbrir(Of frm_comissoescontrole)(Sub(c)
+                                                             QuandoAbrir(Of frm_comissao_divisao)(Sub(d)
+                                                                                                      Foca(d.grdViewPedidos, "Nº Pedido", pedido)
+                                                                                                      Clique(d.grdControlPedidos)
+                                                                                                      For Each codigo In {"1", "01"}
+                                                                                                          d.txtCodigoAtendente.Text = codigo
+                                                                                                          d.txtValor.Text = "1,00"
+                                                                                                          Tecla(d.txtValor, Keys.Enter)
+                                                                                                      Next
+                                                                                                      lancados = d.grdViewAtendente.RowCount
+                                                                                                      Tecla(d, Keys.Escape)
+                                                                                                  End Sub)
+                                                             c.btnDivisaoComissao.PerformClick()
+                                                             Tecla(c, Keys.Escape)
+                                                         End Sub)
+                   tela.BarButtonItem24.PerformClick()
+                   Assert.Equal(1, lancados)
                End Sub)
     End Sub
 
@@ -275,6 +316,43 @@ Public Class MesaTests
                        Banco("update gw_configuracao set cobrar_servico='0',valor_servico=0 where idloja=1")
                        ObtemConfiguracaoLoja()
                    End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GwFastExcluiOItemDoAtendentePorGerenteComApostrofoNoNome()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   Dim garcom = Numero(100)
+                   Banco("insert into gw_usuarios (idloja,codigo,senha,nome,sobrenome,perfil,excluido,data_atualizacao) values (1,@p0,@p0,'JOANA',@p1,'ADMINISTRADOR',0,now())", garcom, "D'ARC")
+                   Dim mesa = Numero(3000)
+                   Dim codigo = NovoProduto(9D)
+                   NaMesa(tela, Sub()
+                                    ' Joana D'Arc logs in, sends a table and cancels its item on GW FAST.
+                                    PerfildoOperadorLogado = ""
+                                    Assert.True(VerificaAcessoSistema(garcom, garcom, False))
+                                    Try
+                                        AbreMesa(tela, mesa)
+                                        LancaItem(tela, codigo, "1")
+                                        tela.NovaVenda(True)
+                                        Respostas.Enqueue("Yes")
+                                        QuandoAbrir(Of frm_gw_fast)(Sub(f)
+                                                                        Foca(f.grdViewAtendentes, "Código", garcom)
+                                                                        Clique(f.grdControlAtendentes)
+                                                                        Foca(f.grdViewProdutos, "codigo_produto", codigo)
+                                                                        Clique(f.grdControlProdutos)
+                                                                        f.txtQtd.Text = "1"
+                                                                        f.txtMotivo.Text = "ENGANO"
+                                                                        f.btnExcluirGrid.PerformClick()
+                                                                        Tecla(f, Keys.Escape)
+                                                                    End Sub)
+                                        tela.BarButtonItem28.PerformClick()
+                                    Finally
+                                        PerfildoOperadorLogado = ""
+                                        VerificaAcessoSistema("1", "1", False)
+                                    End Try
+                                    Assert.Equal("JOANA D'ARC", Valor("select nome_gerente from gw_mov_mesas where idloja=1 and mesa=@p0 and codigo_produto=@p1 and excluido=1", mesa, codigo))
+                                End Sub)
                End Sub)
     End Sub
 

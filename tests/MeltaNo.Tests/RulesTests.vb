@@ -43,6 +43,23 @@ Public Class RulesTests
     End Sub
 
     <Fact>
+    Public Sub CodigoDoGerenteCorrigidoPeloBackspace()
+        NaTela(Sub()
+                   Dim corrigido As String = Nothing
+                   Assert.Equal(2D, DescontoComPerfil("CAIXA TESTE", Sub(m)
+                                                                         m.txtcodigo.Text = "12"
+                                                                         Tecla(m.txtcodigo, Keys.Back)
+                                                                         corrigido = m.txtcodigo.Text
+                                                                         m.SimpleButton7.PerformClick()
+                                                                         m.txtsenha.Text = "1"
+                                                                         m.SimpleButton7.PerformClick()
+                                                                         If m.Visible Then Tecla(m, Keys.Escape)
+                                                                     End Sub))
+                   Assert.Equal("1", corrigido)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SenhaErradaDoGerenteNaoLibera()
         NaTela(Sub()
                    Assert.Equal(0D, DescontoComPerfil("CAIXA TESTE", Sub(m)
@@ -74,12 +91,35 @@ Public Class RulesTests
     End Sub
 
     <Fact>
+    Public Sub AcrescimoCadastradoSobreItemComDesconto()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   LancaItem(tela, NovoProduto(10D), "2")
+                   Dim regra = "ACRESCIMO TESTE " & New Random().Next(99999)
+                   Banco("insert into gw_caddesconto (idloja,descricao,porcentagem,tipo_desconto,todos,excluido) values (1,@p0,10,'ACRESCIMO','1',0)", regra)
+                   ' The item already carries a discount of its own (not a manual one, which F4 clears).
+                   Banco("update gw_balcao_temp set desconto=2,total=18 where numero_pedido=@p0 and excluido=0", tela.lblnumeropedido.Caption)
+                   Try
+                       QuandoAbrir(Of frm_desconto)(Sub(d)
+                                                        Foca(d.GridView1, "Descrição", regra)
+                                                        Tecla(d, Keys.F5)
+                                                    End Sub)
+                       Tecla(tela, Keys.F4)
+                       Assert.Equal(19.8D, CDec(Valor("select sum(total) from gw_balcao_temp where numero_pedido=@p0 and excluido=0", tela.lblnumeropedido.Caption)))
+                   Finally
+                       Banco("delete from gw_caddesconto where descricao=@p0", regra)
+                       tela.NovaVenda(True)
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ServicoDaMesaSoNosProdutosQueCobram()
         NaTela(Sub()
                    Dim tela = Balcao()
                    Dim mesa = (6000 + New Random().Next(999)).ToString
                    Dim comServico = NovoProduto(10D), semServico = NovoProduto(5D, "0")
-                   Banco("update gw_configuracao set cobrar_servico='1',valor_servico=10 where idloja=1")
+                   Banco("update gw_configuracao set cobrar_servico='1',valor_servico=10,pizza_maiorpreco='1' where idloja=1")
                    ObtemConfiguracaoLoja()
                    ModuloBalcaoLicenca = "0"
                    Try
@@ -92,9 +132,21 @@ Public Class RulesTests
                        LancaItem(tela, semServico, "1")
                        Assert.Equal(2D, CDec(Valor("select sum(servico) from gw_mov_mesas where mesa=@p0 and codigo_produto=@p1", mesa, comServico)))
                        Assert.Equal(0D, CDec(Valor("select sum(servico) from gw_mov_mesas where mesa=@p0 and codigo_produto=@p1", mesa, semServico)))
+                       ' A pizza priced at its dearer flavour (40,00): 10% only on that flavour's half and the gap (25,00).
+                       Dim calabresa = NovoProduto(40D), mussarela = NovoProduto(30D, "0")
+                       Banco("update gw_produto set pizza=1 where codigo in (@p0,@p1)", calabresa, mussarela)
+                       QuandoAbrir(Of frm_pizza)(Sub(p)
+                                                     For Each sabor In {calabresa, mussarela}
+                                                         p.txtcodigo.Text = sabor
+                                                         Tecla(p.txtcodigo, Keys.Enter)
+                                                     Next
+                                                     Tecla(p, Keys.F5)
+                                                 End Sub)
+                       Tecla(tela, Keys.Divide)
+                       Assert.Equal(2.5D, CDec(Valor("select sum(servico) from gw_mov_mesas where mesa=@p0 and codigo_produto in (@p1,@p2)", mesa, calabresa, mussarela)))
                    Finally
                        ModuloBalcaoLicenca = "1"
-                       Banco("update gw_configuracao set cobrar_servico='0',valor_servico=0 where idloja=1")
+                       Banco("update gw_configuracao set cobrar_servico='0',valor_servico=0,pizza_maiorpreco='' where idloja=1")
                        ObtemConfiguracaoLoja()
                        tela.NovaVenda(True)
                    End Try

@@ -20,6 +20,16 @@ Public Class RegrasTests
         Assert.False(File.Exists(Path.Combine(PastaSat, "ObviVikResp1.ini")))
     End Sub
 
+    ' A request whose job fails leaves the polling on for the requests after it.
+    <Fact>
+    Public Sub Pedido_que_falha_nao_para_os_seguintes()
+        Try
+            G.Pede("CONSULTAR SESSAO")
+        Catch ex As FileNotFoundException
+        End Try
+        Assert.True(G.Form.tmrOperacoes.Enabled)
+    End Sub
+
     ' SAT replies: the result code of the device's answer picks the text sent back.
     <Fact>
     Public Sub Cupom_sat_com_codigo_de_ativacao_errado_e_recusado()
@@ -47,6 +57,16 @@ Public Class RegrasTests
         Assert.Equal(1, Linhas("select id from obvivik_cupom where idloja=@0 and numero_pedido=901203", Loja))
     End Sub
 
+    ' A line of product 9999 in the order goes on the receipt once.
+    <Fact>
+    Public Sub Cupom_sat_com_linha_9999_a_leva_uma_vez()
+        G.Sql("insert into gw_produto (idloja,codigo,descricao,excluido,grupo_fiscal,ean,codigo_ncm,cfop_dentro,und_venda,codigo_cest,origem_produto) values (@0,9999,'TAXA DE ENTREGA',0,'TESTE','','21069090','5102','UN','','0')", Loja)
+        G.Pedido("901205")
+        G.Sql("insert into gw_balcao_temp (idloja,numero_pedido,codigo_produto,descricao_produto,unidade,qtd,unitario,desconto,acrescimo,subtotal,total,excluido,baixa,cpf_cnpj) values (@0,901205,9999,'TAXA DE ENTREGA','UN',1,5,0,0,5,5,0,0,'')", Loja)
+        G.Sql("update gw_caixa_detalha set valor=15 where idloja=@0 and numero_pedido=901205", Loja)
+        Assert.Equal("EMITIDO COM SUCESSO", G.Pede("CUPOM SAT", pedido:="901205", setor:="BALCAO"))
+    End Sub
+
     ' NF-e: what stops an emission before SEFAZ, and SEFAZ's answers to events and voiding.
     <Fact>
     Public Sub Emissao_nfe_sem_certificado_configurado_e_cancelada()
@@ -70,6 +90,21 @@ Public Class RegrasTests
             G.Instala(G.Certificado)
         End Try
         Assert.Equal("", G.Sql("select concat(ifnull(chNFe,''),ifnull(nProt,'')) from gw_nota_identificacao where idloja=@0 and numero_controle=90126", Loja).Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub Emissao_nfe_sem_a_danfe_grava_o_protocolo()
+        G.NotaFiscal("90127")
+        ' The DANFE page cannot write its PDF where a file stands in for its folder.
+        Dim pdfs = Path.Combine(PastaWww, "NFePHP")
+        If Directory.Exists(pdfs) Then Directory.Delete(pdfs, True)
+        File.WriteAllText(pdfs, "")
+        Try
+            G.Pede("EMISSAO NFE", pedido:="90127", operador:=Loja)
+        Finally
+            File.Delete(pdfs)
+        End Try
+        Assert.Equal(44, G.Sql("select chNFe from gw_nota_identificacao where idloja=@0 and numero_controle=90127", Loja).Rows(0)(0).ToString.Length)
     End Sub
 
     <Fact>
