@@ -1,8 +1,6 @@
 Partial Public Class frm_combo
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private fonteNegritoOpcional As Font
-
     Private Sub VoltaTela()
         ' With AuteracaoCombo set, Escape does the same as F5; otherwise the form is re-enabled
         ' and closed.
@@ -53,20 +51,12 @@ Partial Public Class frm_combo
                 e.Appearance.ForeColor = Color.White
                 ' Alpha 80 of 255 is about 31% opaque black laid over the card's own background.
                 e.Appearance.BackColor = Color.FromArgb(80, 0, 0, 0)
-                ' Built from the current font, so family and size are kept and only bold is added.
-                If fonteNegritoOpcional Is Nothing Then fonteNegritoOpcional = New Font(e.Appearance.Font, FontStyle.Bold)
-                e.Appearance.Font = fonteNegritoOpcional
+                ' Bold is added as a style, keeping the font's family and size.
+                e.Appearance.FontStyleDelta = FontStyle.Bold
             End If
         Catch ex As Exception
 
         End Try
-    End Sub
-
-    Private Sub frm_combo_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
-        If fonteNegritoOpcional IsNot Nothing Then
-            fonteNegritoOpcional.Dispose()
-            fonteNegritoOpcional = Nothing
-        End If
     End Sub
 
 End Class

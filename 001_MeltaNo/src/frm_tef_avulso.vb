@@ -1,7 +1,6 @@
 Imports DevExpress.XtraEditors.Controls
 
 Public Class frm_tef_avulso
-    Private fonteNegritoTef As System.Drawing.Font
     Private Sub frm_tef_avulso_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' Every handler that waits on the terminal, the calculator or the database sets Me.Enabled
         ' to False first. With KeyPreview on, this check keeps F5, F8, plus and Esc from starting
@@ -161,10 +160,7 @@ Public Class frm_tef_avulso
             If grdViewTef.GetRowCellValue(e.RowHandle, "Tef Excluido") = "1" Then
                 e.Appearance.BackColor = Color.Red
                 e.Appearance.ForeColor = Color.White
-                If fonteNegritoTef Is Nothing Then
-                    fonteNegritoTef = New System.Drawing.Font(e.Appearance.Font, FontStyle.Bold)
-                End If
-                e.Appearance.Font = fonteNegritoTef
+                e.Appearance.FontStyleDelta = FontStyle.Bold
             End If
         Catch ex As Exception
 

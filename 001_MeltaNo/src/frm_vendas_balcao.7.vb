@@ -12,7 +12,6 @@ Imports DevExpress.XtraEditors.Repository
 #End Region
 Partial Public Class frm_vendas_balcao
     Inherits DevExpress.XtraEditors.XtraForm
-    Private fonteNegritoCategoria, fonteNegritoProdutos As Font
 
 
 #Region "Subs da Tela de Vendas"
@@ -251,8 +250,7 @@ Partial Public Class frm_vendas_balcao
 
 
             e.Appearance.ForeColor = Color.White
-            If fonteNegritoCategoria Is Nothing Then fonteNegritoCategoria = New Font(e.Appearance.Font, FontStyle.Bold)
-            e.Appearance.Font = fonteNegritoCategoria
+            e.Appearance.FontStyleDelta = FontStyle.Bold
 
 
 
@@ -299,8 +297,7 @@ Partial Public Class frm_vendas_balcao
 
             End If
             e.Appearance.ForeColor = Color.White
-            If fonteNegritoProdutos Is Nothing Then fonteNegritoProdutos = New Font(e.Appearance.Font, FontStyle.Bold)
-            e.Appearance.Font = fonteNegritoProdutos
+            e.Appearance.FontStyleDelta = FontStyle.Bold
         Catch ex As Exception
         End Try
     End Sub

@@ -9,8 +9,6 @@ Partial Public Class frm_vendas_delivery
 
     Delegate Sub SetTextCallback(ByVal valor As String)
 
-    Private fonteNegritoVendidos As Font
-
     ''' <summary>
     ''' Enter moves through the address fields in a fixed order: street, number, complement,
     ''' district, notes, CPF.
@@ -159,19 +157,11 @@ Partial Public Class frm_vendas_delivery
             If CDbl(grdViewVendidos.GetRowCellValue(e.RowHandle, "Finalizado")) <= 0 Then
                 e.Appearance.BackColor = Color.Red
                 e.Appearance.ForeColor = Color.White
-                If fonteNegritoVendidos Is Nothing Then fonteNegritoVendidos = New Font(e.Appearance.Font, FontStyle.Bold)
-                e.Appearance.Font = fonteNegritoVendidos
+                e.Appearance.FontStyleDelta = FontStyle.Bold
             End If
         Catch ex As Exception
 
         End Try
-    End Sub
-
-    Private Sub frm_vendas_delivery_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
-        If fonteNegritoVendidos IsNot Nothing Then
-            fonteNegritoVendidos.Dispose()
-            fonteNegritoVendidos = Nothing
-        End If
     End Sub
 
     Private Sub txttaxa_EditValueChanged(sender As Object, e As EventArgs) Handles txttaxa.EditValueChanged

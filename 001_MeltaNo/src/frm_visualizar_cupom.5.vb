@@ -10,8 +10,6 @@ Imports MeltaNo.MdlLicenca
 Partial Public Class frm_visualizar_cupom
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private fonteNegrito As Font
-
     ''' <summary>
     ''' Gives Nothing back as an empty string and escapes everything else, because every SQL
     ''' statement in this form is built by concatenating values inside single-quoted literals.
@@ -101,15 +99,14 @@ Partial Public Class frm_visualizar_cupom
             Dim rowhandle As Integer = GridView5.GetVisibleRowHandle(x)
             Do While Not rowhandle = DevExpress.XtraGrid.GridControl.InvalidRowHandle
                 If GridView5.IsGroupRow(rowhandle) Then
-                    ' The subtotal and the new group's heading are written together when product
-                    ' rows were written since the last group row; otherwise only the heading is
-                    ' written. The group counters then restart.
+                    ' The subtotal is written only when product rows were written since the last
+                    ' group row, and the group counters then restart. The new group's heading
+                    ' follows in either case.
                     If gravou = True Then
 
                         ' Twenty spaces put the subtotal under the quantity column of the product
                         ' lines.
                         linha = Space(20) + Mid(FormataMoedaBrasil3CasasDecimais(total_qtd), 1, 9) & Space(10 - Len(Mid(FormataMoedaBrasil3CasasDecimais(total_qtd), 1, 10))) & FormataMoedaBrasil2CasasDecimais(total_valor)
-                        nome_grupo = "<e>" & GridView5.GetGroupRowValue(rowhandle).ToString & "</e>"
 
                         If ModeloEmissorCupomFiscal = "ECF" Then
                             If EcfRelatorioImprime(linha) = False Then
@@ -118,34 +115,26 @@ Partial Public Class frm_visualizar_cupom
                                 Exit Sub
 
                             End If
-
-                            If EcfRelatorioImprime(nome_grupo) = False Then
-                                Me.Enabled = True
-                                MsgBox("Ocorreu um erro no retorno do ecf:" + Chr(13) + Chr(10) + EcfMensagemErroRetorno, vbCritical, "Cydarel")
-                                Exit Sub
-
-                            End If
                         Else
                             RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & TextoSql(NumeroCaixa) & "','" & TextoSql(linha) & "')", 1, 30, True)
-                            RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & TextoSql(NumeroCaixa) & "','" & TextoSql(nome_grupo) & "')", 1, 30, True)
 
                         End If
 
                         total_qtd = 0
                         total_valor = 0
                         gravou = False
-                    Else
-                        nome_grupo = "<e>" & GridView5.GetGroupRowValue(rowhandle).ToString & "</e>"
+                    End If
+                    nome_grupo = "<e>" & GridView5.GetGroupRowValue(rowhandle).ToString & "</e>"
 
-                        If ModeloEmissorCupomFiscal = "ECF" Then
-                            If EcfRelatorioImprime(nome_grupo) = False Then
-                                Me.Enabled = True
-                                MsgBox("Ocorreu um erro no retorno do ecf:" + Chr(13) + Chr(10) + EcfMensagemErroRetorno, vbCritical, "Cydarel")
-                                Exit Sub
-                            End If
-                        Else
-                            RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & TextoSql(NumeroCaixa) & "','" & TextoSql(nome_grupo) & "')", 1, 30, True)
+                    If ModeloEmissorCupomFiscal = "ECF" Then
+                        If EcfRelatorioImprime(nome_grupo) = False Then
+                            Me.Enabled = True
+                            MsgBox("Ocorreu um erro no retorno do ecf:" + Chr(13) + Chr(10) + EcfMensagemErroRetorno, vbCritical, "Cydarel")
+                            Exit Sub
+
                         End If
+                    Else
+                        RealizaConecaoMysqlDinamicaDataTable("insert into gw_calculadora (numero_caixa,nome_operador) values ('" & TextoSql(NumeroCaixa) & "','" & TextoSql(nome_grupo) & "')", 1, 30, True)
                     End If
 
 
@@ -295,10 +284,7 @@ Partial Public Class frm_visualizar_cupom
             If GridView1.GetRowCellValue(e.RowHandle, "Excluido") = "SIM" Then
                 e.Appearance.BackColor = Color.Red
                 e.Appearance.ForeColor = Color.White
-                If fonteNegrito Is Nothing Then
-                    fonteNegrito = New Font(e.Appearance.Font, FontStyle.Bold)
-                End If
-                e.Appearance.Font = fonteNegrito
+                e.Appearance.FontStyleDelta = FontStyle.Bold
 
             End If
 
@@ -317,12 +303,5 @@ Partial Public Class frm_visualizar_cupom
 
     Private Sub BarButtonItem5_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem5.ItemClick
         VoltaTela()
-    End Sub
-
-    Private Sub frm_visualizar_cupom_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
-        If fonteNegrito IsNot Nothing Then
-            fonteNegrito.Dispose()
-            fonteNegrito = Nothing
-        End If
     End Sub
 End Class
