@@ -94,13 +94,8 @@ Partial Public Class frm_vendas_balcao
                 End If
             End If
             e.Appearance.ForeColor = Color.White
-            ' The font is built in two steps: first the size is set to 14 from the family name,
-            ' then bold is applied to that font.
-            If fonteCartao Is Nothing Then
-                Using fonteBase As New Font(e.Appearance.Font.Name, 14)
-                    fonteCartao = New Font(fonteBase, FontStyle.Bold)
-                End Using
-            End If
+            ' The bold 14-point font is created once and reused.
+            If fonteCartao Is Nothing Then fonteCartao = New Font(e.Appearance.Font.Name, 14, FontStyle.Bold)
             e.Appearance.Font = fonteCartao
 
         Catch ex As Exception
