@@ -37,7 +37,7 @@ Partial Public Class cls_produto_venda
                 If CarregaVariaveisProdutoSelecionado(_codigoProdutoTamanho, "") Then
                     desc_tamanho = _descricaoProduto
                     'grava os dados*****
-                    RealizaConecaoMysqlDataTable("insert into gw_produto_mult (idloja,numero_caixa,codigo_operador,nome_operador,codigo_principal,descricao_principal,titulo,codigo_mult,descricao_mult,datahora,ordem) values ('" & _idLojaCadastro & "','" & NumeroCaixa & "','" & CodigoUsuarioAbertura & "','" & NomeUsuarioAbertura & "','" & _codigoProduto & "','" & MySqlHelper.EscapeString(If(desc_principal, "")) & "','" & MySqlHelper.EscapeString(If(_tituloTamanho, "")) & "','" & _codigoProdutoTamanho & "','" & MySqlHelper.EscapeString(If(_descricaoProduto, "")) & "','" & ObterDataHoraPadraoMysql() & "','" & "0" & "')")
+                    RealizaConecaoMysqlDataTable("insert into gw_produto_mult (idloja,numero_caixa,codigo_operador,nome_operador,codigo_principal,descricao_principal,titulo,codigo_mult,descricao_mult,datahora,ordem) values ('" & _idLojaCadastro & "','" & NumeroCaixa & "','" & CodigoUsuarioAbertura & "','" & MySqlHelper.EscapeString(If(NomeUsuarioAbertura, "")) & "','" & _codigoProduto & "','" & MySqlHelper.EscapeString(If(desc_principal, "")) & "','" & MySqlHelper.EscapeString(If(_tituloTamanho, "")) & "','" & _codigoProdutoTamanho & "','" & MySqlHelper.EscapeString(If(_descricaoProduto, "")) & "','" & ObterDataHoraPadraoMysql() & "','" & "0" & "')")
                 Else
                     Throw New Exception("Não foi possível selecionar o produto!")
                 End If
@@ -52,7 +52,7 @@ Partial Public Class cls_produto_venda
 
     Public Sub ExcluiTamanhoProduto(ByVal idCancelamento As Double)
         Try
-            RealizaConecaoMysqlDataTable("update gw_produto_mult set excluido=1,datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "' where id='" & idCancelamento & "'")
+            RealizaConecaoMysqlDataTable("update gw_produto_mult set excluido=1,datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & MySqlHelper.EscapeString(If(NomeUsuarioAbertura, "")) & "' where id='" & idCancelamento & "'")
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
@@ -110,7 +110,7 @@ Partial Public Class cls_produto_venda
                     dt = CarregaListagemMontado()
                     For i = 0 To dt.Rows.Count - 1
                         If CarregaVariaveisProdutoSelecionado(dt.Rows(i)("Código").ToString, "") Then
-                            valor += FormataMoedaBrasil2CasasDecimais(CDec(_precoCompra) / CDec(_fatorProduto))
+                            valor += FormataMoedaBrasil2CasasDecimais(CDec(_precoCompra) / CDec(_fatorProduto)) * CDec(dt.Rows(i)("Qtd"))
                         End If
                     Next
                     Return valor
@@ -231,7 +231,7 @@ Partial Public Class cls_produto_venda
                     texto = texto & "Cnpj: " & dt.Rows(i)("cnpj") & " Razão: " & dt.Rows(0)("razao_social") & vbCrLf
                 Next
                 If RetornarException Then Throw New Exception("Este código de referencia já esta cadastrado segue o retorno:" & vbCrLf & texto)
-                Return False
+                Return True
             Else
                 Return False
             End If
