@@ -10,9 +10,11 @@ Public Class EnviaEmail
     ''' </summary>
     Function EnvioEmail(ByVal Remetente As String, ByVal Destinatario As String, ByVal Assunto As String, ByVal Corpo As String,
                        ByVal Copia As String, ByVal ConfirmacaoEnvio As Boolean, ByVal ReceberCopia As Boolean, Optional caminhaArquivo As String = "") As Boolean
+        Dim SmTP As System.Net.Mail.SmtpClient = Nothing
+        Dim message As System.Net.Mail.MailMessage = Nothing
         Try
-            Dim SmTP As New System.Net.Mail.SmtpClient
-            Dim message As New System.Net.Mail.MailMessage
+            SmTP = New System.Net.Mail.SmtpClient
+            message = New System.Net.Mail.MailMessage
 
             ' This runs before the message is built, so nothing is sent when a setting is missing,
             ' and the user has already seen why.
@@ -78,8 +80,11 @@ Public Class EnviaEmail
             Return True
 
         Catch ex As Exception
-            Throw New ArgumentException(Err.Number, Err.Description)
+            Throw New ArgumentException(ex.Message, ex)
 
+        Finally
+            If message IsNot Nothing Then message.Dispose()
+            If SmTP IsNot Nothing Then SmTP.Dispose()
         End Try
     End Function
 
