@@ -561,8 +561,7 @@ Public Class GrupoTributacao
                     ' The cases match the full display text stored in grupo_icms, character for
                     ' character. Note that group 203 uses "203- " where the others use "=". Text
                     ' that matches no case changes none of the ICMS fields. Groups 30, 202 and 203
-                    ' do not assign AliquotaIcms, so it keeps whatever value it held before this
-                    ' call.
+                    ' have no rate of their own and load AliquotaIcms as "0".
                     Select Case GrupoIcms
 
                         Case "00=Tributada integralmente"
@@ -580,6 +579,8 @@ Public Class GrupoTributacao
                             _icms00pMVAST = CDbl(objetoAux.Rows(0)("icms30_pMVAST"))
                             _icms00pRedBCST = CDbl(objetoAux.Rows(0)("icms30_pRedBCST"))
                             _icms00pICMSST = CDbl(objetoAux.Rows(0)("icms30_pICMSST"))
+                            _motivoDesoneracao = CStr(objetoAux.Rows(0)("icms30_motDesICMS"))
+                            Me.AliquotaIcms = "0"
                         Case "40=Isenta"
                             Me.AliquotaIcms = "0"
                         Case "41=Não tributada"
@@ -651,12 +652,14 @@ Public Class GrupoTributacao
                             _icms00pMVAST = CDbl(objetoAux.Rows(0)("CSOSN202_pMVAST"))
                             _icms00pRedBCST = CDbl(objetoAux.Rows(0)("CSOSN202_pRedBCST"))
                             _icms00pICMSST = CDbl(objetoAux.Rows(0)("CSOSN202_pICMSST"))
+                            Me.AliquotaIcms = "0"
 
                         Case ("203- Isenção do ICMS nos Simples Nacional para faixa de receita bruta e com cobrança do ICMS por Substituição Tributária")
                             _aliquotaReducaoBC = CDec(objetoAux.Rows(0)("CSOSN203_pRedBCST"))
                             _icms00pMVAST = CDbl(objetoAux.Rows(0)("CSOSN203_pMVAST"))
                             _icms00pRedBCST = CDbl(objetoAux.Rows(0)("CSOSN203_pRedBCST"))
                             _icms00pICMSST = CDbl(objetoAux.Rows(0)("CSOSN203_pICMSST"))
+                            Me.AliquotaIcms = "0"
                         Case "300=Imune"
                             Me.AliquotaIcms = "0"
                         Case "400=Não tributada pelo Simples Nacional"
@@ -807,8 +810,7 @@ Public Class GrupoTributacao
                 ' caso altere aqui alterar na Função salvar(1)
                 MdlFuncoesGerais.RealizaConecaoMysqlDataTable("update gw_produto_imposto set msg_grupo_icms='" & EscapaSql(Me._mensagemGrupoIcms) & "',bc_icms_ipi=" & CStr(_bcIcmsIpi) & ",bc_icms_frete=" & CStr(_bcIcmsFrete) & ",bc_icms_seguro=" & CStr(_bcIcmsSeguro) & ",bc_icms_acrescimo=" & CStr(_bcIcmsAcrescimo) & ",bc_pis_ipi=" & CStr(_bcPisIpi) & ",bc_pis_frete=" & CStr(_bcPisFrete) & ",bc_pis_seguro=" & CStr(_bcPisSeguro) & ",bc_pis_acrescimo=" & CStr(_bcPisAcrescimo) & ",bc_cofins_ipi=" & CStr(_bcConfinsIpi) & ",bc_cofins_frete=" & CStr(_bcCofinsFrete) & ",bc_cofins_seguro=" & CStr(_bcCofinsSeguro) & ",bc_cofins_acrescimo=" & CStr(_bcCofinsAcrescimo) & ",modelo='" & IIf(_modeloDocumento = NfeModeloDocumento.NFCE, "NFCE", "NFE") & "',cfop_dentro='" & EscapaSql(_cfopDentro) & "',cfop_fora='" & EscapaSql(_cfopFora) & "',natureza_operacao='" & EscapaSql(Mid(_naturezaOperacao, 1, 100)) & "',interestadual=" & _interEstadual & ",interestadual_fcp_aliquota='" & MdlFuncoesGerais.FormataMoedaMysql(_interEstadualFCP) & "',interestadual_aliquota_destino='" & MdlFuncoesGerais.FormataMoedaMysql(_interEstadualAliquotaDestino) & "',interestadual_aliquota_envolvidas='" & EscapaSql(_interEstadualAliquotaEnvolvida) & "',interestadual_aliquota_provisoria='" & EscapaSql(_interEstadualAliquotaProvisoria) & "' where id='" & idRef & "'")
                 ' Only the group whose text matches exactly gets its columns written. Any other
-                ' text writes no ICMS column and leaves grupo_icms as it was. That includes the
-                ' "Partilha 10", "Partilha 90" and "Repasse 41" texts that the load method reads.
+                ' text writes no ICMS column and leaves grupo_icms as it was.
                 Select Case GrupoIcms
                     ' caso altere aqui alterar na Função salvar(2)
                     Case "00=Tributada integralmente"
@@ -855,6 +857,12 @@ Public Class GrupoTributacao
 
                     Case "90=Outros"
                         MdlFuncoesGerais.RealizaConecaoMysqlDataTable("update gw_produto_imposto set grupo_icms='" & EscapaSql(GrupoIcms) & "',codigo_operador='" & EscapaSql(MdlFuncoesGerais.CodigoUsuarioAbertura) & "',nome_operador='" & EscapaSql(MdlFuncoesGerais.NomeUsuarioAbertura) & "',data_atualizacao='" & MdlFuncoesGerais.ObterDataHoraPadraoMysql & "',icms90_picms='" & MdlFuncoesGerais.FormataMoedaMysql(AliquotaIcms) & "' where id='" & idRef & "'")
+                    Case "Partilha 10=Tributada e com cobrança do ICMS por substituição tributária"
+                        MdlFuncoesGerais.ConsultaMysqlParametros("update gw_produto_imposto set grupo_icms=@p0,codigo_operador=@p1,nome_operador=@p2,data_atualizacao=@p3,icmsPartilha10_pICMS=@p4 where id=@p5", GrupoIcms, MdlFuncoesGerais.CodigoUsuarioAbertura, MdlFuncoesGerais.NomeUsuarioAbertura, MdlFuncoesGerais.ObterDataHoraPadraoMysql, MdlFuncoesGerais.FormataMoedaMysql(AliquotaIcms), idRef)
+                    Case "Partilha 90=Outros"
+                        MdlFuncoesGerais.ConsultaMysqlParametros("update gw_produto_imposto set grupo_icms=@p0,codigo_operador=@p1,nome_operador=@p2,data_atualizacao=@p3,icmsPartilha90_pICMS=@p4 where id=@p5", GrupoIcms, MdlFuncoesGerais.CodigoUsuarioAbertura, MdlFuncoesGerais.NomeUsuarioAbertura, MdlFuncoesGerais.ObterDataHoraPadraoMysql, MdlFuncoesGerais.FormataMoedaMysql(AliquotaIcms), idRef)
+                    Case "Repasse 41=Não Tributado"
+                        MdlFuncoesGerais.ConsultaMysqlParametros("update gw_produto_imposto set grupo_icms=@p0,codigo_operador=@p1,nome_operador=@p2,data_atualizacao=@p3 where id=@p4", GrupoIcms, MdlFuncoesGerais.CodigoUsuarioAbertura, MdlFuncoesGerais.NomeUsuarioAbertura, MdlFuncoesGerais.ObterDataHoraPadraoMysql, idRef)
 
                     ' Group 103 shares this branch, so its rate is also written to
                     ' CSOSN101_pCredSN. When a 103 group is loaded, AliquotaIcms comes back as
