@@ -19,7 +19,7 @@ Partial Module MdlFuncoesGerais
 
     ''' <summary>
     ''' Saves a payment method. A numeric vId updates that row; anything else creates one. Returns
-    ''' the row id, or "" if an exception was logged.
+    ''' the row id, or "" if an exception was logged or the new row's id was not found.
     ''' </summary>
     Public Function CadastraFormaRecebimento(vId As String, vDescricao As String, vTipo As String, vDias As Integer, vDesconto As Double, vPortal As Boolean, vPlano1 As String, vPlano2 As String, vPlano3 As String, vPlano4 As String, vBanco As String, vIdbanco As Double, vPlano1desconto As String, vPlano2desconto As String, vPlano3desconto As String, vPlano4desconto As String, vObservacao As String, vPagamentoonline As Boolean, vTipoDesconto As String, vGravarecf As Boolean, vCodigoIntegracao As String, vVisualizarpdv As Boolean, vDiasemanda As String, vIdcarteira As Integer, vCarteiranome As String, naoVisualizarPdv As Boolean, naoVisualizarOrcamento As Boolean) As String
 
@@ -42,6 +42,8 @@ Partial Module MdlFuncoesGerais
                     vId = result.Rows(0).Item("id")
                 Else
                     MsgBox("Não foi possível encontrar o id do bancao de dados função de gravação do Banco!", MsgBoxStyle.Critical, "Gw")
+                    ' Leaves before the UPDATE, so no fields are written when there is no id.
+                    Return ""
                 End If
 
             End If
