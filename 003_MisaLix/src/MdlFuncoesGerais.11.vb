@@ -148,11 +148,9 @@ Partial Module MdlFuncoesGerais
 
                 ' Inserts a stub row so the full UPDATE below can fill it. This keeps one code
                 ' path for both new and existing suppliers.
-                RealizaConecaoMysqlDataTable("INSERT INTO gw_fornecedores (idLoja, data_cadastro) VALUES ('" & Idloja & "', '" & ObterDataHoraPadraoMysql() & "')")
-
-                ' The new code is taken as the highest live codigo in this store. This relies on
-                ' codigo growing with each insert, so the stub just added is the top row.
-                tb = RealizaConecaoMysqlDataTable("SELECT codigo FROM gw_fornecedores WHERE excluido = 0 AND idloja = '" & Idloja & "' ORDER BY codigo desc limit 0,1")
+                ' The new code is read with LAST_INSERT_ID() in the same statement batch, so it is
+                ' the codigo generated for this stub on this connection.
+                tb = RealizaConecaoMysqlDataTable("INSERT INTO gw_fornecedores (idLoja, data_cadastro) VALUES ('" & Idloja & "', '" & ObterDataHoraPadraoMysql() & "'); SELECT LAST_INSERT_ID() AS codigo")
 
                 If tb.Rows.Count > 0 Then
                     vCodigo = tb.Rows(0)("codigo")
