@@ -57,6 +57,9 @@ Partial Module MdlFuncoesGerais
             ' count.
             If Not IsNumeric(vNumeroInventario) Then
                 vNumeroInventario = GeraNumeroIventario()
+                If Not IsNumeric(vNumeroInventario) Then
+                    Return ""
+                End If
             End If
             ' A product appears at most once among the active rows of a count. Saving it again
             ' soft-deletes the earlier row and inserts a new one, so the latest entry wins and the
@@ -265,8 +268,8 @@ Partial Module MdlFuncoesGerais
     End Function
 
     ''' <summary>
-    ''' Removes every ingredient line of the master product's recipe at once. The filter has no
-    ''' idloja, so matching rows of every store are marked.
+    ''' Removes every ingredient line of the master product's recipe at once. Only rows of the
+    ''' current store are marked.
     ''' </summary>
     Public Sub FichaTecnicaExcluir(ByVal codigo As Double)
         Try
@@ -275,7 +278,7 @@ Partial Module MdlFuncoesGerais
                         "datahora='" & ObterDataHoraPadraoMysql() & "'," & _
                          "codigo_operador='" & EscapaTextoMysql(CodigoUsuarioAbertura) & "'," & _
                         "nome_operador='" & EscapaTextoMysql(NomeUsuarioAbertura) & "'" & _
-                        " where codigo_produtomaster='" & codigo & "' and excluido=0")
+                        " where idloja='" & Idloja & "' and codigo_produtomaster='" & codigo & "' and excluido=0")
         Catch
             GravaErroGeral(Err.Number, Err.Description, Nothing)
         End Try
