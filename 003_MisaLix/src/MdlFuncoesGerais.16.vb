@@ -24,7 +24,7 @@ Partial Module MdlFuncoesGerais
                                               "codigo_operador='" & TextoSql(CodigoUsuarioAbertura) & "'," &
                                               "nome_operador='" & TextoSql(NomeUsuarioAbertura) & "' " &
                                               "WHERE codigo_produtomaster='" & codigo & "' AND " &
-                                              "codigo_insumo = '" & codigoInsumo & "' AND excluido = 0")
+                                              "codigo_insumo = '" & codigoInsumo & "' AND excluido = 0 AND idloja = '" & Idloja & "'")
         Catch ex As Exception
             Call GravaErroGeral(Err.Number, Err.Description, Nothing)
         End Try
@@ -43,6 +43,7 @@ Partial Module MdlFuncoesGerais
             ' number.
             If Not IsNumeric(vNumerorequisicao) Then
                 vNumerorequisicao = GeraNumeroRequisicao()
+                If String.IsNullOrEmpty(vNumerorequisicao) Then Return ""
             End If
             TabelaGenerica = RealizaConecaoMysqlDataTable("SELECT id FROM gw_requisicaolancamento WHERE excluido = 0 AND idloja = '" & Idloja & "' AND numero_requisicao = '" & vNumerorequisicao & "' AND codigo_produto = '" & vCodigoproduto & "'")
             ' Soft-deletes the live line for this product first, so each requisition holds at most
@@ -157,6 +158,7 @@ Partial Module MdlFuncoesGerais
             ' the production number.
             If vNumeroProducao = "" Then
                 vNumeroProducao = GeraNumeroProducao()
+                If String.IsNullOrEmpty(vNumeroProducao) Then Return ""
             End If
             TabelaGenerica = RealizaConecaoMysqlDataTable("select id from gw_estoque_producao where codigo_produto='" & vCodigoProduto & "' and excluido=0 and idloja='" & Idloja & "' and numero_producao = '" & TextoSql(vNumeroProducao) & "'")
             If TabelaGenerica.Rows.Count > 0 Then
