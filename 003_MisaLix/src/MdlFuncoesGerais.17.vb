@@ -42,7 +42,7 @@ Partial Module MdlFuncoesGerais
             ' The supplier code is matched against the row's id column. Like the quantity update,
             ' a non-matching code or a failure leaves the caller with no signal.
             RealizaConecaoMysqlDataTable("UPDATE gw_compras_cotacao_fornecedores " &
-                                         "SET email = '" & MySqlHelper.EscapeString(CStr(FormataMoedaMysql(vEmail))) & "', " &
+                                         "SET email = '" & TextoSql(vEmail) & "', " &
                                          "datahora = '" & ObterDataHoraPadraoMysql() & "', " &
                                          "codigo_operador = '" & TextoSql(CodigoUsuarioAbertura) & "', " &
                                          "nome_operador = '" & TextoSql(NomeUsuarioAbertura) & "', " &
