@@ -38,9 +38,9 @@ Partial Module MdlFuncoesGerais
             ' An empty string, or Nothing (which VB compares equal to ""), returns False without
             ' touching the database.
             If StrIdFavorito <> "" Then
-                ' Matches on nome_favorito, not on an id, and has no store or operator condition.
-                ' Every active row sharing this name is retired together.
-                RealizaConecaoMysqlDataTable("UPDATE gw_produto_favorito SET excluido = 1, codigo_operador = '" & CodigoUsuarioAbertura & "' WHERE nome_favorito = '" & MySqlHelper.EscapeString(StrIdFavorito) & "'")
+                ' Matches on nome_favorito, not on an id, within this store and operator.
+                ' Every active row of theirs sharing this name is retired together.
+                RealizaConecaoMysqlDataTable("UPDATE gw_produto_favorito SET excluido = 1, codigo_operador = '" & CodigoUsuarioAbertura & "' WHERE excluido = 0 AND idloja = '" & Idloja & "' AND codigo_operador = '" & CodigoUsuarioAbertura & "' AND nome_favorito = '" & MySqlHelper.EscapeString(StrIdFavorito) & "'")
                 Return True
             Else
                 Return False
