@@ -65,9 +65,9 @@ Partial Module MdlFuncoesGerais
             For i = 1 To 7
                 SomaPar = Val(Mid(CGC, i, 1))
 
-                ' Doubling depends on the digit's value being odd, not on its position. A doubled
+                ' Doubling depends on the digit's position being odd, not on its value. A doubled
                 ' 7 gives 14, which adds 1 + 4 = 5 below.
-                If SomaPar Mod 2 <> 0 Then : SomaPar = SomaPar * 2
+                If i Mod 2 <> 0 Then : SomaPar = SomaPar * 2
                 End If
 
                 If SomaPar > 9 Then
