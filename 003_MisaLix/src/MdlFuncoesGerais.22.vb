@@ -54,7 +54,7 @@ Partial Module MdlFuncoesGerais
         Try
             Dim Enderecoupload As String = "http://" & ServidorBancoGw & ":" & PortaWamp & CaminhoPasta
             Dim ArquivoLocal As String = CaminhoArquivoLocal
-            Dim Cliente As New System.Net.WebClient
+            Using Cliente As New System.Net.WebClient
             Dim Retornodados As Byte() = Cliente.UploadFile(Enderecoupload, ArquivoLocal)
             Dim Resposta As String = System.Text.Encoding.ASCII.GetString(Retornodados)
             ' Success requires the reply to be exactly "OK" after ASCII decoding; any other text,
@@ -64,6 +64,7 @@ Partial Module MdlFuncoesGerais
             Else
                 Return False
             End If
+            End Using
 
         Catch ex As Exception
             Return False
