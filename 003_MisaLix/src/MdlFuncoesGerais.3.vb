@@ -31,6 +31,7 @@ Imports EmpresaAPI
 Imports Newtonsoft.Json
 Imports ACBrFramework.NFe
 Imports System.Reflection
+Imports System.Globalization
 Imports System.ComponentModel.DataAnnotations
 
 Partial Module MdlFuncoesGerais
@@ -80,6 +81,7 @@ Partial Module MdlFuncoesGerais
                 ' The chart is copied through a stream so resizing it for the page leaves the
                 ' on-screen chart unchanged.
                 GraficoPadrao.SaveToStream(strm)
+                strm.Position = 0
 
                 ChartImg.LoadFromStream(strm)
 
@@ -345,9 +347,13 @@ Partial Module MdlFuncoesGerais
 
             Sql = "select sum(liquido) as liquido from gw_financeiro_contas where excluido=0 and idloja='" & EscapaValorSql(IdLojaConsulta) & "'" & CompensadoSql & " and setor_financeiro='" & EscapaValorSql(SetorFinanceiro) & "' and plano1='" & EscapaValorSql(Plano1) & "' and plano2='" & EscapaValorSql(Plano2) & "' and " & DataBaseProcura & ">='" & FormataDataMysql(DataInicial) & "' and " & DataBaseProcura & "<='" & FormataDataMysql(DataFinal) & "'"
 
-        ElseIf (Plano1 <> "" Or Plano2 <> "") Then
+        ElseIf (Plano1 <> "") Then
 
             Sql = "select sum(liquido) as liquido from gw_financeiro_contas where excluido=0 and idloja='" & EscapaValorSql(IdLojaConsulta) & "'" & CompensadoSql & " and setor_financeiro='" & EscapaValorSql(SetorFinanceiro) & "' and plano1='" & EscapaValorSql(Plano1) & "' and " & DataBaseProcura & ">='" & FormataDataMysql(DataInicial) & "' and " & DataBaseProcura & "<='" & FormataDataMysql(DataFinal) & "'"
+
+        Else
+
+            Sql = "select sum(liquido) as liquido from gw_financeiro_contas where excluido=0 and idloja='" & EscapaValorSql(IdLojaConsulta) & "'" & CompensadoSql & " and setor_financeiro='" & EscapaValorSql(SetorFinanceiro) & "' and " & DataBaseProcura & ">='" & FormataDataMysql(DataInicial) & "' and " & DataBaseProcura & "<='" & FormataDataMysql(DataFinal) & "'"
 
         End If
 
@@ -456,8 +462,8 @@ erro:
     End Function
 
     ''' <summary>
-    ''' The page must also contain inputs with ids address and cliente. ZoomMapa and the coordinates
-    ''' are concatenated using the current culture's number format.
+    ''' The page must also contain inputs with ids address and cliente. ZoomMapa is written in the
+    ''' invariant culture's number format; the coordinates are text and go as they are held.
     ''' </summary>
     Public Function GoogleGeocodeInicializa(ByVal ZoomMapa As Double)
 
@@ -472,7 +478,7 @@ erro:
         html = html & "geocoder = new google.maps.Geocoder();" & vbCrLf
         html = html & "var latlng = new google.maps.LatLng(" & LatitudeEmpresa & "," & LogitudeEmpresa & ");" & vbCrLf
         html = html & "var mapOptions = {" & vbCrLf
-        html = html & "zoom: " & ZoomMapa & "," & vbCrLf
+        html = html & "zoom: " & ZoomMapa.ToString(CultureInfo.InvariantCulture) & "," & vbCrLf
         html = html & "center: latlng" & vbCrLf
         html = html & "}" & vbCrLf
         html = html & "map = new google.maps.Map(document.getElementById('map-canvas'), mapOptions);" & vbCrLf
