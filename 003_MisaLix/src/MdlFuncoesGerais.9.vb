@@ -27,18 +27,18 @@ Partial Module MdlFuncoesGerais
                 End If
             End If
 
-            RealizaConecaoMysqlDataTable("UPDATE gw_banco SET agencia = '" & agencia & "', conta = '" & conta & "', nome_instituicao = '" & Trim(RemoveAcentos(UCase(nomeinstituicao))) &
-                                         "', endereco = '" & Trim(RemoveAcentos(UCase(endereco))) & "', numero = '" & RemoveAcentos(UCase(numero)) & "', complemento = '" & Trim(RemoveAcentos(UCase(complemento))) &
-                                         "', referencia = '" & Trim(RemoveAcentos(UCase(referencia))) & "', limite = " & FormataMoedaMysql(limite) & ", taxa = " & FormataMoedaMysql(taxa) & ", cep = '" & cep &
-                                         "', bairro = '" & Trim(RemoveAcentos(UCase(bairro))) & "', cidade = '" & Trim(RemoveAcentos(UCase(cidade))) & "', estado = '" & estado & "', uf = '" & uf &
+            RealizaConecaoMysqlDataTable("UPDATE gw_banco SET agencia = '" & EscapaTextoSql(agencia) & "', conta = '" & EscapaTextoSql(conta) & "', nome_instituicao = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(nomeinstituicao)))) &
+                                         "', endereco = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(endereco)))) & "', numero = '" & EscapaTextoSql(RemoveAcentos(UCase(numero))) & "', complemento = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(complemento)))) &
+                                         "', referencia = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(referencia)))) & "', limite = " & FormataMoedaMysql(limite) & ", taxa = " & FormataMoedaMysql(taxa) & ", cep = '" & EscapaTextoSql(cep) &
+                                         "', bairro = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(bairro)))) & "', cidade = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(cidade)))) & "', estado = '" & EscapaTextoSql(estado) & "', uf = '" & EscapaTextoSql(uf) &
                                          "', taxa_mensal = " & FormataMoedaMysql(taxamensal) & ", bloqueado = " & bloqueado & ", desativado = " & desativado & ", compartilhado = " & compartilhado &
-                                         ", ativar_boleto = " & ativarboleto & ", nome_boleto = '" & Trim(RemoveAcentos(UCase(nomeboleto))) & "', msg_linha1 = '" & Trim(RemoveAcentos(UCase(msglinha1))) &
-                                         "', msg_linha2 = '" & Trim(RemoveAcentos(UCase(msglinha2))) & "', msg_linha3 = '" & Trim(RemoveAcentos(UCase(msglinha3))) & "', visualizar_orcamento = " & visualizarorcamento &
-                                         ", mora_mes = " & FormataMoedaMysql(morames) & ", multa = " & FormataMoedaMysql(multa) & ", dias_protesto = " & diasprotesto & ", nome_cedente = '" & Trim(RemoveAcentos(UCase(nomecedente))) &
-                                         "', digito_verificador = '" & digitoverificador & "', plano1 = '" & Trim(RemoveAcentos(UCase(plano1))) & "', plano2 = '" & Trim(RemoveAcentos(UCase(plano2))) &
-                                         "', plano3 = '" & Trim(RemoveAcentos(UCase(plano3))) & "', plano4 = '" & Trim(RemoveAcentos(UCase(plano4))) & "', carteira = '" & carteira & "', instrucao1 = '" & instrucao1 &
-                                         "', instrucao2 = '" & instrucao2 & "', aceite = '" & aceite & "', esp_doc = '" & espdoc & "', plano1_despesa = '" & Trim(RemoveAcentos(UCase(plano1Despesas))) &
-                                         "', plano2_despesa = '" & Trim(RemoveAcentos(UCase(plano2Despesas))) & "', plano3_despesa = '" & Trim(RemoveAcentos(UCase(plano3Despesas))) & "', plano4_despesa = '" & Trim(RemoveAcentos(UCase(plano4Despesas))) &
+                                         ", ativar_boleto = " & ativarboleto & ", nome_boleto = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(nomeboleto)))) & "', msg_linha1 = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(msglinha1)))) &
+                                         "', msg_linha2 = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(msglinha2)))) & "', msg_linha3 = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(msglinha3)))) & "', visualizar_orcamento = " & visualizarorcamento &
+                                         ", mora_mes = " & FormataMoedaMysql(morames) & ", multa = " & FormataMoedaMysql(multa) & ", dias_protesto = " & diasprotesto & ", nome_cedente = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(nomecedente)))) &
+                                         "', digito_verificador = '" & EscapaTextoSql(digitoverificador) & "', plano1 = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(plano1)))) & "', plano2 = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(plano2)))) &
+                                         "', plano3 = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(plano3)))) & "', plano4 = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(plano4)))) & "', carteira = '" & EscapaTextoSql(carteira) & "', instrucao1 = '" & EscapaTextoSql(instrucao1) &
+                                         "', instrucao2 = '" & EscapaTextoSql(instrucao2) & "', aceite = '" & EscapaTextoSql(aceite) & "', esp_doc = '" & EscapaTextoSql(espdoc) & "', plano1_despesa = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(plano1Despesas)))) &
+                                         "', plano2_despesa = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(plano2Despesas)))) & "', plano3_despesa = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(plano3Despesas)))) & "', plano4_despesa = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(plano4Despesas)))) &
                                          "', codigo_operador ='" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "'" &
                                          ", datahora = '" & ObterDataHoraPadraoMysql() & "' WHERE excluido = 0 AND idloja = '" & Idloja & "' AND id = '" & IdBanco & "'")
             vLinha = Nothing
@@ -94,20 +94,20 @@ Partial Module MdlFuncoesGerais
 
             RealizaConecaoMysqlDataTable("UPDATE gw_banco_carteira SET  " &
                                          "id_banco = " & vIdBanco & " , " &
-                                         "nome_banco = '" & Trim(RemoveAcentos(UCase(vNomeBanco))) & "', " &
-                                         "codigo_carteira = '" & vCodigoCarteira & "', " &
-                                         "descricao_manual = '" & Trim(RemoveAcentos(UCase(vDescricaoManual))) & "', " &
-                                         "instrucao1 = '" & vInstrucao1 & "', " &
-                                         "instrucao2 = '" & vInstrucao2 & "', " &
-                                         "aceite = '" & vAceite & "', " &
-                                         "especie_doc = '" & vEspecie_doc & "', " &
+                                         "nome_banco = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(vNomeBanco)))) & "', " &
+                                         "codigo_carteira = '" & EscapaTextoSql(vCodigoCarteira) & "', " &
+                                         "descricao_manual = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(vDescricaoManual)))) & "', " &
+                                         "instrucao1 = '" & EscapaTextoSql(vInstrucao1) & "', " &
+                                         "instrucao2 = '" & EscapaTextoSql(vInstrucao2) & "', " &
+                                         "aceite = '" & EscapaTextoSql(vAceite) & "', " &
+                                         "especie_doc = '" & EscapaTextoSql(vEspecie_doc) & "', " &
                                          "juros_mora = " & FormataMoedaMysql(vJuros_mora) & ", " &
                                          "multa = " & FormataMoedaMysql(vMulta) & ", " &
                                          "dias_protesto = '" & vDiasProtesto & "', " &
-                                         "mensagem1 = '" & Trim(RemoveAcentos(UCase(vMensagem1))) & "', " &
-                                         "mensagem2 = '" & Trim(RemoveAcentos(UCase(vMensagem2))) & "', " &
-                                         "mensagem3 = '" & Trim(RemoveAcentos(UCase(vMensagem3))) & "', " &
-                                         "carteira_homologada = '" & carteira_homologada & "', " &
+                                         "mensagem1 = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(vMensagem1)))) & "', " &
+                                         "mensagem2 = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(vMensagem2)))) & "', " &
+                                         "mensagem3 = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(vMensagem3)))) & "', " &
+                                         "carteira_homologada = '" & EscapaTextoSql(carteira_homologada) & "', " &
                                          "codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "', " &
                                          "datahora = '" & ObterDataAtualPadraoMysql() & "' WHERE id = '" & vIdBancoCarteira & "'")
             vLinha = Nothing
@@ -128,6 +128,7 @@ Partial Module MdlFuncoesGerais
 
             If IsNumeric(vIdBancoCarteira) Then
                 RealizaConecaoMysqlDataTable("UPDATE gw_banco_carteira SET excluido = 1,datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "' WHERE excluido = 0 and idloja = '" & Idloja & "' and id = '" & vIdBancoCarteira & "'")
+                Return True
             Else
                 MsgBox("Id da carteira não informada!", MsgBoxStyle.Critical, "Gw")
             End If
