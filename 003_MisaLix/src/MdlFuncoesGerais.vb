@@ -187,6 +187,7 @@ Partial Module MdlFuncoesGerais
                 Return False
             End If
         Catch ex As Exception
+            GravaErroGeral(ex.Message, ex.Message, Nothing)
             Return False
         End Try
     End Function
@@ -270,6 +271,7 @@ Partial Module MdlFuncoesGerais
             End If
 
         Catch ex As Exception
+            GravaErroGeral(ex.Message, ex.Message, Nothing)
             Return 0
         End Try
     End Function
@@ -461,6 +463,7 @@ erro:
             End If
 
         Catch ex As Exception
+            GravaErroGeral(ex.Message, ex.Message, Nothing)
             Return 0
         End Try
     End Function
