@@ -201,8 +201,8 @@ Public Class cls_ICMS30
             vICMSDeson = CalculaPorcentagemValorReal(_valorBC, _pRedBCST)
 
             ' The substitution base is the original base plus the rounded pMVAST share plus
-            ' ValorIPi. CDbl throws on an empty or non-numeric pMVAST.
-            _valorBC = _valorBC + FormataMoedaBrasil2CasasDecimais(CalculaPorcentagemValorReal(_valorBC, CDbl(_pMVAST))) + _valorIPi
+            ' ValorIPi. An empty pMVAST counts as zero; CDbl throws on a non-numeric one.
+            _valorBC = _valorBC + FormataMoedaBrasil2CasasDecimais(CalculaPorcentagemValorReal(_valorBC, If(String.IsNullOrWhiteSpace(_pMVAST), 0, CDbl(_pMVAST)))) + _valorIPi
 
             _valorBC = _valorBC
 
