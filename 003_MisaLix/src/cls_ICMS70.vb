@@ -268,9 +268,9 @@ Public Class cls_ICMS70
             ' pMVAST makes CDbl throw before anything is saved.
             valorSt = CDbl(FormataMoedaBrasil2CasasDecimais(CalculaPorcentagemValorReal(valorSt, CDbl(_pMVAST)))) + _valorBC
             vlbcst = FormataMoedaBrasil2CasasDecimais(CalculaPorcentagemValorReal(valorSt, CDbl(_pRedBCST)))
-            valorSt = valorSt
+            valorSt = FormataMoedaBrasil2CasasDecimais(valorSt - vlbcst)
             _vICMSST = FormataMoedaBrasil2CasasDecimais(CalculaPorcentagemValorReal(CDec(valorSt), _pICMSST))
-            ' ST due is the ST rate applied to the MVA base, minus the own ICMS already computed.
+            ' ST due is the ST rate applied to the reduced MVA base, minus the own ICMS already computed.
             ' So valorIcms must be final before this line runs.
             _vICMSST = FormataMoedaBrasil2CasasDecimais(_vICMSST - valorIcms)
 
@@ -293,7 +293,7 @@ Public Class cls_ICMS70
                     Throw New Exception("Não foi possível selecionar o imposto do icms,operação cancelada!")
                 End If
             End If
-            ' The reduced base goes to both 70_vBC and vBC. 70_vBCST gets valorSt, the MVA base,
+            ' The reduced base goes to both 70_vBC and vBC. 70_vBCST gets valorSt, the reduced MVA base,
             ' and motDesICMS is cut to its first two characters.
             RealizaConecaoMysqlDataTable("update gw_nota_icms set datahora='" & ObterDataHoraPadraoMysql() & "',data_base='" & FormataDataMysql(_dataEmissao) & "',numero_orcamento='" & _numeroOrcamento & "',codigo_produto='" & _codigoProduto & "',descricao='" & EscapaSql(_descricaoProduto) & "',70_orig='" & EscapaSql(_orig) & "',70_CST='" & EscapaSql(_CST) & "',grupo_icms='" & EscapaSql(_grupoIcms) & "',70_pRedBC='" & FormataMoedaMysql(_pRedBC) & "',70_vBC='" & FormataMoedaMysql(valorbc) & "',70_pICMS='" & FormataMoedaMysql(_pICMS) & "',70_vICMS='" & FormataMoedaMysql(valorIcms) & "',70_pMVAST='" & FormataMoedaMysql(_pMVAST) & "',70_pRedBCST='" & FormataMoedaMysql(_pRedBCST) & "',70_vBCST='" & FormataMoedaMysql(valorSt) & "',70_pICMSST='" & FormataMoedaMysql(_pICMSST) & "',70_vICMSST='" & FormataMoedaMysql(_vICMSST) & "',70_vICMSDeson='" & FormataMoedaMysql(0) & "',70_motDesICMS='" & EscapaSql(Mid(_motDesICMS, 1, 2)) & "',vBC='" & FormataMoedaMysql(valorbc) & "',valor_icms='" & FormataMoedaMysql(valorIcms) & "' where id='" & idImposto & "'")
         Catch ex As Exception
