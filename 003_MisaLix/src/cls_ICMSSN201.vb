@@ -245,7 +245,7 @@ Public Class cls_ICMSSN201
             ' pMVAST 40, it is 140.
             VlMvastVal = CDbl(FormataMoedaBrasil2CasasDecimais(CalculaPorcentagemValorReal(_valorBC, CDbl(_pMVAST)))) + CDbl(_valorBC)
             ValorBcSt = FormataMoedaBrasil2CasasDecimais(CalculaPorcentagemValorReal(VlMvastVal, CDbl(_pRedBCST)))
-            VlMvastVal = VlMvastVal
+            VlMvastVal = VlMvastVal - ValorBcSt
             VlMvastIcms = FormataMoedaBrasil2CasasDecimais(CalculaPorcentagemValorReal(VlMvastVal, _pICMSST))
             ' Worked example, assuming the helper returns that percentage of its first argument:
             ' base 100, pMVAST 40 and pICMSST 18 give 140 × 18% = 25.20, minus 18.00, so vICMSST
@@ -274,7 +274,7 @@ Public Class cls_ICMSSN201
                 End If
             End If
 
-            ' The 201_vBCST column receives the margin-raised value. vBC and valor_icms are always
+            ' The 201_vBCST column receives the margin-raised value after the pRedBCST reduction. vBC and valor_icms are always
             ' written as zero. 201_CSOSN takes the CST property, so callers must set CST; CSOSN is
             ' not read here.
             RealizaConecaoMysqlDataTable("update gw_nota_icms set datahora='" & ObterDataHoraPadraoMysql() & "',data_base='" & FormataDataMysql(_dataEmissao) & "',numero_orcamento='" & _numeroOrcamento & "',codigo_produto='" & _codigoProduto & "',descricao='" & EscapaSql(_descricaoProduto) & "',201_orig='" & EscapaSql(_orig) & "',201_CSOSN='" & EscapaSql(_CST) & "',grupo_icms='" & EscapaSql(_grupoIcms) & "',201_vICMSST='" & FormataMoedaMysql(VlMvastIcms) & "',vBC='" & FormataMoedaMysql(0) & "',valor_icms='" & FormataMoedaMysql(0) & "',201_pMVAST='" & FormataMoedaMysql(_pMVAST) & "',201_pRedBCST='" & FormataMoedaMysql(_pRedBCST) & "',201_vBCST='" & FormataMoedaMysql(VlMvastVal) & "',201_pICMSST='" & FormataMoedaMysql(_pICMSST) & "',201_vICMSST='" & FormataMoedaMysql(VlMvastIcms) & "',201_pCredSN='" & FormataMoedaMysql(_pCredSN) & "',201_vCredICMSSN='" & FormataMoedaMysql(VlIcmsCreditoSn) & "' where id='" & IdUpdateItem & "'")
