@@ -1,6 +1,6 @@
 Public Class cls_rpt_fornecedores
 
-    Private _codigo As Double
+    Private _codigo As String
     Public Property codigo() As String
         Get
             Return _codigo
