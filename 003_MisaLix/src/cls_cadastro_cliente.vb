@@ -812,7 +812,7 @@ Public Class cls_cadastro_cliente
 
     Public Sub Excluir()
         Try
-            RealizaConecaoMysqlDataTable("UPDATE gw_clientes SET excluido = 1, data_alteracao = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "' where id = '" & EscapaSql(_Codigo) & "'")
+            RealizaConecaoMysqlDataTable("UPDATE gw_clientes SET excluido = 1, data_alteracao = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & EscapaSql(NomeUsuarioAbertura) & "' where id = '" & EscapaSql(_Codigo) & "'")
         Catch erro As Exception
             Throw New ArgumentException(erro.Message)
         End Try
@@ -820,7 +820,7 @@ Public Class cls_cadastro_cliente
 
     Public Sub VoltarExcluido()
         Try
-            RealizaConecaoMysqlDataTable("UPDATE gw_clientes SET excluido = 0, data_alteracao = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "' where id = '" & EscapaSql(_Codigo) & "'")
+            RealizaConecaoMysqlDataTable("UPDATE gw_clientes SET excluido = 0, data_alteracao = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & EscapaSql(NomeUsuarioAbertura) & "' where id = '" & EscapaSql(_Codigo) & "'")
         Catch erro As Exception
             Throw New ArgumentException(erro.Message)
         End Try
@@ -1081,7 +1081,7 @@ Public Class cls_cadastro_cliente
 
     Public Function GravarLocalizacao() As Boolean
         Try
-            RealizaConecaoMysqlDataTable("update gw_clientes set latlog='" & EscapaSql(_latitude) & ";" & EscapaSql(_longitude) & "',distancia='" & _distanciaValor & "',lat='" & EscapaSql(_latitude) & "',lng='" & EscapaSql(_longitude) & "',distancia_texto='" & EscapaSql(_distanciaTexto) & "',distancia_tempo='" & EscapaSql(_mediaTempo) & "' where id = '" & EscapaSql(_Codigo) & "'")
+            RealizaConecaoMysqlDataTable("update gw_clientes set latlog='" & EscapaSql(_latitude) & ";" & EscapaSql(_longitude) & "',distancia='" & FormataMoedaMysql(_distanciaValor) & "',lat='" & EscapaSql(_latitude) & "',lng='" & EscapaSql(_longitude) & "',distancia_texto='" & EscapaSql(_distanciaTexto) & "',distancia_tempo='" & EscapaSql(_mediaTempo) & "' where id = '" & EscapaSql(_Codigo) & "'")
 
             Return True
         Catch erro As Exception
@@ -1099,7 +1099,7 @@ Public Class cls_cadastro_cliente
 
             If vCodigoCliente = "" Then
 
-                RealizaConecaoMysqlDataTable("INSERT INTO gw_clientes (idLoja, numero_caixa, data_cadastro, nome_operador, codigo_operador) VALUES ('" & _idLojaCadastro & "', '" & _NumeroCaixa & "', '" & ObterDataHoraPadraoMysql() & "', '" & NomeUsuarioAbertura & "', '" & CodigoUsuarioAbertura & "')")
+                RealizaConecaoMysqlDataTable("INSERT INTO gw_clientes (idLoja, numero_caixa, data_cadastro, nome_operador, codigo_operador) VALUES ('" & _idLojaCadastro & "', '" & _NumeroCaixa & "', '" & ObterDataHoraPadraoMysql() & "', '" & EscapaSql(NomeUsuarioAbertura) & "', '" & CodigoUsuarioAbertura & "')")
                 dtUltimoCodigo = RealizaConecaoMysqlDataTable("SELECT id FROM gw_clientes WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' and numero_caixa = '" & _NumeroCaixa & "' ORDER BY id desc limit 0,1")
 
                 If dtUltimoCodigo.Rows.Count > 0 Then
@@ -1131,7 +1131,7 @@ Public Class cls_cadastro_cliente
                               "', data_aniversario = '" & FormataDataHoraMysql(_AniversarioCliente) & _
                               "', data_alteracao = '" & ObterDataHoraPadraoMysql() & _
                               "', codigo_operador = '" & CodigoUsuarioAbertura & _
-                              "', nome_operador = '" & NomeUsuarioAbertura & _
+                              "', nome_operador = '" & EscapaSql(NomeUsuarioAbertura) & _
                               "', cpf = '" & EscapaSql(_CPFCNPJ) & _
                               "', tipo_cliente = '" & EscapaSql(_TipoCliente) & _
                               "', inscricao_estadual = '" & EscapaSql(_InscricaoEstadual) & _
@@ -1188,7 +1188,7 @@ Public Class cls_cadastro_cliente
                               "',possui_delivery=" & _possuiDelivery & ",desativado=" & _Desabilitado & " where id = '" & EscapaSql(vCodigoCliente) & "'")
 
             If (_NomeContato <> "" And _TipoContato <> "" And _TelefoneContato <> "") Then
-                classeCadastroContato = New cls_cadastro_contato(_idLojaCadastro, SetorCadastroContatos.Clientes, _Codigo, _IdContato, Trim(RemoveAcentos(UCase(_NomeContato))), _DDContato, Trim(RemoveAcentos(UCase(_TelefoneContato))), Trim(RemoveAcentos(UCase(_RamalContato))), Trim(RemoveAcentos(UCase(_TipoContato))), Trim(RemoveAcentos(UCase(_EmailContato))), Trim(RemoveAcentos(UCase(_RedeSocialContato))))
+                classeCadastroContato = New cls_cadastro_contato(_idLojaCadastro, SetorCadastroContatos.Clientes, vCodigoCliente, _IdContato, Trim(RemoveAcentos(UCase(_NomeContato))), _DDContato, Trim(RemoveAcentos(UCase(_TelefoneContato))), Trim(RemoveAcentos(UCase(_RamalContato))), Trim(RemoveAcentos(UCase(_TipoContato))), Trim(RemoveAcentos(UCase(_EmailContato))), Trim(RemoveAcentos(UCase(_RedeSocialContato))))
             End If
 
             Return vCodigoCliente
