@@ -251,7 +251,7 @@ Public Class cls_cadastro_contato
     Public Sub VoltaExcluido()
         Try
             RealizaConecaoMysqlDataTable("update gw_contatos_gerais set excluido = 0 where codigo_setor = '" & EscaparSql(_idSetorCadastro) & "' and descricao_setor = '" & _
-                                         EscaparSql(Setor_Empresa) & "' and idLoja = '" & EscaparSql(_IdLojaCadastro) & "' and excluido=1")
+                                         ObterNomeEnumSetoresCadastro(_Setor) & "' and idLoja = '" & EscaparSql(_IdLojaCadastro) & "' and excluido=1")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
@@ -463,6 +463,7 @@ Public Class cls_cadastro_contato
                 Next
             End If
             dtb = Nothing
+            Return Combo
         Catch ex As Exception
             GravaErroGeral(Err.Number, Err.Description, Nothing)
         End Try
