@@ -885,7 +885,7 @@ Public Class cls_cadastro_fornecedor
     Public Sub Excluir()
         'Sql do Banco Objeto
         Try
-            RealizaConecaoMysqlDataTable("UPDATE gw_fornecedores SET excluido = 1, data_atualizacao = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "' where codigo = '" & TextoSql(_CodigoFornecedor) & "'")
+            RealizaConecaoMysqlDataTable("UPDATE gw_fornecedores SET excluido = 1, data_atualizacao = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & TextoSql(NomeUsuarioAbertura) & "' where codigo = '" & TextoSql(_CodigoFornecedor) & "'")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
@@ -893,7 +893,7 @@ Public Class cls_cadastro_fornecedor
     Public Sub VoltaExcluido()
         'Sql do Banco Objeto
         Try
-            RealizaConecaoMysqlDataTable("UPDATE gw_fornecedores SET excluido = 0, data_atualizacao = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "' where codigo = '" & TextoSql(CodigoFornecedor) & "'")
+            RealizaConecaoMysqlDataTable("UPDATE gw_fornecedores SET excluido = 0, data_atualizacao = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & TextoSql(NomeUsuarioAbertura) & "' where codigo = '" & TextoSql(CodigoFornecedor) & "'")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
@@ -1037,8 +1037,7 @@ Public Class cls_cadastro_fornecedor
         Try
             dt = New DataTable
             If Not IsNumeric(_CodigoFornecedor) Then
-                RealizaConecaoMysqlDataTable("INSERT INTO gw_fornecedores (idLoja, data_cadastro) VALUES ('" & TextoSql(_idLojaCadastro) & "', '" & ObterDataHoraPadraoMysql() & "')")
-                dt = RealizaConecaoMysqlDataTable("SELECT codigo FROM gw_fornecedores WHERE excluido = 0 AND idloja = '" & TextoSql(_idLojaCadastro) & "' ORDER BY codigo desc limit 0,1")
+                dt = RealizaConecaoMysqlDataTable("INSERT INTO gw_fornecedores (idLoja, data_cadastro) VALUES ('" & TextoSql(_idLojaCadastro) & "', '" & ObterDataHoraPadraoMysql() & "'); SELECT LAST_INSERT_ID() AS codigo")
                 If dt.Rows.Count > 0 Then
                     _CodigoFornecedor = dt.Rows(0)("codigo")
                 Else
@@ -1056,7 +1055,7 @@ Public Class cls_cadastro_fornecedor
                 "', prazo_entrega = '" & _PrazoEntrega & "', desativado = '" & IIf(_Desabilitado = -1, 1, 0) & _
                 "', inscricao_municipal = '" & TextoSql(_InscricaoMunicipal) & "', ins_est_sub_trib = '', plano3 = '" & TextoSql(Plano3Despesas) & "', plano4 = '" & TextoSql(_Plano4Despesas) & "', " & _
                 "dddfixo_empresa = '" & TextoSql(_DDD) & "', Telefone_empresa = '" & TextoSql(_Telefone) & "', email_empresa = '" & TextoSql(Trim(RemoveAcentos(UCase(_Email)))) & "', dias_pagamento = '" & TextoSql(_DiasPagamento) & "'" & _
-                ", tipo_fornecedor = '" & TextoSql(_Tipo) & "', indicador_ie = '" & TextoSql(_IndicadorIE) & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & _
+                ", tipo_fornecedor = '" & TextoSql(_Tipo) & "', indicador_ie = '" & TextoSql(_IndicadorIE) & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & TextoSql(NomeUsuarioAbertura) & _
                 "', data_atualizacao = '" & ObterDataHoraPadraoMysql() & _
                 "', ins_est_sub_trib= '" & TextoSql(_InscricaoEstadualSubsTributaria) & "', receita_data_abertura= '" & TextoSql(_DataAbertura) & _
                 "', receita_codigo_atividade= '" & TextoSql(Trim(RemoveAcentos(UCase(_AtividadeEconomicaPrincipal)))) & "', receita_codigo_atividade_sec= '" & TextoSql(Trim(RemoveAcentos(UCase(_CodigoAtividadeSecundaria)))) & _
@@ -1073,7 +1072,7 @@ Public Class cls_cadastro_fornecedor
                     "' where codigo_fornecedor='" & TextoSql(_CodigoFornecedor) & "' and idloja='" & TextoSql(_idLojaCadastro) & "'")
                 Else
                     RealizaConecaoMysqlDataTable("insert into gw_fornecedores_banco (idloja,codigo_operador,nome_operador,datahora,codigo_banco,nome_banco,codigo_fornecedor) values ('" & TextoSql(_idLojaCadastro) & "','" & CodigoUsuarioAbertura & "','" & _
-                    NomeUsuarioAbertura & "','" & ObterDataHoraPadraoMysql() & "','" & TextoSql(_codigoBanco) & "','" & TextoSql(_nomeBanco) & "','" & TextoSql(_CodigoFornecedor) & "')")
+                    TextoSql(NomeUsuarioAbertura) & "','" & ObterDataHoraPadraoMysql() & "','" & TextoSql(_codigoBanco) & "','" & TextoSql(_nomeBanco) & "','" & TextoSql(_CodigoFornecedor) & "')")
                 End If
             Else
 
@@ -1167,7 +1166,7 @@ Public Class cls_cadastro_fornecedor
                                         DadosInformacaoFornecedor.Rows(i)("cep"), _
                                        DadosInformacaoFornecedor.Rows(i)("endereco"), DadosInformacaoFornecedor.Rows(i)("numero"), _
                                        DadosInformacaoFornecedor.Rows(i)("complemento"), DadosInformacaoFornecedor.Rows(i)("referencia"), _
-                                       DadosInformacaoFornecedor.Rows(i)("bairro"), DadosInformacaoFornecedor.Rows(i)("cidade"), DadosInformacaoFornecedor.Rows(i)("estado"))
+                                       DadosInformacaoFornecedor.Rows(i)("bairro"), DadosInformacaoFornecedor.Rows(i)("cidade"), DadosInformacaoFornecedor.Rows(i)("uf"))
                 Next
             End If
 
@@ -1454,7 +1453,7 @@ Public Class cls_cadastro_fornecedor
                     sql = "select * from gw_fornecedores where excluido=0 and telefone_empresa='" & TextoSql(_criterioProcura) & "'"
                     Exit Select
                 Case "Código"
-                    sql = "select * from gw_fornecedores where excluido=0 and id='" & TextoSql(_criterioProcura) & "'"
+                    sql = "select * from gw_fornecedores where excluido=0 and codigo='" & TextoSql(_criterioProcura) & "'"
                     Exit Select
 
                 Case Else
@@ -1470,7 +1469,7 @@ Public Class cls_cadastro_fornecedor
                 If Not IsNothing(_utilitarioBarra) Then
                     _utilitarioBarra.BarraProgressoEditaValor(dt.Rows.Count, i + 1, "Consultando Aguarde...")
                 End If
-                dtTabela.Rows.Add(dt.Rows(i)("codigo"), dt.Rows(i)("fantasia"), dt.Rows(i)("razao"), "(" & dt.Rows(i)("dddfixo_empresa") & ")" & dt.Rows(i)("telefone_empresa"), dt.Rows(i)("cnpj"), dt.Rows(i)("ie"), dt.Rows(i)("endereco"), dt.Rows(i)("numero"), dt.Rows(i)("complemento"), dt.Rows(i)("bairro"), dt.Rows(i)("cidade"), dt.Rows(i)("estado"))
+                dtTabela.Rows.Add(dt.Rows(i)("codigo"), dt.Rows(i)("fantasia"), dt.Rows(i)("razao"), "(" & dt.Rows(i)("dddfixo_empresa") & ")" & dt.Rows(i)("telefone_empresa"), dt.Rows(i)("cnpj"), dt.Rows(i)("ie"), dt.Rows(i)("endereco"), dt.Rows(i)("numero"), dt.Rows(i)("complemento"), dt.Rows(i)("bairro"), dt.Rows(i)("cidade"), dt.Rows(i)("uf"))
             Next
             Return dtTabela
         Catch ex As Exception
