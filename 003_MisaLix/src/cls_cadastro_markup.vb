@@ -273,7 +273,7 @@ Public Class cls_cadastro_markup
             ' percentages in its loop.
             _fatorMarkup = 0
 
-            RealizaConecaoMysqlDataTable("update gw_produto_markup set codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',datahora='" & ObterDataHoraPadraoMysql() & "',titulo='" & MySqlHelper.EscapeString(_tituloMarkup) & "',iss='" & FormataMoedaMysql(_iss) & "',irpj='" & FormataMoedaMysql(_irpj) & "',csll='" & FormataMoedaMysql(_csll) & "',pis='" & FormataMoedaMysql(_pis) & "',cofins='" & FormataMoedaMysql(_cofins) & "',cpp='" & FormataMoedaMysql(_cpp) & "',icms='" & FormataMoedaMysql(_icms) & "',ii='" & FormataMoedaMysql(_ii) & "',taxa_adm='" & FormataMoedaMysql(_cartao) & "',comissao='" & FormataMoedaMysql(_comissao) & "',lucro='" & FormataMoedaMysql(_lucro) & "',total_custo='" & FormataMoedaMysql(totalCusto) & "',fator='" & FormataMoedaMysql4CasasDecimais(_fatorMarkup) & "' where id='" & _idCadastro & "'")
+            RealizaConecaoMysqlDataTable("update gw_produto_markup set codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & MySqlHelper.EscapeString(NomeUsuarioAbertura) & "',datahora='" & ObterDataHoraPadraoMysql() & "',titulo='" & MySqlHelper.EscapeString(_tituloMarkup) & "',iss='" & FormataMoedaMysql(_iss) & "',irpj='" & FormataMoedaMysql(_irpj) & "',csll='" & FormataMoedaMysql(_csll) & "',pis='" & FormataMoedaMysql(_pis) & "',cofins='" & FormataMoedaMysql(_cofins) & "',cpp='" & FormataMoedaMysql(_cpp) & "',icms='" & FormataMoedaMysql(_icms) & "',ii='" & FormataMoedaMysql(_ii) & "',taxa_adm='" & FormataMoedaMysql(_cartao) & "',comissao='" & FormataMoedaMysql(_comissao) & "',lucro='" & FormataMoedaMysql(_lucro) & "',total_custo='" & FormataMoedaMysql(totalCusto) & "',fator='" & FormataMoedaMysql4CasasDecimais(_fatorMarkup) & "' where id='" & _idCadastro & "'")
 
         Catch ex As Exception
             ' Callers receive a plain Exception with only the message. The original type and stack
@@ -294,7 +294,7 @@ Public Class cls_cadastro_markup
             dt_consulta = New DataTable
 
             ' Soft delete: the row is flagged excluido=1, and the operator and time are stamped.
-            RealizaConecaoMysqlDataTable("update gw_produto_markup set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',datahora='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and titulo='" & MySqlHelper.EscapeString(_tituloMarkup) & "'")
+            RealizaConecaoMysqlDataTable("update gw_produto_markup set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & MySqlHelper.EscapeString(NomeUsuarioAbertura) & "',datahora='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and titulo='" & MySqlHelper.EscapeString(_tituloMarkup) & "'")
 
             ' Products in the same store that used this title are detached. In GerarRelatorio they
             ' then fall back to the title selected for the report.
@@ -404,6 +404,9 @@ Public Class cls_cadastro_markup
                 ' example, percentages summing to 30 give (100 - 30) / 100 = 0.7. It stays
                 ' positive only while the sum is under 100.
                 _fator = (100 - _totalCusto) / 100
+                If _fator <= 0 Then
+                    Throw New Exception("A soma dos percentuais do markup atinge 100%,operação cancelada!")
+                End If
                 somaCalculo = (_precoCompra / _fator)
                 somaCalculo = somaCalculo / _fatorProduto
 
@@ -613,6 +616,12 @@ Public Class cls_cadastro_markup
                             ' A product with fator_conversao of zero or below makes CalcularMarkup
                             ' throw, which aborts the whole report.
                             _fatorProduto = dtConsulta.Rows(i)("fator_conversao")
+
+                            ' A product that falls back to the report title is skipped when its
+                            ' store has no profile with that title.
+                            If dtConsulta.Rows(i)("grupo_markup") = "" AndAlso CarregaVariaveisMarkup() = False Then
+                                Continue For
+                            End If
 
                             CalcularMarkup()
 
