@@ -2375,12 +2375,12 @@ Public Class cls_cadastro_perfil
                                     " compras_cancelar_pedido = " & _Compras_cancelar_pedido & "," &
                                     " compras_pedido_avulso = " & _Compras_pedido_avulso & "," &
                                     "produto_tabela_preco= " & _TabelaPreco & "," &
-                                    "regime_tributario=" & _regimeTributario & "," &
-                                    "cfop=" & _cfop & "," &
-                                    "ncm=" & _ncm & "," &
-                                    "narureza_operacao=" & _naturezaOperacao & "," &
-                                    "iss_federal=" & _issFederal & "," &
-                                    "iss_municipal=" & _issMunicipal & "," &
+                                    "regime_tributario=" & If(_regimeTributario, "False") & "," &
+                                    "cfop=" & If(_cfop, "False") & "," &
+                                    "ncm=" & If(_ncm, "False") & "," &
+                                    "narureza_operacao=" & If(_naturezaOperacao, "False") & "," &
+                                    "iss_federal=" & If(_issFederal, "False") & "," &
+                                    "iss_municipal=" & If(_issMunicipal, "False") & "," &
                                     "reajuste_preco=" & _reajustePreco & ", feriados = " & _Feriados & "," &
                                     "requisicao_setor_consumo=" & _requisicaoSetorConsumoPerda & "," &
                                     "rastreamento_produto=" & _rastreamentoProduto & "," &
