@@ -287,7 +287,7 @@ Public Class cls_clientes_maladireta
 
     Public Sub ExcluiGrupo()
         Try
-            Call RealizaConecaoMysqlDataTable("update gw_clientes_maladireta_filtro set excluido=1,datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "' where excluido=0 and nome_grupo='" & EscapaTextoSql(_nomeGrupo) & "'")
+            Call RealizaConecaoMysqlDataTable("update gw_clientes_maladireta_filtro set excluido=1,datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & EscapaTextoSql(NomeUsuarioAbertura) & "' where excluido=0 and nome_grupo='" & EscapaTextoSql(_nomeGrupo) & "'")
 
         Catch ex As Exception
             Throw New Exception(ex.Message)
@@ -312,7 +312,7 @@ Public Class cls_clientes_maladireta
                     Throw New Exception("Não foi possível selecionar os dados do registro!")
                 End If
             End If
-            Call RealizaConecaoMysqlDataTable("update gw_clientes_maladireta_filtro set idloja='" & _idLojaCadastro & "',fantasia_empresa='" & RazaoSocial & "',razao_empresa='" & RazaoSocial & "',datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',cep='" & EscapaTextoSql(_cep) & "',endereco='" & EscapaTextoSql(_endereco) & "',bairro='" & EscapaTextoSql(_bairro) & "',cidade='" & EscapaTextoSql(_cidade) & "',uf='" & EscapaTextoSql(_uf) & "',somento_email=" & _somenteEmail & ",sexo='" & EscapaTextoSql(_sexo) & "',sem_pedidos='" & EscapaTextoSql(_semPedir) & "',observacao='" & EscapaTextoSql(_observacao) & "',dia='" & EscapaTextoSql(_dia) & "',mes='" & EscapaTextoSql(_mes) & "',somente_gw=" & _somenteGw & ",sem_cliente_revenda=" & _semClienteRevenda & " where nome_grupo='" & EscapaTextoSql(_nomeGrupo) & "' and excluido=0")
+            Call RealizaConecaoMysqlDataTable("update gw_clientes_maladireta_filtro set idloja='" & _idLojaCadastro & "',fantasia_empresa='" & EscapaTextoSql(NomeFantasia) & "',razao_empresa='" & EscapaTextoSql(RazaoSocial) & "',datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & EscapaTextoSql(NomeUsuarioAbertura) & "',cep='" & EscapaTextoSql(_cep) & "',endereco='" & EscapaTextoSql(_endereco) & "',bairro='" & EscapaTextoSql(_bairro) & "',cidade='" & EscapaTextoSql(_cidade) & "',uf='" & EscapaTextoSql(_uf) & "',somento_email=" & _somenteEmail & ",sexo='" & EscapaTextoSql(_sexo) & "',sem_pedidos='" & EscapaTextoSql(_semPedir) & "',observacao='" & EscapaTextoSql(_observacao) & "',dia='" & EscapaTextoSql(_dia) & "',mes='" & EscapaTextoSql(_mes) & "',somente_gw=" & _somenteGw & ",sem_cliente_revenda=" & _semClienteRevenda & " where nome_grupo='" & EscapaTextoSql(_nomeGrupo) & "' and excluido=0")
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
@@ -415,8 +415,8 @@ Public Class cls_clientes_maladireta
                     oRelEtiqueta.Detail.HeightF = tblConfigEtiqueta.Rows(0).Item("etiqueta_altura")
                     oRelEtiqueta.TopMarginBand1.HeightF = (tblConfigEtiqueta.Rows(0).Item("pagina_top") * subConversaoAltura)
                     oRelEtiqueta.BottomMarginBand1.HeightF = (tblConfigEtiqueta.Rows(0).Item("pagina_rodape") * subConversaoAltura)
-                    oRelEtiqueta.Margins.Right = (tblConfigEtiqueta.Rows(0).Item("pagina_esquerda") * subConversaoAltura)
-                    oRelEtiqueta.Margins.Left = (tblConfigEtiqueta.Rows(0).Item("pagina_direita") * subConversaoAltura)
+                    oRelEtiqueta.Margins.Left = (tblConfigEtiqueta.Rows(0).Item("pagina_esquerda") * subConversaoAltura)
+                    oRelEtiqueta.Margins.Right = (tblConfigEtiqueta.Rows(0).Item("pagina_direita") * subConversaoAltura)
                     oRelEtiqueta.XrTable1.SizeF = New Size((tblConfigEtiqueta.Rows(0).Item("conteudo_largura") * subConversaoAltura), (tblConfigEtiqueta.Rows(0).Item("conteudo_altura") * subConversaoAltura))
                     oRelEtiqueta.XrTable1.LocationF = New Drawing.Point((tblConfigEtiqueta.Rows(0).Item("conteudo_margem_esquerda") * subConversaoAltura), (tblConfigEtiqueta.Rows(0).Item("conteudo_margem_topo") * subConversaoAltura))
                     oRelEtiqueta.ShowRibbonPreviewDialog()
@@ -472,10 +472,10 @@ Public Class cls_clientes_maladireta
                     oRelEtiquetaNormal.Detail.HeightF = tblConfigEtiqueta.Rows(0).Item("etiqueta_altura")
                     oRelEtiquetaNormal.TopMarginBand1.HeightF = (tblConfigEtiqueta.Rows(0).Item("pagina_top") * subConversaoAltura)
                     oRelEtiquetaNormal.BottomMarginBand1.HeightF = (tblConfigEtiqueta.Rows(0).Item("pagina_rodape") * subConversaoAltura)
-                    oRelEtiquetaNormal.Margins.Right = (tblConfigEtiqueta.Rows(0).Item("pagina_esquerda") * subConversaoAltura)
-                    oRelEtiquetaNormal.Margins.Left = (tblConfigEtiqueta.Rows(0).Item("pagina_direita") * subConversaoAltura)
+                    oRelEtiquetaNormal.Margins.Left = (tblConfigEtiqueta.Rows(0).Item("pagina_esquerda") * subConversaoAltura)
+                    oRelEtiquetaNormal.Margins.Right = (tblConfigEtiqueta.Rows(0).Item("pagina_direita") * subConversaoAltura)
                     oRelEtiquetaNormal.XrTable1.SizeF = New Size((tblConfigEtiqueta.Rows(0).Item("etiqueta_largura") * subConversaoAltura), ((tblConfigEtiqueta.Rows(0).Item("etiqueta_altura") / 2) * subConversaoAltura))
-                    oRelEtiquetaNormal.XrTable1.LocationF = New Drawing.Point(tblConfigEtiqueta.Rows(0).Item("etiqueta_esquerda"), (conversaoAltura * subConversaoAltura))
+                    oRelEtiquetaNormal.XrTable1.LocationF = New Drawing.Point((tblConfigEtiqueta.Rows(0).Item("etiqueta_esquerda") * subConversaoAltura), (conversaoAltura * subConversaoAltura))
                     oRelEtiquetaNormal.ShowRibbonPreviewDialog()
                 End If
             Else
@@ -493,7 +493,7 @@ Public Class cls_clientes_maladireta
             Call RealizaConecaoMysqlDataTable("insert into gw_clientes_maladireta_biblioteca (numero_imagem) values ('" & _numeroImagem & "')")
             tblGeral = RealizaConecaoMysqlDataTable("select id from gw_clientes_maladireta_biblioteca where numero_imagem='" & _numeroImagem & "'")
             If tblGeral.Rows.Count > 0 Then
-                Call RealizaConecaoMysqlDataTable("update gw_clientes_maladireta_biblioteca set idloja='" & _idLojaCadastro & "',fantasia_empresa='" & NomeFantasia & "',razao_empresa='" & RazaoSocial & "',datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',nome_imagem='" & EscapaTextoSql(UCase(_nomeImagem)) & "',caminho_imagem='" & EscapaTextoSql(_caminhoProvedor) & "',nome_fisico='" & EscapaTextoSql(_nomeFisico) & "' where id='" & tblGeral.Rows(0).Item("id") & "'")
+                Call RealizaConecaoMysqlDataTable("update gw_clientes_maladireta_biblioteca set idloja='" & _idLojaCadastro & "',fantasia_empresa='" & EscapaTextoSql(NomeFantasia) & "',razao_empresa='" & EscapaTextoSql(RazaoSocial) & "',datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & EscapaTextoSql(NomeUsuarioAbertura) & "',nome_imagem='" & EscapaTextoSql(UCase(_nomeImagem)) & "',caminho_imagem='" & EscapaTextoSql(_caminhoProvedor) & "',nome_fisico='" & EscapaTextoSql(_nomeFisico) & "' where id='" & tblGeral.Rows(0).Item("id") & "'")
             Else
                 Throw New Exception("Erro ao gravar os dados da imagem,operação cancelada!")
             End If
@@ -504,7 +504,7 @@ Public Class cls_clientes_maladireta
 
     Public Sub ExcluiImagemBiblioteca()
         Try
-            Call RealizaConecaoMysqlDataTable("update gw_clientes_maladireta_biblioteca set excluido=1,datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "' where excluido=0 and numero_imagem='" & _numeroImagem & "'")
+            Call RealizaConecaoMysqlDataTable("update gw_clientes_maladireta_biblioteca set excluido=1,datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & EscapaTextoSql(NomeUsuarioAbertura) & "' where excluido=0 and numero_imagem='" & _numeroImagem & "'")
             ConfiguracaoSistema.Utilitarios.Web.CriaPastaProvedorLocal("EmailMarketing/" & _idLojaCadastro & "/" & _nomeFisico, "http://www.provedor.example/GwFuncoes/excluirarquivo.php?caminho=")
         Catch ex As Exception
             Throw New Exception(ex.Message)
@@ -541,7 +541,7 @@ Public Class cls_clientes_maladireta
                     Throw New Exception("Não foi possível obter o id do modelo,operação cancelada!")
                 End If
             End If
-            Call RealizaConecaoMysqlDataTable("update gw_clientes_maladireta_modelos set idloja='" & _idLojaCadastro & "',fantasia_empresa='" & NomeFantasia & "',razao_empresa='" & RazaoSocial & "',datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',numero_modelo='" & _numeroImagem & "',caminho_modelo='" & _numeroImagem & ".html" & "',nome_fisico='" & _numeroImagem & ".html" & "' where id='" & _idModeloEmail & "'")
+            Call RealizaConecaoMysqlDataTable("update gw_clientes_maladireta_modelos set idloja='" & _idLojaCadastro & "',fantasia_empresa='" & EscapaTextoSql(NomeFantasia) & "',razao_empresa='" & EscapaTextoSql(RazaoSocial) & "',datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & EscapaTextoSql(NomeUsuarioAbertura) & "',numero_modelo='" & _numeroImagem & "',caminho_modelo='" & _numeroImagem & ".html" & "',nome_fisico='" & _numeroImagem & ".html" & "' where id='" & _idModeloEmail & "'")
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
@@ -549,7 +549,7 @@ Public Class cls_clientes_maladireta
 
     Public Sub ExcluiModeloEmail()
         Try
-            Call RealizaConecaoMysqlDataTable("update gw_clientes_maladireta_modelos set excluido=1,datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "' where excluido=0 and nome_modelo='" & EscapaTextoSql(_nomeModeloEmail) & "'")
+            Call RealizaConecaoMysqlDataTable("update gw_clientes_maladireta_modelos set excluido=1,datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & EscapaTextoSql(NomeUsuarioAbertura) & "' where excluido=0 and nome_modelo='" & EscapaTextoSql(_nomeModeloEmail) & "'")
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
@@ -572,7 +572,7 @@ Public Class cls_clientes_maladireta
                     Throw New Exception("Não foi possível selecionar os dados do email!")
                 End If
             End If
-            Call RealizaConecaoMysqlDataTable("update gw_clientes_maladireta_config set fantasia_empresa='" & NomeFantasia & "',razao_empresa='" & RazaoSocial & "',datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',email='" & EscapaTextoSql(_emailRemetente) & "',senha='" & EscapaTextoSql(_senhaEmail) & "',smtp='" & EscapaTextoSql(_smtp) & "',porta='" & EscapaTextoSql(_portaSmtp) & "',requer_autenticacao=" & _requerAutenticacao & " where id='" & _idConfigEmail & "'")
+            Call RealizaConecaoMysqlDataTable("update gw_clientes_maladireta_config set fantasia_empresa='" & EscapaTextoSql(NomeFantasia) & "',razao_empresa='" & EscapaTextoSql(RazaoSocial) & "',datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & EscapaTextoSql(NomeUsuarioAbertura) & "',email='" & EscapaTextoSql(_emailRemetente) & "',senha='" & EscapaTextoSql(_senhaEmail) & "',smtp='" & EscapaTextoSql(_smtp) & "',porta='" & EscapaTextoSql(_portaSmtp) & "',requer_autenticacao=" & _requerAutenticacao & " where id='" & _idConfigEmail & "'")
 
         Catch ex As Exception
             Throw New Exception(ex.Message)
@@ -656,7 +656,7 @@ Public Class cls_clientes_maladireta
                         Call RealizaConecaoMysqlDataTable("insert into gw_clientes_maladireta_campanha (numero_companha,idloja) values ('" & _numeroImagem & "','" & _idLojaCadastro & "')")
                         tblCampanha = RealizaConecaoMysqlDataTable("select id from gw_clientes_maladireta_campanha  where numero_companha='" & _numeroImagem & "' and idloja='" & _idLojaCadastro & "' order by id desc limit 0,1")
                         If tblCampanha.Rows.Count > 0 Then
-                            Call RealizaConecaoMysqlDataTable("update gw_clientes_maladireta_campanha set fantasia_empresa='" & NomeFantasia & "',razao_empresa='" & RazaoSocial & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',codigo_cliente='" & tblGeral.Rows(u).Item("id") & "',nome_completo='" & EscapaTextoSql(tblGeral.Rows(u).Item("nome_completo").ToString()) & "',email='" & EscapaTextoSql(tblGeral.Rows(u).Item("email").ToString()) & "',data_base='" & ObterDataAtualPadraoMysql() & "',datahora='" & ObterDataHoraPadraoMysql() & "',retorno_provedor='" & EscapaTextoSql(Mid(retorno, 1, 299)) & "',modelo_email='" & EscapaTextoSql(_nomeModeloEmail) & "',assunto='" & EscapaTextoSql(_assuntoEmail) & "' where id='" & tblCampanha.Rows(0).Item("id") & "'")
+                            Call RealizaConecaoMysqlDataTable("update gw_clientes_maladireta_campanha set fantasia_empresa='" & EscapaTextoSql(NomeFantasia) & "',razao_empresa='" & EscapaTextoSql(RazaoSocial) & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & EscapaTextoSql(NomeUsuarioAbertura) & "',codigo_cliente='" & tblGeral.Rows(u).Item("id") & "',nome_completo='" & EscapaTextoSql(tblGeral.Rows(u).Item("nome_completo").ToString()) & "',email='" & EscapaTextoSql(tblGeral.Rows(u).Item("email").ToString()) & "',data_base='" & ObterDataAtualPadraoMysql() & "',datahora='" & ObterDataHoraPadraoMysql() & "',retorno_provedor='" & EscapaTextoSql(Mid(retorno, 1, 299)) & "',modelo_email='" & EscapaTextoSql(_nomeModeloEmail) & "',assunto='" & EscapaTextoSql(_assuntoEmail) & "' where id='" & tblCampanha.Rows(0).Item("id") & "'")
                         End If
                         totalEmails = totalEmails + 1
                         If totalEmails >= 90 Then
@@ -673,15 +673,17 @@ Public Class cls_clientes_maladireta
 
     Private Sub EnvioEmailObj(ByVal _emailDestinatario As String, ByVal _corpoEmailSimples As String)
         Try
-            Dim objMessage As New MailMessage(_emailRemetente, _emailDestinatario)
-            objMessage.Subject = _assuntoEmail
-            objMessage.IsBodyHtml = True
-            objMessage.Body = _corpoEmailSimples
-            Dim smtp As New SmtpClient(_smtp)
-            smtp.Port = _portaSmtp
-            smtp.EnableSsl = _requerAutenticacao
-            smtp.Credentials = New Net.NetworkCredential(_emailRemetente, _senhaEmail)
-            smtp.Send(objMessage)
+            Using objMessage As New MailMessage(_emailRemetente, _emailDestinatario)
+                objMessage.Subject = _assuntoEmail
+                objMessage.IsBodyHtml = True
+                objMessage.Body = _corpoEmailSimples
+                Using smtp As New SmtpClient(_smtp)
+                    smtp.Port = _portaSmtp
+                    smtp.EnableSsl = _requerAutenticacao
+                    smtp.Credentials = New Net.NetworkCredential(_emailRemetente, _senhaEmail)
+                    smtp.Send(objMessage)
+                End Using
+            End Using
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
@@ -759,8 +761,12 @@ Public Class cls_clientes_maladireta
             Dim htmlOptions As New HtmlDocumentExporterOptions()
             htmlOptions.Encoding = System.Text.Encoding.Unicode
 
-            txtEmailBase.Document.Selection.BeginUpdateDocument()
-            corpoEmail = txtEmailBase.Document.GetHtmlText(txtEmailBase.Document.Range, New CustomUriProvider)
+            Dim documentoSelecao As DevExpress.XtraRichEdit.API.Native.SubDocument = txtEmailBase.Document.Selection.BeginUpdateDocument()
+            Try
+                corpoEmail = txtEmailBase.Document.GetHtmlText(txtEmailBase.Document.Range, New CustomUriProvider)
+            Finally
+                txtEmailBase.Document.Selection.EndUpdateDocument(documentoSelecao)
+            End Try
 
             Dim arquivo As IO.StreamWriter
             If Not File.Exists(nomeArquivo) Then
@@ -890,8 +896,10 @@ Public Class cls_clientes_maladireta
             Dim myGroup As String = ""
             Dim myFiltroEmailNome As String = ""
             Dim myFiltroTodosCadastro As String = ""
-            If IsNumeric(_cep) Then
-                _cep = " and cep='" & EscapaTextoSql(_cep) & "'"
+            If IsNumeric(Replace(_cep, "-", "")) Then
+                _cep = " and cep='" & EscapaTextoSql(Replace(_cep, "-", "")) & "'"
+            Else
+                _cep = ""
             End If
             If _endereco <> "" Then
                 _endereco = " and endereco like '%" & EscapaTextoSql(_endereco) & "%'"
@@ -919,15 +927,21 @@ Public Class cls_clientes_maladireta
             End If
             If IsNumeric(_semPedir) Then
                 _semPedir = " and data_ultimo_pedido<='" & FormataDataMysql(Date.Now.Date.AddDays(-_semPedir)) & "'"
+            Else
+                _semPedir = ""
             End If
             If _observacao <> "" Then
                 _observacao = " and observacao like '%" & EscapaTextoSql(_observacao) & "%'"
             End If
             If IsNumeric(_dia) Then
                 _dia = " and day(data_aniversario)='" & EscapaTextoSql(_dia) & "'"
+            Else
+                _dia = ""
             End If
             If IsNumeric(_mes) Then
                 _mes = " and month(data_aniversario)='" & EscapaTextoSql(_mes) & "'"
+            Else
+                _mes = ""
             End If
             Dim myconsulta As String
             Dim myCampos As String = " id,if(titulo='Sr(a),','Mulher','Homem') as titulo,nome,sobrenome,cep,endereco,numero,complemento,bairro,cidade,uf,dddfixo,telefone,email,observacao,DATE_FORMAT(CONVERT(if(data_aniversario<>'',data_aniversario,''),char(50)),'%d/%m/%Y') as data_aniversario,cpf,qtd_pedidos,numero_pedido,DATE_FORMAT(CONVERT(if(numero_pedido>0,datahora_ultimo_pedido,''),char(50)),'%d/%m/%Y %H:%i') as datahora_ultimo_pedido,data_ultimo_pedido,tipo_cliente,if(cliente_gw=1,'SIM','NÃO') as cliente_gw,codigo_cliente"

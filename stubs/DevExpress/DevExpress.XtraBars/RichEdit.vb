@@ -181,6 +181,9 @@ Namespace DevExpress.XtraRichEdit.API.Native
         Public Function BeginUpdateDocument() As SubDocument
             Return doc
         End Function
+
+        Public Sub EndUpdateDocument(document As SubDocument)
+        End Sub
     End Class
 
     ''' <summary>The content of a rich edit control as the document API sees it.</summary>
