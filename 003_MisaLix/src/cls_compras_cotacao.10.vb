@@ -142,6 +142,7 @@ Partial Public Class cls_compras_cotacao
                 ' Unit price and total are written as zero here. Only the quantity and the
                 ' product's last purchase price are filled in at this stage.
                 RealizaConecaoMysqlDataTable("update gw_compras_cotacao set numero_caixa='" & NumeroCaixa & "',datahora='" & ObterDataHoraPadraoMysql() & "',data_base='" & ObterDataAtualPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & MySqlHelper.EscapeString(NomeUsuarioAbertura & "") & "',descricao_produto='" & MySqlHelper.EscapeString(produto.DescricaoProduto & "") & "',grupo='" & MySqlHelper.EscapeString(produto.Grupo & "") & "',subgrupo='" & MySqlHelper.EscapeString(produto.SubGrupo & "") & "',und_compra='" & MySqlHelper.EscapeString(produto.UnidadeCompra & "") & "',unitario='" & FormataMoedaMysql("0") & "',qtd='" & FormataMoedaMysql4CasasDecimais(_qtdProduto) & "',total='" & FormataMoedaMysql4CasasDecimais(valortotalpedido) & "',setor_estoque='" & MySqlHelper.EscapeString(_setorEstoque & "") & "',ult_preco='" & FormataMoedaMysql(produto.PrecoCompra) & "' where id='" & _idLancamento & "'")
+                ConsultaMysqlParametros("update gw_compras_cotacao_fornecedores set qtd=@p0 where excluido=0 and idloja=@p1 and numero_cotacao=@p2 and codigo_produto=@p3", FormataMoedaMysql4CasasDecimais(_qtdProduto), _idLojaCadastro, _numeroCotacao, _codigoProduto)
                 GravaFornecedoresBaseProduto()
             Else
                 'FORNECEDORES
