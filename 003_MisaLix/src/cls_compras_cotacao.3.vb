@@ -15,9 +15,19 @@ Partial Public Class cls_compras_cotacao
             Dim diferenca As Double = 0
 
             ' A zero or negative quantity marks the allocation row as deleted, stamping operator
-            ' and time. The method then returns before any total is recalculated.
+            ' and time. The supplier-wide gap of the remaining rows is then recalculated and the
+            ' method returns.
             If empresaSeparacao = True AndAlso _qtdProduto <= 0 Then
                 Call RealizaConecaoMysqlDataTable("update gw_compras_separacao set excluido=1,datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & EscapaTextoMysql(CodigoUsuarioAbertura) & "',nome_operador='" & EscapaTextoMysql(NomeUsuarioAbertura) & "' where excluido=0 and idloja_separada='" & _idLojaSeparacao & "' and numero_cotacao='" & _numeroCotacao & "' and codigo_fornecedor='" & _codigoFornecedor & "' and codigo_produto='" & _codigoProduto & "'")
+                dt = ConsultaMysqlParametros("select valor_minimo from gw_compras_cotacao_fornecedores where excluido=0 and idloja=@p0 and numero_cotacao=@p1 and codigo_fornecedor_vencedor=@p2 and codigo_produto=@p3", _idLojaCadastro, _numeroCotacao, _codigoFornecedor, _codigoProduto)
+                If dt.Rows.Count > 0 Then
+                    faturamentoMinimo = dt.Rows(0)("valor_minimo")
+                    dt2 = ConsultaMysqlParametros("select sum(total) as total from gw_compras_separacao where excluido=0 and idloja_separada=@p0 and numero_cotacao=@p1 and codigo_fornecedor=@p2", _idLojaSeparacao, _numeroCotacao, _codigoFornecedor)
+                    If dt2.Rows.Count > 0 AndAlso IsDBNull(dt2.Rows(0)("total")) = False Then
+                        diferenca = CDbl(dt2.Rows(0)("total")) - faturamentoMinimo
+                        ConsultaMysqlParametros("update gw_compras_separacao set diferenca=@p0 where excluido=0 and idloja_separada=@p1 and numero_cotacao=@p2 and codigo_fornecedor=@p3", FormataMoedaMysql(diferenca), _idLojaSeparacao, _numeroCotacao, _codigoFornecedor)
+                    End If
+                End If
                 Exit Sub
             End If
 
