@@ -186,10 +186,10 @@ Partial Public Class cls_compras_cotacao
 
                     If _codigoFornecedor > 0 Then
                         Call RealizaConecaoMysqlDataTable("update gw_compras_cotacao_fornecedores set codigo_fornecedor_vencedor='" & _codigoFornecedor & "',fantasia_fornecedor_vencedor='" & EscapaSql(fornecedor.Nome) & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_cotacao='" & _numeroCotacao _
-                        & "' and codigo_produto='" & _codigoProduto & "' and codigo_fornecedor='" & _codigoFornecedor & "'")
+                        & "' and codigo_produto='" & _codigoProduto & "' and codigo_fornecedor='" & _codigoFornecedor & "'" & If(subGrid, " and id='" & _idLancamento & "'", ""))
                     Else
                         If subGrid Then
-                            Call RealizaConecaoMysqlDataTable("update gw_compras_cotacao_fornecedores set codigo_fornecedor_vencedor='" & _codigoFornecedor & "',fantasia_fornecedor_vencedor='" & EscapaSql(fornecedor.Nome) & "' where id='" & _idLancamento & "'")
+                            Call RealizaConecaoMysqlDataTable("update gw_compras_cotacao_fornecedores set codigo_fornecedor_vencedor='" & _codigoFornecedor & "',fantasia_fornecedor_vencedor='" & "" & "' where id='" & _idLancamento & "'")
                         End If
                     End If
 
