@@ -212,7 +212,7 @@ Partial Public Class cls_compras_cotacao
             dst = RealizaConecaoMysqlDataTable("select baixa_nfe from gw_compras_pedido where excluido=0 and numero_cotacao='" & _numeroCotacao & "' and numero_pedido='" & _numeroPedido & "' limit 0,1")
             If dst.Rows.Count > 0 Then
                 If dst.Rows(0)("baixa_nfe") = "1" Then
-                    Return False
+                    Return True
                 Else
                     Return False
                 End If
