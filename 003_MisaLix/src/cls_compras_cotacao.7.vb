@@ -129,7 +129,9 @@ Partial Public Class cls_compras_cotacao
                         ' dtaCotacoes is replaced here, so the next line reads the quotation
                         ' number from the totals query, not from the order lookup.
                         dtaCotacoes = RealizaConecaoMysqlDataTable("select " & selectCampoTotais & " from gw_compras_cotacao_fornecedores where " & statusCotacao & " and idloja='" & _idLojaCadastro & "' and numero_cotacao='" & dtaCotacoes.Rows(0)("numero_cotacao") & "'" & IIf(_somenteExcluidas = True, "", " and finalizado=1 and codigo_fornecedor_vencedor>0") & " group by numero_cotacao order by numero_cotacao desc")
-                        dtaPedidos = RealizaConecaoMysqlDataTable("select " & selectCampoTotaisPedido & " from gw_compras_pedido where " & statusPedido & " and idloja='" & _idLojaCadastro & "' and numero_cotacao='" & dtaCotacoes.Rows(0)("numero_cotacao") & "' and finalizado=1 group by numero_pedido order by numero_pedido asc")
+                        If dtaCotacoes.Rows.Count > 0 Then
+                            dtaPedidos = RealizaConecaoMysqlDataTable("select " & selectCampoTotaisPedido & " from gw_compras_pedido where " & statusPedido & " and idloja='" & _idLojaCadastro & "' and numero_cotacao='" & dtaCotacoes.Rows(0)("numero_cotacao") & "' and finalizado=1 group by numero_pedido order by numero_pedido asc")
+                        End If
 
                         For intCotacao As Integer = 0 To dtaCotacoes.Rows.Count - 1
                             If sWhere = "" Then
@@ -151,7 +153,9 @@ Partial Public Class cls_compras_cotacao
                     dtaCotacoes = RealizaConecaoMysqlDataTable("select numero_cotacao from gw_compras_solicitacao where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_solicitacao='" & EscapaValorSql(_criterio) & "' and cotato=1 limit 0,1")
                     If dtaCotacoes.Rows.Count > 0 Then
                         dtaCotacoes = RealizaConecaoMysqlDataTable("select " & selectCampoTotais & " from gw_compras_cotacao_fornecedores where " & statusCotacao & " and idloja='" & _idLojaCadastro & "' and numero_cotacao='" & dtaCotacoes.Rows(0)("numero_cotacao") & "'" & IIf(_somenteExcluidas = True, "", " and finalizado=1 and codigo_fornecedor_vencedor>0") & " group by numero_cotacao order by numero_cotacao desc")
-                        dtaPedidos = RealizaConecaoMysqlDataTable("select " & selectCampoTotaisPedido & " from gw_compras_pedido where " & statusPedido & " and idloja='" & _idLojaCadastro & "' and numero_cotacao='" & dtaCotacoes.Rows(0)("numero_cotacao") & "' and finalizado=1 group by numero_pedido order by numero_pedido asc")
+                        If dtaCotacoes.Rows.Count > 0 Then
+                            dtaPedidos = RealizaConecaoMysqlDataTable("select " & selectCampoTotaisPedido & " from gw_compras_pedido where " & statusPedido & " and idloja='" & _idLojaCadastro & "' and numero_cotacao='" & dtaCotacoes.Rows(0)("numero_cotacao") & "' and finalizado=1 group by numero_pedido order by numero_pedido asc")
+                        End If
 
                         For intCotacao As Integer = 0 To dtaCotacoes.Rows.Count - 1
                             If sWhere = "" Then
@@ -278,8 +282,8 @@ Partial Public Class cls_compras_cotacao
     Public Function ExcluiFavoritoTitulo() As Boolean
         Try
 
-            RealizaConecaoMysqlDataTable("update gw_compras_favproduto set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',datahora='" & ObterDataHoraPadraoMysql() & "' WHERE excluido=0 AND idloja='" & _idLojaCadastro & "' and titulo='" & EscapaValorSql(_tituloFavorito) & "'")
-            RealizaConecaoMysqlDataTable("update gw_compras_favfornecedor set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',datahora='" & ObterDataHoraPadraoMysql() & "' WHERE excluido=0 AND idloja='" & _idLojaCadastro & "' and titulo='" & EscapaValorSql(_tituloFavorito) & "'")
+            RealizaConecaoMysqlDataTable("update gw_compras_favproduto set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & EscapaValorSql(NomeUsuarioAbertura) & "',datahora='" & ObterDataHoraPadraoMysql() & "' WHERE excluido=0 AND idloja='" & _idLojaCadastro & "' and titulo='" & EscapaValorSql(_tituloFavorito) & "'")
+            RealizaConecaoMysqlDataTable("update gw_compras_favfornecedor set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & EscapaValorSql(NomeUsuarioAbertura) & "',datahora='" & ObterDataHoraPadraoMysql() & "' WHERE excluido=0 AND idloja='" & _idLojaCadastro & "' and titulo='" & EscapaValorSql(_tituloFavorito) & "'")
 
             Return True
         Catch ex As Exception
@@ -294,7 +298,7 @@ Partial Public Class cls_compras_cotacao
     Public Function ExcluiFavoritoProduto() As Boolean
         Try
 
-            RealizaConecaoMysqlDataTable("update gw_compras_favproduto set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',datahora='" & ObterDataHoraPadraoMysql() & "' WHERE excluido=0 AND idloja='" & _idLojaCadastro & "' and titulo='" & EscapaValorSql(_tituloFavorito) & "' and codigo_produto='" & _codigoProduto & "'")
+            RealizaConecaoMysqlDataTable("update gw_compras_favproduto set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & EscapaValorSql(NomeUsuarioAbertura) & "',datahora='" & ObterDataHoraPadraoMysql() & "' WHERE excluido=0 AND idloja='" & _idLojaCadastro & "' and titulo='" & EscapaValorSql(_tituloFavorito) & "' and codigo_produto='" & _codigoProduto & "'")
 
             Return True
         Catch ex As Exception
