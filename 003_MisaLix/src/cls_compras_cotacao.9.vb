@@ -156,14 +156,16 @@ Partial Public Class cls_compras_cotacao
             dt = RealizaConecaoMysqlDataTable("select fantasia from gw_compras_cotacao_fornecedores where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_cotacao='" & _numeroCotacao & "'" & auxSql & " group by codigo_fornecedor order by fantasia asc")
 
             For I As Integer = 0 To dt.Rows.Count - 1
+                If dtRetorno.Rows.Count = 0 OrElse IsDBNull(dtRetorno.Rows(0)("Total" & Mid(dt.Rows(I)("fantasia"), 1, 20))) Then
+                    Continue For
+                End If
                 ' A value of 0 means not yet set. A zero total therefore re-seeds from the next
                 ' supplier. A negative total stays as the result, because comparisons only run
                 ' while melhor is positive. For example, totals 0, 50, 30 in fantasia order give
                 ' 30.
                 If melhor = 0.0 Then
-                    ' This reads row 0 for every supplier. If no supplier produced a non-null
-                    ' total, row 0 does not exist and this throws. A supplier with no amounts
-                    ' leaves DBNull, which CDbl cannot convert.
+                    ' This reads row 0 for every supplier. Suppliers without an amount there,
+                    ' or a table with no rows, are skipped above.
                     melhor = CDbl(dtRetorno.Rows(0)("Total" & Mid(dt.Rows(I)("fantasia"), 1, 20)))
                 End If
 
