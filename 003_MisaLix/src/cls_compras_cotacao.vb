@@ -501,7 +501,7 @@ Partial Public Class cls_compras_cotacao
             ' NumeroCotacaoSelecaoImpressao holds quotation numbers joined by "|", e.g. "101|102"
             ' gives two entries.
             Dim cotacoes() As String = Split(_numeroCotacaoSelecaoImpressao, "|")
-            If cotacoes.Length <= 0 Then
+            If String.IsNullOrEmpty(_numeroCotacaoSelecaoImpressao) OrElse cotacoes.Length <= 0 Then
                 Throw New Exception("Nenhuma cotação selecionada!")
             End If
             Dim dt As DataTable = New DataTable
