@@ -198,6 +198,7 @@ Public Class cls_compras_cotacao_email
             settings.Indent = True
             Dim arq As String = _idLojaCadastro + _numeroCotacao + _codigoFornecedor + CodigoUsuarioAbertura + ".xml"
             Dim writer As XmlWriter = XmlWriter.Create(Application.StartupPath + "\TempImg\" + arq, settings)
+            Try
             writer.WriteStartDocument()
             writer.WriteStartElement("Geral")
             writer.WriteStartElement("Produtos")
@@ -287,7 +288,9 @@ Public Class cls_compras_cotacao_email
             writer.WriteEndElement()
             writer.WriteEndElement()
             writer.WriteEndDocument()
+            Finally
             writer.Close()
+            End Try
 
             '3 - envia arquivo Logo para o provedor
             If Not IsNothing(_utilitariosBarra) Then
