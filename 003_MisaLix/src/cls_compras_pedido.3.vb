@@ -5,18 +5,18 @@ Partial Public Class cls_compras_pedido
 
 
     Public Sub AlteraDiasPagamento()
-        RealizaConecaoMysqlDataTable("UPDATE gw_compras_cotacao SET forma_pagamento = '" & fornecedores.forma_pagamento & "' WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND numero_cotacao = '" & _numero_cotacao & "' AND codigo_fornecedor = '" & fornecedores.codigo_fornecedor & "'")
+        RealizaConecaoMysqlDataTable("UPDATE gw_compras_cotacao SET forma_pagamento = '" & TextoSql(fornecedores.forma_pagamento) & "' WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND numero_cotacao = '" & _numero_cotacao & "' AND codigo_fornecedor = '" & fornecedores.codigo_fornecedor & "'")
         'Dando Update no BD Online
-        RealizaConecaoMysqlDataTable("UPDATE gw_compras_cotacao_fornecedores SET forma_pagamento = '" & fornecedores.forma_pagamento & "' WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND numero_cotacao = '" & _numero_cotacao & "' AND codigo_fornecedor = '" & fornecedores.codigo_fornecedor & "'")
+        RealizaConecaoMysqlDataTable("UPDATE gw_compras_cotacao_fornecedores SET forma_pagamento = '" & TextoSql(fornecedores.forma_pagamento) & "' WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND numero_cotacao = '" & _numero_cotacao & "' AND codigo_fornecedor = '" & fornecedores.codigo_fornecedor & "'")
         'Dando Update no BD Online
-        RealizaConecaoMysqlDataTable("UPDATE gw_fornecedores SET dias_pagamento = '" & fornecedores.forma_pagamento & "' WHERE excluido = 0 AND codigo = '" & fornecedores.codigo_fornecedor & "'")
+        RealizaConecaoMysqlDataTable("UPDATE gw_fornecedores SET dias_pagamento = '" & TextoSql(fornecedores.forma_pagamento) & "' WHERE excluido = 0 AND codigo = '" & fornecedores.codigo_fornecedor & "'")
     End Sub
 
     Public Sub AlteraQtdCompraProduto()
         Try
             RealizaConecaoMysqlDataTable("UPDATE gw_compras_cotacao SET qtd = '" & FormataMoedaMysql(_qtd) & "', datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "', numero_caixa = '" & _numero_caixa & "', idloja = '" & _idLojaCadastro & "' WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND id = '" & _id & "'")
             'Dando Update no BD Online
-            RealizaConecaoMysqlDataTable("UPDATE gw_compras_cotacao_fornecedores SET qtd = '" & FormataMoedaMysql(_qtd) & "', datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "', numero_caixa = '" & _numero_caixa & "', idloja = '" & _idLojaCadastro & "' WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND numero_cotacao = '" & _numero_cotacao & "'")
+            RealizaConecaoMysqlDataTable("UPDATE gw_compras_cotacao_fornecedores SET qtd = '" & FormataMoedaMysql(_qtd) & "', datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "', numero_caixa = '" & _numero_caixa & "', idloja = '" & _idLojaCadastro & "' WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND numero_cotacao = '" & _numero_cotacao & "' AND codigo_produto = '" & _codigo_produto & "'")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
@@ -33,7 +33,7 @@ Partial Public Class cls_compras_pedido
 
     Public Sub AlteraVencedorCotacao()
         Try
-            RealizaConecaoMysqlDataTable("UPDATE gw_compras_cotacao SET codigo_vencedor = '" & _codigo_vencedor & "' , fantasia_vencedor = '" & _fantasia_vencedor & "' WHERE id = '" & _id & "'")
+            RealizaConecaoMysqlDataTable("UPDATE gw_compras_cotacao SET codigo_vencedor = '" & _codigo_vencedor & "' , fantasia_vencedor = '" & TextoSql(_fantasia_vencedor) & "' WHERE id = '" & _id & "'")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
@@ -41,7 +41,7 @@ Partial Public Class cls_compras_pedido
 
     Public Sub AlteraVencedorCotacaoAcumulado()
         Try
-            RealizaConecaoMysqlDataTable("UPDATE gw_compras_cotacao SET id_fornecedor_acumulado = '" & _id_fornecedor_acumulado & "', fantasia_fornecedor_acumulado = '" & _fantasia_fornecedor_acumulado & "', datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "', numero_caixa = '" & _numero_caixa & "', idloja = '" & _idLojaCadastro & "' WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND numero_cotacao = '" & _numero_cotacao & "'")
+            RealizaConecaoMysqlDataTable("UPDATE gw_compras_cotacao SET id_fornecedor_acumulado = '" & _id_fornecedor_acumulado & "', fantasia_fornecedor_acumulado = '" & TextoSql(_fantasia_fornecedor_acumulado) & "', datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "', numero_caixa = '" & _numero_caixa & "', idloja = '" & _idLojaCadastro & "' WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND numero_cotacao = '" & _numero_cotacao & "'")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
@@ -49,7 +49,7 @@ Partial Public Class cls_compras_pedido
 
     Public Sub AlteraVencedorCotacaoProduto()
         Try
-            RealizaConecaoMysqlDataTable("UPDATE gw_compras_cotacao SET codigo_fornecedor = '" & _codigo_fornecedor & "', fantasia = '" & _fantasia & "', razao = '" & _razao & "', datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "', numero_caixa = '" & _numero_caixa & "', idloja = '" & _idLojaCadastro & "' WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND id = '" & _id & "'")
+            RealizaConecaoMysqlDataTable("UPDATE gw_compras_cotacao SET codigo_fornecedor = '" & _codigo_fornecedor & "', fantasia = '" & TextoSql(_fantasia) & "', razao = '" & TextoSql(_razao) & "', datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "', numero_caixa = '" & _numero_caixa & "', idloja = '" & _idLojaCadastro & "' WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND id = '" & _id & "'")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
