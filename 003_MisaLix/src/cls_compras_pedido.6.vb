@@ -179,7 +179,7 @@ Partial Public Class cls_compras_pedido
             Else
                 MdlFuncoesGerais.RealizaConecaoMysqlDataTable("INSERT INTO gw_compras_cotacao (datahora, nome_operador, codigo_operador, idloja, numero_cotacao, codigo_produto,numero_caixa) VALUES ('" & ObterDataHoraPadraoMysql() & "', '" & TextoSql(NomeUsuarioAbertura) & "', '" & TextoSql(CodigoUsuarioAbertura) & "', '" & TextoSql(_idLojaCadastro) & "', '" & TextoSql(vNumeroCotacaoCompra) & "', '" & _codigo_produto & "','" & TextoSql(NumeroCaixa) & "')")
 
-                rst = MdlFuncoesGerais.RealizaConecaoMysqlDataTable("SELECT id FROM gw_compras_cotacao WHERE excluido = 0 AND idloja = '" & TextoSql(Idloja) & "' AND numero_caixa='" & TextoSql(NumeroCaixa) & "' AND numero_cotacao = '" & TextoSql(vNumeroCotacaoCompra) & "' ORDER BY id desc limit 0,1")
+                rst = MdlFuncoesGerais.RealizaConecaoMysqlDataTable("SELECT id FROM gw_compras_cotacao WHERE excluido = 0 AND idloja = '" & TextoSql(_idLojaCadastro) & "' AND numero_caixa='" & TextoSql(NumeroCaixa) & "' AND numero_cotacao = '" & TextoSql(vNumeroCotacaoCompra) & "' ORDER BY id desc limit 0,1")
 
                 If rst.Rows.Count <= 0 Then
                     MsgBox("Não foi possível encontrar o id da solicitação na função de gravação de solicitação!", 16, "Gw")
