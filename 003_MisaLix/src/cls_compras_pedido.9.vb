@@ -257,6 +257,9 @@ Partial Public Class cls_compras_pedido
             End If
 
             report.ShowRibbonPreviewDialog()
+            printTool.Dispose()
+            produto_fornecedorSubReport.Dispose()
+            report.Dispose()
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
