@@ -37,7 +37,7 @@ Public Class cls_configuracao_etiquetadoras
 
     Public Enum modelo
         ARGOX_OS214PLUS = 1
-        ZEBRA = 1
+        ZEBRA = 2
     End Enum
 
 End Class
