@@ -349,6 +349,8 @@ Public Class cls_destinatario
 
             Dim dtb As New DataTable
 
+            _ocorrencia = ""
+
             If _setorCadastro = SetorCadastro.CLIENTES Then
 
                 ' Needed because the field is set to Nothing at the end of every client
@@ -479,7 +481,7 @@ Public Class cls_destinatario
                     End If
                 End If
 
-                If cliente.NumeroEntrega = "" Then
+                If cliente.NumeroCliente = "" Then
                     If _ocorrencia = "" Then
                         _ocorrencia = "NUMERO ENDEREÇO INVÁLIDO"
                     Else
@@ -710,9 +712,8 @@ Public Class cls_destinatario
 
             End If
 
-            ' Ocorrencia is only appended to, never cleared, in this method. Any text already in
-            ' it before the call is kept and also causes this throw, even when the current record
-            ' has no problems.
+            ' Ocorrencia is cleared at the start of this method, so only problems found in the
+            ' current record cause this throw.
             If Not _ocorrencia = "" Then
                 Throw New Exception(_ocorrencia)
             End If
