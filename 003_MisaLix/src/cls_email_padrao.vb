@@ -207,7 +207,7 @@ Public Class cls_email_padrao
     Public Sub EnviaEmail()
         Try
             ' Create the (from, to) address
-            Dim message As New MailMessage(_emailRemetente, _emailDestinatario)
+            Using message As New MailMessage(_emailRemetente, _emailDestinatario)
 
             ' Add subject and body text
             message.Subject = _assunto
@@ -228,7 +228,7 @@ Public Class cls_email_padrao
             ' makes this step fail.
             mailMessageExporter.Export()
 
-            Dim mySmtpClient = New SmtpClient(_smtp)
+            Using mySmtpClient As New SmtpClient(_smtp)
 
             ' Every "|" segment must be an existing file. A missing path throws when the
             ' Attachment is created.
@@ -247,6 +247,8 @@ Public Class cls_email_padrao
             mySmtpClient.Credentials = New System.Net.NetworkCredential(_emailRemetente, _senhaEmail)
             ' Sends the email
             mySmtpClient.Send(message)
+            End Using
+            End Using
         Catch ex As Exception
             ' Every failure here, including a bad address, attachment or port, gets this provider
             ' prefix.
