@@ -8,14 +8,22 @@ Partial Public Class cls_entrada_nota
     ''' </summary>
     Private Function LerXmlDestinatario(ByVal CaminhoArquivoXml As String) As Boolean
         Try
+            Dim leitorConfig As New XmlReaderSettings()
+            leitorConfig.DtdProcessing = DtdProcessing.Ignore
+            leitorConfig.XmlResolver = Nothing
+
             Dim xmlnota As New XmlDocument
-            xmlnota.Load(CaminhoArquivoXml)
+            Using leitor As XmlReader = XmlReader.Create(CaminhoArquivoXml, leitorConfig)
+                xmlnota.Load(leitor)
+            End Using
 
             Dim dadosxml As New DataSet
 
             ' ReadXml infers one table per element name. Current reads the first row of the
             ' selected table.
-            dadosxml.ReadXml(CaminhoArquivoXml)
+            Using leitor As XmlReader = XmlReader.Create(CaminhoArquivoXml, leitorConfig)
+                dadosxml.ReadXml(leitor)
+            End Using
 
             Dim Dados As New BindingSource
             Dados.DataSource = dadosxml
@@ -64,12 +72,20 @@ Partial Public Class cls_entrada_nota
     ''' </summary>
     Private Function LerXmlEmitente(ByVal CaminhoArquivoXml As String) As Boolean
         Try
+            Dim leitorConfig As New XmlReaderSettings()
+            leitorConfig.DtdProcessing = DtdProcessing.Ignore
+            leitorConfig.XmlResolver = Nothing
+
             Dim xmlnota As New XmlDocument
-            xmlnota.Load(CaminhoArquivoXml)
+            Using leitor As XmlReader = XmlReader.Create(CaminhoArquivoXml, leitorConfig)
+                xmlnota.Load(leitor)
+            End Using
 
             Dim dadosxml As New DataSet
 
-            dadosxml.ReadXml(CaminhoArquivoXml)
+            Using leitor As XmlReader = XmlReader.Create(CaminhoArquivoXml, leitorConfig)
+                dadosxml.ReadXml(leitor)
+            End Using
 
             Dim Dados As New BindingSource
             Dados.DataSource = dadosxml
