@@ -87,6 +87,9 @@ Partial Public Class cls_entrada_nota
                     End If
                 Next
             End If
+            If Not contasNaoExcluidas = "" Then
+                Throw New Exception("Não foi possível excluir a(s) conta(s) desta nota fiscal,operação cancelada!" & vbCrLf & contasNaoExcluidas)
+            End If
             '===============================================================================================================================
             '1.2-ESTORNAR O PRODUTO QUE JA ESTAVA NO ESTOQUE,SENAO VAI ENTRAR 2 ITENS PARA UMA UNICA NOTA
             tab_produto = New DataTable
