@@ -44,10 +44,10 @@ Partial Public Class cls_entrada_nota
                 Dim tabela_verifica_duplicidade As New DataTable
 
 
-                ' A match needs the same store, installment number, control number and due date
-                ' among undeleted rows. A changed due date finds no row and inserts a new one;
+                ' A match needs the same store, installment number and control number
+                ' among undeleted rows. A changed due date updates the existing row;
                 ' only the first match is updated.
-                tabela_verifica_duplicidade = RealizaConecaoMysqlDataTable("select id from gw_compras_duplicatas where excluido=0 and idloja='" & _idLojaCadastro & "' and nDup='" & EscapaSql(Faturamento.nDup) & "' and identradanfe='" & _numeroControleNfe & "' and dVenc='" & FormataDataMysql(Faturamento.dVenc) & "'")
+                tabela_verifica_duplicidade = RealizaConecaoMysqlDataTable("select id from gw_compras_duplicatas where excluido=0 and idloja='" & _idLojaCadastro & "' and nDup='" & EscapaSql(Faturamento.nDup) & "' and identradanfe='" & _numeroControleNfe & "'")
 
                 'existe a fatura deve ser atualizda o valor
 
