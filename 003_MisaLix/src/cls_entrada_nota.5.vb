@@ -253,7 +253,7 @@ Partial Public Class cls_entrada_nota
                                 Throw New Exception("Erro ao gravar as duplicatas no financeiro!")
                             End If
 
-                            RealizaConecaoMysqlDataTable("update gw_compras_duplicatas set finalizado=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',data_base='" & FormataDataMysql(Me.IdentificacaoNFe.DataEmissao) & "',numero_conta='" & num_conta & "' where id='" & dt.Rows(c).Item("id") & "'")
+                            RealizaConecaoMysqlDataTable("update gw_compras_duplicatas set finalizado=1,codigo_operador='" & MySqlHelper.EscapeString(CodigoUsuarioAbertura & "") & "',nome_operador='" & MySqlHelper.EscapeString(NomeUsuarioAbertura & "") & "',data_base='" & FormataDataMysql(Me.IdentificacaoNFe.DataEmissao) & "',numero_conta='" & num_conta & "' where id='" & dt.Rows(c).Item("id") & "'")
 
                         Next
 
