@@ -232,9 +232,9 @@ Partial Public Class cls_entrada_nota
     Public Function VerificaProdutoLancado() As Boolean
         Try
             Dim dt As New DataTable
-            ' Uses ProdutoNfe.cProd as the value for codigo_produto, and needs ProdutoNfe and
+            ' Uses ProdutoNfe.cProd as the value for cProd, and needs ProdutoNfe and
             ' Emitente to be set.
-            dt = RealizaConecaoMysqlDataTable("select id from gw_compras_produto where excluido=0 and idloja='" & EscapaSql(_idLojaCadastro) & "' and codigo_produto='" & EscapaSql(ProdutoNfe.cProd) & "' and identradanfe='" & EscapaSql(_numeroControleNfe) & "' and codigo_fornecedor='" & EscapaSql(Emitente.CodigoFornecedor) & "'")
+            dt = RealizaConecaoMysqlDataTable("select id from gw_compras_produto where excluido=0 and idloja='" & EscapaSql(_idLojaCadastro) & "' and cProd='" & EscapaSql(ProdutoNfe.cProd) & "' and identradanfe='" & EscapaSql(_numeroControleNfe) & "' and codigo_fornecedor='" & EscapaSql(Emitente.CodigoFornecedor) & "'")
             If dt.Rows.Count > 0 Then
                 Return True
             Else
