@@ -107,10 +107,10 @@ Partial Public Class cls_entrada_nota
 
                         ' Faturamento is one shared instance overwritten on each pass. The list
                         ' below gets a new copy of its fields, so entries never share state.
-                        Try : Faturamento.nFat = (BsNfe.Current)("nFat").ToString : Catch ex As Exception : Faturamento.nFat = "" : End Try
-                        Try : Faturamento.vOrig = Replace((BsNfe.Current)("vOrig").ToString, ".", ",") : Catch ex As Exception : Faturamento.vOrig = "" : End Try
-                        Try : Faturamento.vDesc = Replace((BsNfe.Current)("vDesc").ToString, ".", ",") : Catch ex As Exception : Faturamento.vDesc = "" : End Try
-                        Try : Faturamento.vLiq = Replace((BsNfe.Current)("vLiq").ToString, ".", ",") : Catch ex As Exception : Faturamento.vLiq = "" : End Try
+                        Try : Faturamento.nFat = Ds.Tables("fat").Rows(0)("nFat").ToString : Catch ex As Exception : Faturamento.nFat = "" : End Try
+                        Try : Faturamento.vOrig = Replace(Ds.Tables("fat").Rows(0)("vOrig").ToString, ".", ",") : Catch ex As Exception : Faturamento.vOrig = "" : End Try
+                        Try : Faturamento.vDesc = Replace(Ds.Tables("fat").Rows(0)("vDesc").ToString, ".", ",") : Catch ex As Exception : Faturamento.vDesc = "" : End Try
+                        Try : Faturamento.vLiq = Replace(Ds.Tables("fat").Rows(0)("vLiq").ToString, ".", ",") : Catch ex As Exception : Faturamento.vLiq = "" : End Try
 
                         BsNfe.DataMember = "dup"
 
