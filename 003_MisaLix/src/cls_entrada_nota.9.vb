@@ -65,9 +65,8 @@ Partial Public Class cls_entrada_nota
             ' The match is on the qualified name. NF-e uses a default namespace without a prefix,
             ' so the name is plain "det".
             objLeitorXml.ReadToFollowing("det")
-            ' Any exception in this reader pass lands in the empty Catch below, and control falls
-            ' through to the DataSet pass. Items already added stay in the list, because the list
-            ' is cleared only once, above.
+            ' Any exception in this reader pass lands in the Catch below, which empties the list
+            ' again, and control falls through to the DataSet pass.
             Try
 
                 Do While objLeitorXml.Read()
@@ -140,7 +139,7 @@ Partial Public Class cls_entrada_nota
                         End If
                         If objLeitorXml.Name = "vFrete" Then
                             objLeitorXml.Read()
-                            Me.ProdutoNfe.vFrete = Replace(objLeitorXml.Value, ",", ".")
+                            Me.ProdutoNfe.vFrete = Replace(objLeitorXml.Value, ".", ",")
                         End If
                         If objLeitorXml.Name = "vSeg" Then
                             objLeitorXml.Read()
@@ -237,11 +236,17 @@ Partial Public Class cls_entrada_nota
                                             .ValorIPI = ProdutoNfe.ValorIPI
                                     })
 
-                        ' ProdutoNfe is reused for every item. Fields absent from a later det keep
-                        ' the previous item's value. Only ST and IPI are reset to 0 before the
-                        ' next item.
+                        ' ProdutoNfe is reused for every item. ST and IPI are reset to 0 and the
+                        ' optional prod fields are cleared to Nothing, which the import reads as 0, before
+                        ' the next item.
                         Me.ProdutoNfe.ValorIPI = 0
                         Me.ProdutoNfe.ValorST = 0
+                        Me.ProdutoNfe.NVE = Nothing
+                        Me.ProdutoNfe.EXTIPI = Nothing
+                        Me.ProdutoNfe.vFrete = Nothing
+                        Me.ProdutoNfe.vSeg = Nothing
+                        Me.ProdutoNfe.vDesc = Nothing
+                        Me.ProdutoNfe.vOutro = Nothing
 
 
                     End If
@@ -250,7 +255,9 @@ Partial Public Class cls_entrada_nota
                 ' after an exception.
                 Return True
             Catch ex As Exception
-
+                listaProdutoNfe.Clear()
+            Finally
+                objLeitorXml.Close()
             End Try
 
             Try
@@ -345,7 +352,7 @@ Partial Public Class cls_entrada_nota
                             Me.ProdutoNfe.vUnTrib = ""
                         End Try
                         Try
-                            Me.ProdutoNfe.vFrete = Replace(bsNfe.Current("vFrete").ToString, ",", ".")
+                            Me.ProdutoNfe.vFrete = Replace(bsNfe.Current("vFrete").ToString, ".", ",")
                         Catch ex As Exception
                             Me.ProdutoNfe.vFrete = ""
                         End Try
@@ -367,7 +374,7 @@ Partial Public Class cls_entrada_nota
                         Try
                             Me.ProdutoNfe.indTot = CType(bsNfe.Current("indTot").ToString, NFeIncluirProdutoTotal)
                         Catch ex As Exception
-                            Me.ProdutoNfe.indTot = CType("", NFeIncluirProdutoTotal)
+                            Me.ProdutoNfe.indTot = Nothing
                         End Try
 
                         'adiciona o produto no documento
