@@ -226,7 +226,7 @@ Public Class cls_estoque_solicitacao
         End Set
     End Property
 
-    Private _descricao_produto_favorito As Double
+    Private _descricao_produto_favorito As String
     Public Property descricao_produto_favorito() As String
         Get
             Return _descricao_produto_favorito
@@ -719,7 +719,7 @@ Public Class cls_estoque_solicitacao
                     If vDt.Rows(i).Item("qtd_venda") = 0 And vDt.Rows(i).Item("und_venda") = "" Then
 
                         produto.IdLojaCadastro = Idloja
-                        produto.CarregaVariaveisProdutoSelecionado(vDt.Rows(i).Item("codigo_produto"), "")
+                        If produto.CarregaVariaveisProdutoSelecionado(vDt.Rows(i).Item("codigo_produto"), "") = True Then
 
                         If und_selecionado = 0 Then
                             vUnidadeVenda = produto.UnidadeVenda
@@ -728,6 +728,11 @@ Public Class cls_estoque_solicitacao
 
                             vUnidadeVenda = produto.UnidadeVenda
                             vQtdeVenda = vDt.Rows(i).Item("qtd")
+                        End If
+
+                        Else
+                            vUnidadeVenda = ""
+                            vQtdeVenda = 0
                         End If
 
                     Else
@@ -900,7 +905,11 @@ Public Class cls_estoque_solicitacao
 
                     vDtProduto = produto.PesquisaProduto(vDt.Rows(i).Item("codigo_produto"), False)
 
-                    vFator = vDtProduto.Rows(0).Item("fator_conversao")
+                    If vDtProduto.Rows.Count > 0 Then
+                        vFator = vDtProduto.Rows(0).Item("fator_conversao")
+                    Else
+                        vFator = 1
+                    End If
 
                     vDtFinal.Rows.Add(vDt.Rows(i).Item("id"), vDt.Rows(i).Item("codigo_produto"), vDt.Rows(i).Item("descricao_produto"), vFator, vDt.Rows(i).Item("qtd"), vDt.Rows(i).Item("und"), vDt.Rows(i).Item("qtd_venda"), vDt.Rows(i).Item("und_venda"), vDt.Rows(i).Item("total_geral"), vDt.Rows(i).Item("und_selecionado"), vDt.Rows(i).Item("setor_estoque"), vDt.Rows(i).Item("grupo"), vDt.Rows(i).Item("subgrupo"))
 
