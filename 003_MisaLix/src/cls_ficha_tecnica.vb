@@ -336,7 +336,7 @@ Public Class cls_ficha_tecnica
     Public Sub ExcluirInsumo(ByVal codigo As Double, codigoInsumo As Double)
         Try
 
-            RealizaConecaoMysqlDataTable("UPDATE gw_estoque_fichatecnica SET excluido=1,datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & TextoSql(CodigoUsuarioAbertura) & "',nome_operador='" & TextoSql(NomeUsuarioAbertura) & "' WHERE codigo_produtomaster='" & codigo & "' AND codigo_insumo = '" & codigoInsumo & "' AND excluido = 0")
+            RealizaConecaoMysqlDataTable("UPDATE gw_estoque_fichatecnica SET excluido=1,datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & TextoSql(CodigoUsuarioAbertura) & "',nome_operador='" & TextoSql(NomeUsuarioAbertura) & "' WHERE codigo_produtomaster='" & codigo & "' AND codigo_insumo = '" & codigoInsumo & "' AND excluido = 0 AND idloja = '" & TextoSql(_idLojaCadastro) & "'")
 
         Catch ex As Exception
             GravaErroGeral(Err.Number, Err.Description)
@@ -833,9 +833,9 @@ Public Class cls_ficha_tecnica
                 If tblFichaTecnicaInsumo.Rows.Count = 0 Then
                     'se estiver e aqui é pq não existe cadastro com o insumo e produto master então vamos adicionar um iten com informações basicas
                     'para depois ser feita as inserçoes de quantidades e valores corretos
-                    RealizaConecaoMysqlDataTable("INSERT INTO gw_estoque_fichatecnica (idLoja, datahora, nome_operador, codigo_operador) VALUES ('" & TextoSql(_idLojaCadastro) & "', '" & ObterDataHoraPadraoMysql() & "', '" & TextoSql(NomeUsuarioAbertura) & "', '" & TextoSql(CodigoUsuarioAbertura) & "')")
+                    RealizaConecaoMysqlDataTable("INSERT INTO gw_estoque_fichatecnica (idLoja, datahora, nome_operador, codigo_operador, codigo_produtomaster, codigo_insumo) VALUES ('" & TextoSql(_idLojaCadastro) & "', '" & ObterDataHoraPadraoMysql() & "', '" & TextoSql(NomeUsuarioAbertura) & "', '" & TextoSql(CodigoUsuarioAbertura) & "', '" & _Codigoprodutomaster & "', '" & _Codigoinsumo & "')")
                     'nesse caso agora podemos fazer a chamada da listagem dos itens a procura do id e do id do insumo
-                    tblFichaTecnicaId = RealizaConecaoMysqlDataTable("SELECT id FROM gw_estoque_fichatecnica WHERE excluido = 0 AND idloja = '" & TextoSql(_idLojaCadastro) & "' ORDER BY id desc limit 0,1")
+                    tblFichaTecnicaId = RealizaConecaoMysqlDataTable("SELECT id FROM gw_estoque_fichatecnica WHERE excluido = 0 AND idloja = '" & TextoSql(_idLojaCadastro) & "' AND codigo_produtomaster = '" & _Codigoprodutomaster & "' AND codigo_insumo = '" & _Codigoinsumo & "' ORDER BY id desc limit 0,1")
                     If tblFichaTecnicaId.Rows.Count > 0 Then
                         codigo_ficha = tblFichaTecnicaId.Rows(0)("id")
                     Else
@@ -972,15 +972,16 @@ Public Class cls_ficha_tecnica
                             custo_total_bruto = custo_total_bruto * valor_bruto_unitario
                             vlr_total_ficha = vlr_total_ficha + custo_total_bruto
                             preco_master = preco_venda - custo_total_bruto
+                            Custo_Liquido = Custo_Liquido + CalculaCustoLiquido(custo_total_bruto, valor_bruto_unitario, tblProdutoInsumos.Rows(contador_interno)("rendimento_liquido"))
                             If contador_interno = tblProdutoInsumos.Rows.Count - 1 Then
-                                ' The running total is kept only after the last ingredient. If
-                                ' that ingredient fails to load, custo_total_liquido stays at its
-                                ' default of zero.
+                                ' The running total is kept after the last ingredient, and is
+                                ' set again after the loop in case that ingredient fails to load.
                                 custo_total_liquido = vlr_total_ficha
                             End If
                         End If
 
                     Next
+                    custo_total_liquido = vlr_total_ficha
                     ' The margin is a fraction of the sale price, with the numerator rounded to 2
                     ' decimals. Example: price 10.00 and sheet cost 6.00 give (10.00 - 6.00) /
                     ' 10.00 = 0.40. A zero price gives a margin of 0 and avoids the division.
@@ -1212,8 +1213,7 @@ Public Class cls_ficha_tecnica
                         ' share one rendimento_receita.
                         rendimento_receita = tblCodigoProduto.Rows(0)("rendimento_receita")
                     Else
-                        custo_total = 0
-                        rendimento_receita = 0
+                        rendimento_receita = tblCodigoProduto.Rows(0)("rendimento_receita")
                     End If
 
                 Next
