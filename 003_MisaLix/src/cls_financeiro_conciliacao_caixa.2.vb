@@ -3,6 +3,7 @@ Partial Public Class cls_financeiro_conciliacao_caixa
     Public ReadOnly Property Pagamentos As Double
     Public ReadOnly Property SistemaValorLiquido As Double
     Public Function CarregaInformacoesGridLancamentoDebitos() As DataTable
+        Dim importando As Boolean = False
         Try
             Dim cont, pos As Integer
             Dim dt As DataTable
@@ -16,6 +17,7 @@ Partial Public Class cls_financeiro_conciliacao_caixa
                 ' payments with tipo=0 that are not deleted are taken.
                 dt = MdlFuncoesGerais.RealizaConecaoMysqlDataTable("select * from gw_pagamento_caixa where numero_abertura='" & MySqlHelper.EscapeString(If(_numeroFechamento, "")) & "' and idloja='" & MySqlHelper.EscapeString(If(_idLojaCadastro, "")) & "' and tipo=0 and excluido=0")
                 If dt.Rows.Count > 0 Then
+                    importando = True
                     For cont = 0 To dt.Rows.Count - 1
                         ' One Lancamento object is reused for every payment, so each field is set
                         ' on every pass to keep values from the previous row from carrying over.
@@ -50,12 +52,13 @@ Partial Public Class cls_financeiro_conciliacao_caixa
                         Lancamento.CodigoCliente = dt.Rows(cont)("codigo_cliente")
                         Lancamento.NomeClienteFantasia = dt.Rows(cont)("nome_cliente")
                         Lancamento.RazaoSocialCliente = ""
-                        ' A failed write stops the loop, and the payments after it are not
-                        ' imported on this pass.
+                        ' A failed write stops the loop, and the entries already written on this
+                        ' pass are marked deleted so the next opening imports all payments again.
                         If GravaLancamentoFinanceiro(False) = False Then
                             Throw New Exception("Error ao gravar registro no setor financeiro,operação cancelada!")
                         End If
                     Next
+                    importando = False
                 End If
             End If
             'para servir como base de recontagem
@@ -98,6 +101,9 @@ Partial Public Class cls_financeiro_conciliacao_caixa
             End If
             Return dtGrid
         Catch ex As Exception
+            If importando Then
+                MdlFuncoesGerais.ConsultaMysqlParametros("update gw_financeiro_preconciliacao set excluido=1,codigo_operador=@p0,nome_operador=@p1,data_atualizacao=@p2 where excluido=0 and idloja=@p3 and numero_fechamento=@p4 and credito_debito='DEBITO'", MdlFuncoesGerais.CodigoUsuarioAbertura, MdlFuncoesGerais.NomeUsuarioAbertura, MdlFuncoesGerais.ObterDataHoraPadraoMysql, _idLojaCadastro, _numeroFechamento)
+            End If
             ' Only the message is passed to the caller.
             Throw New Exception(ex.Message)
         End Try
