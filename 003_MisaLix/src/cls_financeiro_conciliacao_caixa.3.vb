@@ -229,7 +229,9 @@ Partial Public Class cls_financeiro_conciliacao_caixa
                         livroCaixa.DadosConta.IdLojaCadastro = _idLojaCadastro
                         livroCaixa.DadosConta.NumeroConta = NumeroConta
 
-                        livroCaixa.GravaBaixa()
+                        If Not livroCaixa.GravaBaixa() Then
+                            Throw New Exception("Não foi possível realizar a baixa da conta,operação cancelada!")
+                        End If
 
                     End If
 
