@@ -53,9 +53,9 @@ Partial Public Class cls_financeiro_conciliacao_caixa
                                     ' one.
                                     Produto.CarregaVariaveisProdutoSelecionado(dtbProdutos.Rows(a)("codigo_produto"), "")
                                     ' SubTotal is worked out here as unitario times qtd, so 2.5 x
-                                    ' 4 gives 10. Acréscimo, Desconto and Serviço are always 0 and
-                                    ' only Total comes from the row.
-                                    dtbExcluidos.Rows.Add(dtbProdutos.Rows(a)("codigo_produto"), dtbProdutos.Rows(a)("descricao"), dtbProdutos.Rows(a)("unitario"), dtbProdutos.Rows(a)("qtd"), Produto.UnidadeVenda, (CDbl(dtbProdutos.Rows(a)("unitario"))) * (CDbl(dtbProdutos.Rows(a)("qtd"))), 0, 0, 0, dtbProdutos.Rows(a)("total_produto"), dtbProdutos.Rows(a)("datahora_pedido"), dtbProdutos.Rows(a)("nome_atendente"), dtbProdutos.Rows(a)("mesa"), dtbProdutos.Rows(a)("numero_pedido"))
+                                    ' 4 gives 10. Acréscimo, Desconto, Serviço and Total come
+                                    ' from the row.
+                                    dtbExcluidos.Rows.Add(dtbProdutos.Rows(a)("codigo_produto"), dtbProdutos.Rows(a)("descricao"), dtbProdutos.Rows(a)("unitario"), dtbProdutos.Rows(a)("qtd"), Produto.UnidadeVenda, (CDbl(dtbProdutos.Rows(a)("unitario"))) * (CDbl(dtbProdutos.Rows(a)("qtd"))), dtbProdutos.Rows(a)("acrescimo"), dtbProdutos.Rows(a)("desconto"), dtbProdutos.Rows(a)("servico"), dtbProdutos.Rows(a)("total_produto"), dtbProdutos.Rows(a)("datahora_pedido"), dtbProdutos.Rows(a)("nome_atendente"), dtbProdutos.Rows(a)("mesa"), dtbProdutos.Rows(a)("numero_pedido"))
                                 Next
                             End If
                         Next
@@ -67,9 +67,9 @@ Partial Public Class cls_financeiro_conciliacao_caixa
                             Produto.IdLojaCadastro = _idLojaCadastro
                             Produto.CodigoProduto = dtbProdutos.Rows(a)("codigo_produto")
                             Produto.CarregaVariaveisProdutoSelecionado(dtbProdutos.Rows(a)("codigo_produto"), "")
-                            ' When the order has no receipt, SubTotal is written as 0 here, unlike
-                            ' the receipt path above.
-                            dtbExcluidos.Rows.Add(dtbProdutos.Rows(a)("codigo_produto"), dtbProdutos.Rows(a)("descricao"), dtbProdutos.Rows(a)("unitario"), dtbProdutos.Rows(a)("qtd"), Produto.UnidadeVenda, 0, 0, 0, 0, dtbProdutos.Rows(a)("total_produto"), dtbProdutos.Rows(a)("datahora_pedido"), dtbProdutos.Rows(a)("nome_atendente"), dtbProdutos.Rows(a)("mesa"), dtbProdutos.Rows(a)("numero_pedido"))
+                            ' When the order has no receipt, SubTotal, Acréscimo, Desconto and
+                            ' Serviço are taken straight from the row.
+                            dtbExcluidos.Rows.Add(dtbProdutos.Rows(a)("codigo_produto"), dtbProdutos.Rows(a)("descricao"), dtbProdutos.Rows(a)("unitario"), dtbProdutos.Rows(a)("qtd"), Produto.UnidadeVenda, dtbProdutos.Rows(a)("subtotal"), dtbProdutos.Rows(a)("acrescimo"), dtbProdutos.Rows(a)("desconto"), dtbProdutos.Rows(a)("servico"), dtbProdutos.Rows(a)("total_produto"), dtbProdutos.Rows(a)("datahora_pedido"), dtbProdutos.Rows(a)("nome_atendente"), dtbProdutos.Rows(a)("mesa"), dtbProdutos.Rows(a)("numero_pedido"))
                         Next
                     End If
                 End If
