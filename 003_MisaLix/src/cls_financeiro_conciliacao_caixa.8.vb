@@ -303,7 +303,7 @@ Partial Public Class cls_financeiro_conciliacao_caixa
 
     Public Function CarregaInformacoesRecebimentosCaixaVB6() As DataTable
         Try
-            Return RealizaConecaoMysqlDataTable("select id,sum(dinheiro) as dinheiro,sum(cheque) as cheque,sum(cartao) as cartao,sum(ticket) as ticket,sum(liquido) as liquido,sum(cortesia) as cortesia, sum(pendura) as pendura from gw_recebimento_mov where excluido=0 and data_base>='" & FormataDataMysql(_dataInicial) & "' and data_base<='" & FormataDataMysql(_dataFinal) & "' and idloja='" & EscapaSql(_idLojaCadastro) & "' and cortesia>0")
+            Return RealizaConecaoMysqlDataTable("select id,sum(dinheiro) as dinheiro,sum(cheque) as cheque,sum(cartao) as cartao,sum(ticket) as ticket,sum(liquido) as liquido,sum(cortesia) as cortesia, sum(pendura) as pendura from gw_recebimento_mov where excluido=0 and data_base>='" & FormataDataMysql(_dataInicial) & "' and data_base<='" & FormataDataMysql(_dataFinal) & "' and idloja='" & EscapaSql(_idLojaCadastro) & "'")
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
