@@ -108,13 +108,14 @@ Partial Public Class cls_financeiro_conciliacao_caixa
                     Lancamento.NomeClienteFantasia = ""
                     Lancamento.RazaoSocialCliente = ""
                     ' The loop stops at the first failed entry. Rows written by earlier iterations
-                    ' are not removed here.
+                    ' are marked deleted below, so the next opening imports all totals again.
                     If Not GravaLancamentoFinanceiro() Then Throw New Exception("Error ao gravar registro no setor financeiro,operação cancelada!")
                 Next
             End If
             ' Also returns True when the till has no totals and nothing was written.
             Return True
         Catch ex As Exception
+            ConsultaMysqlParametros("update gw_financeiro_preconciliacao set excluido=1,codigo_operador=@p0,nome_operador=@p1,data_atualizacao=@p2 where excluido=0 and idloja=@p3 and numero_fechamento=@p4 and credito_debito='CREDITO'", CodigoUsuarioAbertura, NomeUsuarioAbertura, ObterDataHoraPadraoMysql(), _idLojaCadastro, _numeroFechamento)
             Throw New Exception(ex.Message)
         End Try
     End Function
@@ -254,7 +255,7 @@ Partial Public Class cls_financeiro_conciliacao_caixa
                 For i As Integer = 0 To dt.Rows.Count - 1
                     ' Values are added by position, so this argument list and the column
                     ' definitions above must keep the same order.
-                    table.Rows.Add(dt.Rows(i)("id"), dt.Rows(i)("credito_debito"), dt.Rows(i)("id_credordevedor"), dt.Rows(i)("fantasia"), dt.Rows(i)("razao"), dt.Rows(i)("taxa_desconto"), dt.Rows(i)("valor_bruto"), dt.Rows(i)("desconto"), dt.Rows(i)("acrescimo"), dt.Rows(i)("liquido"), dt.Rows(i)("data_base_abertura"), dt.Rows(i)("dia_semana"), dt.Rows(i)("dias_recebimento"), dt.Rows(i)("data_compensacao"), dt.Rows(i)("observacao"), dt.Rows(i)("id_banco"), dt.Rows(i)("banco"), dt.Rows(i)("plano1"), dt.Rows(i)("plano2"), dt.Rows(i)("plano3"), dt.Rows(i)("plano4"))
+                    table.Rows.Add(dt.Rows(i)("id"), dt.Rows(i)("nome_operador"), dt.Rows(i)("id_credordevedor"), dt.Rows(i)("fantasia"), dt.Rows(i)("razao"), dt.Rows(i)("taxa_desconto"), dt.Rows(i)("valor_bruto"), dt.Rows(i)("desconto"), dt.Rows(i)("acrescimo"), dt.Rows(i)("liquido"), dt.Rows(i)("data_base_abertura"), dt.Rows(i)("dia_semana"), dt.Rows(i)("dias_recebimento"), dt.Rows(i)("data_compensacao"), dt.Rows(i)("observacao"), dt.Rows(i)("id_banco"), dt.Rows(i)("banco"), dt.Rows(i)("plano1"), dt.Rows(i)("plano2"), dt.Rows(i)("plano3"), dt.Rows(i)("plano4"))
                 Next
             End If
             Return table
