@@ -557,6 +557,7 @@ Public Class cls_financeiro_faturamento
                             ' cost times quantity.
                             Select Case orcamento.Comissao.PelaVenda
                                 Case ComissaoVenda.TOTAL_VENDA
+                                    custoVenda = 0
                                     totalVenda = CDec(tabela.Rows(j)("total_geral"))
                                 Case ComissaoVenda.CUSTO
                                     custoVenda = produtos.ObterCustoProduto() * CDec(tabela.Rows(j)("qtd"))
@@ -606,6 +607,7 @@ Public Class cls_financeiro_faturamento
                                     ' Each instalment gets an equal share. Example: a commission
                                     ' of 50 over 3 pre-entries gives about 16.67 on each
                                     ' commission row.
+                                    qtdParcelamento = ObterQtdPagamento()
                                     valorComissao = CDec(Convert.ToDouble(valorComissao) / qtdParcelamento)
                             End Select
 
