@@ -99,12 +99,12 @@ Public Class cls_financeiro_livro_caixa
                 If tabela01.Rows(0).Item("setor_cadastro") = "TRANSFERENCIA" Or tabela01.Rows(0).Item("setor_referencia") = "TRANSFERENCIA" Then
                     '###buscando compensações existentes da transferencia e desmarcando-as###############
                     t2 = New DataTable
-                    t2 = RealizaConecaoMysqlDataTable("select id from gw_financeiro_livrocaixa where idloja='" & DadosConta.IdLojaCadastro & "' and setor_cadastro='" & "TRANSFERENCIA" & "' and numero_conta='" & DadosConta.NumeroConta & "'")
+                    t2 = RealizaConecaoMysqlDataTable("select id,idloja from gw_financeiro_livrocaixa where setor_cadastro='" & "TRANSFERENCIA" & "' and numero_conta='" & DadosConta.NumeroConta & "'")
                     For i = 0 To t2.Rows.Count - 1
-                        RealizaConecaoMysqlDataTable("update gw_financeiro_livrocaixa set excluido=1,motivo='" & MySqlHelper.EscapeString(Mid(DadosConta.MotivoExclusao, 1, 500)) & "',datahora_excluido='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & codigoUsuarioAbertura & "',nome_operador='" & nomeUsuarioAbertura & "' where idloja='" & DadosConta.IdLojaCadastro & "' and id='" & t2.Rows(i).Item("id") & "'")
+                        RealizaConecaoMysqlDataTable("update gw_financeiro_livrocaixa set excluido=1,motivo='" & MySqlHelper.EscapeString(Mid(DadosConta.MotivoExclusao, 1, 500)) & "',datahora_excluido='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & codigoUsuarioAbertura & "',nome_operador='" & nomeUsuarioAbertura & "' where idloja='" & t2.Rows(i).Item("idloja") & "' and id='" & t2.Rows(i).Item("id") & "'")
                     Next
                     '#################marca a transferencia como excluída################################
-                    RealizaConecaoMysqlDataTable("update gw_financeiro_transferencia set excluido=1,codigo_operador='" & codigoUsuarioAbertura & "',nome_operador='" & nomeUsuarioAbertura & "',datahora='" & ObterDataHoraPadraoMysql() & "' where id='" & DadosConta.NumeroConta & "' and idloja='" & DadosConta.IdLojaCadastro & "'")
+                    RealizaConecaoMysqlDataTable("update gw_financeiro_transferencia set excluido=1,codigo_operador='" & codigoUsuarioAbertura & "',nome_operador='" & nomeUsuarioAbertura & "',datahora='" & ObterDataHoraPadraoMysql() & "' where id='" & DadosConta.NumeroConta & "'")
                 Else
                     RealizaConecaoMysqlDataTable("update gw_financeiro_livrocaixa set excluido=1,motivo='" & MySqlHelper.EscapeString(Mid(DadosConta.MotivoExclusao, 1, 500)) & "',datahora_excluido='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & codigoUsuarioAbertura & "',nome_operador='" & nomeUsuarioAbertura & "' where idloja='" & DadosConta.IdLojaCadastro & "' and id='" & DadosConta.IdLivroCaixa & "'")
                 End If
@@ -161,9 +161,9 @@ Public Class cls_financeiro_livro_caixa
         Try
             Dim t1 As New DataTable
             If dataEspecifica = True Then
-                t1 = RealizaConecaoMysqlDataTable("select saldo,data_base from gw_financeiro_saldo where codigo_banco='" & DadosConta.CodigoBanco & "' and idloja='" & DadosConta.IdLojaCadastro & "' and data_base='" & FormataDataMysql(dataBaseSaldo) & "' order by data_base,id desc limit 0,1")
+                t1 = RealizaConecaoMysqlDataTable("select saldo,data_base from gw_financeiro_saldo where codigo_banco='" & DadosConta.CodigoBanco & "' and idloja='" & DadosConta.IdLojaCadastro & "' and data_base='" & FormataDataMysql(dataBaseSaldo) & "' and excluido=0 order by data_base,id desc limit 0,1")
             Else
-                t1 = RealizaConecaoMysqlDataTable("select saldo,data_base from gw_financeiro_saldo where codigo_banco='" & DadosConta.CodigoBanco & "' and idloja='" & DadosConta.IdLojaCadastro & "' and data_base<='" & FormataDataMysql(dataBaseSaldo) & "' order by data_base,id desc limit 0,1")
+                t1 = RealizaConecaoMysqlDataTable("select saldo,data_base from gw_financeiro_saldo where codigo_banco='" & DadosConta.CodigoBanco & "' and idloja='" & DadosConta.IdLojaCadastro & "' and data_base<='" & FormataDataMysql(dataBaseSaldo) & "' and excluido=0 order by data_base desc,id desc limit 0,1")
             End If
             If t1.Rows.Count > 0 Then
                 _saldoAnteriorAcerto = t1.Rows(0).Item("saldo")
@@ -379,12 +379,12 @@ Public Class cls_financeiro_livro_caixa
                                        IIf(tabela01.Rows(t).Item("setor_financeiro") = "CREDITO", valorLiquido, 0), _
                                        IIf(tabela01.Rows(t).Item("setor_financeiro") = "DEBITO", valorLiquido, 0), _
                                        saldoAtual, _
-                                       contasFinanceira.Datas.DataEmissao, _
-                                       contasFinanceira.Datas.DataVencimento, _
+                                       dataEmissao, _
+                                       dataVencimento, _
                                        tabela01.Rows(t).Item("data_compensacao"), _
                                        especie, _
                                        tabela01.Rows(t).Item("obs"), _
-                                       contasFinanceira.DadosGerais.ObsConta, _
+                                       obsCombo, _
                                        tabela01.Rows(t).Item("data_atualizacao"), _
                                        tabela01.Rows(t).Item("nome_operador"), _
                                        tabela01.Rows(t).Item("id"))
