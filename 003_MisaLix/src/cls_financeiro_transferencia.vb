@@ -234,9 +234,9 @@ Public Class cls_financeiro_transferencia
             Dim tabela As New DataTable
             Dim conta As String
 
-            ' The entries are found by transfer id, sector TRANSFERENCIA and this store. Entries
-            ' already excluded are skipped.
-            tabela = RealizaConecaoMysqlDataTable("select id from gw_financeiro_livrocaixa where excluido=0 and idloja='" & EscapaValor(_idLojaCadastro) & "' and setor_referencia='TRANSFERENCIA' and numero_conta='" & EscapaValor(_idTransferencia) & "' order by id asc")
+            ' The entries are found by transfer id and sector TRANSFERENCIA, for a transfer of this
+            ' store, under whichever company each was stored. Entries already excluded are skipped.
+            tabela = RealizaConecaoMysqlDataTable("select id,idloja from gw_financeiro_livrocaixa where excluido=0 and exists (select 1 from gw_financeiro_transferencia where idloja='" & EscapaValor(_idLojaCadastro) & "' and id='" & EscapaValor(_idTransferencia) & "') and setor_referencia='TRANSFERENCIA' and numero_conta='" & EscapaValor(_idTransferencia) & "' order by id asc")
 
 
             If tabela.Rows.Count > 0 Then
@@ -244,7 +244,7 @@ Public Class cls_financeiro_transferencia
                 For i = 0 To tabela.Rows.Count() - 1
 
                     With livroCaixa
-                        .DadosConta.IdLojaCadastro = _idLojaCadastro
+                        .DadosConta.IdLojaCadastro = Convert.ToString(tabela.Rows(i)("idloja"))
                         .DadosConta.IdLivroCaixa = tabela.Rows(i)("id")
                         .DadosConta.NumeroConta = _idTransferencia
 
