@@ -130,6 +130,8 @@ Public Class cls_gerador_codigo_barras
                     Descricao = tabela.Rows(0).Item("descricao")
                     AlturaCellCodigoBarra = tabela.Rows(0).Item("id")
                     ValorProduto = String.Format("{0:c2}", tabela.Rows(0).Item("valor_venda"))
+                Else
+                    Continue For
                 End If
                 ' Each unit of quantity becomes one label row. Quantity 3 adds three identical
                 ' rows, and zero or negative adds none. The first column takes the grid's "Código"
@@ -162,29 +164,29 @@ Public Class cls_gerador_codigo_barras
 
                     rptSemVertical.TopMarginBand1.HeightF = EtiquetaPaginaTamanhoDados.Rows(0).Item("pagina_top") * FATORMULTIPLICADOR
                     rptSemVertical.BottomMarginBand1.HeightF = EtiquetaPaginaTamanhoDados.Rows(0).Item("pagina_rodape") * FATORMULTIPLICADOR
-                    rptSemVertical.Margins.Right = EtiquetaPaginaTamanhoDados.Rows(0).Item("pagina_esquerda") * FATORMULTIPLICADOR
-                    rptSemVertical.Margins.Left = EtiquetaPaginaTamanhoDados.Rows(0).Item("pagina_direita") * FATORMULTIPLICADOR
+                    rptSemVertical.Margins.Left = EtiquetaPaginaTamanhoDados.Rows(0).Item("pagina_esquerda") * FATORMULTIPLICADOR
+                    rptSemVertical.Margins.Right = EtiquetaPaginaTamanhoDados.Rows(0).Item("pagina_direita") * FATORMULTIPLICADOR
 
                     rptSemVertical.XrTable1.SizeF = New Size(EtiquetaPaginaTamanhoDados.Rows(0).Item("conteudo_largura") * FATORMULTIPLICADOR, EtiquetaPaginaTamanhoDados.Rows(0).Item("conteudo_altura") * FATORMULTIPLICADOR)
                     rptSemVertical.XrTable1.LocationF = New Point(EtiquetaPaginaTamanhoDados.Rows(0).Item("conteudo_margem_esquerda") * FATORMULTIPLICADOR, EtiquetaPaginaTamanhoDados.Rows(0).Item("conteudo_margem_topo") * FATORMULTIPLICADOR)
 
                     rptSemVertical.XrCodigoBarras.SizeF = New Size(rptSemVertical.CellCodigoBarrras.WidthF, rptSemVertical.CellCodigoBarrras.HeightF)
 
-                    ' The names compared here are "EAN13" and "EAN8", without the space used in
-                    ' the horizontal branch. A name that matches nothing leaves the report's
+                    ' The names compared here are "EAN 13" and "EAN 8", as in the horizontal
+                    ' branch. A name that matches nothing leaves the report's
                     ' existing symbology in place.
                     If vModeloCodigoBarra = "QR Code" Then
                         rptSemVertical.XrCodigoBarras.Symbology = New DevExpress.XtraPrinting.BarCode.QRCodeGenerator
                         ' For QR Code the width is set to 70 after the cell-based size has been
                         ' applied.
                         rptSemVertical.XrCodigoBarras.WidthF = 70
-                    ElseIf vModeloCodigoBarra = "EAN13" Then
+                    ElseIf vModeloCodigoBarra = "EAN 13" Then
                         rptSemVertical.XrCodigoBarras.Symbology = New DevExpress.XtraPrinting.BarCode.EAN13Generator
-                    ElseIf vModeloCodigoBarra = "EAN8" Then
+                    ElseIf vModeloCodigoBarra = "EAN 8" Then
                         rptSemVertical.XrCodigoBarras.Symbology = New DevExpress.XtraPrinting.BarCode.EAN8Generator
                     ElseIf vModeloCodigoBarra = "INTERCALADO 2X5" Then
-                        rptSemVertical.XrCodigoBarras.Symbology.CalcCheckSum = False
                         rptSemVertical.XrCodigoBarras.Symbology = New DevExpress.XtraPrinting.BarCode.Interleaved2of5Generator
+                        rptSemVertical.XrCodigoBarras.Symbology.CalcCheckSum = False
                     End If
 
                     If vExibirCodigo = True Then
@@ -237,11 +239,11 @@ Public Class cls_gerador_codigo_barras
 
                     rptComVertical.TopMarginBand1.HeightF = EtiquetaPaginaTamanhoDados.Rows(0).Item("pagina_top") * FATORMULTIPLICADOR
                     rptComVertical.BottomMarginBand1.HeightF = EtiquetaPaginaTamanhoDados.Rows(0).Item("pagina_rodape") * FATORMULTIPLICADOR
-                    rptComVertical.Margins.Right = EtiquetaPaginaTamanhoDados.Rows(0).Item("pagina_esquerda") * FATORMULTIPLICADOR
-                    rptComVertical.Margins.Left = EtiquetaPaginaTamanhoDados.Rows(0).Item("pagina_direita") * FATORMULTIPLICADOR
+                    rptComVertical.Margins.Left = EtiquetaPaginaTamanhoDados.Rows(0).Item("pagina_esquerda") * FATORMULTIPLICADOR
+                    rptComVertical.Margins.Right = EtiquetaPaginaTamanhoDados.Rows(0).Item("pagina_direita") * FATORMULTIPLICADOR
 
                     rptComVertical.XrTable1.SizeF = New Size(EtiquetaPaginaTamanhoDados.Rows(0).Item("etiqueta_largura") * FATORMULTIPLICADOR, EtiquetaPaginaTamanhoDados.Rows(0).Item("etiqueta_altura") * FATORMULTIPLICADOR)
-                    rptComVertical.XrTable1.LocationF = New Point(EtiquetaPaginaTamanhoDados.Rows(0).Item("etiqueta_esquerda"), EtiquetaPaginaTamanhoDados.Rows(0).Item("etiqueta_top") * FATORMULTIPLICADOR)
+                    rptComVertical.XrTable1.LocationF = New Point(EtiquetaPaginaTamanhoDados.Rows(0).Item("etiqueta_esquerda") * FATORMULTIPLICADOR, EtiquetaPaginaTamanhoDados.Rows(0).Item("etiqueta_top") * FATORMULTIPLICADOR)
 
                     rptComVertical.XrCodigoBarras.SizeF = New Size(rptComVertical.CellCodigoBarras.WidthF, rptComVertical.CellCodigoBarras.HeightF)
                     rptComVertical.CellCodigoBarras.CanGrow = False
@@ -332,6 +334,7 @@ Public Class cls_gerador_codigo_barras
     Public Sub ImprimirEtiquetadora(ByVal vModeloCodigoBarra As String, ByVal vModeloEtiqueta As String, ByVal vModeloImpressora As String, _
                                     ByVal vGrdProdutosCodigoBarras As DevExpress.XtraGrid.Views.Grid.GridView, _
                                     ByVal vExibirCodigo As Boolean, ByVal vExibirDescricao As Boolean, ByVal vExibirValor As Boolean)
+        Dim impressoraAberta As Boolean = False
         Try
             Dim EtiquetaPedidoPedidoPaginaTamanhoDados, EtiquetaTamanhoArgoxDados As New DataTable
 
@@ -391,6 +394,7 @@ Public Class cls_gerador_codigo_barras
             ' and nDPath then bounds how many bytes of the path are decoded as ASCII.
             A_GetUSBDeviceInfo(1, devNameBuf, nDName, devPathBuf, nDPath)
             Dim nReturn As Integer = A_CreatePrn(12, str1.GetString(devPathBuf, 0, nDPath))
+            impressoraAberta = True
             ' Printer memory is cleared once, before any label of this run is sent.
             A_Clear_Memory()
 
@@ -407,6 +411,8 @@ Public Class cls_gerador_codigo_barras
                     Descricao = IIf(Descricao.Length > 53, Mid(Descricao, 1, 53), Descricao)
                     AlturaCellCodigoBarra = EtiquetaTamanhoArgoxDados.Rows(0).Item("id")
                     ValorProduto = String.Format("{0:c2}", EtiquetaTamanhoArgoxDados.Rows(0).Item("valor_venda"))
+                Else
+                    Continue For
                 End If
 
 
@@ -426,6 +432,7 @@ Public Class cls_gerador_codigo_barras
                         ' before throwing so the device is released.
                         If EtiquetaPedidoPedidoPaginaTamanhoDados.Rows(0).Item("pagina_largura") > 106 Then
                             A_ClosePrn()
+                            impressoraAberta = False
                             Throw New ArgumentException("Largura da pagina informada não é suportada pela impressora. Operação cancelada.")
                         End If
                     End If
@@ -486,8 +493,12 @@ Public Class cls_gerador_codigo_barras
             Next
 
             A_ClosePrn()
+            impressoraAberta = False
 
         Catch ex As Exception
+            If impressoraAberta Then
+                A_ClosePrn()
+            End If
             Throw New ArgumentException(ex.Message)
         End Try
     End Sub
@@ -516,7 +527,7 @@ Public Class cls_gerador_codigo_barras
         Try
             ' Deletion is soft: rows are flagged excluido = 1 and stamped with the time and the
             ' operator who removed them.
-            RealizaConecaoMysqlDataTable("UPDATE gw_produto_favorito SET excluido = 1, datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & EscaparSql(NomeUsuarioAbertura) & "' WHERE nome_favorito = '" & EscaparSql(vTitulo) & "'")
+            RealizaConecaoMysqlDataTable("UPDATE gw_produto_favorito SET excluido = 1, datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & EscaparSql(NomeUsuarioAbertura) & "' WHERE idloja = '" & _idLojaCadastro & "' AND codigo_operador = '" & CodigoUsuarioAbertura & "' AND nome_favorito = '" & EscaparSql(vTitulo) & "'")
         Catch ex As Exception
             ' The original error is replaced by this fixed message.
             Throw New ArgumentException("Erro na exclusão do favoritos. Operação cancelada.")
