@@ -656,6 +656,8 @@ Public Class cls_gw_sistema_gestor
             Dim status As String = ""
             Dim pendencia As Integer = 0
 
+            Dim totalLinhas As Integer = System.IO.File.ReadAllLines(_caminhoArquivo).Length
+
             Using t As System.IO.StreamReader = New System.IO.StreamReader(_caminhoArquivo)
 
                 While t.Peek >= 0
@@ -663,12 +665,12 @@ Public Class cls_gw_sistema_gestor
                     cont += 1
 
                     If Not IsNothing(UtilitariosBarra) Then
-                        UtilitariosBarra.BarraProgressoEditaValor(t.Peek, cont, "Carregando registros aguarde...")
+                        UtilitariosBarra.BarraProgressoEditaValor(totalLinhas, cont, "Carregando registros aguarde...")
                     End If
 
                     linha = Split(t.ReadLine(), ";")
 
-                    If IsNumeric(linha(2)) = True Then
+                    If linha.Length > 8 AndAlso IsNumeric(linha(2)) = True Then
 
                         valor = 0
                         cnpj = ""
