@@ -756,7 +756,7 @@ Public Class cls_historico_estoque
                 End If
 
                 ' One query per product and sector pair.
-                tabelaProduto = RealizaConecaoMysqlDataTable("select * from gw_historico_estoque where idloja='" & TextoSql(Produto.IdLojaCadastro) & "' and codigo_produto='" & TextoSql(tabela.Rows(i).Item("codigo_produto")) & "' and setor_estoque='" & TextoSql(tabela.Rows(i).Item("setor_estoque")) & "' order by data desc,id desc limit 0,1")
+                tabelaProduto = RealizaConecaoMysqlDataTable("select * from gw_historico_estoque where idloja='" & TextoSql(Produto.IdLojaCadastro) & "' and codigo_produto='" & TextoSql(tabela.Rows(i).Item("codigo_produto")) & "' and setor_estoque='" & TextoSql(tabela.Rows(i).Item("setor_estoque")) & "' and data<='" & TextoSql(FormataDataMysql(Data.DataEstoque)) & "' order by data desc,id desc limit 0,1")
 
                 ' Merge takes its columns from the first table merged, so with no pairs the result
                 ' has no columns.
