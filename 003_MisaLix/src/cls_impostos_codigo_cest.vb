@@ -76,11 +76,11 @@ Public Class cls_impostos_codigo_cest
             Dim dtTable As New DataTable
             Dim dtTable2 As New DataTable
 
-            ' The code columns are Double, so grid values are converted to numbers; GravarCest
+            ' The code columns are String, so grid values keep any leading zeros; GravarCest
             ' stores only codes that pass IsNumeric.
             dtTable2.Columns.Add("id", GetType(Double))
-            dtTable2.Columns.Add("Código Cest", GetType(Double))
-            dtTable2.Columns.Add("Código Ncm", GetType(Double))
+            dtTable2.Columns.Add("Código Cest", GetType(String))
+            dtTable2.Columns.Add("Código Ncm", GetType(String))
             dtTable2.Columns.Add("Status", GetType(String))
             dtTable2.Columns.Add("Operador", GetType(String))
             dtTable2.Columns.Add("Data", GetType(String))
