@@ -77,14 +77,15 @@ Public Class cls_informacoes_alertas
             campoArg = ""
             campoVal = ""
             Dim somaTotal As Double = 0.0
-            ' Only Descricao and SubGrupo set column names here. The names chosen become the sum
+            ' Each sector sets the column names here. The names chosen become the sum
             ' table columns and the series name.
             Select Case _setorGraficoInformacoes
                 Case SetorGrafico.Descricao
                     campoArg = "Descrição"
                     campoVal = "Total"
                 Case SetorGrafico.Grupo
-                    Exit Select
+                    campoArg = "Grupo"
+                    campoVal = "Total"
                 Case SetorGrafico.SubGrupo
                     campoArg = "SubGrupo"
                     campoVal = "Total"
