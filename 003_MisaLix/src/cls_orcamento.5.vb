@@ -172,12 +172,16 @@ Partial Public Class cls_orcamento
             'configura Label com totais
             Relatorio.lblVersaoSistema.Text = NomeVersaoGw
             ' Uses the store's own logo first, then the default logo, else no image.
-            ' Image.FromFile keeps the file open while the image is alive.
+            ' The file is read into a copy in memory and then closed.
             If System.IO.File.Exists(System.Windows.Forms.Application.StartupPath & "\TempImg\" & IdLojaCadastro & ".jpg") Then
-                Relatorio.picLogo.Image = Image.FromFile(System.Windows.Forms.Application.StartupPath & "\TempImg\" & _idLojaCadastro & ".jpg")
+                Using imgLogo As Image = Image.FromFile(System.Windows.Forms.Application.StartupPath & "\TempImg\" & _idLojaCadastro & ".jpg")
+                    Relatorio.picLogo.Image = New Bitmap(imgLogo)
+                End Using
             Else
                 If System.IO.File.Exists(System.Windows.Forms.Application.StartupPath & "\TempImg\logo_padrao.jpg") Then
-                    Relatorio.picLogo.Image = Image.FromFile(System.Windows.Forms.Application.StartupPath & "\TempImg\logo_padrao.jpg")
+                    Using imgPadrao As Image = Image.FromFile(System.Windows.Forms.Application.StartupPath & "\TempImg\logo_padrao.jpg")
+                        Relatorio.picLogo.Image = New Bitmap(imgPadrao)
+                    End Using
                 Else
 
                     Relatorio.picLogo.Image = Nothing
