@@ -420,16 +420,18 @@ Partial Public Class cls_orcamento
 
             ' Only the finalizado flag of the quote rows is reset. Payment rows and gw_produto_mov
             ' rows are not changed by this method.
+            Dim DadosFinalizados As DataTable = RealizaConecaoMysqlDataTable("select * from gw_orcamento where excluido=0 and finalizado=1 and idloja='" & _idLojaCadastro & "' and numero_orcamento='" & _numeroOrcamento & "'")
+
             RealizaConecaoMysqlDataTable("update gw_orcamento set finalizado=0,codigo_operador='" & codigoUsuarioAbertura & "',nome_operador='" & EscapaTextoSql(nomeUsuarioAbertura) & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_orcamento='" & _numeroOrcamento & "'")
 
             ' Stock is returned only when the finalization setting is on, the same switch that
-            ' posts the exit in FinalizaOrcamento. Every non-deleted row of the quote gets an
-            ' entry for its full qty.
+            ' posts the exit in FinalizaOrcamento. Every non-deleted row that was finalized before
+            ' this call gets an entry for its full qty.
             If ConfiguracaoSistema.DadosConfig.OrcamentoRealizarBaixaFinalizacao = True Then
 
                 Dim DadosOrcamento As New DataTable
 
-                DadosOrcamento = RealizaConecaoMysqlDataTable("select * from gw_orcamento where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_orcamento='" & _numeroOrcamento & "'")
+                DadosOrcamento = DadosFinalizados
 
                 ' The shared estoque instance is reused for every row. Each field set here is
                 ' reassigned before GravaProdutoEstoqueNovo, so these values never carry over from
@@ -531,8 +533,8 @@ Partial Public Class cls_orcamento
             ' Several columns are renamed on the way: codigo_vendedor goes to codigo_atendente,
             ' datahora to datahora_pedido, data_base to both data_pedido and data_base, und to
             ' und_venda, valor_unitario to unitario, plano1_produto..plano4_produto to
-            ' plano1..plano4, and obs to obs_produto. Each call inserts a fresh copy of the
-            ' quote's rows, and no earlier copy is looked for.
+            ' plano1..plano4, and obs to obs_produto. The quote's rows are copied only when
+            ' gw_produto_mov holds no earlier copy of this quote.
             RealizaConecaoMysqlDataTable("insert into gw_produto_mov (numero_caixa,idloja,codigo_operador,nome_operador,codigo_atendente,nome_atendente,numero_orcamento,datahora_pedido,data_pedido,data_base,data_orcamento,data_vencimento,dias_vencimento," & _
                                          "tipo_clienteorcamento,codigo_cliente,tipo_cliente,fantasia,razao,cnpj,cep,endereco,numero_end,complemento_endereco,referencia,bairro,cidade,estado,contato,tel_fixo,celular,email,codigo_produto," & _
                                          "tipo_produto,descricao,und_venda,estoque,reserva,estoque_atual,unitario,qtd,subtotal,desconto,acrescimo,total_produto,plano1_cliente,plano2_cliente,plano3_cliente,plano4_cliente,grupo,subgrupo,plano1," & _
@@ -541,7 +543,7 @@ Partial Public Class cls_orcamento
                                          "tipo_clienteorcamento,codigo_cliente,tipo_cliente,fantasia,razao,cnpj,cep,endereco,numero_end," & _
                                          "complemento,referencia,bairro,cidade,estado,contato,tel_fixo,celular,email,codigo_produto,tipo_produto,descricao,und,estoque,reserva,estoque_atual,valor_unitario," & _
                                          "qtd,subtotal,desconto,acrescimo,total_produto,plano1_cliente,plano2_cliente,plano3_cliente,plano4_cliente,grupo,subgrupo,plano1_produto,plano2_produto,plano3_produto,plano4_produto," & _
-                                         "obs,banco_instituicao,banco_agencia,banco_conta,banco_titular,servico_softwaregw,servico_servicogw,dia_vencimento_gw,codigo_operador_desconto,nome_operador_desconto,datahora_desconto,modulo from gw_orcamento where excluido=0 and finalizado=1 and idloja='" & _idLojaCadastro & "' and numero_orcamento='" & _numeroOrcamento & "'")
+                                         "obs,banco_instituicao,banco_agencia,banco_conta,banco_titular,servico_softwaregw,servico_servicogw,dia_vencimento_gw,codigo_operador_desconto,nome_operador_desconto,datahora_desconto,modulo from gw_orcamento where excluido=0 and finalizado=1 and idloja='" & _idLojaCadastro & "' and numero_orcamento='" & _numeroOrcamento & "' and not exists (select 1 from gw_produto_mov m where m.idloja='" & _idLojaCadastro & "' and m.numero_orcamento='" & _numeroOrcamento & "')")
 
             If ConfiguracaoSistema.DadosConfig.OrcamentoRealizarBaixaFinalizacao = True Then
 
