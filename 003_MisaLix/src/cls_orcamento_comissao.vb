@@ -301,23 +301,25 @@ Public Class cls_orcamento_comissao
                 Return False
             End If
             'Agora iremos pegar a comissão conforme o numeroComissao
-            Tabela = RealizaConecaoMysqlDataTable("select * from gw_orcamento_cadcomissaovariavel where excluido=0 and idloja='" & _idLojaCadastro & "'and numero_comissao='" & _numeroComissao & "' and valor_inicial<='" & FormataMoedaMysql(totalvendido) & "' order by id desc limit 0,1")
+            Tabela = RealizaConecaoMysqlDataTable("select * from gw_orcamento_cadcomissaovariavel where excluido=0 and idloja='" & _idLojaCadastro & "'and numero_comissao='" & _numeroComissao & "' and valor_inicial<='" & FormataMoedaMysql(totalvendido) & "' order by valor_inicial desc limit 0,1")
             If Tabela.Rows.Count > 0 Then
                 _comissaoProduto = Tabela.Rows(0)("porcentagem")
                 _comissaoServico = Tabela.Rows(0)("comissao_servico")
             Else
                 ' This runs only when sales are below every live tier's start. It then takes the
-                ' lowest-id tier, so a seller under every threshold still gets a nonzero rate if
+                ' lowest-start tier, so a seller under every threshold still gets a nonzero rate if
                 ' one exists.
-                Tabela = RealizaConecaoMysqlDataTable("select * from gw_orcamento_cadcomissaovariavel where excluido=0 and idloja='" & _idLojaCadastro & "'and numero_comissao='" & _numeroComissao & "' and valor_inicial>='" & FormataMoedaMysql(totalvendido) & "' order by id asc limit 0,1")
+                Tabela = RealizaConecaoMysqlDataTable("select * from gw_orcamento_cadcomissaovariavel where excluido=0 and idloja='" & _idLojaCadastro & "'and numero_comissao='" & _numeroComissao & "' and valor_inicial>='" & FormataMoedaMysql(totalvendido) & "' order by valor_inicial asc limit 0,1")
                 If Tabela.Rows.Count > 0 Then
                     _comissaoProduto = Tabela.Rows(0)("porcentagem")
                     _comissaoServico = Tabela.Rows(0)("comissao_servico")
                 Else
-                    ' With no live tiers, both rates become 0. This also overwrites the header
-                    ' rates loaded by CarregaVariaveisComissao, including those of a fixed group.
-                    _comissaoProduto = 0
-                    _comissaoServico = 0
+                    ' With no live tiers, both rates become 0 for a tiered group. A fixed group
+                    ' keeps the header rates loaded by CarregaVariaveisComissao.
+                    If _tipoComissao <> ComissaoTipoComissao.FIXA Then
+                        _comissaoProduto = 0
+                        _comissaoServico = 0
+                    End If
                 End If
             End If
             Return True
