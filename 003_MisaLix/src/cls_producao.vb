@@ -341,9 +341,9 @@ Public Class cls_producao
 
                         tableProduto = RealizaConecaoMysqlDataTable("select id, codigo, preco_compra, fator_conversao, und_venda from gw_produto where excluido = 0 and idloja='" & EscapaSql(_idLojaCadastro) & "' and codigo='" & EscapaSql(TableFictaTecnica.Rows(i).Item("codigo_insumo")) & "' order by id desc limit 1")
 
-                        Dim precoCusto As Double
-                        Dim fatorConversao As Double
-                        Dim undVenda As String
+                        Dim precoCusto As Double = 0
+                        Dim fatorConversao As Double = 0
+                        Dim undVenda As String = ""
 
                         If tableProduto.Rows.Count > 0 Then
 
@@ -808,7 +808,7 @@ Public Class cls_producao
                     Dim vQtdDias As String
                     Dim vDataVencimento As String
                     If tableProdutosProducao.Rows(i).Item("validade") <> "" Then
-                        If tableProdutosProducao.Rows(i).Item("validade") < Date.MinValue Then '0000-00-00
+                        If tableProdutosProducao.Rows(i).Item("validade") > Date.MinValue Then '0000-00-00
                             Dim vData As Date = FormatDateTime(tableProdutosProducao.Rows(i).Item("validade"), DateFormat.GeneralDate)
                             vQtdDias = DateDiff(DateInterval.Day, Date.Now.Date, vData)
                             vDataVencimento = vData
@@ -930,6 +930,8 @@ Public Class cls_producao
                     ' net of 0.8 - 0.08 = 0.72. A fixed loss of 0.05 gives 0.1 and a net of 0.7.
                     fPerda = (vQtdBrutaProdutoProducao / vQtdRendimentoReceita) * fPerda
                     fQtdLiq = fCustoBruto - fPerda
+                    fUnidadeVenda = ""
+                    fCustoBrutoFichaTecnica = 0
 
                     cadastroFichaTecnica.idLojaCadastro = idloja
                     TabelaFichaTecnicaEstoque = cadastroFichaTecnica.CarregaValorCustoInsumoComFicha(vTableFictaTecnica.Rows(i).Item("codigo_insumo"))
@@ -1127,7 +1129,7 @@ Public Class cls_producao
                     vCodigoProduto = vTableSelecionado.Rows(i).Item("codigo_produto")
                     vQtdBruta = vTableSelecionado.Rows(i).Item("qtd")
                     vQtdLiq = 0
-                    vDataBase = vTableSelecionado.Rows(0).Item("data_base")
+                    vDataBase = vTableSelecionado.Rows(i).Item("data_base")
 
                     'pesquisa Insumo do Produto 
                     vTableFichaTecnica = RealizaConecaoMysqlDataTable("select * from gw_estoque_fichatecnica where excluido=0 and idloja='" & EscapaSql(_idLojaCadastro) & "' and codigo_produtomaster='" & vCodigoProduto & "'")
@@ -1183,7 +1185,7 @@ Public Class cls_producao
                             ' destination sector.
                             historicoEstoque.Produto.SetorEstoque = _descricaoSetorEstoqueSaida
 
-                            historicoEstoque.Data.DataEstoque = vTableCalculoQtd.Rows(0).Item("data_base")
+                            historicoEstoque.Data.DataEstoque = vDataBase
 
                             historicoEstoque.DadosEstoque.NumeroReferencia = _numeroProducao
                             ' SAIDA with PRODUCAO_PRODUTO and the production number as reference
@@ -1191,7 +1193,7 @@ Public Class cls_producao
                             historicoEstoque.DadosEstoque.OperadorEstoque = OperadorEstoque.SAIDA
                             historicoEstoque.DadosEstoque.SetorOperacao = SetorOperacao.PRODUCAO_PRODUTO
                             historicoEstoque.DadosEstoque.SetorPerdaConsumo = ""
-                            historicoEstoque.DadosEstoque.DescricaoOperacao = "Produção Saída Nº: " & _numeroProducao & " Estoque Destino: " & _descricaoSetorEstoqueEntrada & vbCrLf & " Data Operação: " & Date.Now & " Data Estoque: " & vTableCalculoQtd.Rows(0).Item("data_base")
+                            historicoEstoque.DadosEstoque.DescricaoOperacao = "Produção Saída Nº: " & _numeroProducao & " Estoque Destino: " & _descricaoSetorEstoqueEntrada & vbCrLf & " Data Operação: " & Date.Now & " Data Estoque: " & vDataBase
 
                             'Gravar no Historico estoque
                             Try
@@ -1253,7 +1255,7 @@ Public Class cls_producao
                         Else
                             vValidade = ""
                         End If
-                        RealizaConecaoMysqlDataTable("update gw_estoque_producao set validade = '" & _dataVencimento & "' where numero_producao = '" & _numeroProducao & "' and codigo_produto = '" & vCodigoProduto & "'")
+                        RealizaConecaoMysqlDataTable("update gw_estoque_producao set validade = '" & vValidade & "' where idloja = '" & EscapaSql(_idLojaCadastro) & "' and numero_producao = '" & _numeroProducao & "' and codigo_produto = '" & vCodigoProduto & "'")
                     End If
                     tableFiltroProduto = Nothing
 
@@ -1487,7 +1489,7 @@ Public Class cls_producao
 
                     vQtdProduto = vTableListaProdutoProducao.Rows(0).Item("qtd")
 
-                    vRendimentoReceita = vTableListaFichaTecnica.Rows(i).Item("rendimento_receita")
+                    vRendimentoReceita = IIf(vTableListaFichaTecnica.Rows(i).Item("rendimento_receita") = 0, 1, vTableListaFichaTecnica.Rows(i).Item("rendimento_receita"))
 
                     vTableProdutoVenda = cadastroFichaTecnica.CarregaValorCustoInsumoComFicha(vTableListaFichaTecnica.Rows(i).Item("codigo_insumo"))
 
@@ -1548,6 +1550,7 @@ Public Class cls_producao
                     vPerda = vQtdPerda * vPrecoUnitario
 
                     vQtdLiq = vCustoBruto - vQtdPerda
+                    vTotal = If(vCustoBruto = 0, 0, vQtdPerda / vCustoBruto)
 
                     cadastroFichaTecnica.idLojaCadastro = idloja
                     vFichaTecnicaTotalNova = cadastroFichaTecnica.CalculaCustoBruto(vPrecoUnitario, vCustoBruto)
@@ -1981,8 +1984,8 @@ Public Class cls_producao
                                            vOperador_Finalizador,
                                            vDataHistorico,
                                            vSomaValorEstoqueAnterior,
-                                           vSomaValorEstoqueInformado,
                                            vSomaValorEstoqueAtual,
+                                           vSomaValorEstoqueInformado,
                                            vSomaTotal,
                                            vSomaEstoqueAnteriorHistorico,
                                            vSomaEstoqueAtualHistorico,
