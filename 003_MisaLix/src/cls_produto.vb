@@ -1419,7 +1419,7 @@ Public Class cls_produto
 
             Imposto.ICMSSN103.CSOSN = "103"
             Imposto.ICMSSN103.orig = _origemMercadoria
-            Imposto.ICMSSN103.GrupoIcms = "103=Tributada pelo Simples Nacional sem permissão de crédito"
+            Imposto.ICMSSN103.GrupoIcms = "103=Isenção do ICMS no Simples Nacional para faixa de receita bruta"
 
             Imposto.ICMSSN103.GravaImposto()
         Catch ex As Exception
@@ -1666,7 +1666,7 @@ Public Class cls_produto
                 End If
             End If
 
-            If _vUnCom <= 0 Then
+            If IsNumeric(_vUnCom) AndAlso CDbl(_vUnCom) <= 0 Then
                 If _ocorrencia = "" Then
                     _ocorrencia = "VALOR UNITÁRIO INVÁLIDO"
                 Else
