@@ -43,7 +43,7 @@ Partial Public Class cls_produto_venda
 
                     For vP = 0 To dtConsulta.Rows.Count - 1
 
-                        dtLista.Rows.Add(dtConsulta.Rows(0)("descricao"), dtConsulta.Rows(0)("grupo"), dtConsulta.Rows(0)("subgrupo"), dtConsulta.Rows(0)("und_compra"), FormataMoedaBrasil2CasasDecimais(dtConsulta.Rows(0)("Preco_compra")), IIf(dtConsulta.Rows(0)("fator_conversao") <= 0, 1, dtConsulta.Rows(0)("fator_conversao")), dtConsulta.Rows(0)("Und_Venda"))
+                        dtLista.Rows.Add(dtConsulta.Rows(vP)("descricao"), dtConsulta.Rows(vP)("grupo"), dtConsulta.Rows(vP)("subgrupo"), dtConsulta.Rows(vP)("und_compra"), FormataMoedaBrasil2CasasDecimais(dtConsulta.Rows(vP)("Preco_compra")), IIf(dtConsulta.Rows(vP)("fator_conversao") <= 0, 1, dtConsulta.Rows(vP)("fator_conversao")), dtConsulta.Rows(vP)("Und_Venda"))
 
                     Next
                 Else
@@ -196,11 +196,11 @@ Partial Public Class cls_produto_venda
                         System.IO.File.Delete(caminho & "\TXITENS.txt")
                     End If
 
-                    Dim arquivoTxt As New System.IO.StreamWriter(caminho & "\TXITENS.txt")
+                    Using arquivoTxt As New System.IO.StreamWriter(caminho & "\TXITENS.txt")
 
-                    arquivoTxt.Write(arquivo)
+                        arquivoTxt.Write(arquivo)
 
-                    arquivoTxt.Close()
+                    End Using
 
                     Return True
 
@@ -248,13 +248,13 @@ Partial Public Class cls_produto_venda
             End If
 
             'Excluindo
-            RealizaConecaoMysqlDataTable("update gw_produto set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',datahora='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and codigo='" & MySqlHelper.EscapeString(If(_codigoProduto, "")) & "'")
+            RealizaConecaoMysqlDataTable("update gw_produto set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & MySqlHelper.EscapeString(If(NomeUsuarioAbertura, "")) & "',datahora='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and codigo='" & MySqlHelper.EscapeString(If(_codigoProduto, "")) & "'")
 
             'Excluindo a ficha técnica do produto
-            RealizaConecaoMysqlDataTable("update gw_estoque_fichatecnica set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',datahora='" & ObterDataHoraPadraoMysql() & "' where idloja='" & _idLojaCadastro & "' and excluido=0 and codigo_produtomaster='" & MySqlHelper.EscapeString(If(_codigoProduto, "")) & "'")
+            RealizaConecaoMysqlDataTable("update gw_estoque_fichatecnica set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & MySqlHelper.EscapeString(If(NomeUsuarioAbertura, "")) & "',datahora='" & ObterDataHoraPadraoMysql() & "' where idloja='" & _idLojaCadastro & "' and excluido=0 and codigo_produtomaster='" & MySqlHelper.EscapeString(If(_codigoProduto, "")) & "'")
 
             'Excluindo o produto das fichas técnicas em que participa como insumo
-            RealizaConecaoMysqlDataTable("update gw_estoque_fichatecnica set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',datahora='" & ObterDataHoraPadraoMysql() & "' where idloja='" & _idLojaCadastro & "' and excluido=0 and codigo_insumo='" & MySqlHelper.EscapeString(If(_codigoProduto, "")) & "'")
+            RealizaConecaoMysqlDataTable("update gw_estoque_fichatecnica set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & MySqlHelper.EscapeString(If(NomeUsuarioAbertura, "")) & "',datahora='" & ObterDataHoraPadraoMysql() & "' where idloja='" & _idLojaCadastro & "' and excluido=0 and codigo_insumo='" & MySqlHelper.EscapeString(If(_codigoProduto, "")) & "'")
 
 
             Return True
@@ -309,7 +309,7 @@ Partial Public Class cls_produto_venda
 
                 Else
                     RealizaConecaoMysqlDataTable("insert into gw_produto_referencia (idloja,cnpj,codigo,codigo_produto,codigo_operador,nome_operador,datahora,razao_social,fator,und_compra,und_venda) " &
-                                              "values ('" & _idLojaCadastro & "','" & MySqlHelper.EscapeString(If(_cnpjFornecedorReferencia, "")) & "','" & MySqlHelper.EscapeString(If(_codigoReferenciaFornecedor, "")) & "','" & MySqlHelper.EscapeString(If(_codigoProduto, "")) & "','" & CodigoUsuarioAbertura & "','" & NomeUsuarioAbertura & "','" & ObterDataHoraPadraoMysql() & "','" & MySqlHelper.EscapeString(If(_razaoSocialFornecedor, "")) & "','" & FormataMoedaMysql3CasasDecimais(_fatorReferenciaFornecedor) & "','" & MySqlHelper.EscapeString(If(_fornecedorUndCompra, "")) & "','" & MySqlHelper.EscapeString(If(FornecedorUndVenda, "")) & "')")
+                                              "values ('" & _idLojaCadastro & "','" & MySqlHelper.EscapeString(If(_cnpjFornecedorReferencia, "")) & "','" & MySqlHelper.EscapeString(If(_codigoReferenciaFornecedor, "")) & "','" & MySqlHelper.EscapeString(If(_codigoProduto, "")) & "','" & CodigoUsuarioAbertura & "','" & MySqlHelper.EscapeString(If(NomeUsuarioAbertura, "")) & "','" & ObterDataHoraPadraoMysql() & "','" & MySqlHelper.EscapeString(If(_razaoSocialFornecedor, "")) & "','" & FormataMoedaMysql3CasasDecimais(_fatorReferenciaFornecedor) & "','" & MySqlHelper.EscapeString(If(_fornecedorUndCompra, "")) & "','" & MySqlHelper.EscapeString(If(FornecedorUndVenda, "")) & "')")
 
                 End If
 
