@@ -132,7 +132,7 @@ Public Class cls_promocao_cupom
 
             ' Rows are matched by numero_promocao alone. Booleans concatenate as True/False, which
             ' MySQL reads as 1/0.
-            RealizaConecaoMysqlDataTable("update gw_promocao_cupom set codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & TextoSql(NomeUsuarioAbertura) & "',datahora='" & ObterDataAtualPadraoMysql() & "',numero_caixa='" & NumeroCaixa & "',ativo=" & _ativo & ",porcentagem='" & FormataMoedaMysql(_taxaCupom) & "',por_grupo=" & _porGrupo & ",descricao1='" & TextoSql(_descricao1) & "',descricao2='" & TextoSql(_descricao2) & "',descricao3='" & TextoSql(_descricao3) & "',dias='" & _diasVencimento & "' where numero_promocao='" & _numeroPromocao & "'")
+            RealizaConecaoMysqlDataTable("update gw_promocao_cupom set codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & TextoSql(NomeUsuarioAbertura) & "',datahora='" & ObterDataHoraPadraoMysql() & "',numero_caixa='" & NumeroCaixa & "',ativo=" & _ativo & ",porcentagem='" & FormataMoedaMysql(_taxaCupom) & "',por_grupo=" & _porGrupo & ",descricao1='" & TextoSql(_descricao1) & "',descricao2='" & TextoSql(_descricao2) & "',descricao3='" & TextoSql(_descricao3) & "',dias='" & _diasVencimento & "' where numero_promocao='" & _numeroPromocao & "'")
 
             If _porGrupo = True Then
                 idGrupoSubGrupo = 0
@@ -209,7 +209,7 @@ Public Class cls_promocao_cupom
             Dim tipoDataSelecionada As String = "emissao_data_base"
 
             idLoja = Split(idLojaSelecionada, "|")
-            If idLoja.Length <= 0 Then
+            If idLoja.Length <= 0 OrElse idLojaSelecionada = "" Then
                 Throw New Exception("Nenhum empresa selecionada!")
             End If
 
