@@ -93,9 +93,9 @@ Public Class cls_relatorio_posicao_estoque
             utilitarios.BarraProgressoEditaValor(1, 1, "Selecionando os produtos...")
             '
             Select Case descricaoRelatorio
-                ' Both report names apply the same sale-unit columns. The filter also applies to
-                ' the per-product lookup, so the newest entry that itself meets it is the one
-                ' taken.
+                ' Both report names apply the same sale-unit columns. The filter is also checked
+                ' against the newest entry per product, so a product is kept only when that
+                ' entry meets it.
                 Case "Listagem de Estoque Abaixo do Mínimo Unidade Venda", "Listagem de Estoque Abaixo do Mínimo Unidade Compra"
                     '
                     ComplementoKardex = " and estoque_minimo_venda>0 and estoque_diferenca_venda<=0"
@@ -148,14 +148,14 @@ Public Class cls_relatorio_posicao_estoque
                 '
                 utilitarios.BarraProgressoEditaValor(dtHistoricoGrid.Rows.Count, i + 1, "Selecionando os produtos...")
                 '
-                dtHistorico = RealizaConecaoMysqlDataTable("select * from gw_historico_estoque" &
+                dtHistorico = RealizaConecaoMysqlDataTable("select * from (select * from gw_historico_estoque" &
                                                            " where " &
                                                            "idloja='" & _idLojaCadastro & _
                                                            "' and codigo_produto='" & dtHistoricoGrid.Rows(i)("codigo_produto").ToString.Replace("\", "\\").Replace("'", "''") & _
                                                            "' and data<='" & FormataDataMysql(dataEstoque) & _
                                                            "' and setor_estoque='" & dtHistoricoGrid.Rows(i)("setor_estoque").ToString.Replace("\", "\\").Replace("'", "''") & "'" & _
-                                                            ComplementoKardex & " order by data desc,id desc" &
-                                                            " limit 0,1")
+                                                            " order by data desc,id desc" &
+                                                            " limit 0,1) as ultimo where 1=1" & ComplementoKardex)
                 ' Each pass adds at most one row: the newest entry for that product and sector on
                 ' or before the date, with id breaking ties on the same date. An empty table takes
                 ' its columns from the first merged result.
