@@ -348,8 +348,8 @@ Public Class cls_requisicao_estoque
 
             dtInformacoesProdutosTodos = RealizaConecaoMysqlDataTable("SELECT codigo_produto, qtd_informada, unidade_selecionada, datahora, nome_operador, " &
                                                          "numero_requisicao, nome_operadorsolicitante, data_base, idloja, tipo_operacao, setor_consumo, observacao " &
-                                                        "FROM gw_requisicaolancamento WHERE excluido = 0 AND idloja = '" & DadosGerais.IdLojaCadastro & "' " &
-                                                         "AND finalizado = 1 AND retorno = 1 ORDER BY numero_requisicao ASC")
+                                                        "FROM gw_requisicaolancamento WHERE excluido = 0 AND " & If(vUnidade = "", "idloja = '" & DadosGerais.IdLojaCadastro & "' " &
+                                                         "AND finalizado = 1 AND retorno = 1", "numero_requisicao in (" & NumeroRequisicao & ")") & " ORDER BY numero_requisicao ASC")
 
             If dtInformacoesProdutosTodos.Rows.Count > 0 Then
                 For k As Integer = 0 To dtInformacoesProdutosTodos.Rows.Count - 1
@@ -810,7 +810,9 @@ Public Class cls_requisicao_estoque
                         historicoEstoque = New cls_historico_estoque
                     End If
 
-                    historicoEstoque.Produto.NomeFantasiaEmpresaOperacao = DadosGerais.UtilitariosBarra.ObterNomeEmpresaPeloCodigoInformado(CInt(DadosGerais.IdLojaCadastro))
+                    If Not IsNothing(DadosGerais.UtilitariosBarra) Then
+                        historicoEstoque.Produto.NomeFantasiaEmpresaOperacao = DadosGerais.UtilitariosBarra.ObterNomeEmpresaPeloCodigoInformado(CInt(DadosGerais.IdLojaCadastro))
+                    End If
 
                     Resultado = dtInformacoes.Rows(i).Item("tipo_operacao")
 
@@ -1084,7 +1086,7 @@ Public Class cls_requisicao_estoque
             End If
 
             dtInformacoes = New DataTable
-            dtInformacoes = RealizaConecaoMysqlDataTable("SELECT * FROM gw_requisicaolancamento WHERE excluido=0 AND finalizado=1 AND idloja='" & DadosGerais.IdLojaCadastro & "' AND numero_requisicao='" & DadosGerais.NumeroRequisicao & "' LIMIT 0,1")
+            dtInformacoes = RealizaConecaoMysqlDataTable("SELECT * FROM gw_requisicaolancamento WHERE excluido=0 AND finalizado=1 AND idloja='" & DadosGerais.IdLojaCadastro & "' AND numero_requisicao='" & DadosGerais.NumeroRequisicao & "'")
 
             If dtInformacoes.Rows.Count > 0 Then
                 For i = 0 To dtInformacoes.Rows.Count - 1
@@ -1408,7 +1410,7 @@ Public Class cls_requisicao_estoque
         Try
             dtInformacoes = RealizaConecaoMysqlDataTable("SELECT observacao FROM gw_requisicaolancamento WHERE excluido = 0 AND idloja = '" & EscapaTexto(DadosGerais.IdLojaCadastro) & "' AND numero_requisicao = '" & EscapaTexto(DadosGerais.NumeroRequisicao) & "'")
             If dtInformacoes.Rows.Count <> 0 Then
-                vObservacao = dtInformacoes(0)(0)
+                vObservacao = dtInformacoes.Rows(0)(0)
             End If
 
             Return vObservacao
@@ -1567,7 +1569,7 @@ Public Class cls_requisicao_estoque
 
                     SubTotal = SubTotal + ValorEstoque
 
-                    vTabela.Rows.Add(vSetorOrigem, vSetorDestino, vCodigoProduto, vDescricaoProduto, Fator, fator_compra, ValorFator,
+                    vTabela.Rows.Add(vSetorOrigem, vSetorDestino, vCodigoProduto, vDescricaoProduto, preco_compra, fator_compra, ValorFator,
                     qtd_estoqueVenda, qtd_difEstoqueCompra, qtd_difEstoque, vUnidade_Sub, ValorEstoque, SubTotal)
 
                 Next
@@ -1657,8 +1659,8 @@ Public Class cls_requisicao_estoque
                                                  "qtd_difestoquevenda = '" & FormataMoedaMysql(qtdDifEstoqueVenda) & "', " &
                                                  "qtd_difestoquecompra = '" & FormataMoedaMysql(qtdDifEstoque) & "'," &
                                                  "datahora = '" & ObterDataHoraPadraoMysql() & "', " &
-                                                 "codigo_operador = '" & CodigoUsuarioAbertura & "', " &
-                                                 "nome_operador = '" & NomeUsuarioAbertura & "' " &
+                                                 "codigo_operador = '" & EscapaTexto(CodigoUsuarioAbertura) & "', " &
+                                                 "nome_operador = '" & EscapaTexto(NomeUsuarioAbertura) & "' " &
                                                  "WHERE excluido=0 AND idloja='" & DadosGerais.IdLojaCadastro & "' AND numero_requisicao='" & DadosGerais.NumeroRequisicao & "' AND codigo_produto = '" & dtInformacoesProdutos.Rows(i).Item("codigo_produto") & "'")
 
                 Next
@@ -1702,7 +1704,7 @@ Public Class cls_requisicao_estoque
                                 qtd_estoquecompras = historicoEstoque.Produto.QtdUndCompra
                                 qtd_estoquevenda = historicoEstoque.Produto.QtdUndVenda
 
-                                qtd_difestoquecompra = historicoEstoque.Produto.QtdUndCompra - (CDbl(dtInformacoesProdutos.Rows(i).Item("qtd_total"))) * (CDbl(dtInformacoesVenda.Rows(0).Item("fator_conversao")))
+                                qtd_difestoquecompra = historicoEstoque.Produto.QtdUndCompra - (CDbl(dtInformacoesProdutos.Rows(i).Item("qtd_total"))) / (CDbl(dtInformacoesVenda.Rows(0).Item("fator_conversao")))
                                 qtd_difestoquevenda = historicoEstoque.Produto.QtdUndVenda - (CDbl(dtInformacoesProdutos.Rows(i).Item("qtd_total")))
 
                             Else
@@ -1724,7 +1726,7 @@ Public Class cls_requisicao_estoque
                                                      "qtd_entrada_compra_atual = '" & FormataMoedaMysql(qtd_estoquecompras) & "'," &
                                                      "datahora = '" & ObterDataHoraPadraoMysql() & "', " &
                                                      "codigo_operador = '" & CodigoUsuarioAbertura & "', " &
-                                                     "nome_operador = '" & NomeUsuarioAbertura & "' " &
+                                                     "nome_operador = '" & EscapaTexto(NomeUsuarioAbertura) & "' " &
                                                      "WHERE excluido=0 AND idloja='" & DadosGerais.IdLojaCadastro & "' AND numero_requisicao='" & DadosGerais.NumeroRequisicao & "' AND codigo_produto = '" & dtInformacoesProdutos.Rows(i).Item("codigo_produto") & "'")
 
                     Next
@@ -1749,7 +1751,7 @@ Public Class cls_requisicao_estoque
                     RealizaConecaoMysqlDataTable("UPDATE gw_requisicaolancamento SET total_requisicao = '" & FormataMoedaMysql(vValorTotal) & "'," &
                                                  "datahora = '" & ObterDataHoraPadraoMysql() & "', " &
                                                  "codigo_operador = '" & CodigoUsuarioAbertura & "', " &
-                                                 "nome_operador = '" & NomeUsuarioAbertura & "' " &
+                                                 "nome_operador = '" & EscapaTexto(NomeUsuarioAbertura) & "' " &
                                                  "WHERE excluido=0 AND idloja='" & DadosGerais.IdLojaCadastro & "' AND numero_requisicao='" & DadosGerais.NumeroRequisicao & "' AND codigo_produto = '" & dtInformacoesTotal.Rows(i).Item("codigo_produto") & "'")
 
                 Next
