@@ -325,7 +325,7 @@ Public Class cls_revenda
             objDataTableRetorno.Columns.Add("nome_operador", GetType(String))
 
             'Carrega Objeto
-            objDataTable = RealizaConecaoMysqlDataTable("SELECT id, tipo_empresa, fantasia, razao, data_alteracao, nome_operador FROM gw_revenda WHERE excluido = 0 AND desativado = 0 ")
+            objDataTable = RealizaConecaoMysqlDataTable("SELECT id, tipo_empresa, fantasia, razao, data_alteracao, nome_operador FROM gw_revenda WHERE excluido = 1 AND desativado = 0 ")
 
             If objDataTable.Rows.Count > 0 Then
                 For i As Integer = 0 To objDataTable.Rows.Count - 1
