@@ -123,9 +123,9 @@ Public Class cls_rpt_compras
                     ' Leaving vUnCom out of the grouping merges lines with different prices into
                     ' one row. The average is then rebuilt from the summed values further down.
                     If (Me.Filtro.CalcularPelaMedia) Then
-                        order = " group by identradanfe,codigo_produto,vUnCom"
-                    Else
                         order = " group by identradanfe,codigo_produto"
+                    Else
+                        order = " group by identradanfe,codigo_produto,vUnCom"
                     End If
 
                 Case "Compras por Produto Listagem"
@@ -285,7 +285,7 @@ Public Class cls_rpt_compras
 
                 If gerarComProduto = False Then
 
-                    valor_acrescimo = CDbl(tabela.Rows(i)("acrescimo")) + CDbl(tabela.Rows(i)("valor_seguro")) + CDbl(tabela.Rows(i)("valor_outros")) + CDbl(tabela.Rows(i)("acrescimo")) + CDbl(tabela.Rows(i)("valor_imposto_importacao")) + CDbl(tabela.Rows(i)("valor_ipi"))
+                    valor_acrescimo = CDbl(tabela.Rows(i)("acrescimo")) + CDbl(tabela.Rows(i)("valor_seguro")) + CDbl(tabela.Rows(i)("valor_outros")) + CDbl(tabela.Rows(i)("valor_imposto_importacao")) + CDbl(tabela.Rows(i)("valor_ipi"))
                     valor_desconto = CDbl(tabela.Rows(i)("desconto")) + CDbl(tabela.Rows(i)("valor_desconto_nota"))
                     ' V.Produto is total_nfe + discounts − (additions + ST + freight). Example:
                     ' total 1000, discounts 50, additions 30, ST 20, freight 10 gives 1000 + 50 −
