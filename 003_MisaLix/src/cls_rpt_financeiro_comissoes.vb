@@ -246,13 +246,15 @@ Public Class cls_rpt_financeiro_comissoes
             If setorIndividual = True And dtResultado.Rows.Count > 0 Then
                 dt = MdlFuncoesGerais.RealizaConecaoMysqlDataTable("select * from gw_comissao_setor where excluido=0 and idloja='" & idLojaSetorComissao & "' order by setor_garcom desc")
                 If dt.Rows.Count > 0 Then
+                    Dim quantidadeLinhasOriginais As Integer = dtResultado.Rows.Count
                     For p = 0 To dt.Rows.Count - 1
                         If Not IsNothing(Filtro.Utilitarios) Then
                             Filtro.Utilitarios.BarraProgressoEditaValor(dt.Rows.Count, p + 1, "Carregando Setores de Comissão aguarde...")
                         End If
                         If dt.Rows(p).Item("setor_garcom") = "1" Then
                             'Criar Setor de Comissão
-                            For c = 0 To dtResultado.Rows.Count - 1
+                            valorSetorComissao = 0
+                            For c = 0 To quantidadeLinhasOriginais - 1
                                 valorSetorComissao = valorSetorComissao + dtResultado.Rows(c).Item("Total").ToString()
                                 Dim valor As Double = 0.0F
                                 valorComissao = dt.Rows(p).Item("valor")
