@@ -1083,7 +1083,7 @@ Partial Public Class cls_rpt_financeiro_dre
                                     Next
                                     If Not jack Then
                                         DreTable.Rows.Add(ordemPlano, (("           >") & tabelaLivroTemp.Rows(j)(PlanoAuxCustoVendaBensDireitos1)), utilitariosClasse.ObterNomeMesPeloNumeroMes(tabelaLivroTemp.Rows(j)("mes")), CDbl(tabelaLivroTemp.Rows(j)("total")), tabelaLivroTemp.Rows(j)("mes"), percentualPlano, tabelaLivroTemp.Rows(j)(PlanoAuxCustoVendaBensDireitos1), ("           >") & tabelaLivroTemp.Rows(j)(PlanoAuxCustoVendaBensDireitos1) & ("(-) Custo da Venda de Bens e Direitos do Ativo Não Circulante"))
-                                        ordemPlano = FormataMoedaBrasil2CasasDecimais(ordemPlano + 0.1)
+                                        ordemPlano = FormataMoedaBrasil3CasasDecimais(ordemPlano + 0.001)
                                     End If
                                     jack = False
                                 End If
@@ -1355,17 +1355,17 @@ Partial Public Class cls_rpt_financeiro_dre
 
                     planoAux = DreTable.Rows(r)("Descrição").ToString
 
-                    If DreTable.Rows(r)("Descrição").ToString = planoAux Then
+                    If DreTable.Rows(r)("Descrição").ToString = planoAux And DreTable.Rows(r)("calculado") = False Then
 
                         For u = 0 To DreTable.Rows.Count - 1
-                            If DreTable.Rows(r)("Mês").ToString = DreTable.Rows(u)("Mês").ToString And DreTable.Rows(u)("Descrição").ToString = planoAux And DreTable.Rows(r)("calculado") = False Then
-                                valorSomaTotal += CDbl(DreTable.Rows(r)("Valor"))
+                            If DreTable.Rows(u)("Mês").ToString <> "Total" AndAlso DreTable.Rows(u)("Descrição").ToString = planoAux AndAlso DreTable.Rows(u)("Categoria").ToString = DreTable.Rows(r)("Categoria").ToString AndAlso DreTable.Rows(u)("calculado") = False Then
+                                valorSomaTotal += CDbl(DreTable.Rows(u)("Valor"))
 
-                                DreTable.Rows(r)("calculado") = True
+                                DreTable.Rows(u)("calculado") = True
                             End If
                         Next
 
-                        ' One total row is appended for every row present when the loop started,
+                        ' One total row is appended for each line present when the loop started,
                         ' account sub-lines included.
                         DreTable.Rows.Add(DreTable.Rows(r)("Contador").ToString(), planoAux, "Total", valorSomaTotal, 14, 0, "", DreTable.Rows(r)("Categoria").ToString())
                     End If
