@@ -123,14 +123,14 @@ Public Class cls_setor_estoque
             _desativadoEnabled = 0
             If drSetor.Rows.Count > 0 Then
                 _NomeSetor = drSetor.Rows(0).Item("descricao")
-                _desativado = IIf(drSetor.Rows(0).Item("desativado") = 1, True, False)
+                _desativado = IIf(drSetor.Rows(0).Item("desativado") = 1, 1, 0)
                 ' The principal sector can be neither renamed nor disabled.
                 If drSetor.Rows(0).Item("principal") = 1 Then
-                    _NomeSetorEnable = -1
-                    _desativadoEnabled = -1
-                Else
                     _NomeSetorEnable = 0
                     _desativadoEnabled = 0
+                Else
+                    _NomeSetorEnable = -1
+                    _desativadoEnabled = -1
                 End If
 
                 sql = "select setor_estoque from gw_historico_estoque where setor_estoque = '" + Escapar(_NomeSetor) + "' and idloja = '" + Escapar(_idLojaCadastro) + "' order by id desc limit 1"
@@ -140,7 +140,7 @@ Public Class cls_setor_estoque
                 ' A sector already named in stock history keeps its name locked, because the
                 ' history rows refer to it by name.
                 If drVerificaSetorEstoque.Rows.Count > 0 Then
-                    _NomeSetorEnable = -1
+                    _NomeSetorEnable = 0
                 End If
 
             End If
@@ -305,9 +305,8 @@ Public Class cls_setor_estoque
             ' the shared UPDATE below.
             If _codigoSetorEstoque = "" Then 'GRAVAR NOVO
                 'INSERE UM VALOR BASICO
-                RealizaConecaoMysqlDataTable("INSERT INTO gw_setores_estoque (idLoja, datahora, nome_operador, codigo_operador) VALUES ('" + Escapar(_idLojaCadastro) + "', '" & ObterDataHoraPadraoMysql() & "', '" & Escapar(NomeUsuarioAbertura) & "', '" & Escapar(CodigoUsuarioAbertura) & "')")
-                'RESGATA O ULTIMO CODIGO DA TABELA
-                dt = RealizaConecaoMysqlDataTable("SELECT id FROM gw_setores_estoque WHERE excluido = 0 AND idloja = '" + Escapar(_idLojaCadastro) + "' ORDER BY id desc limit 0,1")
+                'RESGATA O CODIGO GERADO PELO PROPRIO INSERT
+                dt = RealizaConecaoMysqlDataTable("INSERT INTO gw_setores_estoque (idLoja, datahora, nome_operador, codigo_operador) VALUES ('" + Escapar(_idLojaCadastro) + "', '" & ObterDataHoraPadraoMysql() & "', '" & Escapar(NomeUsuarioAbertura) & "', '" & Escapar(CodigoUsuarioAbertura) & "'); SELECT LAST_INSERT_ID() AS id")
                 If dt.Rows.Count > 0 Then
                     'BUSCA O CODIGO JA GERADO PARA USAR NO UPDATE
                     _codigoSetorEstoque = dt.Rows(0)("id")
