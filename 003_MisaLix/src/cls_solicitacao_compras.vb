@@ -894,7 +894,7 @@ Public Class cls_solicitacao_compras
             dttX = RealizaConecaoMysqlDataTable("SELECT id FROM gw_compras_solicitacao WHERE excluido = 0 AND idloja = '" & idloja & "' AND numero_caixa='" & NumeroCaixa & "' AND numero_solicitacao = '" & _numero_solicitacao & "' ORDER BY id desc limit 0,1")
             If dttX.Rows.Count <= 0 Then
                 MsgBox("Não foi possível encontrar o id da solicitação na função de gravação de solicitação!", vbCritical + vbOKOnly, "Gw")
-                Return ""
+                Return 0
             End If
 
             Dim idSolicitacao As Double = dttX.Rows(0)("id")
