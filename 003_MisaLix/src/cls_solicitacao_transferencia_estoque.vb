@@ -1082,7 +1082,7 @@ Public Class cls_solicitacao_transferencia_estoque
             ' CarregaInformacoesSolicitacao read it from any single row.
             RealizaConecaoMysqlDataTable("UPDATE gw_estoque_transferencia_solicitacao SET codigo_produto = '" & _codigo_produto & "', " _
                                        & "descricao = '" & EscapaTextoMysql(_descricao) & "', und_selecionado = '" & _und_selecionado & "', " _
-                                       & "fator_compra= '" & _fator_compra & "', fator_venda= '" & _fator_venda & "', " _
+                                       & "fator_compra= '" & _fator_compra.ToString(System.Globalization.CultureInfo.InvariantCulture) & "', fator_venda= '" & _fator_venda & "', " _
                                        & "estoque_compra_anterior= '" & FormataMoedaMysql4CasasDecimais(_estoque_compra_anterior) & "', estoque_venda_anterior= '" & FormataMoedaMysql4CasasDecimais(_estoque_venda_anterior) & "', " _
                                        & "qtd_solicitada_compra= '" & FormataMoedaMysql4CasasDecimais(_qtd_solicitada_compra) & "', qtd_solicitada_venda= '" & FormataMoedaMysql4CasasDecimais(_qtd_solicitada_venda) & "', " _
                                        & "und_compra= '" & EscapaTextoMysql(_und_compra) & "', " _
