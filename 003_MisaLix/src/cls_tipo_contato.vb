@@ -195,14 +195,16 @@ Public Class cls_tipo_contato
                 "UPDATE gw_tipo_telefone " & _
                 "SET tipo_contato = '" & EscaparSql(Trim(RemoveAcentos(UCase(_DescricaoTipoContato)))) & "', " & _
                 "datahora = '" & ObterDataHoraPadraoMysql() & "', " & _
-                "codigo_operador = '" & CodigoUsuarioAbertura & "', " & _
-                "nome_operador = '" & NomeUsuarioAbertura & "' WHERE id = '" & EscaparSql(_CodigoTipoContato) & "'" _
+                "codigo_operador = '" & EscaparSql(CodigoUsuarioAbertura) & "', " & _
+                "nome_operador = '" & EscaparSql(NomeUsuarioAbertura) & "' WHERE id = '" & EscaparSql(_CodigoTipoContato) & "'" _
             )
 
             ' For a new type this is the id just read back.
             gravar = _CodigoTipoContato
 
         Catch ex As Exception
+
+            Throw New ArgumentException(ex.Message)
 
         End Try
     End Function
