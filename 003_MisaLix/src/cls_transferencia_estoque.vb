@@ -1043,7 +1043,7 @@ Public Class cls_transferencia_estoque
                     If table.Rows(i)("und_selecionado") = 1 Then 'COMPRA
                         valor = CDbl(FormataMoedaBrasil2CasasDecimais((table.Rows(i)("preco_compra") / table.Rows(i)("fator_compra")))) * CDbl(table.Rows(i)("qtdinformada_fator_venda"))
                     Else 'VENDA
-                        valor = FormataMoedaBrasil2CasasDecimais((table.Rows(i)("preco_compra")))
+                        valor = CDbl(FormataMoedaBrasil2CasasDecimais((table.Rows(i)("preco_compra")))) * CDbl(table.Rows(i)("qtdinformada_fator_venda"))
                     End If
                     resposta += CDbl(FormataMoedaBrasil2CasasDecimais(valor))
                 Next
