@@ -45,10 +45,10 @@ Public Class cls_utilitarios_arquivo
 
             'The path of the file saved on the web server
 
-            Dim brs As New WebBrowser
+            Using brs As New WebBrowser
             ' The server runs the folder-creation script when this page is requested, so the
             ' request itself is the action.
-            brs.Navigate("http://" & MdlFuncoesGerais.ServidorBancoGw & ":" & MdlFuncoesGerais.PortaWamp & "/Gwfuncoes/criapasta.php?caminho=" & nomeDiretorio)
+            brs.Navigate("http://" & MdlFuncoesGerais.ServidorBancoGw & ":" & MdlFuncoesGerais.PortaWamp & "/Gwfuncoes/criapasta.php?caminho=" & Uri.EscapeDataString(nomeDiretorio))
 
             ' Blocks the caller until the page loads. DoEvents keeps the UI responsive but lets
             ' other UI events run inside this call.
@@ -59,6 +59,7 @@ Public Class cls_utilitarios_arquivo
 
             ' Returns True whenever loading completes, whatever the script's response says.
             Return True
+            End Using
 
         Catch ex As Exception
             Throw New Exception(ex.Message)
