@@ -29,10 +29,13 @@ Public Class cls_utilitarios_pdf
             If File.Exists(arquivoPdf) Then
 
                 reader = New PdfReader(arquivoPdf)
+                Dim fluxo As FileStream = Nothing
+                Try
                 ' Only the size of page 1 sets the scale and position, so every page gets the same
                 ' placement.
                 pagerect = reader.GetPageSizeWithRotation(1)
-                stamper = New PdfStamper(reader, New FileStream(caminhoImagem, FileMode.Create))
+                fluxo = New FileStream(caminhoImagem, FileMode.Create)
+                stamper = New PdfStamper(reader, fluxo)
                 'capturando arquivo de imagem para marca dágua
                 marcadagua = iTextSharp.text.Image.GetInstance(Application.StartupPath & "\nfeMsg.png")
 
@@ -67,6 +70,11 @@ Public Class cls_utilitarios_pdf
 
                 'finalizando operação de inserir marca dágua
                 stamper.Close()
+                Catch
+                    If fluxo IsNot Nothing Then fluxo.Close()
+                    reader.Close()
+                    Throw
+                End Try
                 ' The stamper is closed first so the work file is complete before it replaces the
                 ' original.
                 reader.Close()
@@ -102,15 +110,17 @@ Public Class cls_utilitarios_pdf
             End If
 
             Dim document As New Document
-            Dim copy As New PdfCopy(document, New IO.FileStream(caminhoSaida, IO.FileMode.Create))
+            Dim saida As New IO.FileStream(caminhoSaida, IO.FileMode.Create)
+            Dim copy As New PdfCopy(document, saida)
             Dim form As PRAcroForm
 
 
             'arquivos que serão juntados
             Dim arquivos() As String = Split(arquivosPdf, "|")
-            Dim Reader As PdfReader
+            Dim Reader As PdfReader = Nothing
 
             'abrindo documento
+            Try
             document.Open()
 
 
@@ -132,11 +142,17 @@ Public Class cls_utilitarios_pdf
                     copy.CopyAcroForm(Reader)
                 Next
                 Reader.Close()
+                Reader = Nothing
             Next
 
             'fecha os arquivos
             copy.Close()
             document.Close()
+            Catch
+                If Reader IsNot Nothing Then Reader.Close()
+                saida.Close()
+                Throw
+            End Try
 
         Catch ex As Exception
             Throw New Exception(ex.Message)
