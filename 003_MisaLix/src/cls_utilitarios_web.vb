@@ -231,6 +231,14 @@ Public Class cls_utilitarios_web
     End Function
 
     ''' <summary>
+    ''' Encodes one query-string value. Nothing becomes an empty string, as in a plain concatenation.
+    ''' </summary>
+    Private Function CodificaUrl(ByVal valor As String) As String
+        If valor Is Nothing Then Return ""
+        Return Uri.EscapeDataString(valor)
+    End Function
+
+    ''' <summary>
     ''' Asks the map service for the coordinates, distance and average time from the company address
     ''' to the customer. Street, neighbourhood and city go without accents. The request is a POST
     ''' with everything in the query string and no body.
@@ -238,7 +246,7 @@ Public Class cls_utilitarios_web
     Public Function ObterLatitudeLongitude() As Boolean
         Try
 
-            Dim request As HttpWebRequest = DirectCast(WebRequest.Create("http://" & ServidorBancoGw & ":" & PortaWamp & "/GwMapDeliveryPhp/clientes.php?acao=OBTER LATITUDE LONGITUDE&idloja=" & Idloja & "&endereco=" & RemoveAcentos(_endereco) & "&numero=" & _enderecoNumero & "&bairro=" & RemoveAcentos(_bairro) & "&cidade=" & RemoveAcentos(_cidade) & "&enderecoEmpresa=" & EnderecoEmpresa & " " & NumeroEmpresa & "," & BairroEmpresa & "," & CidadeEmpresa), HttpWebRequest)
+            Dim request As HttpWebRequest = DirectCast(WebRequest.Create("http://" & ServidorBancoGw & ":" & PortaWamp & "/GwMapDeliveryPhp/clientes.php?acao=OBTER LATITUDE LONGITUDE&idloja=" & Idloja & "&endereco=" & CodificaUrl(RemoveAcentos(_endereco)) & "&numero=" & CodificaUrl(_enderecoNumero) & "&bairro=" & CodificaUrl(RemoveAcentos(_bairro)) & "&cidade=" & CodificaUrl(RemoveAcentos(_cidade)) & "&enderecoEmpresa=" & EnderecoEmpresa & " " & NumeroEmpresa & "," & BairroEmpresa & "," & CidadeEmpresa), HttpWebRequest)
             request.ContentType = "application/json; charset=utf-8"
             request.Accept = "application/json, text/javascript, */*"
             request.Method = "POST"
@@ -288,7 +296,7 @@ Public Class cls_utilitarios_web
     Public Function VerificaAreaAtendimento() As Boolean
         Try
 
-            Dim request As HttpWebRequest = DirectCast(WebRequest.Create("http://" & ServidorBancoGw & ":" & PortaWamp & "/GwMapDeliveryPhp/clientes.php?acao=VERIFICA ATENDIMENTO CLIENTE&idloja=" & Idloja & "&endereco=" & _endereco & "&numero=" & _enderecoNumero & "&bairro=" & _bairro & "&cidade=" & _cidade & "&enderecoEmpresa=" & EnderecoEmpresa & " " & NumeroEmpresa & "," & BairroEmpresa & "," & CidadeEmpresa), HttpWebRequest)
+            Dim request As HttpWebRequest = DirectCast(WebRequest.Create("http://" & ServidorBancoGw & ":" & PortaWamp & "/GwMapDeliveryPhp/clientes.php?acao=VERIFICA ATENDIMENTO CLIENTE&idloja=" & Idloja & "&endereco=" & CodificaUrl(_endereco) & "&numero=" & CodificaUrl(_enderecoNumero) & "&bairro=" & CodificaUrl(_bairro) & "&cidade=" & CodificaUrl(_cidade) & "&enderecoEmpresa=" & EnderecoEmpresa & " " & NumeroEmpresa & "," & BairroEmpresa & "," & CidadeEmpresa), HttpWebRequest)
             request.ContentType = "application/json; charset=utf-8"
             request.Accept = "application/json, text/javascript, */*"
             request.Method = "POST"
@@ -423,6 +431,7 @@ Public Class cls_utilitarios_web
     ''' </summary>
     Public Function ExportaProdutoEcommerce(ByVal produto As Boolean, ByVal pagamento As Boolean) As Boolean
 
+        Dim writer As XmlTextWriter = Nothing
         Try
             ' The folder is wiped on every call, so the zip holds only this run's XML and images.
             ' Files from an earlier export are lost.
@@ -452,7 +461,7 @@ Public Class cls_utilitarios_web
 
             ' WriteStartDocument(True) marks the XML standalone. Encoding.UTF8 also writes a
             ' byte-order mark at the start of the file.
-            Dim writer As New XmlTextWriter(nomeArquivoComCaminho, System.Text.Encoding.UTF8)
+            writer = New XmlTextWriter(nomeArquivoComCaminho, System.Text.Encoding.UTF8)
             writer.WriteStartDocument(True)
             writer.Formatting = System.Xml.Formatting.Indented
             writer.Indentation = 2
@@ -747,6 +756,7 @@ Public Class cls_utilitarios_web
 
             Return True
         Catch ex As Exception
+            If writer IsNot Nothing Then writer.Close()
             Throw New Exception(ex.Message)
         End Try
     End Function
