@@ -202,7 +202,7 @@ Namespace evrafenDataSet1TableAdapters
                 "_pedido, forma_pagamento, grupo, idloja_pedido, nome_operador, numero_cotacao, n"& _ 
                 "umero_pedido, observacao_estoque, previsao_entrega, qtd, razao_fornecedor, razao"& _ 
                 "_pedido, subgrupo, subtotal, telefone, total, und_compra, unitario, valor_minimo"& _ 
-                " FROM gw_compras_pedido"
+                ", id FROM gw_compras_pedido"
             Me._commandCollection(0).CommandType = Global.System.Data.CommandType.Text
         End Sub
         
