@@ -338,6 +338,7 @@ Public Class frm_arquivo_digital_alterar
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Gw")
                 cadastroArquivoDigital = Nothing
+                Return False
             End Try
             cadastroArquivoDigital = Nothing
             Return True
