@@ -649,7 +649,7 @@ Public Class frm_bilheteiro_show
             End If
             If MsgBox("Você confirma a exclusão deste modelo " & cmbModelosIngresso.Text, MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Gw") = MsgBoxResult.Yes Then
                 ' Deletes every active model with this title in the store.
-                RealizaConecaoMysqlDataTable("update gw_bilheteiro_modelos set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & MySqlHelper.EscapeString(NomeUsuarioAbertura) & "',datahora='" & ObterDataAtualPadraoMysql() & "' where excluido=0 and idloja='" & Idloja & "' and titulo='" & MySqlHelper.EscapeString(cmbModelosIngresso.Text) & "'")
+                RealizaConecaoMysqlDataTable("update gw_bilheteiro_modelos set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & MySqlHelper.EscapeString(NomeUsuarioAbertura) & "',datahora='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & Idloja & "' and titulo='" & MySqlHelper.EscapeString(cmbModelosIngresso.Text) & "'")
                 CarregaModelosCAdastrados()
             End If
         Catch ex As Exception
