@@ -6,7 +6,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 Partial Public Class frm_cadastro_banco
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private gv1 As GridView = New GridView(grdBanco)
+    Private gv1 As GridView
     ''' <summary>
     ''' These are created with each form instance, before the constructor body runs and so before
     ''' InitializeComponent. Every open copy of this form gets its own objects.
@@ -21,6 +21,7 @@ Partial Public Class frm_cadastro_banco
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        gv1 = New GridView(grdBanco)
     End Sub
 
     'Descartar substituições de formulário para limpar a lista de componentes.
