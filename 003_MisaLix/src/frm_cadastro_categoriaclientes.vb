@@ -393,7 +393,7 @@ Public Class frm_cadastro_categoriaclientes
 
     Private Sub grdCategoriaDeClientes_KeyPress(sender As Object, e As KeyPressEventArgs) Handles grdControlCategoriaCliente.KeyPress
         Try
-            If e.KeyChar.ToString() = "13" Then
+            If e.KeyChar = ChrW(13) Then
                 Excluir()
             End If
         Catch ex As Exception
