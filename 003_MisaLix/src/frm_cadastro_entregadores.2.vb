@@ -91,16 +91,16 @@ Partial Public Class frm_cadastro_entregadores
 
                 txtNomeEntregador.Text = RsTabela("nome")
                 txtSobreNomeEntregador.Text = RsTabela("sobrenome")
-                txtCPFEntregador.Text = IIf(RsTabela("doc_cpf") = "", "", RsTabela("doc_cpf"))
-                txtRGEntregador.Text = IIf(RsTabela("doc_rg") = "", "", RsTabela("doc_rg"))
-                txtCNHEntregador.Text = IIf(RsTabela("doc_cnh") = "", "", RsTabela("doc_cnh"))
+                txtCPFEntregador.Text = IIf(IsDBNull(RsTabela("doc_cpf")), "", RsTabela("doc_cpf"))
+                txtRGEntregador.Text = IIf(IsDBNull(RsTabela("doc_rg")), "", RsTabela("doc_rg"))
+                txtCNHEntregador.Text = IIf(IsDBNull(RsTabela("doc_cnh")), "", RsTabela("doc_cnh"))
 
-                txtCEPEntregador.Text = IIf(RsTabela("cep") = "", "", RsTabela("cep"))
-                txtEnderecoEntregador.Text = IIf(RsTabela("endereco") = "", "", RsTabela("endereco"))
-                txtNumeroEntregador.Text = IIf(RsTabela("endereco_numero") = "", "", RsTabela("endereco_numero"))
-                txtComplementoEntregador.Text = IIf(RsTabela("complemento") = "", "", RsTabela("complemento"))
-                txtBairroEntregador.Text = IIf(RsTabela("bairro") = "", "", RsTabela("bairro"))
-                txtCidadeEntregador.Text = IIf(RsTabela("cidade") = "", "", RsTabela("cidade"))
+                txtCEPEntregador.Text = IIf(IsDBNull(RsTabela("cep")), "", RsTabela("cep"))
+                txtEnderecoEntregador.Text = IIf(IsDBNull(RsTabela("endereco")), "", RsTabela("endereco"))
+                txtNumeroEntregador.Text = IIf(IsDBNull(RsTabela("endereco_numero")), "", RsTabela("endereco_numero"))
+                txtComplementoEntregador.Text = IIf(IsDBNull(RsTabela("complemento")), "", RsTabela("complemento"))
+                txtBairroEntregador.Text = IIf(IsDBNull(RsTabela("bairro")), "", RsTabela("bairro"))
+                txtCidadeEntregador.Text = IIf(IsDBNull(RsTabela("cidade")), "", RsTabela("cidade"))
                 ' observacao is checked for DBNull before it is assigned.
                 If Not IsDBNull(RsTabela("observacao")) Then
                     txtObservacao.Text = RsTabela("observacao")
