@@ -105,9 +105,12 @@ Partial Public Class frm_cadastro_entregadores
             grdViewEntregadores.ExpandAllGroups()
             grdViewEntregadores.OptionsFilter.AllowMultiSelectInCheckedFilterPopup = True
 
-            grdControlEntregadores.ViewCollection.Add(gv1)
+            Dim node As GridLevelNode = grdControlEntregadores.LevelTree.Nodes("Contato Entregador")
+            If node Is Nothing Then
+                grdControlEntregadores.ViewCollection.Add(gv1)
 
-            Dim node As GridLevelNode = grdControlEntregadores.LevelTree.Nodes.Add("Contato Entregador", gv1)
+                node = grdControlEntregadores.LevelTree.Nodes.Add("Contato Entregador", gv1)
+            End If
 
             Me.gv1.Name = "gv1"
             Me.gv1.OptionsView.ShowFooter = True
@@ -190,7 +193,7 @@ Partial Public Class frm_cadastro_entregadores
                 End If
             End If
             If CadastroEntregador(txtCodigoEntregador.Text, txtNomeEntregador.Text, txtSobreNomeEntregador.Text, txtCPFEntregador.Text, txtRGEntregador.Text, txtCNHEntregador.Text, txtCEPEntregador.Text, txtEnderecoEntregador.Text, txtNumeroEntregador.Text, txtComplementoEntregador.Text, txtBairroEntregador.Text, txtCidadeEntregador.Text, cboEstadoEntregador.Text, txtObservacao.Text) = True Then
-                If cboTipoContato.Text <> "" Or txtTelefoneEntregador.Text <> "" Then
+                If cboTipoContato.Text <> "" Or txtTelefoneEntregador.Text <> "" Or txtEmailEntregador.Text <> "" Then
                     Dim CadastroContatos As New cls_cadastro_contato(mdllicenca.Idloja, SetorCadastroContatos.Entregadores, txtCodigoEntregador.Text, IIf(txtIdContato.Text = "", 0, txtIdContato.Text), Trim(RemoveAcentos(txtNomeContato.Text)), txtDDContatoEntregador.Text, txtTelefoneEntregador.Text, txtRamalContato.Text, cboTipoContato.Text, Trim(RemoveAcentos(txtEmailEntregador.Text)), Trim(RemoveAcentos(txtRedeSocial.Text)))
                     txtNomeContato.Text = ""
                     txtIdContato.Text = ""

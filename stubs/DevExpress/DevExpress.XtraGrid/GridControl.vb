@@ -276,6 +276,12 @@ Namespace DevExpress.XtraGrid
 
     Public Class GridLevelNodeCollection
         Inherits ObjectModel.Collection(Of GridLevelNode)
+        ''' <summary>The node of the relation name, or Nothing.</summary>
+        Default Public Overloads ReadOnly Property Item(relationName As String) As GridLevelNode
+            Get
+                Return Me.FirstOrDefault(Function(n) n.RelationName = relationName)
+            End Get
+        End Property
         Public Overloads Function Add(relationName As String, template As BaseView) As GridLevelNode
             Dim n As New GridLevelNode With {.RelationName = relationName, .LevelTemplate = template}
             Add(n)
