@@ -67,16 +67,17 @@ Partial Public Class frm_cadastro_entregadores
     ''' </summary>
     Private TipoAcao As Integer = 0
 
-    Private gv1 As New DevExpress.XtraGrid.Views.Grid.GridView(grdControlEntregadores)
+    Private gv1 As DevExpress.XtraGrid.Views.Grid.GridView
 
     ''' <summary>
-    ''' VB runs the field initializers above (cadastroContato, TipoAcao and gv1) after MyBase.New
+    ''' VB runs the field initializers above (cadastroContato and TipoAcao) after MyBase.New
     ''' and before InitializeComponent. At that point every designer control field is still Nothing,
     ''' so an initializer must not depend on any control. Code that needs the controls belongs after
     ''' InitializeComponent.
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        gv1 = New DevExpress.XtraGrid.Views.Grid.GridView(grdControlEntregadores)
     End Sub
 
 End Class
