@@ -622,14 +622,18 @@ Public Class cls_sistema_suporte
         Try
             If IO.File.Exists(Application.StartupPath & "\TempImg\" & mdllicenca.Idloja & ".jpg") Then
                 Try
-                    pctLogo.Image = Image.FromFile(Application.StartupPath & "\TempImg\" & mdllicenca.Idloja & ".jpg")
+                    Using imgLogo As Image = Image.FromFile(Application.StartupPath & "\TempImg\" & mdllicenca.Idloja & ".jpg")
+                        pctLogo.Image = New Bitmap(imgLogo)
+                    End Using
                 Catch ex As Exception
                     pctLogo.Image = Nothing
                 End Try
             ElseIf BaixaArquivoWeb("http://" & ServidorBancoGw & ":" & PortaWamp & "/gwfuncoes/imagens/logo/" & mdllicenca.Idloja & ".jpg", "\" & mdllicenca.Idloja & ".jpg", Application.StartupPath & "\TempImg") Then
                 If IO.File.Exists(Application.StartupPath & "\TempImg\" & mdllicenca.Idloja & ".jpg") Then
                     Try
-                        pctLogo.Image = Image.FromFile(Application.StartupPath & "\TempImg\" & mdllicenca.Idloja & ".jpg")
+                        Using imgLogo As Image = Image.FromFile(Application.StartupPath & "\TempImg\" & mdllicenca.Idloja & ".jpg")
+                            pctLogo.Image = New Bitmap(imgLogo)
+                        End Using
                     Catch ex As Exception
                         pctLogo.Image = Nothing
                     End Try
