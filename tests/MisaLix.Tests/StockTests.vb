@@ -272,6 +272,39 @@ Public Class StockTests
     End Sub
 
     <Fact>
+    Public Sub RequisicaoRetornadaDevolveCadaProduto()
+        Executa(Sub()
+                   PoeEstoque(Produto, 30) : PoeEstoque(Insumo, 10)
+                   Dim tela = Abre(Of frm_requisicao_mercadoria)("BarButtonItem88")
+                   tela.txtDescricaoEstoqueSaida.Text = Central
+                   tela.cboTipoOperacao.Text = "SAIDA"
+                   tela.txtDescricaoEstoqueEntrada.Text = Bar
+                   tela.txtCodigoOperador.Text = "1"
+                   For Each item In {Produto, Insumo}
+                       tela.txtCodigoProduto.Text = item.ToString
+                       Chama(tela, "PesquisaProduto")
+                       tela.txtQtdVenda.Text = "2"
+                       tela.btnGravaProduto.PerformClick()
+                   Next
+                   Dim numero = tela.lblNumeroRequisicao.Text
+                   Respostas.Enqueue("Yes")
+                   tela.btnFinalizaRequisicao.PerformClick()
+                   Assert.Equal({28.0, 8.0}, {Saldo(Produto), Saldo(Insumo)})
+                   ' Returned with a reason: each product of it comes back to the sector it left.
+                   tela.TabControlRequisicaoMercadoria.SelectedTabPage = tela.Aba_Realizadas
+                   Dim realizadas = CType(tela.grdControlRealizadas.DataSource, DataTable)
+                   tela.grdViewRealizadas.FocusedRowHandle = realizadas.Rows.IndexOf(realizadas.Select("[Nº Ctrl]=" & numero)(0))
+                   QuandoAbrir(Of frm_motivo_exclusao)(Sub(motivo)
+                                                            motivo.txtMotivo.Text = "DEVOLVIDA AO ESTOQUE"
+                                                            motivo.btnGravar.PerformClick()
+                                                        End Sub)
+                   tela.btnRetornarRequisicao.PerformClick()
+                   Assert.Equal({30.0, 10.0}, {Saldo(Produto), Saldo(Insumo)})
+                   tela.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FichaTecnicaGravaInsumoEOCustoDoProduto()
         Executa(Sub()
                    Dim tela = Abre(Of frm_ficha_tecnica)("btnCadastroFichaTecnica")
