@@ -102,7 +102,7 @@ Partial Public Class cls_produto_venda
                                           "',numero_caixa='" & NumeroCaixa &
                                           "',datahora='" & ObterDataHoraPadraoMysql() &
                                           "',codigo_operador='" & CodigoUsuarioAbertura &
-                                          "',nome_operador='" & NomeUsuarioAbertura &
+                                          "',nome_operador='" & EscaparSql(NomeUsuarioAbertura) &
                                           "',codigo_ncm='" & CodigoNcm &
                                           "',ean='" & CodigoEan &
                                           "',cfop='" & CfopDentro &
@@ -230,21 +230,21 @@ Partial Public Class cls_produto_venda
                     grupoSubgrupo.grupo = _grupo
                     grupoSubgrupo.subGrupo = _MontagemSubGrupo
                     grupoSubgrupo.CarregaInformacoesDiaSemana()
-                    RealizaConecaoMysqlDataTable("insert into gw_montagem_produto (numero_caixa,datahora,codigo_operador,nome_operador,codigo_produto,subgrupo,idloja,categoria_ecommerce) values ('" & NumeroCaixa & "','" & ObterDataHoraPadraoMysql() & "','" & CodigoUsuarioAbertura & "','" & NomeUsuarioAbertura & "','" & _codigoProduto & "','" & _MontagemSubGrupo & "','" & _idLojaCadastro & "','" & grupoSubgrupo.CategoriaEcommerce & "')")
+                    RealizaConecaoMysqlDataTable("insert into gw_montagem_produto (numero_caixa,datahora,codigo_operador,nome_operador,codigo_produto,subgrupo,idloja,categoria_ecommerce) values ('" & NumeroCaixa & "','" & ObterDataHoraPadraoMysql() & "','" & CodigoUsuarioAbertura & "','" & EscaparSql(NomeUsuarioAbertura) & "','" & _codigoProduto & "','" & _MontagemSubGrupo & "','" & _idLojaCadastro & "','" & grupoSubgrupo.CategoriaEcommerce & "')")
 
-                    RealizaConecaoMysqlDataTable("insert into gw_produto_adicionais (idloja,fantasia,razao,codigo_operador,nome_operador,datahora,subgrupo,codigo_produto,descricao_produto,categoria_ecommerce) values ('" & _idLojaCadastro & "','" & NomeFantasia & "','" & RazaoSocial & "','" & CodigoUsuarioAbertura & "','" & NomeUsuarioAbertura & "','" & ObterDataHoraPadraoMysql() & "','" & _MontagemSubGrupo & "','" & _codigoProduto & "','" & _descricaoProduto & "','" & grupoSubgrupo.CategoriaEcommerce & "')")
+                    RealizaConecaoMysqlDataTable("insert into gw_produto_adicionais (idloja,fantasia,razao,codigo_operador,nome_operador,datahora,subgrupo,codigo_produto,descricao_produto,categoria_ecommerce) values ('" & _idLojaCadastro & "','" & NomeFantasia & "','" & RazaoSocial & "','" & CodigoUsuarioAbertura & "','" & EscaparSql(NomeUsuarioAbertura) & "','" & ObterDataHoraPadraoMysql() & "','" & _MontagemSubGrupo & "','" & _codigoProduto & "','" & _descricaoProduto & "','" & grupoSubgrupo.CategoriaEcommerce & "')")
                 End If
             End If
 
             If Not _comboSubGrupoPrincipal = "" And IsNumeric(_comboQtd) Then
                 If Not ComboVerificaSubGrupoCadastrado(True) = True Then
-                    RealizaConecaoMysqlDataTable("insert into gw_combo (idloja,numero_caixa,codigo_operador,nome_operador,codigo_master,subgrupo,qtd,datahora) values ('" & _idLojaCadastro & "','" & NumeroCaixa & "','" & CodigoUsuarioAbertura & "','" & NomeUsuarioAbertura & "','" & _codigoProduto & "','" & _comboSubGrupoPrincipal & "','" & FormataMoedaMysql(_comboQtd) & "','" & ObterDataHoraPadraoMysql() & "')")
+                    RealizaConecaoMysqlDataTable("insert into gw_combo (idloja,numero_caixa,codigo_operador,nome_operador,codigo_master,subgrupo,qtd,datahora) values ('" & _idLojaCadastro & "','" & NumeroCaixa & "','" & CodigoUsuarioAbertura & "','" & EscaparSql(NomeUsuarioAbertura) & "','" & _codigoProduto & "','" & _comboSubGrupoPrincipal & "','" & FormataMoedaMysql(_comboQtd) & "','" & ObterDataHoraPadraoMysql() & "')")
                 End If
             End If
 
             If Not _comboSubGrupoOpcional = "" And Not _comboSubGrupoPrincipalCampoTexto = "" Then
                 If Not ComboVerificaSubGrupoCadastrado(False) = True Then
-                    RealizaConecaoMysqlDataTable("insert into gw_combo_opcional (sub_master,sub_opcional,idloja,numero_caixa,codigo_operador,nome_operador,datahora,codigo) values ('" & _comboSubGrupoPrincipalCampoTexto & "','" & _comboSubGrupoOpcional & "','" & _idLojaCadastro & "','" & NumeroCaixa & "','" & CodigoUsuarioAbertura & "','" & NomeUsuarioAbertura & "','" & ObterDataHoraPadraoMysql() & "','" & _codigoProduto & "')")
+                    RealizaConecaoMysqlDataTable("insert into gw_combo_opcional (sub_master,sub_opcional,idloja,numero_caixa,codigo_operador,nome_operador,datahora,codigo) values ('" & _comboSubGrupoPrincipalCampoTexto & "','" & _comboSubGrupoOpcional & "','" & _idLojaCadastro & "','" & NumeroCaixa & "','" & CodigoUsuarioAbertura & "','" & EscaparSql(NomeUsuarioAbertura) & "','" & ObterDataHoraPadraoMysql() & "','" & _codigoProduto & "')")
                 End If
             End If
 
@@ -255,7 +255,7 @@ Partial Public Class cls_produto_venda
                 DtTabelaPreco = RealizaConecaoMysqlDataTable("select id from gw_produto_tabela_vinculada where excluido=0 and idloja='" & _idLojaCadastro & "' and codigo_produto='" & _codigoProduto & "' and nome_tabela='" & _tabelaPreco & "'")
 
                 If DtTabelaPreco.Rows.Count <= 0 Then
-                    RealizaConecaoMysqlDataTable("insert into gw_produto_tabela_vinculada (idloja,codigo_operador,nome_operador,datahora,nome_tabela,codigo_produto) values ('" & _idLojaCadastro & "','" & CodigoUsuarioAbertura & "','" & NomeUsuarioAbertura & "','" & ObterDataHoraPadraoMysql() & "','" & _tabelaPreco & "','" & _codigoProduto & "')")
+                    RealizaConecaoMysqlDataTable("insert into gw_produto_tabela_vinculada (idloja,codigo_operador,nome_operador,datahora,nome_tabela,codigo_produto) values ('" & _idLojaCadastro & "','" & CodigoUsuarioAbertura & "','" & EscaparSql(NomeUsuarioAbertura) & "','" & ObterDataHoraPadraoMysql() & "','" & _tabelaPreco & "','" & _codigoProduto & "')")
                 End If
             End If
 
