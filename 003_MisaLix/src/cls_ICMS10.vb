@@ -236,9 +236,10 @@ Public Class cls_ICMS10
 
 
             v_valorst = FormataMoedaBrasil2CasasDecimais(CalculaPorcentagemValorReal(_valorBC, CDbl(_pMVAST)))
-            ' The ST base is the item base plus its margin amount plus IPI. For example, base 100,
-            ' margin amount 40 and IPI 10 give 150. The sum itself is not rounded again.
+            ' The ST base is the item base plus its margin amount plus IPI, less the pRedBCST share
+            ' of that sum. For example, base 100, margin amount 40, IPI 10 and pRedBCST 0 give 150.
             v_valoricmsst = (_valorBC + v_valorst) + _valorIPI
+            v_valoricmsst = FormataMoedaBrasil2CasasDecimais(v_valoricmsst - CalculaPorcentagemValorReal(v_valoricmsst, CDbl(_pRedBCST)))
 
 
             'base de calculo
