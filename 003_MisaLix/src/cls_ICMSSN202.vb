@@ -46,6 +46,7 @@ Public Class cls_ICMSSN202
 
     Public Sub GravaImposto()
         Dim bcSt As Double = FormataMoedaBrasil2CasasDecimais(CalculaPorcentagemValorReal(ValorBC, pMVAST)) + ValorBC
+        bcSt -= FormataMoedaBrasil2CasasDecimais(CalculaPorcentagemValorReal(bcSt, pRedBCST))
         Dim icmsSt As Double = FormataMoedaBrasil2CasasDecimais(CalculaPorcentagemValorReal(bcSt, pICMSST)) - FormataMoedaBrasil2CasasDecimais(CalculaPorcentagemValorReal(ValorBC, pICMSST))
         GravaLinha(IIf(Grupo202, "202", "203"), "pmvast", pMVAST, "predbcst", pRedBCST, "vbcst", bcSt, "picmsst", pICMSST, "vicmsst", icmsSt)
     End Sub
