@@ -247,6 +247,24 @@ Public Class NFeReportsTests
     End Sub
 
     <Fact>
+    Public Sub ClienteSemNumeroDeEntregaPassaComoDestinatario()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_cadastro_municipio (codigo,municipio,uf) values (3550308,'SAO PAULO','SP')")
+                   Banco("insert into gw_clientes (id,idloja,nome,sobrenome,cpf,uf,cidade,endereco,numero,numeroentrega,bairro,cep,dddfixo,telefone,indicador_ie,email,excluido) " &
+                         "values (990070,1,'CLIENTE SEM ENTREGA','CLIENTE SEM ENTREGA LTDA','11222333000181','SP','SAO PAULO','RUA B','20','','CENTRO','01001000','11','33334444','9','cliente@entrega.test',0)")
+                   Try
+                       Dim destinatario As New cls_destinatario With {.SetorCadastro = SetorCadastro.CLIENTES, .CodigoDestinatario = 990070, .IdLojaCadastro = 1}
+                       destinatario.ValidaDadosDestinatario()
+                       Assert.Equal("", destinatario.Ocorrencia)
+                   Finally
+                       Banco("delete from gw_clientes where id=990070")
+                       Banco("delete from gw_cadastro_municipio where codigo=3550308")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ItemSemOperacaoNaoEntraNaNota()
         NaTela(Sub()
                    Dim tela = DirectCast(PeloMenu("btnNFeEmissao", "frm_nfe_emissao"), frm_nfe_emissao)
