@@ -265,6 +265,24 @@ Public Class NFeReportsTests
     End Sub
 
     <Fact>
+    Public Sub BaseDaSubstituicaoSaiReduzidaPeloPRedBCST()
+        NaTela(Sub()
+                   Inicia()
+                   Try
+                       Dim icms70 As New cls_ICMS70 With {.IdLojaCadastro = 1, .NumeroControle = 990080, .CodigoProduto = 990080, .DataEmissao = Today, .ValorBC = 100, .pRedBC = "0", .pICMS = "18", .pMVAST = "40", .pRedBCST = "10", .pICMSST = "18"}
+                       icms70.GravaImposto()
+                       Dim sn201 As New cls_ICMSSN201 With {.IdLojaCadastro = 1, .NumeroControle = 990081, .CodigoProduto = 990081, .DataEmissao = Today, .ValorBC = 100, .pCredSN = "0", .pMVAST = "40", .pRedBCST = "10", .pICMSST = "18"}
+                       sn201.GravaImposto()
+                       ' 100 plus 40% is 140, less 10% is 126; 18% of it is 22,68, less the 18,00 of the item's own base.
+                       Assert.Equal({126D, 4.68D}, Banco("select `70_vbcst`,`70_vicmsst` from gw_nota_icms where idloja=1 and numero_controle=990080").Rows(0).ItemArray.Select(Function(v) CDec(v)).ToArray())
+                       Assert.Equal({126D, 4.68D}, Banco("select `201_vbcst`,`201_vicmsst` from gw_nota_icms where idloja=1 and numero_controle=990081").Rows(0).ItemArray.Select(Function(v) CDec(v)).ToArray())
+                   Finally
+                       Banco("delete from gw_nota_icms where idloja=1 and numero_controle in (990080,990081)")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ItemSemOperacaoNaoEntraNaNota()
         NaTela(Sub()
                    Dim tela = DirectCast(PeloMenu("btnNFeEmissao", "frm_nfe_emissao"), frm_nfe_emissao)
