@@ -45,8 +45,12 @@ Partial Public Class frm_mala_direta_novo
 
             Dim options As New DevExpress.XtraRichEdit.Export.HtmlDocumentExporterOptions With {.Encoding = System.Text.Encoding.Unicode}
 
-            txtEmailBase.Document.Selection.BeginUpdateDocument()
-            retorno = CType(txtEmailBase.Document, DevExpress.XtraRichEdit.API.Native.SubDocument).GetHtmlText(CType(txtEmailBase.Document, DevExpress.XtraRichEdit.API.Native.SubDocument).Range, New CustomUriProvider())
+            Dim documentoSelecao As SubDocument = txtEmailBase.Document.Selection.BeginUpdateDocument()
+            Try
+                retorno = CType(txtEmailBase.Document, DevExpress.XtraRichEdit.API.Native.SubDocument).GetHtmlText(CType(txtEmailBase.Document, DevExpress.XtraRichEdit.API.Native.SubDocument).Range, New CustomUriProvider())
+            Finally
+                txtEmailBase.Document.Selection.EndUpdateDocument(documentoSelecao)
+            End Try
 
             Dim processaArquivo As StreamWriter
             'Processar arquivo html
