@@ -487,6 +487,7 @@ Public Class NFeReportsTests
                        tela.btnGravaGrupo.PerformClick()
                        Espera()
                        Assert.Equal("12", Valor("select dia from gw_clientes_maladireta_filtro where excluido=0 and nome_grupo='GRUPO MALA TESTE' and cidade='CIDADE MALA'"))
+                       Assert.Equal("LOJA TESTE", Valor("select fantasia_empresa from gw_clientes_maladireta_filtro where excluido=0 and nome_grupo='GRUPO MALA TESTE'"))
                        Dim grupos = CType(tela.grdControlGrupos.DataSource, DataTable)
                        tela.txtCidade.Text = "" : tela.txtDia.Text = ""
                        tela.grdViewGrupos.FocusedRowHandle = grupos.Rows.IndexOf(grupos.Select("nome_grupo='GRUPO MALA TESTE'")(0))
