@@ -38,9 +38,9 @@ Partial Module mdlfuncoesgerais
                     CodigoCliente = CStr(TabelaPenduras.Rows(Cont).Item("cod_cliente"))
 
 
-                    TabelaCliente = RealizaConecaoMysqlDinamicaDataTable("select * from gw_clientes where id='" & EscapaValorSql(TabelaPenduras.Rows(0).Item("cod_cliente")) & "'", 1)
+                    TabelaCliente = RealizaConecaoMysqlDinamicaDataTable("select * from gw_clientes where id='" & EscapaValorSql(TabelaPenduras.Rows(Cont).Item("cod_cliente")) & "'", 1)
                     If TabelaCliente.Rows.Count > 0 Then
-                        ValorSaldoNovo = CDbl(TabelaCliente.Rows(0).Item("saldo")) + CDbl(TabelaPenduras.Rows(0).Item("valor_pendura"))
+                        ValorSaldoNovo = CDbl(TabelaCliente.Rows(0).Item("saldo")) + CDbl(TabelaPenduras.Rows(Cont).Item("valor_pendura"))
                         SaldoAtualNovo = CDbl(TabelaCliente.Rows(0).Item("saldo"))
                         SaldoNovo = FormataMoedaBrasil2CasasDecimais(SaldoAtualNovo)
                         SaldoNovoFormatado = FormataMoedaBrasil2CasasDecimais(ValorSaldoNovo)
@@ -83,9 +83,9 @@ Partial Module mdlfuncoesgerais
                             conts = conts & "Saldo Anterior:" & Space(TotalEspaco) & SaldoNovoFormatado & vbNewLine
 
                             ' The same alignment, where 16 is the length of "Total Pendurado:".
-                            TotalEspaco = 48 - (16 + Len(FormataMoedaBrasil2CasasDecimais(TabelaPenduras.Rows(0).Item("valor_pendura"))))
+                            TotalEspaco = 48 - (16 + Len(FormataMoedaBrasil2CasasDecimais(TabelaPenduras.Rows(Cont).Item("valor_pendura"))))
 
-                            conts = conts & "Total Pendurado:" & Space(TotalEspaco) & FormataMoedaBrasil2CasasDecimais(TabelaPenduras.Rows(0).Item("valor_pendura")) & vbNewLine
+                            conts = conts & "Total Pendurado:" & Space(TotalEspaco) & FormataMoedaBrasil2CasasDecimais(TabelaPenduras.Rows(Cont).Item("valor_pendura")) & vbNewLine
 
                             ' The same alignment, where 12 is the length of "Saldo Atual:".
                             TotalEspaco = 48 - (12 + Len(SaldoNovo))
