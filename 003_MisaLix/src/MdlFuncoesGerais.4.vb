@@ -255,6 +255,7 @@ GoogleFinalizaPagina_Error:
 
 GoogleObtermLatitudeLongitude_Error:
 
+        If leitor IsNot Nothing Then leitor.Close()
         Return "ERROR"
     End Function
 
