@@ -101,9 +101,9 @@ Partial Module MdlFuncoesGerais
     '###################################################################################
     Public Function FormataMoedaBrasil3CasasDecimais(ByVal Valor)
         Try
-            ' The pattern "#,###.000" has no leading zero, so under pt-BR 0.5 shows as ",500" and
-            ' zero as ",000". Rounding is half to even, as in the four-decimal version.
-            FormataMoedaBrasil3CasasDecimais = Convert.ToDouble(Math.Round(CType(Valor, Decimal), 3)).ToString("#,###.000")
+            ' The pattern "#,##0.000" keeps a leading zero, so under pt-BR 0.5 shows as "0,500" and
+            ' zero as "0,000". Rounding is half to even, as in the four-decimal version.
+            FormataMoedaBrasil3CasasDecimais = Convert.ToDouble(Math.Round(CType(Valor, Decimal), 3)).ToString("#,##0.000")
         Catch ex As Exception
             FormataMoedaBrasil3CasasDecimais = ""
         End Try
