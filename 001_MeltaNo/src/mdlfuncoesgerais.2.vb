@@ -181,7 +181,7 @@ Partial Module mdlfuncoesgerais
         Try
             Dim ValorSistema As String
 
-            ValorSistema = CDbl(Valor).ToString("#,###.000")
+            ValorSistema = CDbl(Valor).ToString("#,##0.000")
 
             FormataMoedaBrasil3CasasDecimais = ValorSistema
         Catch ex As Exception
