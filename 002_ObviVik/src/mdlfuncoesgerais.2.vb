@@ -98,7 +98,7 @@ Partial Module mdlfuncoesgerais
 
     Public Function FormataMoedaBrasil3CasasDecimais(Valor)
         Try
-            Dim vlr As String = CType(Valor, Decimal).ToString("#,###.000")
+            Dim vlr As String = CType(Valor, Decimal).ToString("#,##0.000")
             Return vlr
         Catch ex As Exception
             GravaErroGeral(ex.Message, ex.Message)
