@@ -455,9 +455,11 @@ Public Class cls_utilitarios
 
     Public Function ProvedorWebGravaArquivo(ByVal endereco As String, ByVal arquivoLocal As String) As Boolean
         Try
-            Dim resposta As String = Text.Encoding.ASCII.GetString(New Net.WebClient().UploadFile(endereco, arquivoLocal))
+            Using cliente As New Net.WebClient
+            Dim resposta As String = Text.Encoding.ASCII.GetString(cliente.UploadFile(endereco, arquivoLocal))
             MensagemErroRetorno = IIf(resposta = "OK", "", resposta)
             Return resposta = "OK"
+            End Using
         Catch ex As Exception
             MensagemErroRetorno = ex.Message
             Return False
