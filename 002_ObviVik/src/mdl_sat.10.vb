@@ -205,12 +205,13 @@ VoltaSat:
                                 Dim _Uri = "http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/salvaraquivo.php?caminho=Emissao/" & MdlLicenca.Idloja & "/NumeroCaixa" & NumeroCaixaSat & "/" & Mid(_timestamp, 1, 4) & "/" & Mid(_timestamp, 5, 2) & "/" & Mid(_timestamp, 7, 2) & Mid(_timestamp, 5, 2) & Mid(_timestamp, 1, 4) & "/"
                                 Dim filename As String = _arquivoCaminho
 
-                                Dim WC As New System.Net.WebClient
+                                Using WC As New System.Net.WebClient
                                 ' This uploads the file already saved locally into the folder
                                 ' created above.
                                 Dim RByte As Byte() = WC.UploadFile(_Uri, filename)
                                 Dim MyString As String = System.Text.Encoding.ASCII.GetString(RByte)
                                 SatGravaLog("ARQUIVO XML SALVO NO SERVIDOR: " & MyString)
+                                End Using
                             Catch ex As Exception
                                 SatGravaLog("ERROR NA GRAVACAO DO AQUIVO NO SERVIDOR: " & ex.Message)
                                 ' Upload failure still reports success, because the device has
