@@ -323,7 +323,7 @@ Partial Module mdl_sat
                             Try
                                 Dim enderecoResultado As String = "http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/salvaraquivo.php?caminho=LogsExtraido/"
                                 Dim arquivoEnvio As String = (Application.StartupPath & "\Sat\LogsExtraido\Log" & numerosessao & ".log")
-                                Dim cliente As New System.Net.WebClient()
+                                Using cliente As New System.Net.WebClient()
                                 ' A failed upload is only logged. The database row is still
                                 ' inserted and "Transferência completa" is still returned, with a
                                 ' path that assumes the upload worked.
@@ -332,6 +332,7 @@ Partial Module mdl_sat
                                 ' it appear as "?" in the log.
                                 Dim resultado3 As String = System.Text.Encoding.ASCII.GetString(retorno)
                                 SatGravaLog("ARQUIVO XML SALVO NO SERVIDOR: " & resultado3)
+                                End Using
                             Catch ex As Exception
                                 SatGravaLog("ERROR NA GRAVACAO DO AQUIVO NO SERVIDOR: " & ex.Message)
                             End Try
