@@ -340,14 +340,13 @@ Partial Module mdl_sat
 
                                 Dim Arquivo As String
                                 Dim ServidorUrl As String
-                                Dim Http As WebClient
                                 Dim Resultado() As Byte
 
                                 ServidorUrl = "http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/salvaraquivo.php?caminho=Cancelamento/" & Idloja & "/NumeroCaixa" & NumeroCaixaSat & "/" & Mid(msg_Sefaz, 1, 4) & "/" & Mid(msg_Sefaz, 5, 2) & "/" & Mid(msg_Sefaz, 7, 2) & Mid(msg_Sefaz, 5, 2) & Mid(msg_Sefaz, 1, 4) & "/"
 
                                 Arquivo = caminho_arquivo
 
-                                Http = New WebClient
+                                Using Http As New WebClient
 
                                 ' Posts the local file as a multipart upload; the target folder
                                 ' travels in the query string.
@@ -356,6 +355,7 @@ Partial Module mdl_sat
                                 ' The server reply is decoded as ASCII only for the log line.
                                 ResultadoLeMl = System.Text.Encoding.ASCII.GetString(Resultado)
                                 SatGravaLog("ARQUIVO XML SALVO NO SERVIDOR: " & ResultadoLeMl)
+                                End Using
                             Catch ex As Exception
                                 ' Upload failures are only logged, so success is returned even
                                 ' when the server has no copy.
