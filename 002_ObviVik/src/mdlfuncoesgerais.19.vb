@@ -185,12 +185,12 @@ Partial Module mdlfuncoesgerais
                 ' above.
                 Dim caminho As String = "http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/salvaraquivo.php?caminho=NFeNFCe/NFCe\" & LocalEmissao & "/" & Idloja & "/NumeroCaixa" & NumeroCaixaSat & "/" & Mid(DataHoraXml, 1, 4) & "/" & Mid(DataHoraXml, 5, 2) & "/" & Mid(DataHoraXml, 7, 2) & Mid(DataHoraXml, 5, 2) & Mid(DataHoraXml, 1, 4) & "/"
                 Dim data() As Byte
-                Dim webClient As WebClient
-                webClient = New WebClient()
+                Using webClient As New WebClient()
                 data = webClient.UploadFile(caminho, CaminhoNfe)
                 ' The server reply is decoded as ASCII only for the log line.
                 Dim resp As String = Encoding.ASCII.GetString(data)
                 SatGravaLog("ARQUIVO XML SALVO NO SERVIDOR: " & resp)
+                End Using
             Catch ex As Exception
                 SatGravaLog("ERROR NA GRAVACAO DO AQUIVO NO SERVIDOR: " & ex.Message)
                 ' An upload failure still returns True, since the local copy is already in place.
