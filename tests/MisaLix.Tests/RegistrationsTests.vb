@@ -421,6 +421,14 @@ Public Class RegistrationsTests
                        tela.btnGravarFavoritos.PerformClick()
                        Assert.Equal(1, CInt(Valor("select qtd from gw_produto_favorito where excluido=0 and idloja=1 and nome_favorito='FAV TESTE' and codigo_produto=990101")))
                        Assert.Contains("FAV TESTE", CType(tela.grdControlFavoritos.DataSource, DataTable).AsEnumerable().Select(Function(r) r("Titulo").ToString))
+                       ' Deleting it retires this store's list only, not another store's list of the same name.
+                       Banco("insert into gw_produto_favorito (idloja,codigo_operador,nome_favorito,codigo_produto,qtd) values (2,@p0,'FAV TESTE',990101,1)", CodigoUsuarioAbertura)
+                       Dim favoritos = CType(tela.grdControlFavoritos.DataSource, DataTable)
+                       tela.grdViewFavoritos.FocusedRowHandle = favoritos.Rows.IndexOf(favoritos.Select("Titulo='FAV TESTE'")(0))
+                       Respostas.Enqueue("Yes")
+                       Chama(tela, "grdControlFavoritos_KeyDown", tela.grdControlFavoritos, New KeyEventArgs(Keys.Delete))
+                       Assert.Equal(0, CInt(Valor("select count(*) from gw_produto_favorito where excluido=0 and idloja=1 and nome_favorito='FAV TESTE'")))
+                       Assert.Equal(1, CInt(Valor("select count(*) from gw_produto_favorito where excluido=0 and idloja=2 and nome_favorito='FAV TESTE'")))
                        tela.Close()
                    Finally
                        Banco("delete from gw_produto_favorito where nome_favorito='FAV TESTE'")
