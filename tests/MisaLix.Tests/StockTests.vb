@@ -460,10 +460,14 @@ Public Class StockTests
                    Dim numero = tela.txtNumeroCotacao.Text
                    Assert.Equal(4D, CDec(Valor("select qtd from gw_compras_cotacao where excluido=0 and idloja=1 and numero_cotacao=@p0 and codigo_produto=@p1", numero, Produto)))
                    tela.cboFornecedorProduto.SelectedIndex = 1
+                   ' The supplier delivers in 5 days and asks for an order of at least 50,00: each goes to its own column.
+                   Banco("update gw_fornecedores set prazo_entrega=5,minimo_entrega=50 where cnpj=@p0", DadosEstoque.Cnpj)
                    tela.txtCodigoProdutoFornecedor.Text = Fornecedor.ToString
                    Assert.Equal("FORNECEDOR TESTE", tela.txtDescricaoProdutoFornecedor.Text)
                    tela.btnAdicionarProdutoFornecedorCotacao.PerformClick()
+                   Banco("update gw_fornecedores set prazo_entrega=0,minimo_entrega=0 where cnpj=@p0", DadosEstoque.Cnpj)
                    Assert.Equal(1, CInt(Valor("select count(*) from gw_compras_cotacao_fornecedores where excluido=0 and idloja=1 and numero_cotacao=@p0 and codigo_fornecedor=@p1", numero, Fornecedor)))
+                   Assert.Equal(5, CInt(Valor("select dias_entrega from gw_compras_cotacao_fornecedores where excluido=0 and idloja=1 and numero_cotacao=@p0 and codigo_fornecedor=@p1", numero, Fornecedor)))
                    Chama(tela, "AlteraValorFornecedor", numero, Produto.ToString, Fornecedor, 20.0, 80.0)
                    Chama(tela, "CarregaInformacoesGrdProdutosCotacao", False, False)
                    Respostas.Enqueue("Yes")
