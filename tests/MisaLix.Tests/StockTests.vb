@@ -582,6 +582,23 @@ Public Class StockTests
                End Sub)
     End Sub
 
+    ''' <summary>The purchase report by supplier shows an invoice of 110,00 with 10,00 added by hand as 10,00 of additions and 100,00 of products.</summary>
+    <Fact>
+    Public Sub RelatorioDeComprasPorFornecedorContaOAcrescimoUmaVez()
+        Executa(Sub()
+                   Banco("insert into gw_compras_entrada (idloja,cnpj,nfe_numero,serie,data_base,nome_fornecedor,razao_social,codigo_fornecedor,acrescimo_manual,total_nfe,finalizado,excluido) " &
+                         "values (1,@p0,770502,'1',curdate(),'FORNECEDOR TESTE','FORNECEDOR TESTE LTDA',@p1,10,110,1,0)", DadosEstoque.Cnpj, Fornecedor)
+                   Dim tela = Abre(Of frm_relatorio_compras)("BarButtonItem5")
+                   tela.dtpinicial.EditValue = Date.Today : tela.dtpfinal.EditValue = Date.Today
+                   tela.grdViewRelatorios.FocusedRowHandle = tela.grdViewRelatorios.GetRowHandle(Linhas(tela.grdControlRelatorios).FindIndex(Function(r) r("Comando").ToString = "Compras por Fornecedor"))
+                   tela.btnGerar.PerformClick()
+                   Dim nota = Linhas(tela.grdControlCompras).Single(Function(r) CDbl(r("Nº Nota")) = 770502)
+                   Assert.Equal(10D, CDec(nota("Acréscimo")))
+                   Assert.Equal(100D, CDec(nota("V.Produto")))
+                   tela.Close()
+               End Sub)
+    End Sub
+
     ''' <summary>The invoice manager's product editor: the subgroup and cost centre typed go to the finished invoice's product line.</summary>
     <Fact>
     Public Sub GestorAlteraGrupoEPlanoDoProdutoDaNota()
