@@ -582,9 +582,10 @@ Public Class StockTests
                End Sub)
     End Sub
 
-    ''' <summary>The purchase report by supplier shows an invoice of 110,00 with 10,00 added by hand as 10,00 of additions and 100,00 of products.</summary>
+    ''' <summary>The purchase report: by supplier, an invoice of 110,00 with 10,00 added by hand shows 10,00 of additions and 100,00 of
+    ''' products; by product without the average, a product bought at two prices shows a row for each price.</summary>
     <Fact>
-    Public Sub RelatorioDeComprasPorFornecedorContaOAcrescimoUmaVez()
+    Public Sub RelatorioDeComprasContaOAcrescimoUmaVezESeparaOsPrecos()
         Executa(Sub()
                    Banco("insert into gw_compras_entrada (idloja,cnpj,nfe_numero,serie,data_base,nome_fornecedor,razao_social,codigo_fornecedor,acrescimo_manual,total_nfe,finalizado,excluido) " &
                          "values (1,@p0,770502,'1',curdate(),'FORNECEDOR TESTE','FORNECEDOR TESTE LTDA',@p1,10,110,1,0)", DadosEstoque.Cnpj, Fornecedor)
@@ -595,6 +596,13 @@ Public Class StockTests
                    Dim nota = Linhas(tela.grdControlCompras).Single(Function(r) CDbl(r("Nº Nota")) = 770502)
                    Assert.Equal(10D, CDec(nota("Acréscimo")))
                    Assert.Equal(100D, CDec(nota("V.Produto")))
+                   ' By product without the average, the product bought at two prices on the invoice gives a row for each price.
+                   Banco("insert into gw_compras_produto (idloja,identradanfe,nfe_numero,codigo_produto,xProd,qCom,vUnCom,vProd,uCom,data_base,finalizado,excluido) values " &
+                         "(1,@p0,770502,@p1,'PRODUTO ESTOQUE TESTE',2,10,20,'CX',curdate(),1,0),(1,@p0,770502,@p1,'PRODUTO ESTOQUE TESTE',2,20,40,'CX',curdate(),1,0)", nota("id"), Produto)
+                   tela.optMedia.SelectedIndex = 1
+                   tela.grdViewRelatorios.FocusedRowHandle = tela.grdViewRelatorios.GetRowHandle(Linhas(tela.grdControlRelatorios).FindIndex(Function(r) r("Comando").ToString = "Compras por Produto"))
+                   tela.btnGerar.PerformClick()
+                   Assert.Equal({20D, 40D}, Linhas(tela.grdControlCompras).Where(Function(r) CDbl(r("Nº Nota")) = 770502).Select(Function(r) CDec(r("V.Produto"))).OrderBy(Function(v) v))
                    tela.Close()
                End Sub)
     End Sub
