@@ -19,9 +19,9 @@ Partial Public Class cls_entrada_nota
 
             Dim tbl As DataTable = New DataTable
             If IsNumeric(_numeroControleNfe) = False Then
-                RealizaConecaoMysqlDataTable("insert into gw_compras_entrada (numero_caixa,idloja,codigo_operador,nome_operador,datahora_operacao,data_base,nfe_numero,cnpj,codigo_fornecedor,nome_fornecedor) values ('" & NumeroCaixa & "','" & _idLojaCadastro & "','" & CodigoUsuarioAbertura & "','" & NomeUsuarioAbertura & "','" & ObterDataHoraPadraoMysql() & "','" & FormataDataMysql(IdentificacaoNFe.DataEmissao) & "','" & IdentificacaoNFe.nNF & "','" & Emitente.CNPJ & "','" & Emitente.CodigoFornecedor & "','" & Emitente.xFant & "')")
+                RealizaConecaoMysqlDataTable("insert into gw_compras_entrada (numero_caixa,idloja,codigo_operador,nome_operador,datahora_operacao,data_base,nfe_numero,cnpj,codigo_fornecedor,nome_fornecedor) values ('" & NumeroCaixa & "','" & _idLojaCadastro & "','" & EscapaSql(CodigoUsuarioAbertura) & "','" & EscapaSql(NomeUsuarioAbertura) & "','" & ObterDataHoraPadraoMysql() & "','" & FormataDataMysql(IdentificacaoNFe.DataEmissao) & "','" & IdentificacaoNFe.nNF & "','" & Emitente.CNPJ & "','" & Emitente.CodigoFornecedor & "','" & Emitente.xFant & "')")
 
-                tbl = RealizaConecaoMysqlDataTable("select id from gw_compras_entrada where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_caixa='" & NumeroCaixa & "' and codigo_operador='" & CodigoUsuarioAbertura & "' and nfe_numero='" & IdentificacaoNFe.nNF & "' and codigo_fornecedor='" & Emitente.CodigoFornecedor & "' order by id desc limit 0,1")
+                tbl = RealizaConecaoMysqlDataTable("select id from gw_compras_entrada where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_caixa='" & NumeroCaixa & "' and codigo_operador='" & EscapaSql(CodigoUsuarioAbertura) & "' and nfe_numero='" & IdentificacaoNFe.nNF & "' and codigo_fornecedor='" & Emitente.CodigoFornecedor & "' order by id desc limit 0,1")
                 If tbl.Rows.Count > 0 Then
                     _numeroControleNfe = tbl.Rows(0)("id")
                 Else
@@ -293,7 +293,7 @@ Partial Public Class cls_entrada_nota
                 _idProdutoLancamento = tbl.Rows(0)("id")
             Else
 
-                RealizaConecaoMysqlDataTable("insert into gw_compras_produto (idloja,identradanfe,codigo_produto,numero_caixa,codigo_operador,nome_operador,cProd) values ('" & _idLojaCadastro & "','" & _numeroControleNfe & "','" & ProdutoNfe.CodigoProdutoInterno & "','" & NumeroCaixa & "','" & CodigoUsuarioAbertura & "','" & NomeUsuarioAbertura & "','" & ProdutoNfe.cProd & "')")
+                RealizaConecaoMysqlDataTable("insert into gw_compras_produto (idloja,identradanfe,codigo_produto,numero_caixa,codigo_operador,nome_operador,cProd) values ('" & _idLojaCadastro & "','" & _numeroControleNfe & "','" & ProdutoNfe.CodigoProdutoInterno & "','" & NumeroCaixa & "','" & EscapaSql(CodigoUsuarioAbertura) & "','" & EscapaSql(NomeUsuarioAbertura) & "','" & ProdutoNfe.cProd & "')")
 
                 If EntradaXml = True Then
                     tbl = RealizaConecaoMysqlDataTable("select id from gw_compras_produto where excluido=0 and idloja='" & _idLojaCadastro & "' and identradanfe='" & _numeroControleNfe & "' and cprod='" & ProdutoNfe.cProd & "' order by id desc limit 0,1")
