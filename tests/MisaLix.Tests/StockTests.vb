@@ -324,6 +324,31 @@ Public Class StockTests
                End Sub)
     End Sub
 
+    ''' <summary>Removing an input from the sheet in store 1 leaves the same sheet line of another store.</summary>
+    <Fact>
+    Public Sub FichaTecnicaExcluiInsumoSoDaLoja()
+        Executa(Sub()
+                   Try
+                       Banco("insert into gw_estoque_fichatecnica (idloja,codigo_produtomaster,codigo_insumo,qtd,excluido,datahora) values (2,@p0,@p1,1,0,now())", Produzido, Insumo)
+                       Dim tela = Abre(Of frm_ficha_tecnica)("btnCadastroFichaTecnica")
+                       tela.txtCodigoProdutoFicha.Text = Produzido.ToString
+                       Chama(tela, "PesquisaProdutoFicha")
+                       tela.txtCodigoProdutoInsumo.Text = Insumo.ToString
+                       Chama(tela, "PesquisaProdutoInsumo")
+                       tela.txtQtdInsumo.Text = "0,5" : tela.txtRendimentoBruto.Text = "0,5"
+                       Chama(tela, "GravaInsumo")
+                       tela.grdViewInsumoProdutoFichaTecnica.FocusedRowHandle = 0
+                       Respostas.Enqueue("Yes")
+                       Chama(tela, "ExcluirInsumo")
+                       Assert.Empty(Linhas(tela.grdControlInsumoProdutoFichaTecnica))
+                       Assert.Equal(1, CInt(Valor("select count(*) from gw_estoque_fichatecnica where excluido=0 and idloja=2 and codigo_produtomaster=@p0 and codigo_insumo=@p1", Produzido, Insumo)))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_estoque_fichatecnica where idloja=2 and codigo_produtomaster=@p0", Produzido)
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>A product saved from the products screen takes a technical sheet with two inputs.</summary>
     <Fact>
     Public Sub ProdutoGravadoPelaTelaLevaFichaTecnicaComDoisInsumos()
