@@ -405,6 +405,34 @@ Public Class StockTests
                End Sub)
     End Sub
 
+    ''' <summary>A line added to the sheet after the product went into the production: the production still finishes, the product enters.</summary>
+    <Fact>
+    Public Sub ProducaoFinalizaComLinhaDaFichaIncluidaDepois()
+        Executa(Sub()
+                   Try
+                       Banco("insert into gw_estoque_fichatecnica (idloja,codigo_produtomaster,descricao_produtomaster,codigo_insumo,descricao_insumo,und_insumo,und_vendainsumo,qtd,rendimento_bruto,rendimento_liquido,rendimento_receita,fator,preco_compra,valor_custo,valor_bruto,excluido,datahora) " &
+                             "select 1,@p0,'PRATO PRODUZIDO TESTE',@p1,'INSUMO ESTOQUE TESTE','KG','KG',0.5,0.5,0.5,1,1,10,10,5,0,now() from dual where not exists (select id from gw_estoque_fichatecnica where excluido=0 and idloja=1 and codigo_produtomaster=@p0)", Produzido, Insumo)
+                       PoeEstoque(Insumo, 10)
+                       Dim prato0 = Saldo(Produzido, Bar)
+                       Dim tela = Abre(Of frm_producao)("BarButtonItem89")
+                       tela.txtDescricaoEstoqueSaida.Text = Central
+                       tela.txtDescricaoEstoqueEntrada.Text = Bar
+                       tela.txtCodigoProduto.Text = Produzido.ToString
+                       Chama(tela, "PesquisaProduto")
+                       tela.txtQuantidadeProducao.Text = "4"
+                       tela.btnAdicionarProdutoProducao.PerformClick()
+                       Banco("insert into gw_estoque_fichatecnica (idloja,codigo_produtomaster,codigo_insumo,qtd,rendimento_bruto,rendimento_liquido,rendimento_receita,excluido,datahora) values (1,@p0,@p1,1,1,1,1,0,now())", Produzido, Produto)
+                       Dim paginas = Previa()
+                       Respostas.Enqueue("Yes")
+                       tela.btnFinalizaProducao.PerformClick()
+                       Assert.Equal(prato0 + 4, Saldo(Produzido, Bar))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_estoque_fichatecnica where idloja=1 and codigo_produtomaster=@p0 and codigo_insumo=@p1", Produzido, Produto)
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub TransferenciaLevaOEstoqueAoSetorDeEntrada()
         Executa(Sub()
