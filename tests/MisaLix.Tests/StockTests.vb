@@ -730,6 +730,42 @@ Public Class StockTests
                End Sub)
     End Sub
 
+    ''' <summary>An NF-e XML of two items: the first one's freight keeps its value, and the second, without discount, takes none of the first's.</summary>
+    <Fact>
+    Public Sub XmlDeDoisItensGravaOsValoresDeCadaItem()
+        Dim xml = IO.Path.Combine(IO.Path.GetTempPath(), "nfe-dois-itens.xml")
+        Dim prod = Function(c As String, extra As String) "<det nItem=""" & c & """><prod><cProd>D" & c & "</cProd><cEAN>SEM GTIN</cEAN><xProd>Item " & c & "</xProd><NCM>22021000</NCM><CFOP>5102</CFOP><uCom>UN</uCom><qCom>2.0000</qCom><vUnCom>5.00</vUnCom><vProd>10.00</vProd>" &
+            "<cEANTrib>SEM GTIN</cEANTrib><uTrib>UN</uTrib><qTrib>2.0000</qTrib><vUnTrib>5.00</vUnTrib>" & extra & "<indTot>1</indTot></prod><imposto><ICMS><ICMSSN102><orig>0</orig><CSOSN>102</CSOSN></ICMSSN102></ICMS></imposto></det>"
+        IO.File.WriteAllText(xml, "<nfeProc xmlns=""http://www.portalfiscal.inf.br/nfe""><NFe><infNFe Id=""NFe35000011444777000161550010007706021770602010"" versao=""4.00"">" &
+            "<ide><cUF>35</cUF><cNF>77060201</cNF><natOp>VENDA</natOp><mod>55</mod><serie>1</serie><nNF>770602</nNF><dhEmi>" & Date.Today.ToString("yyyy-MM-dd") & "T10:00:00-03:00</dhEmi><tpNF>1</tpNF><idDest>1</idDest><cMunFG>3550308</cMunFG><tpImp>1</tpImp><tpEmis>1</tpEmis><cDV>0</cDV><tpAmb>1</tpAmb><finNFe>1</finNFe><indFinal>0</indFinal><indPres>0</indPres><procEmi>0</procEmi><verProc>1</verProc></ide>" &
+            "<emit><CNPJ>" & DadosEstoque.Cnpj & "</CNPJ><xNome>FORNECEDOR TESTE LTDA</xNome><xFant>FORNECEDOR TESTE</xFant><enderEmit><xLgr>Rua X</xLgr><nro>1</nro><xBairro>Centro</xBairro><cMun>3550308</cMun><xMun>Sao Paulo</xMun><UF>SP</UF><CEP>01001000</CEP><cPais>1058</cPais><xPais>Brasil</xPais></enderEmit><IE>ISENTO</IE><CRT>1</CRT></emit>" &
+            "<dest><CNPJ>" & CnpjEmpresa & "</CNPJ><xNome>" & RazaoSocial & "</xNome><enderDest><xLgr>Rua A</xLgr><nro>10</nro><xBairro>Centro</xBairro><cMun>3550308</cMun><xMun>Sao Paulo</xMun><UF>SP</UF></enderDest><indIEDest>9</indIEDest></dest>" &
+            prod("1", "<vFrete>1.50</vFrete><vDesc>1.00</vDesc>") & prod("2", "") &
+            "<total><ICMSTot><vBC>0.00</vBC><vICMS>0.00</vICMS><vProd>20.00</vProd><vFrete>1.50</vFrete><vDesc>1.00</vDesc><vNF>20.50</vNF></ICMSTot></total></infNFe></NFe></nfeProc>")
+        Executa(Sub()
+                   Dim controle = ""
+                   Try
+                       Dim tela = Abre(Of frm_compras_entrada_nota)("btnEntradaNotaFiscal")
+                       Dim dialogo = GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic)
+                       Roteiros.Add(New KeyValuePair(Of Type, Action(Of Form))(dialogo, Sub(f)
+                                                                                             Dim campo = Function(nome As String) GetType(FileDialog).GetField(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialogo.GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f))
+                                                                                             For Each texto In {IO.Path.GetDirectoryName(xml), xml}
+                                                                                                 CType(campo("fileNameComboBox"), ComboBox).Text = texto
+                                                                                                 CType(campo("openSaveButton"), Button).PerformClick()
+                                                                                             Next
+                                                                                         End Sub))
+                       tela.btnImportarXml.PerformClick()
+                       controle = tela.txtNumeroControle.Text
+                       Dim item = Function(c As String) Banco("select vFrete,vDesc,vProd from gw_compras_produto where excluido=0 and idloja=1 and identradanfe=@p0 and cProd=@p1", controle, c).Rows(0)
+                       Assert.Equal({1.5D, 1D, 9D}, item("D1").ItemArray.Select(Function(v) CDec(v)).ToArray())
+                       Assert.Equal({0D, 0D, 10D}, item("D2").ItemArray.Select(Function(v) CDec(v)).ToArray())
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_compras_produto where identradanfe=@p0", controle)
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub NotaSoFinalizaComDuplicatasIguaisAoTotal()
         Executa(Sub()
