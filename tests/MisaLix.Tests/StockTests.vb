@@ -784,6 +784,24 @@ Public Class StockTests
                End Sub)
     End Sub
 
+    ''' <summary>An instalment saved again under its number with another due date moves that instalment, adding none.</summary>
+    <Fact>
+    Public Sub DuplicataGravadaDeNovoMudaOVencimento()
+        Executa(Sub()
+                   Dim tela = NotaManual("770504")
+                   Dim controle = tela.txtNumeroControle.Text
+                   For Each dias In {30, 45}
+                       tela.txtNumeroDupliacata.Text = "1" : tela.dtpVencimento.EditValue = Date.Today.AddDays(dias) : tela.txtValorDupliacata.Text = "48"
+                       Chama(tela, "GravaDuplicata")
+                   Next
+                   Assert.Single(Linhas(tela.grdControlDupliacata))
+                   Assert.Equal(Date.Today.AddDays(45), CDate(Valor("select dVenc from gw_compras_duplicatas where excluido=0 and idloja=1 and identradanfe=@p0", controle)))
+                   Respostas.Enqueue("Yes")
+                   Chama(tela, "ExcluirNfe")
+                   tela.Close()
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub PedidoAtrasadoSoSemEntregaEComPrevisaoVencida()
         Dim pedidos As New DataTable
