@@ -195,7 +195,11 @@ Public Class FinanceTests
                        Dim livro = DirectCast(PeloMenu("btnLivroCaixa", "frm_financeiro_livro_caixa"), frm_financeiro_livro_caixa)
                        livro.cmbBancos.EditValue = CDbl(idBanco)
                        livro.optLivroCaixa.SelectedIndex = 1
+                       ' A balance adjustment of the day, deleted: not listed, the balance runs on without it.
+                       Banco("insert into gw_financeiro_saldo (idloja,codigo_banco,data_base,saldo,excluido) values (1,@p0,curdate(),500,1)", idBanco)
+                       livro.dtpInicio.EditValue = Date.Today.AddDays(-1)
                        livro.btnPeriodo.PerformClick()
+                       Assert.Empty(CType(livro.grdControlContas.DataSource, DataTable).Select("Fantasia='ACERTO DE SALDO'"))
                        Dim movimento = CType(livro.grdControlContas.DataSource, DataTable).Select("[Nº Ctrl]=" & conta)
                        Assert.Equal(30D, CDec(movimento.Single()("Saída")))
                        movimento(0)("Check") = "1"
@@ -212,6 +216,7 @@ Public Class FinanceTests
                    Finally
                        Banco("delete from gw_financeiro_livrocaixa where numero_conta=@p0", conta)
                        Banco("delete from gw_financeiro_contas where id=@p0", conta)
+                       Banco("delete from gw_financeiro_saldo where codigo_banco=@p0", idBanco)
                        Banco("delete from gw_banco where id=@p0", idBanco)
                    End Try
                End Sub)
