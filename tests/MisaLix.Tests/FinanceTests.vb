@@ -567,6 +567,25 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ''' <summary>The DRE of two months: each line's Total is the sum of its months (a cash difference in each).</summary>
+    <Fact>
+    Public Sub DreSomaOsMesesNoTotal()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_financeiro_conciliacao (idloja,data_base,lancamento_resultadofinal,excluido) values (1,'2002-01-10',10,0),(1,'2002-02-10',5,0)")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem32", "frm_financeiro_dre"), frm_financeiro_dre)
+                       tela.cboAno.Text = "2002" : tela.cboMesInicial.SelectedIndex = 0 : tela.cboMesFinal.SelectedIndex = 1
+                       tela.btnGerar.PerformClick()
+                       Dim totais = CType(tela.pgcDre.DataSource, DataTable).AsEnumerable.Where(Function(r) r("Mês").ToString = "Total" AndAlso r("Descrição").ToString = "   Diferença de Caixa")
+                       Assert.Equal({"15,00"}, totais.Select(Function(r) CDec(r("Valor")).ToString("0.00")).ToArray)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_financeiro_conciliacao where idloja=1 and data_base in ('2002-01-10','2002-02-10')")
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>
     ''' Bank transfer from the cash book: the amount leaves one bank and enters the other, both written to the cash book
     ''' under the transfer; removing it from the list cancels the transfer and its cash book entries.
