@@ -637,6 +637,48 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ''' <summary>A transfer to a bank of another company of the owner, removed from the list: the cash book entries of both companies are cancelled.</summary>
+    <Fact>
+    Public Sub TransferenciaEntreEmpresasExcluidaNasDuas()
+        NaTela(Sub()
+                   Dim idA = NovoBanco("BANCO TRANSF EMP A", 89.9D)
+                   Banco("update gw_banco set limite=500 where id=@p0", idA)
+                   Banco("insert into gw_banco (idloja,nome_instituicao,saldo,limite,excluido,bloqueado,desativado) values (2,'BANCO TRANSF EMP B',0,0,0,0,'0')")
+                   Dim idB = CLng(Valor("select max(id) from gw_banco where nome_instituicao='BANCO TRANSF EMP B'"))
+                   Dim loja2 = LojasEmpresa.Rows.Add()
+                   loja2("id") = 2 : loja2("fantasia") = "LOJA TESTE 2"
+                   Try
+                       Dim livro = DirectCast(PeloMenu("btnLivroCaixa", "frm_financeiro_livro_caixa"), frm_financeiro_livro_caixa)
+                       QuandoAbrir(Of frm_financeiro_transferencia)(Sub(d)
+                                                                        d.cmbEmpresaCredito.EditValue = 2D
+                                                                        d.CarregaBancos(False)
+                                                                        d.cmbBancoDebito.EditValue = CDbl(idA)
+                                                                        d.cmbBancoCredito.EditValue = CDbl(idB)
+                                                                        d.txtValor.Text = "40,50"
+                                                                        Depois(d, Sub()
+                                                                                      Respostas.Enqueue("Yes")
+                                                                                      d.btnGravar.PerformClick()
+                                                                                      Dim lista = CType(d.grdControlTransferencia.DataSource, DataTable)
+                                                                                      d.grdViewTransferencia.FocusedRowHandle = lista.Rows.IndexOf(lista.Select("id=" & Valor("select max(id) from gw_financeiro_transferencia where idbancodebito=@p0", idA).ToString)(0))
+                                                                                      Respostas.Enqueue("Yes")
+                                                                                      d.btnExcluir.PerformClick()
+                                                                                  End Sub)
+                                                                    End Sub)
+                       Mensagens.Clear()
+                       livro.btnTransferencia.PerformClick()
+                       Assert.Equal(2, Mensagens.Where(Function(m) m = "Operação concluída com sucesso!").Count)
+                       Dim caixa = Banco("select idloja,excluido from gw_financeiro_livrocaixa where setor_referencia='TRANSFERENCIA' and numero_conta in (select id from gw_financeiro_transferencia where idbancodebito=@p0) order by idloja", idA)
+                       Assert.Equal({"1 1", "2 1"}, caixa.AsEnumerable.Select(Function(r) r(0).ToString & " " & r(1).ToString).ToArray)
+                       livro.Close()
+                   Finally
+                       LojasEmpresa.Rows.Remove(loja2)
+                       Banco("delete from gw_financeiro_livrocaixa where setor_referencia='TRANSFERENCIA' and numero_conta in (select id from gw_financeiro_transferencia where idbancodebito=@p0)", idA)
+                       Banco("delete from gw_financeiro_transferencia where idbancodebito=@p0", idA)
+                       Banco("delete from gw_banco where id in (@p0,@p1)", idA, idB)
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>Editing the accounts checked on the list: the values and due date typed are written to each of them.</summary>
     <Fact>
     Public Sub AlteracaoDeContasGravaValorEVencimento()
