@@ -44,7 +44,7 @@ Partial Public Class frm_mala_direta
             If Trim(ramo) <> "" Then ramos.Add(ParametroMalaDireta(valores, Trim(ramo)))
         Next
         If ramos.Count > 0 Then filtro &= " and ramo in (" & String.Join(",", ramos) & ")"
-        Dim tabela As DataTable = ConsultaMysqlParametros("select codigo as 'Código', fantasia as 'Nome\Fantasia', razao as 'Razão Social', cnpj as 'CNPJ', ramo as 'Ramo', cep as 'Cep', endereco as 'Endereço', numero as 'Número', complemento as 'Complemento', bairro as 'Bairro', cidade as 'Cidade', estado as 'Estado', concat(dddfixo_empresa, telefone_empresa) as 'Telefone', email_empresa as 'E-mail', contato_compras as 'Contato' from gw_fornecedores where excluido = 0" & filtro & " order by fantasia", valores.ToArray)
+        Dim tabela As DataTable = ConsultaMysqlParametros("select codigo as 'Código', fantasia as 'Nome\Fantasia', razao as 'Razão Social', cnpj as 'CNPJ', ramo as 'Ramo', cep as 'Cep', endereco as 'Endereço', numero as 'Número', complemento as 'Complemento', bairro as 'Bairro', cidade as 'Cidade', uf as 'Estado', concat(dddfixo_empresa, telefone_empresa) as 'Telefone', email_empresa as 'E-mail', contato_compras as 'Contato' from gw_fornecedores where excluido = 0" & filtro & " order by fantasia", valores.ToArray)
         TotalClientes = tabela.Rows.Count
         ExibeListaMalaDireta(tabela)
     End Sub
