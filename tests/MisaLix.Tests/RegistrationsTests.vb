@@ -556,6 +556,26 @@ Public Class RegistrationsTests
                End Sub)
     End Sub
 
+    ''' <summary>A courier's contact given only by its e-mail, added on the couriers screen, is saved and seen in the contacts grid.</summary>
+    <Fact>
+    Public Sub ContatoDoEntregadorSoComEmailGrava()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnEntregadores", "frm_cadastro_entregadores"), frm_cadastro_entregadores)
+                       Digita(tela.txtCodigoEntregador, "99106") : Digita(tela.txtNomeEntregador, "ENTREGADOR") : Digita(tela.txtSobreNomeEntregador, "CONTATO")
+                       Digita(tela.txtEmailEntregador, "entregador@teste.com.br")
+                       tela.btnAdicionarContato.PerformClick()
+                       Espera()
+                       Assert.Equal(1, Banco("select id from gw_contatos_gerais where excluido=0 and idloja=1 and codigo_setor='99106' and email='entregador@teste.com.br'").Rows.Count)
+                       Assert.Equal(1, tela.grdViewContatosEntregadores.RowCount)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_contatos_gerais where codigo_setor='99106' and email='entregador@teste.com.br'")
+                       Banco("delete from gw_entregadores where codigo=99106")
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>Two suppliers saved one after the other from the suppliers screen each keep a code of their own.</summary>
     <Fact>
     Public Sub DoisFornecedoresGravadosEmSeguidaFicamOsDois()
