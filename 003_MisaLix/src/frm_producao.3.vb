@@ -355,11 +355,14 @@ Partial Public Class frm_producao
             grdViewProdutoProducao.ExpandAllGroups()
             grdViewProdutoProducao.OptionsFilter.AllowMultiSelectInCheckedFilterPopup = True
             grdViewProdutoProducao.Columns("Id").Visible = False
-            grdControlProdutoProducao.ViewCollection.Add(gv1)
+            Dim node As DevExpress.XtraGrid.GridLevelNode = grdControlProdutoProducao.LevelTree.Nodes("Produto Ficha Tecnica")
+            If node Is Nothing Then
+                grdControlProdutoProducao.ViewCollection.Add(gv1)
 
-            ' This level name must match the DataRelation name above for gv1 to bind to the
-            ' ingredient rows.
-            Dim node As DevExpress.XtraGrid.GridLevelNode = grdControlProdutoProducao.LevelTree.Nodes.Add("Produto Ficha Tecnica", gv1)
+                ' This level name must match the DataRelation name above for gv1 to bind to the
+                ' ingredient rows.
+                node = grdControlProdutoProducao.LevelTree.Nodes.Add("Produto Ficha Tecnica", gv1)
+            End If
             gv1.Name = "gv1"
             gv1.OptionsView.ShowFooter = True
             gv1.OptionsFilter.AllowMultiSelectInCheckedFilterPopup = True
