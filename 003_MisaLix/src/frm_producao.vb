@@ -23,6 +23,7 @@ Partial Public Class frm_producao
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        gv1 = New GridView(grdControlProdutoProducao)
     End Sub
 
     'Descartar substituições de formulário para limpar a lista de componentes.
@@ -98,7 +99,7 @@ Partial Public Class frm_producao
 
     Dim ProdutoFracionado As Boolean = False
 
-    Dim gv1 As New GridView(grdControlProdutoProducao)
+    Dim gv1 As GridView
     Dim gv2 As New GridView(grdControlProducaoPendente)
     Dim gv3 As New GridView(grdControlProducaoPendente)
 
