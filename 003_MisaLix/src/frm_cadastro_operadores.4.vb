@@ -131,7 +131,7 @@ Partial Public Class frm_cadastro_operadores
                     RealizaConecaoMysqlDataTable("INSERT INTO gw_tipo_telefone (Idloja, datahora, codigo_operador, nome_operador, tipo_contato) " &
                                       "VALUES ('" & mdllicenca.Idloja & "','" & ObterDataHoraPadraoMysql() & "', " &
                                       "'" & CodigoUsuarioAbertura & "', " &
-                                      "'" & NomeUsuarioAbertura & "', " &
+                                      "'" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeUsuarioAbertura) & "', " &
                                       "'" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Trim(RemoveAcentos(UCase(cboTipoContato.Text)))) & "')")
                 End If
                 dtTelefoneTipo = Nothing
