@@ -86,7 +86,7 @@ Public Class cls_setores_contatos
 
             ' Unlike the restore of a business line, this also stamps the operator and time of the
             ' restore.
-            RealizaConecaoMysqlDataTable("UPDATE gw_contatos_setores SET excluido = 0, datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "' WHERE excluido = 1 AND idloja = '" & mdllicenca.Idloja & "' AND id = '" & EscapaSql(_idSetoresContatos) & "'")
+            RealizaConecaoMysqlDataTable("UPDATE gw_contatos_setores SET excluido = 0, datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & EscapaSql(NomeUsuarioAbertura) & "' WHERE excluido = 1 AND idloja = '" & mdllicenca.Idloja & "' AND id = '" & EscapaSql(_idSetoresContatos) & "'")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
@@ -124,7 +124,7 @@ Public Class cls_setores_contatos
                 End If
             End If
             ''''realiza a alteração no Banco de Dados
-            RealizaConecaoMysqlDataTable("UPDATE gw_contatos_setores SET setor_empresa = '" & EscapaSql(_setorContato) & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "', datahora = '" & ObterDataHoraPadraoMysql() & "' WHERE id = '" & EscapaSql(_idSetoresContatos) & "'")
+            RealizaConecaoMysqlDataTable("UPDATE gw_contatos_setores SET setor_empresa = '" & EscapaSql(_setorContato) & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & EscapaSql(NomeUsuarioAbertura) & "', datahora = '" & ObterDataHoraPadraoMysql() & "' WHERE id = '" & EscapaSql(_idSetoresContatos) & "'")
 
             Return _idSetoresContatos
 
