@@ -97,7 +97,7 @@ Public Class cls_ramo_atividade
 
             ' The description is stored uppercased, run through RemoveAcentos and trimmed, so "
             ' loja " becomes "LOJA".
-            RealizaConecaoMysqlDataTable("UPDATE gw_ramo_atividade SET ramo = '" & EscapaSql(Trim(RemoveAcentos(UCase(_descricaoRamoAtividade)))) & "', datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "' WHERE id = '" & EscapaSql(_codigoRamoAtividade) & "'")
+            RealizaConecaoMysqlDataTable("UPDATE gw_ramo_atividade SET ramo = '" & EscapaSql(Trim(RemoveAcentos(UCase(_descricaoRamoAtividade)))) & "', datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & EscapaSql(NomeUsuarioAbertura) & "' WHERE id = '" & EscapaSql(_codigoRamoAtividade) & "'")
 
             Return _codigoRamoAtividade
         Catch ex As Exception
