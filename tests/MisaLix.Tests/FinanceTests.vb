@@ -195,7 +195,11 @@ Public Class FinanceTests
                        Dim livro = DirectCast(PeloMenu("btnLivroCaixa", "frm_financeiro_livro_caixa"), frm_financeiro_livro_caixa)
                        livro.cmbBancos.EditValue = CDbl(idBanco)
                        livro.optLivroCaixa.SelectedIndex = 1
+                       ' A balance adjustment of the day, deleted: not listed, the balance runs on without it.
+                       Banco("insert into gw_financeiro_saldo (idloja,codigo_banco,data_base,saldo,excluido) values (1,@p0,curdate(),500,1)", idBanco)
+                       livro.dtpInicio.EditValue = Date.Today.AddDays(-1)
                        livro.btnPeriodo.PerformClick()
+                       Assert.Empty(CType(livro.grdControlContas.DataSource, DataTable).Select("Fantasia='ACERTO DE SALDO'"))
                        Dim movimento = CType(livro.grdControlContas.DataSource, DataTable).Select("[Nº Ctrl]=" & conta)
                        Assert.Equal(30D, CDec(movimento.Single()("Saída")))
                        movimento(0)("Check") = "1"
@@ -212,6 +216,7 @@ Public Class FinanceTests
                    Finally
                        Banco("delete from gw_financeiro_livrocaixa where numero_conta=@p0", conta)
                        Banco("delete from gw_financeiro_contas where id=@p0", conta)
+                       Banco("delete from gw_financeiro_saldo where codigo_banco=@p0", idBanco)
                        Banco("delete from gw_banco where id=@p0", idBanco)
                    End Try
                End Sub)
@@ -562,6 +567,25 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ''' <summary>The DRE of two months: each line's Total is the sum of its months (a cash difference in each).</summary>
+    <Fact>
+    Public Sub DreSomaOsMesesNoTotal()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_financeiro_conciliacao (idloja,data_base,lancamento_resultadofinal,excluido) values (1,'2002-01-10',10,0),(1,'2002-02-10',5,0)")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem32", "frm_financeiro_dre"), frm_financeiro_dre)
+                       tela.cboAno.Text = "2002" : tela.cboMesInicial.SelectedIndex = 0 : tela.cboMesFinal.SelectedIndex = 1
+                       tela.btnGerar.PerformClick()
+                       Dim totais = CType(tela.pgcDre.DataSource, DataTable).AsEnumerable.Where(Function(r) r("Mês").ToString = "Total" AndAlso r("Descrição").ToString = "   Diferença de Caixa")
+                       Assert.Equal({"15,00"}, totais.Select(Function(r) CDec(r("Valor")).ToString("0.00")).ToArray)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_financeiro_conciliacao where idloja=1 and data_base in ('2002-01-10','2002-02-10')")
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>
     ''' Bank transfer from the cash book: the amount leaves one bank and enters the other, both written to the cash book
     ''' under the transfer; removing it from the list cancels the transfer and its cash book entries.
@@ -606,6 +630,48 @@ Public Class FinanceTests
                        Assert.All(caixa.AsEnumerable, Sub(r) Assert.Equal(1, CInt(r("excluido"))))
                        livro.Close()
                    Finally
+                       Banco("delete from gw_financeiro_livrocaixa where setor_referencia='TRANSFERENCIA' and numero_conta in (select id from gw_financeiro_transferencia where idbancodebito=@p0)", idA)
+                       Banco("delete from gw_financeiro_transferencia where idbancodebito=@p0", idA)
+                       Banco("delete from gw_banco where id in (@p0,@p1)", idA, idB)
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>A transfer to a bank of another company of the owner, removed from the list: the cash book entries of both companies are cancelled.</summary>
+    <Fact>
+    Public Sub TransferenciaEntreEmpresasExcluidaNasDuas()
+        NaTela(Sub()
+                   Dim idA = NovoBanco("BANCO TRANSF EMP A", 89.9D)
+                   Banco("update gw_banco set limite=500 where id=@p0", idA)
+                   Banco("insert into gw_banco (idloja,nome_instituicao,saldo,limite,excluido,bloqueado,desativado) values (2,'BANCO TRANSF EMP B',0,0,0,0,'0')")
+                   Dim idB = CLng(Valor("select max(id) from gw_banco where nome_instituicao='BANCO TRANSF EMP B'"))
+                   Dim loja2 = LojasEmpresa.Rows.Add()
+                   loja2("id") = 2 : loja2("fantasia") = "LOJA TESTE 2"
+                   Try
+                       Dim livro = DirectCast(PeloMenu("btnLivroCaixa", "frm_financeiro_livro_caixa"), frm_financeiro_livro_caixa)
+                       QuandoAbrir(Of frm_financeiro_transferencia)(Sub(d)
+                                                                        d.cmbEmpresaCredito.EditValue = 2D
+                                                                        d.CarregaBancos(False)
+                                                                        d.cmbBancoDebito.EditValue = CDbl(idA)
+                                                                        d.cmbBancoCredito.EditValue = CDbl(idB)
+                                                                        d.txtValor.Text = "40,50"
+                                                                        Depois(d, Sub()
+                                                                                      Respostas.Enqueue("Yes")
+                                                                                      d.btnGravar.PerformClick()
+                                                                                      Dim lista = CType(d.grdControlTransferencia.DataSource, DataTable)
+                                                                                      d.grdViewTransferencia.FocusedRowHandle = lista.Rows.IndexOf(lista.Select("id=" & Valor("select max(id) from gw_financeiro_transferencia where idbancodebito=@p0", idA).ToString)(0))
+                                                                                      Respostas.Enqueue("Yes")
+                                                                                      d.btnExcluir.PerformClick()
+                                                                                  End Sub)
+                                                                    End Sub)
+                       Mensagens.Clear()
+                       livro.btnTransferencia.PerformClick()
+                       Assert.Equal(2, Mensagens.Where(Function(m) m = "Operação concluída com sucesso!").Count)
+                       Dim caixa = Banco("select idloja,excluido from gw_financeiro_livrocaixa where setor_referencia='TRANSFERENCIA' and numero_conta in (select id from gw_financeiro_transferencia where idbancodebito=@p0) order by idloja", idA)
+                       Assert.Equal({"1 1", "2 1"}, caixa.AsEnumerable.Select(Function(r) r(0).ToString & " " & r(1).ToString).ToArray)
+                       livro.Close()
+                   Finally
+                       LojasEmpresa.Rows.Remove(loja2)
                        Banco("delete from gw_financeiro_livrocaixa where setor_referencia='TRANSFERENCIA' and numero_conta in (select id from gw_financeiro_transferencia where idbancodebito=@p0)", idA)
                        Banco("delete from gw_financeiro_transferencia where idbancodebito=@p0", idA)
                        Banco("delete from gw_banco where id in (@p0,@p1)", idA, idB)

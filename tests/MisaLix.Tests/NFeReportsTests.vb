@@ -247,6 +247,42 @@ Public Class NFeReportsTests
     End Sub
 
     <Fact>
+    Public Sub ClienteSemNumeroDeEntregaPassaComoDestinatario()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_cadastro_municipio (codigo,municipio,uf) values (3550308,'SAO PAULO','SP')")
+                   Banco("insert into gw_clientes (id,idloja,nome,sobrenome,cpf,uf,cidade,endereco,numero,numeroentrega,bairro,cep,dddfixo,telefone,indicador_ie,email,excluido) " &
+                         "values (990070,1,'CLIENTE SEM ENTREGA','CLIENTE SEM ENTREGA LTDA','11222333000181','SP','SAO PAULO','RUA B','20','','CENTRO','01001000','11','33334444','9','cliente@entrega.test',0)")
+                   Try
+                       Dim destinatario As New cls_destinatario With {.SetorCadastro = SetorCadastro.CLIENTES, .CodigoDestinatario = 990070, .IdLojaCadastro = 1}
+                       destinatario.ValidaDadosDestinatario()
+                       Assert.Equal("", destinatario.Ocorrencia)
+                   Finally
+                       Banco("delete from gw_clientes where id=990070")
+                       Banco("delete from gw_cadastro_municipio where codigo=3550308")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BaseDaSubstituicaoSaiReduzidaPeloPRedBCST()
+        NaTela(Sub()
+                   Inicia()
+                   Try
+                       Dim icms70 As New cls_ICMS70 With {.IdLojaCadastro = 1, .NumeroControle = 990080, .CodigoProduto = 990080, .DataEmissao = Today, .ValorBC = 100, .pRedBC = "0", .pICMS = "18", .pMVAST = "40", .pRedBCST = "10", .pICMSST = "18"}
+                       icms70.GravaImposto()
+                       Dim sn201 As New cls_ICMSSN201 With {.IdLojaCadastro = 1, .NumeroControle = 990081, .CodigoProduto = 990081, .DataEmissao = Today, .ValorBC = 100, .pCredSN = "0", .pMVAST = "40", .pRedBCST = "10", .pICMSST = "18"}
+                       sn201.GravaImposto()
+                       ' 100 plus 40% is 140, less 10% is 126; 18% of it is 22,68, less the 18,00 of the item's own base.
+                       Assert.Equal({126D, 4.68D}, Banco("select `70_vbcst`,`70_vicmsst` from gw_nota_icms where idloja=1 and numero_controle=990080").Rows(0).ItemArray.Select(Function(v) CDec(v)).ToArray())
+                       Assert.Equal({126D, 4.68D}, Banco("select `201_vbcst`,`201_vicmsst` from gw_nota_icms where idloja=1 and numero_controle=990081").Rows(0).ItemArray.Select(Function(v) CDec(v)).ToArray())
+                   Finally
+                       Banco("delete from gw_nota_icms where idloja=1 and numero_controle in (990080,990081)")
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ItemSemOperacaoNaoEntraNaNota()
         NaTela(Sub()
                    Dim tela = DirectCast(PeloMenu("btnNFeEmissao", "frm_nfe_emissao"), frm_nfe_emissao)
@@ -451,6 +487,7 @@ Public Class NFeReportsTests
                        tela.btnGravaGrupo.PerformClick()
                        Espera()
                        Assert.Equal("12", Valor("select dia from gw_clientes_maladireta_filtro where excluido=0 and nome_grupo='GRUPO MALA TESTE' and cidade='CIDADE MALA'"))
+                       Assert.Equal("LOJA TESTE", Valor("select fantasia_empresa from gw_clientes_maladireta_filtro where excluido=0 and nome_grupo='GRUPO MALA TESTE'"))
                        Dim grupos = CType(tela.grdControlGrupos.DataSource, DataTable)
                        tela.txtCidade.Text = "" : tela.txtDia.Text = ""
                        tela.grdViewGrupos.FocusedRowHandle = grupos.Rows.IndexOf(grupos.Select("nome_grupo='GRUPO MALA TESTE'")(0))

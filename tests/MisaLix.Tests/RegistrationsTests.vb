@@ -421,6 +421,14 @@ Public Class RegistrationsTests
                        tela.btnGravarFavoritos.PerformClick()
                        Assert.Equal(1, CInt(Valor("select qtd from gw_produto_favorito where excluido=0 and idloja=1 and nome_favorito='FAV TESTE' and codigo_produto=990101")))
                        Assert.Contains("FAV TESTE", CType(tela.grdControlFavoritos.DataSource, DataTable).AsEnumerable().Select(Function(r) r("Titulo").ToString))
+                       ' Deleting it retires this store's list only, not another store's list of the same name.
+                       Banco("insert into gw_produto_favorito (idloja,codigo_operador,nome_favorito,codigo_produto,qtd) values (2,@p0,'FAV TESTE',990101,1)", CodigoUsuarioAbertura)
+                       Dim favoritos = CType(tela.grdControlFavoritos.DataSource, DataTable)
+                       tela.grdViewFavoritos.FocusedRowHandle = favoritos.Rows.IndexOf(favoritos.Select("Titulo='FAV TESTE'")(0))
+                       Respostas.Enqueue("Yes")
+                       Chama(tela, "grdControlFavoritos_KeyDown", tela.grdControlFavoritos, New KeyEventArgs(Keys.Delete))
+                       Assert.Equal(0, CInt(Valor("select count(*) from gw_produto_favorito where excluido=0 and idloja=1 and nome_favorito='FAV TESTE'")))
+                       Assert.Equal(1, CInt(Valor("select count(*) from gw_produto_favorito where excluido=0 and idloja=2 and nome_favorito='FAV TESTE'")))
                        tela.Close()
                    Finally
                        Banco("delete from gw_produto_favorito where nome_favorito='FAV TESTE'")
@@ -544,6 +552,26 @@ Public Class RegistrationsTests
                        aberta.Close()
                    Finally
                        Banco("delete from " & tabela & " where " & condicao)
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>A courier's contact given only by its e-mail, added on the couriers screen, is saved and seen in the contacts grid.</summary>
+    <Fact>
+    Public Sub ContatoDoEntregadorSoComEmailGrava()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnEntregadores", "frm_cadastro_entregadores"), frm_cadastro_entregadores)
+                       Digita(tela.txtCodigoEntregador, "99106") : Digita(tela.txtNomeEntregador, "ENTREGADOR") : Digita(tela.txtSobreNomeEntregador, "CONTATO")
+                       Digita(tela.txtEmailEntregador, "entregador@teste.com.br")
+                       tela.btnAdicionarContato.PerformClick()
+                       Espera()
+                       Assert.Equal(1, Banco("select id from gw_contatos_gerais where excluido=0 and idloja=1 and codigo_setor='99106' and email='entregador@teste.com.br'").Rows.Count)
+                       Assert.Equal(1, tela.grdViewContatosEntregadores.RowCount)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_contatos_gerais where codigo_setor='99106' and email='entregador@teste.com.br'")
+                       Banco("delete from gw_entregadores where codigo=99106")
                    End Try
                End Sub)
     End Sub

@@ -272,6 +272,39 @@ Public Class StockTests
     End Sub
 
     <Fact>
+    Public Sub RequisicaoRetornadaDevolveCadaProduto()
+        Executa(Sub()
+                   PoeEstoque(Produto, 30) : PoeEstoque(Insumo, 10)
+                   Dim tela = Abre(Of frm_requisicao_mercadoria)("BarButtonItem88")
+                   tela.txtDescricaoEstoqueSaida.Text = Central
+                   tela.cboTipoOperacao.Text = "SAIDA"
+                   tela.txtDescricaoEstoqueEntrada.Text = Bar
+                   tela.txtCodigoOperador.Text = "1"
+                   For Each item In {Produto, Insumo}
+                       tela.txtCodigoProduto.Text = item.ToString
+                       Chama(tela, "PesquisaProduto")
+                       tela.txtQtdVenda.Text = "2"
+                       tela.btnGravaProduto.PerformClick()
+                   Next
+                   Dim numero = tela.lblNumeroRequisicao.Text
+                   Respostas.Enqueue("Yes")
+                   tela.btnFinalizaRequisicao.PerformClick()
+                   Assert.Equal({28.0, 8.0}, {Saldo(Produto), Saldo(Insumo)})
+                   ' Returned with a reason: each product of it comes back to the sector it left.
+                   tela.TabControlRequisicaoMercadoria.SelectedTabPage = tela.Aba_Realizadas
+                   Dim realizadas = CType(tela.grdControlRealizadas.DataSource, DataTable)
+                   tela.grdViewRealizadas.FocusedRowHandle = realizadas.Rows.IndexOf(realizadas.Select("[Nº Ctrl]=" & numero)(0))
+                   QuandoAbrir(Of frm_motivo_exclusao)(Sub(motivo)
+                                                            motivo.txtMotivo.Text = "DEVOLVIDA AO ESTOQUE"
+                                                            motivo.btnGravar.PerformClick()
+                                                        End Sub)
+                   tela.btnRetornarRequisicao.PerformClick()
+                   Assert.Equal({30.0, 10.0}, {Saldo(Produto), Saldo(Insumo)})
+                   tela.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FichaTecnicaGravaInsumoEOCustoDoProduto()
         Executa(Sub()
                    Dim tela = Abre(Of frm_ficha_tecnica)("btnCadastroFichaTecnica")
@@ -288,6 +321,31 @@ Public Class StockTests
                    tela.btnGravar.PerformClick()
                    Assert.Equal(5D, CDec(Valor("select preco_compra from gw_produto where excluido=0 and idloja=1 and codigo=@p0", Produzido)))
                    tela.Close()
+               End Sub)
+    End Sub
+
+    ''' <summary>Removing an input from the sheet in store 1 leaves the same sheet line of another store.</summary>
+    <Fact>
+    Public Sub FichaTecnicaExcluiInsumoSoDaLoja()
+        Executa(Sub()
+                   Try
+                       Banco("insert into gw_estoque_fichatecnica (idloja,codigo_produtomaster,codigo_insumo,qtd,excluido,datahora) values (2,@p0,@p1,1,0,now())", Produzido, Insumo)
+                       Dim tela = Abre(Of frm_ficha_tecnica)("btnCadastroFichaTecnica")
+                       tela.txtCodigoProdutoFicha.Text = Produzido.ToString
+                       Chama(tela, "PesquisaProdutoFicha")
+                       tela.txtCodigoProdutoInsumo.Text = Insumo.ToString
+                       Chama(tela, "PesquisaProdutoInsumo")
+                       tela.txtQtdInsumo.Text = "0,5" : tela.txtRendimentoBruto.Text = "0,5"
+                       Chama(tela, "GravaInsumo")
+                       tela.grdViewInsumoProdutoFichaTecnica.FocusedRowHandle = 0
+                       Respostas.Enqueue("Yes")
+                       Chama(tela, "ExcluirInsumo")
+                       Assert.Empty(Linhas(tela.grdControlInsumoProdutoFichaTecnica))
+                       Assert.Equal(1, CInt(Valor("select count(*) from gw_estoque_fichatecnica where excluido=0 and idloja=2 and codigo_produtomaster=@p0 and codigo_insumo=@p1", Produzido, Insumo)))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_estoque_fichatecnica where idloja=2 and codigo_produtomaster=@p0", Produzido)
+                   End Try
                End Sub)
     End Sub
 
@@ -344,6 +402,34 @@ Public Class StockTests
                    Assert.Equal(insumo0 - 2, Saldo(Insumo))
                    Assert.Equal(prato0 + 4, Saldo(Produzido, Bar))
                    tela.Close()
+               End Sub)
+    End Sub
+
+    ''' <summary>A line added to the sheet after the product went into the production: the production still finishes, the product enters.</summary>
+    <Fact>
+    Public Sub ProducaoFinalizaComLinhaDaFichaIncluidaDepois()
+        Executa(Sub()
+                   Try
+                       Banco("insert into gw_estoque_fichatecnica (idloja,codigo_produtomaster,descricao_produtomaster,codigo_insumo,descricao_insumo,und_insumo,und_vendainsumo,qtd,rendimento_bruto,rendimento_liquido,rendimento_receita,fator,preco_compra,valor_custo,valor_bruto,excluido,datahora) " &
+                             "select 1,@p0,'PRATO PRODUZIDO TESTE',@p1,'INSUMO ESTOQUE TESTE','KG','KG',0.5,0.5,0.5,1,1,10,10,5,0,now() from dual where not exists (select id from gw_estoque_fichatecnica where excluido=0 and idloja=1 and codigo_produtomaster=@p0)", Produzido, Insumo)
+                       PoeEstoque(Insumo, 10)
+                       Dim prato0 = Saldo(Produzido, Bar)
+                       Dim tela = Abre(Of frm_producao)("BarButtonItem89")
+                       tela.txtDescricaoEstoqueSaida.Text = Central
+                       tela.txtDescricaoEstoqueEntrada.Text = Bar
+                       tela.txtCodigoProduto.Text = Produzido.ToString
+                       Chama(tela, "PesquisaProduto")
+                       tela.txtQuantidadeProducao.Text = "4"
+                       tela.btnAdicionarProdutoProducao.PerformClick()
+                       Banco("insert into gw_estoque_fichatecnica (idloja,codigo_produtomaster,codigo_insumo,qtd,rendimento_bruto,rendimento_liquido,rendimento_receita,excluido,datahora) values (1,@p0,@p1,1,1,1,1,0,now())", Produzido, Produto)
+                       Dim paginas = Previa()
+                       Respostas.Enqueue("Yes")
+                       tela.btnFinalizaProducao.PerformClick()
+                       Assert.Equal(prato0 + 4, Saldo(Produzido, Bar))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_estoque_fichatecnica where idloja=1 and codigo_produtomaster=@p0 and codigo_insumo=@p1", Produzido, Produto)
+                   End Try
                End Sub)
     End Sub
 
@@ -427,10 +513,14 @@ Public Class StockTests
                    Dim numero = tela.txtNumeroCotacao.Text
                    Assert.Equal(4D, CDec(Valor("select qtd from gw_compras_cotacao where excluido=0 and idloja=1 and numero_cotacao=@p0 and codigo_produto=@p1", numero, Produto)))
                    tela.cboFornecedorProduto.SelectedIndex = 1
+                   ' The supplier delivers in 5 days and asks for an order of at least 50,00: each goes to its own column.
+                   Banco("update gw_fornecedores set prazo_entrega=5,minimo_entrega=50 where cnpj=@p0", DadosEstoque.Cnpj)
                    tela.txtCodigoProdutoFornecedor.Text = Fornecedor.ToString
                    Assert.Equal("FORNECEDOR TESTE", tela.txtDescricaoProdutoFornecedor.Text)
                    tela.btnAdicionarProdutoFornecedorCotacao.PerformClick()
+                   Banco("update gw_fornecedores set prazo_entrega=0,minimo_entrega=0 where cnpj=@p0", DadosEstoque.Cnpj)
                    Assert.Equal(1, CInt(Valor("select count(*) from gw_compras_cotacao_fornecedores where excluido=0 and idloja=1 and numero_cotacao=@p0 and codigo_fornecedor=@p1", numero, Fornecedor)))
+                   Assert.Equal(5, CInt(Valor("select dias_entrega from gw_compras_cotacao_fornecedores where excluido=0 and idloja=1 and numero_cotacao=@p0 and codigo_fornecedor=@p1", numero, Fornecedor)))
                    Chama(tela, "AlteraValorFornecedor", numero, Produto.ToString, Fornecedor, 20.0, 80.0)
                    Chama(tela, "CarregaInformacoesGrdProdutosCotacao", False, False)
                    Respostas.Enqueue("Yes")
@@ -545,6 +635,31 @@ Public Class StockTests
                End Sub)
     End Sub
 
+    ''' <summary>The purchase report: by supplier, an invoice of 110,00 with 10,00 added by hand shows 10,00 of additions and 100,00 of
+    ''' products; by product without the average, a product bought at two prices shows a row for each price.</summary>
+    <Fact>
+    Public Sub RelatorioDeComprasContaOAcrescimoUmaVezESeparaOsPrecos()
+        Executa(Sub()
+                   Banco("insert into gw_compras_entrada (idloja,cnpj,nfe_numero,serie,data_base,nome_fornecedor,razao_social,codigo_fornecedor,acrescimo_manual,total_nfe,finalizado,excluido) " &
+                         "values (1,@p0,770502,'1',curdate(),'FORNECEDOR TESTE','FORNECEDOR TESTE LTDA',@p1,10,110,1,0)", DadosEstoque.Cnpj, Fornecedor)
+                   Dim tela = Abre(Of frm_relatorio_compras)("BarButtonItem5")
+                   tela.dtpinicial.EditValue = Date.Today : tela.dtpfinal.EditValue = Date.Today
+                   tela.grdViewRelatorios.FocusedRowHandle = tela.grdViewRelatorios.GetRowHandle(Linhas(tela.grdControlRelatorios).FindIndex(Function(r) r("Comando").ToString = "Compras por Fornecedor"))
+                   tela.btnGerar.PerformClick()
+                   Dim nota = Linhas(tela.grdControlCompras).Single(Function(r) CDbl(r("Nº Nota")) = 770502)
+                   Assert.Equal(10D, CDec(nota("Acréscimo")))
+                   Assert.Equal(100D, CDec(nota("V.Produto")))
+                   ' By product without the average, the product bought at two prices on the invoice gives a row for each price.
+                   Banco("insert into gw_compras_produto (idloja,identradanfe,nfe_numero,codigo_produto,xProd,qCom,vUnCom,vProd,uCom,data_base,finalizado,excluido) values " &
+                         "(1,@p0,770502,@p1,'PRODUTO ESTOQUE TESTE',2,10,20,'CX',curdate(),1,0),(1,@p0,770502,@p1,'PRODUTO ESTOQUE TESTE',2,20,40,'CX',curdate(),1,0)", nota("id"), Produto)
+                   tela.optMedia.SelectedIndex = 1
+                   tela.grdViewRelatorios.FocusedRowHandle = tela.grdViewRelatorios.GetRowHandle(Linhas(tela.grdControlRelatorios).FindIndex(Function(r) r("Comando").ToString = "Compras por Produto"))
+                   tela.btnGerar.PerformClick()
+                   Assert.Equal({20D, 40D}, Linhas(tela.grdControlCompras).Where(Function(r) CDbl(r("Nº Nota")) = 770502).Select(Function(r) CDec(r("V.Produto"))).OrderBy(Function(v) v))
+                   tela.Close()
+               End Sub)
+    End Sub
+
     ''' <summary>The invoice manager's product editor: the subgroup and cost centre typed go to the finished invoice's product line.</summary>
     <Fact>
     Public Sub GestorAlteraGrupoEPlanoDoProdutoDaNota()
@@ -615,6 +730,42 @@ Public Class StockTests
                End Sub)
     End Sub
 
+    ''' <summary>An NF-e XML of two items: the first one's freight keeps its value, and the second, without discount, takes none of the first's.</summary>
+    <Fact>
+    Public Sub XmlDeDoisItensGravaOsValoresDeCadaItem()
+        Dim xml = IO.Path.Combine(IO.Path.GetTempPath(), "nfe-dois-itens.xml")
+        Dim prod = Function(c As String, extra As String) "<det nItem=""" & c & """><prod><cProd>D" & c & "</cProd><cEAN>SEM GTIN</cEAN><xProd>Item " & c & "</xProd><NCM>22021000</NCM><CFOP>5102</CFOP><uCom>UN</uCom><qCom>2.0000</qCom><vUnCom>5.00</vUnCom><vProd>10.00</vProd>" &
+            "<cEANTrib>SEM GTIN</cEANTrib><uTrib>UN</uTrib><qTrib>2.0000</qTrib><vUnTrib>5.00</vUnTrib>" & extra & "<indTot>1</indTot></prod><imposto><ICMS><ICMSSN102><orig>0</orig><CSOSN>102</CSOSN></ICMSSN102></ICMS></imposto></det>"
+        IO.File.WriteAllText(xml, "<nfeProc xmlns=""http://www.portalfiscal.inf.br/nfe""><NFe><infNFe Id=""NFe35000011444777000161550010007706021770602010"" versao=""4.00"">" &
+            "<ide><cUF>35</cUF><cNF>77060201</cNF><natOp>VENDA</natOp><mod>55</mod><serie>1</serie><nNF>770602</nNF><dhEmi>" & Date.Today.ToString("yyyy-MM-dd") & "T10:00:00-03:00</dhEmi><tpNF>1</tpNF><idDest>1</idDest><cMunFG>3550308</cMunFG><tpImp>1</tpImp><tpEmis>1</tpEmis><cDV>0</cDV><tpAmb>1</tpAmb><finNFe>1</finNFe><indFinal>0</indFinal><indPres>0</indPres><procEmi>0</procEmi><verProc>1</verProc></ide>" &
+            "<emit><CNPJ>" & DadosEstoque.Cnpj & "</CNPJ><xNome>FORNECEDOR TESTE LTDA</xNome><xFant>FORNECEDOR TESTE</xFant><enderEmit><xLgr>Rua X</xLgr><nro>1</nro><xBairro>Centro</xBairro><cMun>3550308</cMun><xMun>Sao Paulo</xMun><UF>SP</UF><CEP>01001000</CEP><cPais>1058</cPais><xPais>Brasil</xPais></enderEmit><IE>ISENTO</IE><CRT>1</CRT></emit>" &
+            "<dest><CNPJ>" & CnpjEmpresa & "</CNPJ><xNome>" & RazaoSocial & "</xNome><enderDest><xLgr>Rua A</xLgr><nro>10</nro><xBairro>Centro</xBairro><cMun>3550308</cMun><xMun>Sao Paulo</xMun><UF>SP</UF></enderDest><indIEDest>9</indIEDest></dest>" &
+            prod("1", "<vFrete>1.50</vFrete><vDesc>1.00</vDesc>") & prod("2", "") &
+            "<total><ICMSTot><vBC>0.00</vBC><vICMS>0.00</vICMS><vProd>20.00</vProd><vFrete>1.50</vFrete><vDesc>1.00</vDesc><vNF>20.50</vNF></ICMSTot></total></infNFe></NFe></nfeProc>")
+        Executa(Sub()
+                   Dim controle = ""
+                   Try
+                       Dim tela = Abre(Of frm_compras_entrada_nota)("btnEntradaNotaFiscal")
+                       Dim dialogo = GetType(CommonDialog).GetNestedType("DialogForm", BindingFlags.NonPublic)
+                       Roteiros.Add(New KeyValuePair(Of Type, Action(Of Form))(dialogo, Sub(f)
+                                                                                             Dim campo = Function(nome As String) GetType(FileDialog).GetField(nome, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialogo.GetField("owner", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f))
+                                                                                             For Each texto In {IO.Path.GetDirectoryName(xml), xml}
+                                                                                                 CType(campo("fileNameComboBox"), ComboBox).Text = texto
+                                                                                                 CType(campo("openSaveButton"), Button).PerformClick()
+                                                                                             Next
+                                                                                         End Sub))
+                       tela.btnImportarXml.PerformClick()
+                       controle = tela.txtNumeroControle.Text
+                       Dim item = Function(c As String) Banco("select vFrete,vDesc,vProd from gw_compras_produto where excluido=0 and idloja=1 and identradanfe=@p0 and cProd=@p1", controle, c).Rows(0)
+                       Assert.Equal({1.5D, 1D, 9D}, item("D1").ItemArray.Select(Function(v) CDec(v)).ToArray())
+                       Assert.Equal({0D, 0D, 10D}, item("D2").ItemArray.Select(Function(v) CDec(v)).ToArray())
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_compras_produto where identradanfe=@p0", controle)
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub NotaSoFinalizaComDuplicatasIguaisAoTotal()
         Executa(Sub()
@@ -629,6 +780,24 @@ Public Class StockTests
                    Respostas.Enqueue("Yes")
                    Chama(tela, "ExcluirNfe")
                    Assert.Null(Valor("select id from gw_compras_entrada where excluido=0 and idloja=1 and id=@p0", controle))
+                   tela.Close()
+               End Sub)
+    End Sub
+
+    ''' <summary>An instalment saved again under its number with another due date moves that instalment, adding none.</summary>
+    <Fact>
+    Public Sub DuplicataGravadaDeNovoMudaOVencimento()
+        Executa(Sub()
+                   Dim tela = NotaManual("770504")
+                   Dim controle = tela.txtNumeroControle.Text
+                   For Each dias In {30, 45}
+                       tela.txtNumeroDupliacata.Text = "1" : tela.dtpVencimento.EditValue = Date.Today.AddDays(dias) : tela.txtValorDupliacata.Text = "48"
+                       Chama(tela, "GravaDuplicata")
+                   Next
+                   Assert.Single(Linhas(tela.grdControlDupliacata))
+                   Assert.Equal(Date.Today.AddDays(45), CDate(Valor("select dVenc from gw_compras_duplicatas where excluido=0 and idloja=1 and identradanfe=@p0", controle)))
+                   Respostas.Enqueue("Yes")
+                   Chama(tela, "ExcluirNfe")
                    tela.Close()
                End Sub)
     End Sub
