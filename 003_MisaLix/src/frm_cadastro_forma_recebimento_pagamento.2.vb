@@ -60,17 +60,19 @@ Partial Public Class frm_cadastro_forma_recebimento_pagamento
                 Exit Sub
             End If
 
-            ' The duplicate check runs only when there is no numeric code, so edits to existing
-            ' records are not checked. It is limited to the current store and to rows whose
-            ' excluido is 0.
-            If Not IsNumeric(txtCodigo.Text) Then
+            ' The duplicate check runs when there is no numeric code or on a multi-company save,
+            ' so edits to existing records are not checked. It is limited to the current store
+            ' and to rows whose excluido is 0.
+            If Not IsNumeric(txtCodigo.Text) Or GravaMultiEmpresa Then
 
                 StrQuery = "SELECT id FROM gw_formas_recebimento WHERE excluido = 0 AND idloja = '" & Idloja & "' AND descricao = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Trim(RemoveAcentos(UCase(txtDescricaoRecebimento.Text)))) & "' and tipo='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Split(cboTipo.Text, vbTab)(0)) & "'"
                 dt = RealizaConecaoMysqlDataTable(StrQuery)
 
                 If dt.Rows.Count > 0 Then
-                    MsgBox("Já existe uma carteira: " & "'" & txtDescricaoRecebimento.Text & "'" & " registrada. Favor verificar, operação cancelada.", vbCritical + vbOKOnly, "Gw")
-                    txtDescricaoRecebimento.Focus()
+                    If Not GravaMultiEmpresa Then
+                        MsgBox("Já existe uma carteira: " & "'" & txtDescricaoRecebimento.Text & "'" & " registrada. Favor verificar, operação cancelada.", vbCritical + vbOKOnly, "Gw")
+                        txtDescricaoRecebimento.Focus()
+                    End If
                     Exit Sub
                 End If
 
@@ -120,8 +122,8 @@ Partial Public Class frm_cadastro_forma_recebimento_pagamento
                 txtPercentualDesconto.Text = 0
             End If
 
-            ' The code is cleared after the duplicate check, so a multi-company save is not
-            ' compared against existing descriptions.
+            ' The code is cleared after the duplicate check, so a multi-company save inserts a
+            ' new record.
             If GravaMultiEmpresa Then
                 txtCodigo.Text = ""
             End If
