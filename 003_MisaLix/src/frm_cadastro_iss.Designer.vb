@@ -284,7 +284,7 @@ Partial Class frm_cadastro_iss
         Me.txtDescricao.Properties.Appearance.Options.UseFont = True
         Me.txtDescricao.Properties.AppearanceFocused.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.txtDescricao.Properties.AppearanceFocused.Options.UseBackColor = True
-        Me.txtDescricao.Properties.MaxLength = 8
+        Me.txtDescricao.Properties.MaxLength = 0
         Me.txtDescricao.Size = New System.Drawing.Size(765, 20)
         Me.txtDescricao.StyleController = Me.LayoutControl1
         Me.txtDescricao.TabIndex = 3
