@@ -71,10 +71,9 @@ Public Class frm_cadastro_observacao
 
                             Dim dtbVerifica As New DataTable
 
-                            ' The query only asks whether company idloja has any active gw_grupo
-                            ' row; the subgroup of row i is not part of it, so one active row lets
-                            ' Grava run for every selected subgroup.
-                            dtbVerifica = RealizaConecaoMysqlDataTable("SELECT subgrupo FROM gw_grupo WHERE excluido = 0 AND idloja = '" & MySqlHelper.EscapeString(idloja & "") & "'")
+                            ' The query asks whether company idloja has an active gw_grupo row
+                            ' for the subgroup of row i; Grava runs only when it does.
+                            dtbVerifica = ConsultaMysqlParametros("SELECT subgrupo FROM gw_grupo WHERE excluido = 0 AND idloja = @p0 AND subgrupo = @p1", idloja & "", grdViewSubGrupo.GetRowCellValue(i, grdViewSubGrupo.Columns("Descrição")) & "")
                             If dtbVerifica.Rows.Count = 0 Then
                                 vLinhaAlerta = vLinhaAlerta + 1
                                 AlertaErros = AlertaErros & "" & vbCr & "" & vLinhaAlerta & "º SubGrupo : " & grdViewSubGrupo.GetRowCellValue(i, grdViewSubGrupo.Columns("Descrição")) & " não esta cadastrado na empresa : " & idloja & " " & NomeFantasia & ". Operação não efetuada. " & vbCr & ""
@@ -96,7 +95,7 @@ Public Class frm_cadastro_observacao
 
                         Dim dtbVerifica As New DataTable
 
-                        dtbVerifica = RealizaConecaoMysqlDataTable("SELECT subgrupo FROM gw_grupo WHERE excluido = 0 AND idloja = '" & MySqlHelper.EscapeString(idloja & "") & "'")
+                        dtbVerifica = ConsultaMysqlParametros("SELECT subgrupo FROM gw_grupo WHERE excluido = 0 AND idloja = @p0 AND subgrupo = @p1", idloja & "", grdViewSubGrupo.GetRowCellValue(i, grdViewSubGrupo.Columns("Descrição")) & "")
                         If dtbVerifica.Rows.Count = 0 Then
                             vLinhaAlerta = vLinhaAlerta + 1
                             AlertaErros = AlertaErros & "" & vbCr & "" & vLinhaAlerta & "º SubGrupo : " & grdViewSubGrupo.GetRowCellValue(i, grdViewSubGrupo.Columns("Descrição")) & " não esta cadastrado na empresa : " & idloja & " " & NomeFantasia & ". Operação não efetuada. " & vbCr & ""
@@ -570,7 +569,7 @@ Public Class frm_cadastro_observacao
                 CarregaObsSubGrupoSelecionado()
             End If
             If e.KeyCode = Keys.Delete Then
-                cadastroObservacao.ExcluirObservacaoSubGrupo()
+                ExcluirObsSubgrupo()
             End If
         Catch ex As Exception
             'kup
