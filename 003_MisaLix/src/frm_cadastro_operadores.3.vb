@@ -133,7 +133,7 @@ Partial Public Class frm_cadastro_operadores
             txtIdContato.Text = "0"
             txtNomeContato.Text = ""
             cboTipoContato.Text = ""
-            cboConexao.SelectedText = "FIXO"
+            cboConexao.Text = "FIXO"
             txtDDContatoOperador.Text = ""
             txtTelefoneOperador.Text = ""
             txtRamalContato.Text = ""
