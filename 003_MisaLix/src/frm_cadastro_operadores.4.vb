@@ -354,7 +354,7 @@ Partial Public Class frm_cadastro_operadores
     End Sub
     Private Sub grdContatosOperadores_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles grdControlContatosOperadores.KeyUp
         Try
-            If (grdViewOperadores.RowCount > 0) Then
+            If (grdViewContatosOperadores.RowCount > 0) Then
                 Dim row As DataRow = grdViewContatosOperadores.GetFocusedDataRow()
                 If Not IsNothing(row) Then
                     ' Copies the focused contact's fields back into the edit boxes so they can be
