@@ -513,7 +513,7 @@ Partial Public Class frm_cadastro_produto_venda
 
             If IsNumeric(txtCodigoProdutoEcommerce.Text) = True Then
 
-                If IsNothing(Produto) = False Then
+                If IsNothing(Produto) = True Then
                     Produto = New cls_produto_venda
 
                 End If
