@@ -208,9 +208,9 @@ Partial Public Class frm_categoria_tributacao
             formBcPis.chkSeguro.Checked = False
             If optNFCeSat.Checked = True Then
                 'M,RGULARISACAO CST DE PIS PARA CUPOM FISCAL
-                formBcIcms.grupoBc.Visible = False
+                formBcPis.grupoBc.Visible = False
             Else
-                formBcIcms.grupoBc.Visible = True
+                formBcPis.grupoBc.Visible = True
             End If
             ' The base-of-calculation form is nested inside the rate form even when the rate form
             ' is not shown in pnlPis.
