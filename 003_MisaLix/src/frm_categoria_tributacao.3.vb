@@ -33,6 +33,9 @@ Partial Public Class frm_categoria_tributacao
             formIcmsCupomFiscal.lcipRedBCST.Visibility = LayoutVisibility.Never
             formIcmsCupomFiscal.lcipICMSST.Visibility = LayoutVisibility.Never
 
+            ' Code 201 renames the rate field, so its designer caption is put back here.
+            formIcmsCupomFiscal.lciAliquotaImposto.Text = "Aliquota Imposto"
+
             'Obter Todos os Valores do Formulário e Definir Valores Padrões
             formIcmsCupomFiscal.txtMsgIcms.Text = ""
             formIcmsCupomFiscal.txtAliquota.Text = ""
