@@ -107,6 +107,11 @@ Partial Public Class frm_categoria_tributacao
 
                 Else
 
+                    chkInterEstadual.Checked = False
+                    txtInterEstadualAliquotaPobreza.Text = ""
+                    txtInterEstadualAliquotaInterna.Text = ""
+                    cboInterEstadualAliquotaEnvolvida.Text = ""
+                    cboInterEstadualAliquotaProvisoria.Text = ""
                     cmbIcms.Text = ""
                     formIcmsCupomFiscal.cmbCfopDentro.Text = ""
                     formIcmsCupomFiscal.cmbCfopFora.Text = ""
@@ -116,6 +121,9 @@ Partial Public Class frm_categoria_tributacao
                     formIcmsCupomFiscal.txtMsgIcms.Text = ""
                     formIcmsCupomFiscal.txtPercentualReducaoBc.Text = ""
                     formIcmsCupomFiscal.cmbDesoneracao.Text = ""
+                    formIcmsCupomFiscal.txtpMVAST.Text = ""
+                    formIcmsCupomFiscal.txtpRedBCST.Text = ""
+                    formIcmsCupomFiscal.txtpICMSST.Text = ""
 
                     cmbPis.Text = ""
                     formPisCupomFiscalAliquota.txtAliquota.Text = ""
