@@ -114,6 +114,11 @@ Public Class frm_cfop
                 txtCfop.Focus()
                 Exit Sub
             End If
+            If lblStatus.Text = "Automático" Then
+                MsgBox("Não é permitido a exclusão dos dados Automáticos,operação cancelada!", MsgBoxStyle.Critical, "Gw")
+                txtCfop.Focus()
+                Exit Sub
+            End If
             ' Deleting needs the code to be registered and not used by any product, and both
             ' checks come before the confirmation prompt.
             If Not Cfop.ConsultaCfop(txtCfop.Text) Then
