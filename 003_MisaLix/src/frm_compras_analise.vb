@@ -293,10 +293,9 @@ Public Class frm_compras_analise
                                     fator = RsTabela3("fator_conversao")
                                     Dim qtdcompra As Double
                                     ' Converts sale units to purchase units. For example, 2500
-                                    ' with fator_conversao 1000 gives 2.5. Double division does
-                                    ' not throw: a zero fator yields Infinity, or NaN when
-                                    ' qtdfinal is also zero.
-                                    qtdcompra = qtdfinal / fator
+                                    ' with fator_conversao 1000 gives 2.5. A zero fator counts as
+                                    ' 1, so the sale quantity is kept as is.
+                                    qtdcompra = qtdfinal / IIf(fator = 0, 1, fator)
                                     Sql = "insert into gw_relatorio_analisecompra (idloja,numero_caixa,codigo_insumo,descricao,qtd_venda,und_venda,fator,qtd_compra,und_compra,qtd_minima,grupo,subgrupo) values ('" & RsTabela("idloja") & "','" & NumeroCaixa & "','" & RsTabela2("codigo_insumo") & "','" & MySqlHelper.EscapeString(RsTabela3("descricao").ToString()) & "','" & FormataMoedaMysql(qtdfinal) & "','" & MySqlHelper.EscapeString(RsTabela3("und_venda").ToString()) & "','" & FormataMoedaMysql(fator) & "','" & FormataMoedaMysql(qtdcompra) & "','" & MySqlHelper.EscapeString(RsTabela3("und_compra").ToString()) & "','" & FormataMoedaMysql(RsTabela3("qtd_estoque_minima")) & "','" & MySqlHelper.EscapeString(RsTabela3("grupo").ToString()) & "','" & MySqlHelper.EscapeString(RsTabela3("subgrupo").ToString()) & "')"
                                     RealizaConecaoMysql3(Sql)
                                     RsTabela3.Close()
@@ -320,7 +319,7 @@ Public Class frm_compras_analise
                                 Dim fator As Double
                                 fator = RsTabela3("fator_conversao")
                                 Dim qtdcompra As Double
-                                qtdcompra = qtdfinal / fator
+                                qtdcompra = qtdfinal / IIf(fator = 0, 1, fator)
                                 Sql = "insert into gw_relatorio_analisecompra (idloja,numero_caixa,codigo_insumo,descricao,qtd_venda,und_venda,fator,qtd_compra,und_compra,qtd_minima,grupo,subgrupo) values ('" & RsTabela("idloja") & "','" & NumeroCaixa & "','" & RsTabela("codigo_produto") & "','" & MySqlHelper.EscapeString(RsTabela3("descricao").ToString()) & "','" & FormataMoedaMysql(qtdfinal) & "','" & MySqlHelper.EscapeString(RsTabela3("und_venda").ToString()) & "','" & FormataMoedaMysql(fator) & "','" & FormataMoedaMysql(qtdcompra) & "','" & MySqlHelper.EscapeString(RsTabela3("und_compra").ToString()) & "','" & FormataMoedaMysql(RsTabela3("qtd_estoque_minima")) & "','" & MySqlHelper.EscapeString(RsTabela3("grupo").ToString()) & "','" & MySqlHelper.EscapeString(RsTabela3("subgrupo").ToString()) & "')"
                                 RealizaConecaoMysql3(Sql)
                                 RsTabela3.Close()
