@@ -112,8 +112,11 @@ Partial Public Class frm_compras_cotacao_novo
             chtControlAnaliseProduto.ToolTipEnabled = DevExpress.Utils.DefaultBoolean.True
 
             ' Create a ToolTipController and adjust its settings.
-            Dim toolTipController1 As New DevExpress.Utils.ToolTipController()
-            chtControlAnaliseProduto.ToolTipController = toolTipController1
+            Dim toolTipController1 As DevExpress.Utils.ToolTipController = chtControlAnaliseProduto.ToolTipController
+            If toolTipController1 Is Nothing Then
+                toolTipController1 = New DevExpress.Utils.ToolTipController()
+                chtControlAnaliseProduto.ToolTipController = toolTipController1
+            End If
 
             toolTipController1.ShowBeak = True
 
@@ -224,7 +227,7 @@ Partial Public Class frm_compras_cotacao_novo
             cotacao.NumeroCotacao = CDbl(lblNumeroCotacao.Text)
 
             grdControlFornecedoresSeparacao.DataSource = cotacao.CarregaResumoFornecedoresCotacaoTotalValor
-            grdViewProdutosSeparacao.BestFitColumns()
+            grdViewFornecedoresSeparacao.BestFitColumns()
 
             grdControlResumoEmpresas.DataSource = cotacao.CarregaResumoProdutosEmpresasSeparacao
             grdViewResumoEmpresas.BestFitColumns()
@@ -559,14 +562,14 @@ Partial Public Class frm_compras_cotacao_novo
                         Dim valorpos() = Split(Replace(e.Value, ".", ","), ",")
                         If Not tryInt AndAlso valorpos(1) > 0 Then
                             e.Valid = False
-                            dgSender.SetColumnError(Me.grdViewProdutos.Columns("Qtd"), "esse produto não aceita valor fracionado.")
+                            dgSender.SetColumnError(dgColuna, "esse produto não aceita valor fracionado.")
                         End If
 
                     Else
                         ' Empty or non-numeric input is rejected rather than left for the save
                         ' step.
                         e.Valid = False
-                        dgSender.SetColumnError(Me.grdViewProdutos.Columns("Qtd"), "Informe um valor.")
+                        dgSender.SetColumnError(dgColuna, "Informe um valor.")
                     End If
 
                 End If
