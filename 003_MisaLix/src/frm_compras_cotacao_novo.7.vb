@@ -37,11 +37,11 @@ Partial Public Class frm_compras_cotacao_novo
                             e.Valid = False
                             ' The error is set on the column the value names, so it shows on the
                             ' supplier's price cell, not on the winner cell.
-                            view.SetColumnError(e.Value, "Vencedor informado, porém valor inválido!")
+                            view.SetColumnError(view.Columns(CStr(e.Value)), "Vencedor informado, porém valor inválido!")
                         Else
                             If CDbl(dr.Item(e.Value).ToString) <= 0 Then
                                 e.Valid = False
-                                view.SetColumnError(e.Value, "Vencedor informado, porém valor inválido!")
+                                view.SetColumnError(view.Columns(CStr(e.Value)), "Vencedor informado, porém valor inválido!")
                             End If
                         End If
                     End If
@@ -122,7 +122,7 @@ Partial Public Class frm_compras_cotacao_novo
                             If isInt = False Then
                                 If valor(1) > 0 Then
                                     e.Valid = False
-                                    view.SetColumnError(grdViewProdutos.Columns("Qtd. Compra"), "esse produto não aceita valor fracionado.")
+                                    view.SetColumnError(view.Columns("Qtd. Compra"), "esse produto não aceita valor fracionado.")
                                 End If
                             End If
                         Else
