@@ -77,9 +77,9 @@ Partial Public Class frm_compras_cotacao_novo
                             ' Only a non-zero fractional part is rejected: "2,5" fails because 5 >
                             ' 0, while "3,0" or "3.00" is accepted as a whole quantity.
                             If Not ehInteiro Then
-                                If CDbl(vet(1)) > 0 Then
+                                If vet.Length > 1 AndAlso CDbl(vet(1)) > 0 Then
                                     e.Valid = False
-                                    View.SetColumnError(grdViewProdutos.Columns("Qtd. Separação"), "esse produto não aceita valor fracionado.")
+                                    View.SetColumnError(column, "esse produto não aceita valor fracionado.")
                                 End If
                             End If
 
