@@ -242,7 +242,7 @@ Partial Public Class frm_compras_entrada_nota
             End If
 
         Catch ex As Exception
-            MdErroGeral.GravaErroGeral(Err.Number, Err.Description, Nothing)
+            MdErroGeral.GravaErroGeral(Err.Number, Err.Description, ex)
         End Try
 
     End Function
