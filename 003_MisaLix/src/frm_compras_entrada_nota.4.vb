@@ -322,7 +322,7 @@ Partial Public Class frm_compras_entrada_nota
             '
             ' seleciona o arquivo 
             '
-            Dim openFileDialog1 As New OpenFileDialog()
+            Using openFileDialog1 As New OpenFileDialog()
             '
             openFileDialog1.Filter = "xml (*.xml)|*.xml"
             openFileDialog1.FilterIndex = 2
@@ -469,6 +469,7 @@ Partial Public Class frm_compras_entrada_nota
                 ' still leaves an empty form, with both XML flags reset.
                 ImportacaoXml = False
             End If
+            End Using
 
         Catch ex As Exception
             GravaErroGeral(Err.Number, Err.Description, ex)
@@ -595,6 +596,10 @@ Partial Public Class frm_compras_entrada_nota
                     '
                     ' carrega numero do pedido ao campo
                     '
+                    If IsNumeric(txtNumeroControle.Text) = True Then
+                        MsgBox("Já existe uma nota fiscal em lançamento,operação cancelada!", vbCritical, "Gw")
+                        Exit Sub
+                    End If
                     txtNumeroPedido.Text = drAuxiliar("Nº Pedido").ToString()
                     '
                     ' carregar pedido as itens 
