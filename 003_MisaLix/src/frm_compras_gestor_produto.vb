@@ -99,9 +99,9 @@ Public Class frm_compras_gestor_produto
             NotaFiscal.ProdutoNfe.Plano4 = txtPlano4.Text
 
             ' FatorAnterior holds the factor as loaded, and both sides go through CDbl, so "1" and
-            ' "1.00" count as the same factor. An empty or non-numeric loaded factor makes CDbl
-            ' throw, and the catch below then logs it with nothing saved.
-            If CDbl(FatorAnterior) <> CDbl(txtFator.Text) Then
+            ' "1.00" count as the same factor. An empty or non-numeric loaded factor counts as a
+            ' changed factor.
+            If IsNumeric(FatorAnterior) = False OrElse CDbl(FatorAnterior) <> CDbl(txtFator.Text) Then
 
                 ' DefaultButton2 makes No the default, so pressing Enter does not confirm the
                 ' stock exit and re-entry. Answering No leaves the form open with nothing saved.
