@@ -161,7 +161,7 @@ Partial Public Class frm_consulta_padrao
 
                     col = Coluna.Columns.AddField("Sobrenome")
                     col.VisibleIndex = grdViewConsultaPadrao.Columns.Count
-                    col.DisplayFormat.FormatType = CType(-1, DevExpress.Utils.FormatType)
+                    col.DisplayFormat.FormatType = DevExpress.Utils.FormatType.None
                     col.OptionsColumn.AllowEdit = False
                     col.OptionsFilter.AllowFilter = True
                     Dim memoEditSobreNome As New DevExpress.XtraEditors.Repository.RepositoryItemMemoEdit
@@ -249,7 +249,7 @@ Partial Public Class frm_consulta_padrao
 
                     col = Coluna.Columns.AddField("Grupo")
                     col.VisibleIndex = grdViewConsultaPadrao.Columns.Count
-                    col.DisplayFormat.FormatType = CType(-1, DevExpress.Utils.FormatType)
+                    col.DisplayFormat.FormatType = DevExpress.Utils.FormatType.None
                     col.OptionsColumn.AllowEdit = False
                     col.OptionsFilter.AllowFilter = True
                     ' Despite its name, this memo editor is attached to the "Grupo" column.
