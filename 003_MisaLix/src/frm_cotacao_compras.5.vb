@@ -543,7 +543,7 @@ True, True, True, DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfEx
             CriaColunaGridGeral(grdViewFornecedoresPedidosPendentes, grdControlFornecedoresPedidosPendentes, False, "Fantasia", DevExpress.Utils.FormatType.None, False, False, "", False, True, True, False, "", True, 0, True, False, False, False, True, True, False, False, False, False, True,
 True, True, True, DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, "", DevExpress.Data.SummaryItemType.Sum, False) '2
             'aumenta detalhes
-            grdViewFornecedoresCotacao.Columns("Fantasia").ColumnEdit = rchFantasia
+            grdViewFornecedoresPedidosPendentes.Columns("Fantasia").ColumnEdit = rchFantasia
 
             CriaColunaGridGeral(grdViewFornecedoresPedidosPendentes, grdControlFornecedoresPedidosPendentes, False, "Data", True, False, False, "", False, True, True, False, "", True, 0, True, False, False, False, True, True, False, False, False, False, True,
 True, True, True, DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, "", DevExpress.Data.SummaryItemType.Sum, False) '11
