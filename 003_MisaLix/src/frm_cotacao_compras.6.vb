@@ -16,7 +16,7 @@ Partial Public Class frm_cotacao_compras
                 MsgBox("Informe um numero de cotação. Operação cancelada.", MsgBoxStyle.Critical, "Gw")
                 Exit Sub
             End If
-            If grdViewProdutosCotacao.RowCount < 0 Then
+            If grdViewProdutosCotacao.RowCount <= 0 Then
                 MsgBox("Informe os produtos da cotação. Operação cancelada.", MsgBoxStyle.Critical, "Gw")
                 txtCodigoProdutoFornecedor.Focus()
                 Exit Sub
