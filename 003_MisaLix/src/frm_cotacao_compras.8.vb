@@ -256,7 +256,7 @@ Partial Public Class frm_cotacao_compras
                                     ' which is not greater than 0, and the value is accepted.
                                     If Valor(1) > 0 Then
                                         e.Valid = False
-                                        View.SetColumnError(grdViewFornecedoresCotacao.Columns("Qtd. Compra"), "esse produto não aceita valor fracionado.")
+                                        View.SetColumnError(View.Columns("Qtd. Compra"), "esse produto não aceita valor fracionado.")
 
 
                                     End If
@@ -318,12 +318,12 @@ Partial Public Class frm_cotacao_compras
     Private Sub bgwHistoricoProduto_DoWork(sender As Object, e As DoWorkEventArgs) Handles bgwHistoricoProduto.DoWork
         Try
 
-            ' This runs on the worker thread. Any exception is dropped here, so RunWorkerCompleted
-            ' still runs and fills the grid with whatever was loaded.
+            ' This runs on the worker thread. Any exception is passed on to RunWorkerCompleted
+            ' through e.Error, so the grid is not filled with partial data.
             carregaTableComprasProduto()
 
         Catch ex As Exception
-
+            Throw
         End Try
 
     End Sub
@@ -333,6 +333,7 @@ Partial Public Class frm_cotacao_compras
 
             ' Filling the controls is left to RunWorkerCompleted, which runs back on the thread
             ' that started the worker.
+            If Not IsNothing(e.Error) Then Throw e.Error
             CarregaHistoricoTable()
 
         Catch ex As Exception
