@@ -173,10 +173,9 @@ Partial Public Class frm_cotacao_compras_separacao
                                     CotacaoCompra.email = DadosFornecedor.Rows(0)(7)
                                     CotacaoCompra.obs_estoque = txtObservacaoCotacaoAutorizada.Text
                                     CotacaoCompra.numero_cotacao_origem = vNumeroCotacao
-                                    ' This reads row 0 without a count check. An empty supplier
-                                    ' list raises, and the catch below ends the whole run partway
-                                    ' through.
-                                    CotacaoCompra.forma_pagamento = DadosCotacoesFornecedores.Rows(0)("forma_pagamento")
+                                    ' This reads row 0 only when the supplier list has rows. An
+                                    ' empty supplier list leaves the payment method blank.
+                                    CotacaoCompra.forma_pagamento = If(DadosCotacoesFornecedores.Rows.Count > 0, DadosCotacoesFornecedores.Rows(0)("forma_pagamento"), "")
                                     CotacaoCompra.setor_estoque = SetorEstoque
                                     CotacaoCompra.autorizado = autorizado
                                     CotacaoCompra.codigo_operador_autorizacao = codigoOperadorAutorizacao
@@ -226,11 +225,12 @@ Partial Public Class frm_cotacao_compras_separacao
                                 CotacaoCompra.numero_cotacao_base = vNumeroCotacao
                                 CotacaoCompra.IdLojaCadastro = DadosSeparacaoEmpresa.Rows(c)("idloja_separada")
                                 CotacaoCompra.codigo_fornecedor = DadosSeparacaoProdutosEmpresaFornecedor.Rows(t)("codigo_fornecedor")
-                                ' This step's Catch is empty, so an error here does not stop the
-                                ' run. The next supplier is still processed.
+                                ' An error here shows a message and stops the run before the
+                                ' source entries are removed and the emails are sent.
                                 CotacaoCompra.AlteraPedidoGeradoSeparacao(CDbl(numeroPedidoEmpresa))
                             Catch ex As Exception
-
+                                MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
+                                Exit Sub
                             End Try
 
                         Next
