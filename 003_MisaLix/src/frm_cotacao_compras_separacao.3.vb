@@ -75,6 +75,8 @@ Partial Public Class frm_cotacao_compras_separacao
                                                                           txtObservacaoCotacaoAutorizada.Text)
                                 Catch ex As Exception
                                     MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
+                                    prgPanelCarregaProdutosSolitacao.Visible = False
+                                    Me.Enabled = True
                                     Exit Sub
                                 End Try
                                 ' The list is reloaded after every allocation, so later iterations
