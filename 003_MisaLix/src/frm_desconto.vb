@@ -328,11 +328,13 @@ Public Class frm_desconto
             Me.grdViewDescontos.OptionsFilter.AllowMultiSelectInCheckedFilterPopup = True
 
             'Grid nivel 1
-            Me.grdControlDescontos.ViewCollection.Add(gv1)
-            ' The level name must equal the relation name used at 835, or gv1 shows no child rows.
-            With Me.grdControlDescontos.LevelTree.Nodes.Add("DescontoSubGrupo", gv1)
+            If Me.grdControlDescontos.LevelTree.Nodes("DescontoSubGrupo") Is Nothing Then
+                Me.grdControlDescontos.ViewCollection.Add(gv1)
+                ' The level name must equal the relation name used at 835, or gv1 shows no child rows.
+                With Me.grdControlDescontos.LevelTree.Nodes.Add("DescontoSubGrupo", gv1)
 
-            End With
+                End With
+            End If
             gv1.Name = "gv1"
             gv1.OptionsFilter.AllowMultiSelectInCheckedFilterPopup = True
             gv1.OptionsBehavior.Editable = False
@@ -805,7 +807,7 @@ Public Class frm_desconto
 
     Private Sub txtCodigoDesconto_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCodigoDesconto.KeyPress
         Try
-            Me.txtCodigoDesconto = SomenteNumeros(e)
+            e.KeyChar = SomenteNumeros(e)
         Catch ex As Exception
             GravaErroGeral(Err.Number, Err.Description, Nothing)
         End Try
