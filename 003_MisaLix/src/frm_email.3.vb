@@ -178,10 +178,10 @@ Partial Public Class frm_email
             ds_email_vendedor = RealizaConecaoMysqlDataTable("SELECT email FROM gw_contatos_gerais WHERE excluido = 0 AND idloja = '" & Idloja & "' AND codigo_setor = '" & codigoFornecedor & "' AND (descricao_setor = 'Cadastro Fornecedores' OR descricao_setor = 'Fornecedores') AND tipo_contato = 'COMPRAS' and email = '" & MySqlHelper.EscapeString(EmailFornecedor) & "'")
             If ds_email_vendedor.Rows.Count > 0 Then
                 ds_verifica_email_vendedor = RealizaConecaoMysqlDataTable("SELECT email FROM gw_contatos_gerais WHERE excluido = 0 AND idloja = '" & Idloja & "' AND codigo_setor = '" & codigoFornecedor & "' AND (descricao_setor = 'Cadastro Fornecedores' OR descricao_setor = 'Fornecedores') AND tipo_contato = 'COMPRAS'  and email = '" & MySqlHelper.EscapeString(EmailFornecedor) & "' AND nome_contato = '" & MySqlHelper.EscapeString(Trim(RemoveAcentos(UCase(NomeVendedor)))) & "'")
-                ' The update runs only when a contact with this email and this same name already
-                ' exists.
-                If ds_verifica_email_vendedor.Rows.Count > 0 Then
-                    RealizaConecaoMysqlDataTable("UPDATE gw_contatos_gerais SET nome_contato = '" & MySqlHelper.EscapeString(Trim(RemoveAcentos(UCase(NomeVendedor)))) & "' WHERE excluido = 0 AND codigo_setor = '" & codigoFornecedor & "' AND (descricao_setor = 'Cadastro Fornecedores' OR descricao_setor = 'Fornecedores') AND tipo_contato = 'COMPRAS'  and email = '" & MySqlHelper.EscapeString(EmailFornecedor) & "'")
+                ' The update runs only when no contact with this email already has this same
+                ' name.
+                If ds_verifica_email_vendedor.Rows.Count = 0 Then
+                    RealizaConecaoMysqlDataTable("UPDATE gw_contatos_gerais SET nome_contato = '" & MySqlHelper.EscapeString(Trim(RemoveAcentos(UCase(NomeVendedor)))) & "' WHERE excluido = 0 AND idloja = '" & Idloja & "' AND codigo_setor = '" & codigoFornecedor & "' AND (descricao_setor = 'Cadastro Fornecedores' OR descricao_setor = 'Fornecedores') AND tipo_contato = 'COMPRAS'  and email = '" & MySqlHelper.EscapeString(EmailFornecedor) & "'")
                 End If
             Else
                 ' An unknown email creates a new COMPRAS contact. An empty email creates nothing.
