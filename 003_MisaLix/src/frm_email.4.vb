@@ -35,7 +35,7 @@ Partial Public Class frm_email
                     ' No contact holds exactly this address, so an update is needed. An unchanged
                     ' address causes no write.
                     If dta1.Rows.Count <= 0 Then
-                        RealizaConecaoMysqlDataTable("UPDATE gw_contatos_gerais SET email = '" & MySqlHelper.EscapeString(txtRementente.Text) & "' WHERE excluido = 0 AND codigo_setor = '" & MySqlHelper.EscapeString(CStr(CodigoUsuarioAbertura)) & "' AND descricao_setor = 'Cadastro Operadores'")
+                        RealizaConecaoMysqlDataTable("UPDATE gw_contatos_gerais SET email = '" & MySqlHelper.EscapeString(txtRementente.Text) & "' WHERE excluido = 0 AND idloja = '" & MySqlHelper.EscapeString(CStr(Idloja)) & "' AND codigo_setor = '" & MySqlHelper.EscapeString(CStr(CodigoUsuarioAbertura)) & "' AND descricao_setor = 'Cadastro Operadores' AND tipo_contato = 'COMPRAS'")
                     End If
                 Else
                     ' This is the first COMPRAS contact for the operator. The operator code
@@ -145,12 +145,12 @@ Partial Public Class frm_email
                         View.SetColumnError(grdViewFornecedoresCotacao.Columns("Vendedor"), "Nome do vendedor e um campo obrigatorio.")
                     End If
 
-                    If Not IsDBNull(grdViewFornecedoresCotacao.GetRowCellValue(0, "Email")) Then
+                    If Not IsDBNull(grdViewFornecedoresCotacao.GetRowCellValue(View.FocusedRowHandle, "Email")) Then
                         Dim dTavad As New DataTable
                         If e.Value <> "" Then
                             ' List entries are "name|email|id". For example, "Name|name@host|42"
                             ' gives novoNome "Name", NovoEmail "name@host" and Codigo "42".
-                            If Split(e.Value, "|").Length > 1 Then
+                            If Split(e.Value, "|").Length > 2 Then
                                 Dim novoNome As String = Split(e.Value, "|")(0)
                                 Dim NovoEmail As String = Split(e.Value, "|")(1)
                                 Dim Codigo As String = Split(e.Value, "|")(2)
@@ -176,7 +176,7 @@ Partial Public Class frm_email
                     e.Valid = True
                 End If
 
-            Else
+            ElseIf View.FocusedColumn.FieldName <> "Email" Then
                 e.Valid = True
             End If
 
