@@ -49,13 +49,13 @@ Partial Class frm_financeiro_concilia_caixa
             ' argument.
             CriaColunaGridGeral(grdViewFechamentos, grdControlFechamentos, False, "Ocorrência", DevExpress.Utils.FormatType.None, False, True, "", False, True, True, True, "", True, 0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, "", DevExpress.Data.SummaryItemType.Sum, False)
 
-            ' Here BestFitColumns runs before the bold font is assigned, as it also does for
-            ' grdViewResumo. The later grids set the font first. Column widths are fitted to the
-            ' font in effect when BestFitColumns is called.
-            grdViewFechamentos.BestFitColumns()
+            ' Here BestFitColumns runs after the bold font is assigned, as it also does for
+            ' the other grids. Column widths are fitted to the font in effect when
+            ' BestFitColumns is called.
             grdViewFechamentos.Appearance.HeaderPanel.Font = FontStyleFechamentos
             grdViewFechamentos.Appearance.Row.Font = FontStyleFechamentos
             grdViewFechamentos.Appearance.FooterPanel.Font = FontStyleFechamentos
+            grdViewFechamentos.BestFitColumns()
 
             '---------------------------------------------------------------------------------------
             CriaColunaGridGeral(grdViewResumo, grdControlResumo, True, "Pagamentos", DevExpress.Utils.FormatType.None, False, True, "", False, True, False, False, "", False, 0, False, True, False, True, True, True, False, False, False, False, True, True, True, True, DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, "", DevExpress.Data.SummaryItemType.Sum, False)
@@ -65,11 +65,11 @@ Partial Class frm_financeiro_concilia_caixa
             ' This method sets no values for "Caixa (-) Sistema"; the difference has to arrive
             ' with the row data.
             CriaColunaGridGeral(grdViewResumo, grdControlResumo, False, "Caixa (-) Sistema", DevExpress.Utils.FormatType.Numeric, False, True, "{0:c2}", True, True, False, False, "", False, 0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, "", DevExpress.Data.SummaryItemType.Sum, False)
-            ' As with the closings grid, widths are fitted before the bold font is applied.
-            grdViewResumo.BestFitColumns()
+            ' As with the closings grid, widths are fitted after the bold font is applied.
             grdViewResumo.Appearance.HeaderPanel.Font = FontStyleFechamentos
             grdViewResumo.Appearance.Row.Font = FontStyleFechamentos
             grdViewResumo.Appearance.FooterPanel.Font = FontStyleFechamentos
+            grdViewResumo.BestFitColumns()
 
             '---------------------------------------------------------------------------------------
             CriaColunaGridGeral(grdViewLancamento, grdControlLancamento, True, "id", DevExpress.Utils.FormatType.Numeric, False, False, "", False, False, True, False, "", False, 0, False, True, True, True, False, True, False, False, False, False, True, True, True, True, DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, "", DevExpress.Data.SummaryItemType.Sum, False)
@@ -107,6 +107,7 @@ Partial Class frm_financeiro_concilia_caixa
                 .AppearanceFocused.BackColor = Color.Yellow
                 AddHandler .KeyDown, AddressOf txtCredorDevedor_KeyDown
             End With
+            Me.grdViewLancamento.Columns("Id Credor/Devedor").ColumnEdit = CustomEditIdCredorDevedor
 
             With CustomEditIdCredorDevedor1
                 AddHandler .EditValueChanged, AddressOf txtIdCredorDevedor_EditValueChanged
