@@ -27,7 +27,7 @@ Partial Public Class frm_financeiro_concilia_caixa
 
                 ' Each of these columns uses the same rule: empty text is dark red, any other
                 ' value is white on black.
-                If e.CellValue <> "" Then
+                If Convert.ToString(e.CellValue) <> "" Then
                     e.Appearance.BackColor = Color.White
                     e.Appearance.ForeColor = Color.Black
                 Else
@@ -40,7 +40,7 @@ Partial Public Class frm_financeiro_concilia_caixa
 
             If e.Column.FieldName = "Razão" Then
 
-                If e.CellValue <> "" Then
+                If Convert.ToString(e.CellValue) <> "" Then
                     e.Appearance.BackColor = Color.White
                     e.Appearance.ForeColor = Color.Black
                 Else
@@ -55,7 +55,7 @@ Partial Public Class frm_financeiro_concilia_caixa
             ' own.
             If e.Column.FieldName = "Plano Despesa 1" Or e.Column.FieldName = "Plano Despesa 2" Then
 
-                If e.CellValue <> "" Then
+                If Convert.ToString(e.CellValue) <> "" Then
                     e.Appearance.BackColor = Color.White
                     e.Appearance.ForeColor = Color.Black
                 Else
@@ -68,7 +68,7 @@ Partial Public Class frm_financeiro_concilia_caixa
 
             If e.Column.FieldName = "Instituição" Then
 
-                If e.CellValue <> "" Then
+                If Convert.ToString(e.CellValue) <> "" Then
                     e.Appearance.BackColor = Color.White
                     e.Appearance.ForeColor = Color.Black
                 Else
@@ -82,7 +82,7 @@ Partial Public Class frm_financeiro_concilia_caixa
 
             If e.Column.FieldName = "Forma Pagamento" Or e.Column.FieldName = "Espécie" Then
 
-                If e.CellValue <> "" Then
+                If Convert.ToString(e.CellValue) <> "" Then
                     e.Appearance.BackColor = Color.White
                     e.Appearance.ForeColor = Color.Black
                 Else
@@ -95,7 +95,7 @@ Partial Public Class frm_financeiro_concilia_caixa
 
             If e.Column.FieldName = "Plano Receita 1" Or e.Column.FieldName = "Plano Receita 2" Then
 
-                If e.CellValue <> "" Then
+                If Convert.ToString(e.CellValue) <> "" Then
                     e.Appearance.BackColor = Color.White
                     e.Appearance.ForeColor = Color.Black
                 Else
