@@ -137,7 +137,7 @@ Public Class frm_financeiro_conciliacao_caixa
             ' Builds one filter clause per checked store. For stores 3 and 7 it gives "idloja='3'
             ' and data_base>=... or ( idloja='7' and ...)". AND binds tighter than OR, so the
             ' first clause needs no parentheses. With no store checked, SqlEmpresas stays empty
-            ' and only the ORDER BY follows "where".
+            ' and the report is not generated.
             For X As Integer = 0 To GridView2.DataRowCount - 1
 
                 GridView2.SelectRow(X)
@@ -155,6 +155,11 @@ Public Class frm_financeiro_conciliacao_caixa
                     End If
                 End If
             Next
+
+            If SqlEmpresas = "" Then
+                MsgBox("Selecione ao menos uma loja!", MsgBoxStyle.Critical, "Gw")
+                Exit Sub
+            End If
 
             Sql = SqlConsulta & SqlEmpresas & SqlConsulta2
             ' The same query runs twice. This copy feeds the main report, and the reader below
@@ -355,6 +360,12 @@ Public Class frm_financeiro_conciliacao_caixa
 
                     RelatorioRecebimentoDetalhado.txtFinanceiroValor.Text = ValorSetorAnalise(numeroLoja, "FINANCEIRO", RsTabela2("recebimento"), RsTabela2("tipo"), numeroFechamento)
                     RelatorioRecebimentoDetalhado.txtFinanceiroSistemaValor.Text = RelatorioRecebimentoDetalhado.txtFinanceiroValor.Text - RelatorioRecebimentoDetalhado.txtSistemaValor.Text
+
+                    TotalCaixa = TotalCaixa + RelatorioRecebimentoDetalhado.txtCaixaValor.Text
+                    TotalSistema = TotalSistema + RelatorioRecebimentoDetalhado.txtSistemaValor.Text
+                    TotalCaixaSistema = TotalCaixaSistema + RelatorioRecebimentoDetalhado.txtCxSistemaValor.Text
+                    TotalFinanceiro = TotalFinanceiro + RelatorioRecebimentoDetalhado.txtFinanceiroValor.Text
+                    TotalFinanceiroSistema = TotalFinanceiroSistema + RelatorioRecebimentoDetalhado.txtFinanceiroSistemaValor.Text
 
                 Loop
 
