@@ -290,14 +290,13 @@ Partial Public Class frm_financeiro_config_dre
 
     ''' <summary>
     ''' Orders statement lines by the "Contador" column of the source rows instead of by
-    ''' description text. Handled is set before the field check, so every field skips the
-    ''' default sort.
+    ''' description text. Handled is set only for the description field, so other fields keep
+    ''' the default sort.
     ''' </summary>
     Private Sub pgcDre_CustomFieldSort(sender As Object, e As DevExpress.XtraPivotGrid.PivotGridCustomFieldSortEventArgs)
         Try
-            e.Handled = True
-
             If e.Field.FieldName = "Descrição" Then
+                e.Handled = True
                 Dim plano1 As Object = e.GetListSourceColumnValue(e.ListSourceRowIndex1, "Contador")
                 Dim plano2 As Object = e.GetListSourceColumnValue(e.ListSourceRowIndex2, "Contador")
 
