@@ -6,7 +6,7 @@ Partial Public Class frm_financeiro_config_dre
     Inherits DevExpress.XtraEditors.XtraForm
 
     Dim dreConfig As New cls_financeiro_config_dre
-    Dim grdViewCategorias As New GridView(grdControlSetorDre)
+    Dim grdViewCategorias As GridView
     Dim utilitario As New cls_utilitarios
     Dim planoConta As New cls_cadastro_plano_conta
     Dim setorSelecionadoDre As String = ""
@@ -17,6 +17,7 @@ Partial Public Class frm_financeiro_config_dre
     ''' </summary>
     Public Sub New()
         InitializeComponent()
+        grdViewCategorias = New GridView(grdControlSetorDre)
     End Sub
 
 End Class
