@@ -139,9 +139,9 @@ Partial Public Class frm_financeiro_contas
                     txtAcrescimo.Text = FormataMoedaBrasil2CasasDecimais(Financeiro.Valores.Acrescimo)
                     lblValorLiquido.Text = FormataMoedaBrasil2CasasDecimais(Financeiro.Valores.ValorLiquido)
                     lblLancamento.Text = Financeiro.Datas.DataLancamento
-                    dtpEmissao.EditValue = IIf(IsDate(Financeiro.Datas.DataEmissao), CDate(Financeiro.Datas.DataEmissao), "")
+                    dtpEmissao.EditValue = If(IsDate(Financeiro.Datas.DataEmissao), CObj(CDate(Financeiro.Datas.DataEmissao)), "")
                     txtDiasRecebimento.Text = Financeiro.Valores.DiasPagamento
-                    dtpVencimento.EditValue = IIf(IsDate(Financeiro.Datas.DataVencimento), CDate(Financeiro.Datas.DataVencimento), "")
+                    dtpVencimento.EditValue = If(IsDate(Financeiro.Datas.DataVencimento), CObj(CDate(Financeiro.Datas.DataVencimento)), "")
                     ' The payment date label is filled only for compensated accounts ("1"). Any
                     ' other value clears it.
                     lblPagamento.Text = IIf(Financeiro.DadosGerais.Compensado = "1", Financeiro.Datas.DataCompensado, "")
