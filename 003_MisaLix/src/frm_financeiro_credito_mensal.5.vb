@@ -370,7 +370,7 @@ Partial Public Class frm_financeiro_credito_mensal
                 email = Nothing
             End If
         Catch ex As Exception
-            utilitarios.BarraProgressoFecha()
+            If Not IsNothing(utilitarios) Then utilitarios.BarraProgressoFecha()
             utilitarios = Nothing
             email = Nothing
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
