@@ -203,6 +203,7 @@ Partial Public Class frm_financeiro_credito_mensal
             End If
             Return True
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
             Return False
         End Try
     End Function
@@ -620,9 +621,9 @@ Partial Public Class frm_financeiro_credito_mensal
     End Sub
 
     Private Sub cboContrato_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboContrato.SelectedIndexChanged
-        ' Choosing a contract does not recalculate renewal; that happens only when the contract
-        ' date changes.
+        ' Choosing a contract also recalculates renewal, as does a change of the contract date.
         SelecaoContrato()
+        CalculaDataRenovacao()
     End Sub
 
     Private Sub dtDataContrato_EditValueChanged(sender As Object, e As EventArgs) Handles dtDataContrato.EditValueChanged
