@@ -183,6 +183,7 @@ Public Class frm_financeiro_edita_contas
                     Catch ex As Exception
                         MsgBox(ex.Message, vbCritical, "Gw")
                         VoltaTela()
+                        Exit Sub
                     End Try
 
                 End If
