@@ -289,12 +289,12 @@ Public Class frm_financeiro_fatanomes
                                 If optanocorrente.Checked = True Then
 
                                     campoDataSaida = "finalizado=1 and excluido=0 and credito_debito='" & "CREDITO" & "' and idloja='" & GridView2.GetRowCellValue(i, "Id") & "' and data_base_abertura>='" & FormataDataMysql(dataI) & "' and data_base_abertura<='" & FormataDataMysql(dataF) & "'"
-                                    campoFiltroEntrada = "excluido=0 and idloja='" & GridView2.GetRowCellValue(i, "Id") & "' and data_base>='" & FormataDataMysql(dataI) & "' and data_base<='" & FormataDataMysql(dataF) & "'"
+                                    campoFiltroEntrada = "finalizado=1 and excluido=0 and idloja='" & GridView2.GetRowCellValue(i, "Id") & "' and data_base>='" & FormataDataMysql(dataI) & "' and data_base<='" & FormataDataMysql(dataF) & "'"
 
                                 Else
 
                                     campoDataSaida = "finalizado=1 and excluido=0 and credito_debito='" & "CREDITO" & "' and idloja='" & GridView2.GetRowCellValue(i, "Id") & "'"
-                                    campoFiltroEntrada = "excluido=0 and idloja='" & GridView2.GetRowCellValue(i, "Id") & "'"
+                                    campoFiltroEntrada = "finalizado=1 and excluido=0 and idloja='" & GridView2.GetRowCellValue(i, "Id") & "'"
 
                                 End If
 
@@ -305,12 +305,12 @@ Public Class frm_financeiro_fatanomes
                                     campoDataSaida = "finalizado=1 and excluido=0 and credito_debito='" & "CREDITO" & "' and idloja='" & GridView2.GetRowCellValue(i, "Id") & "' and date(data_base_abertura)>=('" & FormataDataMysql(dataI) & "') and date(data_base_abertura)<=('" & FormataDataMysql(dataF) & "')"
                                     ' date() drops the time part, so entries late on 31/12 still
                                     ' satisfy the "<=" end date.
-                                    campoFiltroEntrada = "excluido=0 and idloja='" & GridView2.GetRowCellValue(i, "Id") & "' and date(datahora)>=('" & FormataDataMysql(dataI) & "') and date(datahora)<=('" & FormataDataMysql(dataF) & "')"
+                                    campoFiltroEntrada = "finalizado=1 and excluido=0 and idloja='" & GridView2.GetRowCellValue(i, "Id") & "' and date(datahora)>=('" & FormataDataMysql(dataI) & "') and date(datahora)<=('" & FormataDataMysql(dataF) & "')"
 
                                 Else
 
                                     campoDataSaida = "finalizado=1 and excluido=0 and credito_debito='" & "CREDITO" & "' and idloja='" & GridView2.GetRowCellValue(i, "Id") & "'"
-                                    campoFiltroEntrada = "excluido=0 and idloja='" & GridView2.GetRowCellValue(i, "Id") & "'"
+                                    campoFiltroEntrada = "finalizado=1 and excluido=0 and idloja='" & GridView2.GetRowCellValue(i, "Id") & "'"
 
                                 End If
 
@@ -568,6 +568,7 @@ Public Class frm_financeiro_fatanomes
             End If
 
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
 
     End Sub
