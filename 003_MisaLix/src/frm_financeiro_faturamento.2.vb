@@ -45,13 +45,12 @@ Partial Public Class frm_financeiro_faturamento
             cmbOpcaoFaturamento.Properties.Items.Add("Cpf/Cnpj")
             cmbOpcaoFaturamento.Text = "Nome Fantasia"
 
-            ' CDate reads this string with the current culture, so it gives the first of the month
-            ' only where dates are day first; in March it parses "01/3/" plus the year.
-            dtpInicialOrcamento.EditValue = CDate("01/" & DateTime.Now.Month & "/" & DateTime.Now.Year)
+            ' The first of the current month, built from its parts so the culture does not matter.
+            dtpInicialOrcamento.EditValue = New Date(DateTime.Now.Year, DateTime.Now.Month, 1)
             ' Date drops the time of day, so the range ends at today's midnight.
             dtpFinalOrcamento.EditValue = DateTime.Now.Date
 
-            dtpInicialFaturamento.EditValue = CDate("01/" & DateTime.Now.Month & "/" & DateTime.Now.Year)
+            dtpInicialFaturamento.EditValue = New Date(DateTime.Now.Year, DateTime.Now.Month, 1)
             dtpFinalFaturamento.EditValue = DateTime.Now.Date
 
 
