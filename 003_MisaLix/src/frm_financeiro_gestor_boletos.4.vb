@@ -205,7 +205,7 @@ Partial Public Class frm_financeiro_gestor_boletos
             financeiro = Nothing
             livroCaixa = Nothing
             banco = Nothing
-            utilitarios.BarraProgressoFecha()
+            If Not IsNothing(utilitarios) Then utilitarios.BarraProgressoFecha()
             Me.Enabled = True
             utilDllGlobal.GravaErroGeral(ex)
         End Try
