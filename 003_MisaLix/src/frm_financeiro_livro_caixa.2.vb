@@ -13,16 +13,16 @@ Partial Public Class frm_financeiro_livro_caixa
     Public Sub NovoForm()
 
         Try
-            ' CDate parses this string with the current culture's date order. The "01" is the day
-            ' part only where dates are read day first.
-            dtpInicio.EditValue = CDate("01/" & DateTime.Now.Month & "/" & DateTime.Now.Year)
+            ' The start date is built from its year, month and day parts, so it does not depend on
+            ' the current culture's date order.
+            dtpInicio.EditValue = New DateTime(DateTime.Now.Year, DateTime.Now.Month, 1)
             ' The date has no time part, like the start date above, so both ends of the range fall
             ' on midnight.
             dtpFinal.EditValue = DateTime.Now.Date
 
         Catch ex As Exception
-            ' The error is logged and not rethrown, so the form still opens. If the start date
-            ' fails to parse, neither date editor is set.
+            ' The error is logged and not rethrown, so the form still opens. If setting the start
+            ' date fails, neither date editor is set.
             GravaErroGeral(Err.Number, Err.Description, ex)
         End Try
 
