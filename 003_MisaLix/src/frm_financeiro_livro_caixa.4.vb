@@ -22,8 +22,8 @@ Partial Public Class frm_financeiro_livro_caixa
     End Sub
 
     ''' <summary>
-    ''' The debit counterpart passes False. Any error here, including a failed cast, is dropped with
-    ''' no message.
+    ''' The debit counterpart passes False. Any error here, including a failed cast, is shown in a
+    ''' message box.
     ''' </summary>
     Private Sub grdViewDebitos_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         Try
@@ -32,6 +32,7 @@ Partial Public Class frm_financeiro_livro_caixa
                 ExcluirConta(LI_GridView, False)
             End If
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
 
