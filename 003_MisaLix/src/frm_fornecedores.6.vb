@@ -166,10 +166,10 @@ Partial Public Class frm_fornecedores
                 ' DefaultButton2 makes "No" the default, so pressing Enter on the prompt doesn't
                 ' delete.
                 If MsgBox("Deseja realmente excluir o fornecedor.: " & r.Item("Código").ToString & " " & r.Item("Sobrenome/Razão").ToString & "?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Gw") = MsgBoxResult.Yes Then
-                    ' The supplier and its contacts are removed using the code in txtCodigo.
+                    ' The supplier and its contacts are removed using the code of the focused row.
                     ' Contacts are matched on IdSetorCadastro.
-                    cadastroFornecedor.CodigoFornecedor = txtCodigo.Text
-                    cadastroContato.IdSetorCadastro = txtCodigo.Text
+                    cadastroFornecedor.CodigoFornecedor = r.Item("Código").ToString
+                    cadastroContato.IdSetorCadastro = r.Item("Código").ToString
                     cadastroFornecedor.Excluir()
                     cadastroContato.Excluir()
                     LimparCampos()
