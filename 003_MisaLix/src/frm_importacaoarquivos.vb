@@ -159,8 +159,10 @@ Public Class frm_importacaoarquivos
                     Exit Sub
                 End Try
 
-                ' A quote with no products ends the load silently, and both grids keep whatever
-                ' they showed before.
+                ' Both grids are cleared here, so a quote with no products, or a sheet with too
+                ' few columns, ends the load with empty grids.
+                grdControlInformacoesArquivo.DataSource = Nothing
+                grdControlLogErro.DataSource = Nothing
                 If dtInformacoesCotacao.Rows.Count <= 0 Then
                     Exit Sub
                 End If
@@ -187,7 +189,9 @@ Public Class frm_importacaoarquivos
                 End If
                 If Not IsNothing(worksheetFornecedor.Cells(1, 2).Value) Then
                     If worksheetFornecedor.Cells(1, 2).Value.ToString <> "Código Fornecedor" Then
-                        salvaNumeroDaColunaComErro = 2
+                        If worksheetFornecedor.Cells(1, 2).Value.ToString <> "Código do Fornecedor" Then
+                            salvaNumeroDaColunaComErro = 2
+                        End If
                     End If
                 Else
                     salvaNumeroDaColunaComErro = 2
@@ -285,10 +289,10 @@ Public Class frm_importacaoarquivos
                         Dim dtPosicao As Integer = numeroLinha - 2
 
                         If col = 3 Then
-                            ' An empty cell in columns 3 to 6 leaves Value as Nothing, so ToString
-                            ' throws and the outer handler ends the whole load. The second loop
-                            ' below skips empty cells instead of throwing.
-                            If IsNumeric(worksheetFornecedor.Cells(row, col).Value.ToString) Then
+                            ' An empty cell in columns 3 to 6 is read as an empty text, so it is
+                            ' logged as an error for that row. The second loop below skips empty
+                            ' cells.
+                            If IsNumeric(Convert.ToString(worksheetFornecedor.Cells(row, col).Value)) Then
                                 If dtInformacoesCotacao.Rows(dtPosicao).Item("codigo_produto") <> worksheetFornecedor.Cells(row, col).Value.ToString Then
                                     descricaoDoErro = "Coluna não tem valor numérico"
                                     colunaExemplo = "Código do produto e esperado."
@@ -303,7 +307,7 @@ Public Class frm_importacaoarquivos
                         End If
 
                         If col = 4 Then
-                            If UCase(dtInformacoesCotacao.Rows(dtPosicao).Item("descricao_produto")) <> UCase(worksheetFornecedor.Cells(row, col).Value.ToString) Then
+                            If UCase(dtInformacoesCotacao.Rows(dtPosicao).Item("descricao_produto")) <> UCase(Convert.ToString(worksheetFornecedor.Cells(row, col).Value)) Then
                                 descricaoDoErro = "Descrição do produto não esta correta"
                                 colunaExemplo = "Dado esperado """ & dtInformacoesCotacao.Rows(dtPosicao).Item("descricao_produto") & """."
                                 colunaNoArquivo = worksheetFornecedor.Cells(1, col).Value.ToString
@@ -311,7 +315,7 @@ Public Class frm_importacaoarquivos
                         End If
 
                         If col = 5 Then
-                            If IsNumeric(worksheetFornecedor.Cells(row, col).Value.ToString) Then
+                            If IsNumeric(Convert.ToString(worksheetFornecedor.Cells(row, col).Value)) Then
                                 If dtInformacoesCotacao.Rows(dtPosicao).Item("qtd") <> worksheetFornecedor.Cells(row, col).Value.ToString Then
                                     descricaoDoErro = "Qtd. de compra não esta correta"
                                     colunaExemplo = "Dado esperado """ & dtInformacoesCotacao.Rows(dtPosicao).Item("qtd") & """."
@@ -325,7 +329,7 @@ Public Class frm_importacaoarquivos
                         End If
 
                         If col = 6 Then
-                            If UCase(dtInformacoesCotacao.Rows(dtPosicao).Item("und_compra")) <> UCase(worksheetFornecedor.Cells(row, col).Value.ToString) Then
+                            If UCase(dtInformacoesCotacao.Rows(dtPosicao).Item("und_compra")) <> UCase(Convert.ToString(worksheetFornecedor.Cells(row, col).Value)) Then
                                 descricaoDoErro = "Unidade do produto esta incorreto."
                                 colunaExemplo = "Dado esperado """ & dtInformacoesCotacao.Rows(dtPosicao).Item("und_compra") & """."
                                 colunaNoArquivo = worksheetFornecedor.Cells(1, col).Value.ToString
@@ -558,8 +562,8 @@ Public Class frm_importacaoarquivos
         ' What kind of file are we opening?
         props("Provider") = "Microsoft.ACE.OLEDB.12.0;"
 
-        ' We use Excel 2007-2010
-        props("Extended Properties") = "Excel 12.0 XML"
+        ' We use the older binary Excel format (.xls)
+        props("Extended Properties") = "Excel 8.0"
 
         ' Tell it where to find the spreadsheet
 
@@ -579,7 +583,7 @@ Public Class frm_importacaoarquivos
     End Function
     ''' <summary>
     ''' Returns one DataTable per worksheet of the file named in txtArquivos. Any failure is
-    ''' swallowed and the result is Nothing.
+    ''' passed on to the caller.
     ''' </summary>
     Private Function ConverterXLS() As DataSet
         Try
@@ -626,6 +630,7 @@ Public Class frm_importacaoarquivos
 
             Return Resultado
         Catch ex As Exception
+            Throw
         End Try
     End Function
 
