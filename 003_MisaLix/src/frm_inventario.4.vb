@@ -312,7 +312,7 @@ Partial Public Class frm_inventario
                     ' A negative stock balance is added to the count instead of subtracted.
                     If vQtdEstBruto < 0 Then
                         vQtdTotalContada = FormataMoedaBrasil4CasasDecimais(vQtdContado + vQtdEstBruto)
-                        vQtdTotalContadaVenda = FormataMoedaBrasil4CasasDecimais(vQtdContado * vQtdVenda + vQtdEstBruto)
+                        vQtdTotalContadaVenda = FormataMoedaBrasil4CasasDecimais(vQtdContado * vQtdVenda + vQtdEstBruto * vQtdVenda)
                     Else
                         vQtdTotalContada = FormataMoedaBrasil4CasasDecimais(vQtdContado - vQtdEstBruto)
                         vQtdTotalContadaVenda = FormataMoedaBrasil4CasasDecimais(vQtdContado * vQtdVenda - vQtdEstBruto * vQtdVenda)
@@ -324,7 +324,7 @@ Partial Public Class frm_inventario
                     vQtdCompra = FormataMoedaBrasil4CasasDecimais(vQtdContado / vQtdVenda)
                     vQtdContadaVenda = FormataMoedaBrasil4CasasDecimais(vQtdContado)
                     If vQtdEstBruto < 0 Then
-                        vQtdTotalContada = FormataMoedaBrasil4CasasDecimais((vQtdContado / vQtdVenda) + vQtdEstBruto)
+                        vQtdTotalContada = FormataMoedaBrasil4CasasDecimais((vQtdContado / vQtdVenda) + (vQtdEstBruto / vQtdVenda))
                         vQtdTotalContadaVenda = FormataMoedaBrasil4CasasDecimais(vQtdContado + vQtdEstBruto)
                     Else
                         vQtdTotalContada = FormataMoedaBrasil4CasasDecimais((vQtdContado / vQtdVenda - (vQtdEstBruto / vQtdVenda)))
@@ -419,11 +419,10 @@ Partial Public Class frm_inventario
 
     Private Sub grdControlInventarioRealizados_Click(sender As Object, e As EventArgs) Handles grdControlInventarioRealizados.Click
         Try
-            ' Unlike the other handlers, an error here is rethrown as ArgumentException instead of
-            ' logged.
+            ' Like the other handlers, an error here is logged.
             CarregaInformacoesProdutosInventarioRealizados()
         Catch ex As Exception
-            Throw New ArgumentException(ex.Message)
+            GravaErroGeral(Err.Number, Err.Description, ex)
         End Try
     End Sub
 
