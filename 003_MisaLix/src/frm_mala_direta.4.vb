@@ -127,13 +127,17 @@ Partial Public Class frm_mala_direta
                 prgbar.Links(0).Visible = False
                 Exit Sub
             ElseIf empresaschecadas = 1 Then
-                selempresas = " AND idLoja = '" & grdViewEmpresas.GetRowCellValue(0, "Código") & "'"
+                For E As Integer = 0 To Me.grdViewEmpresas.RowCount - 1
+                    If grdViewEmpresas.GetRowCellValue(E, "Checar") = "1" Then
+                        selempresas = " AND idLoja = '" & grdViewEmpresas.GetRowCellValue(E, "Código") & "'"
+                    End If
+                Next
             ElseIf empresaschecadas > 1 Then
                 For E As Integer = 0 To Me.grdViewEmpresas.RowCount - 1
-                    If E = 0 Then
-                        selempresas = " AND idLoja in ('" & grdViewEmpresas.GetRowCellValue(0, "Código") & "'"
-                    Else
-                        If grdViewEmpresas.GetRowCellValue(E, "Checar") = "1" Then
+                    If grdViewEmpresas.GetRowCellValue(E, "Checar") = "1" Then
+                        If selempresas = "" Then
+                            selempresas = " AND idLoja in ('" & grdViewEmpresas.GetRowCellValue(E, "Código") & "'"
+                        Else
                             selempresas = selempresas & ", '" & grdViewEmpresas.GetRowCellValue(E, "Código") & "'"
                         End If
                     End If
@@ -215,7 +219,7 @@ Partial Public Class frm_mala_direta
             Dim idfuncionario As String = CStr(0)
             TotalClientes = 0
 
-            If cbooperador.Text = "MÊS" Or cbooperador.Text = "MêS" And txtvalormes.Text <> "" Then
+            If (cbooperador.Text = "MÊS" Or cbooperador.Text = "MêS") And txtvalormes.Text <> "" Then
                 ' A fixed year and day are built around the typed value only so that MySQL can
                 ' take the month out of it; for example, 7 gives the date year-7-24 and MONTH
                 ' returns 7.
@@ -242,7 +246,7 @@ Partial Public Class frm_mala_direta
                     ' The text is read as dd/mm, with the day in characters 0-1 and the month in
                     ' 3-4, for example "25/12". When the first two characters are not numeric, no
                     ' birthday filter is added.
-                    mes = data.Substring(3, 2)
+                    mes = data.Substring(3, Math.Min(2, data.Length - 3))
                     datas = " and DAY(STR_TO_DATE(data_nascimento, '%Y-%m-%d')) = DAY('" & "2014-05-" & dia & "') and  MONTH(STR_TO_DATE(data_nascimento, '%Y-%m-%d')) = MONTH('" & "2014-" & mes & "-24')"
                 End If
 
@@ -407,6 +411,13 @@ Partial Public Class frm_mala_direta
             GridView2.OptionsView.GroupFooterShowMode = DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleAlways
 
             GridView2.ExpandAllGroups()
+
+            ' Tabs and views from a previous run are removed before the new ones are added.
+            For Each oldNode As DevExpress.XtraGrid.GridLevelNode In GridControl1.LevelTree.Nodes
+                GridControl1.ViewCollection.Remove(oldNode.LevelTemplate)
+                oldNode.LevelTemplate.Dispose()
+            Next
+            GridControl1.LevelTree.Nodes.Clear()
 
             Dim gv1 As New DevExpress.XtraGrid.Views.Grid.GridView(GridControl1)
             Dim gv2 As New DevExpress.XtraGrid.Views.Grid.GridView(GridControl1)
