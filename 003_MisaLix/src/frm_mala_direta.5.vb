@@ -356,7 +356,7 @@ TrataErro:
             If RsTabela.HasRows Then
                 Do While RsTabela.Read
                     My.Application.DoEvents()
-                    If RsTabela("lat") <> "" And RsTabela("lng") <> "" Then
+                    If RsTabela("lat") & "" <> "" And RsTabela("lng") & "" <> "" Then
                         Informacoes = Informacoes & GoogleIncluiMarcasMapa(RsTabela("nome"), RsTabela("lat"), RsTabela("lng"), I)
                         ' Here markers are numbered only over located rows. In the grid branch
                         ' they follow the grid row index, so rows without a location leave gaps.
@@ -372,7 +372,7 @@ TrataErro:
             For vJ = 0 To GridView2.DataRowCount - 1 Step 1
                 ' "Lat", "Long" and "Nome\Fantasia" must match the grid's field names exactly,
                 ' backslash included.
-                If GridView2.GetRowCellValue(vJ, "Lat") <> "" And GridView2.GetRowCellValue(vJ, "Long") <> "" Then
+                If GridView2.GetRowCellValue(vJ, "Lat") & "" <> "" And GridView2.GetRowCellValue(vJ, "Long") & "" <> "" Then
                     Informacoes = Informacoes & GoogleIncluiMarcasMapa(GridView2.GetRowCellValue(vJ, "Nome\Fantasia"), GridView2.GetRowCellValue(vJ, "Lat"), GridView2.GetRowCellValue(vJ, "Long"), vJ + 1)
                     MapaCarregado = True
                 Else
@@ -394,8 +394,8 @@ TrataErro:
             Varquivo = File.Create(Application.StartupPath & "\TempImg\" & NomeArquivo)
             Varquivo.Close()
         End If
-        ' True appends to the file. A new name is produced each second.
-        My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\TempImg\" & NomeArquivo, Informacoes, True)
+        ' False replaces any earlier content of the file.
+        My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\TempImg\" & NomeArquivo, Informacoes, False)
         url = Application.StartupPath & "\TempImg\"
         url = Replace(url, "\", "/") & NomeArquivo
         ' The page is written even when nothing is located, but only shown if at least one marker
