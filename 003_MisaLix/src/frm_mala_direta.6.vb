@@ -66,7 +66,7 @@ Partial Public Class frm_mala_direta
                 ' All five address fields must be filled, including cep, even though cep is not
                 ' sent to the lookup. Every row that fails a check is counted as not located, so
                 ' located plus not located equals the rows read.
-                If RsTabela("cep") <> "" And RsTabela("endereco") <> "" And RsTabela("numero") <> "" And RsTabela("bairro") <> "" And RsTabela("cidade") <> "" Then
+                If RsTabela("cep") & "" <> "" And RsTabela("endereco") & "" <> "" And RsTabela("numero") & "" <> "" And RsTabela("bairro") & "" <> "" And RsTabela("cidade") & "" <> "" Then
                     RetornoDoGoogle = GoogleObtermLatitudeLongitude(RsTabela("endereco") & "," & RsTabela("numero") & "," & RsTabela("bairro") & "," & RsTabela("cidade"))
                     If RetornoDoGoogle <> "ERROR" Then
                         DadosLocalizacao = Split(RetornoDoGoogle, ",")
