@@ -245,7 +245,11 @@ trataerro:
 
                 End If
             Else
-                adicionadias = semanaInformada - PrimeiraSemana
+                adicionadias = (7 - diaAtualNum) + ((semanaInformada - PrimeiraSemana - 1) * 7) + numDiaPesquisa
+                dataEncontrada = dataEncontrada.AddDays(adicionadias)
+                If IsDate(txtHorario.Text) = True Then
+                    txtPrevDataHoraEnvio.Text = Format(dataEncontrada, "d") & " " & txtHorario.Text
+                End If
             End If
         ElseIf cmbSemana.Text = "Terceira Semana" Then
             semanaInformada = 3
@@ -435,7 +439,9 @@ trataerro:
                         Dim dataAtual As DateTime = DateTime.Now
                         ' A time less than 15 minutes ahead counts as already passed and is
                         ' scheduled for the next day.
+                        Dim diaLimite As Date = dataAtual.Date
                         dataAtual = dataAtual.AddMinutes(15)
+                        Dim limiteVirouDia As Boolean = dataAtual.Date > diaLimite
                         ' Formatting to short time and back drops the date and the seconds. This
                         ' value and CDate(txtHorario.Text) then carry the same default date, so
                         ' they compare by time of day only. E.g. at 14:50 the limit is 15:05:
@@ -444,7 +450,7 @@ trataerro:
 
                         Dim dataTarefa As DateTime
                         dataTarefa = CDate(txtHorario.Text)
-                        If dataTarefa < dataAtual Then
+                        If dataTarefa < dataAtual OrElse limiteVirouDia Then
                             Dim PrevEnvio As DateTime
                             PrevEnvio = Now
                             PrevEnvio = PrevEnvio.AddDays(1)
