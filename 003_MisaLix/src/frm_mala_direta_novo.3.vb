@@ -12,6 +12,9 @@ Partial Public Class frm_mala_direta_novo
     Private email As cls_email_padrao
     Private threadEnvio As Threading.Thread
     Private emailTeste As Boolean
+    Private envioFalhou As Boolean
+    Private nomeModeloEnvio As String
+    Private assuntoEnvio As String
 
     Friend WithEvents txtEmailBase As DevExpress.XtraRichEdit.RichEditControl
     Friend WithEvents grdControlModelos As DevExpress.XtraGrid.GridControl
@@ -210,6 +213,9 @@ Partial Public Class frm_mala_direta_novo
 
             ' Thread is not marked as background, so it is a foreground thread and keeps the
             ' process alive until sending finishes.
+            Me.nomeModeloEnvio = Me.cboModeloCadastrados.Text
+            Me.assuntoEnvio = Me.txtAssuntoEmail.Text
+            Me.envioFalhou = False
             Me.threadEnvio = New Threading.Thread(AddressOf EnvioEmailThread)
             Me.threadEnvio.Start()
 
@@ -258,10 +264,12 @@ Partial Public Class frm_mala_direta_novo
                 Application.DoEvents()
             End While
             Application.DoEvents()
-            ' Shown whenever the loop ends. Errors inside EnvioEmailThread are logged there and
-            ' not rethrown, so this message appears even when sending failed.
-            MessageBox.Show("Operação concluída com sucesso!",
-                "Gw", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ' Shown when the loop ends, unless EnvioEmailThread flagged a failure in envioFalhou
+            ' (the error was already shown and logged there).
+            If Not Me.envioFalhou Then
+                MessageBox.Show("Operação concluída com sucesso!",
+                    "Gw", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
 
         Catch ex As Exception
             Me.btnEmailTeste.Enabled = True
@@ -273,23 +281,24 @@ Partial Public Class frm_mala_direta_novo
     End Sub
     ''' <summary>
     ''' Runs on the worker thread started by EnviarEmailCliente. Exceptions are logged under the
-    ''' Mensagens module and never shown to the user.
+    ''' Mensagens module and flagged in envioFalhou.
     ''' </summary>
     Public Sub EnvioEmailThread()
         Try
-            clientes = New cls_cadastro_cliente
+            Dim clientesEnvio As New cls_cadastro_cliente
             utilitarios = New cls_utilitarios()
-            clientes.MalaDireta.IdLojaCadastro = Idloja
+            clientesEnvio.MalaDireta.IdLojaCadastro = Idloja
 
             ' The template is identified only by its name as shown in the combo, together with the
             ' store in IdLojaCadastro.
-            clientes.MalaDireta.NomeModeloEmail = Me.cboModeloCadastrados.Text
-            clientes.MalaDireta.AssuntoEmail = Me.txtAssuntoEmail.Text
+            clientesEnvio.MalaDireta.NomeModeloEmail = Me.nomeModeloEnvio
+            clientesEnvio.MalaDireta.AssuntoEmail = Me.assuntoEnvio
             ' The test flag and the customer grid view are passed as they are, so the send routine
             ' receives both.
-            clientes.MalaDireta.EnviarEmailMalaDireta(Me.emailTeste, Me.grdViewClientes, utilitarios)
+            clientesEnvio.MalaDireta.EnviarEmailMalaDireta(Me.emailTeste, Me.grdViewClientes, utilitarios)
 
         Catch ex As Exception
+            Me.envioFalhou = True
             MdlFuncoesGerais.utilDllGlobal.GravaErroGeral(ex, GwUtilitarios.ModuloSistema.Mensagens, True)
         End Try
     End Sub
