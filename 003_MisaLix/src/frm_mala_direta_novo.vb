@@ -243,7 +243,7 @@ Partial Public Class frm_mala_direta_novo
         Catch ex As Exception
             Me.Enabled = True
             ' This path also clears the shared clientes field, which the success path leaves set.
-            utilitarios.BarraProgressoFecha()
+            If utilitarios IsNot Nothing Then utilitarios.BarraProgressoFecha()
             utilitarios = Nothing
             clientes = Nothing
             ConfiguracaoSistema.Utilitarios.FocaFormulario(Me)
