@@ -278,6 +278,12 @@ trataerro:
             MsgBox("Ocorreu um erro para obter o numero do markup,operação cancelada!", MsgBoxStyle.Critical, "Gw")
             Exit Sub
         End If
+        If ConsultaMysqlParametros("select id from gw_markup_alteracao where numero_markup_anterior=@p0 and desfazer=1", NumeroMarkup).Rows.Count > 0 Then
+            Me.Enabled = True
+            Me.prgbar2.Links(0).Visible = False
+            MsgBox("Este markup já foi desfeito,operação cancelada!", MsgBoxStyle.Critical, "Gw")
+            Exit Sub
+        End If
         ' Only rows of the applied batch (desfazer=0) are read, so earlier reversal rows are never
         ' replayed.
         Sql = "select * from gw_markup_alteracao where numero_markup='" & NumeroMarkup & "' and desfazer=0"
@@ -312,6 +318,7 @@ trataerro:
         ' Switches the list to undone batches, so the reversal just created is shown.
         Me.cherealizado.Checked = False
         Me.chkdesfeito.Checked = True
+        Me.RibbonPageGroup7.Enabled = False
         CarregaListaHistorico()
         Exit Sub
 trataerro:
