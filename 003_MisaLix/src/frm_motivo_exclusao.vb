@@ -193,10 +193,8 @@ Public Class frm_motivo_exclusao
             End If
 
             If Me.txtMotivo.Text <> "" Then
-                If Not IsNumeric(Me.vNumeroExcluir) Or Me.vNumeroExcluir > 0 Then
-                    If MsgBox("Deseja realmente fechar o formulário ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Gw") = MsgBoxResult.Yes Then
-                        Me.Close()
-                    End If
+                If MsgBox("Deseja realmente fechar o formulário ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Gw") = MsgBoxResult.Yes Then
+                    Me.Close()
                 End If
             Else
                 Me.Close()
