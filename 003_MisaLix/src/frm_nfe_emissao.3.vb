@@ -197,6 +197,7 @@ Partial Public Class frm_nfe_emissao
                         End If
                     Catch ex As Exception
                         cadastroProdutoCalculo = Nothing
+                        MsgBox(ex.Message, vbCritical, "Gw")
                         Exit Sub
                     End Try
 
