@@ -200,6 +200,7 @@ Partial Public Class frm_nfe_emissao
                 utilitarios = Nothing
 
             Catch ex As Exception
+                If utilitarios IsNot Nothing Then utilitarios.BarraProgressoFecha()
                 utilitarios = Nothing
                 orcamento = Nothing
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
@@ -235,7 +236,7 @@ Partial Public Class frm_nfe_emissao
 
                         Me.grdControlOrcamentosProduto.DataSource = Me.orcamento.CarregaProdutoLancamento
 
-                        Me.grdViewOrcamentos.BestFitColumns()
+                        Me.grdViewOrcamentosProdutos.BestFitColumns()
                         orcamento = Nothing
 
                     Catch ex As Exception
