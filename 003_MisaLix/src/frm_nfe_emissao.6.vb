@@ -498,9 +498,9 @@ Partial Public Class frm_nfe_emissao
 
                     lycAnoMesReferenciado.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
                     lycTextoNumeroOperacao.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
-                    lycTextoNumeroOperacao.Text = "Série do Documento Fiscal"
+                    lycTextoNumeroOperacao.Text = "Número do Documento Fiscal"
                     lycTextoNumeroOrcdem.Visibility = DevExpress.XtraLayout.Utils.LayoutVisibility.Always
-                    lycTextoNumeroOrcdem.Text = "Número do Documento Fiscal"
+                    lycTextoNumeroOrcdem.Text = "Série do Documento Fiscal"
 
 
             End Select
