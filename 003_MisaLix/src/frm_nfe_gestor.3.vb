@@ -146,6 +146,8 @@ Partial Public Class frm_nfe_gestor
                     nfe = Nothing
                     MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
                     Exit Sub
+                Finally
+                    fld.Dispose()
                 End Try
 
                 If IsNothing(utilitarios) Then utilitarios = New cls_utilitarios
@@ -245,7 +247,9 @@ Partial Public Class frm_nfe_gestor
                         tool.AutoShowParametersPanel = False
                         ' Turns off the parameter prompt so the preview opens directly.
                         rpt.RequestParameters = False
-                        rpt.ShowRibbonPreviewDialog()
+                        tool.ShowRibbonPreviewDialog()
+                        tool.Dispose()
+                        rpt.Dispose()
 
 
                     Catch ex As Exception
