@@ -315,6 +315,7 @@ Partial Public Class frm_orcamento
                         Me.grdViewProdutosProcura.BestFitColumns()
                         orcamento = Nothing
                     Catch ex As Exception
+                        orcamento = Nothing
                         MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
                         Exit Sub
                     End Try
