@@ -204,6 +204,8 @@ Partial Public Class frm_orcamento
                 Exit Sub
             End If
 
+            Dim dataCompetenciaConfirmada As Date = CDate(dtpDataCompetencia.EditValue)
+
             'Carrega os dados
             CarregaDadosConfirmacao()
 
@@ -213,7 +215,7 @@ Partial Public Class frm_orcamento
 
             Try
 
-                dtpDataCompetencia.EditValue = Date.Now.Date
+                dtpDataCompetencia.EditValue = dataCompetenciaConfirmada
 
                 'Finaliza
                 orcamento.ObsFinanceira = Mid(utilitarios.RemoveApostrofo(txtObsFinanceiro.Text), 1, 500)
