@@ -208,8 +208,17 @@ Public Class frm_orcamento_gestor
                 orcamento = Nothing
 
             Catch ex As Exception
-                ' An exception here leaves the labels and grids as they were before the lookup.
+                ' An exception here clears the labels and grids, as a failed lookup does.
                 orcamento = Nothing
+                lblFantasia.Text = ""
+                lblRazao.Text = ""
+                lblConsultor.Text = ""
+                lblDataVenda.Text = ""
+                lblDataPrevisao.Text = ""
+
+                grdControlProdutos.DataSource = Nothing
+                grdControlReceitas.DataSource = Nothing
+                grdControlDespesas.DataSource = Nothing
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
                 Exit Sub
             End Try
