@@ -85,6 +85,7 @@ Partial Public Class frm_orcamento_transferencia
 
             ' Errors while loading or recording are shown to the user and return False. Only
             ' errors outside this block reach GravaErroGeral.
+            Dim gravou As Boolean = False
             Try
                 ' Fresh objects on each call. They are set back to Nothing on every exit path
                 ' below.
@@ -192,6 +193,7 @@ Partial Public Class frm_orcamento_transferencia
                         ' The product grid is reloaded last, after the product fields are cleared,
                         ' so it lists the line just recorded.
                         CarregaProdutosLancamento()
+                        gravou = True
                     End If
                 Else
                 End If
@@ -210,7 +212,7 @@ Partial Public Class frm_orcamento_transferencia
                 GravaProduto = False
                 Exit Function
             End Try
-            GravaProduto = True
+            GravaProduto = gravou
         Catch ex As Exception
             ' Logs error number, description and exception without a message box. The result stays
             ' False, the Boolean default.
