@@ -411,6 +411,7 @@ Partial Public Class frm_principal
                 ' ShowDialog is modal, so the main window takes no input until this form closes.
                 ' This is what keeps a second copy from being opened.
                 frm.ShowDialog()
+                frm.Dispose()
             Else
                 MsgBox("Acesso insuficiente,operação cancelada!", MsgBoxStyle.Critical, "Gw")
                 Exit Sub
