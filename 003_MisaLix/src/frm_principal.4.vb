@@ -19,6 +19,7 @@ Partial Public Class frm_principal
 
                 Dim frm As New frm_compras_analise
                 frm.ShowDialog()
+                frm.Dispose()
 
 
             Else
