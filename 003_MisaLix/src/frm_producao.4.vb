@@ -93,7 +93,7 @@ Partial Public Class frm_producao
             cadastroProducao.TipoQtd = txtTipoQtd.Text
             cadastroProducao.dataProducao = dtgProducao.EditValue
             cadastroProducao.qtd = txtQuantidadeProducao.Text
-            cadastroProducao.dataVencimento = IIf(dtpDataVencimento.EditValue = "", Date.MinValue, dtpDataVencimento.EditValue)
+            cadastroProducao.dataVencimento = IIf(Not IsDate(dtpDataVencimento.EditValue), Date.MinValue, dtpDataVencimento.EditValue)
             txtNumeroProducao.Text = cadastroProducao.Gravar()
             cadastroProducao.GravaInsumos()
             dtgProducao.Enabled = False
@@ -200,6 +200,9 @@ Partial Public Class frm_producao
 
                 If tabela2.Rows.Count > 0 Then
                     For linha = 0 To tabela2.Rows.Count - 1
+                        custo = 0
+                        qtdIns = 0
+                        und = ""
                         tabela3 = RealizaConecaoMysqlDataTable("select id, codigo, preco_compra, fator_conversao, und_venda from gw_produto where excluido = 0 and idloja='" & mdllicenca.Idloja & "' and codigo='" & MySqlHelper.EscapeString(tabela2.Rows(linha).Item("codigo_insumo").ToString) & "' order by id desc limit 1")
                         If tabela3.Rows.Count > 0 Then
                             custo = tabela3.Rows(0).Item("Preco_compra")
@@ -207,7 +210,7 @@ Partial Public Class frm_producao
                             und = tabela3.Rows(0)("und_venda")
                         End If
                         qtd = vQtd * tabela2.Rows(linha)("Qtd")
-                        custoUni = custo / qtdIns
+                        custoUni = IIf(qtdIns = 0, 0, custo / qtdIns)
                         custoTotal = custoUni * qtd
                         RealizaConecaoMysqlDataTable("insert into gw_estoque_producaoinsumos (numero_producao,numero_caixa,idloja,codigo_operador,nome_operador,datahora,data_base,finalizado,codigo_produto_principal,codigo_produto,descricao_produto,und,qtd,custo,setor_origem,setor_destino, unitario) values ('" & MySqlHelper.EscapeString(txtNumeroProducao.Text) & "', '" & mdllicenca.NumeroCaixa & "', '" & mdllicenca.Idloja & "', '" & CodigoUsuarioAbertura & "', '" & NomeUsuarioAbertura & "', '" & ObterDataHoraPadraoMysql() & "', '" & FormataDataMysql(dtgProducao.EditValue) & "', '" & i & "', '" & vCodigoProduto & "', '" & MySqlHelper.EscapeString(tabela2.Rows(linha).Item("codigo_insumo").ToString) & "', '" & MySqlHelper.EscapeString(tabela2.Rows(linha).Item("descricao_insumo").ToString) & "', '" & und & "', '" & FormataMoedaMysql(qtd) & "', '" & FormataMoedaMysql(custoTotal) & "', '" & MySqlHelper.EscapeString(txtDescricaoEstoqueSaida.Text) & "', '" & MySqlHelper.EscapeString(txtDescricaoEstoqueEntrada.Text) & "', '" & FormataMoedaMysql(custoUni) & "')")
                     Next
