@@ -155,7 +155,7 @@ Partial Public Class frm_producao
                     ExcluirProducao()
             End Select
         Catch ex As Exception
-            Throw New ArgumentException(ex.Message)
+            GravaErroGeral(Err.Number, Err.Description, Nothing)
         End Try
     End Sub
 
@@ -307,7 +307,7 @@ Partial Public Class frm_producao
         Try
             SelecionaLinhaProducao()
         Catch ex As Exception
-            Gravar()
+            GravaErroGeral(Err.Number, Err.Description, Nothing)
         End Try
     End Sub
 
