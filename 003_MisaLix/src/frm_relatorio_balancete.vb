@@ -544,7 +544,7 @@ TrataErro:
             FormataImpressaoRelatorio(PivotGridControl1, "Balancete", "", True, caminhoArquivo, Nothing, Nothing, Nothing, False, 100, 40, 0, 0)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
 
@@ -606,7 +606,7 @@ TrataErro:
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
 
