@@ -135,7 +135,7 @@ Public Class frm_relatorio_cadProdutosVenda
                 exibirDadosFiscais = True
             End If
 
-            If chkExibirDadosFiscais.Checked = True Then
+            If chkExcluidos.Checked = True Then
                 exibirProdutosExcluidos = False
             End If
 
