@@ -73,6 +73,7 @@ Public Class frm_relatorio_cadperfil
             relatorioPerfil.OpcaoFiltro = blnOpcao
             relatorioPerfil.LojaPesquisa = cIds
 
+            grdControlPerfil.BeginUpdate()
             grdControlPerfil.DataSource = relatorioPerfil.CarregaListaPerfil
 
             PadraoFiltro(grdViewPerfil)
