@@ -925,8 +925,8 @@ Public Class frm_relatorio_comissoes
 
     'Metodo que monta o grafico
     Public Sub MontaGrafico()
-        ' Any failure ends the method silently through the empty Catch. If it happens before the
-        ' series are cleared, the previous chart stays on screen.
+        ' Any failure ends the method and clears the chart series, so the previous chart
+        ' does not stay on screen.
         Try
 
             'Declaracao de objetos
@@ -1105,6 +1105,7 @@ Public Class frm_relatorio_comissoes
             dtbConsulta = Nothing
 
         Catch ex As Exception
+            Me.chcGrafico.Series.Clear()
         End Try
     End Sub
 
