@@ -830,6 +830,7 @@ Partial Public Class frm_relatorio_compras
             grdViewBoletos.Appearance.FooterPanel.Font = _fontFiltro
             grdViewBoletos.Appearance.GroupFooter.Font = _fontFiltro
             grdViewBoletos.BestFitColumns()
+            RemoveHandler grdViewBoletos.RowCellStyle, AddressOf grdViewBoletos_RowCellStyl
             AddHandler grdViewBoletos.RowCellStyle, AddressOf grdViewBoletos_RowCellStyl
 
         Catch ex As Exception
