@@ -67,7 +67,7 @@ Partial Public Class frm_relatorio_compras
 
             ' Sums eCampoSerie per distinct eCampoGrupo with a linear search. For example, rows
             ' (A,10), (B,5), (A,3) give A=13 and B=5.
-            For i = 0 To grdViewCompras.RowCount - 1
+            For i = 0 To grdViewCompras.DataRowCount - 1
                 localizou = False
                 For j = 0 To tabelaGrafico.Rows.Count - 1
                     Try
@@ -121,7 +121,7 @@ Partial Public Class frm_relatorio_compras
             chcGrafico.Legend.Visible = False
             tabelaGrafico = Nothing
         Catch ex As Exception
-
+            chcGrafico.Series.Clear()
         End Try
     End Sub
 
