@@ -23,7 +23,7 @@ Partial Public Class frm_relatorio_compras
     Private relatorio As cls_rpt_compras
     Private utilitarios As cls_utilitarios
 
-    Private grdViewBoletos As GridView = New GridView(grdControlCompras)
+    Private grdViewBoletos As GridView
 
     ''' <summary>
     ''' Every control field is Nothing until InitializeComponent returns. Any setup that touches the
@@ -33,6 +33,8 @@ Partial Public Class frm_relatorio_compras
 
         ' Essa chamada é exigida pelo Windows Form Designer.
         InitializeComponent()
+
+        grdViewBoletos = New GridView(grdControlCompras)
 
     End Sub
 
