@@ -227,7 +227,7 @@ Partial Public Class frm_relatorio_contas
 
             ' Walks the view's rows, so the grid's current filter and sort apply. Group rows are
             ' skipped by IsGroupRow.
-            For ii As Integer = 0 To grdViewContas.RowCount - 1
+            For ii As Integer = 0 To grdViewContas.DataRowCount - 1
 
 
                 If drwRelatorio.Item("Descrição").ToString = "Listagem Agrupado por Centro de Custo" Then
@@ -283,7 +283,7 @@ Partial Public Class frm_relatorio_contas
                         Next
 
                         If soma = False Then
-                            If IsNothing(grdViewContas.GetRowCellValue(ii, "Líquido").ToString) = False Then
+                            If Trim(Convert.ToString(grdViewContas.GetRowCellValue(ii, "Líquido"))) <> "" Then
                                 tabela.Rows.Add(grdViewContas.GetRowCellValue(ii, IIf(optSetorFinanceiro.SelectedIndex = 0, "Devedor", "Credor")).ToString,
                                             grdViewContas.GetRowCellValue(ii, "Líquido").ToString)
 
