@@ -361,7 +361,7 @@ Public Class frm_relatorio_couvert
 
                 'realiza o expandGroup apenas no primeiro nivel para que se saiba que há mais níveis 
                 For h = 0 To grdViewProdutos.GroupCount - 1
-                    grdViewProdutos.ExpandGroupRow(h)
+                    grdViewProdutos.ExpandGroupRow(-h - 1)
                 Next
 
                 grdViewProdutos.BestFitColumns()
@@ -487,7 +487,7 @@ Public Class frm_relatorio_couvert
             chcGrafico.Legend.Visible = False
             dtConsolidado = Nothing
         Catch ex As Exception
-
+            chcGrafico.Series.Clear()
         End Try
     End Sub
 
@@ -696,10 +696,9 @@ Public Class frm_relatorio_couvert
             INTcOLUNASLEVANTADAS = Convert.ToInt32(TryCast(e.Item, DevExpress.XtraGrid.GridSummaryItem).Tag)
             Select Case e.SummaryProcess
                 Case DevExpress.Data.CustomSummaryProcess.Start
-                    ' Adding zero leaves whatever the last Finalize left, which is zero after a
-                    ' normal finish.
-                    totalVenda += 0D
-                    qtdTotal += 0
+                    ' Each summary starts from zero, whatever the previous one left.
+                    totalVenda = 0D
+                    qtdTotal = 0
                 Case DevExpress.Data.CustomSummaryProcess.Calculate
                     ' Calculate adds every data row of the group or view to the shared fields, so
                     ' the average is weighted by guests. For example, rows of 120.00/10 and
@@ -722,9 +721,8 @@ Public Class frm_relatorio_couvert
                             e.TotalValue = 2
                         End If
                     End If
-                    ' The accumulators are cleared only here; Start adds zero and does not reset
-                    ' them. Each summary therefore depends on the previous one having reached
-                    ' Finalize.
+                    ' The accumulators are cleared here and again at Start, so no summary
+                    ' depends on the previous one having reached Finalize.
                     totalVenda = 0
                     qtdTotal = 0
             End Select
