@@ -432,8 +432,9 @@ Public Class frm_relatorio_cupons
                 ' Dr is passed to IsGroupRow and GetRowCellValue as a row handle. RowCount also
                 ' counts the group rows that are visible, which is why group rows are filtered out
                 ' below.
-                For Dr As Integer = 0 To grdViewCupons.RowCount - 1
-                    Utilitarios.BarraProgressoEditaValor(grdViewCupons.RowCount, Dr + 1, "Montando relatório aguarde...")
+                For visivel As Integer = 0 To grdViewCupons.RowCount - 1
+                    Dim Dr As Integer = grdViewCupons.GetVisibleRowHandle(visivel)
+                    Utilitarios.BarraProgressoEditaValor(grdViewCupons.RowCount, visivel + 1, "Montando relatório aguarde...")
                     ' Only data rows with a receipt number become report entries. Group rows are
                     ' skipped.
                     If grdViewCupons.IsGroupRow(Dr) = False And Not IsNothing(grdViewCupons.GetRowCellValue(Dr, "N° Cupom")) Then
