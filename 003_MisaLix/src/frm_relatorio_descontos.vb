@@ -363,6 +363,7 @@ Public Class frm_relatorio_descontos
             colunaValor.SummaryItem.SetSummary(DevExpress.Data.SummaryItemType.Sum, "{0:c2}")
 
             ' Per-manager total shown under the Valor column in each group footer.
+            GridView1.GroupSummary.Clear()
             Dim itemSummary As New GridGroupSummaryItem
             itemSummary.FieldName = "Valor"
             itemSummary.SummaryType = DevExpress.Data.SummaryItemType.Sum
