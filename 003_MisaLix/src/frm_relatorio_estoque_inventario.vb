@@ -241,8 +241,8 @@ Public Class frm_relatorio_estoque_inventario
                     End If
 
 
-                ' Same column set and grouping as the previous layout. Observação stays hidden
-                ' here too.
+                ' Same column set and grouping as the first layout. Observação is shown and
+                ' grouped here too.
                 Case "Inventários excluídos por número de inventário , setor de estoque e observação."
 
                     grdViewInventarios.Columns.Item("Nº Inventário").Visible = True
@@ -279,7 +279,7 @@ Public Class frm_relatorio_estoque_inventario
                     grdViewInventarios.Columns.Item("Data da Operação").VisibleIndex = 9
 
 
-                    grdViewInventarios.Columns.Item("Observação").Visible = False
+                    grdViewInventarios.Columns.Item("Observação").Visible = True
 
 
                     grdViewInventarios.Columns.Item("Observação Produto").Visible = True
@@ -287,6 +287,7 @@ Public Class frm_relatorio_estoque_inventario
 
                     grdViewInventarios.Columns.Item("Nº Inventário").GroupIndex = 1
                     grdViewInventarios.Columns.Item("Setor do Inventário").GroupIndex = 2
+                    grdViewInventarios.Columns.Item("Observação").GroupIndex = 3
 
 
                     If Unidade = "Compra" Then
@@ -798,7 +799,6 @@ Public Class frm_relatorio_estoque_inventario
 
         Try
 
-            ZeraRelatorio()
 
             If grdViewParametroOpcao.RowCount > 0 Then
 
