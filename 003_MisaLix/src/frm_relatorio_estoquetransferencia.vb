@@ -113,6 +113,7 @@ Public Class frm_relatorio_estoquetransferencia
                 ' A loading failure shows the message and re-enables the form without touching the
                 ' grid layout.
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
+                utilitarios.BarraProgressoFecha()
                 Me.Enabled = True
                 Exit Sub
             End Try
@@ -165,7 +166,7 @@ Public Class frm_relatorio_estoquetransferencia
 
                         grdViewTransferencias.Columns("Observação").Visible = True
 
-                        grdViewTransferencias.Columns("Loja").Visible = True
+                        grdViewTransferencias.Columns("Loja").Visible = selectinformacao > 1
 
                     Else
                         ' Grouped variants group by Grupo and then SubGrupo under the company, and
@@ -205,7 +206,7 @@ Public Class frm_relatorio_estoquetransferencia
                     grdViewTransferencias.Columns("Empresa Saida").GroupIndex = 4
                     grdViewTransferencias.Columns("Estoque Saida").GroupIndex = 5
 
-                    If texto = "Entradas em unidade de venda" Then
+                    If texto = "Entradas em unidade de venda detalhado" Then
                         grdViewTransferencias.Columns("V.Unitário").Visible = True
                         grdViewTransferencias.Columns("V.Unitário").VisibleIndex = 5
                     End If
@@ -244,7 +245,7 @@ Public Class frm_relatorio_estoquetransferencia
                 grdViewTransferencias.Columns("Empresa Entrada").Visible = False
                 grdViewTransferencias.Columns("Empresa Saida").Visible = False
 
-                If texto = "Saidas em unidade de compra" Or texto = "Saidas em unidade de venda" Then
+                If texto = "Saidas em unidade de compra detalhado" Or texto = "Saidas em unidade de compra agrupado" Or texto = "Saidas em unidade de venda detalhado" Or texto = "Saidas em unidade de venda agrupado" Then
                     grdViewTransferencias.Columns("Nº Transferência").GroupIndex = 1
                     grdViewTransferencias.Columns("Estoque Saida").GroupIndex = 2
                     grdViewTransferencias.Columns("Estoque Entrada").GroupIndex = 3
@@ -252,7 +253,7 @@ Public Class frm_relatorio_estoquetransferencia
                     grdViewTransferencias.Columns("Nº Transferência").GroupIndex = 1
                     grdViewTransferencias.Columns("Estoque Entrada").GroupIndex = 2
                     grdViewTransferencias.Columns("Estoque Saida").GroupIndex = 3
-                    If texto = "Entradas em unidade de venda" Then
+                    If texto = "Entradas em unidade de venda detalhado" Or texto = "Entradas em unidade de venda agrupado" Then
                         grdViewTransferencias.Columns("V.Unitário").Visible = True
                         grdViewTransferencias.Columns("V.Unitário").VisibleIndex = 5
                     End If
@@ -557,7 +558,7 @@ Public Class frm_relatorio_estoquetransferencia
             dt.Rows.Add("Entradas em unidade de venda agrupado", 1, False, 1)
 
             grdControlParametrosOpcoes.DataSource = dt
-            grdViewEmpresa.BestFitColumns()
+            grdViewParametrosOpcoes.BestFitColumns()
             utilitarios = Nothing
 
         Catch ex As Exception
