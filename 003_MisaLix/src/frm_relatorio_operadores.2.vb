@@ -52,15 +52,17 @@ Partial Public Class frm_relatorio_operadores
 
         Call RealizaConecaoMysql(Sql)
 
-        ' With no rows the grid's DataSource is not touched, so it keeps whatever it showed
-        ' before.
+        ' With no rows the grid's DataSource is cleared, so it shows an empty list.
         If RsTabela.HasRows = True Then
             If tipo = 1 Then
                 GridControl1.DataSource = RsTabela
             Else
                 GridControl2.DataSource = RsTabela
             End If
-
+        ElseIf tipo = 1 Then
+            GridControl1.DataSource = Nothing
+        Else
+            GridControl2.DataSource = Nothing
         End If
 
         ' The shared RsTabela reader is closed whether or not any rows were bound.
@@ -78,6 +80,7 @@ Partial Public Class frm_relatorio_operadores
 
 
     Private Sub RadioExibiLista_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles RadioExibiLista.CheckedChanged
+        If Not RadioExibiLista.Checked Then Exit Sub
         ' Visualizacao tells the print button which grid to send to the report. Here 2 means the
         ' list.
         Visualizacao = 2
