@@ -104,7 +104,9 @@ Public Class frm_relatorio_servicoAtendimento
             RealizaConecaoMysql(sql)
             ' When no rows come back the grid keeps the Nothing set above and shows empty.
             If RsTabela.HasRows Then
-                grdControlServicoAtendimento.DataSource = RsTabela
+                Dim tabelaServicos As New System.Data.DataTable
+                tabelaServicos.Load(RsTabela)
+                grdControlServicoAtendimento.DataSource = tabelaServicos
             End If
             RsTabela.Close()
             PadraoFiltro(grdViewServicoAtendimento)
