@@ -160,10 +160,10 @@ Partial Public Class frm_relatorio_vendas_produto
             ' call would throw. The Catch would then log the error and leave the grid half built.
             If chkexibircouvert.Checked = True Then
                 grdViewProdutos.Columns("Total").Summary.Add(DevExpress.Data.SummaryItemType.Sum, "Nº Pessoas", "Nº Pessoas {0:n0}")
-                ' Both summaries use Sum, including the one over Couvert Médio. Per-row values are
-                ' added, not averaged, so rows of 10.00 and 12.00 show Couvert 22.00 in the
+                ' Nº Pessoas uses Sum, while Couvert Médio uses Average. Per-row values are
+                ' averaged, so rows of 10.00 and 12.00 show Couvert 11.00 in the
                 ' current currency format.
-                grdViewProdutos.Columns("Total").Summary.Add(DevExpress.Data.SummaryItemType.Sum, "Couvert Médio", "Couvert {0:c2}")
+                grdViewProdutos.Columns("Total").Summary.Add(DevExpress.Data.SummaryItemType.Average, "Couvert Médio", "Couvert {0:c2}")
             End If
             If chkcortesia.Checked = True Then
                 ' No column is created here for Cortesia or Líquido. These two summaries read
