@@ -131,6 +131,7 @@ Partial Public Class frm_relatorio_vendas_produto
             If Me.grdViewProdutos.RowCount <= 0 Then Exit Sub
 
             Dim Fonte As New Font(grdViewProdutos.Appearance.Row.Font.Name, 8, FontStyle.Regular)
+            Fonte.Dispose()
             grdViewProdutos.OptionsPrint.ExpandAllGroups = False
             grdViewProdutos.OptionsPrint.PrintDetails = True
             grdViewProdutos.OptionsPrint.UsePrintStyles = True
