@@ -184,10 +184,10 @@ Partial Public Class frm_revenda
             MdlFuncoesGerais.CriaColunaGridGeral(grdViewHistorico, grdControlHistorico, False,
                                                 "Razao", DevExpress.Utils.FormatType.None, False, True, "",
                                                 False, True, True, False, "", True, 0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, "", DevExpress.Data.SummaryItemType.Sum, False)
-            ' This is the only column that passes a numeric cast instead of a named FormatType
-            ' member. The cast value reaches CriaColunaGridGeral as it stands.
+            ' This is the only column that passes the DateTime FormatType member. The value
+            ' reaches CriaColunaGridGeral as it stands.
             MdlFuncoesGerais.CriaColunaGridGeral(grdViewHistorico, grdControlHistorico, False,
-                                                 "Data Alteração", CType(-1, DevExpress.Utils.FormatType), False, True, "",
+                                                 "Data Alteração", DevExpress.Utils.FormatType.DateTime, False, True, "",
                                                  False, True, True, False, "", True, 0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, "", DevExpress.Data.SummaryItemType.Sum, False)
             MdlFuncoesGerais.CriaColunaGridGeral(grdViewHistorico, grdControlHistorico, False,
                                                 "Operador", DevExpress.Utils.FormatType.None, False, True, "",
