@@ -610,6 +610,14 @@ Public Class frm_seleciona_plano_conta
 
             ' Enter and Tab descend to the next level when it has rows. Otherwise the current path
             ' is complete, so it is written back and the form closes.
+            If (e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab) AndAlso vPlano1 = "" AndAlso Not IsNothing(dRow) Then
+                vPlano1 = dRow.Item("Descrição").ToString
+                vPlano2 = ""
+                vPlano3 = ""
+                vPlano4 = ""
+                CarregaInformacoesGridPlano2(vPlano1)
+            End If
+
             If e.KeyCode = Keys.Enter Then
                 If grdViewPlano2.RowCount > 0 Then
                     grdControlPlano2.Select()
@@ -802,8 +810,8 @@ Public Class frm_seleciona_plano_conta
     ''' </summary>
     Private Sub grdPlano2_DoubleClick(sender As Object, e As EventArgs) Handles grdControlPlano2.DoubleClick
         Try
-            LimpaCamposPlanoContas()
             If Not grdViewPlano3.RowCount > 0 Then
+                LimpaCamposPlanoContas()
                 CarregaInformacoesTela()
             End If
 
