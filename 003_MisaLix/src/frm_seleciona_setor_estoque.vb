@@ -87,13 +87,13 @@ Public Class frm_seleciona_setor_estoque
 
                 ' Grouping by descricao leaves one row per description, so sectors sharing a name
                 ' appear only once.
-                dt = RealizaConecaoMysqlDataTable("SELECT id, descricao  FROM gw_setores_estoque WHERE excluido = 0 and idloja = '" & FormSetorEstoqueLoja & "' and desativado=0 group by descricao order by descricao asc")
+                dt = RealizaConecaoMysqlDataTable("SELECT MIN(id) AS id, descricao  FROM gw_setores_estoque WHERE excluido = 0 and idloja = '" & FormSetorEstoqueLoja & "' and desativado=0 group by descricao order by descricao asc")
             Else
                 utilitario = Nothing
                 utilitario = New cls_utilitarios
                 _NomeEmpresa = utilitario.ObterNomeEmpresaPeloCodigoInformado(idloja)
                 utilitario = Nothing
-                dt = RealizaConecaoMysqlDataTable("SELECT id, descricao FROM gw_setores_estoque WHERE excluido = 0 and idloja = '" & idloja & "' and desativado=0 group by descricao order by descricao asc")
+                dt = RealizaConecaoMysqlDataTable("SELECT MIN(id) AS id, descricao FROM gw_setores_estoque WHERE excluido = 0 and idloja = '" & idloja & "' and desativado=0 group by descricao order by descricao asc")
 
             End If
 
