@@ -197,7 +197,7 @@ Partial Public Class frm_suporte_atendimento
             utilitarios = Nothing
             suporte = Nothing
         Catch ex As Exception
-            utilitarios.BarraProgressoFecha()
+            If Not IsNothing(utilitarios) Then utilitarios.BarraProgressoFecha()
             utilitarios = Nothing
             suporte = Nothing
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
