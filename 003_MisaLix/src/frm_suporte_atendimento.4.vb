@@ -217,6 +217,12 @@ Partial Public Class frm_suporte_atendimento
                 dtpPrevisao.Focus()
                 Exit Sub
             End If
+            ' HORA AGENDAMENTO DEVE SER VALIDA
+            If Not IsDate(txtHoraPrevisao.EditValue) Then
+                MsgBox("Hora da agendada inválida!", vbCritical, "Gw")
+                txtHoraPrevisao.Focus()
+                Exit Sub
+            End If
 
             ' CODIGO TECNICO E VALIDO VINCULADO A EMPRESA LOGADA
             If IsNumeric(txtCodigoTecnico.Text) = False Or lblNomeTecnico.Text = "" Then
@@ -317,7 +323,7 @@ Partial Public Class frm_suporte_atendimento
                     If Not IsNothing(linha) Then
                         ' OS numbers are joined with "|". For example, selected rows with
                         ' numero_os 15 and 22 give "15|22".
-                        If x <> 0 Then
+                        If numerosOs <> "" Then
                             numerosOs &= "|"
                         End If
                         numerosOs &= linha.Item("numero_os").ToString
