@@ -127,7 +127,7 @@ Partial Public Class frm_suporte_gestor
             dtpPrevisao.EditValue = DateTime.Now.Date
 
             txtHoraPrevisao.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.DateTime
-            txtHoraPrevisao.Properties.Mask.EditMask = "HH:mm tt"
+            txtHoraPrevisao.Properties.Mask.EditMask = "HH:mm"
             ' The edit mask is also used as the display format, so the shown value follows the
             ' same pattern when the editor is not focused.
             txtHoraPrevisao.Properties.Mask.UseMaskAsDisplayFormat = True
