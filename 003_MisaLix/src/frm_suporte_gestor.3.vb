@@ -101,7 +101,7 @@ Partial Public Class frm_suporte_gestor
             ConfiguracaoSistema.Utilitarios.FocaFormulario(Me)
 
             'foco no campo 
-            txtCodigoCliente.Focus()
+            txtCodigoTecnico.Focus()
 
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical, "Gw")
