@@ -23,14 +23,23 @@ Partial Public Class frm_transferencia_estoque
 
                         Dim dtRetAuxProd As DataTable
                         Dim dataBase As DataTable
+                        ' Every product must exist in the receiving store before any movement is written.
+                        For contador As Integer = 0 To grdViewProdutosTransferenciasRealizadas.RowCount - 1
+                            produto.IdLojaCadastro = dr("Codigo Empresa Entrada").ToString
+                            If produto.PesquisaProduto(grdViewProdutosTransferenciasRealizadas.GetRowCellValue(contador, "Código").ToString, False).Rows.Count = 0 Then
+                                Me.Enabled = True
+                                MsgBox("Produto " & grdViewProdutosTransferenciasRealizadas.GetRowCellValue(contador, "Código").ToString & " não cadastrado na loja de entrada.", vbExclamation, "Gw")
+                                Exit Sub
+                            End If
+                        Next
                         ' The grid row index also indexes the PesquisaTransferencia result, so
                         ' both must list the same products in the same order and count.
                         For contador As Integer = 0 To grdViewProdutosTransferenciasRealizadas.RowCount - 1
                             dtRetAuxProd = New DataTable
 
                             ' The product is looked up in the receiving store to read its
-                            ' fator_conversao. A product not found there is skipped with no
-                            ' movement recorded, and Retornar still runs afterwards.
+                            ' fator_conversao. Every product was checked above, so it is found
+                            ' there.
                             produto.IdLojaCadastro = dr("Codigo Empresa Entrada").ToString
                             dtRetAuxProd = produto.PesquisaProduto(grdViewProdutosTransferenciasRealizadas.GetRowCellValue(contador, "Código").ToString,
                                                                    False)
