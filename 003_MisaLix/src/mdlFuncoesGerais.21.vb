@@ -286,15 +286,17 @@ Partial Module MdlFuncoesGerais
 
     Public Function SalvaArquivoDiretorio(StrConteudoArquivo As String, DiretorioGravacao As String, NomeArquivo As String) As Boolean
         Try
-            Dim salvatxt As New SaveFileDialog()
-            ' StreamWriter overwrites any existing file of that name. WriteLine adds a trailing
-            ' line break after the content.
-            Dim escrevetxt As New StreamWriter(DiretorioGravacao & "\" & NomeArquivo)
+            Using salvatxt As New SaveFileDialog()
+                ' StreamWriter overwrites any existing file of that name. WriteLine adds a trailing
+                ' line break after the content.
+                Using escrevetxt As New StreamWriter(DiretorioGravacao & "\" & NomeArquivo)
 
-            escrevetxt.WriteLine(StrConteudoArquivo)
-            escrevetxt.Close()
-            escrevetxt.Dispose()
-            Return True
+                    escrevetxt.WriteLine(StrConteudoArquivo)
+                    escrevetxt.Close()
+                    escrevetxt.Dispose()
+                    Return True
+                End Using
+            End Using
         Catch ex As Exception
             ' Write errors are shown to the operator instead of being logged, and the function
             ' returns False.
