@@ -26,6 +26,7 @@ Public Class relatorio_cabecalho_producao
                 rptProducao.numero_producao = numero_producao
                 CType(subReportProdutosProducao.ReportSource, DevExpress.XtraReports.UI.XtraReport).DataSource = rptProducao.CarregaItensProducaoRelatorio
             Catch ex As Exception
+                e.Cancel = True
                 MsgBox(ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Gw")
                 Return
             End Try
