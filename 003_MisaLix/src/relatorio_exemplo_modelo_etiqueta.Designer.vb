@@ -105,7 +105,7 @@ Partial Class relatorio_exemplo_modelo_etiqueta
         Me.CellCep.Name = "CellCep"
         Me.CellCep.StylePriority.UseFont = False
         Me.CellCep.Text = "CellCep"
-        Me.CellCep.Visible = False
+        Me.CellCep.Visible = True
         Me.CellCep.Weight = 3.0R
         '
         'XrTableRow4
