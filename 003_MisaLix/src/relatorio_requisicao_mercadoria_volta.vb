@@ -30,6 +30,7 @@ Public Class relatorio_requisicao_mercadoria_volta
 
             MsgBox("Houve um erro no momento de carrega o subrelatório de saída. " &
                    "Operação cancelada.", MsgBoxStyle.Critical, "Gw")
+            e.Cancel = True
 
         End Try
 
