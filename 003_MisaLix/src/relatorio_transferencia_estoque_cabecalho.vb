@@ -34,10 +34,12 @@ Public Class relatorio_transferencia_estoque_cabecalho
                 ' Errors are collected instead of shown per row, so one box lists them all after
                 ' printing.
                 MensagemErro += " " + ex.Message + vbCr
+                subReportTransferenciaItens.ReportSource.DataSource = Nothing
                 Exit Sub
             End Try
         Catch ex As Exception
-            MsgBox("Erro no carregamento do subRelatório de itens da transferência.", vbCritical, "Gw")
+            subReportTransferenciaItens.ReportSource.DataSource = Nothing
+            MsgBox("Erro no carregamento do subRelatório de itens da transferência." + vbCr + ex.Message, vbCritical, "Gw")
         End Try
     End Sub
 
@@ -46,6 +48,7 @@ Public Class relatorio_transferencia_estoque_cabecalho
         ' every load succeeded.
         If MensagemErro <> "" Then
             MsgBox(MensagemErro, vbCritical, "Gw")
+            MensagemErro = ""
         End If
     End Sub
 End Class
