@@ -378,20 +378,20 @@ Public Class rpt_compras_cotacao
                 ' Index 9 is "melhor". Starting there skips the nine fixed columns, so only
                 ' melhor, the per-supplier columns and VENCEDOR are visited.
                 For y As Integer = 9 To orcamento_agrupado.Columns.Count - 1
-                    ' SubTotal columns also contain "Total". Both branches copy the same named
-                    ' column, so the second copy changes nothing. totais_cotacao must have a
+                    ' Each branch matches only the exact prefix plus a supplier's cut name, so a
+                    ' supplier price column is never taken as a totals column. totais_cotacao must have a
                     ' column for every name built here, with the same 20-character cut, or the
                     ' lookup throws.
-                    If InStr(orcamento_agrupado.Columns(y).ToString, "Total") > 0 Then
+                    If EhColunaTotais(orcamento_agrupado.Columns(y).ToString, "Total", cotacao_fornecedores_agrupado) Then
                         orcamento_agrupado.Rows(Z)(orcamento_agrupado.Columns(y).ToString) = totais_cotacao.Rows(0)(orcamento_agrupado.Columns(y).ToString)
                     End If
-                    If InStr(orcamento_agrupado.Columns(y).ToString, "Acrescimo") > 0 Then
+                    If EhColunaTotais(orcamento_agrupado.Columns(y).ToString, "Acrescimo", cotacao_fornecedores_agrupado) Then
                         orcamento_agrupado.Rows(Z)(orcamento_agrupado.Columns(y).ToString) = totais_cotacao.Rows(0)(orcamento_agrupado.Columns(y).ToString)
                     End If
-                    If InStr(orcamento_agrupado.Columns(y).ToString, "Desconto") > 0 Then
+                    If EhColunaTotais(orcamento_agrupado.Columns(y).ToString, "Desconto", cotacao_fornecedores_agrupado) Then
                         orcamento_agrupado.Rows(Z)(orcamento_agrupado.Columns(y).ToString) = totais_cotacao.Rows(0)(orcamento_agrupado.Columns(y).ToString)
                     End If
-                    If InStr(orcamento_agrupado.Columns(y).ToString, "SubTotal") > 0 Then
+                    If EhColunaTotais(orcamento_agrupado.Columns(y).ToString, "SubTotal", cotacao_fornecedores_agrupado) Then
                         orcamento_agrupado.Rows(Z)(orcamento_agrupado.Columns(y).ToString) = totais_cotacao.Rows(0)(orcamento_agrupado.Columns(y).ToString)
                     End If
                     If orcamento_agrupado.Columns(y).ToString = "VENCEDOR" Then
@@ -454,4 +454,13 @@ Public Class rpt_compras_cotacao
     Private Sub rpt_compras_cotacao_BeforePrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles MyBase.BeforePrint
         CreateXRTable()
     End Sub
+
+    Private Function EhColunaTotais(nomeColuna As String, prefixo As String, fornecedores As DataTable) As Boolean
+        For Each linha As DataRow In fornecedores.Rows
+            If nomeColuna = prefixo + Mid(linha("fantasia"), 1, 20) Then
+                Return True
+            End If
+        Next
+        Return False
+    End Function
 End Class
