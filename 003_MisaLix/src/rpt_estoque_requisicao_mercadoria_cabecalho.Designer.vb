@@ -253,7 +253,7 @@ Partial Class rpt_estoque_requisicao_mercadoria_cabecalho
         '
         'XrLabel29
         '
-        Me.XrLabel29.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "gw_estoque_inventario.nome_operador")})
+        Me.XrLabel29.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "gw_requisicaolancamento.nome_operador")})
         Me.XrLabel29.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.XrLabel29.LocationFloat = New DevExpress.Utils.PointFloat(177.3334!, 65.0!)
         Me.XrLabel29.Name = "XrLabel29"
@@ -307,7 +307,7 @@ Partial Class rpt_estoque_requisicao_mercadoria_cabecalho
         '
         'txtDataImpressao
         '
-        Me.txtDataImpressao.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "gw_estoque_inventario.datahora")})
+        Me.txtDataImpressao.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "gw_requisicaolancamento.datahora")})
         Me.txtDataImpressao.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtDataImpressao.LocationFloat = New DevExpress.Utils.PointFloat(217.75!, 42.0!)
         Me.txtDataImpressao.Name = "txtDataImpressao"
