@@ -35,7 +35,8 @@ Public Class rpt_estoque_requisicao_mercadoria_cabecalho
             relatorioRequisicaoMercadoria = Nothing
 
         Catch ex As Exception
-            ' Any failure here is only reported in a message box, and printing goes on.
+            ' Any failure here is reported in a message box and the subreport is not printed for this row.
+            e.Cancel = True
             MsgBox("Houve um erro no momento de carrega o subrelatório de entrada. Operação cancelada.", MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
