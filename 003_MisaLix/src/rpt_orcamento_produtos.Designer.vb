@@ -334,7 +334,7 @@ Partial Class rpt_orcamento_produtos
         Me.XrLabel4.StylePriority.UseFont = False
         Me.XrLabel4.StylePriority.UseTextAlignment = False
         XrSummary2.FormatString = "{0:c2}"
-        XrSummary2.Running = DevExpress.XtraReports.UI.SummaryRunning.Page
+        XrSummary2.Running = DevExpress.XtraReports.UI.SummaryRunning.Report
         Me.XrLabel4.Summary = XrSummary2
         Me.XrLabel4.Text = "XrLabel4"
         Me.XrLabel4.TextAlignment = DevExpress.XtraPrinting.TextAlignment.TopRight
@@ -370,7 +370,7 @@ Partial Class rpt_orcamento_produtos
         Me.lblTotalGeral.StylePriority.UseFont = False
         Me.lblTotalGeral.StylePriority.UseTextAlignment = False
         XrSummary3.FormatString = "{0:c2}"
-        XrSummary3.Running = DevExpress.XtraReports.UI.SummaryRunning.Page
+        XrSummary3.Running = DevExpress.XtraReports.UI.SummaryRunning.Report
         Me.lblTotalGeral.Summary = XrSummary3
         Me.lblTotalGeral.Text = "lblTotalGeral"
         Me.lblTotalGeral.TextAlignment = DevExpress.XtraPrinting.TextAlignment.TopRight
@@ -400,7 +400,7 @@ Partial Class rpt_orcamento_produtos
         Me.lblTotalIpi.StylePriority.UseFont = False
         Me.lblTotalIpi.StylePriority.UseTextAlignment = False
         XrSummary4.FormatString = "{0:c2}"
-        XrSummary4.Running = DevExpress.XtraReports.UI.SummaryRunning.Page
+        XrSummary4.Running = DevExpress.XtraReports.UI.SummaryRunning.Report
         Me.lblTotalIpi.Summary = XrSummary4
         Me.lblTotalIpi.Text = "lblTotalIpi"
         Me.lblTotalIpi.TextAlignment = DevExpress.XtraPrinting.TextAlignment.TopRight
