@@ -149,6 +149,32 @@ Public Class StockTests
                End Sub)
     End Sub
 
+    ''' <summary>A product sold today whose conversion factor was left at 0 is suggested for purchase in the quantity sold.</summary>
+    <Fact>
+    Public Sub AnaliseDeComprasSugereOVendidoDoProdutoSemFator()
+        Executa(Sub()
+                   Banco("insert into gw_produto (idloja,codigo,descricao,und_compra,und_venda,fator_conversao,qtd_estoque_minima,excluido) values (1,770104,'PRODUTO SEM FATOR TESTE','UN','UN',0,0,0)")
+                   Banco("insert into gw_produto_mov (idloja,codigo_produto,descricao,qtd,data_base,excluido) values (1,770104,'PRODUTO SEM FATOR TESTE',2.5,curdate(),0)")
+                   Try
+                       Dim sugestao As Object = Nothing
+                       QuandoAbrir(Of frm_compras_analise)(Sub(f)
+                                                               Try
+                                                                   f.GridView2.SetRowCellValue(0, "Check", "1")
+                                                                   f.BarLargeButtonItem1.PerformClick()
+                                                                   sugestao = CType(f.grdcontrol.DataSource, DataTable).Select("[Código]=770104").Single()("Sugestão de Compra")
+                                                               Finally
+                                                                   f.Close()
+                                                               End Try
+                                                           End Sub)
+                       Entra("1", "1").BarButtonItem54.PerformClick()
+                       Assert.Equal(2.5, CDbl(sugestao))
+                   Finally
+                       Banco("delete from gw_produto_mov where idloja=1 and codigo_produto=770104")
+                       Banco("delete from gw_produto where idloja=1 and codigo=770104")
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub SolicitacaoDeCompraGravaFinalizaEImprime()
         Executa(Sub()
