@@ -661,6 +661,25 @@ Public Class StockTests
                End Sub)
     End Sub
 
+    ''' <summary>While a manual invoice is being typed, a pending order picked from the list does not become the invoice's order.</summary>
+    <Fact>
+    Public Sub PedidoEscolhidoComNotaEmLancamentoNaoViraOPedidoDaNota()
+        Executa(Sub()
+                   Banco("insert into gw_compras_cotacao (idloja,numero_cotacao,numero_pedido,pedido_gerado,autorizado,finalizado,excluido,entregue,codigo_produto,descricao_produto,qtd,unitario,total,codigo_vencedor,fantasia_vencedor,previsao) values " &
+                         "(1,770002,770002,1,1,1,0,0,@p0,'PRODUTO ESTOQUE TESTE',2,24,48,@p1,'FORNECEDOR TESTE',curdate())", Produto, Fornecedor)
+                   Try
+                       Dim tela = NotaManual("770504")
+                       Chama(tela, "CarregaListaPedidosPendentes")
+                       tela.grdViewPedidoPendentes.FocusedRowHandle = Linhas(tela.grdControlPedidosPendentes).FindIndex(Function(r) CDbl(r("Nº Pedido")) = 770002)
+                       Chama(tela, "CarregaPedidoSelecionadoLista")
+                       Assert.Equal("", tela.txtNumeroPedido.Text)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_compras_cotacao where idloja=1 and numero_pedido=770002")
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>The purchase report: by supplier, an invoice of 110,00 with 10,00 added by hand shows 10,00 of additions and 100,00 of
     ''' products; by product without the average, a product bought at two prices shows a row for each price.</summary>
     <Fact>
