@@ -491,10 +491,13 @@ Partial Public Class cls_orcamento
 
 
             ' Stops before any write when the quote data cannot be loaded. The totals and
-            ' observations written below are this instance's fields.
+            ' observations written below are this instance's fields; the competence date is the
+            ' one the caller set, kept across the reload.
+            Dim dataCompetencia As Date = _dataCompetencia
             If CarregaVariaveisOrcamento(False, False) = False Then
                 Throw New Exception("Não foi possível selecionar os dados do orçamento,operação cancelada!")
             End If
+            _dataCompetencia = dataCompetencia
 
 
             Pagamento.IdLojaCadastro = _idLojaCadastro
