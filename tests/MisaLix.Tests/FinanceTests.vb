@@ -787,6 +787,39 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Quotation finished with a later competence date, confirmed in the prompt: the quotation keeps that date.
+    ''' </summary>
+    <Fact>
+    Public Sub OrcamentoFinalizadoComDataDeCompetenciaConfirmada()
+        NaTela(Sub()
+                   ClienteEProduto()
+                   Dim dia = Date.Today.AddDays(3)
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnGerarOrcamento", "frm_orcamento"), frm_orcamento)
+                       tela.txtCodigoCliente.Text = "990101"
+                       tela.txtCodigoProduto.Text = "990102"
+                       tela.ConsultaProduto()
+                       tela.txtQtd.Text = "3"
+                       tela.btnSalvaProdutoLista.PerformClick()
+                       Dim numero = tela.lblNumeroOrcamento.Text
+                       Banco("insert into gw_financeiro_prelancamento (idloja,numero_orcamento,descricao_especie,tipo_especie,liquido,vencimento) select 1,@p0,'DINHEIRO','ESPECIE',sum(total_geral),curdate() from gw_orcamento where excluido=0 and numero_orcamento=@p0", numero)
+                       tela.dtpDataCompetencia.EditValue = dia
+                       tela.dtpEntrega.EditValue = dia
+                       Mensagens.Clear()
+                       tela.FinalizarOrcamento()
+                       Assert.Contains("Operação concluída com sucesso!", Mensagens)
+                       Assert.Equal(dia, CDate(Valor("select max(data_base) from gw_orcamento where numero_orcamento=@p0", numero)).Date)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_financeiro_prelancamento where numero_orcamento in (select numero_orcamento from gw_orcamento where codigo_cliente=990101)")
+                       Banco("delete from gw_orcamento where codigo_cliente=990101")
+                       Banco("delete from gw_clientes where id=990101")
+                       Banco("delete from gw_produto where codigo=990102")
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>A finished quotation of the customer of the tests, with its number.</summary>
     Private Shared Function OrcamentoFinalizado() As Long
         ClienteEProduto()
