@@ -825,8 +825,8 @@ Public Class frm_seleciona_plano_conta
     ''' </summary>
     Private Sub grdPlano3_DoubleClick(sender As Object, e As EventArgs) Handles grdControlPlano3.DoubleClick
         Try
-            LimpaCamposPlanoContas()
             If Not grdViewPlano4.RowCount > 0 Then
+                LimpaCamposPlanoContas()
                 CarregaInformacoesTela()
             End If
         Catch ex As Exception
