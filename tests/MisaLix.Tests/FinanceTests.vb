@@ -254,6 +254,25 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ''' <summary>Banks: Enter on the expense plan the plan dialog shows focused as it opens (a plan with no sub-plan) writes that plan to the bank.</summary>
+    <Fact>
+    Public Sub PlanoDoBancoEscolhidoComEnterAoAbrirOSeletor()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_planodespesa (idloja,plano1,plano2,plano3,plano4,excluido) values (1,'PLANO SELETOR TESTE','','','',0)")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem72", "frm_cadastro_banco"), frm_cadastro_banco)
+                       tela.btnNovo.PerformClick()
+                       QuandoAbrir(Of frm_seleciona_plano_conta)(Sub(d) Chama(d, "grdPlano1_KeyDown", d.grdControlPlano1, New KeyEventArgs(Keys.Enter)))
+                       Chama(tela, "txtPlano1Despesas_KeyDown", tela.txtPlano1Despesas, New KeyEventArgs(Keys.F2))
+                       Assert.Equal("PLANO SELETOR TESTE", tela.txtPlano1Despesas.Text)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_planodespesa where plano1='PLANO SELETOR TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>The settlement dialog refuses a missing or unknown bank and settles nothing.</summary>
     <Fact>
     Public Sub BaixaSemBancoNaoCompensa()
