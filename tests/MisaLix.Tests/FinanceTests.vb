@@ -151,6 +151,26 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ''' <summary>Accounts: one stored with no issue date, picked in the list, is shown whole: its due date and note, no error.</summary>
+    <Fact>
+    Public Sub ContaSemEmissaoMostradaInteira()
+        NaTela(Sub()
+                   Dim conta = NovaConta("DEBITO", "CONTA SEM EMISSAO TESTE", 10, Date.Today.AddDays(5))
+                   Banco("update gw_financeiro_contas set data_emissao=null,obs='OBS SEM EMISSAO' where id=@p0", conta)
+                   Try
+                       Dim tela = ContasProcuradas("CONTA SEM EMISSAO TESTE")
+                       Mensagens.Clear()
+                       tela.CarregaNumeroControle()
+                       Espera()
+                       Assert.Empty(Mensagens)
+                       Assert.Equal({Date.Today.AddDays(5).ToString("dd/MM/yyyy"), "OBS SEM EMISSAO"}, {CDate(tela.dtpVencimento.EditValue).ToString("dd/MM/yyyy"), tela.txtObs.Text})
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_financeiro_contas where id=@p0", conta)
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>Clicks the calendar of the accounts screen in the day's cell, under its number, as the operator does; answers the accounts then listed.</summary>
     Private Shared Function ClicaNoDia(tela As frm_financeiro_contas, dia As Date) As DataTable
         Espera()
