@@ -452,6 +452,32 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ''' <summary>The cash reconciliation report of the day: the detailed receipts of a closing total what was counted, what the system took and their difference.</summary>
+    <Fact>
+    Public Sub RelatorioDeConciliacaoTotalizaOsRecebimentosDoFechamento()
+        NaTela(Sub()
+                   Banco("insert into gw_financeiro_conciliacao (idloja,numero_fechamento,data_base) values (1,990401,curdate())")
+                   Banco("insert into gw_caixa_detalhatemp (idloja,numero_fechamento,recebimento,tipo,setor,valor) values (1,990401,'DINHEIRO','ESPECIE','BORDERO',30),(1,990401,'DINHEIRO','ESPECIE','SISTEMA',29.9),(1,990401,'CARTAO','CARTAO','BORDERO',59.9),(1,990401,'CARTAO','CARTAO','SISTEMA',59.9)")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem3", "frm_financeiro_conciliacao_caixa"), frm_financeiro_conciliacao_caixa)
+                       tela.GridView2.SetRowCellValue(0, "Check", "1")
+                       Dim paginas = Previa()
+                       Mensagens.Clear()
+                       tela.Gerar.PerformClick()
+                       Espera()
+                       Assert.Empty(Mensagens)
+                       Assert.True(paginas() > 0)
+                       Dim relatorio = CType(tela.GetType().GetField("RelatorioFinanceiroConciliacao", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(tela), relatorio_financeiro_conciliacao_caixa)
+                       Dim detalhe = CType(relatorio.subReport_recebimentos_detalhados.ReportSource, relatorio_financeiro_recebimentos_detalhados)
+                       Assert.Equal("89,90 89,80 0,10", String.Join(" ", {detalhe.txtTotalCaixaValor, detalhe.txtTotalSistemaValor, detalhe.txtTotalCxSistemaValor}.Select(Function(l) CDec(l.Text).ToString("0.00"))))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_caixa_detalhatemp where numero_fechamento=990401")
+                       Banco("delete from gw_financeiro_conciliacao where numero_fechamento=990401")
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>
     ''' The detailed receipts of a cash closing, from the reconciliation (its summary inside the screen as it opens): the closing, as MeltaNo's sale and register
     ''' close leave it, opened by a double click with its entry, receipts and withdrawal; the receipts grouped by method, each of them written to the
