@@ -137,8 +137,8 @@ Partial Public Class frm_categoria_tributacao
     End Sub
 
     ''' <summary>
-    ''' Rebuilds the COFINS detail area for the code in cmbCofins. formCofinsAliquota, formBcCofins
-    ''' and formBcIcms are used without checks, so they must already exist when this runs.
+    ''' Rebuilds the COFINS detail area for the code in cmbCofins. formCofinsAliquota and
+    ''' formBcCofins are used without checks, so they must already exist when this runs.
     ''' </summary>
     Private Sub CarregaCamposCofinsDocumentoSelecionado()
         Try
@@ -152,12 +152,12 @@ Partial Public Class frm_categoria_tributacao
             formBcCofins.chkIPI.Checked = False
             formBcCofins.chkSeguro.Checked = False
 
-            ' The ICMS base group is hidden for NFC-e/SAT and shown for NF-e, and this runs on
+            ' The COFINS base group is hidden for NFC-e/SAT and shown for NF-e, and this runs on
             ' every reload. Switching document type therefore toggles it both ways.
             If optNFCeSat.Checked Then
-                formBcIcms.grupoBc.Visible = False
+                formBcCofins.grupoBc.Visible = False
             Else
-                formBcIcms.grupoBc.Visible = True
+                formBcCofins.grupoBc.Visible = True
             End If
             ' The COFINS base form is nested inside the rate form's own panel. This happens before
             ' the Select, so the rate form carries the base options whenever it is shown.
