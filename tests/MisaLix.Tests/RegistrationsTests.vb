@@ -81,6 +81,29 @@ Public Class RegistrationsTests
                End Sub)
     End Sub
 
+    ''' <summary>A CFOP the system inserted (automatic) is not deleted from the CFOP screen, as it is not altered.</summary>
+    <Fact>
+    Public Sub CfopAutomaticoNaoSeExclui()
+        NaTela(Sub()
+                   Banco("insert into gw_cfop (cfop,entrada,automatico,descricao,excluido) values ('5996','0',1,'CFOP AUTOMATICO',0)")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btncfop", "frm_cfop"), frm_cfop)
+                       Dim lista = DirectCast(tela.grdControlCfop.DataSource, DataTable)
+                       tela.grdViewCfop.FocusedRowHandle = lista.Rows.IndexOf(lista.Select("Cfop='5996'")(0))
+                       Chama(tela.grdControlCfop, "OnClick", EventArgs.Empty)
+                       Assert.Equal("5996", tela.txtCfop.Text)
+                       Mensagens.Clear()
+                       tela.btnExcluir.PerformClick()
+                       Espera()
+                       Assert.Contains("Não é permitido a exclusão dos dados Automáticos,operação cancelada!", Mensagens)
+                       Assert.Equal(0, CInt(Valor("select excluido from gw_cfop where cfop='5996'")))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_cfop where cfop='5996'")
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub NaturezaDaOperacaoGravaUmaVez()
         NaTela(Sub()
