@@ -181,6 +181,20 @@ Public Class RegistrationsTests
                End Sub)
     End Sub
 
+    ''' <summary>A key typed in the discount code box is filtered to digits and the box stays the screen's.</summary>
+    <Fact>
+    Public Sub CodigoDoDescontoSoAceitaNumeros()
+        NaTela(Sub()
+                   Dim tela = DirectCast(PeloMenu("btnCadDescontos", "frm_desconto"), frm_desconto)
+                   Dim caixa = tela.txtCodigoDesconto
+                   Dim tecla As New KeyPressEventArgs("a"c)
+                   Chama(caixa, "OnKeyPress", tecla)
+                   Assert.Same(caixa, tela.txtCodigoDesconto)
+                   Assert.Equal(ControlChars.NullChar, tecla.KeyChar)
+                   tela.Close()
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub DescontoDeSubgrupoNaoRepeteOSubgrupo()
         NaTela(Sub()
