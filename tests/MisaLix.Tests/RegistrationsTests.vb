@@ -725,6 +725,25 @@ Public Class RegistrationsTests
                End Sub)
     End Sub
 
+    ''' <summary>For NFC-e/SAT the PIS and COFINS rate panels open without their calculation-base options.</summary>
+    <Fact>
+    Public Sub GrupoDeTributacaoNFCeSemBaseDoPisECofins()
+        NaTela(Sub()
+                   Dim tela = DirectCast(PeloMenu("BarButtonItem98", "frm_categoria_tributacao"), frm_categoria_tributacao)
+                   tela.optNFCeSat.Checked = True
+                   For Each combo In {tela.cmbPis, tela.cmbCofins}
+                       combo.SelectedItem = combo.Properties.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith("01="))
+                   Next
+                   tela.xtbControle.SelectedTabPage = tela.xtbPis
+                   Espera()
+                   Assert.False(tela.pnlPis.Controls.OfType(Of frm_PisAliquota).Single.painelPis.Controls.OfType(Of frm_nfe_bc).Single.grupoBc.Visible)
+                   tela.xtbControle.SelectedTabPage = tela.xtbCofins
+                   Espera()
+                   Assert.False(tela.pnlCofins.Controls.OfType(Of frm_CofinsAliquota).Single.painelCofins.Controls.OfType(Of frm_nfe_bc).Single.grupoBc.Visible)
+                   tela.Close()
+               End Sub)
+    End Sub
+
     ''' <summary>
     ''' The NF-e tax group's rate panels: the ICMS, PIS, COFINS and IPI rates and the calculation bases typed in the panels
     ''' the chosen situations open are saved with the group.
