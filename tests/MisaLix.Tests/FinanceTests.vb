@@ -80,6 +80,37 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A payment form saved and then sent to the other companies (as the company selection calls the save for each one
+    ''' ticked) is not added again to a company that already has it.
+    ''' </summary>
+    <Fact>
+    Public Sub FormaDeRecebimentoNaoSeRepeteNaOutraEmpresa()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_formas_recebimento (idloja,descricao,tipo,excluido) values (2,'TICKET ALIMENTACAO','TICKET',0)")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem74", "frm_cadastro_forma_recebimento_pagamento"), frm_cadastro_forma_recebimento_pagamento)
+                       Digita(tela.txtDescricaoRecebimento, "ticket alimentacao")
+                       tela.cboTipo.SelectedItem = tela.cboTipo.Properties.Items.Cast(Of Object).First(Function(t) t.ToString.StartsWith("TICKET"))
+                       Respostas.Enqueue("No") : Respostas.Enqueue("No") : Respostas.Enqueue("No")
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Respostas.Clear()
+                       Assert.True(IsNumeric(tela.txtCodigo.Text))
+                       Idloja = "2"
+                       tela.Gravar(True)
+                       Idloja = "1"
+                       Assert.Equal(1, Banco("select id from gw_formas_recebimento where excluido=0 and idloja=2 and descricao='TICKET ALIMENTACAO' and tipo='TICKET'").Rows.Count)
+                       tela.Close()
+                   Finally
+                       Idloja = "1"
+                       Respostas.Clear()
+                       Banco("delete from gw_formas_recebimento where descricao='TICKET ALIMENTACAO'")
+                   End Try
+               End Sub)
+    End Sub
+
     Private Shared Function NovoBanco(nome As String, saldo As Decimal) As Long
         Inicia()
         Banco("insert into gw_banco (idloja,nome_instituicao,saldo,limite,excluido,bloqueado,desativado) values (1,@p0,@p1,0,0,0,'0')", nome, saldo)
