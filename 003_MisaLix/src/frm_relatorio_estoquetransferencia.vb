@@ -218,7 +218,7 @@ Public Class frm_relatorio_estoquetransferencia
 
                     grdViewTransferencias.Columns("Observação").Visible = True
 
-                    grdViewTransferencias.Columns("Loja").Visible = True
+                    grdViewTransferencias.Columns("Loja").Visible = selectinformacao > 1
 
                 Else
                     grdViewTransferencias.Columns("Grupo").GroupIndex = 1
