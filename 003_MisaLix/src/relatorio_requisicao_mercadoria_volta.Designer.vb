@@ -281,7 +281,7 @@ Partial Class relatorio_requisicao_mercadoria_volta
         '
         'txtDataImpressao
         '
-        Me.txtDataImpressao.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "gw_estoque_inventario.datahora")})
+        Me.txtDataImpressao.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "gw_requisicaolancamento.datahora")})
         Me.txtDataImpressao.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtDataImpressao.LocationFloat = New DevExpress.Utils.PointFloat(218.0!, 43.0!)
         Me.txtDataImpressao.Name = "txtDataImpressao"
@@ -335,7 +335,7 @@ Partial Class relatorio_requisicao_mercadoria_volta
         '
         'XrLabel29
         '
-        Me.XrLabel29.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "gw_estoque_inventario.nome_operador")})
+        Me.XrLabel29.DataBindings.AddRange(New DevExpress.XtraReports.UI.XRBinding() {New DevExpress.XtraReports.UI.XRBinding("Text", Nothing, "gw_requisicaolancamento.nome_operador")})
         Me.XrLabel29.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.XrLabel29.LocationFloat = New DevExpress.Utils.PointFloat(177.5834!, 66.0!)
         Me.XrLabel29.Name = "XrLabel29"
