@@ -401,9 +401,9 @@ Partial Public Class frm_producao
             gv1.Columns("Custo").DisplayFormat.FormatString = "{0:c2}"
 
             ' The footer under Custo carries three sums: Qtd. Bruta, Custo and Qtd. Líquida.
-            gv1.Columns("Custo").Summary.Add(DevExpress.Data.SummaryItemType.Sum, "Qtd. Bruta", "Qtd. Bruta {0:c2}")
+            gv1.Columns("Custo").Summary.Add(DevExpress.Data.SummaryItemType.Sum, "Qtd. Bruta", "Qtd. Bruta {0:n3}")
             gv1.Columns("Custo").Summary.Add(DevExpress.Data.SummaryItemType.Sum, "Custo", "Custo {0:c2}")
-            gv1.Columns("Custo").Summary.Add(DevExpress.Data.SummaryItemType.Sum, "Qtd. Líquida", "Qtd. Líquida {0:c2}")
+            gv1.Columns("Custo").Summary.Add(DevExpress.Data.SummaryItemType.Sum, "Qtd. Líquida", "Qtd. Líquida {0:n3}")
 
             gv1.OptionsView.GroupFooterShowMode = DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleAlways
             grdViewProdutoProducao.OptionsView.ShowGroupPanel = False
