@@ -24,6 +24,8 @@ Partial Public Class frm_producao
     Public Sub New()
         InitializeComponent()
         gv1 = New GridView(grdControlProdutoProducao)
+        gv2 = New GridView(grdControlProducaoPendente)
+        gv3 = New GridView(grdControlProducaoPendente)
     End Sub
 
     'Descartar substituições de formulário para limpar a lista de componentes.
@@ -100,8 +102,8 @@ Partial Public Class frm_producao
     Dim ProdutoFracionado As Boolean = False
 
     Dim gv1 As GridView
-    Dim gv2 As New GridView(grdControlProducaoPendente)
-    Dim gv3 As New GridView(grdControlProducaoPendente)
+    Dim gv2 As GridView
+    Dim gv3 As GridView
 
     Dim historicoEstoque As New cls_historico_estoque
 
