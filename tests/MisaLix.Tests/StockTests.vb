@@ -459,6 +459,34 @@ Public Class StockTests
                End Sub)
     End Sub
 
+    ''' <summary>A product with days of validity (the screen shows its due date): the production is saved.</summary>
+    <Fact>
+    Public Sub ProducaoDeProdutoComValidadeGravaOVencimento()
+        Executa(Sub()
+                   Dim numero = ""
+                   Try
+                       Banco("update gw_produto set dias_vencimento=3 where idloja=1 and codigo=@p0", Produzido)
+                       Banco("insert into gw_estoque_fichatecnica (idloja,codigo_produtomaster,descricao_produtomaster,codigo_insumo,descricao_insumo,und_insumo,und_vendainsumo,qtd,rendimento_bruto,rendimento_liquido,rendimento_receita,fator,preco_compra,valor_custo,valor_bruto,excluido,datahora) " &
+                             "select 1,@p0,'PRATO PRODUZIDO TESTE',@p1,'INSUMO ESTOQUE TESTE','KG','KG',0.5,0.5,0.5,1,1,10,10,5,0,now() from dual where not exists (select id from gw_estoque_fichatecnica where excluido=0 and idloja=1 and codigo_produtomaster=@p0)", Produzido, Insumo)
+                       Dim tela = Abre(Of frm_producao)("BarButtonItem89")
+                       tela.txtDescricaoEstoqueSaida.Text = Central
+                       tela.txtDescricaoEstoqueEntrada.Text = Bar
+                       tela.txtCodigoProduto.Text = Produzido.ToString
+                       Chama(tela, "PesquisaProduto")
+                       tela.txtQuantidadeProducao.Text = "2"
+                       tela.btnAdicionarProdutoProducao.PerformClick()
+                       numero = tela.txtNumeroProducao.Text
+                       Assert.Equal(2D, CDec(Valor("select qtd from gw_estoque_producao where excluido=0 and idloja=1 and numero_producao=@p0 and codigo_produto=@p1", numero, Produzido)))
+                       Assert.Equal(Date.Today.AddDays(3), CDate(Valor("select validade from gw_estoque_producao where excluido=0 and idloja=1 and numero_producao=@p0 and codigo_produto=@p1", numero, Produzido)))
+                       tela.Close()
+                   Finally
+                       Banco("update gw_produto set dias_vencimento=0 where idloja=1 and codigo=@p0", Produzido)
+                       Banco("delete from gw_estoque_producaoinsumos where idloja=1 and numero_producao=@p0", numero)
+                       Banco("delete from gw_estoque_producao where idloja=1 and numero_producao=@p0", numero)
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub TransferenciaLevaOEstoqueAoSetorDeEntrada()
         Executa(Sub()
