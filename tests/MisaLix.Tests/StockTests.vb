@@ -512,6 +512,38 @@ Public Class StockTests
                End Sub)
     End Sub
 
+    ''' <summary>A transfer whose product was deleted in the receiving store since: it is not marked returned, as no movement can bring the stock back.</summary>
+    <Fact>
+    Public Sub TransferenciaNaoRetornaProdutoExcluidoNaLojaDeEntrada()
+        Executa(Sub()
+                   Try
+                       PoeEstoque(Produto, 24)
+                       Dim tela = Abre(Of frm_transferencia_estoque)("BarButtonItem90")
+                       tela.txtCodigoLojaSaida.Text = "1" : tela.txtDescricaoLojaSaida.Text = NomeFantasia : tela.txtDescricaoEstoqueSaida.Text = Central
+                       tela.txtCodigoLojaEntrada.Text = "1" : tela.txtDescricaoLojaEntrada.Text = NomeFantasia : tela.txtDescricaoEstoqueEntrada.Text = Bar
+                       tela.txtCodigoEstoqueSaida.Text = CodigoSetor(Central) : tela.txtCodigoEstoqueEntrada.Text = CodigoSetor(Bar)
+                       tela.txtCodigoProduto.Text = Produto.ToString
+                       Chama(tela, "PesquisaProduto")
+                       tela.txtQtdCompra.Text = "1"
+                       tela.btnAdicionarProdutoTranferencia.PerformClick()
+                       Dim numero = tela.lblNumeroTranferenciaMercadoria.Text
+                       Respostas.Enqueue("Yes")
+                       tela.btnFinalizarTransferencia.PerformClick()
+                       Banco("update gw_produto set excluido=1 where idloja=1 and codigo=@p0", Produto)
+                       tela.TabControlTranferencia.SelectedTabPage = tela.aba_transferenciasRealizadas
+                       Dim realizadas = CType(tela.grdControlTransferenciasRealizadas.DataSource, DataTable)
+                       tela.grdViewTransferenciasRealizadas.FocusedRowHandle = realizadas.Rows.IndexOf(realizadas.Select("[Nº de Transferência]=" & numero)(0))
+                       Chama(tela, "CarregaInformacoesgrdProdutosTransferenciasRealizadas")
+                       Respostas.Enqueue("Yes")
+                       tela.btnRetornarTransferencia.PerformClick()
+                       Assert.Equal(1, CInt(Valor("select finalizado from gw_estoque_transferencia where excluido=0 and numero_transferencia=@p0 and codigo_produto=@p1", numero, Produto)))
+                       tela.Close()
+                   Finally
+                       Banco("update gw_produto set excluido=0 where idloja=1 and codigo=@p0", Produto)
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub SolicitacaoDeTransferenciaGravaEFinaliza()
         Executa(Sub()
