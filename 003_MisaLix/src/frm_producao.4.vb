@@ -129,6 +129,7 @@ Partial Public Class frm_producao
             cadastroProducao.idLojaCadastro = mdllicenca.Idloja
             cadastroProducao.codigoProdutoProducao = txtCodigoProduto.Text
             cadastroProducao.descricaoSetorEstoqueEntrada = txtDescricaoEstoqueEntrada.Text
+            cadastroProducao.dataProducao = If(IsDate(dtgProducao.EditValue), CDate(dtgProducao.EditValue), Date.Now.Date)
             If Not cadastroProducao.PesquisaProduto() Then
                 txtDescricaoProduto.Text = ""
                 txtTipoQtd.Text = ""
