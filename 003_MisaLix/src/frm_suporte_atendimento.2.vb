@@ -18,13 +18,11 @@ Partial Public Class frm_suporte_atendimento
             dtpPrevisao.EditValue = DateTime.Now.Date
 
             txtHoraPrevisao.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.DateTime
-            txtHoraPrevisao.Properties.Mask.EditMask = "HH:mm tt"
+            txtHoraPrevisao.Properties.Mask.EditMask = "HH:mm"
             txtHoraPrevisao.Properties.Mask.UseMaskAsDisplayFormat = True
             txtHoraPrevisao.EditValue = DateTime.Now
-            ' The string is turned into a date using the current culture, so it means the first of
-            ' the month only where dates are read day first. For month 3 it is "01/3/" followed by
-            ' the year, and the end value is the first of month 4.
-            dataInicial = "01/" & (DateTime.Now.Date.Month) & "/" & (DateTime.Now.Date.Year)
+            ' The first of the current month; the end value is the first of the next month.
+            dataInicial = New Date(DateTime.Now.Year, DateTime.Now.Month, 1)
             dataFinal = dataInicial.AddMonths(1)
 
             'deixa do janela de agendamento paina agenda
