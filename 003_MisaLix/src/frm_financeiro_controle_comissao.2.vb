@@ -110,10 +110,7 @@ Partial Public Class frm_financeiro_controle_comissao
             ' well.
             cboOpcaoProcura.Text = "Período"
 
-            ' Builds a day-first string for the first of the current month. CDate parses it with
-            ' the current culture, so the result is that first day only where the culture reads
-            ' day before month.
-            dtpInicial.EditValue = CDate("01/" & DateTime.Now.Month & "/" & DateTime.Now.Year)
+            dtpInicial.EditValue = New Date(DateTime.Now.Year, DateTime.Now.Month, 1)
             dtpFinal.EditValue = Date.Now
 
             TabSelecionada("Comissões")
