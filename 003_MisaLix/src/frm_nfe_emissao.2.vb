@@ -38,10 +38,7 @@ Partial Public Class frm_nfe_emissao
             cmbOpcaoProcura.Properties.Items.Add("Nº Série") ' item 10
             ' The text must match item 0 exactly, or no search option is selected.
             cmbOpcaoProcura.Text = "Nome Fantasia"
-            ' CDate reads the string in the current culture, so this gives the first day of the
-            ' month only where dates are read day first; for month 3 the text is "01/3/" plus the
-            ' year.
-            dtpInicial.EditValue = CDate("01/" & Date.Now.Date.Month & "/" & Date.Now.Date.Year) ' coloca data inicial
+            dtpInicial.EditValue = New Date(Date.Now.Year, Date.Now.Month, 1) ' coloca data inicial
             dtpFinal.EditValue = DateTime.Now.Date ' coloca data final
             cmbGrupoFiscal.Text = ""
             dtpEmissao.EditValue = Date.Now.Date
