@@ -31,10 +31,8 @@ Partial Public Class frm_nfe_gestor
     Public Sub DadosIniciais()
         Try
 
-            ' Builds the first day of the current month. CDate parses this string with the current
-            ' culture, so it relies on day-first date order. For example, "01/7/2024" means 1 July
-            ' only under a day/month culture.
-            dtpInicial.EditValue = CDate("01/" & Date.Now.Month & "/" & Date.Now.Year)
+            ' The first day of the current month.
+            dtpInicial.EditValue = New Date(Date.Now.Year, Date.Now.Month, 1)
             dtpFinal.EditValue = Date.Now.Date
 
 
