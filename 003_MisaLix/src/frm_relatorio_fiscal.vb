@@ -48,9 +48,7 @@ Public Class frm_relatorio_fiscal
     End Sub
     Private Sub NovoForm()
         Try
-            ' Built as day/month/year text and converted with the current culture. It lands on the
-            ' first of the month only under a day-first date format.
-            dtpinicial.DateTime = "01/" & Date.Now.Month & "/" & Date.Now.Year
+            dtpinicial.DateTime = New Date(Date.Now.Year, Date.Now.Month, 1)
             dtpfinal.DateTime = Date.Now
             '================COLUNAS GRID
             CriaColunaGridGeral(grdViewLancamento, grdControllancamento, True, "id", FormatType.Numeric, False, False, "", False, False, True, False, "", False, 0, False, True, False, False, True, True, False, False, False, False, True, True, True, True, DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, "", DevExpress.Data.SummaryItemType.Sum, False)
