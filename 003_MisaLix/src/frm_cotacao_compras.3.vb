@@ -106,10 +106,7 @@ Partial Public Class frm_cotacao_compras
             ChartControlProdutoFornecedor.Series.Clear()
             ChartControlProdutoFornecedor.DataSource = Nothing
 
-            ' The string is turned into a Date by the current culture, so it gives the first day
-            ' of the current month only where the culture reads the day first. The "/" in the
-            ' format is also the culture's date separator.
-            Dim vDataInicial As Date = "01/" & Date.Now.ToString("MM/yyyy")
+            Dim vDataInicial As Date = New Date(Date.Now.Year, Date.Now.Month, 1)
 
             dtpInicioAnaliticoCotacao.EditValue = vDataInicial
             ' .Date drops the time, so the end date is today at midnight.
