@@ -284,7 +284,7 @@ Public Class cls_orcamento_comissao
             vendas.CodigoVendedor = _codigoVendedor
             ' The window runs from day 1 of the current month to today, so the tier depends on
             ' month-to-date sales.
-            vendas.DataInicial = "01/" & Date.Now.Month & "/" & Date.Now.Year
+            vendas.DataInicial = New Date(Date.Now.Year, Date.Now.Month, 1)
             vendas.DataFinal = Date.Now.Date
             totalvendido = vendas.ObterValorVendaVendedor()
             operadores.IdLojaCadastro = _idLojaCadastro
