@@ -273,6 +273,22 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ''' <summary>The cash book opens on the first of the current month on a machine that writes dates month first.</summary>
+    <Fact>
+    Public Sub LivroCaixaComecaNoPrimeiroDoMesComDataMesPrimeiro()
+        NaTela(Sub()
+                   Inicia()
+                   Try
+                       Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                       Dim livro = DirectCast(PeloMenu("btnLivroCaixa", "frm_financeiro_livro_caixa"), frm_financeiro_livro_caixa)
+                       Assert.Equal(New Date(Date.Today.Year, Date.Today.Month, 1), CDate(livro.dtpInicio.EditValue))
+                       livro.Close()
+                   Finally
+                       Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-BR")
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>The accounts screen from the menu, the debit accounts of the name searched.</summary>
     Private Shared Function ContasProcuradas(fantasia As String) As frm_financeiro_contas
         Dim tela = DirectCast(PeloMenu("btnGerenciamentoConta", "frm_financeiro_contas"), frm_financeiro_contas)
