@@ -58,6 +58,34 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ''' <summary>Billing by month, reconciled, two companies ticked: each company's quote payments count once billed, unbilled ones in neither.</summary>
+    <Fact>
+    Public Sub FaturamentoPorMesConciliadoTrataAsEmpresasIgual()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_empresasatende (idloja,fantasia,razao) values (2,'LOJA 2 TESTE','LOJA 2 TESTE')")
+                   Banco("insert into gw_financeiro_prelancamento (idloja,id_especie,descricao_especie,valor,liquido,data_base,datahora,finalizado,excluido) values " &
+                         "(1,99001,'ESPECIE FAT TESTE',100,100,curdate(),now(),1,0),(1,99001,'ESPECIE FAT TESTE',7,7,curdate(),now(),0,0),(2,99001,'ESPECIE FAT TESTE',50,50,curdate(),now(),1,0),(2,99001,'ESPECIE FAT TESTE',3,3,curdate(),now(),0,0)")
+                   Try
+                       Dim total As Double = -1
+                       QuandoAbrir(Of frm_financeiro_fatanomes)(Sub(f) Depois(f, Sub()
+                                                                                     For Each empresa As DataRow In CType(f.grcempresa.DataSource, DataTable).Rows
+                                                                                         empresa("Check") = "1"
+                                                                                     Next
+                                                                                     f.chkconciliado.Checked = True
+                                                                                     f.BarLargeButtonItem1.PerformClick()
+                                                                                     total = CType(f.PivotGridControl1.DataSource, DataTable).Select("[Espécie]='ESPECIE FAT TESTE'").Sum(Function(r) CDbl(r("Valor")))
+                                                                                 End Sub))
+                       Entra("1", "1").BarButtonItem52.PerformClick()
+                       Espera()
+                       Assert.Equal(150.0, total)
+                   Finally
+                       Banco("delete from gw_financeiro_prelancamento where descricao_especie='ESPECIE FAT TESTE'")
+                       Banco("delete from gw_empresasatende where fantasia='LOJA 2 TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>A payment form saved twice with the same description and type ("save more": yes) is refused the second time.</summary>
     <Fact>
     Public Sub FormaDeRecebimentoNaoSeRepeteNoMesmoTipo()
