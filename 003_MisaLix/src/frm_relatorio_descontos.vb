@@ -129,6 +129,7 @@ Public Class frm_relatorio_descontos
 
             RealizaConecaoMysql(Sql)
 
+            grcempresa.BeginUpdate()
             ' With no stores the grid gets no data and no check editor, so no store can be checked
             ' and the report always stops at the store check.
             If RsTabela.HasRows = True Then
@@ -482,6 +483,7 @@ Public Class frm_relatorio_descontos
 
                 ' The grid is bound only after all rows are read, so it never shows a partial
                 ' list.
+                grdcontrol.BeginUpdate()
                 grdcontrol.DataSource = dt
                 grdcontrol.EndUpdate()
 
