@@ -54,10 +54,12 @@ Partial Public Class frm_relatorio_operadores
 
         ' With no rows the grid's DataSource is cleared, so it shows an empty list.
         If RsTabela.HasRows = True Then
+            Dim tabelaOperadores As New DataTable
+            tabelaOperadores.Load(RsTabela)
             If tipo = 1 Then
-                GridControl1.DataSource = RsTabela
+                GridControl1.DataSource = tabelaOperadores
             Else
-                GridControl2.DataSource = RsTabela
+                GridControl2.DataSource = tabelaOperadores
             End If
         ElseIf tipo = 1 Then
             GridControl1.DataSource = Nothing
