@@ -197,14 +197,15 @@ Public Class frm_relatorio_fiscal
                 MsgBox("Empresa selecionada inválida!", MsgBoxStyle.Critical, "Gw")
                 Exit Sub
             End If
-            ' The ribbon is disabled while loading and re-enabled at the end and in the Catch. The
-            ' date editors and company grid stay locked until NovoRps.
+            ' The form and ribbon are disabled while loading and re-enabled at the end and in the
+            ' Catch. The date editors and company grid stay locked until NovoRps.
+            Me.Enabled = False
             RibbonControl1.Enabled = False
             TbEmissor = New DataTable
             TbResultado = New DataTable
             TbResultado.Columns.Add("id", GetType(Double))
             TbResultado.Columns.Add("Série Rps", GetType(String))
-            TbResultado.Columns.Add("Numero Rps", GetType(String))
+            TbResultado.Columns.Add("Numero Rps", GetType(Double))
             TbResultado.Columns.Add("Descrição", GetType(String))
             TbResultado.Columns.Add("V.Unitário", GetType(Double))
             TbResultado.Columns.Add("Qtd", GetType(Double))
@@ -331,6 +332,7 @@ Public Class frm_relatorio_fiscal
             lblalertas.Text = grdViewAlerta.RowCount
             lblqtdrps.Text = grdViewLancamento.RowCount
             barstatus.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
+            Me.Enabled = True
             RibbonControl1.Enabled = True
         Catch ex As Exception
             Me.Enabled = True
@@ -385,7 +387,7 @@ Public Class frm_relatorio_fiscal
             InformacoesRps = ""
             Dim codigounidade, cpf_cnpj As String
             ' RowCount counts the rows the view shows, so rows hidden by a grid filter are not
-            ' written. The trailer total still comes from the label.
+            ' written. The trailer total is summed from the same rows.
             For x = 0 To grdViewLancamento.RowCount - 1
                 grdViewLancamento.SelectRow(x)
                 ' Taker kind for the file. 1 means a valid 11-character document. 2 means any
@@ -420,9 +422,8 @@ Public Class frm_relatorio_fiscal
             Next
             Dim InfoLancamento As String = ""
             ' Trailer record: "9", the row count padded to 7, the total, then 15 zeros. The total
-            ' is read back from lbltotalrps, which is TotalNota from the last GerarPeriodo and
-            ' includes cancelled rows. It is not recomputed from the rows written above.
-            InfoLancamento = "9" & PreecheCampos(grdViewLancamento.RowCount, 7, "0", False) & PreecheCampos(Replace(FormataMoedaMysql(lbltotalrps.Text), ".", ""), 15, "0", False) & PreecheCampos("0", 15, "0", False) & vbCrLf
+            ' is ValorTotalRps, summed from the rows written above, and includes cancelled rows.
+            InfoLancamento = "9" & PreecheCampos(grdViewLancamento.RowCount, 7, "0", False) & PreecheCampos(Replace(FormataMoedaMysql(ValorTotalRps), ".", ""), 15, "0", False) & PreecheCampos("0", 15, "0", False) & vbCrLf
             If SalvaArquivoDiretorio(CabecalhoRps & InformacoesRps & InfoLancamento, CaminhoSalvar & "\", arquivo_rps) = True Then
                 ' The history row is written for the company checked at export time, and only for
                 ' the first one found. The company grid is locked after listing only when issued
