@@ -454,6 +454,30 @@ Public Class NFeReportsTests
                End Sub)
     End Sub
 
+    ''' <summary>The fiscal report of a period whose receipts run 9, 10 sees no gap in the numbering.</summary>
+    <Fact>
+    Public Sub RelatorioFiscalNaoAcusaFaltaEntreRps9E10()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_produto (idloja,codigo,descricao,iss_codigo_fiscal_proprio,iss_aliquota,iss_retido,excluido) values (1,990501,'SERVICO RPS TESTE','0107',2,'N',0)")
+                   Banco("insert into gw_produto_mov (idloja,data_base,datahora_pedido,codigo_produto,descricao,qtd,unitario,total_produto,rps_serie,rps_numero,excluido) values (1,'2001-01-15',now(),990501,'SERVICO RPS TESTE',1,10,10,'1',9,0),(1,'2001-01-15',now(),990501,'SERVICO RPS TESTE',1,10,10,'1',10,0)")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnGerarRps", "frm_relatorio_fiscal"), frm_relatorio_fiscal)
+                       Dim lojas = CType(tela.grdControlEmpresa.DataSource, DataTable)
+                       tela.grdViewEmpresa.SetRowCellValue(lojas.Rows.IndexOf(lojas.Select("Id=1")(0)), "Check", "1")
+                       tela.dtpinicial.DateTime = New Date(2001, 1, 1) : tela.dtpfinal.DateTime = New Date(2001, 1, 31)
+                       tela.BarButtonItem1.PerformClick()
+                       Espera()
+                       Assert.Equal(2, CType(tela.grdControllancamento.DataSource, DataTable).Rows.Count)
+                       Assert.Empty(CType(tela.grdControlAlerta.DataSource, DataTable).AsEnumerable().Select(Function(r) r("Alerta").ToString).Where(Function(a) a.Contains("Faltando")))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_produto_mov where codigo_produto=990501")
+                       Banco("delete from gw_produto where codigo=990501")
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>The suppliers report lists the store's suppliers, each with its details below it, and previews them.</summary>
     <Fact>
     Public Sub RelatorioDeFornecedoresListaComDetalhesEVisualiza()
