@@ -163,6 +163,7 @@ Public Class frm_relatorio_servicoAtendimento
             column.Width = 115
 
             arrayListGravaLarguraColuna = New System.Collections.ArrayList
+            grdControlEmpresa.BeginUpdate()
             grdControlEmpresa.DataSource = CarregaDadosEmpresaGrid()
             Dim repositoryItemCheckEdit As New DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
             repositoryItemCheckEdit.ValueChecked = "1"
