@@ -244,6 +244,7 @@ Partial Public Class frm_cadastro_perfil
                 Next i
             End If
 
+            grdControleEmpresas.BeginUpdate()
             grdControleEmpresas.DataSource = Empresas
 
             Dim checkEdit As New DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
