@@ -75,6 +75,7 @@ Public Class frm_relatorio_compras_cotacao
                 dt.Columns.Add("Fantasia")
 
                 Sql = "select * from gw_empresasatende order by fantasia asc"
+                grcempresa.BeginUpdate()
                 RealizaConecaoMysql(Sql)
                 ' With no branches, the grid gets no data source and no check editor.
                 If RsTabela.HasRows Then
