@@ -53,6 +53,7 @@ Public Class frm_relatorio_compras_solicitacao
 
             'Carregando dados do banco de dados
             Dim al As New ArrayList()
+            grcempresa.BeginUpdate()
             grcempresa.DataSource = MdlFuncoesGerais.CarregaDadosEmpresaGrid()
 
             'Definindo CheckEdit
