@@ -501,6 +501,21 @@ Public Class NFeReportsTests
                End Sub)
     End Sub
 
+    ''' <summary>The suppliers report generated twice shows each detail tab once.</summary>
+    <Fact>
+    Public Sub RelatorioDeFornecedoresGeradoDuasVezesMostraCadaAbaUmaVez()
+        NaTela(Sub()
+                   Inicia()
+                   Dim tela = DirectCast(PeloMenu("BarButtonItem23", "frm_relatorio_cadFornecedores"), frm_relatorio_cadFornecedores)
+                   tela.btnGerar.PerformClick()
+                   Espera()
+                   tela.btnGerar.PerformClick()
+                   Espera()
+                   Assert.Equal({"Endereço", "Dados Fiscais", "Financeiro", "Contato Vendedor", "Contato Financeiro", "Observação"}, tela.grdControlFornecedores.LevelTree.Nodes.Cast(Of DevExpress.XtraGrid.GridLevelNode).Select(Function(n) n.RelationName).ToArray)
+                   tela.Close()
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub MalaDiretaGravaOGrupoDoFiltroEOReabre()
         NaTela(Sub()
