@@ -478,6 +478,30 @@ Public Class NFeReportsTests
                End Sub)
     End Sub
 
+    ''' <summary>The discounts report generated twice totals each manager once under Valor.</summary>
+    <Fact>
+    Public Sub RelatorioDeDescontosGeradoDuasVezesTotalizaOGerenteUmaVez()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_desconto_produto (idloja,data_base,datahora,modulo,mesa,nome_gerente,nome_operador,descricaodesconto_cadastro,numero_pedido,valor,excluido) values (1,curdate(),now(),'BALCAO',0,'GERENTE DESCONTO TESTE','OPERADOR TESTE','DESCONTO TESTE',990601,12.5,0)")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btndescontos", "frm_relatorio_descontos"), frm_relatorio_descontos)
+                       Dim lojas = CType(tela.grcempresa.DataSource, DataTable)
+                       tela.GridView2.SetRowCellValue(lojas.Rows.IndexOf(lojas.Select("Id=1")(0)), "Check", "1")
+                       tela.dtpinicial.DateTime = Today : tela.dtpfinal.DateTime = Today
+                       tela.BarLargeButtonItem1.PerformClick()
+                       Espera()
+                       tela.BarLargeButtonItem1.PerformClick()
+                       Espera()
+                       Assert.Equal(12.5, CDbl(CType(tela.grdcontrol.DataSource, DataTable).Select("[Nº Pedido]=990601").Single()("Valor")))
+                       Assert.Single(tela.GridView1.GroupSummary.Cast(Of DevExpress.XtraGrid.GridSummaryItem).Where(Function(i) i.FieldName = "Valor"))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_desconto_produto where numero_pedido=990601")
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>The suppliers report lists the store's suppliers, each with its details below it, and previews them.</summary>
     <Fact>
     Public Sub RelatorioDeFornecedoresListaComDetalhesEVisualiza()
