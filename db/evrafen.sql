@@ -679,7 +679,14 @@ CREATE TABLE `gw_cadobs` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `gw_cadservico` (
-  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY
+  `id` INT NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  `alicota` DECIMAL(18,4) NULL DEFAULT 0,
+  `datahora` DATETIME NULL,
+  `excluido` INT NULL DEFAULT 0,
+  `idloja` BIGINT NULL DEFAULT 0,
+  `nome_operador` TEXT NULL DEFAULT '',
+  `texto_servico` TEXT NULL DEFAULT '',
+  `texto_taxaentrega` TEXT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `gw_caixa_detalha` (
