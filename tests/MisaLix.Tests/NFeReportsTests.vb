@@ -388,6 +388,7 @@ Public Class NFeReportsTests
     <InlineData("BarButtonItem25", "frm_relatorio_cadProdutosVenda", "btnGerar", "grdViewEmpresas")>
     <InlineData("BarButtonItem2", "frm_relatorio_cadperfil", "btnGerar", "grdViewEmpresa")>
     <InlineData("BarButtonItem15", "frm_relatorio_undCompraVenda", "btnGerar", "grdViewEmpresa")>
+    <InlineData("BarButtonItem17", "frm_relatorio_servicoAtendimento", "BarButtonItem1", "grdViewEmpresa")>
     Public Sub RelatorioGeraComALojaMarcada(botao As String, tela As String, gerar As String, empresas As String)
         NaTela(Sub()
                    Inicia()
