@@ -207,7 +207,7 @@ Partial Public Class frm_email
             If ds_email_vendedor.Rows.Count > 0 Then
                 ds_verifica_email_vendedor = RealizaConecaoMysqlDataTable("SELECT email FROM gw_contatos_gerais WHERE excluido = 0 AND idloja = '" & Idloja & "' AND codigo_setor = '" & codigoFornecedor & "' AND (descricao_setor = 'Cadastro Fornecedores' OR descricao_setor = 'Fornecedores') AND tipo_contato = 'COMPRAS' AND email = '" & MySqlHelper.EscapeString(EmailFornecedor) & "'")
                 If ds_verifica_email_vendedor.Rows.Count > 0 Then
-                    RealizaConecaoMysqlDataTable("UPDATE gw_contatos_gerais SET email = '" & MySqlHelper.EscapeString(EmailFornecedor) & "' WHERE excluido = 0 AND codigo_setor = '" & codigoFornecedor & "' AND (descricao_setor = 'Cadastro Fornecedores' OR descricao_setor = 'Fornecedores') AND tipo_contato = 'COMPRAS' AND email = '" & MySqlHelper.EscapeString(EmailFornecedor) & "'")
+                    RealizaConecaoMysqlDataTable("UPDATE gw_contatos_gerais SET email = '" & MySqlHelper.EscapeString(EmailFornecedor) & "' WHERE excluido = 0 AND idloja = '" & Idloja & "' AND codigo_setor = '" & codigoFornecedor & "' AND (descricao_setor = 'Cadastro Fornecedores' OR descricao_setor = 'Fornecedores') AND tipo_contato = 'COMPRAS' AND email = '" & MySqlHelper.EscapeString(EmailFornecedor) & "'")
                 End If
             Else
                 ' Here the new contact is created only when a salesperson name was given, even if
