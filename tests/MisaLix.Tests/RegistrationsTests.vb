@@ -663,6 +663,24 @@ Public Class RegistrationsTests
                End Sub)
     End Sub
 
+    ''' <summary>A new seller name given for a supplier's known COMPRAS e-mail (the quote's e-mail screen) is saved on that contact of the store, not on another store's.</summary>
+    <Fact>
+    Public Sub NomeNovoDoVendedorGravadoNoContatoDoFornecedorDaLoja()
+        NaTela(Sub()
+                   Inicia()
+                   For Each loja In {1, 2}
+                       Banco("insert into gw_contatos_gerais (idloja,codigo_setor,descricao_setor,tipo_contato,email,nome_contato,excluido) values (@p0,'99107','Cadastro Fornecedores','COMPRAS','VENDAS@FORNECEDOR.TESTE','ANA TESTE',0)", loja)
+                   Next
+                   Try
+                       Chama(Telas.frm_email, "AlteraNoVendedor", 99107.0, "Bruno Teste", "vendas@fornecedor.teste")
+                       Assert.Equal("BRUNO TESTE", Valor("select nome_contato from gw_contatos_gerais where idloja=1 and codigo_setor='99107'"))
+                       Assert.Equal("ANA TESTE", Valor("select nome_contato from gw_contatos_gerais where idloja=2 and codigo_setor='99107'"))
+                   Finally
+                       Banco("delete from gw_contatos_gerais where codigo_setor='99107'")
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub PerfilGravaAsPermissoesMarcadas()
         NaTela(Sub()
