@@ -566,6 +566,30 @@ Public Class NFeReportsTests
                End Sub)
     End Sub
 
+    ''' <summary>A test e-mail whose template another station removed after the screen listed it fails, and the screen does not report success.</summary>
+    <Fact>
+    Public Sub MalaDiretaEnvioDeTesteQueFalhaNaoAvisaSucesso()
+        NaTela(Sub()
+                   Banco("insert into gw_clientes_maladireta_modelos (idloja,nome_modelo,nome_fisico,excluido) values (1,'MODELO MALA TESTE','modelo_mala_teste.html',0)")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnMalaDiretaMenuNovo", "frm_mala_direta_novo"), frm_mala_direta_novo)
+                       tela.tabGeral.SelectedTabPage = tela.abaFiltroGrupos : tela.tabGrupoDestino.SelectedTabPage = tela.LayoutControlGroup6
+                       tela.cboModeloCadastrados.Text = "MODELO MALA TESTE" : tela.txtAssuntoEmail.Text = "ASSUNTO TESTE"
+                       tela.txtRemetente.Text = "loja@teste.example" : tela.txtsmtp.Text = "127.0.0.1" : tela.txtPortaSmtp.Text = "1" : tela.txtSenhaEmail.Text = "segredo"
+                       Banco("update gw_clientes_maladireta_modelos set excluido=1 where nome_modelo='MODELO MALA TESTE'")
+                       Mensagens.Clear()
+                       tela.btnEmailTeste.PerformClick()
+                       Espera()
+                       Assert.Contains(Mensagens, Function(m) m.Contains("modelo de email"))
+                       Assert.DoesNotContain("Operação concluída com sucesso!", Mensagens)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_clientes_maladireta_modelos where nome_modelo='MODELO MALA TESTE'")
+                       Banco("delete from gw_clientes_maladireta_config where idloja=1")
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub ControleDeLicencaMostraOClienteDoBancoECompraRecusa()
         NaTela(Sub()
