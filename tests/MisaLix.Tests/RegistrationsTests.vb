@@ -681,6 +681,41 @@ Public Class RegistrationsTests
                End Sub)
     End Sub
 
+    ''' <summary>An e-mail without "@" typed for a supplier on the quote's e-mail screen is refused: the cell stays in editing and the row keeps its e-mail.</summary>
+    <Fact>
+    Public Sub EmailInvalidoDoFornecedorDaCotacaoRecusadoNaGrade()
+        NaTela(Sub()
+                   Entra("1", "1")
+                   Banco("insert into gw_compras_cotacao_fornecedores (idloja,numero_cotacao,codigo_fornecedor,fantasia,email,finalizado,excluido) values (1,990080,99108,'FORNECEDOR EMAIL TESTE','',0,0)")
+                   Try
+                       Telas.frm_cotacao_compras.txtNumeroCotacao.Text = "990080"
+                       FormChamaEmail = "COTACAO"
+                       Dim editando As Boolean, gravado As Object = Nothing
+                       QuandoAbrir(Of frm_email)(Sub(f)
+                                                     Dim grade = f.grdControlFornecedoresCotacao.Controls.OfType(Of DataGridView)().Single()
+                                                     Try
+                                                         grade.Focus()
+                                                         grade.CurrentCell = grade.Rows(0).Cells(grade.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.HeaderText = "Email").Index)
+                                                         grade.BeginEdit(True)
+                                                         grade.EditingControl.Text = "vendas.fornecedor.teste" : grade.NotifyCurrentCellDirty(True)
+                                                         grade.EndEdit()
+                                                         editando = grade.IsCurrentCellInEditMode
+                                                         gravado = CType(f.grdControlFornecedoresCotacao.DataSource, DataTable).Rows(0)("Email")
+                                                     Finally
+                                                         grade.CancelEdit()
+                                                         f.Close()
+                                                     End Try
+                                                 End Sub)
+                       Telas.frm_email.ShowDialog()
+                       Assert.True(editando)
+                       Assert.Equal("", gravado.ToString)
+                   Finally
+                       FormChamaEmail = ""
+                       Banco("delete from gw_compras_cotacao_fornecedores where numero_cotacao=990080")
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub PerfilGravaAsPermissoesMarcadas()
         NaTela(Sub()
