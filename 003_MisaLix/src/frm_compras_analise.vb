@@ -37,6 +37,7 @@ Public Class frm_compras_analise
             dt.Columns.Add("Id", GetType(Integer))
             dt.Columns.Add("Fantasia")
 
+            grcempresa.BeginUpdate()
             Sql = "select * from gw_empresasatende order by fantasia asc"
             RealizaConecaoMysql(Sql)
             If RsTabela.HasRows Then
