@@ -268,6 +268,7 @@ Partial Public Class frm_consulta_padrao
                 ' ticked at once instead of picking a single row.
                 Case "INVENTARIO MONTA LISTA", "PRODUTO COTACAO COMPRAS"
 
+                    grdControlConsultaPadrao.BeginUpdate()
                     ' Of the calls in each branch, only the first passes True as the third
                     ' argument. Here that is the "Check" column.
                     Call CriaColunaGridGeral(grdViewConsultaPadrao, grdControlConsultaPadrao, True, "Check", DevExpress.Utils.FormatType.Numeric, True, False, "", False, True, True, False, "", True, 0, False, False, False, False, True, True, False, False, False, False, True, True, True, True,
