@@ -82,6 +82,7 @@ Public Class frm_financeiro_conciliacao_caixa
             tabelaemp.Columns.Add("Fantasia")
 
 
+            grcempresa.BeginUpdate()
             grcempresa.DataSource = CarregaDadosEmpresaGrid()
 
             Dim RepositoryItemCheckEdit1 As New DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
