@@ -61,6 +61,7 @@ Public Class frm_relatorio_balancete
             rmControl.Columns.Add("Id", GetType(Integer))
             rmControl.Columns.Add("Fantasia")
 
+            grcempresa.BeginUpdate()
             Sql = "select * from gw_empresasatende order by fantasia asc"
             RealizaConecaoMysql(Sql)
             ' When the query returns no companies, the grid gets no data source, and GeraRelatorio
