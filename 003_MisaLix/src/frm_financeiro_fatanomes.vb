@@ -89,6 +89,7 @@ Public Class frm_financeiro_fatanomes
             g_dt.Columns.Add("Fantasia")
 
             'Carrega as empresas cadastradas 
+            grcempresa.BeginUpdate()
             Sql = "select * from gw_empresasatende order by fantasia asc"
             Call RealizaConecaoMysql(Sql)
 
