@@ -240,9 +240,8 @@ Partial Public Class frm_principal
             If IsNothing(informacoes) Then informacoes = New cls_informacoes_alertas
             informacoes.Filtro.ComandoAgrupamento = ""
 
-            ' The start is built as a day/month/year string with no zero padding. Month 3 gives
-            ' "01/3/" followed by the year, which is always the first day of the current month.
-            informacoes.DataInicial = "01/" & System.DateTime.Now.Date.Month & "/" & System.DateTime.Now.Date.Year
+            ' The start is the first day of the current month.
+            informacoes.DataInicial = New Date(System.DateTime.Now.Date.Year, System.DateTime.Now.Date.Month, 1)
             ' .Date drops the time of day, so the end is today at midnight.
             informacoes.DataFinal = System.DateTime.Now.Date
 
