@@ -104,10 +104,7 @@ Partial Public Class frm_orcamento
             Me.cmbOpcaoProcura.Properties.Items.Add("Data Competência")
             Me.cmbOpcaoProcura.Properties.Items.Add("Cpf/Cnpj")
             Me.cmbOpcaoProcura.Text = "Nome Fantasia"
-            ' The string is parsed in the current culture's date order. With day-first order,
-            ' month 3 gives "01/3/<year>", the first of March, so the range starts on the first
-            ' day of the current month.
-            Me.dtpInicial.EditValue = CDate("01/" & Date.Now.Month & "/" & Date.Now.Year)
+            Me.dtpInicial.EditValue = New Date(Date.Now.Year, Date.Now.Month, 1)
             Me.dtpFinal.EditValue = Date.Now.Date
             Me.grupoGw.Visible = ConfiguracaoSistema.DadosGw.LicencaControleGw
             Me.Aba_Gw.PageVisible = ConfiguracaoSistema.DadosGw.LicencaControleGw
