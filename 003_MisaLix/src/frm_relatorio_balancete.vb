@@ -61,6 +61,7 @@ Public Class frm_relatorio_balancete
             rmControl.Columns.Add("Id", GetType(Integer))
             rmControl.Columns.Add("Fantasia")
 
+            grcempresa.BeginUpdate()
             Sql = "select * from gw_empresasatende order by fantasia asc"
             RealizaConecaoMysql(Sql)
             ' When the query returns no companies, the grid gets no data source, and GeraRelatorio
@@ -544,7 +545,7 @@ TrataErro:
             FormataImpressaoRelatorio(PivotGridControl1, "Balancete", "", True, caminhoArquivo, Nothing, Nothing, Nothing, False, 100, 40, 0, 0)
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
 
@@ -606,7 +607,7 @@ TrataErro:
             End If
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
 

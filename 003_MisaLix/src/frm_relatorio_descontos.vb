@@ -129,6 +129,7 @@ Public Class frm_relatorio_descontos
 
             RealizaConecaoMysql(Sql)
 
+            grcempresa.BeginUpdate()
             ' With no stores the grid gets no data and no check editor, so no store can be checked
             ' and the report always stops at the store check.
             If RsTabela.HasRows = True Then
@@ -363,6 +364,7 @@ Public Class frm_relatorio_descontos
             colunaValor.SummaryItem.SetSummary(DevExpress.Data.SummaryItemType.Sum, "{0:c2}")
 
             ' Per-manager total shown under the Valor column in each group footer.
+            GridView1.GroupSummary.Clear()
             Dim itemSummary As New GridGroupSummaryItem
             itemSummary.FieldName = "Valor"
             itemSummary.SummaryType = DevExpress.Data.SummaryItemType.Sum
@@ -481,6 +483,7 @@ Public Class frm_relatorio_descontos
 
                 ' The grid is bound only after all rows are read, so it never shows a partial
                 ' list.
+                grdcontrol.BeginUpdate()
                 grdcontrol.DataSource = dt
                 grdcontrol.EndUpdate()
 

@@ -58,6 +58,34 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ''' <summary>Billing by month, reconciled, two companies ticked: each company's quote payments count once billed, unbilled ones in neither.</summary>
+    <Fact>
+    Public Sub FaturamentoPorMesConciliadoTrataAsEmpresasIgual()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_empresasatende (idloja,fantasia,razao) values (2,'LOJA 2 TESTE','LOJA 2 TESTE')")
+                   Banco("insert into gw_financeiro_prelancamento (idloja,id_especie,descricao_especie,valor,liquido,data_base,datahora,finalizado,excluido) values " &
+                         "(1,99001,'ESPECIE FAT TESTE',100,100,curdate(),now(),1,0),(1,99001,'ESPECIE FAT TESTE',7,7,curdate(),now(),0,0),(2,99001,'ESPECIE FAT TESTE',50,50,curdate(),now(),1,0),(2,99001,'ESPECIE FAT TESTE',3,3,curdate(),now(),0,0)")
+                   Try
+                       Dim total As Double = -1
+                       QuandoAbrir(Of frm_financeiro_fatanomes)(Sub(f) Depois(f, Sub()
+                                                                                     For Each empresa As DataRow In CType(f.grcempresa.DataSource, DataTable).Rows
+                                                                                         empresa("Check") = "1"
+                                                                                     Next
+                                                                                     f.chkconciliado.Checked = True
+                                                                                     f.BarLargeButtonItem1.PerformClick()
+                                                                                     total = CType(f.PivotGridControl1.DataSource, DataTable).Select("[Espécie]='ESPECIE FAT TESTE'").Sum(Function(r) CDbl(r("Valor")))
+                                                                                 End Sub))
+                       Entra("1", "1").BarButtonItem52.PerformClick()
+                       Espera()
+                       Assert.Equal(150.0, total)
+                   Finally
+                       Banco("delete from gw_financeiro_prelancamento where descricao_especie='ESPECIE FAT TESTE'")
+                       Banco("delete from gw_empresasatende where fantasia='LOJA 2 TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>A payment form saved twice with the same description and type ("save more": yes) is refused the second time.</summary>
     <Fact>
     Public Sub FormaDeRecebimentoNaoSeRepeteNoMesmoTipo()
@@ -76,6 +104,37 @@ Public Class FinanceTests
                        tela.Close()
                    Finally
                        Banco("delete from gw_formas_recebimento where descricao='TICKET REFEICAO'")
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' A payment form saved and then sent to the other companies (as the company selection calls the save for each one
+    ''' ticked) is not added again to a company that already has it.
+    ''' </summary>
+    <Fact>
+    Public Sub FormaDeRecebimentoNaoSeRepeteNaOutraEmpresa()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_formas_recebimento (idloja,descricao,tipo,excluido) values (2,'TICKET ALIMENTACAO','TICKET',0)")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem74", "frm_cadastro_forma_recebimento_pagamento"), frm_cadastro_forma_recebimento_pagamento)
+                       Digita(tela.txtDescricaoRecebimento, "ticket alimentacao")
+                       tela.cboTipo.SelectedItem = tela.cboTipo.Properties.Items.Cast(Of Object).First(Function(t) t.ToString.StartsWith("TICKET"))
+                       Respostas.Enqueue("No") : Respostas.Enqueue("No") : Respostas.Enqueue("No")
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Respostas.Clear()
+                       Assert.True(IsNumeric(tela.txtCodigo.Text))
+                       Idloja = "2"
+                       tela.Gravar(True)
+                       Idloja = "1"
+                       Assert.Equal(1, Banco("select id from gw_formas_recebimento where excluido=0 and idloja=2 and descricao='TICKET ALIMENTACAO' and tipo='TICKET'").Rows.Count)
+                       tela.Close()
+                   Finally
+                       Idloja = "1"
+                       Respostas.Clear()
+                       Banco("delete from gw_formas_recebimento where descricao='TICKET ALIMENTACAO'")
                    End Try
                End Sub)
     End Sub
@@ -151,6 +210,26 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ''' <summary>Accounts: one stored with no issue date, picked in the list, is shown whole: its due date and note, no error.</summary>
+    <Fact>
+    Public Sub ContaSemEmissaoMostradaInteira()
+        NaTela(Sub()
+                   Dim conta = NovaConta("DEBITO", "CONTA SEM EMISSAO TESTE", 10, Date.Today.AddDays(5))
+                   Banco("update gw_financeiro_contas set data_emissao=null,obs='OBS SEM EMISSAO' where id=@p0", conta)
+                   Try
+                       Dim tela = ContasProcuradas("CONTA SEM EMISSAO TESTE")
+                       Mensagens.Clear()
+                       tela.CarregaNumeroControle()
+                       Espera()
+                       Assert.Empty(Mensagens)
+                       Assert.Equal({Date.Today.AddDays(5).ToString("dd/MM/yyyy"), "OBS SEM EMISSAO"}, {CDate(tela.dtpVencimento.EditValue).ToString("dd/MM/yyyy"), tela.txtObs.Text})
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_financeiro_contas where id=@p0", conta)
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>Clicks the calendar of the accounts screen in the day's cell, under its number, as the operator does; answers the accounts then listed.</summary>
     Private Shared Function ClicaNoDia(tela As frm_financeiro_contas, dia As Date) As DataTable
         Espera()
@@ -222,6 +301,22 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ''' <summary>The cash book opens on the first of the current month on a machine that writes dates month first.</summary>
+    <Fact>
+    Public Sub LivroCaixaComecaNoPrimeiroDoMesComDataMesPrimeiro()
+        NaTela(Sub()
+                   Inicia()
+                   Try
+                       Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                       Dim livro = DirectCast(PeloMenu("btnLivroCaixa", "frm_financeiro_livro_caixa"), frm_financeiro_livro_caixa)
+                       Assert.Equal(New Date(Date.Today.Year, Date.Today.Month, 1), CDate(livro.dtpInicio.EditValue))
+                       livro.Close()
+                   Finally
+                       Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("pt-BR")
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>The accounts screen from the menu, the debit accounts of the name searched.</summary>
     Private Shared Function ContasProcuradas(fantasia As String) As frm_financeiro_contas
         Dim tela = DirectCast(PeloMenu("btnGerenciamentoConta", "frm_financeiro_contas"), frm_financeiro_contas)
@@ -250,6 +345,25 @@ Public Class FinanceTests
                        tela.Close()
                    Finally
                        Banco("delete from gw_banco where nome_instituicao='BANCO CENTAVOS TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>Banks: Enter on the expense plan the plan dialog shows focused as it opens (a plan with no sub-plan) writes that plan to the bank.</summary>
+    <Fact>
+    Public Sub PlanoDoBancoEscolhidoComEnterAoAbrirOSeletor()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_planodespesa (idloja,plano1,plano2,plano3,plano4,excluido) values (1,'PLANO SELETOR TESTE','','','',0)")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem72", "frm_cadastro_banco"), frm_cadastro_banco)
+                       tela.btnNovo.PerformClick()
+                       QuandoAbrir(Of frm_seleciona_plano_conta)(Sub(d) Chama(d, "grdPlano1_KeyDown", d.grdControlPlano1, New KeyEventArgs(Keys.Enter)))
+                       Chama(tela, "txtPlano1Despesas_KeyDown", tela.txtPlano1Despesas, New KeyEventArgs(Keys.F2))
+                       Assert.Equal("PLANO SELETOR TESTE", tela.txtPlano1Despesas.Text)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_planodespesa where plano1='PLANO SELETOR TESTE'")
                    End Try
                End Sub)
     End Sub
@@ -409,6 +523,32 @@ Public Class FinanceTests
                        tela.Close()
                    Finally
                        Banco("delete from gw_financeiro_contas where nome_fantasia like 'CONTA%RELATORIO TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>The cash reconciliation report of the day: the detailed receipts of a closing total what was counted, what the system took and their difference.</summary>
+    <Fact>
+    Public Sub RelatorioDeConciliacaoTotalizaOsRecebimentosDoFechamento()
+        NaTela(Sub()
+                   Banco("insert into gw_financeiro_conciliacao (idloja,numero_fechamento,data_base) values (1,990401,curdate())")
+                   Banco("insert into gw_caixa_detalhatemp (idloja,numero_fechamento,recebimento,tipo,setor,valor) values (1,990401,'DINHEIRO','ESPECIE','BORDERO',30),(1,990401,'DINHEIRO','ESPECIE','SISTEMA',29.9),(1,990401,'CARTAO','CARTAO','BORDERO',59.9),(1,990401,'CARTAO','CARTAO','SISTEMA',59.9)")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem3", "frm_financeiro_conciliacao_caixa"), frm_financeiro_conciliacao_caixa)
+                       tela.GridView2.SetRowCellValue(0, "Check", "1")
+                       Dim paginas = Previa()
+                       Mensagens.Clear()
+                       tela.Gerar.PerformClick()
+                       Espera()
+                       Assert.Empty(Mensagens)
+                       Assert.True(paginas() > 0)
+                       Dim relatorio = CType(tela.GetType().GetField("RelatorioFinanceiroConciliacao", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(tela), relatorio_financeiro_conciliacao_caixa)
+                       Dim detalhe = CType(relatorio.subReport_recebimentos_detalhados.ReportSource, relatorio_financeiro_recebimentos_detalhados)
+                       Assert.Equal("89,90 89,80 0,10", String.Join(" ", {detalhe.txtTotalCaixaValor, detalhe.txtTotalSistemaValor, detalhe.txtTotalCxSistemaValor}.Select(Function(l) CDec(l.Text).ToString("0.00"))))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_caixa_detalhatemp where numero_fechamento=990401")
+                       Banco("delete from gw_financeiro_conciliacao where numero_fechamento=990401")
                    End Try
                End Sub)
     End Sub
@@ -780,6 +920,39 @@ Public Class FinanceTests
                        Assert.Equal(5D, CDec(Valor("select sum(qtd) from gw_orcamento where excluido=0 and numero_orcamento=@p0", numero)))
                        tela.Close()
                    Finally
+                       Banco("delete from gw_orcamento where codigo_cliente=990101")
+                       Banco("delete from gw_clientes where id=990101")
+                       Banco("delete from gw_produto where codigo=990102")
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Quotation finished with a later competence date, confirmed in the prompt: the quotation keeps that date.
+    ''' </summary>
+    <Fact>
+    Public Sub OrcamentoFinalizadoComDataDeCompetenciaConfirmada()
+        NaTela(Sub()
+                   ClienteEProduto()
+                   Dim dia = Date.Today.AddDays(3)
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnGerarOrcamento", "frm_orcamento"), frm_orcamento)
+                       tela.txtCodigoCliente.Text = "990101"
+                       tela.txtCodigoProduto.Text = "990102"
+                       tela.ConsultaProduto()
+                       tela.txtQtd.Text = "3"
+                       tela.btnSalvaProdutoLista.PerformClick()
+                       Dim numero = tela.lblNumeroOrcamento.Text
+                       Banco("insert into gw_financeiro_prelancamento (idloja,numero_orcamento,descricao_especie,tipo_especie,liquido,vencimento) select 1,@p0,'DINHEIRO','ESPECIE',sum(total_geral),curdate() from gw_orcamento where excluido=0 and numero_orcamento=@p0", numero)
+                       tela.dtpDataCompetencia.EditValue = dia
+                       tela.dtpEntrega.EditValue = dia
+                       Mensagens.Clear()
+                       tela.FinalizarOrcamento()
+                       Assert.Contains("Operação concluída com sucesso!", Mensagens)
+                       Assert.Equal(dia, CDate(Valor("select max(data_base) from gw_orcamento where numero_orcamento=@p0", numero)).Date)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_financeiro_prelancamento where numero_orcamento in (select numero_orcamento from gw_orcamento where codigo_cliente=990101)")
                        Banco("delete from gw_orcamento where codigo_cliente=990101")
                        Banco("delete from gw_clientes where id=990101")
                        Banco("delete from gw_produto where codigo=990102")

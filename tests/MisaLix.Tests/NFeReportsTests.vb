@@ -388,6 +388,7 @@ Public Class NFeReportsTests
     <InlineData("BarButtonItem25", "frm_relatorio_cadProdutosVenda", "btnGerar", "grdViewEmpresas")>
     <InlineData("BarButtonItem2", "frm_relatorio_cadperfil", "btnGerar", "grdViewEmpresa")>
     <InlineData("BarButtonItem15", "frm_relatorio_undCompraVenda", "btnGerar", "grdViewEmpresa")>
+    <InlineData("BarButtonItem17", "frm_relatorio_servicoAtendimento", "BarButtonItem1", "grdViewEmpresa")>
     Public Sub RelatorioGeraComALojaMarcada(botao As String, tela As String, gerar As String, empresas As String)
         NaTela(Sub()
                    Inicia()
@@ -454,6 +455,54 @@ Public Class NFeReportsTests
                End Sub)
     End Sub
 
+    ''' <summary>The fiscal report of a period whose receipts run 9, 10 sees no gap in the numbering.</summary>
+    <Fact>
+    Public Sub RelatorioFiscalNaoAcusaFaltaEntreRps9E10()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_produto (idloja,codigo,descricao,iss_codigo_fiscal_proprio,iss_aliquota,iss_retido,excluido) values (1,990501,'SERVICO RPS TESTE','0107',2,'N',0)")
+                   Banco("insert into gw_produto_mov (idloja,data_base,datahora_pedido,codigo_produto,descricao,qtd,unitario,total_produto,rps_serie,rps_numero,excluido) values (1,'2001-01-15',now(),990501,'SERVICO RPS TESTE',1,10,10,'1',9,0),(1,'2001-01-15',now(),990501,'SERVICO RPS TESTE',1,10,10,'1',10,0)")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnGerarRps", "frm_relatorio_fiscal"), frm_relatorio_fiscal)
+                       Dim lojas = CType(tela.grdControlEmpresa.DataSource, DataTable)
+                       tela.grdViewEmpresa.SetRowCellValue(lojas.Rows.IndexOf(lojas.Select("Id=1")(0)), "Check", "1")
+                       tela.dtpinicial.DateTime = New Date(2001, 1, 1) : tela.dtpfinal.DateTime = New Date(2001, 1, 31)
+                       tela.BarButtonItem1.PerformClick()
+                       Espera()
+                       Assert.Equal(2, CType(tela.grdControllancamento.DataSource, DataTable).Rows.Count)
+                       Assert.Empty(CType(tela.grdControlAlerta.DataSource, DataTable).AsEnumerable().Select(Function(r) r("Alerta").ToString).Where(Function(a) a.Contains("Faltando")))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_produto_mov where codigo_produto=990501")
+                       Banco("delete from gw_produto where codigo=990501")
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>The discounts report generated twice totals each manager once under Valor.</summary>
+    <Fact>
+    Public Sub RelatorioDeDescontosGeradoDuasVezesTotalizaOGerenteUmaVez()
+        NaTela(Sub()
+                   Inicia()
+                   Banco("insert into gw_desconto_produto (idloja,data_base,datahora,modulo,mesa,nome_gerente,nome_operador,descricaodesconto_cadastro,numero_pedido,valor,excluido) values (1,curdate(),now(),'BALCAO',0,'GERENTE DESCONTO TESTE','OPERADOR TESTE','DESCONTO TESTE',990601,12.5,0)")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btndescontos", "frm_relatorio_descontos"), frm_relatorio_descontos)
+                       Dim lojas = CType(tela.grcempresa.DataSource, DataTable)
+                       tela.GridView2.SetRowCellValue(lojas.Rows.IndexOf(lojas.Select("Id=1")(0)), "Check", "1")
+                       tela.dtpinicial.DateTime = Today : tela.dtpfinal.DateTime = Today
+                       tela.BarLargeButtonItem1.PerformClick()
+                       Espera()
+                       tela.BarLargeButtonItem1.PerformClick()
+                       Espera()
+                       Assert.Equal(12.5, CDbl(CType(tela.grdcontrol.DataSource, DataTable).Select("[Nº Pedido]=990601").Single()("Valor")))
+                       Assert.Single(tela.GridView1.GroupSummary.Cast(Of DevExpress.XtraGrid.GridSummaryItem).Where(Function(i) i.FieldName = "Valor"))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_desconto_produto where numero_pedido=990601")
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>The suppliers report lists the store's suppliers, each with its details below it, and previews them.</summary>
     <Fact>
     Public Sub RelatorioDeFornecedoresListaComDetalhesEVisualiza()
@@ -474,6 +523,21 @@ Public Class NFeReportsTests
                    Finally
                        Banco("delete from gw_fornecedores where fantasia='FORNECEDOR RELATORIO TESTE'")
                    End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>The suppliers report generated twice shows each detail tab once.</summary>
+    <Fact>
+    Public Sub RelatorioDeFornecedoresGeradoDuasVezesMostraCadaAbaUmaVez()
+        NaTela(Sub()
+                   Inicia()
+                   Dim tela = DirectCast(PeloMenu("BarButtonItem23", "frm_relatorio_cadFornecedores"), frm_relatorio_cadFornecedores)
+                   tela.btnGerar.PerformClick()
+                   Espera()
+                   tela.btnGerar.PerformClick()
+                   Espera()
+                   Assert.Equal({"Endereço", "Dados Fiscais", "Financeiro", "Contato Vendedor", "Contato Financeiro", "Observação"}, tela.grdControlFornecedores.LevelTree.Nodes.Cast(Of DevExpress.XtraGrid.GridLevelNode).Select(Function(n) n.RelationName).ToArray)
+                   tela.Close()
                End Sub)
     End Sub
 
@@ -498,6 +562,30 @@ Public Class NFeReportsTests
                        tela.Close()
                    Finally
                        Banco("delete from gw_clientes_maladireta_filtro where nome_grupo='GRUPO MALA TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>A test e-mail whose template another station removed after the screen listed it fails, and the screen does not report success.</summary>
+    <Fact>
+    Public Sub MalaDiretaEnvioDeTesteQueFalhaNaoAvisaSucesso()
+        NaTela(Sub()
+                   Banco("insert into gw_clientes_maladireta_modelos (idloja,nome_modelo,nome_fisico,excluido) values (1,'MODELO MALA TESTE','modelo_mala_teste.html',0)")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnMalaDiretaMenuNovo", "frm_mala_direta_novo"), frm_mala_direta_novo)
+                       tela.tabGeral.SelectedTabPage = tela.abaFiltroGrupos : tela.tabGrupoDestino.SelectedTabPage = tela.LayoutControlGroup6
+                       tela.cboModeloCadastrados.Text = "MODELO MALA TESTE" : tela.txtAssuntoEmail.Text = "ASSUNTO TESTE"
+                       tela.txtRemetente.Text = "loja@teste.example" : tela.txtsmtp.Text = "127.0.0.1" : tela.txtPortaSmtp.Text = "1" : tela.txtSenhaEmail.Text = "segredo"
+                       Banco("update gw_clientes_maladireta_modelos set excluido=1 where nome_modelo='MODELO MALA TESTE'")
+                       Mensagens.Clear()
+                       tela.btnEmailTeste.PerformClick()
+                       Espera()
+                       Assert.Contains(Mensagens, Function(m) m.Contains("modelo de email"))
+                       Assert.DoesNotContain("Operação concluída com sucesso!", Mensagens)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_clientes_maladireta_modelos where nome_modelo='MODELO MALA TESTE'")
+                       Banco("delete from gw_clientes_maladireta_config where idloja=1")
                    End Try
                End Sub)
     End Sub

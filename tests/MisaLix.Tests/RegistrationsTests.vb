@@ -81,6 +81,29 @@ Public Class RegistrationsTests
                End Sub)
     End Sub
 
+    ''' <summary>A CFOP the system inserted (automatic) is not deleted from the CFOP screen, as it is not altered.</summary>
+    <Fact>
+    Public Sub CfopAutomaticoNaoSeExclui()
+        NaTela(Sub()
+                   Banco("insert into gw_cfop (cfop,entrada,automatico,descricao,excluido) values ('5996','0',1,'CFOP AUTOMATICO',0)")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btncfop", "frm_cfop"), frm_cfop)
+                       Dim lista = DirectCast(tela.grdControlCfop.DataSource, DataTable)
+                       tela.grdViewCfop.FocusedRowHandle = lista.Rows.IndexOf(lista.Select("Cfop='5996'")(0))
+                       Chama(tela.grdControlCfop, "OnClick", EventArgs.Empty)
+                       Assert.Equal("5996", tela.txtCfop.Text)
+                       Mensagens.Clear()
+                       tela.btnExcluir.PerformClick()
+                       Espera()
+                       Assert.Contains("Não é permitido a exclusão dos dados Automáticos,operação cancelada!", Mensagens)
+                       Assert.Equal(0, CInt(Valor("select excluido from gw_cfop where cfop='5996'")))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_cfop where cfop='5996'")
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub NaturezaDaOperacaoGravaUmaVez()
         NaTela(Sub()
@@ -155,6 +178,20 @@ Public Class RegistrationsTests
                    Finally
                        Banco("delete from gw_caddesconto where descricao in ('DESCONTO TESTE','DESCONTO ALTO')")
                    End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>A key typed in the discount code box is filtered to digits and the box stays the screen's.</summary>
+    <Fact>
+    Public Sub CodigoDoDescontoSoAceitaNumeros()
+        NaTela(Sub()
+                   Dim tela = DirectCast(PeloMenu("btnCadDescontos", "frm_desconto"), frm_desconto)
+                   Dim caixa = tela.txtCodigoDesconto
+                   Dim tecla As New KeyPressEventArgs("a"c)
+                   Chama(caixa, "OnKeyPress", tecla)
+                   Assert.Same(caixa, tela.txtCodigoDesconto)
+                   Assert.Equal(ControlChars.NullChar, tecla.KeyChar)
+                   tela.Close()
                End Sub)
     End Sub
 
@@ -626,6 +663,59 @@ Public Class RegistrationsTests
                End Sub)
     End Sub
 
+    ''' <summary>A new seller name given for a supplier's known COMPRAS e-mail (the quote's e-mail screen) is saved on that contact of the store, not on another store's.</summary>
+    <Fact>
+    Public Sub NomeNovoDoVendedorGravadoNoContatoDoFornecedorDaLoja()
+        NaTela(Sub()
+                   Inicia()
+                   For Each loja In {1, 2}
+                       Banco("insert into gw_contatos_gerais (idloja,codigo_setor,descricao_setor,tipo_contato,email,nome_contato,excluido) values (@p0,'99107','Cadastro Fornecedores','COMPRAS','VENDAS@FORNECEDOR.TESTE','ANA TESTE',0)", loja)
+                   Next
+                   Try
+                       Chama(Telas.frm_email, "AlteraNoVendedor", 99107.0, "Bruno Teste", "vendas@fornecedor.teste")
+                       Assert.Equal("BRUNO TESTE", Valor("select nome_contato from gw_contatos_gerais where idloja=1 and codigo_setor='99107'"))
+                       Assert.Equal("ANA TESTE", Valor("select nome_contato from gw_contatos_gerais where idloja=2 and codigo_setor='99107'"))
+                   Finally
+                       Banco("delete from gw_contatos_gerais where codigo_setor='99107'")
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>An e-mail without "@" typed for a supplier on the quote's e-mail screen is refused: the cell stays in editing and the row keeps its e-mail.</summary>
+    <Fact>
+    Public Sub EmailInvalidoDoFornecedorDaCotacaoRecusadoNaGrade()
+        NaTela(Sub()
+                   Entra("1", "1")
+                   Banco("insert into gw_compras_cotacao_fornecedores (idloja,numero_cotacao,codigo_fornecedor,fantasia,email,finalizado,excluido) values (1,990080,99108,'FORNECEDOR EMAIL TESTE','',0,0)")
+                   Try
+                       Telas.frm_cotacao_compras.txtNumeroCotacao.Text = "990080"
+                       FormChamaEmail = "COTACAO"
+                       Dim editando As Boolean, gravado As Object = Nothing
+                       QuandoAbrir(Of frm_email)(Sub(f)
+                                                     Dim grade = f.grdControlFornecedoresCotacao.Controls.OfType(Of DataGridView)().Single()
+                                                     Try
+                                                         grade.Focus()
+                                                         grade.CurrentCell = grade.Rows(0).Cells(grade.Columns.Cast(Of DataGridViewColumn)().Single(Function(c) c.HeaderText = "Email").Index)
+                                                         grade.BeginEdit(True)
+                                                         grade.EditingControl.Text = "vendas.fornecedor.teste" : grade.NotifyCurrentCellDirty(True)
+                                                         grade.EndEdit()
+                                                         editando = grade.IsCurrentCellInEditMode
+                                                         gravado = CType(f.grdControlFornecedoresCotacao.DataSource, DataTable).Rows(0)("Email")
+                                                     Finally
+                                                         grade.CancelEdit()
+                                                         f.Close()
+                                                     End Try
+                                                 End Sub)
+                       Telas.frm_email.ShowDialog()
+                       Assert.True(editando)
+                       Assert.Equal("", gravado.ToString)
+                   Finally
+                       FormChamaEmail = ""
+                       Banco("delete from gw_compras_cotacao_fornecedores where numero_cotacao=990080")
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub PerfilGravaAsPermissoesMarcadas()
         NaTela(Sub()
@@ -685,6 +775,25 @@ Public Class RegistrationsTests
                    Finally
                        Banco("delete from gw_produto_imposto where categoria='GRUPO FISCAL TESTE'")
                    End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>For NFC-e/SAT the PIS and COFINS rate panels open without their calculation-base options.</summary>
+    <Fact>
+    Public Sub GrupoDeTributacaoNFCeSemBaseDoPisECofins()
+        NaTela(Sub()
+                   Dim tela = DirectCast(PeloMenu("BarButtonItem98", "frm_categoria_tributacao"), frm_categoria_tributacao)
+                   tela.optNFCeSat.Checked = True
+                   For Each combo In {tela.cmbPis, tela.cmbCofins}
+                       combo.SelectedItem = combo.Properties.Items.Cast(Of Object).First(Function(i) i.ToString.StartsWith("01="))
+                   Next
+                   tela.xtbControle.SelectedTabPage = tela.xtbPis
+                   Espera()
+                   Assert.False(tela.pnlPis.Controls.OfType(Of frm_PisAliquota).Single.painelPis.Controls.OfType(Of frm_nfe_bc).Single.grupoBc.Visible)
+                   tela.xtbControle.SelectedTabPage = tela.xtbCofins
+                   Espera()
+                   Assert.False(tela.pnlCofins.Controls.OfType(Of frm_CofinsAliquota).Single.painelCofins.Controls.OfType(Of frm_nfe_bc).Single.grupoBc.Visible)
+                   tela.Close()
                End Sub)
     End Sub
 

@@ -149,6 +149,32 @@ Public Class StockTests
                End Sub)
     End Sub
 
+    ''' <summary>A product sold today whose conversion factor was left at 0 is suggested for purchase in the quantity sold.</summary>
+    <Fact>
+    Public Sub AnaliseDeComprasSugereOVendidoDoProdutoSemFator()
+        Executa(Sub()
+                   Banco("insert into gw_produto (idloja,codigo,descricao,und_compra,und_venda,fator_conversao,qtd_estoque_minima,excluido) values (1,770104,'PRODUTO SEM FATOR TESTE','UN','UN',0,0,0)")
+                   Banco("insert into gw_produto_mov (idloja,codigo_produto,descricao,qtd,data_base,excluido) values (1,770104,'PRODUTO SEM FATOR TESTE',2.5,curdate(),0)")
+                   Try
+                       Dim sugestao As Object = Nothing
+                       QuandoAbrir(Of frm_compras_analise)(Sub(f)
+                                                               Try
+                                                                   f.GridView2.SetRowCellValue(0, "Check", "1")
+                                                                   f.BarLargeButtonItem1.PerformClick()
+                                                                   sugestao = CType(f.grdcontrol.DataSource, DataTable).Select("[Código]=770104").Single()("Sugestão de Compra")
+                                                               Finally
+                                                                   f.Close()
+                                                               End Try
+                                                           End Sub)
+                       Entra("1", "1").BarButtonItem54.PerformClick()
+                       Assert.Equal(2.5, CDbl(sugestao))
+                   Finally
+                       Banco("delete from gw_produto_mov where idloja=1 and codigo_produto=770104")
+                       Banco("delete from gw_produto where idloja=1 and codigo=770104")
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub SolicitacaoDeCompraGravaFinalizaEImprime()
         Executa(Sub()
@@ -433,6 +459,34 @@ Public Class StockTests
                End Sub)
     End Sub
 
+    ''' <summary>A product with days of validity (the screen shows its due date): the production is saved.</summary>
+    <Fact>
+    Public Sub ProducaoDeProdutoComValidadeGravaOVencimento()
+        Executa(Sub()
+                   Dim numero = ""
+                   Try
+                       Banco("update gw_produto set dias_vencimento=3 where idloja=1 and codigo=@p0", Produzido)
+                       Banco("insert into gw_estoque_fichatecnica (idloja,codigo_produtomaster,descricao_produtomaster,codigo_insumo,descricao_insumo,und_insumo,und_vendainsumo,qtd,rendimento_bruto,rendimento_liquido,rendimento_receita,fator,preco_compra,valor_custo,valor_bruto,excluido,datahora) " &
+                             "select 1,@p0,'PRATO PRODUZIDO TESTE',@p1,'INSUMO ESTOQUE TESTE','KG','KG',0.5,0.5,0.5,1,1,10,10,5,0,now() from dual where not exists (select id from gw_estoque_fichatecnica where excluido=0 and idloja=1 and codigo_produtomaster=@p0)", Produzido, Insumo)
+                       Dim tela = Abre(Of frm_producao)("BarButtonItem89")
+                       tela.txtDescricaoEstoqueSaida.Text = Central
+                       tela.txtDescricaoEstoqueEntrada.Text = Bar
+                       tela.txtCodigoProduto.Text = Produzido.ToString
+                       Chama(tela, "PesquisaProduto")
+                       tela.txtQuantidadeProducao.Text = "2"
+                       tela.btnAdicionarProdutoProducao.PerformClick()
+                       numero = tela.txtNumeroProducao.Text
+                       Assert.Equal(2D, CDec(Valor("select qtd from gw_estoque_producao where excluido=0 and idloja=1 and numero_producao=@p0 and codigo_produto=@p1", numero, Produzido)))
+                       Assert.Equal(Date.Today.AddDays(3), CDate(Valor("select validade from gw_estoque_producao where excluido=0 and idloja=1 and numero_producao=@p0 and codigo_produto=@p1", numero, Produzido)))
+                       tela.Close()
+                   Finally
+                       Banco("update gw_produto set dias_vencimento=0 where idloja=1 and codigo=@p0", Produzido)
+                       Banco("delete from gw_estoque_producaoinsumos where idloja=1 and numero_producao=@p0", numero)
+                       Banco("delete from gw_estoque_producao where idloja=1 and numero_producao=@p0", numero)
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub TransferenciaLevaOEstoqueAoSetorDeEntrada()
         Executa(Sub()
@@ -455,6 +509,38 @@ Public Class StockTests
                    Assert.Equal(central0 - 12, Saldo(Produto))
                    Assert.Equal(bar0 + 12, Saldo(Produto, Bar))
                    tela.Close()
+               End Sub)
+    End Sub
+
+    ''' <summary>A transfer whose product was deleted in the receiving store since: it is not marked returned, as no movement can bring the stock back.</summary>
+    <Fact>
+    Public Sub TransferenciaNaoRetornaProdutoExcluidoNaLojaDeEntrada()
+        Executa(Sub()
+                   Try
+                       PoeEstoque(Produto, 24)
+                       Dim tela = Abre(Of frm_transferencia_estoque)("BarButtonItem90")
+                       tela.txtCodigoLojaSaida.Text = "1" : tela.txtDescricaoLojaSaida.Text = NomeFantasia : tela.txtDescricaoEstoqueSaida.Text = Central
+                       tela.txtCodigoLojaEntrada.Text = "1" : tela.txtDescricaoLojaEntrada.Text = NomeFantasia : tela.txtDescricaoEstoqueEntrada.Text = Bar
+                       tela.txtCodigoEstoqueSaida.Text = CodigoSetor(Central) : tela.txtCodigoEstoqueEntrada.Text = CodigoSetor(Bar)
+                       tela.txtCodigoProduto.Text = Produto.ToString
+                       Chama(tela, "PesquisaProduto")
+                       tela.txtQtdCompra.Text = "1"
+                       tela.btnAdicionarProdutoTranferencia.PerformClick()
+                       Dim numero = tela.lblNumeroTranferenciaMercadoria.Text
+                       Respostas.Enqueue("Yes")
+                       tela.btnFinalizarTransferencia.PerformClick()
+                       Banco("update gw_produto set excluido=1 where idloja=1 and codigo=@p0", Produto)
+                       tela.TabControlTranferencia.SelectedTabPage = tela.aba_transferenciasRealizadas
+                       Dim realizadas = CType(tela.grdControlTransferenciasRealizadas.DataSource, DataTable)
+                       tela.grdViewTransferenciasRealizadas.FocusedRowHandle = realizadas.Rows.IndexOf(realizadas.Select("[Nº de Transferência]=" & numero)(0))
+                       Chama(tela, "CarregaInformacoesgrdProdutosTransferenciasRealizadas")
+                       Respostas.Enqueue("Yes")
+                       tela.btnRetornarTransferencia.PerformClick()
+                       Assert.Equal(1, CInt(Valor("select finalizado from gw_estoque_transferencia where excluido=0 and numero_transferencia=@p0 and codigo_produto=@p1", numero, Produto)))
+                       tela.Close()
+                   Finally
+                       Banco("update gw_produto set excluido=0 where idloja=1 and codigo=@p0", Produto)
+                   End Try
                End Sub)
     End Sub
 
@@ -632,6 +718,25 @@ Public Class StockTests
                    gestor.btnConsultaCriterio.PerformClick()
                    Assert.Single(Linhas(gestor.grdControlNfe))
                    gestor.Close()
+               End Sub)
+    End Sub
+
+    ''' <summary>While a manual invoice is being typed, a pending order picked from the list does not become the invoice's order.</summary>
+    <Fact>
+    Public Sub PedidoEscolhidoComNotaEmLancamentoNaoViraOPedidoDaNota()
+        Executa(Sub()
+                   Banco("insert into gw_compras_cotacao (idloja,numero_cotacao,numero_pedido,pedido_gerado,autorizado,finalizado,excluido,entregue,codigo_produto,descricao_produto,qtd,unitario,total,codigo_vencedor,fantasia_vencedor,previsao) values " &
+                         "(1,770002,770002,1,1,1,0,0,@p0,'PRODUTO ESTOQUE TESTE',2,24,48,@p1,'FORNECEDOR TESTE',curdate())", Produto, Fornecedor)
+                   Try
+                       Dim tela = NotaManual("770504")
+                       Chama(tela, "CarregaListaPedidosPendentes")
+                       tela.grdViewPedidoPendentes.FocusedRowHandle = Linhas(tela.grdControlPedidosPendentes).FindIndex(Function(r) CDbl(r("Nº Pedido")) = 770002)
+                       Chama(tela, "CarregaPedidoSelecionadoLista")
+                       Assert.Equal("", tela.txtNumeroPedido.Text)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_compras_cotacao where idloja=1 and numero_pedido=770002")
+                   End Try
                End Sub)
     End Sub
 
