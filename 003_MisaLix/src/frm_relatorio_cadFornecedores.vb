@@ -22,10 +22,6 @@ Public Class frm_relatorio_cadFornecedores
     ''' before each call that uses them.
     ''' </summary>
     Dim relatorioFornecedores As New cls_relatorio_fornecedores
-    ''' <summary>
-    ''' Detail views created by the last load, removed with their level nodes before the next one.
-    ''' </summary>
-    Private detailViews As New System.Collections.Generic.List(Of GridView)
     Private Sub VoltaTela()
         Me.Close()
     End Sub
@@ -48,16 +44,11 @@ Public Class frm_relatorio_cadFornecedores
             grdControlFornecedores.DataSource = Nothing
 
             ' Removes the level nodes and detail views created by the previous load.
-            For n As Integer = grdControlFornecedores.LevelTree.Nodes.Count - 1 To 0 Step -1
-                If detailViews.Contains(TryCast(grdControlFornecedores.LevelTree.Nodes(n).LevelTemplate, GridView)) Then
-                    grdControlFornecedores.LevelTree.Nodes.RemoveAt(n)
-                End If
+            For Each oldNode As DevExpress.XtraGrid.GridLevelNode In grdControlFornecedores.LevelTree.Nodes
+                grdControlFornecedores.ViewCollection.Remove(oldNode.LevelTemplate)
+                oldNode.LevelTemplate.Dispose()
             Next
-            For Each oldView As GridView In detailViews
-                grdControlFornecedores.ViewCollection.Remove(oldView)
-                oldView.Dispose()
-            Next
-            detailViews.Clear()
+            grdControlFornecedores.LevelTree.Nodes.Clear()
 
             Dim tbFornecedor As New DataTable(tabelaFornecedor)
             ' Código is Double in all seven tables, because a DataRelation requires parent and
@@ -278,7 +269,6 @@ Public Class frm_relatorio_cadFornecedores
             grdControlFornecedores.ViewCollection.Add(gv4)
             grdControlFornecedores.ViewCollection.Add(gv5)
             grdControlFornecedores.ViewCollection.Add(gv6)
-            detailViews.AddRange(New GridView() {gv1, gv2, gv3, gv4, gv5, gv6})
 
             ' Level names must match the relation names exactly, accents included. A mismatch
             ' leaves that detail tab empty without any error.

@@ -224,14 +224,11 @@ Public Class frm_relatorio_cadOperadores
 
 
             ' Remove the level nodes and detail views created by a previous generation.
-            grdControlOperadores.LevelTree.Nodes.Clear()
-            For iV As Integer = grdControlOperadores.ViewCollection.Count - 1 To 0 Step -1
-                Dim vOld As DevExpress.XtraGrid.Views.Base.BaseView = grdControlOperadores.ViewCollection(iV)
-                If vOld IsNot grdViewOperadores AndAlso Array.IndexOf(New String() {"gv1", "gv2", "gv3", "gv4", "gv5"}, vOld.Name) >= 0 Then
-                    grdControlOperadores.ViewCollection.Remove(vOld)
-                    vOld.Dispose()
-                End If
+            For Each oldNode As DevExpress.XtraGrid.GridLevelNode In grdControlOperadores.LevelTree.Nodes
+                grdControlOperadores.ViewCollection.Remove(oldNode.LevelTemplate)
+                oldNode.LevelTemplate.Dispose()
             Next
+            grdControlOperadores.LevelTree.Nodes.Clear()
 
             ' Create detail views and specify the names to display them as tabs.
             Dim detailView1 As New DevExpress.XtraGrid.Views.Grid.GridView(grdControlOperadores)
