@@ -292,8 +292,6 @@ Partial Module MdlFuncoesGerais
                 Using escrevetxt As New StreamWriter(DiretorioGravacao & "\" & NomeArquivo)
 
                     escrevetxt.WriteLine(StrConteudoArquivo)
-                    escrevetxt.Close()
-                    escrevetxt.Dispose()
                     Return True
                 End Using
             End Using
