@@ -130,8 +130,6 @@ Partial Public Class frm_relatorio_vendas_produto
             ' An empty result prints nothing and leaves the print options untouched.
             If Me.grdViewProdutos.RowCount <= 0 Then Exit Sub
 
-            Dim Fonte As New Font(grdViewProdutos.Appearance.Row.Font.Name, 8, FontStyle.Regular)
-            Fonte.Dispose()
             grdViewProdutos.OptionsPrint.ExpandAllGroups = False
             grdViewProdutos.OptionsPrint.PrintDetails = True
             grdViewProdutos.OptionsPrint.UsePrintStyles = True
