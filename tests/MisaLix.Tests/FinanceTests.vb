@@ -2,7 +2,7 @@ Imports Xunit
 Imports MisaLix
 
 ''' <summary>
-''' Finance and quotations (issue 19) behind the licence: each screen of the finance and quotation menus opens
+''' Finance and quotations behind the licence: each screen of the finance and quotation menus opens
 ''' inside the main screen; the jobs load their data from evrafen and save what they save; then the rules they rest on.
 ''' </summary>
 Public Class FinanceTests

@@ -2,7 +2,7 @@ Imports Xunit
 Imports MisaLix
 
 ''' <summary>
-''' NF-e, mailing, e-mail, support and reports (issue 20) behind the licence: each screen of the area opens from the
+''' NF-e, mailing, e-mail, support and reports behind the licence: each screen of the area opens from the
 ''' main screen's menu and loads its data; the jobs save, emit or print; then the rules those jobs rest on.
 ''' </summary>
 Public Class NFeReportsTests

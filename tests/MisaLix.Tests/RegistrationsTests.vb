@@ -2,7 +2,7 @@ Imports Xunit
 Imports MisaLix
 
 ''' <summary>
-''' Registrations (issue 17) behind the licence: each screen of the registration menus opens inside the main screen
+''' Registrations behind the licence: each screen of the registration menus opens inside the main screen
 ''' and loads its list from evrafen; the saves write their rows; then the rules those saves rest on.
 ''' </summary>
 Public Class RegistrationsTests

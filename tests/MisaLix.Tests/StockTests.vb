@@ -45,7 +45,7 @@ Public Class DadosEstoque
 End Class
 
 ''' <summary>
-''' Stock and purchasing (issue 18) behind the licence: each screen of the Estoque and Compras menus and their
+''' Stock and purchasing behind the licence: each screen of the Estoque and Compras menus and their
 ''' reports opens inside the main screen and loads from evrafen; each job saves its rows; then the rules they rest on.
 ''' </summary>
 Public Class StockTests
