@@ -47,16 +47,16 @@ Partial Public Class cls_nfe
             Dim tcofinsnt As New NFe.Classes.Informacoes.Detalhe.Tributacao.Federal.COFINSNT
             Dim tcofinsout As New NFe.Classes.Informacoes.Detalhe.Tributacao.Federal.COFINSOutr
 
-            Dim provatemp4 As New DataTable
+            Dim dadosCofins As New DataTable
             ' If several rows match, only the first one returned is used.
-            provatemp4 = mdlfuncoesgerais.RealizaConecaoMysqlDinamicaDataTable("select * from gw_nota_cofins where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_controle='" & _numeroControle & "' and codigo_produto='" & codigoProduto & "'", 1)
-            If provatemp4.Rows.Count > 0 Then
+            dadosCofins = mdlfuncoesgerais.RealizaConecaoMysqlDinamicaDataTable("select * from gw_nota_cofins where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_controle='" & _numeroControle & "' and codigo_produto='" & codigoProduto & "'", 1)
+            If dadosCofins.Rows.Count > 0 Then
                 ' The shared base type lets each branch assign its own concrete COFINS group to
                 ' TipoCOFINS.
-                Dim tofinstipoUniversal As NFe.Classes.Informacoes.Detalhe.Tributacao.Federal.Tipos.COFINSBasico
+                Dim cofinsTipoUniversal As NFe.Classes.Informacoes.Detalhe.Tributacao.Federal.Tipos.COFINSBasico
                 Dim grupocofins As Object
 
-                grupocofins = provatemp4.Rows(0).Item("grupo_cofins")
+                grupocofins = dadosCofins.Rows(0).Item("grupo_cofins")
 
                 ' The stored column holds the full label, not just the code. Matching needs the
                 ' exact text, including accents, punctuation and spacing, so any change to the
@@ -71,7 +71,7 @@ Partial Public Class cls_nfe
                 With tcofinsaliq
                     ' The code is the first two characters of the same label. The full text
                     ' already matched 01 or 02, so one of the two cases always applies.
-                    Select Case Mid(provatemp4.Rows(0).Item("grupo_cofins"), 1, 2)
+                    Select Case Mid(dadosCofins.Rows(0).Item("grupo_cofins"), 1, 2)
                         Case "01"
                             .CST = Federal.Tipos.CSTCOFINS.cst01
                         Case "02"
@@ -79,14 +79,14 @@ Partial Public Class cls_nfe
                     End Select
                     ' Rate, base and amount are copied as stored, with no recalculation. A null
                     ' column fails the conversion, and the Catch reports it.
-                    .pCOFINS = provatemp4.Rows(0).Item("pCOFINS")
-                    .vBC = provatemp4.Rows(0).Item("vBC")
-                    .vCOFINS = provatemp4.Rows(0).Item("vCOFINS")
+                    .pCOFINS = dadosCofins.Rows(0).Item("pCOFINS")
+                    .vBC = dadosCofins.Rows(0).Item("vBC")
+                    .vCOFINS = dadosCofins.Rows(0).Item("vCOFINS")
                 End With
                 'Adicionando no objeto de Retorno
-                tofinstipoUniversal = tcofinsaliq
+                cofinsTipoUniversal = tcofinsaliq
                 ' Each call replaces any COFINS block already set on impostoGeral.
-                tcofins.TipoCOFINS = tofinstipoUniversal
+                tcofins.TipoCOFINS = cofinsTipoUniversal
                 impostoGeral.COFINS = tcofins
                 ' This jump is required. Without it, execution would fall into the checks below.
                 ' None of them matches 01 or 02, so it would reach the final Else and return False
@@ -95,8 +95,8 @@ Partial Public Class cls_nfe
 ' This is reached for every label other than 01 and 02. Code 03 is tried first, then the groups
 ' that carry only a situation code, then the remaining groups.
 analisaCOFINSNT:    If grupocofins = "03=Operação Tributável (base de cálculo = quantidade vendida x alíquota por unidade de produto)" Then
-                    Dim Qtd As Double = provatemp4.Rows(0).Item("qtd")
-                    Dim aliqCOFINS As Double = provatemp4.Rows(0).Item("pCOFINS")
+                    Dim Qtd As Double = dadosCofins.Rows(0).Item("qtd")
+                    Dim aliqCOFINS As Double = dadosCofins.Rows(0).Item("pCOFINS")
                     ' Only this branch computes the amount instead of reading vCOFINS. Here
                     ' pCOFINS is taken as a value per unit, not a percentage. For example, 10
                     ' units × 0.25 gives 2.5. No rounding is applied.
@@ -105,13 +105,13 @@ analisaCOFINSNT:    If grupocofins = "03=Operação Tributável (base de cálcul
                     'Cofins Qtde
                     With tcofinsQtde
                         .CST = Federal.Tipos.CSTCOFINS.cst03
-                        .qBCProd = provatemp4.Rows(0).Item("qtd")
-                        .vAliqProd = provatemp4.Rows(0).Item("pCOFINS")
+                        .qBCProd = dadosCofins.Rows(0).Item("qtd")
+                        .vAliqProd = dadosCofins.Rows(0).Item("pCOFINS")
                         .vCOFINS = totCOFINS
                     End With
                     'Adicionando no objeto de Retorno
-                    tofinstipoUniversal = tcofinsQtde
-                    tcofins.TipoCOFINS = tofinstipoUniversal
+                    cofinsTipoUniversal = tcofinsQtde
+                    tcofins.TipoCOFINS = cofinsTipoUniversal
                     impostoGeral.COFINS = tcofins
                 ElseIf grupocofins = "04=Operação Tributável (tributação monofásica (alíquota zero))" Or
                             grupocofins = "05=Operação Tributável (Substituição Tributária)" Or
@@ -121,7 +121,7 @@ analisaCOFINSNT:    If grupocofins = "03=Operação Tributável (base de cálcul
                             grupocofins = "09=Operação com Suspensão da Contribuição" Then
                     'Cofins NT
                     With tcofinsnt
-                        Select Case Mid(provatemp4.Rows(0).Item("grupo_cofins"), 1, 2)
+                        Select Case Mid(dadosCofins.Rows(0).Item("grupo_cofins"), 1, 2)
                             Case "04"
                                 .CST = Federal.Tipos.CSTCOFINS.cst04
                             Case "05"
@@ -137,8 +137,8 @@ analisaCOFINSNT:    If grupocofins = "03=Operação Tributável (base de cálcul
                         End Select
                     End With
                     'Adicionando no objeto de Retorno
-                    tofinstipoUniversal = tcofinsnt
-                    tcofins.TipoCOFINS = tofinstipoUniversal
+                    cofinsTipoUniversal = tcofinsnt
+                    tcofins.TipoCOFINS = cofinsTipoUniversal
                     impostoGeral.COFINS = tcofins
 
                 ElseIf grupocofins = "49=Outras Operações de Saída" Or
@@ -170,7 +170,7 @@ analisaCOFINSNT:    If grupocofins = "03=Operação Tributável (base de cálcul
                     With tcofinsout
                         ' As with the label check, each listed label starts with its two-digit
                         ' code, so exactly one case applies.
-                        Select Case Mid(provatemp4.Rows(0).Item("grupo_cofins"), 1, 2)
+                        Select Case Mid(dadosCofins.Rows(0).Item("grupo_cofins"), 1, 2)
                             Case "49"
                                 .CST = Federal.Tipos.CSTCOFINS.cst49
                             Case "50"
@@ -223,14 +223,14 @@ analisaCOFINSNT:    If grupocofins = "03=Operação Tributável (base de cálcul
                         End Select
                         ' These groups carry a percentage rate, a base and an amount, all taken
                         ' from the stored row.
-                        .pCOFINS = provatemp4.Rows(0).Item("pCOFINS")
-                        .vBC = provatemp4.Rows(0).Item("vBC")
-                        .vCOFINS = provatemp4.Rows(0).Item("vCOFINS")
+                        .pCOFINS = dadosCofins.Rows(0).Item("pCOFINS")
+                        .vBC = dadosCofins.Rows(0).Item("vBC")
+                        .vCOFINS = dadosCofins.Rows(0).Item("vCOFINS")
                     End With
 
                     'Adicionando no objeto de Retorno
-                    tofinstipoUniversal = tcofinsout
-                    tcofins.TipoCOFINS = tofinstipoUniversal
+                    cofinsTipoUniversal = tcofinsout
+                    tcofins.TipoCOFINS = cofinsTipoUniversal
                     impostoGeral.COFINS = tcofins
 
                 Else
