@@ -84,19 +84,19 @@ Partial Module mdl_sat
                 ' Change is measured against vNF already set on NFeDoc._NfeNFCe, so the totals
                 ' must be filled in before this call. If vNF cannot be converted, the empty Catch
                 ' leaves the change at 0 and nothing is deducted.
-                Dim trollo As Double
+                Dim totalConta As Double
                 Dim totalPagamento As Double
                 Dim troco2 As Double
                 Try
-                    trollo = Convert.ToDouble(NFeDoc._NfeNFCe.infNFe.total.ICMSTot.vNF)
+                    totalConta = Convert.ToDouble(NFeDoc._NfeNFCe.infNFe.total.ICMSTot.vNF)
                     totalPagamento = valorEspecie + valorCheque + valorCreditoCliente + valorCartaoDebito + valorTicket + valorBoleto + valorCartaoCredito
-                    troco2 = totalPagamento - trollo
+                    troco2 = totalPagamento - totalConta
                     ' These lines are appended to InformacoesComplementares only when there is
                     ' change. Each call appends again, so calling twice for one sale repeats them.
                     ' "\n\r" is written as literal characters.
                     If troco2 > 0 Then
                         InformacoesComplementares = InformacoesComplementares & "Total Pagamento R$ " & FormataMoedaBrasil2CasasDecimais(totalPagamento) & " \n\r "
-                        InformacoesComplementares = InformacoesComplementares & "Total Conta     R$ " & FormataMoedaBrasil2CasasDecimais(trollo) & " \n\r "
+                        InformacoesComplementares = InformacoesComplementares & "Total Conta     R$ " & FormataMoedaBrasil2CasasDecimais(totalConta) & " \n\r "
                         InformacoesComplementares = InformacoesComplementares & "Troco           R$ " & FormataMoedaBrasil2CasasDecimais(troco2) & " \n\r "
                     End If
                 Catch ex As Exception
