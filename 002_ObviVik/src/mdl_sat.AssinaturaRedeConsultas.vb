@@ -16,7 +16,7 @@ Partial Module mdl_sat
         Dim CodSat As IntPtr
         Dim RetornoSat As String
         Dim Retorno As String
-        Dim Retunr() As String
+        Dim CamposRetorno() As String
         Dim Chave As String
         Dim msgsefaz As String
         Try
@@ -31,12 +31,12 @@ Partial Module mdl_sat
                 SatGravaLog("RETORNO: " & Retorno)
             End If
             If Retorno <> "" Then
-                Retunr = Split(Retorno, "|")
-                If Retunr.Length > 4 Then
+                CamposRetorno = Split(Retorno, "|")
+                If CamposRetorno.Length > 4 Then
                     Chave = "NumeroCaixa" & NumeroCaixaSat
                     msgsefaz = "msgsefaz"
-                    mdlfuncoesgerais.WritePrivateProfileString(Chave, msgsefaz, Retunr(4), Application.StartupPath & "\Sat\ObviVikResp" & NumeroCaixaSat & ".ini")
-                    Select Case Retunr(1)
+                    mdlfuncoesgerais.WritePrivateProfileString(Chave, msgsefaz, CamposRetorno(4), Application.StartupPath & "\Sat\ObviVikResp" & NumeroCaixaSat & ".ini")
+                    Select Case CamposRetorno(1)
                         Case "16000"
                             RetornoSat = "Equipamento SAT bloqueado com sucesso."
                         Case "16001"
@@ -52,7 +52,7 @@ Partial Module mdl_sat
                         Case "16099"
                             RetornoSat = "Erro desconhecido"
                         Case Else
-                            RetornoSat = "ERRO DESCONHECIDO: " & Retunr(1)
+                            RetornoSat = "ERRO DESCONHECIDO: " & CamposRetorno(1)
                     End Select
                 Else
                     mdlfuncoesgerais.WritePrivateProfileString("NumeroCaixa" & NumeroCaixaSat, "msgsefaz", Retorno, Application.StartupPath & "\Sat\ObviVikResp" & NumeroCaixaSat & ".ini")
@@ -132,7 +132,7 @@ Partial Module mdl_sat
         Dim Retorno As String
         Dim argument As String
         Dim AssinaturaAc As String
-        Dim Retunr() As String
+        Dim CamposRetorno() As String
         Dim Chave As String
         Dim msgsefaz As String
         Try
@@ -158,14 +158,14 @@ Partial Module mdl_sat
                 SatGravaLog("RETORNO: " & Retorno)
             End If
             If Retorno <> "" Then
-                Retunr = Split(Retorno, "|")
-                If Retunr.Length > 2 Then
+                CamposRetorno = Split(Retorno, "|")
+                If CamposRetorno.Length > 2 Then
                     Chave = "NumeroCaixa" & NumeroCaixaSat
                     msgsefaz = "msgsefaz"
                     ' This function stores field 2 of the reply as the message, while the other
                     ' calls store field 4.
-                    mdlfuncoesgerais.WritePrivateProfileString(Chave, msgsefaz, Retunr(2), Application.StartupPath & "\Sat\ObviVikResp" & NumeroCaixaSat & ".ini")
-                    Select Case Retunr(1)
+                    mdlfuncoesgerais.WritePrivateProfileString(Chave, msgsefaz, CamposRetorno(2), Application.StartupPath & "\Sat\ObviVikResp" & NumeroCaixaSat & ".ini")
+                    Select Case CamposRetorno(1)
                         Case "13000"
                             ' Recording the serial number talks to the device and the database and
                             ' may wait up to about 11 seconds. Its result is not checked, so the
@@ -185,7 +185,7 @@ Partial Module mdl_sat
                         Case "13099"
                             RetornoSat = "Erro desconhecido"
                         Case Else
-                            RetornoSat = "ERRO DESCONHECIDO: " & Retunr(2)
+                            RetornoSat = "ERRO DESCONHECIDO: " & CamposRetorno(2)
                     End Select
                 Else
                     mdlfuncoesgerais.WritePrivateProfileString("NumeroCaixa" & NumeroCaixaSat, "msgsefaz", Retorno, Application.StartupPath & "\Sat\ObviVikResp" & NumeroCaixaSat & ".ini")
@@ -283,7 +283,7 @@ TENTAR:     retorno = SatConsultarStatusOperacional(CInt(GeraNumeroSesssao()), C
         Dim ProxyUser As String
         Dim ProxySenha As String
 
-        Dim Retunr() As String
+        Dim CamposRetorno() As String
         Dim Chave As String
         Dim msgsefaz As String
         Try
@@ -334,14 +334,14 @@ TENTAR:     retorno = SatConsultarStatusOperacional(CInt(GeraNumeroSesssao()), C
             End If
             If Retorno <> "" Then
 
-                Retunr = Split(Retorno, "|")
+                CamposRetorno = Split(Retorno, "|")
                 ' A reply without '|' is passed back to the caller unchanged.
-                If Retunr.Length > 1 Then
+                If CamposRetorno.Length > 1 Then
                     Chave = "NumeroCaixa" & NumeroCaixaSat
                     msgsefaz = "msgsefaz"
 
-                    mdlfuncoesgerais.WritePrivateProfileString(Chave, msgsefaz, Retunr(4), Application.StartupPath & "\Sat\ObviVikResp" & NumeroCaixaSat & ".ini")
-                    Select Case Retunr(1)
+                    mdlfuncoesgerais.WritePrivateProfileString(Chave, msgsefaz, CamposRetorno(4), Application.StartupPath & "\Sat\ObviVikResp" & NumeroCaixaSat & ".ini")
+                    Select Case CamposRetorno(1)
                         Case "12000"
                             RetornoSat = "Rede Configurada com Sucesso"
                         Case "12001"
@@ -353,7 +353,7 @@ TENTAR:     retorno = SatConsultarStatusOperacional(CInt(GeraNumeroSesssao()), C
                         Case "12099"
                             RetornoSat = "Erro desconhecido"
                         Case Else
-                            RetornoSat = "ERRO DESCONHECIDO: " & Retunr(1)
+                            RetornoSat = "ERRO DESCONHECIDO: " & CamposRetorno(1)
                     End Select
                 Else
                     RetornoSat = Retorno
@@ -376,7 +376,7 @@ TENTAR:     retorno = SatConsultarStatusOperacional(CInt(GeraNumeroSesssao()), C
         Dim CodSat As IntPtr
         Dim RetornoSat As String
         Dim Retorno As String
-        Dim Retunr() As String
+        Dim CamposRetorno() As String
         Dim Chave As String
         Dim msgsefaz As String
         Try
@@ -390,13 +390,13 @@ TENTAR:     retorno = SatConsultarStatusOperacional(CInt(GeraNumeroSesssao()), C
             End If
             If Retorno <> "" Then
 
-                Retunr = Split(Retorno, "|")
-                If Retunr.Length > 4 Then
+                CamposRetorno = Split(Retorno, "|")
+                If CamposRetorno.Length > 4 Then
                     Chave = "NumeroCaixa" & NumeroCaixaSat
                     msgsefaz = "msgsefaz"
 
-                    mdlfuncoesgerais.WritePrivateProfileString(Chave, msgsefaz, Retunr(4), Application.StartupPath & "\Sat\ObviVikResp" & NumeroCaixaSat & ".ini")
-                    Select Case Retunr(1)
+                    mdlfuncoesgerais.WritePrivateProfileString(Chave, msgsefaz, CamposRetorno(4), Application.StartupPath & "\Sat\ObviVikResp" & NumeroCaixaSat & ".ini")
+                    Select Case CamposRetorno(1)
                         Case "11000"
                             RetornoSat = "Emitido com sucesso"
                         Case "11001"
@@ -410,7 +410,7 @@ TENTAR:     retorno = SatConsultarStatusOperacional(CInt(GeraNumeroSesssao()), C
                         Case "11099"
                             RetornoSat = "Erro desconhecido."
                         Case Else
-                            RetornoSat = "ERRO DESCONHECIDO: " & Retunr(1)
+                            RetornoSat = "ERRO DESCONHECIDO: " & CamposRetorno(1)
                     End Select
                 Else
                     mdlfuncoesgerais.WritePrivateProfileString("NumeroCaixa" & NumeroCaixaSat, "msgsefaz", Retorno, Application.StartupPath & "\Sat\ObviVikResp" & NumeroCaixaSat & ".ini")
@@ -435,7 +435,7 @@ TENTAR:     retorno = SatConsultarStatusOperacional(CInt(GeraNumeroSesssao()), C
         Dim CodSat As IntPtr
         Dim RetornoSat As String
         Dim Retorno As String
-        Dim Retunr() As String
+        Dim CamposRetorno() As String
         Dim Chave As String
         Dim msgsefaz As String
         Try
@@ -461,13 +461,13 @@ TENTAR:     retorno = SatConsultarStatusOperacional(CInt(GeraNumeroSesssao()), C
                     Return Retorno
                 End If
 
-                Retunr = Split(Retorno, "|")
-                If Retunr.Length > 0 Then
+                CamposRetorno = Split(Retorno, "|")
+                If CamposRetorno.Length > 0 Then
                     Chave = "NumeroCaixa" & NumeroCaixaSat
                     msgsefaz = "msgsefaz"
 
-                    mdlfuncoesgerais.WritePrivateProfileString(Chave, msgsefaz, Retunr(4), PastaSat & "\ObviVikResp" & CInt(NumeroCaixaSat) & ".ini")
-                    Select Case Retunr(1)
+                    mdlfuncoesgerais.WritePrivateProfileString(Chave, msgsefaz, CamposRetorno(4), PastaSat & "\ObviVikResp" & CInt(NumeroCaixaSat) & ".ini")
+                    Select Case CamposRetorno(1)
                         Case "10000"
                             Return Retorno
                         Case "10001"
@@ -477,7 +477,7 @@ TENTAR:     retorno = SatConsultarStatusOperacional(CInt(GeraNumeroSesssao()), C
                         Case "10099"
                             RetornoSat = "Erro desconhecido"
                         Case Else
-                            RetornoSat = "ERRO DESCONHECIDO: " & Retunr(1)
+                            RetornoSat = "ERRO DESCONHECIDO: " & CamposRetorno(1)
                     End Select
                 Else
                     RetornoSat = "ERRO DESCONHECIDO SEM RETORNO DO SAT"
