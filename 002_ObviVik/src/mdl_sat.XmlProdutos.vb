@@ -22,7 +22,7 @@ Partial Module mdl_sat
             Dim tabelaitem As New DataTable
             Dim tabela As New DataTable
             Dim tabelaicms As New DataTable
-            Dim veriricaservrec As Boolean = False
+            Dim servicoIncluido As Boolean = False
             Dim entraservrec As Boolean = False
             Dim contafor As Integer = 0
             Dim informacao As New NFe.Classes.Informacoes.infNFe
@@ -149,7 +149,7 @@ Repeteservico:
                                 If ProdutoEFracionado(tabelaitem.Rows(i).Item("codigo_produto")) <> True Then
                                     GoTo pulaprod
                                 End If
-                            ElseIf veriricaservrec = False Then
+                            ElseIf servicoIncluido = False Then
                                 GoTo pulaprod
                             End If
                         End If
@@ -803,10 +803,10 @@ pulaprod:
                 GoTo Repetemais
             Else
                 If entraservrec = True Then
-                    ' veriricaservrec lets the service pass run only once. After that pass,
+                    ' servicoIncluido lets the service pass run only once. After that pass,
                     ' control comes back here with both flags True and falls through to the
                     ' totals.
-                    If veriricaservrec = False Then
+                    If servicoIncluido = False Then
                         Select Case SetorVenda
                             Case "MESA", "CARTAO", "DELIVERY"
                                 ' ValorServico arrives as text. A non-numeric or non-positive
@@ -836,7 +836,7 @@ pulaprod:
                                         tabelaitem.Rows.Add("9999", "SERVICO", ValorServico, "1", ValorServico, "0", "0", ValorServico)
                                         ' This is set before the jump, so the second return to the
                                         ' check above goes on to the totals.
-                                        veriricaservrec = True
+                                        servicoIncluido = True
                                         GoTo Repeteservico
                                     End If
                                 End If
