@@ -55,8 +55,8 @@ Public Class frm_gerenciador
                     Codigo.Width = 200
                     ' A memo editor together with RowAutoHeight lets long operation text wrap
                     ' across several lines instead of being cut off.
-                    Dim MineiroRepository As New DevExpress.XtraEditors.Repository.RepositoryItemMemoEdit
-                    Codigo.ColumnEdit = MineiroRepository
+                    Dim RepositorioMemo As New DevExpress.XtraEditors.Repository.RepositoryItemMemoEdit
+                    Codigo.ColumnEdit = RepositorioMemo
                     Codigo.OptionsColumn.AllowEdit = False
                 End With
                 Dim oFontsi As New System.Drawing.Font(grdViewLog.Appearance.Row.Font.Name, 10)
@@ -371,80 +371,80 @@ Public Class frm_gerenciador
     End Sub
 
     Private Sub SimpleButton1_Click(sender As Object, e As EventArgs) Handles SimpleButton1.Click
-        Dim sesslao As String
-        sesslao = GeraNumeroSesssao()
+        Dim sessao As String
+        sessao = GeraNumeroSesssao()
     End Sub
 
     Private Sub SimpleButton2_Click(sender As Object, e As EventArgs) Handles SimpleButton2.Click
-        Dim sesslao As String
-        sesslao = GeraNumeroSesssao()
+        Dim sessao As String
+        sessao = GeraNumeroSesssao()
     End Sub
 
     Private Sub SimpleButton3_Click(sender As Object, e As EventArgs) Handles SimpleButton3.Click
-        Dim sesslao As String
-        sesslao = GeraNumeroSesssao()
+        Dim sessao As String
+        sessao = GeraNumeroSesssao()
     End Sub
 
     Private Sub SimpleButton4_Click(sender As Object, e As EventArgs) Handles SimpleButton4.Click
-        Dim sesslao As String
-        sesslao = GeraNumeroSesssao()
+        Dim sessao As String
+        sessao = GeraNumeroSesssao()
     End Sub
 
     Private Sub SimpleButton5_Click(sender As Object, e As EventArgs) Handles SimpleButton5.Click
-        Dim sesslao As String
-        sesslao = GeraNumeroSesssao()
+        Dim sessao As String
+        sessao = GeraNumeroSesssao()
     End Sub
 
     Private Sub SimpleButton6_Click(sender As Object, e As EventArgs) Handles SimpleButton6.Click
-        Dim sesslao As String
-        sesslao = GeraNumeroSesssao()
+        Dim sessao As String
+        sessao = GeraNumeroSesssao()
     End Sub
 
 
     Private Sub SimpleButton7_Click(sender As Object, e As EventArgs) Handles SimpleButton7.Click
-        Dim sesslao As String
-        sesslao = GeraNumeroSesssao()
+        Dim sessao As String
+        sessao = GeraNumeroSesssao()
     End Sub
 
 
     Private Sub SimpleButton8_Click(sender As Object, e As EventArgs) Handles SimpleButton8.Click
-        Dim sesslao As String
-        sesslao = GeraNumeroSesssao()
+        Dim sessao As String
+        sessao = GeraNumeroSesssao()
     End Sub
 
     Private Sub SimpleButton9_Click(sender As Object, e As EventArgs) Handles SimpleButton9.Click
-        Dim sesslao As String
-        sesslao = GeraNumeroSesssao()
+        Dim sessao As String
+        sessao = GeraNumeroSesssao()
     End Sub
 
     Private Sub SimpleButton10_Click(sender As Object, e As EventArgs) Handles SimpleButton10.Click
-        Dim sesslao As String
-        sesslao = GeraNumeroSesssao()
+        Dim sessao As String
+        sessao = GeraNumeroSesssao()
     End Sub
 
     Private Sub SimpleButton11_Click(sender As Object, e As EventArgs) Handles SimpleButton11.Click
-        Dim sesslao As String
-        sesslao = GeraNumeroSesssao()
+        Dim sessao As String
+        sessao = GeraNumeroSesssao()
     End Sub
 
     Private Sub SimpleButton12_Click(sender As Object, e As EventArgs) Handles SimpleButton12.Click
-        Dim sesslao As String
-        sesslao = GeraNumeroSesssao()
+        Dim sessao As String
+        sessao = GeraNumeroSesssao()
     End Sub
 
     Private Sub SimpleButton13_Click(sender As Object, e As EventArgs) Handles SimpleButton13.Click
-        Dim sesslao As String
-        sesslao = GeraNumeroSesssao()
+        Dim sessao As String
+        sessao = GeraNumeroSesssao()
     End Sub
 
     Private Sub SimpleButton14_Click(sender As Object, e As EventArgs) Handles SimpleButton14.Click
-        Dim sesslao As String
-        sesslao = GeraNumeroSesssao()
+        Dim sessao As String
+        sessao = GeraNumeroSesssao()
     End Sub
 
     Private Sub SimpleButton15_Click(sender As Object, e As EventArgs) Handles SimpleButton15.Click
-        Dim sesslao As String
-        sesslao = GeraNumeroSesssao()
+        Dim sessao As String
+        sessao = GeraNumeroSesssao()
     End Sub
 
     Private Sub tmrhora_Tick(sender As Object, e As EventArgs) Handles tmrhora.Tick
