@@ -303,10 +303,10 @@ Partial Module mdlfuncoesgerais
             If UsuarioMasterLogado = "SIM" Then
                 Return True
             Else
-                Dim TbPeririaCancela As New DataTable
-                TbPeririaCancela = RealizaConecaoMysqlDinamicaDataTable("select " & SetorChecagem & " from gw_perfil where perfil='" & MySqlHelper.EscapeString(If(PerfilOperadorConsulta, "")) & "' and excluido=0 and " & SetorChecagem & "=1 and idloja='" & MdlLicenca.Idloja & "'", 1)
-                If TbPeririaCancela.Rows.Count > 0 Then
-                    TbPeririaCancela = Nothing
+                Dim TbPermissao As New DataTable
+                TbPermissao = RealizaConecaoMysqlDinamicaDataTable("select " & SetorChecagem & " from gw_perfil where perfil='" & MySqlHelper.EscapeString(If(PerfilOperadorConsulta, "")) & "' and excluido=0 and " & SetorChecagem & "=1 and idloja='" & MdlLicenca.Idloja & "'", 1)
+                If TbPermissao.Rows.Count > 0 Then
+                    TbPermissao = Nothing
                     Return True
                 End If
                 Return False
