@@ -127,10 +127,8 @@ Public Class NfeNFCe
     ''' </summary>
     Function ConsultaReciboNfe(NumeroRecibo As String) As NFe.Servicos.Retorno.RetornoNFeRetAutorizacao
         Try
-            Dim consSitNFe As NFe.Servicos.Retorno.RetornoNFeRetAutorizacao
             Dim servicosNFe As New NFe.Servicos.ServicosNFe(Configuracao)
-            consSitNFe = servicosNFe.NFeRetAutorizacao(NumeroRecibo)
-            Return consSitNFe
+            Return servicosNFe.NFeRetAutorizacao(NumeroRecibo)
         Catch ex As Exception
             MsgErroNfe = ex.Message
             Return Nothing
