@@ -166,16 +166,16 @@ Partial Module mdlfuncoesgerais
             ' returning before the next level is requested. Errors here are only logged, and the
             ' upload is still attempted.
             Try
-                Dim wbua As New System.Net.WebClient
-                wbua.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe")
-                wbua.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe")
-                wbua.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao)
-                wbua.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao & "\" & Idloja)
-                wbua.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao & "\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat)
-                wbua.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao & "\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(DataHoraXml, 1, 4))
-                wbua.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao & "\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(DataHoraXml, 1, 4) & "\" & Mid(DataHoraXml, 5, 2))
-                wbua.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao & "\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(DataHoraXml, 1, 4) & "\" & Mid(DataHoraXml, 5, 2) & "\" & Mid(DataHoraXml, 7, 2) & Mid(DataHoraXml, 5, 2) & Mid(DataHoraXml, 1, 4))
-                wbua.Dispose()
+                Dim WbCriaPasta As New System.Net.WebClient
+                WbCriaPasta.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe")
+                WbCriaPasta.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe")
+                WbCriaPasta.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao)
+                WbCriaPasta.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao & "\" & Idloja)
+                WbCriaPasta.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao & "\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat)
+                WbCriaPasta.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao & "\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(DataHoraXml, 1, 4))
+                WbCriaPasta.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao & "\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(DataHoraXml, 1, 4) & "\" & Mid(DataHoraXml, 5, 2))
+                WbCriaPasta.DownloadString("http://" & ServidorBancoGw & ":" & PortaWamp & "/Gwfuncoes/sat/criapasta.php?caminho=NFeNFCe\NFCe\" & LocalEmissao & "\" & Idloja & "\NumeroCaixa" & NumeroCaixaSat & "\" & Mid(DataHoraXml, 1, 4) & "\" & Mid(DataHoraXml, 5, 2) & "\" & Mid(DataHoraXml, 7, 2) & Mid(DataHoraXml, 5, 2) & Mid(DataHoraXml, 1, 4))
+                WbCriaPasta.Dispose()
             Catch ex As Exception
                 SatGravaLog("ERROR NA GRAVACAO NA CRIACAO DA PASTA NO SERVIDOR: " & ex.Message)
             End Try
