@@ -147,11 +147,11 @@ Partial Public Class frm_producao
     Private Sub grdControlProducaoPendente_KeyDown(sender As Object, e As KeyEventArgs) Handles grdControlProducaoPendente.KeyDown
         Try
             Select Case True
-                ' Key code 13 is Enter and 46 is Delete. Enter loads the production into the form,
+                ' Enter loads the production into the form,
                 ' the same as a double click. Delete removes the whole pending production.
-                Case e.KeyCode = 13
+                Case e.KeyCode = Keys.Enter
                     CarregaInformacoesFormProducao()
-                Case e.KeyCode = 46
+                Case e.KeyCode = Keys.Delete
                     ExcluirProducao()
             End Select
         Catch ex As Exception
@@ -293,9 +293,9 @@ Partial Public Class frm_producao
     Private Sub grdControlProdutoProducao_KeyDown(sender As Object, e As KeyEventArgs) Handles grdControlProdutoProducao.KeyDown
         Try
             Select Case True
-                ' Key code 46 is Delete, which removes the selected product from the list being
+                ' Delete removes the selected product from the list being
                 ' produced.
-                Case e.KeyCode = 46
+                Case e.KeyCode = Keys.Delete
                     ExcluirProdutoProducao()
             End Select
         Catch ex As Exception
@@ -326,15 +326,15 @@ Partial Public Class frm_producao
     Private Sub frm_producao_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         Try
             Select Case True
-                Case e.KeyCode = 114 'F3
+                Case e.KeyCode = Keys.F3
                     Novo()
-                Case e.KeyCode = 116 'F5
+                Case e.KeyCode = Keys.F5
                     FinalizaProducao()
-                Case e.KeyCode = 119 'F8
+                Case e.KeyCode = Keys.F8
                     ExcluirProducao()
-                Case e.KeyCode = 118 'F7
+                Case e.KeyCode = Keys.F7
                     ImprimirProducao(False)
-                Case e.KeyCode = 27 'ESC
+                Case e.KeyCode = Keys.Escape
                     Voltar()
             End Select
         Catch ex As Exception
