@@ -11,19 +11,19 @@ Public Class frm_relatorio_fiscal
         If Me.Enabled = False Then
             Exit Sub
         Else
-            ' 114, 116, 117 and 27 are the key codes of F3, F5, F6 and Esc, matching the button
+            ' F3, F5, F6 and Esc match the button
             ' captions. KeyPreview is on, so these fire even while a grid or editor has focus.
-            If e.KeyCode = 114 Then
+            If e.KeyCode = Keys.F3 Then
                 NovoRps()
             End If
-            If e.KeyCode = 116 Then
+            If e.KeyCode = Keys.F5 Then
                 GerarPeriodo()
             End If
-            If e.KeyCode = 117 Then
+            If e.KeyCode = Keys.F6 Then
                 GeraArquivoRps()
             End If
 
-            If e.KeyCode = 27 Then 'ESC
+            If e.KeyCode = Keys.Escape Then
                 VoltaTela()
             End If
         End If
