@@ -45,9 +45,9 @@ Public Class frm_setores_contato
 
             If txtCodigoSetor.Text <> "" Then
                 MsgBox("Operação realizada com sucesso.", vbInformation + vbOKOnly, "Gw")
-                ' 6 is the Yes result; No is the default button. On No, the returned code stays in
+                ' No is the default button. On No, the returned code stays in
                 ' the form, so the screen stays on the saved record.
-                If MsgBox("Deseja gravar mais setores para os contatos ?", vbYesNo + vbQuestion + vbDefaultButton2, "Gw") = 6 Then
+                If MsgBox("Deseja gravar mais setores para os contatos ?", vbYesNo + vbQuestion + vbDefaultButton2, "Gw") = MsgBoxResult.Yes Then
                     Novo()
                 End If
                 ' Runs whichever answer is given.
@@ -192,7 +192,7 @@ Public Class frm_setores_contato
                 If Not IsNothing(drwExcluido) Then
                     ' Both id and name must be non-empty before asking to restore.
                     If drwExcluido.Item("id").ToString <> "" And Not drwExcluido.Item("Setor").ToString = "" Then
-                        If MsgBox("Você confirma voltar o setor de contato : '" & drwExcluido.Item("Setor").ToString & "' excluido ?", vbYesNo + vbQuestion + vbDefaultButton2, "Gw") = 6 Then
+                        If MsgBox("Você confirma voltar o setor de contato : '" & drwExcluido.Item("Setor").ToString & "' excluido ?", vbYesNo + vbQuestion + vbDefaultButton2, "Gw") = MsgBoxResult.Yes Then
                             cadastroSetoresContatos.idSetoresContatos = drwExcluido.Item("id").ToString
                             cadastroSetoresContatos.setorContato = drwExcluido.Item("Setor").ToString
 
