@@ -32,7 +32,7 @@ Public Class frm_relatorio_fiscal
         NovoForm()
     End Sub
     Private Sub grdViewLancamento_RowCellStyle(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.RowCellStyleEventArgs) Handles grdViewLancamento.RowCellStyle
-        Dim teste As Object = grdViewLancamento.GetRowCellValue(e.RowHandle, e.Column)
+        Dim valorCelula As Object = grdViewLancamento.GetRowCellValue(e.RowHandle, e.Column)
         Try
             ' Situação "C" is set only for rows from gw_produtos_excluidos. Errors while reading
             ' the cell are ignored, so painting continues.
