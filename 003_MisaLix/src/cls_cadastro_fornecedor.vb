@@ -1390,9 +1390,7 @@ Public Class cls_cadastro_fornecedor
     End Function
     Public Function CarregaDadosFornecedorPelaFantasia() As DataTable
         Try
-            Dim data As New DataTable
-            data = RealizaConecaoMysqlDataTable("SELECT codigo, fantasia, razao FROM gw_fornecedores WHERE excluido = 0 AND fantasia = '" & TextoSql(_Nome) & "'")
-            Return data
+            Return RealizaConecaoMysqlDataTable("SELECT codigo, fantasia, razao FROM gw_fornecedores WHERE excluido = 0 AND fantasia = '" & TextoSql(_Nome) & "'")
 
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
