@@ -307,9 +307,7 @@ Public Class cls_compras_cotacao_pedido_separado
 
     Public Function CarregaSomaProdutosCotacao() As DataTable
         Try
-            Dim TabelaQuantidadeCotada As New DataTable
-            TabelaQuantidadeCotada = RealizaConecaoMysqlDataTable("SELECT sum(qtd) AS qtd FROM gw_compras_separacao WHERE excluido=0 AND numero_cotacao='" & _numero_cotacao & "' AND codigo_produto='" & _codigo_produto & "'")
-            Return TabelaQuantidadeCotada
+            Return RealizaConecaoMysqlDataTable("SELECT sum(qtd) AS qtd FROM gw_compras_separacao WHERE excluido=0 AND numero_cotacao='" & _numero_cotacao & "' AND codigo_produto='" & _codigo_produto & "'")
         Catch ex As Exception
             Throw New System.ArgumentException(ex.Message)
         End Try
@@ -388,9 +386,7 @@ Public Class cls_compras_cotacao_pedido_separado
 
     Public Function CarregaSomaQuantidade() As Data.DataTable
         Try
-            Dim TabelaQuantidadeCotada As New DataTable
-            TabelaQuantidadeCotada = RealizaConecaoMysqlDataTable("SELECT sum(qtd) as qtd FROM gw_compras_separacao WHERE excluido=0 AND idloja='" & _idloja & "' AND codigo_produto='" & _codigo_produto & "' AND numero_cotacao='" & _numero_cotacao & "'")
-            Return TabelaQuantidadeCotada
+            Return RealizaConecaoMysqlDataTable("SELECT sum(qtd) as qtd FROM gw_compras_separacao WHERE excluido=0 AND idloja='" & _idloja & "' AND codigo_produto='" & _codigo_produto & "' AND numero_cotacao='" & _numero_cotacao & "'")
         Catch ex As Exception
             Throw New System.ArgumentException(ex.Message)
         End Try
@@ -517,9 +513,7 @@ Public Class cls_compras_cotacao_pedido_separado
 
     Public Function ConsultaEmpresa() As Data.DataTable
         Try
-            Dim TableEmpresaCotacao As New DataTable
-            TableEmpresaCotacao = RealizaConecaoMysqlDataTable("select fantasia, razao from gw_empresasatende where idloja='" & idloja & "'")
-            Return TableEmpresaCotacao
+            Return RealizaConecaoMysqlDataTable("select fantasia, razao from gw_empresasatende where idloja='" & idloja & "'")
         Catch ex As Exception
             Throw New System.ArgumentException(ex.Message)
         End Try
