@@ -35,10 +35,8 @@ Partial Public Class cls_compras_pedido
 
     Public Function ConsultaIdlojaCotacao() As DataTable
         Try
-            Dim dados As New DataTable
             ' Filters by quotation number alone, so it can return one row per matching supplier.
-            dados = RealizaConecaoMysqlDataTable("select idloja from gw_compras_cotacao where numero_cotacao='" & _numero_cotacao & "'")
-            Return dados
+            Return RealizaConecaoMysqlDataTable("select idloja from gw_compras_cotacao where numero_cotacao='" & _numero_cotacao & "'")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
@@ -46,11 +44,9 @@ Partial Public Class cls_compras_pedido
 
     Public Function CarregaCotacaoBase() As DataTable
         Try
-            Dim dados As New DataTable
             ' GROUP BY gives one row per supplier, and pedido_gerado=0 leaves out quotations
             ' already turned into orders.
-            dados = RealizaConecaoMysqlDataTable("SELECT * FROM gw_compras_cotacao WHERE excluido=0 AND pedido_gerado=0 AND idloja='" & SqlTexto(_idLojaCadastro) & "' AND numero_cotacao='" & _numero_cotacao & "' GROUP BY codigo_fornecedor ORDER BY fantasia ASC")
-            Return dados
+            Return RealizaConecaoMysqlDataTable("SELECT * FROM gw_compras_cotacao WHERE excluido=0 AND pedido_gerado=0 AND idloja='" & SqlTexto(_idLojaCadastro) & "' AND numero_cotacao='" & _numero_cotacao & "' GROUP BY codigo_fornecedor ORDER BY fantasia ASC")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
