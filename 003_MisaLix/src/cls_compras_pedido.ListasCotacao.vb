@@ -12,10 +12,7 @@ Partial Public Class cls_compras_pedido
 
     Public Function CarregaListaProdutosCotacao() As DataTable
         Try
-            Dim dttabela As New DataTable
-            dttabela = RealizaConecaoMysqlDataTable("SELECT id, codigo_produto, descricao_produto, ult_preco,Qtd, Und_Compra, Setor_Estoque, codigo_fornecedor, fantasia, codigo_vencedor,  fantasia_vencedor, id_fornecedor_acumulado, fantasia_fornecedor_acumulado, unitario FROM gw_compras_cotacao WHERE excluido = '" & Me._excluido & "' AND pendente = 0 AND idloja = '" & MySqlHelper.EscapeString(If(Me._idLojaCadastro, "")) & "' AND numero_cotacao = '" & Me._numero_cotacao & "' " & Me._complemento & "")
-
-            Return dttabela
+            Return RealizaConecaoMysqlDataTable("SELECT id, codigo_produto, descricao_produto, ult_preco,Qtd, Und_Compra, Setor_Estoque, codigo_fornecedor, fantasia, codigo_vencedor,  fantasia_vencedor, id_fornecedor_acumulado, fantasia_fornecedor_acumulado, unitario FROM gw_compras_cotacao WHERE excluido = '" & Me._excluido & "' AND pendente = 0 AND idloja = '" & MySqlHelper.EscapeString(If(Me._idLojaCadastro, "")) & "' AND numero_cotacao = '" & Me._numero_cotacao & "' " & Me._complemento & "")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
@@ -124,9 +121,7 @@ Partial Public Class cls_compras_pedido
 
     Public Function CarregaProdutosCotacao() As DataTable
         Try
-            Dim dttabela As New DataTable
-            dttabela = RealizaConecaoMysqlDataTable("SELECT * FROM gw_compras_cotacao WHERE excluido = 0 " & Me._complemento & " AND idloja = '" & MySqlHelper.EscapeString(If(Me._idLojaCadastro, "")) & "' AND numero_cotacao = '" & Me._numero_cotacao & "'")
-            Return dttabela
+            Return RealizaConecaoMysqlDataTable("SELECT * FROM gw_compras_cotacao WHERE excluido = 0 " & Me._complemento & " AND idloja = '" & MySqlHelper.EscapeString(If(Me._idLojaCadastro, "")) & "' AND numero_cotacao = '" & Me._numero_cotacao & "'")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
@@ -251,10 +246,7 @@ Partial Public Class cls_compras_pedido
     Public Function QuantidadeItensCotacao() As DataTable
         Try
 
-            Dim dttabela As New DataTable
-            dttabela = RealizaConecaoMysqlDataTable("SELECT count(numero_cotacao) AS numeroCotacoes from  gw_compras_cotacao WHERE excluido = 0 AND idloja = '" & IdLoja & "' AND numero_cotacao = '" & Me._numero_cotacao & "' " & Me._complemento & " ")
-
-            Return dttabela
+            Return RealizaConecaoMysqlDataTable("SELECT count(numero_cotacao) AS numeroCotacoes from  gw_compras_cotacao WHERE excluido = 0 AND idloja = '" & IdLoja & "' AND numero_cotacao = '" & Me._numero_cotacao & "' " & Me._complemento & " ")
 
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
