@@ -63,9 +63,7 @@ Partial Public Class cls_compras_pedido
 
     Public Function CarregaListaProdutosFornecedores(vComplemento As String) As Data.DataTable
         Try
-            Dim Dt As New Data.DataTable
-            Dt = RealizaConecaoMysqlDataTable("SELECT *  FROM gw_compras_cotacao_fornecedores  WHERE excluido = '" & _excluido & "' AND idloja = '" & _idLojaCadastro & "' AND numero_cotacao = '" & _numero_cotacao & "' " & vComplemento & "")
-            Return Dt
+            Return RealizaConecaoMysqlDataTable("SELECT *  FROM gw_compras_cotacao_fornecedores  WHERE excluido = '" & _excluido & "' AND idloja = '" & _idLojaCadastro & "' AND numero_cotacao = '" & _numero_cotacao & "' " & vComplemento & "")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
@@ -73,9 +71,7 @@ Partial Public Class cls_compras_pedido
 
     Public Function CarregaListaCotacoesOrigem() As Data.DataTable
         Try
-            Dim Dt As New Data.DataTable
-            Dt = RealizaConecaoMysqlDataTable("SELECT numero_cotacao_origem FROM gw_compras_cotacao WHERE excluido = " & _excluido & " AND idloja = '" & _idLojaCadastro & "'" & _complemento & " AND numero_cotacao = '" & _numero_cotacao & "' AND numero_cotacao_origem <> 0")
-            Return Dt
+            Return RealizaConecaoMysqlDataTable("SELECT numero_cotacao_origem FROM gw_compras_cotacao WHERE excluido = " & _excluido & " AND idloja = '" & _idLojaCadastro & "'" & _complemento & " AND numero_cotacao = '" & _numero_cotacao & "' AND numero_cotacao_origem <> 0")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
@@ -100,9 +96,7 @@ Partial Public Class cls_compras_pedido
 
     Public Function CarregaListaCotacoesRealizadas() As Data.DataTable
         Try
-            Dim Dt As New Data.DataTable
-            Dt = RealizaConecaoMysqlDataTable("SELECT id, numero_cotacao, datahora, nome_operador, setor_estoque,numero_pedido,previsao,codigo_fornecedor,fantasia,sum(qtd) as qtd, sum(total) as Total, autorizado, nome_operador_autorizacao FROM gw_compras_cotacao WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND finalizado = 1 AND pedido_gerado = 1 " & _complemento & " GROUP BY numero_cotacao ORDER BY datahora DESC")
-            Return Dt
+            Return RealizaConecaoMysqlDataTable("SELECT id, numero_cotacao, datahora, nome_operador, setor_estoque,numero_pedido,previsao,codigo_fornecedor,fantasia,sum(qtd) as qtd, sum(total) as Total, autorizado, nome_operador_autorizacao FROM gw_compras_cotacao WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND finalizado = 1 AND pedido_gerado = 1 " & _complemento & " GROUP BY numero_cotacao ORDER BY datahora DESC")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
@@ -110,9 +104,7 @@ Partial Public Class cls_compras_pedido
 
     Public Function CarregaPedidosRealizados() As Data.DataTable
         Try
-            Dim Dt As New Data.DataTable
-            Dt = RealizaConecaoMysqlDataTable("SELECT id, codigo_fornecedor, numero_cotacao, numero_pedido, fantasia, datahora, nome_operador, sum(qtd) as qtd, sum(total) as Total, previsao FROM gw_compras_cotacao WHERE excluido = 0 AND idloja = '" & Idloja & "' AND finalizado = 1 AND pedido_gerado = 1 AND pendente = 0 AND numero_cotacao = '" & _numero_cotacao & "' " & _complemento & " GROUP BY codigo_fornecedor ORDER BY codigo_fornecedor ASC")
-            Return Dt
+            Return RealizaConecaoMysqlDataTable("SELECT id, codigo_fornecedor, numero_cotacao, numero_pedido, fantasia, datahora, nome_operador, sum(qtd) as qtd, sum(total) as Total, previsao FROM gw_compras_cotacao WHERE excluido = 0 AND idloja = '" & Idloja & "' AND finalizado = 1 AND pedido_gerado = 1 AND pendente = 0 AND numero_cotacao = '" & _numero_cotacao & "' " & _complemento & " GROUP BY codigo_fornecedor ORDER BY codigo_fornecedor ASC")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
@@ -147,9 +139,7 @@ Partial Public Class cls_compras_pedido
 
     Public Function CarregaProdutosPedidosRealizados() As Data.DataTable
         Try
-            Dim Dt As New Data.DataTable
-            Dt = RealizaConecaoMysqlDataTable("SELECT id, codigo_produto, numero_cotacao, numero_pedido, und_compra, descricao_produto, qtd, unitario, codigo_fornecedor FROM gw_compras_cotacao WHERE excluido = 0 AND idloja = '" & Idloja & "' AND finalizado = 1 AND pedido_gerado = 1 AND pendente = 0 AND numero_cotacao = '" & _numero_cotacao & "' " & _complemento & " AND codigo_fornecedor = '" & _codigo_fornecedor & "'")
-            Return Dt
+            Return RealizaConecaoMysqlDataTable("SELECT id, codigo_produto, numero_cotacao, numero_pedido, und_compra, descricao_produto, qtd, unitario, codigo_fornecedor FROM gw_compras_cotacao WHERE excluido = 0 AND idloja = '" & Idloja & "' AND finalizado = 1 AND pedido_gerado = 1 AND pendente = 0 AND numero_cotacao = '" & _numero_cotacao & "' " & _complemento & " AND codigo_fornecedor = '" & _codigo_fornecedor & "'")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
@@ -190,9 +180,7 @@ Partial Public Class cls_compras_pedido
     Public Function CarregaListaCotacoesAutorizadas() As Data.DataTable
         Try
             Try
-                Dim Dt As New Data.DataTable
-                Dt = RealizaConecaoMysqlDataTable("SELECT id, numero_cotacao, datahora, nome_operador, setor_estoque, sum(qtd) as qtd, sum(total) as Total, autorizado, nome_operador_autorizacao FROM gw_compras_cotacao WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND finalizado = 1 AND pedido_gerado = 0 AND autorizado = 1 AND pendente = 0 GROUP BY numero_cotacao ORDER BY datahora DESC")
-                Return Dt
+                Return RealizaConecaoMysqlDataTable("SELECT id, numero_cotacao, datahora, nome_operador, setor_estoque, sum(qtd) as qtd, sum(total) as Total, autorizado, nome_operador_autorizacao FROM gw_compras_cotacao WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND finalizado = 1 AND pedido_gerado = 0 AND autorizado = 1 AND pendente = 0 GROUP BY numero_cotacao ORDER BY datahora DESC")
             Catch ex As Exception
                 Throw New ArgumentException(ex.Message)
             End Try
@@ -203,9 +191,7 @@ Partial Public Class cls_compras_pedido
 
     Public Function CarregaListaCotacoesPedidosAutorizados() As Data.DataTable
         Try
-            Dim Dt As New Data.DataTable
-            Dt = RealizaConecaoMysqlDataTable("SELECT id, codigo_vencedor, numero_cotacao, fantasia_vencedor, datahora, nome_operador, sum(qtd) as qtd, sum(total) as Total, autorizado, data_autorizacao, nome_operador_autorizacao FROM gw_compras_cotacao WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND finalizado = 1 AND autorizado = 1 AND pendente = 0 AND numero_cotacao = '" & _numero_cotacao & "' AND pedido_gerado = 0 GROUP BY codigo_vencedor ORDER BY codigo_vencedor ASC")
-            Return Dt
+            Return RealizaConecaoMysqlDataTable("SELECT id, codigo_vencedor, numero_cotacao, fantasia_vencedor, datahora, nome_operador, sum(qtd) as qtd, sum(total) as Total, autorizado, data_autorizacao, nome_operador_autorizacao FROM gw_compras_cotacao WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND finalizado = 1 AND autorizado = 1 AND pendente = 0 AND numero_cotacao = '" & _numero_cotacao & "' AND pedido_gerado = 0 GROUP BY codigo_vencedor ORDER BY codigo_vencedor ASC")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
@@ -213,9 +199,7 @@ Partial Public Class cls_compras_pedido
 
     Public Function CarregaListaProdutosCotacoesPedidosAutorizadas() As Data.DataTable
         Try
-            Dim Dt As New Data.DataTable
-            Dt = RealizaConecaoMysqlDataTable("SELECT id, codigo_produto, numero_cotacao, setor_estoque, descricao_produto, qtd, unitario, fantasia_vencedor, previsao, und_compra FROM gw_compras_cotacao WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND finalizado = 1 AND autorizado = 1 AND pedido_gerado = 0 AND pendente = 0 AND numero_cotacao = '" & _numero_cotacao & "'")
-            Return Dt
+            Return RealizaConecaoMysqlDataTable("SELECT id, codigo_produto, numero_cotacao, setor_estoque, descricao_produto, qtd, unitario, fantasia_vencedor, previsao, und_compra FROM gw_compras_cotacao WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND finalizado = 1 AND autorizado = 1 AND pedido_gerado = 0 AND pendente = 0 AND numero_cotacao = '" & _numero_cotacao & "'")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
@@ -223,9 +207,7 @@ Partial Public Class cls_compras_pedido
 
     Public Function CarregaListaCotacaoProdutosFinalizadosAutorizadosVencedor() As Data.DataTable
         Try
-            Dim Dt As New Data.DataTable
-            Dt = RealizaConecaoMysqlDataTable("SELECT id, codigo_produto, numero_cotacao, descricao_produto, qtd, unitario, codigo_vencedor FROM gw_compras_cotacao WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND finalizado = 1 AND autorizado = 1 AND pedido_gerado = 0 AND pendente = 0 AND numero_cotacao = '" & _numero_cotacao & "' AND codigo_vencedor = '" & fornecedores.codigo_fornecedor & "'")
-            Return Dt
+            Return RealizaConecaoMysqlDataTable("SELECT id, codigo_produto, numero_cotacao, descricao_produto, qtd, unitario, codigo_vencedor FROM gw_compras_cotacao WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND finalizado = 1 AND autorizado = 1 AND pedido_gerado = 0 AND pendente = 0 AND numero_cotacao = '" & _numero_cotacao & "' AND codigo_vencedor = '" & fornecedores.codigo_fornecedor & "'")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
