@@ -269,11 +269,9 @@ Partial Public Class cls_compras_pedido
 
     Public Function CarregaInformacoesProdutoCotacaoSeparado() As DataTable
         Try
-            Dim result As New DataTable
             ' Filters by product and quotation only, so it returns every finalized, authorized
             ' line for that product, whatever the winner or order state.
-            result = MdlFuncoesGerais.RealizaConecaoMysqlDataTable("SELECT codigo_produto,descricao_produto,und_compra,qtd,total FROM gw_compras_cotacao WHERE excluido=0 AND finalizado=1 AND autorizado = 1 AND idloja='" & EscapaSql(_idLojaCadastro) & "' AND codigo_produto='" & _codigo_produto & "' AND numero_cotacao='" & _numero_cotacao & "'")
-            Return result
+            Return MdlFuncoesGerais.RealizaConecaoMysqlDataTable("SELECT codigo_produto,descricao_produto,und_compra,qtd,total FROM gw_compras_cotacao WHERE excluido=0 AND finalizado=1 AND autorizado = 1 AND idloja='" & EscapaSql(_idLojaCadastro) & "' AND codigo_produto='" & _codigo_produto & "' AND numero_cotacao='" & _numero_cotacao & "'")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
@@ -281,11 +279,9 @@ Partial Public Class cls_compras_pedido
 
     Public Function CarregaCotacoesFinalizadasAutorizadasPedidoNaoGerado() As DataTable
         Try
-            Dim result As New DataTable
             ' Rows appear only until AlteraPedidoGeradoCotacao sets pedido_gerado, so an empty
             ' result also means the order was already generated.
-            result = MdlFuncoesGerais.RealizaConecaoMysqlDataTable("SELECT autorizado, codigo_operador_autorizacao, nome_operador_autorizacao, data_autorizacao FROM gw_compras_cotacao WHERE excluido = 0 AND idloja = '" & EscapaSql(_idLojaCadastro) & "' AND finalizado = 1 AND pedido_gerado = 0 AND autorizado = 1 AND numero_cotacao = '" & _numero_cotacao & "' AND codigo_vencedor = '" & _codigo_vencedor & "'")
-            Return result
+            Return MdlFuncoesGerais.RealizaConecaoMysqlDataTable("SELECT autorizado, codigo_operador_autorizacao, nome_operador_autorizacao, data_autorizacao FROM gw_compras_cotacao WHERE excluido = 0 AND idloja = '" & EscapaSql(_idLojaCadastro) & "' AND finalizado = 1 AND pedido_gerado = 0 AND autorizado = 1 AND numero_cotacao = '" & _numero_cotacao & "' AND codigo_vencedor = '" & _codigo_vencedor & "'")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
