@@ -450,11 +450,8 @@ Public Class cls_estoque_solicitacao
 
     Public Function CarregaListaSolicitacoesPendentesTabela() As DataTable
         Try
-            Dim vDt As New DataTable
 
-            vDt = RealizaConecaoMysqlDataTable("SELECT id, numero_solicitacao, datahora, nome_operador, setor_estoque,observacao FROM gw_estoque_solicitacao WHERE excluido = 0 AND finalizado = 1 and gerado=0 GROUP BY numero_solicitacao ORDER BY numero_solicitacao desc")
-
-            Return vDt
+            Return RealizaConecaoMysqlDataTable("SELECT id, numero_solicitacao, datahora, nome_operador, setor_estoque,observacao FROM gw_estoque_solicitacao WHERE excluido = 0 AND finalizado = 1 and gerado=0 GROUP BY numero_solicitacao ORDER BY numero_solicitacao desc")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
@@ -536,11 +533,8 @@ Public Class cls_estoque_solicitacao
     Public Function CarregaListaSolicitacao(ByVal vNumeroSolicitacao As Double) As DataTable
 
         Try
-            Dim vDt As New DataTable
 
-            vDt = RealizaConecaoMysqlDataTable("SELECT numero_solicitacao, setor_estoque, observacao FROM gw_estoque_solicitacao WHERE excluido = 0 AND idloja ='" & Idloja & "' AND finalizado = 0 and numero_solicitacao = '" & vNumeroSolicitacao & "'")
-
-            Return vDt
+            Return RealizaConecaoMysqlDataTable("SELECT numero_solicitacao, setor_estoque, observacao FROM gw_estoque_solicitacao WHERE excluido = 0 AND idloja ='" & Idloja & "' AND finalizado = 0 and numero_solicitacao = '" & vNumeroSolicitacao & "'")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
