@@ -1167,9 +1167,7 @@ Public Class cls_solicitacao_transferencia_estoque
         Try
 
             vCompra = vCompra * vFator
-            Dim valor_total As Double = vCompra + vVenda
-
-            Return valor_total
+            Return vCompra + vVenda
 
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
