@@ -123,7 +123,7 @@ Public Class cls_requisicao_estoque
 
                         historicoEstoque.Data.DataEstoque = Date.Now.Date
                         If historicoEstoque.ObterQuantidadeProduto(True) = True Then
-                            vSaldoAtual = historicoEstoque.Produto.QtdUndVenda + CDbl(vQtdTotalVenda)
+                            vSaldoAtual = historicoEstoque.Produto.QtdUndVenda + vQtdTotalVenda
                             vSaldoFator = historicoEstoque.Produto.QtdUndVenda
                         End If
                     Else
@@ -158,39 +158,39 @@ Public Class cls_requisicao_estoque
             End If
 
             Dim printTool As New DevExpress.XtraReports.UI.ReportPrintTool(relOperacao)
-            CType(relOperacao, relatorio_estoque_requisicao_finalizada).DataSource = vDadosFechamento
-            CType(relOperacao, relatorio_estoque_requisicao_finalizada).Empresa.Value = NomeFantasia
-            CType(relOperacao, relatorio_estoque_requisicao_finalizada).RequisicaoSaidaPerca.Value = vSetorOrigem
-            CType(relOperacao, relatorio_estoque_requisicao_finalizada).RequisicaoEntradaPerca.Value = vSetorDestino
-            CType(relOperacao, relatorio_estoque_requisicao_finalizada).numeroRequisicao.Value = vNumeroRequisicao
-            CType(relOperacao, relatorio_estoque_requisicao_finalizada).SetorRequisicao.Value = tipo_operacao
-            CType(relOperacao, relatorio_estoque_requisicao_finalizada).lblSetorConsumoPerda.Visible = False
-            CType(relOperacao, relatorio_estoque_requisicao_finalizada).SetorConsumoPerda.Visible = False
+            relOperacao.DataSource = vDadosFechamento
+            relOperacao.Empresa.Value = NomeFantasia
+            relOperacao.RequisicaoSaidaPerca.Value = vSetorOrigem
+            relOperacao.RequisicaoEntradaPerca.Value = vSetorDestino
+            relOperacao.numeroRequisicao.Value = vNumeroRequisicao
+            relOperacao.SetorRequisicao.Value = tipo_operacao
+            relOperacao.lblSetorConsumoPerda.Visible = False
+            relOperacao.SetorConsumoPerda.Visible = False
 
             If tipo_operacao <> "SAIDA" Then
-                CType(relOperacao, relatorio_estoque_requisicao_finalizada).lblSetorConsumoPerda.Visible = True
-                CType(relOperacao, relatorio_estoque_requisicao_finalizada).SetorConsumoPerda.Visible = True
-                CType(relOperacao, relatorio_estoque_requisicao_finalizada).SetorConsumoPerda.Value = setor_consumo
+                relOperacao.lblSetorConsumoPerda.Visible = True
+                relOperacao.SetorConsumoPerda.Visible = True
+                relOperacao.SetorConsumoPerda.Value = setor_consumo
 
-                CType(relOperacao, relatorio_estoque_requisicao_finalizada).lblEstoqueEntrada.Visible = False
-                CType(relOperacao, relatorio_estoque_requisicao_finalizada).txtEstoqueEntrada.Visible = False
+                relOperacao.lblEstoqueEntrada.Visible = False
+                relOperacao.txtEstoqueEntrada.Visible = False
 
             End If
 
             printTool.AutoShowParametersPanel = False
-            CType(relOperacao, relatorio_estoque_requisicao_finalizada).RequestParameters = False
+            relOperacao.RequestParameters = False
 
             'nome e versao
-            CType(relOperacao, relatorio_estoque_requisicao_finalizada).txtVersao.Text = NomeVersaoGw
+            relOperacao.txtVersao.Text = NomeVersaoGw
             'logo
             If Not File.Exists(Application.StartupPath & "\TempImg\" & Idloja & ".jpg") Then
                 If BaixaArquivoWeb("http://" & ServidorBancoGw & ":" & PortaWamp & "/gwfuncoes/imagens/logo/" & Idloja & ".jpg", "\" & Idloja & ".jpg", Application.StartupPath & "\TempImg") Then
-                    CType(relOperacao, relatorio_estoque_requisicao_finalizada).picLogo.ImageUrl = Application.StartupPath & "\TempImg\" & Idloja & ".jpg"
+                    relOperacao.picLogo.ImageUrl = Application.StartupPath & "\TempImg\" & Idloja & ".jpg"
                 Else
-                    CType(relOperacao, relatorio_estoque_requisicao_finalizada).picLogo.ImageUrl = Application.StartupPath & "\logo_gestor.png"
+                    relOperacao.picLogo.ImageUrl = Application.StartupPath & "\logo_gestor.png"
                 End If
             Else
-                CType(relOperacao, relatorio_estoque_requisicao_finalizada).picLogo.ImageUrl = Application.StartupPath & "\TempImg\" & Idloja & ".jpg"
+                relOperacao.picLogo.ImageUrl = Application.StartupPath & "\TempImg\" & Idloja & ".jpg"
             End If
             relOperacao.ShowRibbonPreviewDialog()
 
@@ -330,21 +330,21 @@ Public Class cls_requisicao_estoque
 
             Dim printTool As New DevExpress.XtraReports.UI.ReportPrintTool(relMaster)
 
-            CType(relMaster, relatorio_requisicao_mercadoria_volta).DataSource = vDadosNumeroRequisicao
+            relMaster.DataSource = vDadosNumeroRequisicao
             If vUnidade = "" Then
-                CType(relMaster, relatorio_requisicao_mercadoria_volta).Empresa.Value = NomeFantasia
-                CType(relMaster, relatorio_requisicao_mercadoria_volta).TituloRelatorio.Value = "Relatório de Requisição"
+                relMaster.Empresa.Value = NomeFantasia
+                relMaster.TituloRelatorio.Value = "Relatório de Requisição"
             Else
-                CType(relMaster, relatorio_requisicao_mercadoria_volta).Empresa.Value = NomesEmpresas
-                CType(relMaster, relatorio_requisicao_mercadoria_volta).TituloRelatorio.Value = UCase(vTextoParametro)
+                relMaster.Empresa.Value = NomesEmpresas
+                relMaster.TituloRelatorio.Value = UCase(vTextoParametro)
             End If
 
-            CType(relMaster, relatorio_requisicao_mercadoria_volta).Unidade.Value = vUnidade
-            CType(relMaster, relatorio_requisicao_mercadoria_volta).Lojas.Value = Lojas
+            relMaster.Unidade.Value = vUnidade
+            relMaster.Lojas.Value = Lojas
             printTool.AutoShowParametersPanel = False
-            CType(relMaster, relatorio_requisicao_mercadoria_volta).RequestParameters = False
+            relMaster.RequestParameters = False
 
-            CType(relMaster, relatorio_requisicao_mercadoria_volta).txtVersao.Text = NomeVersaoGw
+            relMaster.txtVersao.Text = NomeVersaoGw
 
             dtInformacoesProdutosTodos = RealizaConecaoMysqlDataTable("SELECT codigo_produto, qtd_informada, unidade_selecionada, datahora, nome_operador, " &
                                                          "numero_requisicao, nome_operadorsolicitante, data_base, idloja, tipo_operacao, setor_consumo, observacao " &
@@ -386,17 +386,17 @@ Public Class cls_requisicao_estoque
                 Next
             End If
 
-            CType(relMaster, relatorio_requisicao_mercadoria_volta).TotalRequisicoes.Value = vTotalNumeroRequisicaoSaida
+            relMaster.TotalRequisicoes.Value = vTotalNumeroRequisicaoSaida
 
             'logo
             If Not File.Exists(Application.StartupPath & "\TempImg\" & Idloja & ".jpg") Then
                 If BaixaArquivoWeb("http://" & ServidorBancoGw & ":" & PortaWamp & "/gwfuncoes/imagens/logo/" & Idloja & ".jpg", "\" & Idloja & ".jpg", Application.StartupPath & "\TempImg") Then
-                    CType(relMaster, relatorio_requisicao_mercadoria_volta).picLogo.ImageUrl = Application.StartupPath & "\TempImg\" & Idloja & ".jpg"
+                    relMaster.picLogo.ImageUrl = Application.StartupPath & "\TempImg\" & Idloja & ".jpg"
                 Else
-                    CType(relMaster, relatorio_requisicao_mercadoria_volta).picLogo.ImageUrl = Application.StartupPath & "\logo_gestor.png"
+                    relMaster.picLogo.ImageUrl = Application.StartupPath & "\logo_gestor.png"
                 End If
             Else
-                CType(relMaster, relatorio_requisicao_mercadoria_volta).picLogo.ImageUrl = Application.StartupPath & "\TempImg\" & Idloja & ".jpg"
+                relMaster.picLogo.ImageUrl = Application.StartupPath & "\TempImg\" & Idloja & ".jpg"
             End If
 
             relMaster.ShowRibbonPreviewDialog()
@@ -1358,7 +1358,7 @@ Public Class cls_requisicao_estoque
                     qtdinformada_fator_venda = CDbl(dtInformacoesEntrada.Rows(x).Item("qtd_entrada_venda_atual"))
 
                     If dtInformacoesEntrada.Rows(x).Item("unidade_selecionada") = 0 Then
-                        QtdTotalCompraInformada = dtInformacoesEntrada.Rows(x).Item("qtd_informada") * CDbl(vFatorCompra)
+                        QtdTotalCompraInformada = dtInformacoesEntrada.Rows(x).Item("qtd_informada") * vFatorCompra
 
                     Else
                         QtdTotalCompraInformada = CDbl(dtInformacoesEntrada.Rows(x).Item("qtd_informada"))
