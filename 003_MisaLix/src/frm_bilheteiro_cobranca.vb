@@ -28,7 +28,7 @@ Public Class frm_bilheteiro_cobranca
 
     Private Sub txtcodigo_KeyDown(sender As Object, e As KeyEventArgs) Handles txtcodigo.KeyDown
         ' 13 is Enter. It adds the looked-up service to the list.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             GravaProdutoLista()
         End If
     End Sub
@@ -134,11 +134,11 @@ Public Class frm_bilheteiro_cobranca
 
         ' These are Keys values: 114 is F3, 116 is F5, 119 is F8, 27 is Esc and 113 is F2. They
         ' match the ribbon captions. KeyPreview lets the form see them before the focused control.
-        If e.KeyCode = 114 Then NovoForm()
-        If e.KeyCode = 116 Then GravaCobranca()
-        If e.KeyCode = 119 Then ExcluiCobranca()
-        If e.KeyCode = 27 Then VoltarTela()
-        If e.KeyCode = 113 Then AbreConsulta()
+        If e.KeyCode = Keys.F3 Then NovoForm()
+        If e.KeyCode = Keys.F5 Then GravaCobranca()
+        If e.KeyCode = Keys.F8 Then ExcluiCobranca()
+        If e.KeyCode = Keys.Escape Then VoltarTela()
+        If e.KeyCode = Keys.F2 Then AbreConsulta()
     End Sub
     Private Sub AbreConsulta()
         Try
@@ -407,7 +407,7 @@ Public Class frm_bilheteiro_cobranca
 
     Private Sub txttitulo_KeyDown(sender As Object, e As KeyEventArgs) Handles txttitulo.KeyDown
         ' Enter in the title moves on to the code entry.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             txtcodigo.Focus()
         End If
     End Sub
@@ -471,7 +471,7 @@ Public Class frm_bilheteiro_cobranca
 
     Private Sub grdControlLista_KeyDown(sender As Object, e As KeyEventArgs) Handles grdControlLista.KeyDown
         ' 46 is Delete. It soft-deletes the focused charge after confirmation.
-        If e.KeyCode = 46 Then ExcluiCobranca()
+        If e.KeyCode = Keys.Delete Then ExcluiCobranca()
     End Sub
 
     ''' <summary>
@@ -526,7 +526,7 @@ Public Class frm_bilheteiro_cobranca
     Private Sub grdControlLista_KeyUp(sender As Object, e As KeyEventArgs) Handles grdControlLista.KeyUp
         ' 38 and 40 are the Up and Down arrows. KeyUp is used so that the grid has already moved
         ' focus to the new row before it is loaded.
-        If (e.KeyCode = 38 Or e.KeyCode = 40) Then
+        If (e.KeyCode = Keys.Up Or e.KeyCode = Keys.Down) Then
             CarregaDadosForm()
         End If
 
@@ -547,7 +547,7 @@ Public Class frm_bilheteiro_cobranca
     Private Sub grdControlProdutos_KeyDown(sender As Object, e As KeyEventArgs) Handles grdControlProdutos.KeyDown
         ' 46 is Delete. It removes the focused service from the list only, and nothing is written
         ' to the database.
-        If e.KeyCode = 46 Then ExcluirProdutoServico()
+        If e.KeyCode = Keys.Delete Then ExcluirProdutoServico()
     End Sub
     Private Sub ExcluirProdutoServico()
         Try
