@@ -248,8 +248,8 @@ Partial Public Class cls_compras_pedido
             ' pending, one row per quotation number.
             dtConsulta = RealizaConecaoMysqlDataTable("SELECT numero_cotacao, datahora, nome_operador, setor_estoque FROM gw_compras_cotacao WHERE excluido = 0 AND idloja = '" & mdllicenca.Idloja & "' AND autorizado = 0 AND finalizado = 0 AND pedido_gerado = 0 AND pendente = 0 GROUP BY numero_cotacao ASC")
             Dim totEnvioCotacao As Integer = 0
-            Dim tp As Integer = 0
-            Dim ts As Integer = 0
+            Dim qtdPreenchidos As Integer = 0
+            Dim qtdPendentes As Integer = 0
             Dim envioEmail As String = ""
             Dim preenchidoCotacao As String = ""
             Dim pendenteCotacao As String = ""
@@ -258,8 +258,8 @@ Partial Public Class cls_compras_pedido
                     ' Counters and names are reset for each quotation so values do not carry over
                     ' between rows.
                     totEnvioCotacao = 0
-                    tp = 0
-                    ts = 0
+                    qtdPreenchidos = 0
+                    qtdPendentes = 0
                     envioEmail = "NÃO"
                     preenchidoCotacao = ""
                     pendenteCotacao = ""
@@ -277,14 +277,14 @@ Partial Public Class cls_compras_pedido
                                 envioEmail = "SIM"
                                 totEnvioCotacao += 1
                                 If dtListaBanco.Rows(j)("gerenciador") = "1" Then
-                                    tp += 1
+                                    qtdPreenchidos += 1
                                     If preenchidoCotacao = "" Then
                                         preenchidoCotacao = dtListaBanco.Rows(j)("fantasia")
                                     Else
                                         preenchidoCotacao = preenchidoCotacao & " / " & dtListaBanco.Rows(j)("fantasia")
                                     End If
                                 Else
-                                    ts += 1
+                                    qtdPendentes += 1
                                     If pendenteCotacao = "" Then
                                         pendenteCotacao = dtListaBanco.Rows(j)("fantasia")
                                     Else
@@ -294,7 +294,7 @@ Partial Public Class cls_compras_pedido
                             End If
                         Next
                     End If
-                    dtDevolve.Rows.Add(dtConsulta.Rows(i)("numero_cotacao"), FormatDateTime(dtConsulta.Rows(i)("datahora"), DateFormat.GeneralDate), dtConsulta.Rows(i)("nome_operador"), dtConsulta.Rows(i)("setor_estoque"), envioEmail, totEnvioCotacao, "( " & tp & " ) " & preenchidoCotacao, "( " & ts & " ) " & pendenteCotacao)
+                    dtDevolve.Rows.Add(dtConsulta.Rows(i)("numero_cotacao"), FormatDateTime(dtConsulta.Rows(i)("datahora"), DateFormat.GeneralDate), dtConsulta.Rows(i)("nome_operador"), dtConsulta.Rows(i)("setor_estoque"), envioEmail, totEnvioCotacao, "( " & qtdPreenchidos & " ) " & preenchidoCotacao, "( " & qtdPendentes & " ) " & pendenteCotacao)
                 Next
             End If
             dtConsulta = Nothing
