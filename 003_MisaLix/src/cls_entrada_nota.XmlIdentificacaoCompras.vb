@@ -10,9 +10,9 @@ Partial Public Class cls_entrada_nota
     ''' </summary>
     Private Function LerXmlIdentificacao(ByVal CaminhoArquivoXml As String) As Boolean
         Try
-            Dim mDByX As New Xml.XmlDocument
-            mDByX.XmlResolver = Nothing
-            mDByX.Load(CaminhoArquivoXml)
+            Dim xmlNota As New Xml.XmlDocument
+            xmlNota.XmlResolver = Nothing
+            xmlNota.Load(CaminhoArquivoXml)
 
             Dim conjdados As New DataSet
             Dim configuracaoLeitura As New Xml.XmlReaderSettings
