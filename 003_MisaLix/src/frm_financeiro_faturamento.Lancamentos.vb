@@ -27,7 +27,7 @@ Partial Public Class frm_financeiro_faturamento
                 Exit Sub
             End If
 
-            Dim rgEncontrado As DataRow = DirectCast(Me.grdViewOrcamentos, GridView).GetFocusedDataRow()
+            Dim rgEncontrado As DataRow = Me.grdViewOrcamentos.GetFocusedDataRow()
             If IsNothing(rgEncontrado) Then Exit Sub
             faturamento = Nothing
             faturamento = New cls_financeiro_faturamento
@@ -98,7 +98,7 @@ Partial Public Class frm_financeiro_faturamento
                 Exit Sub
             End If
 
-            Dim rgEncontrado As DataRow = DirectCast(Me.grdViewLancamento, GridView).GetFocusedDataRow()
+            Dim rgEncontrado As DataRow = Me.grdViewLancamento.GetFocusedDataRow()
             If IsNothing(rgEncontrado) Then Exit Sub
             Dim vlrBruto As Double = 0
             Dim acrescimo As Double = 0
@@ -130,8 +130,8 @@ Partial Public Class frm_financeiro_faturamento
             ' For example, a gross value of 100.00 with a surcharge of 5.00 and a discount of 3.00
             ' gives a net value of 102.00.
             liquido = vlrBruto + acrescimo - desconto
-            DirectCast(Me.grdViewLancamento, GridView).SetRowCellValue(DirectCast(Me.grdViewLancamento, GridView).FocusedRowHandle, "Desconto", desconto)
-            DirectCast(Me.grdViewLancamento, GridView).SetRowCellValue(DirectCast(Me.grdViewLancamento, GridView).FocusedRowHandle, "Líquido", liquido)
+            Me.grdViewLancamento.SetRowCellValue(Me.grdViewLancamento.FocusedRowHandle, "Desconto", desconto)
+            Me.grdViewLancamento.SetRowCellValue(Me.grdViewLancamento.FocusedRowHandle, "Líquido", liquido)
 
             If IsNumeric(rgEncontrado("Dias Rec.").ToString) Then
                 ' Receipt days of 0 or less keep the date already in the row.
@@ -139,7 +139,7 @@ Partial Public Class frm_financeiro_faturamento
                     utilitarios = Nothing
                     utilitarios = New cls_utilitarios
                     dia_vencimento = utilitarios.CalculaDiaVencimento(rgEncontrado("Data Emissão").ToString, rgEncontrado("Dias Rec.").ToString, True, True)
-                    DirectCast(Me.grdViewLancamento, GridView).SetRowCellValue(DirectCast(Me.grdViewLancamento, GridView).FocusedRowHandle, "Data Recebimento", dia_vencimento)
+                    Me.grdViewLancamento.SetRowCellValue(Me.grdViewLancamento.FocusedRowHandle, "Data Recebimento", dia_vencimento)
                 End If
             End If
 
@@ -147,7 +147,7 @@ Partial Public Class frm_financeiro_faturamento
             ' is saved.
             If Not IsDate(rgEncontrado("Data Recebimento").ToString) Then
                 ParaEventoGridLancamento = False
-                DirectCast(Me.grdViewLancamento, GridView).SetRowCellValue(DirectCast(Me.grdViewLancamento, GridView).FocusedRowHandle, "Data Recebimento", rgEncontrado("Data Emissão").ToString)
+                Me.grdViewLancamento.SetRowCellValue(Me.grdViewLancamento.FocusedRowHandle, "Data Recebimento", rgEncontrado("Data Emissão").ToString)
                 MsgBox("Data de Recebimento inválida,operação cancelada!", vbCritical + vbOKOnly, "Gw")
                 Exit Sub
             Else
@@ -184,7 +184,7 @@ Partial Public Class frm_financeiro_faturamento
 
 
             ' This writes the saved due date back to the grid, so the row shows what was stored.
-            DirectCast(Me.grdViewLancamento, GridView).SetRowCellValue(DirectCast(Me.grdViewLancamento, GridView).FocusedRowHandle, "Data Recebimento", faturamento.Vencimento)
+            Me.grdViewLancamento.SetRowCellValue(Me.grdViewLancamento.FocusedRowHandle, "Data Recebimento", faturamento.Vencimento)
 
             faturamento.Desconto = desconto
             faturamento.DescricaoFormaPagamento = rgEncontrado("Forma Recebimento").ToString
@@ -292,7 +292,7 @@ Partial Public Class frm_financeiro_faturamento
                     If NovaFormaRecebimento = False And SetorFinanceiroSelecao = SetorFinanceiro.CREDITO Then
 
 
-                        Dim rgEncontrado As DataRow = DirectCast(Me.grdViewLancamento, GridView).GetFocusedDataRow()
+                        Dim rgEncontrado As DataRow = Me.grdViewLancamento.GetFocusedDataRow()
                         If Not IsNothing(rgEncontrado) Then
                             FormaRecebimento.IdFormaRecebimento = IdFormaRecebimento
                             Me.grdViewLancamento.SetRowCellValue(Me.grdViewLancamento.FocusedRowHandle, "Id Credor/Devedor", IdFormaRecebimento)
@@ -403,7 +403,7 @@ Partial Public Class frm_financeiro_faturamento
                     Exit Sub
                 End If
 
-                rgEncontrado = DirectCast(Me.grdViewLancamento, GridView).GetFocusedDataRow()
+                rgEncontrado = Me.grdViewLancamento.GetFocusedDataRow()
             Else
             End If
 
