@@ -25,7 +25,6 @@ Partial Public Class frm_financeiro_gestor_boletos
             Dim rpi_instrucao1 As New RepositoryItemComboBox
             Dim rpi_instrucao2 As New RepositoryItemComboBox
             Dim rpi_ocorrencia As New RepositoryItemComboBox
-            Dim tb_dacte As New DataTable
 
             With rpi_instrucao1
                 ' HideTextEditor hides the text box, so a cell value can only be picked from the
