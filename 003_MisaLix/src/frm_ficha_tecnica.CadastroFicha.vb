@@ -287,7 +287,7 @@ Partial Public Class frm_ficha_tecnica
     Private Sub CarregaListaFichas()
         Try
             cadastroFichaTecnica.idLojaCadastro = Idloja
-            grdControlProdutoFichaTecnica.DataSource = cadastroFichaTecnica.CarregaInformacoesListaFichaTecnica(Ultilitarios)
+            grdControlProdutoFichaTecnica.DataSource = cadastroFichaTecnica.CarregaInformacoesListaFichaTecnica(utilitarios)
             CarregaInsumosListaFicha()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
@@ -320,7 +320,7 @@ Partial Public Class frm_ficha_tecnica
     Private Sub Imprimir()
         Try
             cadastroFichaTecnica.idLojaCadastro = Idloja
-            cadastroFichaTecnica.RelatorioFichaTecnica(Ultilitarios)
+            cadastroFichaTecnica.RelatorioFichaTecnica(utilitarios)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try

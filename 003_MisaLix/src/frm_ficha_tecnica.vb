@@ -60,7 +60,7 @@ Partial Public Class frm_ficha_tecnica
     ''' </summary>
     Private cadastroFichaTecnica As New cls_ficha_tecnica
     Private cadastroProduto As New cls_produto_venda
-    Private Ultilitarios As New cls_utilitarios()
+    Private utilitarios As New cls_utilitarios()
     ''' <summary>
     ''' This starts as False for every new form. Code that depends on it must not assume it has been
     ''' set before its own logic runs.
