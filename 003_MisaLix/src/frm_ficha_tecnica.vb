@@ -66,8 +66,8 @@ Partial Public Class frm_ficha_tecnica
     ''' set before its own logic runs.
     ''' </summary>
     Private ProdutoFracionado As Boolean = False
-    Private gv1 As DevExpress.XtraGrid.Views.Grid.GridView
-    Private gv2 As DevExpress.XtraGrid.Views.Grid.GridView
+    Private viewInsumoProdutoFicha As DevExpress.XtraGrid.Views.Grid.GridView
+    Private viewProdutoFicha As DevExpress.XtraGrid.Views.Grid.GridView
     ''' <summary>
     ''' A Dim at class level is a Private field, not a local. It keeps its value across calls on the
     ''' same form and starts at 0.
@@ -89,8 +89,8 @@ Partial Public Class frm_ficha_tecnica
     ''' </summary>
     Public Sub New()
         InitializeComponent()
-        gv1 = New DevExpress.XtraGrid.Views.Grid.GridView(grdControlInsumoProdutoFichaTecnica)
-        gv2 = New DevExpress.XtraGrid.Views.Grid.GridView(grdControlProdutoFichaTecnica)
+        viewInsumoProdutoFicha = New DevExpress.XtraGrid.Views.Grid.GridView(grdControlInsumoProdutoFichaTecnica)
+        viewProdutoFicha = New DevExpress.XtraGrid.Views.Grid.GridView(grdControlProdutoFichaTecnica)
     End Sub
 
 End Class
