@@ -26,7 +26,7 @@ Public Class frm_financeiro_fatanomes
     ''' the pivot.
     ''' </summary>
     Dim fieldExtendedPrice As PivotGridField = New PivotGridField("Valor", PivotArea.DataArea)
-    Dim CamopoAno As PivotGridField = New PivotGridField("Ano", PivotArea.RowArea)
+    Dim CampoAno As PivotGridField = New PivotGridField("Ano", PivotArea.RowArea)
 
 
     Private Sub VoltaTela()
