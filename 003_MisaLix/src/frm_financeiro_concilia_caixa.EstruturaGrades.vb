@@ -89,8 +89,8 @@ Partial Class frm_financeiro_concilia_caixa
             Dim CustomEditIdCredorDevedor As New DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
             ' This editor becomes the editor of "Dias Rec.", so every key typed in that cell
             ' passes through txtDiasRecebimento_KeyPress.
-            Dim custonTextEditDiasRecebimentos As New DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
-            With custonTextEditDiasRecebimentos
+            Dim customTextEditDiasRecebimentos As New DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+            With customTextEditDiasRecebimentos
                 AddHandler .KeyPress, AddressOf txtDiasRecebimento_KeyPress
             End With
             Dim CustomEditIdCredorDevedor1 As New DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
@@ -183,7 +183,7 @@ Partial Class frm_financeiro_concilia_caixa
             CriaColunaGridGeral(grdViewLancamento, grdControlLancamento, False, "Dias Rec.", DevExpress.Utils.FormatType.Numeric, True, True, "", False, True, True, False, "", True, 0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, "", DevExpress.Data.SummaryItemType.Sum, False)
             ' "Dias Rec." is looked up with the same text passed in the call above; both must
             ' change together.
-            Me.grdViewLancamento.Columns("Dias Rec.").ColumnEdit = custonTextEditDiasRecebimentos
+            Me.grdViewLancamento.Columns("Dias Rec.").ColumnEdit = customTextEditDiasRecebimentos
 
             CriaColunaGridGeral(grdViewLancamento, grdControlLancamento, False, "Data Recebimento", DevExpress.Utils.FormatType.None, True, True, "", False, True, True, False, "", True, 0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, "", DevExpress.Data.SummaryItemType.Sum, False)
             CriaColunaGridGeral(grdViewLancamento, grdControlLancamento, False, "Observação", DevExpress.Utils.FormatType.None, True, True, "", False, True, True, False, "", True, 0, True, False, False, False, True, True, False, False, False, False, True, True, True, True, DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, "", DevExpress.Data.SummaryItemType.Sum, False)
