@@ -29,7 +29,6 @@ Public Class frm_IcmsCupomFiscal
 
     End Sub
 
-    'Ticket #279, Ticket #468 e #470
     Public Sub CarregaCamposPadrao()
 
         Try
@@ -48,9 +47,9 @@ Public Class frm_IcmsCupomFiscal
             Me.cmbDesoneracao.Properties.Items.Add("07=SUFRAMA")
             Me.cmbDesoneracao.Properties.Items.Add("08=Venda a Órgão Público")
             Me.cmbDesoneracao.Properties.Items.Add("09=Outros. (NT 2011/004)")
-            Me.cmbDesoneracao.Properties.Items.Add("10=Deficiente Condutor (Convênio ICMS 38/12)") 'Ticket #470
-            Me.cmbDesoneracao.Properties.Items.Add("11=Deficiente Não Condutor (Convênio ICMS 38/12)") 'Ticket #470
-            Me.cmbDesoneracao.Properties.Items.Add("16=Olimpíadas Rio 2016") 'Ticket #279
+            Me.cmbDesoneracao.Properties.Items.Add("10=Deficiente Condutor (Convênio ICMS 38/12)")
+            Me.cmbDesoneracao.Properties.Items.Add("11=Deficiente Não Condutor (Convênio ICMS 38/12)")
+            Me.cmbDesoneracao.Properties.Items.Add("16=Olimpíadas Rio 2016")
 
 
         Catch ex As Exception
@@ -104,7 +103,6 @@ Public Class frm_IcmsCupomFiscal
 
     End Sub
 
-    'Ticket #471
     Public Sub CarregaNaturezaOperacao()
         Try
             Dim tabela As DataTable
