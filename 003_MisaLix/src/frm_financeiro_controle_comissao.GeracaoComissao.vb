@@ -36,7 +36,7 @@ Partial Public Class frm_financeiro_controle_comissao
         Catch ex As Exception
             ' 16 is the critical-icon style. 64, used for success messages, is the information
             ' icon.
-            MsgBox(ex.Message, 16, "Gw")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
     ''' <summary>
@@ -69,7 +69,7 @@ Partial Public Class frm_financeiro_controle_comissao
             financeiro = Nothing
         Catch ex As Exception
             financeiro = Nothing
-            MsgBox(ex.Message, 16, "Gw")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
     ''' <summary>
@@ -104,7 +104,7 @@ Partial Public Class frm_financeiro_controle_comissao
             grdViewComissao.BestFitColumns()
 
         Catch ex As Exception
-            MsgBox(ex.Message, 16, "Gw")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
     ''' <summary>
@@ -133,7 +133,7 @@ Partial Public Class frm_financeiro_controle_comissao
         Catch ex As Exception
             utilComissao.BarraProgressoFecha()
             financeiro = Nothing
-            MsgBox(ex.Message, 16, "Gw")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
     Sub AnaliseComissaoConsultor()
@@ -157,7 +157,7 @@ Partial Public Class frm_financeiro_controle_comissao
         Catch ex As Exception
             utilComissao.BarraProgressoFecha()
             financeiro = Nothing
-            MsgBox(ex.Message, 16, "Gw")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
     ''' <summary>
@@ -197,7 +197,7 @@ Partial Public Class frm_financeiro_controle_comissao
             End Select
 
         Catch ex As Exception
-            MsgBox(ex.Message, 16, "Gw")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
     ''' <summary>
@@ -236,7 +236,7 @@ Partial Public Class frm_financeiro_controle_comissao
             If Not usuario.CarregaInformacoesVeriavel() Then
                 usuario = Nothing
                 financeiro = Nothing
-                MsgBox("Consultor não encontrado!", 16, "Gw")
+                MsgBox("Consultor não encontrado!", MsgBoxStyle.Critical, "Gw")
                 Exit Sub
             End If
 
@@ -259,7 +259,7 @@ Partial Public Class frm_financeiro_controle_comissao
             usuario = Nothing
             financeiro = Nothing
 
-            MsgBox("Operação concluída com sucesso!", 64, "Gw")
+            MsgBox("Operação concluída com sucesso!", MsgBoxStyle.Information, "Gw")
 
             ' The list is reloaded so the grid shows the new consultant.
             ConsultaComissoes()
@@ -267,7 +267,7 @@ Partial Public Class frm_financeiro_controle_comissao
         Catch ex As Exception
             usuario = Nothing
             financeiro = Nothing
-            MsgBox(ex.Message, 16, "Gw")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
     ''' <summary>
@@ -286,25 +286,25 @@ Partial Public Class frm_financeiro_controle_comissao
             ' This checks the grouped consultants view filled by CarregaComissoesAgrupadas, not
             ' the main commission grid.
             If grdViewConsultores.RowCount <= 0 Then
-                MsgBox("Nenhuma comissão para geração!", 16, "Gw")
+                MsgBox("Nenhuma comissão para geração!", MsgBoxStyle.Critical, "Gw")
                 Exit Sub
             End If
             ' An empty bank name label means the bank code was not resolved, even if the code
             ' itself is numeric. Or evaluates both sides, which is harmless here.
             If Not IsNumeric(txtCodigoBanco.Text) Or lblNomeBanco.Text = "" Then
-                MsgBox("Necessário informar o banco!", 16, "Gw")
+                MsgBox("Necessário informar o banco!", MsgBoxStyle.Critical, "Gw")
                 txtCodigoBanco.Focus()
                 Exit Sub
             End If
             ' At least plan levels 1 and 2 must be filled. Levels 3 and 4 are passed as they are,
             ' even if empty.
             If txtPlano1.Text = "" Or lblPlano2.Text = "" Then
-                MsgBox("Necessário selecionar o plano de conta!", 16, "Gw")
+                MsgBox("Necessário selecionar o plano de conta!", MsgBoxStyle.Critical, "Gw")
                 txtPlano1.Focus()
                 Exit Sub
             End If
             If Not IsDate(dtpVencimento.EditValue) Then
-                MsgBox("Data de vencimento inválida!", 16, "Gw")
+                MsgBox("Data de vencimento inválida!", MsgBoxStyle.Critical, "Gw")
                 dtpVencimento.Focus()
                 Exit Sub
             End If
@@ -333,7 +333,7 @@ Partial Public Class frm_financeiro_controle_comissao
                 ' reflects the generation.
                 CarregaComissoesAgrupadas()
 
-                MsgBox("Operação concluída com sucesso!", 64, "Gw")
+                MsgBox("Operação concluída com sucesso!", MsgBoxStyle.Information, "Gw")
 
                 ConsultaComissoes()
 
@@ -341,7 +341,7 @@ Partial Public Class frm_financeiro_controle_comissao
 
         Catch ex As Exception
             financeiro = Nothing
-            MsgBox(ex.Message, 16, "Gw")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
     ''' <summary>
@@ -373,7 +373,7 @@ Partial Public Class frm_financeiro_controle_comissao
 
         Catch ex As Exception
             financeiro = Nothing
-            MsgBox(ex.Message, 16, "Gw")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
 

@@ -86,7 +86,7 @@ Partial Public Class frm_fornecedores
                 'se estiver incorreta, limpa o texto, coloca o foco novamente e mostra a msg
                 If ValidaEmail(LCase(txtEmailContato.Text)) = False Then
                     ' 16 shows the critical (stop) icon.
-                    MsgBox("Email informado invalido", 16, "Gw")
+                    MsgBox("Email informado invalido", MsgBoxStyle.Critical, "Gw")
                     txtEmailContato.Text = ""
                     txtEmailContato.Focus()
                 End If
@@ -107,7 +107,7 @@ Partial Public Class frm_fornecedores
                 If ValidaEmail(LCase(txtEmail.Text)) = False Then
                     txtEmail.Text = ""
                     txtEmail.Focus()
-                    MsgBox("Email informado invalido", 16, "Gw")
+                    MsgBox("Email informado invalido", MsgBoxStyle.Critical, "Gw")
                 End If
             End If
         Catch Exception As Exception

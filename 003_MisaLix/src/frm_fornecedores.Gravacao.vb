@@ -142,13 +142,13 @@ Partial Public Class frm_fornecedores
 
             If VindodoContato = True Then
                 If txtNomeContato.Text = "" Then
-                    MsgBox("Favor informar o nome do contato.", 16, "Gw")
+                    MsgBox("Favor informar o nome do contato.", MsgBoxStyle.Critical, "Gw")
                     txtNomeContato.Focus()
                     Exit Sub
                 End If
 
                 If cboTipoContato.Text = "" Then
-                    MsgBox("Favor informar o tipo do contato.", 16, "Gw")
+                    MsgBox("Favor informar o tipo do contato.", MsgBoxStyle.Critical, "Gw")
                     cboTipoContato.Focus()
                     Exit Sub
                 End If
@@ -157,13 +157,13 @@ Partial Public Class frm_fornecedores
             ' Choosing a contact type makes DDD and phone mandatory, even on a plain supplier
             ' save.
             If cboTipoContato.Text <> "" And txtDDContato.Text = "" Then
-                MsgBox("Favor informar o DDD do contato.", 16, "Gw")
+                MsgBox("Favor informar o DDD do contato.", MsgBoxStyle.Critical, "Gw")
                 txtDDContato.Select()
                 Exit Sub
             End If
 
             If cboTipoContato.Text <> "" And txtTelefoneContato.Text = "" Then
-                MsgBox("Favor informar o telefone do contato.", 16, "Gw")
+                MsgBox("Favor informar o telefone do contato.", MsgBoxStyle.Critical, "Gw")
                 txtTelefoneContato.Focus()
                 Exit Sub
             End If
@@ -186,7 +186,7 @@ Partial Public Class frm_fornecedores
             ' CNPJ has 18 characters and a CPF 14, so a masked CPF is never validated here.
             If txtCPFCNPJ.Text.Length > 14 Then
                 If ValidaCNPJ(txtCPFCNPJ.Text) = False Then
-                    MsgBox("CNPJ informada esta incorreta.", 16, "Gw")
+                    MsgBox("CNPJ informada esta incorreta.", MsgBoxStyle.Critical, "Gw")
                     txtCPFCNPJ.Focus()
                     GravacaoOK = False
                     Exit Sub
@@ -298,31 +298,31 @@ Partial Public Class frm_fornecedores
         Try
 
             If txtNomeContato.Text = "" Then
-                MsgBox("Favor informar o nome do contato.", 16, "Gw")
+                MsgBox("Favor informar o nome do contato.", MsgBoxStyle.Critical, "Gw")
                 txtNomeContato.Focus()
                 Exit Sub
             End If
 
             If cboTipoContato.Text = "" Then
-                MsgBox("Favor informar o tipo do contato.", 16, "Gw")
+                MsgBox("Favor informar o tipo do contato.", MsgBoxStyle.Critical, "Gw")
                 cboTipoContato.Focus()
                 Exit Sub
             End If
 
             If cboTipoContato.Text <> "" And txtDDContato.Text = "" Then
-                MsgBox("Favor informar o DDD do contato.", 16, "Gw")
+                MsgBox("Favor informar o DDD do contato.", MsgBoxStyle.Critical, "Gw")
                 txtDDContato.Select()
                 Exit Sub
             End If
 
             If cboTipoContato.Text <> "" And txtTelefoneContato.Text = "" Then
-                MsgBox("Favor informar o telefone do contato.", 16, "Gw")
+                MsgBox("Favor informar o telefone do contato.", MsgBoxStyle.Critical, "Gw")
                 txtTelefoneContato.Focus()
                 Exit Sub
             End If
 
             If cboTipoContato.Text = "" And txtEmailContato.Text = "" Then
-                MsgBox("Favor informar o E-Mail do contato.", 16, "Gw")
+                MsgBox("Favor informar o E-Mail do contato.", MsgBoxStyle.Critical, "Gw")
                 txtEmailContato.Focus()
                 Exit Sub
             End If
@@ -359,7 +359,7 @@ Partial Public Class frm_fornecedores
         Try
             ' The code must be numeric because it is converted with CDbl for the contact deletion.
             If IsNumeric(txtCodigo.Text) = False Then
-                MsgBox("Informar um código valído para ser excluido", 16, "Gw")
+                MsgBox("Informar um código valído para ser excluido", MsgBoxStyle.Critical, "Gw")
                 txtNome.Focus()
                 Exit Sub
             End If
