@@ -59,7 +59,7 @@ Public Class frm_financeiro_acerto_saldo
                 txtSaldo.Select()
                 Exit Sub
             End If
-            If MsgBox("Confirma o acerto do saldo do banco " & lblNomeBanco.Text & "?", 32 + 4 + 256, "Gw") = MsgBoxResult.No Then Exit Sub
+            If MsgBox("Confirma o acerto do saldo do banco " & lblNomeBanco.Text & "?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Gw") = MsgBoxResult.No Then Exit Sub
             ConsultaMysqlParametros("insert into gw_financeiro_saldo (idloja,codigo_banco,data_base,saldo) values (@p0,@p1,@p2,@p3)",
                                     Idloja, txtCodigoBanco.Text, CDate(txtDataBase.EditValue).Date, CDec(txtSaldo.Text))
             Dim livroCaixa As New cls_financeiro_livro_caixa

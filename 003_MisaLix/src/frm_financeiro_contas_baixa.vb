@@ -67,7 +67,7 @@ Public Class frm_financeiro_contas_baixa
                 txtDataCompensacao.Select()
                 Exit Sub
             End If
-            If MsgBox("Confirma a baixa das contas selecionadas?", 32 + 4 + 256, "Gw") = MsgBoxResult.No Then Exit Sub
+            If MsgBox("Confirma a baixa das contas selecionadas?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Gw") = MsgBoxResult.No Then Exit Sub
 
             contas = New cls_financeiro_contas
             With frm_financeiro_contas.grdViewContas
