@@ -56,7 +56,7 @@ Partial Public Class frm_mala_direta_novo
             clientes = Nothing
             ' Style 16 shows the critical icon. Style 64, used for success messages, shows the
             ' information icon.
-            MsgBox(ex.Message, 16, "Gw")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
     Public Sub ExcluiModeloEmail()
@@ -66,7 +66,7 @@ Partial Public Class frm_mala_direta_novo
             If IsNothing(dr) Then Exit Sub
             ' Style 260 is YesNo (4) plus DefaultButton2 (256), so No is the default button. A
             ' result of 7 means No.
-            If MsgBox("Você deseja realmente excluir este modelo:" & dr.Item("nome_modelo").ToString, 260, "Gw") = 7 Then Exit Sub
+            If MsgBox("Você deseja realmente excluir este modelo:" & dr.Item("nome_modelo").ToString, 260, "Gw") = MsgBoxResult.No Then Exit Sub
 
             clientes = New cls_cadastro_cliente
             clientes.MalaDireta.IdLojaCadastro = Idloja
@@ -79,10 +79,10 @@ Partial Public Class frm_mala_direta_novo
             ' disappears from the send list.
             Me.NovoModeloEtiqueta()
             ConfiguracaoSistema.Utilitarios.FocaFormulario(Me)
-            MsgBox("Operação concluída com sucesso!", 64, "Gw")
+            MsgBox("Operação concluída com sucesso!", MsgBoxStyle.Information, "Gw")
         Catch ex As Exception
             clientes = Nothing
-            MsgBox(ex.Message, 16, "Gw")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
     Public Sub NovoModeloEtiqueta()
@@ -94,7 +94,7 @@ Partial Public Class frm_mala_direta_novo
             Call CarregaModelosEmailCadastrados(False)
             Me.txtNomeModeloEmail.Focus()
         Catch ex As Exception
-            MsgBox(ex.Message, 16, "Gw")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
     Public Sub CarregaModeloEmailSelecionado()
@@ -123,7 +123,7 @@ Partial Public Class frm_mala_direta_novo
             Me.Enabled = True
             clientes = Nothing
             ConfiguracaoSistema.Utilitarios.FocaFormulario(Me)
-            MsgBox(ex.Message, 16, "Gw")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
     ''' <summary>
@@ -140,7 +140,7 @@ Partial Public Class frm_mala_direta_novo
                     Call CarregaConfigEmail()
             End Select
         Catch ex As Exception
-            MsgBox(ex.Message, 16, "Gw")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
 
@@ -164,20 +164,20 @@ Partial Public Class frm_mala_direta_novo
 
         Catch ex As Exception
             clientes = Nothing
-            MsgBox(ex.Message, 16, "Gw")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
     Public Sub EnviarEmailCliente()
         Try
 
             If Me.cboModeloCadastrados.Text = "" Then
-                MsgBox("Necessário selecionar o modelo do email!", 16, "Gw")
+                MsgBox("Necessário selecionar o modelo do email!", MsgBoxStyle.Critical, "Gw")
                 Me.cboModeloCadastrados.Focus()
                 Exit Sub
             End If
 
             If Trim(Me.txtAssuntoEmail.Text) = "" Then
-                MsgBox("Necessário informar o assunto,operação cancelada!", 16, "Gw")
+                MsgBox("Necessário informar o assunto,operação cancelada!", MsgBoxStyle.Critical, "Gw")
                 Me.txtAssuntoEmail.Focus()
                 Exit Sub
             End If
@@ -187,12 +187,12 @@ Partial Public Class frm_mala_direta_novo
             If Not Me.emailTeste Then
 
                 If Me.grdViewClientes.RowCount <= 0 Then
-                    MsgBox("Necessário seleconar os clientes,operação cancelada!", 16, "Gw")
+                    MsgBox("Necessário seleconar os clientes,operação cancelada!", MsgBoxStyle.Critical, "Gw")
                     Exit Sub
                 End If
 
                 If IsNothing(Me.grdViewClientes.GetFocusedDataRow) Then
-                    MsgBox("Necessário seleconar os clientes,operação cancelada!", 16, "Gw")
+                    MsgBox("Necessário seleconar os clientes,operação cancelada!", MsgBoxStyle.Critical, "Gw")
                     Exit Sub
                 End If
 
@@ -231,7 +231,7 @@ Partial Public Class frm_mala_direta_novo
             Me.utilitarios = Nothing
             Me.clientes = Nothing
             ConfiguracaoSistema.Utilitarios.FocaFormulario(Me)
-            MsgBox(ex.Message, 16, "Gw")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
     ''' <summary>
@@ -276,7 +276,7 @@ Partial Public Class frm_mala_direta_novo
             Me.btnEmailEnvio.Enabled = True
             Me.lblStatusEnvioEmail.Visibility = DevExpress.XtraBars.BarItemVisibility.Never
             MdlFuncoesGerais.utilDllGlobal.GravaErroGeral(ex, GwUtilitarios.ModuloSistema.Cadastro, True)
-            MsgBox(ex.Message, 16, "Gw")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
     ''' <summary>
@@ -324,7 +324,7 @@ Partial Public Class frm_mala_direta_novo
             End Select
 
         Catch ex As Exception
-            MsgBox(ex.Message, 16, "Gw")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
     Public Sub ConsultaCampanhas()
@@ -333,23 +333,23 @@ Partial Public Class frm_mala_direta_novo
             Select Case Me.cboOpcaoProcura.Text
                 Case "Período"
                     If Not IsDate(Me.dtpInicial.EditValue) Then
-                        MsgBox("Data inicial inválida!", 16, "Gw")
+                        MsgBox("Data inicial inválida!", MsgBoxStyle.Critical, "Gw")
                         Me.dtpInicial.Focus()
                         Exit Sub
                     End If
                     If Not IsDate(Me.dtpFinal.EditValue) Then
-                        MsgBox("Data final inválida!", 16, "Gw")
+                        MsgBox("Data final inválida!", MsgBoxStyle.Critical, "Gw")
                         Me.dtpFinal.Focus()
                         Exit Sub
                     End If
                     If CDate(Me.dtpInicial.EditValue) > CDate(Me.dtpFinal.EditValue) Then
-                        MsgBox("Data inicial superior a data final!", 16, "Gw")
+                        MsgBox("Data inicial superior a data final!", MsgBoxStyle.Critical, "Gw")
                         Me.dtpInicial.Focus()
                         Exit Sub
                     End If
                 Case "Nome", "Email", "Modelo", "Assunto", "Nome Operador"
                     If Trim(Me.txtCriterio.Text) = "" Then
-                        MsgBox("Necessário informar o critério!", 16, "Gw")
+                        MsgBox("Necessário informar o critério!", MsgBoxStyle.Critical, "Gw")
                         Me.txtCriterio.Focus()
                         Exit Sub
                     End If
@@ -357,12 +357,12 @@ Partial Public Class frm_mala_direta_novo
                 ' "-3" or "abc" are rejected.
                 Case "Nº Campanha"
                     If Not IsNumeric(Me.txtCriterio.Text) Then
-                        MsgBox("Necessário informar o numero da campanha!", 16, "Gw")
+                        MsgBox("Necessário informar o numero da campanha!", MsgBoxStyle.Critical, "Gw")
                         Me.txtCriterio.Focus()
                         Exit Sub
                     End If
                     If CDbl(Me.txtCriterio.Text) <= 0 Then
-                        MsgBox("Necessário informar o numero da campanha!", 16, "Gw")
+                        MsgBox("Necessário informar o numero da campanha!", MsgBoxStyle.Critical, "Gw")
                         Me.txtCriterio.Focus()
                         Exit Sub
                     End If
@@ -382,7 +382,7 @@ Partial Public Class frm_mala_direta_novo
 
         Catch ex As Exception
             clientes = Nothing
-            MsgBox(ex.Message, 16, "Gw")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
     Public Sub CarregaListagemCampanha()
@@ -412,7 +412,7 @@ Partial Public Class frm_mala_direta_novo
 
         Catch ex As Exception
             clientes = Nothing
-            MsgBox(ex.Message, 16, "Gw")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
 #End Region
@@ -441,13 +441,13 @@ Partial Public Class frm_mala_direta_novo
         Try
 
             If Not MdlFuncoesGerais.ValidaEmail(Me.txtRemetente.Text) Then
-                MsgBox("Email inválido!", 16, "Gw")
+                MsgBox("Email inválido!", MsgBoxStyle.Critical, "Gw")
                 Me.txtRemetente.Focus()
                 Return False
             End If
 
             If Me.txtsmtp.Text = "" Then
-                MsgBox("Provedor smtp inválido!", 16, "Gw")
+                MsgBox("Provedor smtp inválido!", MsgBoxStyle.Critical, "Gw")
                 Me.txtsmtp.Focus()
                 Return False
             End If
@@ -455,19 +455,19 @@ Partial Public Class frm_mala_direta_novo
             ' Checked before CInt below, so non-numeric text is rejected here instead of raising a
             ' conversion error. "587" passes, while "0" is rejected by the next check.
             If Not IsNumeric(Me.txtPortaSmtp.Text) Then
-                MsgBox("Porta smtp inválida!", 16, "Gw")
+                MsgBox("Porta smtp inválida!", MsgBoxStyle.Critical, "Gw")
                 Me.txtPortaSmtp.Focus()
                 Return False
             End If
 
             If CInt(Me.txtPortaSmtp.Text) <= 0 Then
-                MsgBox("Porta smtp inválida!", 16, "Gw")
+                MsgBox("Porta smtp inválida!", MsgBoxStyle.Critical, "Gw")
                 Me.txtPortaSmtp.Focus()
                 Return False
             End If
 
             If Trim(Me.txtSenhaEmail.Text) = "" Then
-                MsgBox("Senha smtp inválida!", 16, "Gw")
+                MsgBox("Senha smtp inválida!", MsgBoxStyle.Critical, "Gw")
                 Me.txtSenhaEmail.Focus()
                 Return False
             End If
@@ -486,12 +486,12 @@ Partial Public Class frm_mala_direta_novo
 
             clientes = Nothing
 
-            If mostrarMsg Then MsgBox("Operação concluída com sucesso!", 64, "Gw")
+            If mostrarMsg Then MsgBox("Operação concluída com sucesso!", MsgBoxStyle.Information, "Gw")
             Return True
 
         Catch ex As Exception
             clientes = Nothing
-            MsgBox(ex.Message, 16, "Gw")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Function
 #End Region
