@@ -177,7 +177,7 @@ Partial Public Class frm_orcamento
                     orcamento.Banco.IdBanco = CType(item("id").ToString, Integer)
                     ' A ticked row records the account for display, and an unticked one removes
                     ' it. Only the focused row is saved on each call.
-                    orcamento.Banco.GravaBanco = IIf(CType(item("gw_check").ToString, String) = "1", True, False)
+                    orcamento.Banco.GravaBanco = IIf(item("gw_check").ToString = "1", True, False)
                     orcamento.Banco.GravaExcluiBanco()
                 Catch ex As Exception
                     orcamento = Nothing
