@@ -35,11 +35,11 @@ Partial Public Class frm_mala_direta
             Dim dsdados As New DataSet
 
             Dim strmaster As String = "Operadores"
-            Dim stroperador As String = "Endereço"
-            Dim strcaixa As String = "Contato"
-            Dim strupgrades As String = "Documentos"
-            Dim strsaldo As String = "Financeiro"
-            Dim strsetor As String = "Datas"
+            Dim strEndereco As String = "Endereço"
+            Dim strContato As String = "Contato"
+            Dim strDocumentos As String = "Documentos"
+            Dim strFinanceiro As String = "Financeiro"
+            Dim strDatas As String = "Datas"
 
             ' The grid is detached and its columns cleared so that columns from the previous run
             ' do not stay when the new table is bound. If an error happens before binding, the
@@ -55,41 +55,41 @@ Partial Public Class frm_mala_direta
             vFuncionarios.Columns.Add("Setor", GetType(String))
             vFuncionarios.Columns.Add("Desabilitado", GetType(String))
 
-            Dim vCaixas As New System.Data.DataTable(stroperador)
-            vCaixas.Columns.Add("Código", GetType(Double))
-            vCaixas.Columns.Add("Cep", GetType(String))
-            vCaixas.Columns.Add("Endereço", GetType(String))
-            vCaixas.Columns.Add("Número", GetType(String))
-            vCaixas.Columns.Add("Complemento", GetType(String))
-            vCaixas.Columns.Add("Referência", GetType(String))
-            vCaixas.Columns.Add("Bairro", GetType(String))
-            vCaixas.Columns.Add("Cidade", GetType(String))
-            vCaixas.Columns.Add("Estado", GetType(String))
+            Dim vEnderecos As New System.Data.DataTable(strEndereco)
+            vEnderecos.Columns.Add("Código", GetType(Double))
+            vEnderecos.Columns.Add("Cep", GetType(String))
+            vEnderecos.Columns.Add("Endereço", GetType(String))
+            vEnderecos.Columns.Add("Número", GetType(String))
+            vEnderecos.Columns.Add("Complemento", GetType(String))
+            vEnderecos.Columns.Add("Referência", GetType(String))
+            vEnderecos.Columns.Add("Bairro", GetType(String))
+            vEnderecos.Columns.Add("Cidade", GetType(String))
+            vEnderecos.Columns.Add("Estado", GetType(String))
 
-            Dim vHistoricoMovimentos As New System.Data.DataTable(strcaixa)
-            vHistoricoMovimentos.Columns.Add("Código", GetType(Double))
-            vHistoricoMovimentos.Columns.Add("Tel. Fixo", GetType(String))
-            vHistoricoMovimentos.Columns.Add("Tel. Celular", GetType(String))
-            vHistoricoMovimentos.Columns.Add("E-mail", GetType(String))
+            Dim vContatos As New System.Data.DataTable(strContato)
+            vContatos.Columns.Add("Código", GetType(Double))
+            vContatos.Columns.Add("Tel. Fixo", GetType(String))
+            vContatos.Columns.Add("Tel. Celular", GetType(String))
+            vContatos.Columns.Add("E-mail", GetType(String))
 
-            Dim vUpgrades As New System.Data.DataTable(strupgrades)
-            vUpgrades.Columns.Add("Código", GetType(Double))
-            vUpgrades.Columns.Add("CPF", GetType(String))
-            vUpgrades.Columns.Add("RG", GetType(String))
-            vUpgrades.Columns.Add("Carteira Profissional", GetType(String))
+            Dim vDocumentos As New System.Data.DataTable(strDocumentos)
+            vDocumentos.Columns.Add("Código", GetType(Double))
+            vDocumentos.Columns.Add("CPF", GetType(String))
+            vDocumentos.Columns.Add("RG", GetType(String))
+            vDocumentos.Columns.Add("Carteira Profissional", GetType(String))
 
-            Dim vSaldoAtual As New System.Data.DataTable(strsaldo)
-            vSaldoAtual.Columns.Add("Código", GetType(Double))
-            vSaldoAtual.Columns.Add("Cargo", GetType(String))
-            vSaldoAtual.Columns.Add("Salário/Prolabore", GetType(Double))
-            vSaldoAtual.Columns.Add("Comissão", GetType(String))
-            vSaldoAtual.Columns.Add("Pontos", GetType(Double))
-            vSaldoAtual.Columns.Add("Plano 1", GetType(String))
-            vSaldoAtual.Columns.Add("Plano 2", GetType(String))
-            vSaldoAtual.Columns.Add("Plano 3", GetType(String))
-            vSaldoAtual.Columns.Add("Plano 4", GetType(String))
+            Dim vFinanceiro As New System.Data.DataTable(strFinanceiro)
+            vFinanceiro.Columns.Add("Código", GetType(Double))
+            vFinanceiro.Columns.Add("Cargo", GetType(String))
+            vFinanceiro.Columns.Add("Salário/Prolabore", GetType(Double))
+            vFinanceiro.Columns.Add("Comissão", GetType(String))
+            vFinanceiro.Columns.Add("Pontos", GetType(Double))
+            vFinanceiro.Columns.Add("Plano 1", GetType(String))
+            vFinanceiro.Columns.Add("Plano 2", GetType(String))
+            vFinanceiro.Columns.Add("Plano 3", GetType(String))
+            vFinanceiro.Columns.Add("Plano 4", GetType(String))
 
-            Dim vDatasAdicionais As New System.Data.DataTable(strsetor)
+            Dim vDatasAdicionais As New System.Data.DataTable(strDatas)
             vDatasAdicionais.Columns.Add("Código", GetType(Double))
             vDatasAdicionais.Columns.Add("Data de Nascimento", GetType(Date))
             vDatasAdicionais.Columns.Add("Data de Admissão", GetType(Date))
@@ -97,7 +97,7 @@ Partial Public Class frm_mala_direta
             ' The order added here fixes the table indexes: Tables(1) to Tables(5) in the
             ' PopulateColumns calls below rely on Endereço, Contato, Documentos, Financeiro, Datas
             ' in this order.
-            dsdados.Tables.AddRange(New System.Data.DataTable() {vFuncionarios, vCaixas, vHistoricoMovimentos, vUpgrades, vSaldoAtual, vDatasAdicionais})
+            dsdados.Tables.AddRange(New System.Data.DataTable() {vFuncionarios, vEnderecos, vContatos, vDocumentos, vFinanceiro, vDatasAdicionais})
 
             Dim linhadadosadd As DataRow = vFuncionarios.NewRow
 
@@ -297,7 +297,7 @@ Partial Public Class frm_mala_direta
                     End If
                     vFuncionarios.Rows.Add(linhadadosadd)
 
-                    linhadadosadd = vCaixas.NewRow
+                    linhadadosadd = vEnderecos.NewRow
                     linhadadosadd.Item("Código") = RsTabela.Item("codigo")
                     linhadadosadd.Item("Cep") = RsTabela.Item("cep")
                     linhadadosadd.Item("Endereço") = RsTabela.Item("endereco")
@@ -307,23 +307,23 @@ Partial Public Class frm_mala_direta
                     linhadadosadd.Item("Bairro") = RsTabela.Item("bairro")
                     linhadadosadd.Item("Cidade") = RsTabela.Item("cidade")
                     linhadadosadd.Item("Estado") = RsTabela.Item("estado")
-                    vCaixas.Rows.Add(linhadadosadd)
+                    vEnderecos.Rows.Add(linhadadosadd)
 
-                    linhadadosadd = vHistoricoMovimentos.NewRow
+                    linhadadosadd = vContatos.NewRow
                     linhadadosadd.Item("Código") = RsTabela.Item("codigo")
                     linhadadosadd.Item("Tel. Fixo") = RsTabela.Item("telfixo")
                     linhadadosadd.Item("Tel. Celular") = RsTabela.Item("celular")
                     linhadadosadd.Item("E-mail") = RsTabela.Item("email")
-                    vHistoricoMovimentos.Rows.Add(linhadadosadd)
+                    vContatos.Rows.Add(linhadadosadd)
 
-                    linhadadosadd = vUpgrades.NewRow
+                    linhadadosadd = vDocumentos.NewRow
                     linhadadosadd.Item("Código") = RsTabela.Item("codigo")
                     linhadadosadd.Item("CPF") = RsTabela.Item("cpf")
                     linhadadosadd.Item("RG") = RsTabela.Item("rg")
                     linhadadosadd.Item("Carteira Profissional") = RsTabela.Item("carteira")
-                    vUpgrades.Rows.Add(linhadadosadd)
+                    vDocumentos.Rows.Add(linhadadosadd)
 
-                    linhadadosadd = vSaldoAtual.NewRow
+                    linhadadosadd = vFinanceiro.NewRow
                     linhadadosadd.Item("Código") = RsTabela.Item("codigo")
                     linhadadosadd.Item("Cargo") = RsTabela.Item("funcao")
                     linhadadosadd.Item("Salário/Prolabore") = RsTabela.Item("salario")
@@ -333,7 +333,7 @@ Partial Public Class frm_mala_direta
                     linhadadosadd.Item("Plano 2") = RsTabela.Item("plano2")
                     linhadadosadd.Item("Plano 3") = RsTabela.Item("plano3")
                     linhadadosadd.Item("Plano 4") = RsTabela.Item("plano4")
-                    vSaldoAtual.Rows.Add(linhadadosadd)
+                    vFinanceiro.Rows.Add(linhadadosadd)
 
                     linhadadosadd = vDatasAdicionais.NewRow
                     linhadadosadd.Item("Código") = RsTabela.Item("codigo")
@@ -352,37 +352,37 @@ Partial Public Class frm_mala_direta
             ' foreign key on the detail one. Repeated codes therefore load without throwing. Each
             ' relation is named after its detail table, and that same name is used for its
             ' LevelTree node below; the two names must match for a tab to attach to its relation.
-            Dim dr1 As DataRelation = New DataRelation(stroperador,
+            Dim dr1 As DataRelation = New DataRelation(strEndereco,
                                            New DataColumn() {dsdados.Tables(strmaster).Columns(0)},
-                                           New DataColumn() {dsdados.Tables(stroperador).Columns(0)},
+                                           New DataColumn() {dsdados.Tables(strEndereco).Columns(0)},
                                            False)
 
             dsdados.Relations.Add(dr1)
 
-            Dim dr2 As DataRelation = New DataRelation(strcaixa,
+            Dim dr2 As DataRelation = New DataRelation(strContato,
                                           New DataColumn() {dsdados.Tables(strmaster).Columns(0)},
-                                          New DataColumn() {dsdados.Tables(strcaixa).Columns(0)},
+                                          New DataColumn() {dsdados.Tables(strContato).Columns(0)},
                                           False)
 
             dsdados.Relations.Add(dr2)
 
-            Dim dr3 As DataRelation = New DataRelation(strupgrades,
+            Dim dr3 As DataRelation = New DataRelation(strDocumentos,
                                           New DataColumn() {dsdados.Tables(strmaster).Columns(0)},
-                                          New DataColumn() {dsdados.Tables(strupgrades).Columns(0)},
+                                          New DataColumn() {dsdados.Tables(strDocumentos).Columns(0)},
                                           False)
 
             dsdados.Relations.Add(dr3)
 
-            Dim dr4 As DataRelation = New DataRelation(strsaldo,
+            Dim dr4 As DataRelation = New DataRelation(strFinanceiro,
                                           New DataColumn() {dsdados.Tables(strmaster).Columns(0)},
-                                          New DataColumn() {dsdados.Tables(strsaldo).Columns(0)},
+                                          New DataColumn() {dsdados.Tables(strFinanceiro).Columns(0)},
                                           False)
 
             dsdados.Relations.Add(dr4)
 
-            Dim dr5 As DataRelation = New DataRelation(strsetor,
+            Dim dr5 As DataRelation = New DataRelation(strDatas,
                                           New DataColumn() {dsdados.Tables(strmaster).Columns(0)},
-                                          New DataColumn() {dsdados.Tables(strsetor).Columns(0)},
+                                          New DataColumn() {dsdados.Tables(strDatas).Columns(0)},
                                           False)
 
             dsdados.Relations.Add(dr5)
@@ -434,12 +434,12 @@ Partial Public Class frm_mala_direta
 
             ' Add a tab for each level.
             Dim node1 As DevExpress.XtraGrid.GridLevelNode =
-                GridControl1.LevelTree.Nodes.Add(stroperador, gv1)
+                GridControl1.LevelTree.Nodes.Add(strEndereco, gv1)
             Dim node2 As DevExpress.XtraGrid.GridLevelNode =
-                GridControl1.LevelTree.Nodes.Add(strcaixa, gv2)
-            Dim node3 As DevExpress.XtraGrid.GridLevelNode = GridControl1.LevelTree.Nodes.Add(strupgrades, gv3)
-            Dim node4 As DevExpress.XtraGrid.GridLevelNode = GridControl1.LevelTree.Nodes.Add(strsaldo, gv4)
-            Dim node5 As DevExpress.XtraGrid.GridLevelNode = GridControl1.LevelTree.Nodes.Add(strsetor, gv5)
+                GridControl1.LevelTree.Nodes.Add(strContato, gv2)
+            Dim node3 As DevExpress.XtraGrid.GridLevelNode = GridControl1.LevelTree.Nodes.Add(strDocumentos, gv3)
+            Dim node4 As DevExpress.XtraGrid.GridLevelNode = GridControl1.LevelTree.Nodes.Add(strFinanceiro, gv4)
+            Dim node5 As DevExpress.XtraGrid.GridLevelNode = GridControl1.LevelTree.Nodes.Add(strDatas, gv5)
 
             ' Set properties for each view.
             With gv1
