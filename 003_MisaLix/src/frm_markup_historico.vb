@@ -64,16 +64,16 @@ Public Class frm_markup_historico
         c.OptionsColumn.AllowEdit = False
 
 
-        Dim TbVendas1 As New System.Data.DataTable
-        TbVendas1.Columns.Add("Nº Markup", GetType(Double))
+        Dim tbHistorico As New System.Data.DataTable
+        tbHistorico.Columns.Add("Nº Markup", GetType(Double))
         ' The DataTable columns must match the grid fields by name, and their order must match the
         ' positional Rows.Add calls below. "Nº Markup Alterado" exists only in the undone view.
         If Me.chkdesfeito.Checked = True Then
-            TbVendas1.Columns.Add("Nº Markup Alterado", GetType(Double))
+            tbHistorico.Columns.Add("Nº Markup Alterado", GetType(Double))
         End If
-        TbVendas1.Columns.Add("Id Loja", GetType(Double))
-        TbVendas1.Columns.Add("Operador", GetType(String))
-        TbVendas1.Columns.Add("Data")
+        tbHistorico.Columns.Add("Id Loja", GetType(Double))
+        tbHistorico.Columns.Add("Operador", GetType(String))
+        tbHistorico.Columns.Add("Data")
 
         If Me.chkdesfeito.Checked = True Then
             ' Grouping by numero_markup gives one line per batch, taken from one of its product
@@ -92,13 +92,13 @@ Public Class frm_markup_historico
                     If Me.chkdesfeito.Checked = True Then
                         ' Five values in the undone view and four otherwise, matching the columns
                         ' built above.
-                        TbVendas1.Rows.Add(RsTabela.Item("numero_markup"),
+                        tbHistorico.Rows.Add(RsTabela.Item("numero_markup"),
                                            RsTabela.Item("numero_markup_anterior"),
                                            RsTabela.Item("idloja"),
                                            RsTabela.Item("nome_operador"),
                                            RsTabela.Item("datahora"))
                     Else
-                    TbVendas1.Rows.Add(RsTabela.Item("numero_markup"),
+                    tbHistorico.Rows.Add(RsTabela.Item("numero_markup"),
                                        RsTabela.Item("idloja"),
                                        RsTabela.Item("nome_operador"),
                                        RsTabela.Item("datahora"))
@@ -108,7 +108,7 @@ Public Class frm_markup_historico
             End If
         End With
         RsTabela.Close()
-        Me.grdcontrol.DataSource = TbVendas1
+        Me.grdcontrol.DataSource = tbHistorico
         Me.GridView1.OptionsView.ShowGroupPanel = False
         TryCast(Me.grdcontrol.FocusedView, DevExpress.XtraGrid.Views.Grid.GridView).BestFitColumns()
         Me.prgbar2.Links(0).Visible = False
@@ -175,11 +175,11 @@ trataerro:
         c.DisplayFormat.FormatString = "{0:c2}"
         c.UnboundType = DevExpress.Data.UnboundColumnType.Decimal
 
-        Dim TbVendas1 As New System.Data.DataTable
-        TbVendas1.Columns.Add("Código", GetType(Double))
-        TbVendas1.Columns.Add("Descrição", GetType(String))
-        TbVendas1.Columns.Add("Valor Anterior", GetType(Double))
-        TbVendas1.Columns.Add("Valor Alterado", GetType(Double))
+        Dim tbHistorico As New System.Data.DataTable
+        tbHistorico.Columns.Add("Código", GetType(Double))
+        tbHistorico.Columns.Add("Descrição", GetType(String))
+        tbHistorico.Columns.Add("Valor Anterior", GetType(Double))
+        tbHistorico.Columns.Add("Valor Alterado", GetType(Double))
         ' The caller only passes a value that passed IsNumeric.
         Sql = "select * from gw_markup_alteracao where numero_markup='" & NumeroMarkup & "'"
         RealizaConecaoMysql(Sql)
@@ -187,7 +187,7 @@ trataerro:
             If .HasRows Then
                 While .Read
                     My.Application.DoEvents()
-                    TbVendas1.Rows.Add(RsTabela.Item("codigo_produto"),
+                    tbHistorico.Rows.Add(RsTabela.Item("codigo_produto"),
                                        RsTabela.Item("descricao"),
                                        RsTabela.Item("valor_anterior"),
                                        RsTabela.Item("valor_alterado"))
@@ -195,7 +195,7 @@ trataerro:
             End If
         End With
         RsTabela.Close()
-        Me.GridControl1.DataSource = TbVendas1
+        Me.GridControl1.DataSource = tbHistorico
         Me.GridView2.OptionsView.ShowGroupPanel = False
         TryCast(Me.GridControl1.FocusedView, DevExpress.XtraGrid.Views.Grid.GridView).BestFitColumns()
         Me.prgbar2.Links(0).Visible = False
