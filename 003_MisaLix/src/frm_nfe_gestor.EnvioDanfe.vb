@@ -9,7 +9,7 @@ Partial Public Class frm_nfe_gestor
             If grdViewNfe.RowCount > 0 Then
 
                 txtCriterioProcura.Focus()
-                Dim crt As Integer = 0
+                Dim totalSelecionadas As Integer = 0
                 Dim numctr As String = ""
                 For i As Integer = 0 To grdViewNfe.RowCount - 1
                     ' A row counts as selected only when its Check cell reads exactly "1".
@@ -21,7 +21,7 @@ Partial Public Class frm_nfe_gestor
                         Else
                             numctr = numctr & "|" & grdViewNfe.GetRowCellValue(i, "Nº Ctrl").ToString
                         End If
-                        crt = crt + 1
+                        totalSelecionadas = totalSelecionadas + 1
                     End If
                 Next
 
@@ -29,7 +29,7 @@ Partial Public Class frm_nfe_gestor
 
                 ' Exits before the form is disabled or the progress bar opens, so nothing needs
                 ' undoing here.
-                If crt <= 0 Then
+                If totalSelecionadas <= 0 Then
                     MsgBox("Necessário selecionar pelo menos 1 nota fiscal,operação cancelada!", MsgBoxStyle.Critical, "Gw")
                     Exit Sub
                 End If
@@ -104,7 +104,7 @@ Partial Public Class frm_nfe_gestor
             If grdViewNfe.RowCount > 0 Then
 
                 txtCriterioProcura.Focus()
-                Dim crt As Integer = 0
+                Dim totalSelecionadas As Integer = 0
                 Dim numctr As String = ""
                 For i As Integer = 0 To grdViewNfe.RowCount - 1
                     If grdViewNfe.GetRowCellValue(i, "Check").ToString = "1" Then
@@ -113,13 +113,13 @@ Partial Public Class frm_nfe_gestor
                         Else
                             numctr = numctr & "|" & grdViewNfe.GetRowCellValue(i, "Nº Ctrl").ToString
                         End If
-                        crt = crt + 1
+                        totalSelecionadas = totalSelecionadas + 1
                     End If
                 Next
 
                 grdViewNfe.Focus()
 
-                If crt <= 0 Then
+                If totalSelecionadas <= 0 Then
                     MsgBox("Necessário selecionar pelo menos 1 nota fiscal,operação cancelada!", MsgBoxStyle.Critical, "Gw")
                     Exit Sub
                 End If
@@ -368,11 +368,11 @@ Partial Public Class frm_nfe_gestor
             If e.RowHandle < 0 Then
                 Exit Sub
             End If
-            Dim dpe As String = grdViewNfe.GetRowCellValue(e.RowHandle, "Excluída").ToString
+            Dim excluida As String = grdViewNfe.GetRowCellValue(e.RowHandle, "Excluída").ToString
 
             ' Only the exact text "SIM" marks a deleted invoice. Such rows are painted white on
             ' dark red.
-            If dpe = "SIM" Then
+            If excluida = "SIM" Then
                 e.Appearance.BackColor = Color.DarkRed
                 e.Appearance.ForeColor = Color.White
             End If
