@@ -28,9 +28,9 @@ Partial Public Class frm_mala_direta
             Loop
         End If
         If numero_campanha <> 0 Then
-            Dim resultado4 As New DialogResult
-            resultado4 = MessageBox.Show("O Modelo já esta cadastrado em uma ou mais campanha(s), deseja excluir juntamente com a(s) campanha(s)?", "Gw", MessageBoxButtons.YesNo)
-            If resultado4 = DialogResult.No Then Exit Sub
+            Dim resposta As New DialogResult
+            resposta = MessageBox.Show("O Modelo já esta cadastrado em uma ou mais campanha(s), deseja excluir juntamente com a(s) campanha(s)?", "Gw", MessageBoxButtons.YesNo)
+            If resposta = DialogResult.No Then Exit Sub
             ' The model is flagged first, then each campaign that uses it. Rows are flagged, never
             ' removed.
             Sql = "update gw_maladireta_modelo set excluido=1 where id='" & MySqlHelper.EscapeString(txtId.Text) & "'"
