@@ -304,9 +304,9 @@ Trata_Erro:
         End With
         ' The suggested time is one hour from now, which is past the 15-minute daily limit. For
         ' example, 14:20 becomes 15:20.
-        Dim horarioa As System.DateTime = System.DateTime.Now
-        horarioa = horarioa.AddHours(1)
-        txtHorario.Text = FormatDateTime(horarioa, DateFormat.ShortTime)
+        Dim horario As System.DateTime = System.DateTime.Now
+        horario = horario.AddHours(1)
+        txtHorario.Text = FormatDateTime(horario, DateFormat.ShortTime)
     End Sub
 
     Private Sub GridView4_DoubleClick(sender As Object, e As System.EventArgs) Handles GridView4.DoubleClick
