@@ -492,7 +492,7 @@ trataerro:
             btnComprar.Visible = False
             txtAtaSaldo.Visible = False
             lblAviso.Visible = True
-            StrTipoEnvio = 0
+            TipoEnvio = 0
         Else
             buscaConfigProvedorGW()
             txtSaldoEnvio.Visible = True
@@ -500,7 +500,7 @@ trataerro:
             btnComprar.Visible = True
             txtAtaSaldo.Visible = True
             lblAviso.Visible = False
-            StrTipoEnvio = 1
+            TipoEnvio = 1
         End If
     End Sub
 

@@ -224,7 +224,7 @@ TrataErro:
             End If
 
 
-            If StrTipoEnvio = 1 Then 'se for 1 ele não é personaliado 
+            If TipoEnvio = 1 Then 'se for 1 ele não é personaliado 
                 If GridView2.RowCount > txtSaldoEnvio.Text Then
                     MsgBox("Salso de Envio Insuficiente, adquira mais saldo para a criação da campanha!", MsgBoxStyle.Critical, "Gw")
                     Exit Sub

@@ -127,9 +127,9 @@ Partial Public Class frm_mala_direta
     Private StrRemetenteEmail As String
     Private StrRemetenteNome As String
     ''' <summary>
-    ''' StrTipoEnvio holds an Int32 despite its prefix, and it starts at 0.
+    ''' TipoEnvio holds an Int32, and it starts at 0.
     ''' </summary>
-    Private StrTipoEnvio As Int32 = 0
+    Private TipoEnvio As Int32 = 0
 
 #Region "Etiqueta"
     ''' <summary>
