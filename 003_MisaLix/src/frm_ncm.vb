@@ -17,7 +17,7 @@ Public Class frm_ncm
     ''' GravarNcm never sets IdLojaCadastro.
     ''' </summary>
     Private Ncm As New cls_Ncm
-    Private utilitarioas As New cls_utilitarios
+    Private utilitarios As New cls_utilitarios
     Private Sub GravarNcm()
         Try
             If Not IsNumeric(txtNcm.Text) Then
@@ -146,10 +146,10 @@ Public Class frm_ncm
             ' The form stays disabled while the progress bar is up, so no save or delete can start
             ' during the load.
             Me.Enabled = False
-            utilitarioas.BarraProgressoInicializa(Me)
-            grdControlNcm.DataSource = Ncm.CarregaListaGrid(utilitarioas)
+            utilitarios.BarraProgressoInicializa(Me)
+            grdControlNcm.DataSource = Ncm.CarregaListaGrid(utilitarios)
             grdViewNcm.BestFitColumns()
-            utilitarioas.BarraProgressoFecha()
+            utilitarios.BarraProgressoFecha()
             ' The caption shows the visible row count, e.g. "Ncm total 42".
             Me.Text = "Ncm total " & grdViewNcm.RowCount
             Me.Enabled = True
