@@ -54,8 +54,6 @@ Partial Public Class frm_mala_direta_novo
 
         Catch ex As Exception
             clientes = Nothing
-            ' Style 16 shows the critical icon. Style 64, used for success messages, shows the
-            ' information icon.
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
@@ -64,9 +62,7 @@ Partial Public Class frm_mala_direta_novo
             If Me.grdViewModelos.RowCount <= 0 Then Exit Sub
             Dim dr As DataRow = Me.grdViewModelos.GetFocusedDataRow
             If IsNothing(dr) Then Exit Sub
-            ' Style 260 is YesNo (4) plus DefaultButton2 (256), so No is the default button. A
-            ' result of 7 means No.
-            If MsgBox("Você deseja realmente excluir este modelo:" & dr.Item("nome_modelo").ToString, 260, "Gw") = MsgBoxResult.No Then Exit Sub
+            If MsgBox("Você deseja realmente excluir este modelo:" & dr.Item("nome_modelo").ToString, MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Gw") = MsgBoxResult.No Then Exit Sub
 
             clientes = New cls_cadastro_cliente
             clientes.MalaDireta.IdLojaCadastro = Idloja
