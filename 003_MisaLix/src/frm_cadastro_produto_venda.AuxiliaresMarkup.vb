@@ -168,7 +168,7 @@ Partial Public Class frm_cadastro_produto_venda
             Produto.CodigoProduto = txtCodigo.Text
             Produto.IdLojaCadastro = idloja
             If Produto.ExisteProduto = False Then
-                MsgBox("Este código não esta cadastrado,operação cancelada!", 16, "Gw")
+                MsgBox("Este código não esta cadastrado,operação cancelada!", MsgBoxStyle.Critical, "Gw")
                 txtCodigo.Focus()
                 Exit Sub
             End If
@@ -193,11 +193,11 @@ Partial Public Class frm_cadastro_produto_venda
                     ' again if a criterion is still typed, so the grid matches the search box
                     ' after the delete.
                     ProcuraProdutoFiltro()
-                    MsgBox("Operação concluída com sucesso!", 64, "Gw")
+                    MsgBox("Operação concluída com sucesso!", MsgBoxStyle.Information, "Gw")
                 Catch ex As Exception
                     ' Errors from the delete are shown to the user rather than logged, and the
                     ' screen is not refreshed.
-                    MsgBox(ex.Message, 16, "Gw")
+                    MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
                     Exit Sub
                 End Try
             End If
