@@ -55,7 +55,7 @@ Partial Public Class frm_email
     Private Sub GravaFavorito()
         If Not VerificaEmailRementente() Then Exit Sub
         GravaFavoritoSetor("Compras Conteúdo", txtCorpoEmail.Text, txtRementente.Text, "0")
-        MsgBox("Favorito gravado com sucesso!", 64, "Gw")
+        MsgBox("Favorito gravado com sucesso!", MsgBoxStyle.Information, "Gw")
     End Sub
 
     Private Sub GravaFavoritoSetor(ByVal setor As String, ByVal conteudo As String, ByVal email As String, ByVal codigoFornecedor As String)
@@ -88,12 +88,12 @@ Partial Public Class frm_email
     Private Sub EnviarEmail()
         Try
             If Not VerificaGridFornecedor() Then
-                MsgBox("Nenhum fornecedor selecionado para o envio.", 16, "Gw")
+                MsgBox("Nenhum fornecedor selecionado para o envio.", MsgBoxStyle.Critical, "Gw")
                 Exit Sub
             End If
             If Not VerificaEmailRementente() Then Exit Sub
             If FormChamaEmail = "COTACAO" AndAlso Not txtCorpoEmail.Text.Contains("{LINK PARA PREENCHIMENTO}") Then
-                MsgBox("O corpo do email deve conter a chave {LINK PARA PREENCHIMENTO}.", 16, "Gw")
+                MsgBox("O corpo do email deve conter a chave {LINK PARA PREENCHIMENTO}.", MsgBoxStyle.Critical, "Gw")
                 txtCorpoEmail.Focus()
                 Exit Sub
             End If
@@ -119,10 +119,10 @@ Partial Public Class frm_email
                 enviados += 1
             Next
             cotacao = Nothing
-            MsgBox(enviados & " email(s) enviado(s) com sucesso!", 64, "Gw")
+            MsgBox(enviados & " email(s) enviado(s) com sucesso!", MsgBoxStyle.Information, "Gw")
             CarregaInformacoesCotacaoEnviadas()
         Catch ex As Exception
-            MsgBox("Ocorreu um erro interno no sistema segue sua descrição:" & vbNewLine & ex.Message & vbNewLine & ".", 16, "Gw")
+            MsgBox("Ocorreu um erro interno no sistema segue sua descrição:" & vbNewLine & ex.Message & vbNewLine & ".", MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
 
