@@ -46,7 +46,7 @@ Partial Public Class frm_email
             End If
         Catch ex As Exception
             ' 16 shows the critical icon. Errors are reported and the body may stay partly filled.
-            MsgBox("Ocorreu um erro interno no sistema segue sua descrição:" & vbNewLine & Err.Description & vbNewLine & ".", 16, "Gw")
+            MsgBox("Ocorreu um erro interno no sistema segue sua descrição:" & vbNewLine & Err.Description & vbNewLine & ".", MsgBoxStyle.Critical, "Gw")
             Exit Sub
         End Try
     End Sub
@@ -56,7 +56,7 @@ Partial Public Class frm_email
             Dim processoVerificacao As Boolean
 
             ' 260 is Yes/No with No as the default button, and 6 is Yes. Declining does nothing.
-            If MsgBox("Você confirma a verificação do preenchimento das cotações?", 260, "Gw") = 6 Then
+            If MsgBox("Você confirma a verificação do preenchimento das cotações?", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Gw") = MsgBoxResult.Yes Then
                 If IsNothing(cotacao) Then cotacao = New cls_compras_cotacao_email
                 If IsNothing(utilitarios) Then utilitarios = New cls_utilitarios
 
@@ -70,7 +70,7 @@ Partial Public Class frm_email
                 Try
                     processoVerificacao = cotacao.VerificaPreenchimentoCotacao
                     If processoVerificacao = True Then
-                        MsgBox("Foram encontrada(s) cotações,operação concluída com sucesso!", 64, "Gw")
+                        MsgBox("Foram encontrada(s) cotações,operação concluída com sucesso!", MsgBoxStyle.Information, "Gw")
                     End If
 
                     ' Order matters: products are loaded for the focused row of
@@ -79,7 +79,7 @@ Partial Public Class frm_email
                     CarregaInformacoesPreenchidas()
                     CarregaProdutosPreenchidos()
                 Catch ex As Exception
-                    MsgBox(ex.Message, 16, "Gw")
+                    MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
                 End Try
                 utilitarios.BarraProgressoFecha()
                 Me.Enabled = True
@@ -132,7 +132,7 @@ Partial Public Class frm_email
             Next
             Return fornecedorSelecionado
         Catch ex As Exception
-            MsgBox("Ocorreu um erro interno no sistema segue sua descrição:" & vbNewLine & Err.Description & vbNewLine & ".", 16, "Gw")
+            MsgBox("Ocorreu um erro interno no sistema segue sua descrição:" & vbNewLine & Err.Description & vbNewLine & ".", MsgBoxStyle.Critical, "Gw")
             Exit Function
         End Try
     End Function
@@ -147,7 +147,7 @@ Partial Public Class frm_email
             End If
             Return True
         Catch ex As Exception
-            MsgBox("Ocorreu um erro interno no sistema segue sua descrição:" & vbNewLine & Err.Description & vbNewLine & ".", 16, "Gw")
+            MsgBox("Ocorreu um erro interno no sistema segue sua descrição:" & vbNewLine & Err.Description & vbNewLine & ".", MsgBoxStyle.Critical, "Gw")
             Exit Function
         End Try
     End Function
@@ -158,7 +158,7 @@ Partial Public Class frm_email
             ' ValidaFornecedorEnviarEmail.
             Return True
         Catch ex As Exception
-            MsgBox("Ocorreu um erro interno no sistema segue sua descrição:" & vbNewLine & Err.Description & vbNewLine & ".", 16, "Gw")
+            MsgBox("Ocorreu um erro interno no sistema segue sua descrição:" & vbNewLine & Err.Description & vbNewLine & ".", MsgBoxStyle.Critical, "Gw")
             Exit Function
         End Try
     End Function
@@ -190,7 +190,7 @@ Partial Public Class frm_email
                 End If
             End If
         Catch ex As Exception
-            MsgBox("Ocorreu um erro interno no sistema segue sua descrição:" & vbNewLine & Err.Description & vbNewLine & ".", 16, "Gw")
+            MsgBox("Ocorreu um erro interno no sistema segue sua descrição:" & vbNewLine & Err.Description & vbNewLine & ".", MsgBoxStyle.Critical, "Gw")
             Exit Sub
         End Try
     End Sub
@@ -217,7 +217,7 @@ Partial Public Class frm_email
                 End If
             End If
         Catch ex As Exception
-            MsgBox("Ocorreu um erro interno no sistema segue sua descrição:" & vbNewLine & Err.Description & vbNewLine & ".", 16, "Gw")
+            MsgBox("Ocorreu um erro interno no sistema segue sua descrição:" & vbNewLine & Err.Description & vbNewLine & ".", MsgBoxStyle.Critical, "Gw")
             Exit Sub
         End Try
     End Sub
@@ -228,7 +228,7 @@ Partial Public Class frm_email
             ' kept after construction.
             Dim ContatoFornecedor As New cls_cadastro_contato(Idloja, SetorCadastroContatos.Fornecedores, codigoFornecedor, 0, Trim(RemoveAcentos(UCase(NomeVendedor))), "", "", "", "COMPRAS", Trim(RemoveAcentos(UCase(EmailFornecedor))), "")
         Catch ex As Exception
-            MsgBox("Ocorreu um erro interno no sistema segue sua descrição:" & vbNewLine & Err.Description & vbNewLine & ".", 16, "Gw")
+            MsgBox("Ocorreu um erro interno no sistema segue sua descrição:" & vbNewLine & Err.Description & vbNewLine & ".", MsgBoxStyle.Critical, "Gw")
             Exit Sub
         End Try
     End Sub
@@ -238,7 +238,7 @@ Partial Public Class frm_email
             ' Each failed check names the supplier, focuses the grid and stops at the first
             ' missing value.
             If IsDBNull(grdViewFornecedoresCotacao.GetRowCellValue(linha, "Vendedor")) = True Then
-                MsgBox("Nome do vendedor do Fornecedor " & grdViewFornecedoresCotacao.GetRowCellValue(linha, "Fornecedor") & " não informado.", 16, "Gw")
+                MsgBox("Nome do vendedor do Fornecedor " & grdViewFornecedoresCotacao.GetRowCellValue(linha, "Fornecedor") & " não informado.", MsgBoxStyle.Critical, "Gw")
                 grdViewFornecedoresCotacao.Focus()
                 Return False
             End If
@@ -246,25 +246,25 @@ Partial Public Class frm_email
             ' The DBNull check above must come first: in late binding, comparing a DBNull cell
             ' with "" raises an error instead of returning False.
             If grdViewFornecedoresCotacao.GetRowCellValue(linha, "Vendedor") = "" Then
-                MsgBox("Nome do vendedor do Fornecedor " & grdViewFornecedoresCotacao.GetRowCellValue(linha, "Fornecedor") & " não informado.", 16, "Gw")
+                MsgBox("Nome do vendedor do Fornecedor " & grdViewFornecedoresCotacao.GetRowCellValue(linha, "Fornecedor") & " não informado.", MsgBoxStyle.Critical, "Gw")
                 grdViewFornecedoresCotacao.Focus()
                 Return False
             End If
 
             If IsDBNull(grdViewFornecedoresCotacao.GetRowCellValue(linha, "Email")) = True Then
-                MsgBox("E-mail do Fornecedor " & grdViewFornecedoresCotacao.GetRowCellValue(linha, "Fornecedor") & " não informado.", 16, "Gw")
+                MsgBox("E-mail do Fornecedor " & grdViewFornecedoresCotacao.GetRowCellValue(linha, "Fornecedor") & " não informado.", MsgBoxStyle.Critical, "Gw")
                 grdViewFornecedoresCotacao.Focus()
                 Return False
             End If
 
             If grdViewFornecedoresCotacao.GetRowCellValue(linha, "Email") = "" Then
-                MsgBox("E-Mail do Fornecedor " & grdViewFornecedoresCotacao.GetRowCellValue(linha, "Fornecedor") & " não informado.", 16, "Gw")
+                MsgBox("E-Mail do Fornecedor " & grdViewFornecedoresCotacao.GetRowCellValue(linha, "Fornecedor") & " não informado.", MsgBoxStyle.Critical, "Gw")
                 grdViewFornecedoresCotacao.Focus()
                 Return False
             End If
             Return True
         Catch ex As Exception
-            MsgBox("Ocorreu um erro interno no sistema segue sua descrição:" & vbNewLine & Err.Description & vbNewLine & ".", 16, "Gw")
+            MsgBox("Ocorreu um erro interno no sistema segue sua descrição:" & vbNewLine & Err.Description & vbNewLine & ".", MsgBoxStyle.Critical, "Gw")
             Exit Function
         End Try
     End Function
@@ -279,7 +279,7 @@ Partial Public Class frm_email
                 Voltar()
             End If
         Catch ex As Exception
-            MsgBox("Ocorreu um erro interno no sistema segue sua descrição:" & vbNewLine & Err.Description & vbNewLine & ".", 16, "Gw")
+            MsgBox("Ocorreu um erro interno no sistema segue sua descrição:" & vbNewLine & Err.Description & vbNewLine & ".", MsgBoxStyle.Critical, "Gw")
             Exit Sub
         End Try
     End Sub
@@ -349,7 +349,7 @@ Partial Public Class frm_email
                 txtAssunto.Focus()
             End If
         Catch ex As Exception
-            MsgBox("Ocorreu um erro interno no sistema segue sua descrição:" & vbNewLine & Err.Description & vbNewLine & ".", 16, "Gw")
+            MsgBox("Ocorreu um erro interno no sistema segue sua descrição:" & vbNewLine & Err.Description & vbNewLine & ".", MsgBoxStyle.Critical, "Gw")
             Exit Sub
         End Try
     End Sub
