@@ -55,7 +55,7 @@ Public Class frm_consulta_cnpj
     End Sub
     Private Sub txtCaptcha_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtCaptcha.KeyDown
         Try
-            If e.KeyCode = 13 Then
+            If e.KeyCode = Keys.Enter Then
                 Call ConsultaCnpj()
             End If
         Catch ex As Exception
