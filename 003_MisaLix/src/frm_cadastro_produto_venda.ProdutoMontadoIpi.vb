@@ -318,7 +318,7 @@ Partial Public Class frm_cadastro_produto_venda
             ' both codes.
             If grdViewMontado.RowCount > 0 And IsNumeric(txtCodigo.Text) = True Then
 
-                RowExcluir = CType(grdViewMontado.GetFocusedDataRow(), DataRow)
+                RowExcluir = grdViewMontado.GetFocusedDataRow()
 
                 If IsNothing(RowExcluir) = False Then
                     ' DefaultButton2 makes "No" the default, so pressing Enter does not delete.
