@@ -50,7 +50,7 @@ Partial Public Class frm_compras_cotacao_novo
 
 
                 Dim drV As DataRow
-                drV = CType(View, DevExpress.XtraGrid.Views.Base.ColumnView).GetFocusedDataRow()
+                drV = View.GetFocusedDataRow()
 
                 If IsNothing(drV) Then Exit Sub
 
