@@ -16,7 +16,7 @@ Partial Public Class frm_email
 
         Try
 
-            Dim gravader As New DataTable
+            Dim tabelaFornecedores As New DataTable
             Dim Dtr As New DataTable
 
             Dim NumeroCotacao As Double
@@ -72,7 +72,7 @@ Partial Public Class frm_email
             ' Grouping by codigo_vencedor gives one row per winner, even when that winner won
             ' several products.
             If FormChamaEmail = "COTACAO PEDIDO FINALIZADO" Then
-                gravader = RealizaConecaoMysqlDataTable("SELECT cc.codigo_fornecedor, cc.fantasia, cc.codigo_vencedor, cc.fantasia_vencedor," &
+                tabelaFornecedores = RealizaConecaoMysqlDataTable("SELECT cc.codigo_fornecedor, cc.fantasia, cc.codigo_vencedor, cc.fantasia_vencedor," &
                                                         " cc.email as EmailCotacao, cg.nome_contato, cg.email as EmailFornecedor FROM gw_compras_cotacao AS cc" &
                                                         " LEFT JOIN gw_contatos_gerais AS cg on (cc.codigo_fornecedor = cg.codigo_setor AND" &
                                                         " cg.descricao_setor = 'Cadastro Fornecedores' AND cg.excluido = 0 AND cg.idloja = '" & Idloja & "')" &
@@ -86,9 +86,9 @@ Partial Public Class frm_email
 
             If FormChamaEmail = "COTACAO" Then
                 ' Grouping by codigo_fornecedor gives one row per supplier. If FormChamaEmail
-                ' matches neither mode, gravader stays an empty table and the grid is bound with
+                ' matches neither mode, tabelaFornecedores stays an empty table and the grid is bound with
                 ' no rows.
-                gravader = RealizaConecaoMysqlDataTable("SELECT codigo_fornecedor, fantasia, email as EmailCotacao FROM gw_compras_cotacao_fornecedores" &
+                tabelaFornecedores = RealizaConecaoMysqlDataTable("SELECT codigo_fornecedor, fantasia, email as EmailCotacao FROM gw_compras_cotacao_fornecedores" &
                                                       " WHERE excluido = 0 AND idloja = '" & Idloja & "' AND finalizado = 0  AND " &
                                                       " numero_cotacao = '" & NumeroCotacao & "' " &
                                                       " GROUP BY codigo_fornecedor ORDER BY codigo_fornecedor")
@@ -97,22 +97,22 @@ Partial Public Class frm_email
             End If
 
 
-            If gravader.Rows.Count > 0 Then
+            If tabelaFornecedores.Rows.Count > 0 Then
 
-                For i As Integer = 0 To gravader.Rows.Count - 1
+                For i As Integer = 0 To tabelaFornecedores.Rows.Count - 1
 
                     If FormChamaEmail = "COTACAO" Then
-                        Dtr.Rows.Add("0", gravader.Rows(i).Item("codigo_fornecedor"), gravader.Rows(i).Item("fantasia"), "", "")
+                        Dtr.Rows.Add("0", tabelaFornecedores.Rows(i).Item("codigo_fornecedor"), tabelaFornecedores.Rows(i).Item("fantasia"), "", "")
 
                         ' Only the first supplier's code is kept. It is used only when the grid
                         ' ends up with exactly one row.
                         If i = 0 Then
-                            vCodigoFornecedorCarrega = gravader.Rows(i).Item("codigo_fornecedor")
+                            vCodigoFornecedorCarrega = tabelaFornecedores.Rows(i).Item("codigo_fornecedor")
                         End If
                     Else
-                        Dtr.Rows.Add("0", gravader.Rows(i).Item("codigo_vencedor"), gravader.Rows(i).Item("fantasia_vencedor"), "", "")
+                        Dtr.Rows.Add("0", tabelaFornecedores.Rows(i).Item("codigo_vencedor"), tabelaFornecedores.Rows(i).Item("fantasia_vencedor"), "", "")
                         If i = 0 Then
-                            vCodigoFornecedorCarrega = gravader.Rows(i).Item("codigo_vencedor")
+                            vCodigoFornecedorCarrega = tabelaFornecedores.Rows(i).Item("codigo_vencedor")
                         End If
                     End If
 
@@ -137,7 +137,7 @@ Partial Public Class frm_email
             grdViewFornecedoresCotacao.Columns.Item("Fantasia").Width = 300
             grdViewFornecedoresCotacao.Columns.Item("Vendedor").Width = 200
 
-            gravader = Nothing
+            tabelaFornecedores = Nothing
 
 
         Catch ex As Exception
@@ -160,7 +160,7 @@ Partial Public Class frm_email
 
         Try
 
-            Dim gravadar As New DataTable
+            Dim tabelaProdutos As New DataTable
             Dim Dtr As New DataTable
 
             Dim vNumeroPedidoProgressivo As Double
@@ -194,34 +194,34 @@ Partial Public Class frm_email
 
             'trás produtos da cotacao com o fornecedor escolhido
             If FormChamaEmail = "COTACAO" Then
-                gravadar = RealizaConecaoMysqlDataTable("SELECT cc.numero_cotacao, cc.codigo_produto, cc.descricao_produto, cc.qtd, cc.und_compra, cc.obs_produto, cc.numero_pedido, cf.observacao_fornecedor FROM gw_compras_cotacao As cc " &
+                tabelaProdutos = RealizaConecaoMysqlDataTable("SELECT cc.numero_cotacao, cc.codigo_produto, cc.descricao_produto, cc.qtd, cc.und_compra, cc.obs_produto, cc.numero_pedido, cf.observacao_fornecedor FROM gw_compras_cotacao As cc " &
                                                     " INNER JOIN gw_compras_cotacao_fornecedores As cf On (cf.excluido = 0 AND cf.codigo_fornecedor = '" & CodigoFornecedor & "' AND cf.idloja = '" & Idloja & "' AND cf.numero_cotacao = '" & frm_cotacao_compras.txtNumeroCotacao.Text.Replace("\", "\\").Replace("'", "''") & "' AND cc.codigo_produto = cf.codigo_produto) WHERE cc.excluido = 0 AND cc.finalizado = 0 AND cc.autorizado = 0 AND cc.pendente = 0 AND cc.idloja = '" & Idloja & "' AND cc.numero_cotacao = '" & frm_cotacao_compras.txtNumeroCotacao.Text.Replace("\", "\\").Replace("'", "''") & "'")
             End If
 
             If FormChamaEmail = "COTACAO PEDIDO FINALIZADO" Then
-                gravadar = RealizaConecaoMysqlDataTable("SELECT numero_cotacao, codigo_produto, descricao_produto, qtd," &
+                tabelaProdutos = RealizaConecaoMysqlDataTable("SELECT numero_cotacao, codigo_produto, descricao_produto, qtd," &
                                                         " und_compra, obs_produto,numero_pedido FROM gw_compras_cotacao WHERE excluido = 0 AND finalizado = 1 AND pendente = 0" &
                                                         " AND idloja = '" & Idloja & "' AND pedido_gerado = 1 AND numero_cotacao = '" & FormChamaEmailCotacaoCompra & "' and codigo_fornecedor = '" & CodigoFornecedor & "'")
 
 
             End If
 
-            If gravadar.Rows.Count > 0 Then
+            If tabelaProdutos.Rows.Count > 0 Then
 
-                For i As Integer = 0 To gravadar.Rows.Count - 1
+                For i As Integer = 0 To tabelaProdutos.Rows.Count - 1
 
                     If FormChamaEmail = "COTACAO" Then
                         ' The unit value is sent as 0 so the supplier can fill in its price.
-                        Dtr.Rows.Add(gravadar.Rows(i).Item("numero_cotacao"), CodigoFornecedor, gravadar.Rows(i).Item("codigo_produto"), gravadar.Rows(i).Item("descricao_produto"), gravadar.Rows(i).Item("qtd"), gravadar.Rows(i).Item("und_compra"), gravadar.Rows(i).Item("obs_produto"), 0, gravadar.Rows(i).Item("observacao_fornecedor"))
+                        Dtr.Rows.Add(tabelaProdutos.Rows(i).Item("numero_cotacao"), CodigoFornecedor, tabelaProdutos.Rows(i).Item("codigo_produto"), tabelaProdutos.Rows(i).Item("descricao_produto"), tabelaProdutos.Rows(i).Item("qtd"), tabelaProdutos.Rows(i).Item("und_compra"), tabelaProdutos.Rows(i).Item("obs_produto"), 0, tabelaProdutos.Rows(i).Item("observacao_fornecedor"))
                     ElseIf FormChamaEmail = "COTACAO PEDIDO FINALIZADO" Then
                         ' No Observação is passed here, so that column stays DBNull in this mode.
-                        Dtr.Rows.Add(gravadar.Rows(i).Item("numero_cotacao"), CodigoFornecedor, gravadar.Rows(i).Item("codigo_produto"), gravadar.Rows(i).Item("descricao_produto"), gravadar.Rows(i).Item("qtd"), gravadar.Rows(i).Item("und_compra"), gravadar.Rows(i).Item("obs_produto"), 0)
+                        Dtr.Rows.Add(tabelaProdutos.Rows(i).Item("numero_cotacao"), CodigoFornecedor, tabelaProdutos.Rows(i).Item("codigo_produto"), tabelaProdutos.Rows(i).Item("descricao_produto"), tabelaProdutos.Rows(i).Item("qtd"), tabelaProdutos.Rows(i).Item("und_compra"), tabelaProdutos.Rows(i).Item("obs_produto"), 0)
                     End If
 
 
                     ' Each row overwrites this value, so the last row's order number is the one
                     ' used. If there are no rows it stays 0.
-                    vNumeroPedidoProgressivo = gravadar.Rows(i).Item("numero_pedido")
+                    vNumeroPedidoProgressivo = tabelaProdutos.Rows(i).Item("numero_pedido")
 
                 Next
 
@@ -236,7 +236,7 @@ Partial Public Class frm_email
             grdViewCotacaoFornecedorEnvio.OptionsView.ColumnAutoWidth = False
 
 
-            gravadar = Nothing
+            tabelaProdutos = Nothing
             ' This only drops the local reference. The grid stays bound to the table until
             ' DataSource is cleared below, which the export relies on.
             Dtr = Nothing
