@@ -30,11 +30,11 @@ Partial Public Class frm_email
                 ' At least one COMPRAS contact exists for this store and operator, so the second
                 ' query decides whether anything needs changing.
                 If dt.Rows.Count > 0 Then
-                    Dim dta1 As New DataTable
-                    dta1 = RealizaConecaoMysqlDataTable("SELECT email FROM gw_contatos_gerais WHERE excluido = 0 AND idloja = '" & MySqlHelper.EscapeString(CStr(Idloja)) & "' AND codigo_setor = '" & MySqlHelper.EscapeString(CStr(CodigoUsuarioAbertura)) & "' AND descricao_setor = 'Cadastro Operadores' AND tipo_contato = 'COMPRAS' AND email = '" & MySqlHelper.EscapeString(txtRementente.Text) & "'")
+                    Dim emails As New DataTable
+                    emails = RealizaConecaoMysqlDataTable("SELECT email FROM gw_contatos_gerais WHERE excluido = 0 AND idloja = '" & MySqlHelper.EscapeString(CStr(Idloja)) & "' AND codigo_setor = '" & MySqlHelper.EscapeString(CStr(CodigoUsuarioAbertura)) & "' AND descricao_setor = 'Cadastro Operadores' AND tipo_contato = 'COMPRAS' AND email = '" & MySqlHelper.EscapeString(txtRementente.Text) & "'")
                     ' No contact holds exactly this address, so an update is needed. An unchanged
                     ' address causes no write.
-                    If dta1.Rows.Count <= 0 Then
+                    If emails.Rows.Count <= 0 Then
                         RealizaConecaoMysqlDataTable("UPDATE gw_contatos_gerais SET email = '" & MySqlHelper.EscapeString(txtRementente.Text) & "' WHERE excluido = 0 AND idloja = '" & MySqlHelper.EscapeString(CStr(Idloja)) & "' AND codigo_setor = '" & MySqlHelper.EscapeString(CStr(CodigoUsuarioAbertura)) & "' AND descricao_setor = 'Cadastro Operadores' AND tipo_contato = 'COMPRAS'")
                     End If
                 Else
@@ -146,7 +146,7 @@ Partial Public Class frm_email
                     End If
 
                     If Not IsDBNull(grdViewFornecedoresCotacao.GetRowCellValue(View.FocusedRowHandle, "Email")) Then
-                        Dim dTavad As New DataTable
+                        Dim contatos As New DataTable
                         If e.Value <> "" Then
                             ' List entries are "name|email|id". For example, "Name|name@host|42"
                             ' gives novoNome "Name", NovoEmail "name@host" and Codigo "42".
@@ -157,15 +157,15 @@ Partial Public Class frm_email
                                 ' The picked id is accepted only if it is a live contact of this
                                 ' same supplier in a supplier sector. Otherwise the row keeps its
                                 ' current values.
-                                dTavad = RealizaConecaoMysqlDataTable("SELECT id FROM gw_contatos_gerais WHERE excluido = 0 AND codigo_setor = '" & MySqlHelper.EscapeString(CStr(drGrREc("Id"))) & "' AND (descricao_setor = 'Cadastro Fornecedores' OR descricao_setor = 'Fornecedores') AND id = '" & MySqlHelper.EscapeString(Codigo) & "'")
-                                If dTavad.Rows.Count > 0 Then
+                                contatos = RealizaConecaoMysqlDataTable("SELECT id FROM gw_contatos_gerais WHERE excluido = 0 AND codigo_setor = '" & MySqlHelper.EscapeString(CStr(drGrREc("Id"))) & "' AND (descricao_setor = 'Cadastro Fornecedores' OR descricao_setor = 'Fornecedores') AND id = '" & MySqlHelper.EscapeString(Codigo) & "'")
+                                If contatos.Rows.Count > 0 Then
                                     grdViewFornecedoresCotacao.SetRowCellValue(View.FocusedRowHandle, "Vendedor", novoNome)
                                     grdViewFornecedoresCotacao.SetRowCellValue(View.FocusedRowHandle, "Email", NovoEmail)
                                     GravaEmailFavoritoFornecedor(drGrREc("Id"), NovoEmail, novoNome)
                                 End If
                             End If
                         End If
-                        dTavad = Nothing
+                        contatos = Nothing
                         ' The Email cell is read again after the possible overwrite above, so a
                         ' contact picked from the list saves its own address.
                         If grdViewFornecedoresCotacao.GetRowCellValue(View.FocusedRowHandle, "Email") <> "" Then
