@@ -215,11 +215,11 @@ Partial Public Class frm_categoria_tributacao
             ' when any one of the four fields has text.
             If cmbCategoria.Text <> "" Or cmbIcms.Text <> "" Or cmbPis.Text <> "" Or cmbCofins.Text <> "" Or cmbCategoria.Text <> "" And cmbIcms.Text <> "" And cmbPis.Text <> "" And cmbCofins.Text <> "" Then
 
-                Dim ask11 As New DialogResult
+                Dim resposta As New DialogResult
                 ' The second button is the default, so pressing Enter keeps the form open.
-                ask11 = MsgBox("Deseja realmente fechar esse formulário ?", vbQuestion + vbYesNo + vbDefaultButton2, "Gw")
+                resposta = MsgBox("Deseja realmente fechar esse formulário ?", vbQuestion + vbYesNo + vbDefaultButton2, "Gw")
 
-                If ask11 = vbYes Then
+                If resposta = vbYes Then
                     Me.Close()
                 End If
 
