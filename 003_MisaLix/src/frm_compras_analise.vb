@@ -4,31 +4,31 @@ Public Class frm_compras_analise
     Private Sub CarregaListaEmpresas()
         Try
             Dim ViewGrid1 = CType(grcempresa.MainView, DevExpress.XtraGrid.Views.Base.ColumnView)
-            Dim Columk As DevExpress.XtraGrid.Columns.GridColumn
+            Dim coluna As DevExpress.XtraGrid.Columns.GridColumn
 
             ViewGrid1.Columns.Clear()
 
-            Columk = ViewGrid1.Columns.AddField("Check")
-            Columk.VisibleIndex = 0
-            Columk.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-            Columk.OptionsColumn.AllowEdit = True
-            Columk.OptionsFilter.AllowFilter = False
-            Columk = ViewGrid1.Columns.AddField("Id")
-            Columk.VisibleIndex = 1
-            Columk.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-            Columk.OptionsColumn.AllowEdit = False
-            Columk.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Default
-            Columk.OptionsFilter.AllowFilter = False
-            Columk.DisplayFormat.FormatType.ToString()
-            Columk.OptionsColumn.AllowEdit = False
-            Columk.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Default
-            Columk.OptionsFilter.AllowFilter = False
+            coluna = ViewGrid1.Columns.AddField("Check")
+            coluna.VisibleIndex = 0
+            coluna.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+            coluna.OptionsColumn.AllowEdit = True
+            coluna.OptionsFilter.AllowFilter = False
+            coluna = ViewGrid1.Columns.AddField("Id")
+            coluna.VisibleIndex = 1
+            coluna.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+            coluna.OptionsColumn.AllowEdit = False
+            coluna.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Default
+            coluna.OptionsFilter.AllowFilter = False
+            coluna.DisplayFormat.FormatType.ToString()
+            coluna.OptionsColumn.AllowEdit = False
+            coluna.AppearanceCell.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Default
+            coluna.OptionsFilter.AllowFilter = False
 
-            Columk = ViewGrid1.Columns.AddField("Fantasia")
-            Columk.VisibleIndex = 2
-            Columk.DisplayFormat.FormatType.ToString()
-            Columk.OptionsColumn.AllowEdit = False
-            Columk.OptionsFilter.AllowFilter = False
+            coluna = ViewGrid1.Columns.AddField("Fantasia")
+            coluna.VisibleIndex = 2
+            coluna.DisplayFormat.FormatType.ToString()
+            coluna.OptionsColumn.AllowEdit = False
+            coluna.OptionsFilter.AllowFilter = False
 
             Dim dt As New DataTable
             Dim ArrayList As New ArrayList
@@ -131,89 +131,89 @@ Public Class frm_compras_analise
             Me.Enabled = False
             grdcontrol.DataSource = Nothing
             Dim ViewGrid = CType(grdcontrol.MainView, DevExpress.XtraGrid.Views.Base.ColumnView)
-            Dim Columk As DevExpress.XtraGrid.Columns.GridColumn
+            Dim coluna As DevExpress.XtraGrid.Columns.GridColumn
 
             ViewGrid.Columns.Clear()
 
-            Columk = ViewGrid.Columns.AddField("Código")
+            coluna = ViewGrid.Columns.AddField("Código")
             ' Setting VisibleIndex to the current column count appends each new column at the end,
             ' so the grid shows columns in the order they are added here. Columns bind to
             ' DtReporte by field name, so this order is independent of the table's.
-            Columk.VisibleIndex = GridView1.Columns.Count
-            Columk.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-            Columk.OptionsColumn.AllowEdit = False
-            Columk.OptionsFilter.AllowFilter = True
-            Columk.OptionsFilter.FilterPopupMode = DevExpress.XtraGrid.Columns.FilterPopupMode.CheckedList
+            coluna.VisibleIndex = GridView1.Columns.Count
+            coluna.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+            coluna.OptionsColumn.AllowEdit = False
+            coluna.OptionsFilter.AllowFilter = True
+            coluna.OptionsFilter.FilterPopupMode = DevExpress.XtraGrid.Columns.FilterPopupMode.CheckedList
 
-            Columk = ViewGrid.Columns.AddField("Produto")
-            Columk.VisibleIndex = GridView1.Columns.Count
-            Columk.DisplayFormat.FormatType.ToString()
-            Columk.OptionsColumn.AllowEdit = False
-            Columk.OptionsFilter.AllowFilter = True
-            Columk.OptionsFilter.FilterPopupMode = DevExpress.XtraGrid.Columns.FilterPopupMode.CheckedList
+            coluna = ViewGrid.Columns.AddField("Produto")
+            coluna.VisibleIndex = GridView1.Columns.Count
+            coluna.DisplayFormat.FormatType.ToString()
+            coluna.OptionsColumn.AllowEdit = False
+            coluna.OptionsFilter.AllowFilter = True
+            coluna.OptionsFilter.FilterPopupMode = DevExpress.XtraGrid.Columns.FilterPopupMode.CheckedList
 
-            Columk = ViewGrid.Columns.AddField("Grupo")
-            Columk.VisibleIndex = GridView1.Columns.Count
-            Columk.DisplayFormat.FormatType.ToString()
-            Columk.OptionsColumn.AllowEdit = False
-            Columk.OptionsFilter.AllowFilter = True
-            Columk.OptionsFilter.FilterPopupMode = DevExpress.XtraGrid.Columns.FilterPopupMode.CheckedList
-            Columk = ViewGrid.Columns.AddField("SubGrupo")
-            Columk.VisibleIndex = GridView1.Columns.Count
-            Columk.DisplayFormat.FormatType.ToString()
-            Columk.OptionsColumn.AllowEdit = False
-            Columk.OptionsFilter.AllowFilter = True
-            Columk.OptionsFilter.FilterPopupMode = DevExpress.XtraGrid.Columns.FilterPopupMode.CheckedList
+            coluna = ViewGrid.Columns.AddField("Grupo")
+            coluna.VisibleIndex = GridView1.Columns.Count
+            coluna.DisplayFormat.FormatType.ToString()
+            coluna.OptionsColumn.AllowEdit = False
+            coluna.OptionsFilter.AllowFilter = True
+            coluna.OptionsFilter.FilterPopupMode = DevExpress.XtraGrid.Columns.FilterPopupMode.CheckedList
+            coluna = ViewGrid.Columns.AddField("SubGrupo")
+            coluna.VisibleIndex = GridView1.Columns.Count
+            coluna.DisplayFormat.FormatType.ToString()
+            coluna.OptionsColumn.AllowEdit = False
+            coluna.OptionsFilter.AllowFilter = True
+            coluna.OptionsFilter.FilterPopupMode = DevExpress.XtraGrid.Columns.FilterPopupMode.CheckedList
 
-            Columk = ViewGrid.Columns.AddField("Qtd Vendida")
-            Columk.VisibleIndex = GridView1.Columns.Count
-            Columk.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-            Columk.OptionsColumn.AllowEdit = False
-            Columk.OptionsFilter.AllowFilter = False
-            Columk.DisplayFormat.FormatString = "{0:n3}"
+            coluna = ViewGrid.Columns.AddField("Qtd Vendida")
+            coluna.VisibleIndex = GridView1.Columns.Count
+            coluna.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+            coluna.OptionsColumn.AllowEdit = False
+            coluna.OptionsFilter.AllowFilter = False
+            coluna.DisplayFormat.FormatString = "{0:n3}"
 
-            Columk = ViewGrid.Columns.AddField("Und Venda")
-            Columk.VisibleIndex = GridView1.Columns.Count
-            Columk.DisplayFormat.FormatType.ToString()
-            Columk.OptionsColumn.AllowEdit = False
-            Columk.OptionsFilter.AllowFilter = True
-            Columk.OptionsFilter.FilterPopupMode = DevExpress.XtraGrid.Columns.FilterPopupMode.CheckedList
+            coluna = ViewGrid.Columns.AddField("Und Venda")
+            coluna.VisibleIndex = GridView1.Columns.Count
+            coluna.DisplayFormat.FormatType.ToString()
+            coluna.OptionsColumn.AllowEdit = False
+            coluna.OptionsFilter.AllowFilter = True
+            coluna.OptionsFilter.FilterPopupMode = DevExpress.XtraGrid.Columns.FilterPopupMode.CheckedList
 
-            Columk = ViewGrid.Columns.AddField("Fator")
-            Columk.VisibleIndex = GridView1.Columns.Count
-            Columk.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-            Columk.OptionsColumn.AllowEdit = False
-            Columk.OptionsFilter.AllowFilter = True
-            Columk.OptionsFilter.FilterPopupMode = DevExpress.XtraGrid.Columns.FilterPopupMode.CheckedList
-            Columk.DisplayFormat.FormatString = "{0:n3}"
+            coluna = ViewGrid.Columns.AddField("Fator")
+            coluna.VisibleIndex = GridView1.Columns.Count
+            coluna.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+            coluna.OptionsColumn.AllowEdit = False
+            coluna.OptionsFilter.AllowFilter = True
+            coluna.OptionsFilter.FilterPopupMode = DevExpress.XtraGrid.Columns.FilterPopupMode.CheckedList
+            coluna.DisplayFormat.FormatString = "{0:n3}"
             ' The stock column appears only when the option is checked, and DtReporte below gets
             ' the matching column under the same condition.
             If chkestoque.Checked = True Then
-                Columk = ViewGrid.Columns.AddField("Estoque Atual")
-                Columk.VisibleIndex = GridView1.Columns.Count
-                Columk.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-                Columk.OptionsColumn.AllowEdit = False
-                Columk.OptionsFilter.AllowFilter = False
-                Columk.DisplayFormat.FormatString = "{0:n3}"
+                coluna = ViewGrid.Columns.AddField("Estoque Atual")
+                coluna.VisibleIndex = GridView1.Columns.Count
+                coluna.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+                coluna.OptionsColumn.AllowEdit = False
+                coluna.OptionsFilter.AllowFilter = False
+                coluna.DisplayFormat.FormatString = "{0:n3}"
             End If
-            Columk = ViewGrid.Columns.AddField("Quantidade Minima")
-            Columk.VisibleIndex = GridView1.Columns.Count
-            Columk.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-            Columk.OptionsColumn.AllowEdit = False
-            Columk.OptionsFilter.AllowFilter = False
-            Columk.DisplayFormat.FormatString = "{0:n3}"
-            Columk = ViewGrid.Columns.AddField("Sugestão de Compra")
-            Columk.VisibleIndex = GridView1.Columns.Count
-            Columk.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
-            Columk.OptionsColumn.AllowEdit = False
-            Columk.OptionsFilter.AllowFilter = False
-            Columk.DisplayFormat.FormatString = "{0:n3}"
-            Columk = ViewGrid.Columns.AddField("Und Compra")
-            Columk.VisibleIndex = GridView1.Columns.Count
-            Columk.DisplayFormat.FormatType.ToString()
-            Columk.OptionsColumn.AllowEdit = False
-            Columk.OptionsFilter.AllowFilter = True
-            Columk.OptionsFilter.FilterPopupMode = DevExpress.XtraGrid.Columns.FilterPopupMode.CheckedList
+            coluna = ViewGrid.Columns.AddField("Quantidade Minima")
+            coluna.VisibleIndex = GridView1.Columns.Count
+            coluna.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+            coluna.OptionsColumn.AllowEdit = False
+            coluna.OptionsFilter.AllowFilter = False
+            coluna.DisplayFormat.FormatString = "{0:n3}"
+            coluna = ViewGrid.Columns.AddField("Sugestão de Compra")
+            coluna.VisibleIndex = GridView1.Columns.Count
+            coluna.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+            coluna.OptionsColumn.AllowEdit = False
+            coluna.OptionsFilter.AllowFilter = False
+            coluna.DisplayFormat.FormatString = "{0:n3}"
+            coluna = ViewGrid.Columns.AddField("Und Compra")
+            coluna.VisibleIndex = GridView1.Columns.Count
+            coluna.DisplayFormat.FormatType.ToString()
+            coluna.OptionsColumn.AllowEdit = False
+            coluna.OptionsFilter.AllowFilter = True
+            coluna.OptionsFilter.FilterPopupMode = DevExpress.XtraGrid.Columns.FilterPopupMode.CheckedList
             GridView1.OptionsView.GroupFooterShowMode = DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleAlways
 
             grdcontrol.DataSource = Nothing
@@ -241,29 +241,29 @@ Public Class frm_compras_analise
             RealizaConecaoMysql(Sql)
             RsTabela.Close()
 
-            Dim txtstr As String = ""
-            Dim txtstr2 As String = ""
-            Dim txtstr3 As String = ""
+            Dim sqlFiltro As String = ""
+            Dim sqlSelect As String = ""
+            Dim sqlAgrupamento As String = ""
 
-            txtstr2 = "select sum(qtd) as qtd,codigo_produto,descricao,idloja from gw_produto_mov where "
-            txtstr3 = " group by codigo_produto order by qtd desc"
+            sqlSelect = "select sum(qtd) as qtd,codigo_produto,descricao,idloja from gw_produto_mov where "
+            sqlAgrupamento = " group by codigo_produto order by qtd desc"
 
             ' With exactly one company checked, only the first branch builds the filter. The date
             ' range is inclusive at both ends on data_base.
             For x = 0 To GridView2.DataRowCount - 1
                 GridView2.SelectRow(x)
                 If GridView2.GetRowCellValue(x, "Check") = "1" Then
-                    If txtstr = "" Then
-                        txtstr = " excluido=0 and idloja='" & GridView2.GetRowCellValue(x, "Id") & "' and data_base>='" & FormataDataMysql(dtpinicial.Text) & "' and data_base<='" & FormataDataMysql(dtpfinal.Text) & "'" & newItens
+                    If sqlFiltro = "" Then
+                        sqlFiltro = " excluido=0 and idloja='" & GridView2.GetRowCellValue(x, "Id") & "' and data_base>='" & FormataDataMysql(dtpinicial.Text) & "' and data_base<='" & FormataDataMysql(dtpfinal.Text) & "'" & newItens
                     Else
-                        txtstr = txtstr & " or ( " & " excluido=0 and idloja='" & GridView2.GetRowCellValue(x, "Id") & "' and data_base>='" & FormataDataMysql(dtpinicial.Text) & "' and data_base<='" & FormataDataMysql(dtpfinal.Text) & "'" & newItens & ")"
+                        sqlFiltro = sqlFiltro & " or ( " & " excluido=0 and idloja='" & GridView2.GetRowCellValue(x, "Id") & "' and data_base>='" & FormataDataMysql(dtpinicial.Text) & "' and data_base<='" & FormataDataMysql(dtpfinal.Text) & "'" & newItens & ")"
                     End If
                 End If
             Next
 
             ' Totals sales per product across the whole range, highest quantity first, and
             ' excludes deleted movements.
-            Sql = txtstr2 & txtstr & txtstr3
+            Sql = sqlSelect & sqlFiltro & sqlAgrupamento
             RealizaConecaoMysql(Sql)
             If RsTabela.HasRows Then
                 Do While RsTabela.Read
