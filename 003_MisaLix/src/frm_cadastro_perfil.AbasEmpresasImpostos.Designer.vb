@@ -4,7 +4,7 @@ Partial Class frm_cadastro_perfil
     'NOTA: o procedimento a seguir é exigido pelo Windows Form Designer
 
     <System.Diagnostics.DebuggerStepThrough()>
-    Private Sub InitializeComponentPart5() '<-- PART5
+    Private Sub InitializeComponentPart5()
 
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frm_cadastro_perfil))
         Dim SuperToolTip3 As DevExpress.Utils.SuperToolTip = New DevExpress.Utils.SuperToolTip
