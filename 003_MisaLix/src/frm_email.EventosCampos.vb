@@ -26,16 +26,16 @@ Partial Public Class frm_email
                     Exit Sub
                 End If
                 Dim dt As New DataTable
-                dt = RealizaConecaoMysqlDataTable("SELECT email FROM gw_contatos_gerais WHERE excluido = 0 AND idloja = '" & MySqlHelper.EscapeString(Idloja) & "' AND codigo_setor = '" & MySqlHelper.EscapeString(CStr(CodigoUsuarioAbertura)) & "' AND descricao_setor = 'Cadastro Operadores' AND tipo_contato = 'COMPRAS'")
+                dt = RealizaConecaoMysqlDataTable("SELECT email FROM gw_contatos_gerais WHERE excluido = 0 AND idloja = '" & MySqlHelper.EscapeString(Idloja) & "' AND codigo_setor = '" & MySqlHelper.EscapeString(CodigoUsuarioAbertura) & "' AND descricao_setor = 'Cadastro Operadores' AND tipo_contato = 'COMPRAS'")
                 ' At least one COMPRAS contact exists for this store and operator, so the second
                 ' query decides whether anything needs changing.
                 If dt.Rows.Count > 0 Then
                     Dim emails As New DataTable
-                    emails = RealizaConecaoMysqlDataTable("SELECT email FROM gw_contatos_gerais WHERE excluido = 0 AND idloja = '" & MySqlHelper.EscapeString(Idloja) & "' AND codigo_setor = '" & MySqlHelper.EscapeString(CStr(CodigoUsuarioAbertura)) & "' AND descricao_setor = 'Cadastro Operadores' AND tipo_contato = 'COMPRAS' AND email = '" & MySqlHelper.EscapeString(txtRementente.Text) & "'")
+                    emails = RealizaConecaoMysqlDataTable("SELECT email FROM gw_contatos_gerais WHERE excluido = 0 AND idloja = '" & MySqlHelper.EscapeString(Idloja) & "' AND codigo_setor = '" & MySqlHelper.EscapeString(CodigoUsuarioAbertura) & "' AND descricao_setor = 'Cadastro Operadores' AND tipo_contato = 'COMPRAS' AND email = '" & MySqlHelper.EscapeString(txtRementente.Text) & "'")
                     ' No contact holds exactly this address, so an update is needed. An unchanged
                     ' address causes no write.
                     If emails.Rows.Count <= 0 Then
-                        RealizaConecaoMysqlDataTable("UPDATE gw_contatos_gerais SET email = '" & MySqlHelper.EscapeString(txtRementente.Text) & "' WHERE excluido = 0 AND idloja = '" & MySqlHelper.EscapeString(Idloja) & "' AND codigo_setor = '" & MySqlHelper.EscapeString(CStr(CodigoUsuarioAbertura)) & "' AND descricao_setor = 'Cadastro Operadores' AND tipo_contato = 'COMPRAS'")
+                        RealizaConecaoMysqlDataTable("UPDATE gw_contatos_gerais SET email = '" & MySqlHelper.EscapeString(txtRementente.Text) & "' WHERE excluido = 0 AND idloja = '" & MySqlHelper.EscapeString(Idloja) & "' AND codigo_setor = '" & MySqlHelper.EscapeString(CodigoUsuarioAbertura) & "' AND descricao_setor = 'Cadastro Operadores' AND tipo_contato = 'COMPRAS'")
                     End If
                 Else
                     ' This is the first COMPRAS contact for the operator. The operator code
@@ -43,8 +43,8 @@ Partial Public Class frm_email
                     RealizaConecaoMysqlDataTable("INSERT INTO gw_contatos_gerais " _
                                                  & "(datahora, codigo_operador, nome_operador, idloja, codigo_setor, descricao_setor, tipo_contato, email, conexao, nome_contato)" _
                                                  & "VALUES " _
-                                                 & "('" & ObterDataHoraPadraoMysql() & "', '" & MySqlHelper.EscapeString(CStr(CodigoUsuarioAbertura)) & "', " _
-                                                 & "'" & MySqlHelper.EscapeString(NomeUsuarioAbertura) & "', '" & MySqlHelper.EscapeString(Idloja) & "', '" & MySqlHelper.EscapeString(CStr(CodigoUsuarioAbertura)) & "'," _
+                                                 & "('" & ObterDataHoraPadraoMysql() & "', '" & MySqlHelper.EscapeString(CodigoUsuarioAbertura) & "', " _
+                                                 & "'" & MySqlHelper.EscapeString(NomeUsuarioAbertura) & "', '" & MySqlHelper.EscapeString(Idloja) & "', '" & MySqlHelper.EscapeString(CodigoUsuarioAbertura) & "'," _
                                                  & " 'Cadastro Operadores', 'COMPRAS', '" & MySqlHelper.EscapeString(txtRementente.Text) & "', 'FIXO', '" & MySqlHelper.EscapeString(NomeUsuarioAbertura) & "')")
                 End If
             End If
