@@ -24,12 +24,12 @@ Partial Public Class frm_menufiscal
         End If
 
 
-        If e.KeyCode = 27 Then
+        If e.KeyCode = Keys.Escape Then
             VoltaTela()
         End If
 
         ' Enter moves focus to the next control, like Tab.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             SendKeys.Send("{TAB}")
         End If
     End Sub

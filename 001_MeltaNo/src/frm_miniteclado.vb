@@ -268,7 +268,7 @@ Public Class frm_miniteclado
     Private Sub txtcodigo_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txtcodigo.KeyDown
         ' Enter in the code field moves to the next tab stop, the password field. Its GotFocus
         ' then switches entry to the password.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             SendKeys.Send("{TAB}")
 
         End If
@@ -276,7 +276,7 @@ Public Class frm_miniteclado
 
     Private Sub txtsenha_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles txtsenha.KeyDown
         ' Enter in the password field submits the login.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
             TrataTeclaDigitada("ENTER")
         End If
     End Sub

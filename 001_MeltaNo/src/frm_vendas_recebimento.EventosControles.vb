@@ -421,7 +421,7 @@ Partial Public Class frm_vendas_recebimento
 
     Private Sub txtNumeroPedido_KeyDown(sender As Object, e As KeyEventArgs) Handles txtNumeroPedido.KeyDown
         ' Key code 13 is Enter.
-        If e.KeyCode = 13 Then
+        If e.KeyCode = Keys.Enter Then
 
             Select Case ModuloVendaGeral
                 Case "DELIVERY"
