@@ -259,8 +259,8 @@ Public Class frm_cartao_bloquear
             grdViewCartao.Appearance.Row.Font = font2
 
 
-            CType(grdViewCartao, DevExpress.XtraGrid.Views.Grid.GridView).OptionsView.ShowFooter = True
-            CType(grdViewCartao, DevExpress.XtraGrid.Views.Grid.GridView).OptionsView.ShowGroupPanel = False
+            grdViewCartao.OptionsView.ShowFooter = True
+            grdViewCartao.OptionsView.ShowGroupPanel = False
 
         Catch ex As Exception
             GravaErroGeral(Err.Number, Err.Description, ex)
