@@ -143,7 +143,7 @@ Partial Public Class frm_delivery_pedidos
                 StrDestino = DadosRota.Rows(0).Item("Endereço").ToString & ", " & DadosRota.Rows(0).Item("Bairro").ToString & ", " & DadosRota.Rows(0).Item("Cidade").ToString
                 ' The arguments are avoid highways False, walking mode False and zoom 18.
                 Dim route As GMap.NET.MapRoute = provider.GetRoute(StrOrigem, StrDestino,
-                                                                  False, False, CType(18, Integer))
+                                                                  False, False, 18)
 
                 ' If the first leg has no route, the map is reset and the method returns without a
                 ' message. A later leg that returns Nothing ends in the Catch below instead.
@@ -213,7 +213,7 @@ Partial Public Class frm_delivery_pedidos
                     StrOrigem = StrDestino
                     StrDestino = DadosRota.Rows(inti).Item("Endereço").ToString & ", " & DadosRota.Rows(inti).Item("Bairro").ToString & ", " & DadosRota.Rows(inti).Item("Cidade").ToString
                     route = provider.GetRoute(StrOrigem, StrDestino,
-                                                                       False, False, CType(18, Integer))
+                                                                       False, False, 18)
 
                     r = Nothing
                     r = New GMapRoute(route.Points, route.Name)
