@@ -80,7 +80,7 @@ Public Class frm_checagemecf
                 Application.DoEvents()
                 ' Cleared before activation so contingency is only on when this activation fails.
                 ModoContingenciaEcf = False
-                lblstatus.Caption = "Ativando Ecf " & CStr(EcfBase.ModeloStr) & " Porta: " & StrPortaEcf
+                lblstatus.Caption = "Ativando Ecf " & EcfBase.ModeloStr & " Porta: " & StrPortaEcf
                 If Not EcfAtiva() Then
                     If MsgBox("Erro na comunicação com a impressora fiscal:" & vbNewLine & _
               "Você deseja abrir o sistema em modo de Contingência?" & vbNewLine & vbNewLine & _
@@ -108,7 +108,7 @@ Public Class frm_checagemecf
                 If Not EcfNumeroSerie() Then
                     MsgBox("Não foi possível conectar no ecf segue o retorno:" & vbNewLine & EcfMensagemErroRetorno & vbNewLine & "operação cancelada!", vbCritical, "Cydarel") : VoltaTela() : Exit Sub
                 Else
-                    lblstatus.Caption = "Numero de Série Ecf: " & CStr(NumeroSerieEcf) & " Porta: " & EcfBase.Device.Porta
+                    lblstatus.Caption = "Numero de Série Ecf: " & NumeroSerieEcf & " Porta: " & EcfBase.Device.Porta
                     Application.DoEvents()
                     If NumeroSerieEcf <> StrNumeroSerieRegistrado Then
                         MsgBox("O numero de série registrado não coíncide com o numero de série da impressora fiscal,operação cancelada!", vbCritical, "Cydarel") : VoltaTela() : Exit Sub
