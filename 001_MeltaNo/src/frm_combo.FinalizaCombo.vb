@@ -242,7 +242,7 @@ Partial Public Class frm_combo
                             qtd_desc = sqtd_desc.ToString("00")
                             qtd_desc = "0," & qtd_desc
 
-                            Dim dsi As Double = CStr(qtd_desc)
+                            Dim dsi As Double = qtd_desc
                             ' total_item_item works out to dsi itself. With a price of 10.00 and a
                             ' quantity of 1, the line total is 0.01, the discount is 9.99 and the
                             ' subtotal stays 10.00.
