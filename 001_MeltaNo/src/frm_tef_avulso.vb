@@ -152,7 +152,7 @@ Public Class frm_tef_avulso
     End Sub
 
     Private Sub grdViewTef_RowCellStyle(sender As Object, e As DevExpress.XtraGrid.Views.Grid.RowCellStyleEventArgs) Handles grdViewTef.RowCellStyle
-        Dim teste As Object = grdViewTef.GetRowCellValue(e.RowHandle, e.Column)
+        Dim valorCelula As Object = grdViewTef.GetRowCellValue(e.RowHandle, e.Column)
         ' Exceptions while styling a cell are ignored, and the cell keeps its normal look.
         Try
             ' "Tef Excluido" holds the excluido value as text, so only "1" marks a cancelled card
