@@ -152,11 +152,11 @@ Partial Public Class frm_bilheteiro_venda
             FormPrincipalVendas = "visualizar_cupons"
             If VerificaAcessoPerfil(PerfildoOperadorLogado) = False Then Exit Sub
 
-            Dim ABC As frm_visualizar_cupom
+            Dim Formulario As frm_visualizar_cupom
 
-            ABC = New frm_visualizar_cupom
+            Formulario = New frm_visualizar_cupom
 
-            ABC.ShowDialog()
+            Formulario.ShowDialog()
         Catch ex As Exception
             GravaErroGeral(Err.Number, Err.Description, ex)
         End Try
