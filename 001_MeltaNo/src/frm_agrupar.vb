@@ -49,13 +49,13 @@ Public Class frm_agrupar
 
             FormTecladoVirtual = "AGRUPA CARTAO"
 
-            Dim x As New frm_mini_teclado_geral()
+            Dim NovoTeclado As New frm_mini_teclado_geral()
             ' A form must have TopLevel off before it can be placed inside the panel as a child
             ' control.
-            x.TopLevel = False
+            NovoTeclado.TopLevel = False
             panteclado.Controls.Clear()
-            panteclado.Controls.Add(x)
-            x.Show()
+            panteclado.Controls.Add(NovoTeclado)
+            NovoTeclado.Show()
 
             ' Clearing first means each load starts from an empty list. The column names must
             ' match the fields added in CriaColunaCartao.
