@@ -358,7 +358,7 @@ Public Class frm_favorito
                     ' insertion order. For example, id 57 gives sequencia 57.
                     RealizaConecaoMysql("update gw_venda_favorito set sequencia='" & tbretorno.Rows(0).Item("id") & "' where id='" & tbretorno.Rows(0).Item("id") & "'")
                 Else
-                    MsgBox("Não foi possível selecionar o id deste favorito!", 16, "Cydarel")
+                    MsgBox("Não foi possível selecionar o id deste favorito!", MsgBoxStyle.Critical, "Cydarel")
                 End If
 
             End If
@@ -529,19 +529,19 @@ Public Class frm_favorito
         Try
 
             If lblproduto.Text = "" Then
-                MsgBox("Necessário selecionar o produto,operação cancelada!", 16, "Cydarel")
+                MsgBox("Necessário selecionar o produto,operação cancelada!", MsgBoxStyle.Critical, "Cydarel")
                 txtnumero.Select()
                 Exit Sub
             End If
 
             If IsNumeric(txtnumero.Text) = False Then
-                MsgBox("Necessário informar a sequência do produto,operação cancelada!", 16, "Cydarel")
+                MsgBox("Necessário informar a sequência do produto,operação cancelada!", MsgBoxStyle.Critical, "Cydarel")
                 txtnumero.Select()
                 Exit Sub
             End If
             ' Compares the text to 0 through VB's implicit string-to-number conversion.
             If txtnumero.Text <= 0 Then
-                MsgBox("Necessário informar a sequência do produto,operação cancelada!", 16, "Cydarel")
+                MsgBox("Necessário informar a sequência do produto,operação cancelada!", MsgBoxStyle.Critical, "Cydarel")
                 txtnumero.Select()
                 Exit Sub
             End If
@@ -622,17 +622,17 @@ Public Class frm_favorito
         Try
 
             If IsNumeric(txtnumero.Text) = False Then
-                MsgBox("Necessário informar a quantidade dos mais vendidos,operação cancelada!", 16, "Cydarel")
+                MsgBox("Necessário informar a quantidade dos mais vendidos,operação cancelada!", MsgBoxStyle.Critical, "Cydarel")
                 txtnumero.Select()
                 Exit Sub
             End If
             If txtnumero.Text <= 0 Then
-                MsgBox("Necessário informar a quantidade dos mais vendidos,operação cancelada!", 16, "Cydarel")
+                MsgBox("Necessário informar a quantidade dos mais vendidos,operação cancelada!", MsgBoxStyle.Critical, "Cydarel")
                 txtnumero.Select()
                 Exit Sub
             End If
             If txtnumero.Text >= 100 Then
-                MsgBox("Quantida superior ao permitido,operação cancelada!", 16, "Cydarel")
+                MsgBox("Quantida superior ao permitido,operação cancelada!", MsgBoxStyle.Critical, "Cydarel")
                 txtnumero.Select()
                 Exit Sub
             End If
