@@ -21,7 +21,7 @@ Partial Public Class frm_pizza
         Try
 
             If grdViewListaVendidos.RowCount = 0 Then
-                MsgBox("Nenhum produto lançado!", 16, "Cydarel")
+                MsgBox("Nenhum produto lançado!", MsgBoxStyle.Critical, "Cydarel")
                 txtcodigo.Select()
                 Return
             End If
@@ -64,7 +64,7 @@ Partial Public Class frm_pizza
             ' RowCount was already checked to be non-zero. With more than four rows none of the
             ' branches above set f, so it stays 0 and this check rejects the sale.
             If grdViewListaVendidos.RowCount <> f Then
-                MsgBox("Necessário completar o lançamento!", 16, "Cydarel")
+                MsgBox("Necessário completar o lançamento!", MsgBoxStyle.Critical, "Cydarel")
                 txtcodigo.Text = ""
                 txtcodigo.Select()
                 Return
@@ -377,7 +377,7 @@ soma:
                         ' Exiting here leaves rows already inserted for earlier flavours in place.
                         ' It also skips the complements, the pizza_finalizado update and the
                         ' return to the sale screen.
-                        MsgBox("Não foi possível selecionar o produto,operação cancelada!", 16, "Cydarel")
+                        MsgBox("Não foi possível selecionar o produto,operação cancelada!", MsgBoxStyle.Critical, "Cydarel")
                         Exit Sub
                     End If
 
@@ -385,7 +385,7 @@ proximo:
                 Next
 
             Else
-                MsgBox("Não foi possível selecionar os dados da pizza,operação cancelada!", 16, "Cydarel")
+                MsgBox("Não foi possível selecionar os dados da pizza,operação cancelada!", MsgBoxStyle.Critical, "Cydarel")
                 Exit Sub
             End If
 
@@ -407,7 +407,7 @@ proximo:
                                 ValorServico += CDbl(dtpizza1.Rows(0).Item("servico"))
                                 RealizaConecaoMysqlDinamicaDataTable("update gw_mov_mesas set servico='" & mdlfuncoesgerais.FormataMoedaMysql(ValorServico) & "' where id='" & dtpizza1.Rows(0).Item("id") & "'", 1, 30, True)
                             Else
-                                MsgBox("Não foi possível editar a diferença do serviço!", 16, "Cydarel")
+                                MsgBox("Não foi possível editar a diferença do serviço!", MsgBoxStyle.Critical, "Cydarel")
                             End If
                         End If
                     End If
@@ -463,11 +463,11 @@ proximo:
                         Else
                             ' Unlike a missing flavour, a missing complement product only shows a
                             ' message, and the loop goes on with the next complement.
-                            MsgBox("Não foi possível selecionar o produto" & vbNewLine & dtComplemento.Rows(e).Item("descricao"), 16, "Cydarel")
+                            MsgBox("Não foi possível selecionar o produto" & vbNewLine & dtComplemento.Rows(e).Item("descricao"), MsgBoxStyle.Critical, "Cydarel")
                         End If
                     Next
                 Else
-                    MsgBox("Não foi possível selecionar os complementos!", 16, "Cydarel")
+                    MsgBox("Não foi possível selecionar os complementos!", MsgBoxStyle.Critical, "Cydarel")
                 End If
 
             End If
