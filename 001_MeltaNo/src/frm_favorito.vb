@@ -465,7 +465,7 @@ Public Class frm_favorito
                 Dim linha As DataRow = lytViewFavorito.GetFocusedDataRow
                 If Not IsNothing(linha) Then
                     ' vbDefaultButton2 makes "No" the default, so a stray Enter does not delete.
-                    If MsgBox("Você confirma a exclusão deste produto?" & Chr(13) & Chr(10) & linha("Descrição").ToString, vbYesNo + vbDefaultButton2, "Cydarel") = vbYes Then
+                    If MsgBox("Você confirma a exclusão deste produto?" & vbCrLf & linha("Descrição").ToString, vbYesNo + vbDefaultButton2, "Cydarel") = vbYes Then
                         ' Disabling the form makes KeyDown ignore shortcuts while the update and
                         ' reload run.
                         Enabled = False
