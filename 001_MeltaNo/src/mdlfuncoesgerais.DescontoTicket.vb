@@ -269,7 +269,7 @@ Partial Module mdlfuncoesgerais
     ''' the non-fiscal printer. Returns False on the first print failure.
     ''' </summary>
     Public Function VendasTicket1a1(ByVal NumeroPedidoTicket As String) As Boolean
-        Dim NumeroXXXXXXX As Integer
+        Dim NumeroAleatorio As Integer
         Dim numeroimpressao As String
         Dim TabelaTicket1a1 As DataTable
         Dim codigobarras As String
@@ -288,7 +288,7 @@ Partial Module mdlfuncoesgerais
             End If
             ' With an ECF in contingency no ticket is printed and the function still returns True.
             If Ticket1a1Balcao = "1" And ModoContingenciaEcf = False Then
-                NumeroXXXXXXX = GeraNumeroRandow()
+                NumeroAleatorio = GeraNumeroRandow()
                 TabelaTicket1a1 = New DataTable
                 numeroimpressao = ""
                 codigobarras = ""
