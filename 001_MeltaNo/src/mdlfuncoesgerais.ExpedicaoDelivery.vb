@@ -13,7 +13,7 @@ Partial Module mdlfuncoesgerais
             Dim NumeroPedido_temp As String = ""
             Dim dadoscliente As New DataTable
 
-            Dim SQL As String = ""
+            Dim LinhaImpressao As String = ""
 
             Dim Descricao As String
 
@@ -48,87 +48,87 @@ Partial Module mdlfuncoesgerais
                         Return False
                     End If
 
-                    SQL = "<e>EXPEDICAO</e>"
+                    LinhaImpressao = "<e>EXPEDICAO</e>"
 
-                    If EcfRelatorioImprime(SQL) = False Then
+                    If EcfRelatorioImprime(LinhaImpressao) = False Then
                         EcfLiberacao(False)
                         Return False
                     End If
 
-                    SQL = "N.Ctrl: <e>" & TabelaImpressao.Rows(0)("numero_controle") & "</e>"
+                    LinhaImpressao = "N.Ctrl: <e>" & TabelaImpressao.Rows(0)("numero_controle") & "</e>"
 
-                    If EcfRelatorioImprime(SQL) = False Then
+                    If EcfRelatorioImprime(LinhaImpressao) = False Then
                         EcfLiberacao(False)
                         Return False
                     End If
 
-                    SQL = "N.Interno: " & NumeroPedidoMesa
+                    LinhaImpressao = "N.Interno: " & NumeroPedidoMesa
 
-                    If EcfRelatorioImprime(SQL) = False Then
+                    If EcfRelatorioImprime(LinhaImpressao) = False Then
                         EcfLiberacao(False)
                         Return False
                     End If
 
                     ' Assumes data_operacao converts to text with the date in characters 1 to 10
                     ' and hour:minute at characters 12 to 16.
-                    SQL = "Data Pedido: " & Mid(TabelaImpressao.Rows(0)("data_operacao"), 1, 10) & " <e>" & Mid(TabelaImpressao.Rows(0)("data_operacao"), 12, 5) & "</e>"
-                    If EcfRelatorioImprime(SQL) = False Then
+                    LinhaImpressao = "Data Pedido: " & Mid(TabelaImpressao.Rows(0)("data_operacao"), 1, 10) & " <e>" & Mid(TabelaImpressao.Rows(0)("data_operacao"), 12, 5) & "</e>"
+                    If EcfRelatorioImprime(LinhaImpressao) = False Then
                         EcfLiberacao(False)
                         Return False
                     End If
 
                     ' The date part comes from data_operacao. Only the hour and minute come from
                     ' previsao_entrega.
-                    SQL = "Prv.Entrega: " & Mid(TabelaImpressao.Rows(0)("data_operacao"), 1, 10) & " <e>" & Mid(TabelaImpressao.Rows(0)("previsao_entrega"), 12, 5) & "</e>"
-                    If EcfRelatorioImprime(SQL) = False Then
+                    LinhaImpressao = "Prv.Entrega: " & Mid(TabelaImpressao.Rows(0)("data_operacao"), 1, 10) & " <e>" & Mid(TabelaImpressao.Rows(0)("previsao_entrega"), 12, 5) & "</e>"
+                    If EcfRelatorioImprime(LinhaImpressao) = False Then
                         EcfLiberacao(False)
                         Return False
                     End If
 
-                    SQL = "Nome: " & dadoscliente.Rows(0)("Titulo") & " " & dadoscliente.Rows(0)("Nome") & " " & dadoscliente.Rows(0)("sobrenome")
-                    If EcfRelatorioImprime(SQL) = False Then
+                    LinhaImpressao = "Nome: " & dadoscliente.Rows(0)("Titulo") & " " & dadoscliente.Rows(0)("Nome") & " " & dadoscliente.Rows(0)("sobrenome")
+                    If EcfRelatorioImprime(LinhaImpressao) = False Then
                         EcfLiberacao(False)
                         Return False
                     End If
-                    SQL = "Ddd: " & dadoscliente.Rows(0)("dddfixo") & " " & "Telefone: " & dadoscliente.Rows(0)("Telefone")
+                    LinhaImpressao = "Ddd: " & dadoscliente.Rows(0)("dddfixo") & " " & "Telefone: " & dadoscliente.Rows(0)("Telefone")
 
-                    If EcfRelatorioImprime(SQL) = False Then
-                        EcfLiberacao(False)
-                        Return False
-                    End If
-
-                    SQL = "End: " & dadoscliente.Rows(0)("Endereco") & " " & "Numero: " & dadoscliente.Rows(0)("Numero")
-
-                    If EcfRelatorioImprime(SQL) = False Then
+                    If EcfRelatorioImprime(LinhaImpressao) = False Then
                         EcfLiberacao(False)
                         Return False
                     End If
 
-                    SQL = "Compl: " & dadoscliente.Rows(0)("Complemento")
+                    LinhaImpressao = "End: " & dadoscliente.Rows(0)("Endereco") & " " & "Numero: " & dadoscliente.Rows(0)("Numero")
 
-                    If EcfRelatorioImprime(SQL) = False Then
+                    If EcfRelatorioImprime(LinhaImpressao) = False Then
                         EcfLiberacao(False)
                         Return False
                     End If
 
-                    SQL = "Ref: " & dadoscliente.Rows(0)("referencia") & vbNewLine
+                    LinhaImpressao = "Compl: " & dadoscliente.Rows(0)("Complemento")
 
-                    If EcfRelatorioImprime(SQL) = False Then
+                    If EcfRelatorioImprime(LinhaImpressao) = False Then
                         EcfLiberacao(False)
                         Return False
                     End If
 
-                    SQL = "Bairro: " & dadoscliente.Rows(0)("Bairro") & " " & "Cidade: " & dadoscliente.Rows(0)("Cidade")
+                    LinhaImpressao = "Ref: " & dadoscliente.Rows(0)("referencia") & vbNewLine
 
-                    If EcfRelatorioImprime(SQL) = False Then
+                    If EcfRelatorioImprime(LinhaImpressao) = False Then
+                        EcfLiberacao(False)
+                        Return False
+                    End If
+
+                    LinhaImpressao = "Bairro: " & dadoscliente.Rows(0)("Bairro") & " " & "Cidade: " & dadoscliente.Rows(0)("Cidade")
+
+                    If EcfRelatorioImprime(LinhaImpressao) = False Then
                         EcfLiberacao(False)
                         Return False
                     End If
 
 
-                    SQL = "Obs: " & dadoscliente.Rows(0)("observacao")
+                    LinhaImpressao = "Obs: " & dadoscliente.Rows(0)("observacao")
 
-                    If EcfRelatorioImprime(SQL) = False Then
+                    If EcfRelatorioImprime(LinhaImpressao) = False Then
                         EcfLiberacao(False)
                         Return False
                     End If
@@ -138,23 +138,23 @@ Partial Module mdlfuncoesgerais
                     If TabelaImpressao.Rows(0)("pedido_web") = "1" Then
 
 
-                        SQL = "Pedido Realizado pela Internet"
-                        If EcfRelatorioImprime(SQL) = False Then
+                        LinhaImpressao = "Pedido Realizado pela Internet"
+                        If EcfRelatorioImprime(LinhaImpressao) = False Then
                             EcfLiberacao(False)
                             Return False
                         End If
 
                     End If
 
-                    SQL = "----------------------------------------"
+                    LinhaImpressao = "----------------------------------------"
 
-                    If EcfRelatorioImprime(SQL) = False Then
+                    If EcfRelatorioImprime(LinhaImpressao) = False Then
                         EcfLiberacao(False)
                         Return False
                     End If
 
-                    SQL = ""
-                    Dim xyyx As Integer = 0
+                    LinhaImpressao = ""
+                    Dim EspacoDescricao As Integer = 0
 
 
                     Dim Tabela_pizza As New DataTable, Tabela_combo As New DataTable
@@ -174,15 +174,15 @@ Partial Module mdlfuncoesgerais
                             ' flavor lines and crust lines inside.
                             If Tabela.Rows(xy)("pizza") = 1 Then
 
-                                SQL = "               ----------"
+                                LinhaImpressao = "               ----------"
 
-                                If EcfRelatorioImprime(SQL) = False Then
+                                If EcfRelatorioImprime(LinhaImpressao) = False Then
                                     EcfLiberacao(False)
                                     Return False
                                 End If
 
 
-                                SQL = ""
+                                LinhaImpressao = ""
 
                                 ' Only values 1 to 4 set the fraction. Any other value keeps the
                                 ' fraction from an earlier pizza on this slip, or prints nothing
@@ -213,10 +213,10 @@ Partial Module mdlfuncoesgerais
 
                                 ' Description is cut to 35 characters and padded so the fraction
                                 ' starts at column 41. A 20-character name gets 20 spaces.
-                                xyyx = 40 - Len(Mid(Tabela.Rows(xy)("Descricao"), 1, 35))
+                                EspacoDescricao = 40 - Len(Mid(Tabela.Rows(xy)("Descricao"), 1, 35))
 
-                                SQL = Mid(Tabela.Rows(xy)("Descricao"), 1, 35) & Space(xyyx) & TamanhoPedaco
-                                If EcfRelatorioImprime(SQL) = False Then
+                                LinhaImpressao = Mid(Tabela.Rows(xy)("Descricao"), 1, 35) & Space(EspacoDescricao) & TamanhoPedaco
+                                If EcfRelatorioImprime(LinhaImpressao) = False Then
                                     EcfLiberacao(False)
                                     Return False
                                 End If
@@ -233,25 +233,25 @@ Partial Module mdlfuncoesgerais
 
                                     For c_xy = 0 To Tabela_pizza.Rows.Count - 1
 
-                                        xyyx = 40 - Len(Mid(Tabela_pizza.Rows(c_xy)("Descricao"), 1, 35))
+                                        EspacoDescricao = 40 - Len(Mid(Tabela_pizza.Rows(c_xy)("Descricao"), 1, 35))
                                         ' The description here is cut to at most 35 characters, so
                                         ' this padding is never below 5.
-                                        If xyyx <= 0 Then
-                                            xyyx = 1
+                                        If EspacoDescricao <= 0 Then
+                                            EspacoDescricao = 1
                                         End If
 
                                         If Tabela_pizza.Rows(c_xy)("borda") = 0 Then
-                                            SQL = Mid(Tabela_pizza.Rows(c_xy)("Descricao"), 1, 35) & Space(xyyx) & TamanhoPedaco
+                                            LinhaImpressao = Mid(Tabela_pizza.Rows(c_xy)("Descricao"), 1, 35) & Space(EspacoDescricao) & TamanhoPedaco
                                         Else
 
                                             ' Crust rows print only their description, with no
                                             ' fraction.
-                                            SQL = Mid(Tabela_pizza.Rows(c_xy)("Descricao"), 1, 40)
+                                            LinhaImpressao = Mid(Tabela_pizza.Rows(c_xy)("Descricao"), 1, 40)
 
                                         End If
 
 
-                                        If EcfRelatorioImprime(SQL) = False Then
+                                        If EcfRelatorioImprime(LinhaImpressao) = False Then
                                             EcfLiberacao(False)
                                             Return False
                                         End If
@@ -259,12 +259,12 @@ Partial Module mdlfuncoesgerais
                                     Next
 
 
-                                    SQL = "               ----------"
-                                    If EcfRelatorioImprime(SQL) = False Then
+                                    LinhaImpressao = "               ----------"
+                                    If EcfRelatorioImprime(LinhaImpressao) = False Then
                                         EcfLiberacao(False)
                                         Return False
                                     End If
-                                    SQL = ""
+                                    LinhaImpressao = ""
                                 End If
 
                             Else
@@ -274,15 +274,15 @@ Partial Module mdlfuncoesgerais
                                 If Tabela.Rows(xy)("combo") > 0 Then
 
 
-                                    xyyx = 40 - Len(Mid(Tabela.Rows(xy)("Descricao"), 1, 35))
+                                    EspacoDescricao = 40 - Len(Mid(Tabela.Rows(xy)("Descricao"), 1, 35))
 
-                                    If xyyx <= 0 Then
-                                        xyyx = 1
+                                    If EspacoDescricao <= 0 Then
+                                        EspacoDescricao = 1
                                     End If
 
-                                    SQL = Mid(Tabela.Rows(xy)("Descricao"), 1, 35) & Space(xyyx) & Tabela.Rows(xy)("Qtd")
+                                    LinhaImpressao = Mid(Tabela.Rows(xy)("Descricao"), 1, 35) & Space(EspacoDescricao) & Tabela.Rows(xy)("Qtd")
 
-                                    If EcfRelatorioImprime(SQL) = False Then
+                                    If EcfRelatorioImprime(LinhaImpressao) = False Then
                                         EcfLiberacao(False)
                                         Return False
                                     End If
@@ -296,23 +296,23 @@ Partial Module mdlfuncoesgerais
                                         For c_xy = 0 To Tabela_combo.Rows.Count - 1 Step 1
                                             ' The ">> " prefix counts toward the 35-character cut,
                                             ' so only 32 characters of the component name fit.
-                                            xyyx = 40 - Len(Mid(">> " & Tabela_combo.Rows(c_xy)("Descricao"), 1, 35))
+                                            EspacoDescricao = 40 - Len(Mid(">> " & Tabela_combo.Rows(c_xy)("Descricao"), 1, 35))
 
-                                            SQL = Mid(">> " & Tabela_combo.Rows(c_xy)("Descricao"), 1, 35) & Space(xyyx) & Tabela_combo.Rows(c_xy)("Qtd")
+                                            LinhaImpressao = Mid(">> " & Tabela_combo.Rows(c_xy)("Descricao"), 1, 35) & Space(EspacoDescricao) & Tabela_combo.Rows(c_xy)("Qtd")
 
-                                            If EcfRelatorioImprime(SQL) = False Then
+                                            If EcfRelatorioImprime(LinhaImpressao) = False Then
                                                 EcfLiberacao(False)
                                                 Return False
                                             End If
                                         Next
 
-                                        SQL = "----------------------------------------"
+                                        LinhaImpressao = "----------------------------------------"
 
-                                        If EcfRelatorioImprime(SQL) = False Then
+                                        If EcfRelatorioImprime(LinhaImpressao) = False Then
                                             EcfLiberacao(False)
                                             Return False
                                         End If
-                                        SQL = ""
+                                        LinhaImpressao = ""
 
 
                                     End If
@@ -323,9 +323,9 @@ Partial Module mdlfuncoesgerais
                                     ' quantity at the end of column 32, then the total is padded
                                     ' to 7 characters. A 10-character name with Qtd "2" gets 21
                                     ' spaces; a 5-character total gets 2 more.
-                                    xyyx = 32 - (Len(Mid(Tabela.Rows(xy)("Descricao"), 1, 26)) + Len(Tabela.Rows(xy)("Qtd")))
-                                    If xyyx <= 0 Then
-                                        xyyx = 1
+                                    EspacoDescricao = 32 - (Len(Mid(Tabela.Rows(xy)("Descricao"), 1, 26)) + Len(Tabela.Rows(xy)("Qtd")))
+                                    If EspacoDescricao <= 0 Then
+                                        EspacoDescricao = 1
                                     End If
 
                                     c_xy = 7 - Len(FormataMoedaBrasil2CasasDecimais(Tabela.Rows(xy)("total")))
@@ -333,8 +333,8 @@ Partial Module mdlfuncoesgerais
                                         c_xy = 1
                                     End If
 
-                                    SQL = Mid(Tabela.Rows(xy)("Descricao"), 1, 26) & Space(xyyx) & Tabela.Rows(xy)("Qtd") & Space(c_xy) & FormataMoedaBrasil2CasasDecimais(Tabela.Rows(xy)("total"))
-                                    If EcfRelatorioImprime(SQL) = False Then
+                                    LinhaImpressao = Mid(Tabela.Rows(xy)("Descricao"), 1, 26) & Space(EspacoDescricao) & Tabela.Rows(xy)("Qtd") & Space(c_xy) & FormataMoedaBrasil2CasasDecimais(Tabela.Rows(xy)("total"))
+                                    If EcfRelatorioImprime(LinhaImpressao) = False Then
                                         EcfLiberacao(False)
                                         Return False
                                     End If
@@ -355,89 +355,89 @@ Partial Module mdlfuncoesgerais
 
                         Next
 
-                        SQL = ""
+                        LinhaImpressao = ""
 
-                        SQL = "----------------------------------------"
+                        LinhaImpressao = "----------------------------------------"
 
-                        If EcfRelatorioImprime(SQL) = False Then
+                        If EcfRelatorioImprime(LinhaImpressao) = False Then
                             EcfLiberacao(False)
                             Return False
                         End If
 
-                        SQL = ""
+                        LinhaImpressao = ""
                         ' Totals are read from the labels on frm_vendas_delivery, not from the
                         ' database, so that form must be showing this same order when this runs.
-                        xyyx = 40 - (Len(Mid("Total Produto: ", 1, 35)) + Len(frm_vendas_delivery.lbltotalprodutos.Text))
-                        If xyyx <= 0 Then
-                            xyyx = 1
+                        EspacoDescricao = 40 - (Len(Mid("Total Produto: ", 1, 35)) + Len(frm_vendas_delivery.lbltotalprodutos.Text))
+                        If EspacoDescricao <= 0 Then
+                            EspacoDescricao = 1
                         End If
 
-                        SQL = "Total Produto: " & Space(xyyx) & frm_vendas_delivery.lbltotalprodutos.Text
+                        LinhaImpressao = "Total Produto: " & Space(EspacoDescricao) & frm_vendas_delivery.lbltotalprodutos.Text
 
-                        If EcfRelatorioImprime(SQL) = False Then
+                        If EcfRelatorioImprime(LinhaImpressao) = False Then
                             EcfLiberacao(False)
                             Return False
                         End If
 
-                        xyyx = 40 - (Len(Mid("Servico: ", 1, 35)) + Len(frm_vendas_delivery.lbltaxa.Text))
-                        If xyyx <= 0 Then
-                            xyyx = 1
+                        EspacoDescricao = 40 - (Len(Mid("Servico: ", 1, 35)) + Len(frm_vendas_delivery.lbltaxa.Text))
+                        If EspacoDescricao <= 0 Then
+                            EspacoDescricao = 1
                         End If
 
 
-                        SQL = "Servico: " & Space(xyyx) & frm_vendas_delivery.lbltaxa.Text & ""
+                        LinhaImpressao = "Servico: " & Space(EspacoDescricao) & frm_vendas_delivery.lbltaxa.Text & ""
 
-                        If EcfRelatorioImprime(SQL) = False Then
+                        If EcfRelatorioImprime(LinhaImpressao) = False Then
                             EcfLiberacao(False)
                             Return False
                         End If
 
-                        xyyx = 40 - (Len(Mid("Acrescimo: ", 1, 35)) + Len(frm_vendas_delivery.lblacrescimo.Text))
-                        If xyyx <= 0 Then
-                            xyyx = 1
+                        EspacoDescricao = 40 - (Len(Mid("Acrescimo: ", 1, 35)) + Len(frm_vendas_delivery.lblacrescimo.Text))
+                        If EspacoDescricao <= 0 Then
+                            EspacoDescricao = 1
                         End If
 
-                        SQL = "Acrescimo: " & Space(xyyx) & frm_vendas_delivery.lblacrescimo.Text & ""
+                        LinhaImpressao = "Acrescimo: " & Space(EspacoDescricao) & frm_vendas_delivery.lblacrescimo.Text & ""
 
-                        If EcfRelatorioImprime(SQL) = False Then
+                        If EcfRelatorioImprime(LinhaImpressao) = False Then
                             EcfLiberacao(False)
                             Return False
                         End If
 
-                        xyyx = 40 - (Len(Mid("Desconto: ", 1, 35)) + Len(frm_vendas_delivery.lbldesconto.Text))
-                        If xyyx <= 0 Then
-                            xyyx = 1
+                        EspacoDescricao = 40 - (Len(Mid("Desconto: ", 1, 35)) + Len(frm_vendas_delivery.lbldesconto.Text))
+                        If EspacoDescricao <= 0 Then
+                            EspacoDescricao = 1
                         End If
-                        If xyyx <= 0 Then
-                            xyyx = 1
+                        If EspacoDescricao <= 0 Then
+                            EspacoDescricao = 1
                         End If
 
-                        SQL = "Desconto: " & Space(xyyx) & frm_vendas_delivery.lbldesconto.Text & ""
+                        LinhaImpressao = "Desconto: " & Space(EspacoDescricao) & frm_vendas_delivery.lbldesconto.Text & ""
 
-                        If EcfRelatorioImprime(SQL) = False Then
+                        If EcfRelatorioImprime(LinhaImpressao) = False Then
                             EcfLiberacao(False)
                             Return False
                         End If
 
 
-                        xyyx = 40 - (Len(Mid("Liquido: ", 1, 35)) + Len(frm_vendas_delivery.lbltotal.Text))
-                        If xyyx <= 0 Then
-                            xyyx = 1
+                        EspacoDescricao = 40 - (Len(Mid("Liquido: ", 1, 35)) + Len(frm_vendas_delivery.lbltotal.Text))
+                        If EspacoDescricao <= 0 Then
+                            EspacoDescricao = 1
                         End If
 
 
-                        SQL = "Liquido: " & Space(xyyx) & "<e>" & frm_vendas_delivery.lbltotal.Text & "</e>"
+                        LinhaImpressao = "Liquido: " & Space(EspacoDescricao) & "<e>" & frm_vendas_delivery.lbltotal.Text & "</e>"
 
-                        If EcfRelatorioImprime(SQL) = False Then
+                        If EcfRelatorioImprime(LinhaImpressao) = False Then
                             EcfLiberacao(False)
                             Return False
                         End If
 
-                        SQL = ""
-                        SQL = "Forma Pag: "
+                        LinhaImpressao = ""
+                        LinhaImpressao = "Forma Pag: "
                         ' This line goes through EcfRelatorioGerencial, not EcfRelatorioImprime
                         ' like every other line.
-                        If EcfRelatorioGerencial(SQL) = False Then
+                        If EcfRelatorioGerencial(LinhaImpressao) = False Then
                             EcfLiberacao(False)
                             Return False
                         End If
@@ -447,14 +447,14 @@ Partial Module mdlfuncoesgerais
                         If tabelabaixapgto.Rows.Count > 0 Then
 
                             For e As Integer = 0 To tabelabaixapgto.Rows.Count - 1 Step 1
-                                xyyx = 40 - (Len(Mid(tabelabaixapgto.Rows(e)("Descricao"), 1, 35)) + Len(FormataMoedaBrasil2CasasDecimais(tabelabaixapgto.Rows(e)("Valor"))))
-                                If xyyx <= 0 Then
-                                    xyyx = 1
+                                EspacoDescricao = 40 - (Len(Mid(tabelabaixapgto.Rows(e)("Descricao"), 1, 35)) + Len(FormataMoedaBrasil2CasasDecimais(tabelabaixapgto.Rows(e)("Valor"))))
+                                If EspacoDescricao <= 0 Then
+                                    EspacoDescricao = 1
                                 End If
 
 
-                                SQL = Mid(tabelabaixapgto.Rows(e)("Descricao"), 1, 35) & Space(xyyx) & "<e>" & FormataMoedaBrasil2CasasDecimais(tabelabaixapgto.Rows(e)("Valor")) & "</e>"
-                                If EcfRelatorioImprime(SQL) = False Then
+                                LinhaImpressao = Mid(tabelabaixapgto.Rows(e)("Descricao"), 1, 35) & Space(EspacoDescricao) & "<e>" & FormataMoedaBrasil2CasasDecimais(tabelabaixapgto.Rows(e)("Valor")) & "</e>"
+                                If EcfRelatorioImprime(LinhaImpressao) = False Then
                                     EcfLiberacao(False)
                                     Return False
                                 End If
@@ -473,15 +473,15 @@ Partial Module mdlfuncoesgerais
 
                                 Dim falta As String = TotalRecebido - frm_vendas_delivery.lbltotal.Text
 
-                                xyyx = 40 - (Len(Mid("Leva Troco de:", 1, 35)) + Len(FormataMoedaBrasil2CasasDecimais(falta)))
-                                If xyyx <= 0 Then
-                                    xyyx = 1
+                                EspacoDescricao = 40 - (Len(Mid("Leva Troco de:", 1, 35)) + Len(FormataMoedaBrasil2CasasDecimais(falta)))
+                                If EspacoDescricao <= 0 Then
+                                    EspacoDescricao = 1
                                 End If
 
 
-                                SQL = Mid("Leva Troco de:", 1, 35) & Space(xyyx) & "<e>" & FormataMoedaBrasil2CasasDecimais(falta) & "</e>"
+                                LinhaImpressao = Mid("Leva Troco de:", 1, 35) & Space(EspacoDescricao) & "<e>" & FormataMoedaBrasil2CasasDecimais(falta) & "</e>"
 
-                                If EcfRelatorioImprime(SQL) = False Then
+                                If EcfRelatorioImprime(LinhaImpressao) = False Then
                                     EcfLiberacao(False)
                                     Return False
                                 End If
@@ -490,19 +490,19 @@ Partial Module mdlfuncoesgerais
 
                         End If
 
-                        SQL = ""
+                        LinhaImpressao = ""
 
                         ' obsweb prints as one line after the payments.
                         If TabelaImpressao.Rows(0)("pedido_web") = "1" Then
 
 
-                            SQL = TabelaImpressao.Rows(0)("obsweb")
-                            If EcfRelatorioImprime(SQL) = False Then
+                            LinhaImpressao = TabelaImpressao.Rows(0)("obsweb")
+                            If EcfRelatorioImprime(LinhaImpressao) = False Then
                                 EcfLiberacao(False)
                                 Return False
                             End If
 
-                            SQL = ""
+                            LinhaImpressao = ""
 
                         End If
 
