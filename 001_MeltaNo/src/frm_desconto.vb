@@ -879,12 +879,12 @@ Public Class frm_desconto
     Private Sub SimpleButton1_(sender As System.Object, e As System.EventArgs) Handles SimpleButton11.Click, SimpleButton10.Click, SimpleButton9.Click, SimpleButton8.Click, SimpleButton7.Click, SimpleButton6.Click, SimpleButton5.Click, SimpleButton4.Click, SimpleButton3.Click, SimpleButton2.Click, SimpleButton1.Click, SimpleButton13.Click, SimpleButton12.Click
 
         Try
-            Dim sundaymonday As New DevExpress.XtraEditors.SimpleButton
-            sundaymonday = sender
-            If sundaymonday.Text = "ENTER" Then
+            Dim Botao As New DevExpress.XtraEditors.SimpleButton
+            Botao = sender
+            If Botao.Text = "ENTER" Then
                 GravaDescontoAcrescimo()
             Else
-                TeclaDigitadaGlobal(sundaymonday.Text, txtvalor)
+                TeclaDigitadaGlobal(Botao.Text, txtvalor)
             End If
         Catch ex As Exception
             GravaErroGeral(Err.Number, Err.Description, ex)
