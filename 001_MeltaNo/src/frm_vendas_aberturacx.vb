@@ -87,9 +87,9 @@ Public Class frm_vendas_aberturacx
     Private Sub SimpleButton8_Click(sender As System.Object, e As System.EventArgs) Handles SimpleButton9.Click, SimpleButton8.Click, SimpleButton7.Click, SimpleButton3.Click, SimpleButton2.Click, SimpleButton17.Click, SimpleButton16.Click, SimpleButton15.Click, SimpleButton14.Click, SimpleButton13.Click, SimpleButton12.Click, SimpleButton11.Click, SimpleButton10.Click, SimpleButton1.Click
         Try
             ' The button's Tag drives the keypad: digits, ",", VOLTAR, ENTER or NOVO.
-            Dim xsimpletecla As New DevExpress.XtraEditors.SimpleButton
-            xsimpletecla = sender
-            TeclaDigitada(xsimpletecla.Tag.ToString)
+            Dim Botao As New DevExpress.XtraEditors.SimpleButton
+            Botao = sender
+            TeclaDigitada(Botao.Tag.ToString)
         Catch ex As Exception
             GravaErroGeral(Err.Number, Err.Description, ex)
         End Try
