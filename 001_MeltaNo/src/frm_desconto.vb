@@ -661,14 +661,14 @@ Public Class frm_desconto
                             End If
 
                             If descontobusca.Rows(0)("todos") = "1" Then
-                                Dim moduloatual24 As String = ModuloVendaGeral
-                                If moduloatual24 = "BALCAO" Then
+                                Dim moduloatual As String = ModuloVendaGeral
+                                If moduloatual = "BALCAO" Then
                                     Dim sqlgravadesc As String = "update gw_balcao_temp set total='" & FormataMoedaMysql(valortotal) & "',desconto='" & FormataMoedaMysql(valordescontoautomatico) & _
                             "',desconto_manual='" & FormataMoedaMysql(valordescontomanual) & _
                             "',acrescimo='" & FormataMoedaMysql(valortotalacreautomatico) & _
                      "',acrescimo_manual='" & FormataMoedaMysql(valortotalacremanual) & "',local_desc_acres='" & TextoSql(row("Descrição")) & "' where id='" & resultadosub.Rows(car)("id") & "'"
                                     RealizaConecaoMysqlDinamicaDataTable(sqlgravadesc, 1, 30, True)
-                                ElseIf moduloatual24 = "CARTAO" OrElse moduloatual24 = "MESA" Then
+                                ElseIf moduloatual = "CARTAO" OrElse moduloatual = "MESA" Then
                                     If descontoSobreServico Then
                                         Dim sqlgravadesc As String = "update gw_mov_mesas set total='" & FormataMoedaMysql(valortotal) & "',desconto='" & FormataMoedaMysql(valordescontoautomatico) & _
                       "',desconto_manual='" & FormataMoedaMysql(valordescontomanual) & _
@@ -682,7 +682,7 @@ Public Class frm_desconto
             "',acrescimo_manual='" & FormataMoedaMysql(valortotalacremanual) & "',local_desc_acres='" & "MANUAL" & "' where id='" & resultadosub.Rows(car)("id") & "'"
                                         RealizaConecaoMysqlDinamicaDataTable(sqlgravadesc, 1, 30, True)
                                     End If
-                                ElseIf moduloatual24 = "DELIVERY" Then
+                                ElseIf moduloatual = "DELIVERY" Then
                                     Dim sqlgravadesc As String = "update gw_pedidodelivery_local set total_produto='" & FormataMoedaMysql(valortotal) & "',desconto='" & FormataMoedaMysql(valordescontoautomatico) & _
                       "',desconto_manual='" & FormataMoedaMysql(valordescontomanual) & _
                       "',acrescimo='" & FormataMoedaMysql(valortotalacreautomatico) & _
@@ -764,14 +764,14 @@ Public Class frm_desconto
                                             ServicoGeral = FormataMoedaBrasil2CasasDecimais(CalculaPorcentagemValorReal(valortotal, ValorServicoCobrar, False))
                                         End If
                                     End If
-                                    Dim moduloatual24 As String = ModuloVendaGeral
-                                    If moduloatual24 = "BALCAO" Then
+                                    Dim moduloatual As String = ModuloVendaGeral
+                                    If moduloatual = "BALCAO" Then
                                         Dim sqlgravadesc As String = "update gw_balcao_temp set total='" & FormataMoedaMysql(valortotal) & "',desconto='" & FormataMoedaMysql(valordescontoautomatico) & _
                                 "',desconto_manual='" & FormataMoedaMysql(valordescontomanual) & _
                                 "',acrescimo='" & FormataMoedaMysql(valortotalacreautomatico) & _
                          "',acrescimo_manual='" & FormataMoedaMysql(valortotalacremanual) & "',local_desc_acres='" & TextoSql(row("Descrição")) & "' where id='" & resultadosub.Rows(car)("id") & "'"
                                         RealizaConecaoMysqlDinamicaDataTable(sqlgravadesc, 1, 30, True)
-                                    ElseIf moduloatual24 = "CARTAO" OrElse moduloatual24 = "MESA" Then
+                                    ElseIf moduloatual = "CARTAO" OrElse moduloatual = "MESA" Then
                                         If descontoSobreServico Then
                                             Dim sqlgravadesc As String = "update gw_mov_mesas set total='" & FormataMoedaMysql(valortotal) & "',desconto='" & FormataMoedaMysql(valordescontoautomatico) & _
                        "',desconto_manual='" & FormataMoedaMysql(valordescontomanual) & _
@@ -785,7 +785,7 @@ Public Class frm_desconto
                  "',acrescimo_manual='" & FormataMoedaMysql(valortotalacremanual) & "',local_desc_acres='" & "MANUAL" & "' where id='" & resultadosub.Rows(car)("id") & "'"
                                             RealizaConecaoMysqlDinamicaDataTable(sqlgravadesc, 1, 30, True)
                                         End If
-                                    ElseIf moduloatual24 = "DELIVERY" Then
+                                    ElseIf moduloatual = "DELIVERY" Then
                                         Dim sqlgravadesc As String = "update gw_pedidodelivery_local set total_produto='" & FormataMoedaMysql(valortotal) & "',desconto='" & FormataMoedaMysql(valordescontoautomatico) & _
                            "',desconto_manual='" & FormataMoedaMysql(valordescontomanual) & _
                            "',acrescimo='" & FormataMoedaMysql(valortotalacreautomatico) & _
