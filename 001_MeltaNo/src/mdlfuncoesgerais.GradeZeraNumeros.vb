@@ -253,11 +253,11 @@ Partial Module mdlfuncoesgerais
     ''' </summary>
     Public Function ZerarNumeroControleDelivery() As Boolean
         Try
-            Dim dtTeste As DataTable = New DataTable
+            Dim dtVendasRealizadas As DataTable = New DataTable
             Dim NumeroConta As Integer
             NumeroConta = GeraNumeroRandow()
-            dtTeste = RealizaConecaoMysqlDinamicaDataTable("select * from gw_pedidodelivery_local where excluido=0 and idloja='" & Idloja & "' and finalizado=1", 1, 30, True)
-            If dtTeste.Rows.Count > 0 Then
+            dtVendasRealizadas = RealizaConecaoMysqlDinamicaDataTable("select * from gw_pedidodelivery_local where excluido=0 and idloja='" & Idloja & "' and finalizado=1", 1, 30, True)
+            If dtVendasRealizadas.Rows.Count > 0 Then
                 MsgBox("Já existe venda realizada não é possível zerar o numero de controle,operação cancelada!", MsgBoxStyle.Critical, "Gw")
                 Return False
             End If
@@ -279,13 +279,13 @@ Partial Module mdlfuncoesgerais
 
     Public Function ZerarNumeroSenhaBalcao() As Boolean
         Try
-            Dim dtTeste As DataTable = New DataTable
+            Dim dtVendasRealizadas As DataTable = New DataTable
             Dim NumeroConta As Integer
             NumeroConta = GeraNumeroRandow()
             ' This check ignores store and excluded status, so any counter receipt row ever stored
             ' blocks the reset.
-            dtTeste = RealizaConecaoMysqlDinamicaDataTable("select * from gw_recebimento_caixa where modulo='BALCAO'", 1, 30, True)
-            If dtTeste.Rows.Count > 0 Then
+            dtVendasRealizadas = RealizaConecaoMysqlDinamicaDataTable("select * from gw_recebimento_caixa where modulo='BALCAO'", 1, 30, True)
+            If dtVendasRealizadas.Rows.Count > 0 Then
                 MsgBox("Já existe venda realizada não é possível zerar a senha!", MsgBoxStyle.Critical, "Gw")
                 Return False
             End If
