@@ -383,13 +383,10 @@ Partial Module mdlfuncoesgerais
 
     End Function
     Public Function GoogleInicializaVariavelMarcas()
-        Dim VariavelBeaches As String
         Try
             ' This opens the beaches array. The caller appends the items, then closes it with
             ' GoogleFinalizaVariavelMarcas.
-            VariavelBeaches = "var beaches = [" & vbCrLf
-
-            Return VariavelBeaches
+            Return "var beaches = [" & vbCrLf
 
         Catch ex As Exception
             MdlErroGeral.GravaErroGeral(CStr(Err.Number), Err.Description, ex)
@@ -397,12 +394,9 @@ Partial Module mdlfuncoesgerais
 
     End Function
     Public Function GoogleFinalizaVariavelMarcas()
-        Dim VariavelBeaches As String
         Try
             ' This closes the array with no semicolon, so a line break must follow it.
-            VariavelBeaches = "]" & vbCrLf
-
-            Return VariavelBeaches
+            Return "]" & vbCrLf
 
         Catch ex As Exception
             MdlErroGeral.GravaErroGeral(CStr(Err.Number), Err.Description, ex)
