@@ -532,9 +532,7 @@ Public Class cls_vendas
 
     Public Function ObterComissaoMesaCartaoAgrupadoAtendente() As DataTable
         Try
-            Dim dt As New DataTable
-            dt = RealizaConecaoMysqlDinamicaDataTable("select sum(total) as total,sum(servico) as servico,codigo_atendente,nome_atendente from gw_mov_mesas where excluido=0 and finalizado=1 and baixa=1 and idloja='" & Idloja & "' group by codigo_atendente", 1, 30, True)
-            Return dt
+            Return RealizaConecaoMysqlDinamicaDataTable("select sum(total) as total,sum(servico) as servico,codigo_atendente,nome_atendente from gw_mov_mesas where excluido=0 and finalizado=1 and baixa=1 and idloja='" & Idloja & "' group by codigo_atendente", 1, 30, True)
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
