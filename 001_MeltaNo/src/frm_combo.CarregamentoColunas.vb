@@ -89,11 +89,11 @@ Partial Public Class frm_combo
 
             Select Case ModuloVendaGeral
                 Case "BALCAO"
-                    dt = RealizaConecaoMysqlDinamicaDataTable("select * from gw_balcao_temp where excluido=0 and idloja='" & TextoSql(Idloja) & "' and id_combo='" & TextoSql(NumeroGeralBase) & "'", 1, 30, True)
+                    dt = RealizaConecaoMysqlDinamicaDataTable("select * from gw_balcao_temp where excluido=0 and idloja='" & TextoSql(Idloja) & "' and id_combo='" & TextoSql(NumeroGeralBase) & "'", 1, TIMEOUT_sqls, True)
                 Case "CARTAO", "MESA"
-                    dt = RealizaConecaoMysqlDinamicaDataTable("select * from gw_mov_mesas where excluido=0 and idloja='" & TextoSql(Idloja) & "' and id_combo='" & TextoSql(NumeroGeralBase) & "'", 1, 30, True)
+                    dt = RealizaConecaoMysqlDinamicaDataTable("select * from gw_mov_mesas where excluido=0 and idloja='" & TextoSql(Idloja) & "' and id_combo='" & TextoSql(NumeroGeralBase) & "'", 1, TIMEOUT_sqls, True)
                 Case "DELIVERY"
-                    dt = RealizaConecaoMysqlDinamicaDataTable("select obs_produto as obs,codigo_produto,qtd from gw_pedidodelivery_local where excluido=0 and idloja='" & TextoSql(Idloja) & "' and id_combo='" & TextoSql(NumeroGeralBase) & "'", 1, 30, True)
+                    dt = RealizaConecaoMysqlDinamicaDataTable("select obs_produto as obs,codigo_produto,qtd from gw_pedidodelivery_local where excluido=0 and idloja='" & TextoSql(Idloja) & "' and id_combo='" & TextoSql(NumeroGeralBase) & "'", 1, TIMEOUT_sqls, True)
             End Select
 
 
@@ -125,7 +125,7 @@ Partial Public Class frm_combo
         Try
             If IsNumeric(txtcodigo.Text) = True Then
                 Dim dt As New DataTable
-                dt = RealizaConecaoMysqlDinamicaDataTable("select * from gw_combo where excluido=0 and idloja='" & TextoSql(Idloja) & "' and codigo_master='" & TextoSql(CodigoProdutoCombo) & "'", 1, 30, True)
+                dt = RealizaConecaoMysqlDinamicaDataTable("select * from gw_combo where excluido=0 and idloja='" & TextoSql(Idloja) & "' and codigo_master='" & TextoSql(CodigoProdutoCombo) & "'", 1, TIMEOUT_sqls, True)
 
                 If dt.Rows.Count > 0 Then
                     If lblsubgrupo.Text = dt.Rows(0)("subgrupo") Then
@@ -151,11 +151,11 @@ Partial Public Class frm_combo
 
             Select Case ModuloVendaGeral
                 Case "BALCAO"
-                    dt = RealizaConecaoMysqlDinamicaDataTable("select id from gw_balcao_temp where excluido=0 and idloja='" & TextoSql(Idloja) & "' and codigo_produto='" & TextoSql(CodigoProdutoCombo) & "' and codigo_operador='" & TextoSql(CodigoUsuarioAbertura) & "' order by id desc limit 0,1", 1, 30, True)
+                    dt = RealizaConecaoMysqlDinamicaDataTable("select id from gw_balcao_temp where excluido=0 and idloja='" & TextoSql(Idloja) & "' and codigo_produto='" & TextoSql(CodigoProdutoCombo) & "' and codigo_operador='" & TextoSql(CodigoUsuarioAbertura) & "' order by id desc limit 0,1", 1, TIMEOUT_sqls, True)
                 Case "CARTAO", "MESA"
-                    dt = RealizaConecaoMysqlDinamicaDataTable("select id from gw_mov_mesas where excluido=0 and idloja='" & TextoSql(Idloja) & "' and codigo_produto='" & TextoSql(CodigoProdutoCombo) & "' and codigo_operador='" & TextoSql(CodigoUsuarioAbertura) & "' order by id desc limit 0,1", 1, 30, True)
+                    dt = RealizaConecaoMysqlDinamicaDataTable("select id from gw_mov_mesas where excluido=0 and idloja='" & TextoSql(Idloja) & "' and codigo_produto='" & TextoSql(CodigoProdutoCombo) & "' and codigo_operador='" & TextoSql(CodigoUsuarioAbertura) & "' order by id desc limit 0,1", 1, TIMEOUT_sqls, True)
                 Case "DELIVERY"
-                    dt = RealizaConecaoMysqlDinamicaDataTable("select id from gw_pedidodelivery_local where excluido=0 and idloja='" & TextoSql(Idloja) & "' and codigo_produto='" & TextoSql(CodigoProdutoCombo) & "' and codigo_operador='" & TextoSql(CodigoUsuarioAbertura) & "' order by id desc limit 0,1", 1, 30, True)
+                    dt = RealizaConecaoMysqlDinamicaDataTable("select id from gw_pedidodelivery_local where excluido=0 and idloja='" & TextoSql(Idloja) & "' and codigo_produto='" & TextoSql(CodigoProdutoCombo) & "' and codigo_operador='" & TextoSql(CodigoUsuarioAbertura) & "' order by id desc limit 0,1", 1, TIMEOUT_sqls, True)
             End Select
 
             If dt.Rows.Count > 0 Then
@@ -322,7 +322,7 @@ Partial Public Class frm_combo
     Private Sub ExcluiLancados(ByVal IdProduto As String)
         Try
             If IsNumeric(IdProduto) = True Then
-                RealizaConecaoMysqlDinamicaDataTable("delete from gw_combo_temp where id='" & TextoSql(IdProduto) & "'", 1, 30, True)
+                RealizaConecaoMysqlDinamicaDataTable("delete from gw_combo_temp where id='" & TextoSql(IdProduto) & "'", 1, TIMEOUT_sqls, True)
                 CarregaListaSubGrupo()
             End If
         Catch ex As Exception

@@ -39,7 +39,7 @@ Partial Public Class frm_combo
             End If
 
             Dim tbverifica As New DataTable
-            tbverifica = RealizaConecaoMysqlDinamicaDataTable("select descricao from gw_combo_temp where excluido=0 and idcombo='" & MySqlHelper.EscapeString(If(IdProdutoCombo, "")) & "' and codigo_item='" & MySqlHelper.EscapeString(txtcodigo.Text) & "'", 1, 30, True)
+            tbverifica = RealizaConecaoMysqlDinamicaDataTable("select descricao from gw_combo_temp where excluido=0 and idcombo='" & MySqlHelper.EscapeString(If(IdProdutoCombo, "")) & "' and codigo_item='" & MySqlHelper.EscapeString(txtcodigo.Text) & "'", 1, TIMEOUT_sqls, True)
             Dim sql As String = ""
             ' One active row per item and bundle: an existing row has its quantity replaced, not
             ' added to; otherwise a new row is inserted.
@@ -48,7 +48,7 @@ Partial Public Class frm_combo
             Else
                 sql = "insert into gw_combo_temp (idcombo,idloja,numero_caixa,codigo_operador,nome_operador,codigo_master,codigo_item,qtd_item,subgrupo,descricao,obs) values ('" & MySqlHelper.EscapeString(If(IdProdutoCombo, "")) & "','" & MySqlHelper.EscapeString(If(Idloja, "")) & "','" & MySqlHelper.EscapeString(If(NumeroCaixa, "")) & "','" & MySqlHelper.EscapeString(If(CodigoUsuarioAbertura, "")) & "','" & MySqlHelper.EscapeString(If(NomeUsuarioAbertura, "")) & "','" & MySqlHelper.EscapeString(If(CodigoProdutoCombo, "")) & "','" & MySqlHelper.EscapeString(txtcodigo.Text) & "','" & FormataMoedaMysql3Casas(txtqtd.Text) & "','" & MySqlHelper.EscapeString(lblsubgrupo.Text) & "','" & MySqlHelper.EscapeString(lbldescricao.Text) & "','" & MySqlHelper.EscapeString(If(StrObsProdutoLancamento, "")) & "')"
             End If
-            RealizaConecaoMysqlDinamicaDataTable(sql, 1, 30, True)
+            RealizaConecaoMysqlDinamicaDataTable(sql, 1, TIMEOUT_sqls, True)
             CarregaListaSubGrupo()
             ' Cleared only after a successful save, so the note is not carried to the next item.
             StrObsProdutoLancamento = ""

@@ -43,7 +43,7 @@ Partial Public Class frm_combo
 
             Dim tabela_lancado_temp As New DataTable
             ' Only items of this combo that are not marked excluded are shown as launched.
-            tabela_lancado_temp = RealizaConecaoMysqlDinamicaDataTable("select * from gw_combo_temp where excluido=0 and idloja='" & EscapaValorSql(Idloja) & "' and idcombo='" & EscapaValorSql(IdProdutoCombo) & "'", 1, 30, True)
+            tabela_lancado_temp = RealizaConecaoMysqlDinamicaDataTable("select * from gw_combo_temp where excluido=0 and idloja='" & EscapaValorSql(Idloja) & "' and idcombo='" & EscapaValorSql(IdProdutoCombo) & "'", 1, TIMEOUT_sqls, True)
             If tabela_lancado_temp.Rows.Count > 0 Then
                 For i = 0 To tabela_lancado_temp.Rows.Count - 1
                     ' The record id fills both the Excluir column and the Id column.
@@ -83,7 +83,7 @@ Partial Public Class frm_combo
             Dim cont_combo As Integer
             Dim cont_combo_op As Double
             Qtd_produto = 1
-            tabela_subgrupo = RealizaConecaoMysqlDinamicaDataTable("select subgrupo,qtd from gw_combo where excluido=0 and idloja='" & EscapaValorSql(Idloja) & "' and codigo_master='" & EscapaValorSql(CodigoProdutoCombo) & "'", 1, 30, True)
+            tabela_subgrupo = RealizaConecaoMysqlDinamicaDataTable("select subgrupo,qtd from gw_combo where excluido=0 and idloja='" & EscapaValorSql(Idloja) & "' and codigo_master='" & EscapaValorSql(CodigoProdutoCombo) & "'", 1, TIMEOUT_sqls, True)
             If tabela_subgrupo.Rows.Count > 0 Then
                 For i = 0 To tabela_subgrupo.Rows.Count - 1
                     ' "0" marks a main part in the selection list and "1" at 135 marks a
@@ -93,7 +93,7 @@ Partial Public Class frm_combo
                     ' combos ordered; a part set at 2 per combo with 3 combos ordered needs 6.
                     Qtd_produto = CDbl(tabela_subgrupo.Rows(i)("Qtd")) * qtd_master_prod
                     tabela_resumo = Nothing
-                    tabela_resumo = RealizaConecaoMysqlDinamicaDataTable("select sub_opcional from gw_combo_opcional where excluido=0 and idloja='" & EscapaValorSql(Idloja) & "' and sub_master='" & EscapaValorSql(tabela_subgrupo.Rows(i)("subgrupo")) & "'", 1, 30, True)
+                    tabela_resumo = RealizaConecaoMysqlDinamicaDataTable("select sub_opcional from gw_combo_opcional where excluido=0 and idloja='" & EscapaValorSql(Idloja) & "' and sub_master='" & EscapaValorSql(tabela_subgrupo.Rows(i)("subgrupo")) & "'", 1, TIMEOUT_sqls, True)
                     If tabela_resumo.Rows.Count > 0 Then
                         filtro_multicombo = ""
                         For j = 0 To tabela_resumo.Rows.Count - 1
@@ -115,7 +115,7 @@ Partial Public Class frm_combo
                         filtro_multicombo = "select sum(qtd_item) as lancado from gw_combo_temp where excluido=0 and idcombo='" & EscapaValorSql(IdProdutoCombo) & "' and subgrupo='" & EscapaValorSql(tabela_subgrupo.Rows(i)("SubGrupo")) & "'"
                     End If
                     tabela_resumo = Nothing
-                    tabela_resumo = RealizaConecaoMysqlDinamicaDataTable(filtro_multicombo, 1, 30, True)
+                    tabela_resumo = RealizaConecaoMysqlDinamicaDataTable(filtro_multicombo, 1, TIMEOUT_sqls, True)
                     If tabela_resumo.Rows.Count > 0 Then
                         ' SUM over no matching rows returns NULL, which counts as nothing
                         ' launched.
@@ -132,7 +132,7 @@ Partial Public Class frm_combo
                     ' Grouping and ordering collapse duplicate substitutes and list them
                     ' alphabetically. The query at 104 has neither, so a repeated substitute only
                     ' repeats an OR clause and does not change the sum.
-                    tabela_resumo = RealizaConecaoMysqlDinamicaDataTable("select sub_opcional from gw_combo_opcional where excluido=0 and idloja='" & EscapaValorSql(Idloja) & "' and sub_master='" & EscapaValorSql(tabela_subgrupo.Rows(i)("SubGrupo")) & "' group by sub_opcional order by sub_opcional asc", 1, 30, True)
+                    tabela_resumo = RealizaConecaoMysqlDinamicaDataTable("select sub_opcional from gw_combo_opcional where excluido=0 and idloja='" & EscapaValorSql(Idloja) & "' and sub_master='" & EscapaValorSql(tabela_subgrupo.Rows(i)("SubGrupo")) & "' group by sub_opcional order by sub_opcional asc", 1, TIMEOUT_sqls, True)
                     If tabela_resumo.Rows.Count > 0 Then
 
                         For j = 0 To tabela_resumo.Rows.Count - 1
@@ -226,7 +226,7 @@ Partial Public Class frm_combo
                     grdControlProdutos.DataSource = Nothing
                     ' Only products that are not excluded, are visible and have a positive sale
                     ' price can be picked.
-                    tabela = RealizaConecaoMysqlDinamicaDataTable("select codigo,descricao from gw_produto where excluido=0 and nao_visualizar=0 and valor_venda>0 and idloja='" & EscapaValorSql(Idloja) & "' and subgrupo='" & EscapaValorSql(row("SubGrupo").ToString) & "'", 1, 30, True)
+                    tabela = RealizaConecaoMysqlDinamicaDataTable("select codigo,descricao from gw_produto where excluido=0 and nao_visualizar=0 and valor_venda>0 and idloja='" & EscapaValorSql(Idloja) & "' and subgrupo='" & EscapaValorSql(row("SubGrupo").ToString) & "'", 1, TIMEOUT_sqls, True)
                     If tabela.Rows.Count > 0 Then
                         For i = 0 To tabela.Rows.Count - 1
                             tabela_lista.Rows.Add(tabela.Rows(i)("descricao"), tabela.Rows(i)("codigo"))
@@ -304,7 +304,7 @@ Partial Public Class frm_combo
 
 
                     Next
-                    tabela_prod_Local = RealizaConecaoMysqlDinamicaDataTable("select * from gw_produto where " & filtro, 1, 30, True)
+                    tabela_prod_Local = RealizaConecaoMysqlDinamicaDataTable("select * from gw_produto where " & filtro, 1, TIMEOUT_sqls, True)
                     If tabela_prod_Local.Rows.Count > 0 Then
                         ' If the code matches in more than one part, the first returned row
                         ' decides the description and the part.
