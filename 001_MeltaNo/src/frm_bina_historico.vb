@@ -68,7 +68,7 @@ Public Class frm_bina_historico
 
             ' Newest first by data_operacao, at most fifty rows, and only calls logged for this
             ' terminal's NumeroCaixa.
-            dtRetorno = RealizaConecaoMysqlDinamicaDataTable("select * from gw_bina_historico where numero_caixa='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(CStr(NumeroCaixa) & "") & "' order by data_operacao desc limit 0,50", 1, 30, True)
+            dtRetorno = RealizaConecaoMysqlDinamicaDataTable("select * from gw_bina_historico where numero_caixa='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NumeroCaixa & "") & "' order by data_operacao desc limit 0,50", 1, 30, True)
 
             ' With no rows the grid still gets the empty four-column table, so the columns stay in
             ' place.
