@@ -42,7 +42,7 @@ Partial Module mdlfuncoesgerais
             Dim TotalDif As Double
             Dim StrValorTotal As Double
             Dim AValor As Double
-            Dim AValorTOTALmESA As Double
+            Dim ValorTotalMesa As Double
             Dim PessoasCartao As Double
             Dim NUMEROPESSOASMESA As Double
             Dim PessoasBalcao As Double
@@ -933,7 +933,7 @@ ImpressaoProducao_inicial:
                     strCartaoTotal = ""
 
                     ' excluido=0 selects received receipts, printed as "cupom(mesa)".
-                    ' AValorTOTALmESA is used only in this section and starts at 0.
+                    ' ValorTotalMesa is used only in this section and starts at 0.
                     dtRecebimentomov = RealizaConecaoMysqlDinamicaDataTable("select cupom,numero_pedido,liquido,mesa from gw_recebimento_mov where numero_abertura='" + NumeroFechamentoSql + "' and idloja='" & Idloja & "' and excluido=0 order by cupom asc", 1, 30, True)
                     If dtRecebimentomov.Rows.Count > 0 Then
                         For Contador = 0 To dtRecebimentomov.Rows.Count - 1
@@ -953,11 +953,11 @@ ImpressaoProducao_inicial:
                                 MsgBox("Ocorreu um erro na impressão do fechamento segue o retorno:" + EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Cydarel")
                                 Return False
                             End If
-                            AValorTOTALmESA = AValorTOTALmESA + CDbl(dtRecebimentomov.Rows(Contador)("Liquido"))
+                            ValorTotalMesa = ValorTotalMesa + CDbl(dtRecebimentomov.Rows(Contador)("Liquido"))
 
                         Next
                     End If
-                    strCartaoTotal = AValorTOTALmESA
+                    strCartaoTotal = ValorTotalMesa
                     strCartaoTotal = FormataMoedaBrasil2CasasDecimais(strCartaoTotal)
                     TamanhoEspaco = (TamanhoLinha - (5 + Len(strCartaoTotal)))
 
