@@ -279,9 +279,9 @@ Partial Public Class frm_vendas_recebimento
                     Dim GwAgruapdoTemporario As New DataTable
                     GwAgruapdoTemporario.Columns.Add("Numero")
                     Dim GwAgrupadoDataTable As New DataTable
-                    Dim GwAgrupado25 As New DataTable
-                    GwAgrupado25 = RealizaConecaoMysqlDinamicaDataTable("select numero from gw_cartaoagrupado where cartao='" & txtNumeroPedido.Text & "'", 1, 30, True)
-                    If GwAgrupado25.Rows.Count > 0 Then
+                    Dim GwAgrupadoNumero As New DataTable
+                    GwAgrupadoNumero = RealizaConecaoMysqlDinamicaDataTable("select numero from gw_cartaoagrupado where cartao='" & txtNumeroPedido.Text & "'", 1, 30, True)
+                    If GwAgrupadoNumero.Rows.Count > 0 Then
                         'primeiro carrega os cartoes da tabela
                         GwAgrupadoDataTable = Nothing
                         ' A grouped card replaces the whole list: existing rows are dropped and
@@ -290,7 +290,7 @@ Partial Public Class frm_vendas_recebimento
                         If DadosCartao.Columns.Count > 0 Then
                             DadosCartao.Rows.Clear()
                         End If
-                        GwAgrupadoDataTable = RealizaConecaoMysqlDinamicaDataTable("select cartao from gw_cartaoagrupado where numero='" & GwAgrupado25.Rows(0)("Numero") & "' order by cartao asc", 1, 30, True)
+                        GwAgrupadoDataTable = RealizaConecaoMysqlDinamicaDataTable("select cartao from gw_cartaoagrupado where numero='" & GwAgrupadoNumero.Rows(0)("Numero") & "' order by cartao asc", 1, 30, True)
                         'carrega itens da tabela
                         If GwAgrupadoDataTable.Rows.Count > 0 Then
                             For i As Integer = 0 To GwAgrupadoDataTable.Rows.Count - 1 Step 1
