@@ -28,7 +28,7 @@ Partial Module mdlfuncoesgerais
 
     Public Function VendasGravaPenduraCortesia(ByVal NumeroPedidoBaixa As String, ByVal ModuloVenda As String) As Boolean
         Try
-            Dim DtSaidasher As DataTable
+            Dim DtRecebimento As DataTable
             Dim DtCliente As DataTable
             Dim StatusCliente As String
             Dim ReciboPendura As Boolean
@@ -64,7 +64,7 @@ Partial Module mdlfuncoesgerais
 
             ReciboPendura = False
 
-            DtSaidasher = New DataTable
+            DtRecebimento = New DataTable
 
             ' With no numeric manager code, the operator who opened the register is recorded as
             ' the manager on courtesy rows. This overwrites the module-level values, so it carries
@@ -77,39 +77,39 @@ Partial Module mdlfuncoesgerais
             ' Takes the highest receipt number that is not deleted on this register as this
             ' order's receipt. That relies on this order's receipt being the last one recorded
             ' here. Every pendura and courtesy row below is linked to it.
-            DtSaidasher = RealizaConecaoMysqlDinamicaDataTable("select cupom,total_produto,servico,desconto,liquido,mesa from gw_recebimento_caixa where excluido=0 and idloja='" & TextoSql(Idloja) & "' and numero_caixa='" & TextoSql(NumeroCaixa) & "' order by cupom desc limit 0,1", 1, 30, True)
+            DtRecebimento = RealizaConecaoMysqlDinamicaDataTable("select cupom,total_produto,servico,desconto,liquido,mesa from gw_recebimento_caixa where excluido=0 and idloja='" & TextoSql(Idloja) & "' and numero_caixa='" & TextoSql(NumeroCaixa) & "' order by cupom desc limit 0,1", 1, 30, True)
 
-            If DtSaidasher.Rows.Count > 0 Then
-                NumeroCupon = DtSaidasher.Rows(0)("cupom")
-                TotalProdutoCupom = DtSaidasher.Rows(0)("total_produto")
-                DescontoCupom = DtSaidasher.Rows(0)("desconto")
-                ServicoCupom = DtSaidasher.Rows(0)("servico")
-                LiquidoCupom = DtSaidasher.Rows(0)("liquido")
-                NumeroMsai = DtSaidasher.Rows(0)("mesa")
+            If DtRecebimento.Rows.Count > 0 Then
+                NumeroCupon = DtRecebimento.Rows(0)("cupom")
+                TotalProdutoCupom = DtRecebimento.Rows(0)("total_produto")
+                DescontoCupom = DtRecebimento.Rows(0)("desconto")
+                ServicoCupom = DtRecebimento.Rows(0)("servico")
+                LiquidoCupom = DtRecebimento.Rows(0)("liquido")
+                NumeroMsai = DtRecebimento.Rows(0)("mesa")
             Else
                 MsgBox("Não foi possível obter o numero do cupom deste pedido, para interligação da pendura/cortesia, operação cancelada!", MsgBoxStyle.Critical, "Cydarel")
                 Return False
             End If
 
-            DtSaidasher = Nothing
+            DtRecebimento = Nothing
             DtCliente = New DataTable
 
             ' Reads both kinds of entry for this order in one pass. With no rows, the loop is
             ' skipped and printing runs with zero totals.
-            DtSaidasher = RealizaConecaoMysqlDinamicaDataTable("select * from gw_caixa_detalha where excluido=0 and idloja='" & TextoSql(Idloja) & "' and numero_pedido='" & TextoSql(NumeroPedidoBaixa) & "' and modulo='" & TextoSql(ModuloVenda) & "' and (tipo='PENDURA' or tipo='CORTESIA')", 1, 30, True)
+            DtRecebimento = RealizaConecaoMysqlDinamicaDataTable("select * from gw_caixa_detalha where excluido=0 and idloja='" & TextoSql(Idloja) & "' and numero_pedido='" & TextoSql(NumeroPedidoBaixa) & "' and modulo='" & TextoSql(ModuloVenda) & "' and (tipo='PENDURA' or tipo='CORTESIA')", 1, 30, True)
 
-            If DtSaidasher.Rows.Count > 0 Then
-                For I = 0 To DtSaidasher.Rows.Count - 1
+            If DtRecebimento.Rows.Count > 0 Then
+                For I = 0 To DtRecebimento.Rows.Count - 1
                     ' Reset for each entry so that one client's paid status never carries over to
                     ' the next.
                     StatusCliente = "0"
 
-                    DtCliente = RealizaConecaoMysqlDinamicaDataTable("select saldo,id_empresa_convenio,razao_social_convenio,nome,sobrenome from gw_clientes where excluido=0 and id='" & TextoSql(DtSaidasher.Rows(I)("codigo_cliente")) & "'", 1, 30, True)
+                    DtCliente = RealizaConecaoMysqlDinamicaDataTable("select saldo,id_empresa_convenio,razao_social_convenio,nome,sobrenome from gw_clientes where excluido=0 and id='" & TextoSql(DtRecebimento.Rows(I)("codigo_cliente")) & "'", 1, 30, True)
                     If DtCliente.Rows.Count > 0 Then
                         IdEmpresaConvenio = DtCliente.Rows(0)("id_empresa_convenio")
                         RazaoSocialConvenio = DtCliente.Rows(0)("razao_social_convenio")
 
-                        TotalConvenio = DtSaidasher.Rows(I)("valor")
+                        TotalConvenio = DtRecebimento.Rows(I)("valor")
                         SaldoCliente = DtCliente.Rows(0)("saldo")
 
                         ' Splits the tab amount against the client's balance. With balance 100 and
@@ -122,18 +122,18 @@ Partial Module mdlfuncoesgerais
                                 ValorDebitoTotal = "0"
                                 StatusBaixa = TotalConvenio
                                 StatusCliente = "1"
-                                ValorSobraSaldo = CDbl(DtCliente.Rows(0)("saldo")) - CDbl(DtSaidasher.Rows(I)("valor"))
+                                ValorSobraSaldo = CDbl(DtCliente.Rows(0)("saldo")) - CDbl(DtRecebimento.Rows(I)("valor"))
                             Else
                                 StatusBaixa = SaldoCliente
                                 ValorDebitoTotal = TotalConvenio - SaldoCliente
                                 StatusCliente = "0"
-                                ValorSobraSaldo = CDbl(DtCliente.Rows(0)("saldo")) - CDbl(DtSaidasher.Rows(I)("valor"))
+                                ValorSobraSaldo = CDbl(DtCliente.Rows(0)("saldo")) - CDbl(DtRecebimento.Rows(I)("valor"))
                             End If
                         Else
                             StatusBaixa = "0"
                             ValorDebitoTotal = TotalConvenio
                             StatusCliente = "0"
-                            ValorSobraSaldo = CDbl(DtCliente.Rows(0)("saldo")) - CDbl(DtSaidasher.Rows(I)("valor"))
+                            ValorSobraSaldo = CDbl(DtCliente.Rows(0)("saldo")) - CDbl(DtRecebimento.Rows(I)("valor"))
                         End If
 
                         ' In every branch the new balance is balance minus amount, so it can go
@@ -141,24 +141,24 @@ Partial Module mdlfuncoesgerais
                         SaldoClienteNovo = ValorSobraSaldo
                         SaldoClienteNovo = FormataMoedaMysql(SaldoClienteNovo)
 
-                        Select Case DtSaidasher.Rows(I)("tipo")
+                        Select Case DtRecebimento.Rows(I)("tipo")
                             Case "PENDURA"
-                                TotalPendura = TotalPendura + CDbl(DtSaidasher.Rows(I)("valor"))
-                                RealizaConecaoMysqlDinamicaDataTable("update gw_clientes set saldo='" & TextoSql(SaldoClienteNovo) & "' where excluido=0 and id='" & TextoSql(DtSaidasher.Rows(I)("codigo_cliente")) & "'", 1, 30, True)
+                                TotalPendura = TotalPendura + CDbl(DtRecebimento.Rows(I)("valor"))
+                                RealizaConecaoMysqlDinamicaDataTable("update gw_clientes set saldo='" & TextoSql(SaldoClienteNovo) & "' where excluido=0 and id='" & TextoSql(DtRecebimento.Rows(I)("codigo_cliente")) & "'", 1, 30, True)
                                 ' valor_pago is the part covered by the balance and
                                 ' liquido_pendura is what is still owed. pago is "1" only when the
                                 ' balance covered the whole amount.
-                                RealizaConecaoMysqlDinamicaDataTable("insert into gw_penduras (idloja,cod_cliente,nome_cliente,telefone,datahora,data_base,codigo_operador,nome_operador,numero_caixa,periodo,modulo,numero_abertura,cupom,total_produto,servico,desconto,liquido,numero_pedido,valor_pendura,liquido_pendura,valor_pago,pago,id_empresa_convenio,razao_empresa_convenio,modo_selecao) values ('" & TextoSql(Idloja) & "','" & TextoSql(DtSaidasher.Rows(I)("codigo_cliente")) & "','" & TextoSql(DtCliente.Rows(0)("nome")) & " " & TextoSql(DtCliente.Rows(0)("sobrenome")) & "','" & TextoSql(DtSaidasher.Rows(I)("telefone")) & "','" & ObterDataHoraPadraoMysql() & "','" & TextoSql(DataBaseMovimentoCaixa) & "','" & TextoSql(CodigoUsuarioAbertura) & "','" & TextoSql(NomeUsuarioAbertura) & "','" & TextoSql(NumeroCaixa) & "','" & TextoSql(PeriodoCaixa) & "','" & TextoSql(ModuloVenda) & "','" & TextoSql(NumeroFechamentoCaixa) & "','" & TextoSql(NumeroCupon) & "','" & FormataMoedaMysql(TotalProdutoCupom) & "','" & FormataMoedaMysql(ServicoCupom) & "','" & FormataMoedaMysql(DescontoCupom) & "','" & FormataMoedaMysql(LiquidoCupom) & "','" & TextoSql(DtSaidasher.Rows(I)("numero_pedido")) & "','" & FormataMoedaMysql(DtSaidasher.Rows(I)("valor")) & "','" & FormataMoedaMysql(ValorDebitoTotal) & "','" & FormataMoedaMysql(StatusBaixa) & "','" & TextoSql(StatusCliente) & "','" & TextoSql(IdEmpresaConvenio) & "','" & TextoSql(RazaoSocialConvenio) & "','" & TextoSql(ModoSelecaoPendura) & "')", 1, 30, True)
+                                RealizaConecaoMysqlDinamicaDataTable("insert into gw_penduras (idloja,cod_cliente,nome_cliente,telefone,datahora,data_base,codigo_operador,nome_operador,numero_caixa,periodo,modulo,numero_abertura,cupom,total_produto,servico,desconto,liquido,numero_pedido,valor_pendura,liquido_pendura,valor_pago,pago,id_empresa_convenio,razao_empresa_convenio,modo_selecao) values ('" & TextoSql(Idloja) & "','" & TextoSql(DtRecebimento.Rows(I)("codigo_cliente")) & "','" & TextoSql(DtCliente.Rows(0)("nome")) & " " & TextoSql(DtCliente.Rows(0)("sobrenome")) & "','" & TextoSql(DtRecebimento.Rows(I)("telefone")) & "','" & ObterDataHoraPadraoMysql() & "','" & TextoSql(DataBaseMovimentoCaixa) & "','" & TextoSql(CodigoUsuarioAbertura) & "','" & TextoSql(NomeUsuarioAbertura) & "','" & TextoSql(NumeroCaixa) & "','" & TextoSql(PeriodoCaixa) & "','" & TextoSql(ModuloVenda) & "','" & TextoSql(NumeroFechamentoCaixa) & "','" & TextoSql(NumeroCupon) & "','" & FormataMoedaMysql(TotalProdutoCupom) & "','" & FormataMoedaMysql(ServicoCupom) & "','" & FormataMoedaMysql(DescontoCupom) & "','" & FormataMoedaMysql(LiquidoCupom) & "','" & TextoSql(DtRecebimento.Rows(I)("numero_pedido")) & "','" & FormataMoedaMysql(DtRecebimento.Rows(I)("valor")) & "','" & FormataMoedaMysql(ValorDebitoTotal) & "','" & FormataMoedaMysql(StatusBaixa) & "','" & TextoSql(StatusCliente) & "','" & TextoSql(IdEmpresaConvenio) & "','" & TextoSql(RazaoSocialConvenio) & "','" & TextoSql(ModoSelecaoPendura) & "')", 1, 30, True)
                                 ReciboPendura = True
                             Case "CORTESIA"
-                                TotalCortesiaValor = TotalCortesiaValor + CDbl(DtSaidasher.Rows(I)("valor"))
-                                RealizaConecaoMysqlDinamicaDataTable("insert into gw_cortesia (idloja,numero_caixa,numero_pedido,numero_cupom,numero_fechamento,codigo_operador,nome_operador,codigo_gerente,nome_gerente,datahora,data_base,mesa,modulo,periodo,subtotal,servico,desconto,total,valor_cortesia,codigo_cliente,nome,sobrenome,identificacao) values ('" & TextoSql(Idloja) & "','" & TextoSql(NumeroCaixa) & "','" & TextoSql(NumeroPedidoBaixa) & "','" & TextoSql(NumeroCupon) & "','" & TextoSql(NumeroFechamentoCaixa) & "','" & TextoSql(CodigoUsuarioAbertura) & "','" & TextoSql(NomeUsuarioAbertura) & "','" & TextoSql(CodigoGerente) & "','" & TextoSql(NomeGerente) & "','" & ObterDataHoraPadraoMysql() & "','" & TextoSql(DataBaseMovimentoCaixa) & "','" & TextoSql(NumeroMsai) & "','" & TextoSql(ModuloVenda) & "','" & TextoSql(PeriodoCaixa) & "','" & FormataMoedaMysql(TotalProdutoCupom) & "','" & FormataMoedaMysql(ServicoCupom) & "','" & FormataMoedaMysql(DescontoCupom) & "','" & FormataMoedaMysql(LiquidoCupom) & "','" & FormataMoedaMysql(DtSaidasher.Rows(I)("valor")) & "','" & TextoSql(DtSaidasher.Rows(I)("codigo_cliente")) & "','" & TextoSql(DtCliente.Rows(0)("nome")) & " " & TextoSql(DtCliente.Rows(0)("sobrenome")) & "','" & TextoSql(DtCliente.Rows(0)("sobrenome")) & "','" & TextoSql(DtSaidasher.Rows(I)("telefone")) & "')", 1, 30, True)
+                                TotalCortesiaValor = TotalCortesiaValor + CDbl(DtRecebimento.Rows(I)("valor"))
+                                RealizaConecaoMysqlDinamicaDataTable("insert into gw_cortesia (idloja,numero_caixa,numero_pedido,numero_cupom,numero_fechamento,codigo_operador,nome_operador,codigo_gerente,nome_gerente,datahora,data_base,mesa,modulo,periodo,subtotal,servico,desconto,total,valor_cortesia,codigo_cliente,nome,sobrenome,identificacao) values ('" & TextoSql(Idloja) & "','" & TextoSql(NumeroCaixa) & "','" & TextoSql(NumeroPedidoBaixa) & "','" & TextoSql(NumeroCupon) & "','" & TextoSql(NumeroFechamentoCaixa) & "','" & TextoSql(CodigoUsuarioAbertura) & "','" & TextoSql(NomeUsuarioAbertura) & "','" & TextoSql(CodigoGerente) & "','" & TextoSql(NomeGerente) & "','" & ObterDataHoraPadraoMysql() & "','" & TextoSql(DataBaseMovimentoCaixa) & "','" & TextoSql(NumeroMsai) & "','" & TextoSql(ModuloVenda) & "','" & TextoSql(PeriodoCaixa) & "','" & FormataMoedaMysql(TotalProdutoCupom) & "','" & FormataMoedaMysql(ServicoCupom) & "','" & FormataMoedaMysql(DescontoCupom) & "','" & FormataMoedaMysql(LiquidoCupom) & "','" & FormataMoedaMysql(DtRecebimento.Rows(I)("valor")) & "','" & TextoSql(DtRecebimento.Rows(I)("codigo_cliente")) & "','" & TextoSql(DtCliente.Rows(0)("nome")) & " " & TextoSql(DtCliente.Rows(0)("sobrenome")) & "','" & TextoSql(DtCliente.Rows(0)("sobrenome")) & "','" & TextoSql(DtRecebimento.Rows(I)("telefone")) & "')", 1, 30, True)
                         End Select
 
                         ' Runs once per entry, so when an order has several entries, the client of
                         ' the last one is the one left on the order.
-                        If ModuloVenda = "MESA" Or ModuloVenda = "CARTAO" Then RealizaConecaoMysqlDinamicaDataTable("update gw_mov_mesas set codigo_cliente='" & TextoSql(DtSaidasher.Rows(I)("codigo_cliente")) & "' where numero_pedido='" & TextoSql(NumeroPedidoBaixa) & "'", 1, 30, True)
-                        If ModuloVenda = "BALCAO" Then RealizaConecaoMysqlDinamicaDataTable("update gw_balcao_temp set codigo_cliente='" & TextoSql(DtSaidasher.Rows(I)("codigo_cliente")) & "' where numero_pedido='" & TextoSql(NumeroPedidoBaixa) & "' and numero_abertura='" & TextoSql(NumeroFechamentoCaixa) & "'", 1, 30, True)
+                        If ModuloVenda = "MESA" Or ModuloVenda = "CARTAO" Then RealizaConecaoMysqlDinamicaDataTable("update gw_mov_mesas set codigo_cliente='" & TextoSql(DtRecebimento.Rows(I)("codigo_cliente")) & "' where numero_pedido='" & TextoSql(NumeroPedidoBaixa) & "'", 1, 30, True)
+                        If ModuloVenda = "BALCAO" Then RealizaConecaoMysqlDinamicaDataTable("update gw_balcao_temp set codigo_cliente='" & TextoSql(DtRecebimento.Rows(I)("codigo_cliente")) & "' where numero_pedido='" & TextoSql(NumeroPedidoBaixa) & "' and numero_abertura='" & TextoSql(NumeroFechamentoCaixa) & "'", 1, 30, True)
 
                     Else
                         ' Entries handled before this client stay written, because nothing here
