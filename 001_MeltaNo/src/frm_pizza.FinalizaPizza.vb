@@ -14,7 +14,7 @@ Partial Public Class frm_pizza
         Dim Tempo, P, Tempo2, sql, Situacao, Controle, ObsSabor, Sabor, valor2, Param, Acrescimop, Valor1, Sabor2, Time, Sabor1, idlojapedido As String
         Dim Quantidadex, Quantidade, Quantidade1, TotalPizza, TotalBordas, TotalAdicionais, Diferenca, Total, unitario, Acrescimo As Double
         Dim valor, ValorServico, ValorPizza As Double
-        Dim MaiorValorxxTtotal, ValorDiferenca, TotalBaseServico As Double
+        Dim MaiorValorTotal, ValorDiferenca, TotalBaseServico As Double
         Dim dtpizza1, dtpizza2 As DataTable
         Dim i, k, n, f, e As Integer
 
@@ -249,17 +249,17 @@ Partial Public Class frm_pizza
                         ' Tempo keeps a dot so it can go straight into SQL as qtd. CDbl follows
                         ' the current culture, which the comma formatting used throughout expects,
                         ' so the dot is swapped for a comma before converting.
-                        MaiorValorxxTtotal = CDbl(Replace(Tempo, ".", ","))
+                        MaiorValorTotal = CDbl(Replace(Tempo, ".", ","))
                         ' ValorPizza is the master's share without the Acrescimo and goes to
-                        ' subtotal. MaiorValorxxTtotal includes the Acrescimo and goes to total.
+                        ' subtotal. MaiorValorTotal includes the Acrescimo and goes to total.
                         ' TotalBordas accumulates the totals, so it matches the amount charged for
                         ' the pizza.
-                        ValorPizza = CDbl(FormataMoedaBrasil2CasasDecimais(Quantidade1 * MaiorValorxxTtotal))
-                        MaiorValorxxTtotal = CDbl(FormataMoedaBrasil2CasasDecimais(Quantidade1 * MaiorValorxxTtotal + Acrescimo))
+                        ValorPizza = CDbl(FormataMoedaBrasil2CasasDecimais(Quantidade1 * MaiorValorTotal))
+                        MaiorValorTotal = CDbl(FormataMoedaBrasil2CasasDecimais(Quantidade1 * MaiorValorTotal + Acrescimo))
 
-                        TotalBordas += MaiorValorxxTtotal
+                        TotalBordas += MaiorValorTotal
 
-                        Sabor2 = CStr(MaiorValorxxTtotal)
+                        Sabor2 = CStr(MaiorValorTotal)
                         Sabor2 = FormataMoedaBrasil2CasasDecimais(Sabor2)
 
                         If ModuloVendaGeral = "DELIVERY" Then
@@ -267,7 +267,7 @@ Partial Public Class frm_pizza
                                 ' A delivery charge is taken only when TipoCobrancaDelivery is
                                 ' "Porcentagem". A non-numeric result falls back to 0 so the
                                 ' insert still receives a number.
-                                valor2 = CalculaPorcentagemValorReal(CStr(MaiorValorxxTtotal), ValorTaxaCobranca, True)
+                                valor2 = CalculaPorcentagemValorReal(CStr(MaiorValorTotal), ValorTaxaCobranca, True)
                                 If Not IsNumeric(valor2) Then
                                     valor2 = "0"
                                 End If
@@ -287,7 +287,7 @@ Partial Public Class frm_pizza
                                             ' service can be checked against it after the loop.
                                             valor2 = FormataMoedaBrasil2CasasDecimais(CalculaPorcentagemValorReal(ValorServicoCobrar, CStr(Quantidade1 * CDbl(Replace(Tempo, ".", ",")) + Acrescimo), True))
                                             TotalAdicionais += CDbl(valor2)
-                                            TotalBaseServico += MaiorValorxxTtotal
+                                            TotalBaseServico += MaiorValorTotal
                                         Else
                                             valor2 = "0"
                                         End If
@@ -317,16 +317,16 @@ Partial Public Class frm_pizza
 
 soma:
                         Quantidade1 = CDbl(dtpizza1.Rows(n).Item("total"))
-                        MaiorValorxxTtotal = CDbl(Replace(Tempo, ".", ","))
+                        MaiorValorTotal = CDbl(Replace(Tempo, ".", ","))
                         ' A non-master flavour is stored at its own price times its share, rounded
                         ' to two decimals. unitario and ValorPizza hold the same value; one goes
                         ' to total and the other to subtotal.
-                        unitario = CDbl(FormataMoedaBrasil2CasasDecimais(Quantidade1 * MaiorValorxxTtotal))
-                        ValorPizza = CDbl(FormataMoedaBrasil2CasasDecimais((Quantidade1 * MaiorValorxxTtotal)))
+                        unitario = CDbl(FormataMoedaBrasil2CasasDecimais(Quantidade1 * MaiorValorTotal))
+                        ValorPizza = CDbl(FormataMoedaBrasil2CasasDecimais((Quantidade1 * MaiorValorTotal)))
 
                         TotalBordas += ValorPizza
 
-                        MaiorValorxxTtotal = valor
+                        MaiorValorTotal = valor
                         Sabor2 = CStr(valor)
 
                         If ModuloVendaGeral = "DELIVERY" Then
