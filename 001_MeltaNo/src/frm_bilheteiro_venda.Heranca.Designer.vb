@@ -1,4 +1,0 @@
-Partial Class frm_bilheteiro_venda
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class

@@ -1,4 +1,0 @@
-Partial Class frm_menufiscal
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class

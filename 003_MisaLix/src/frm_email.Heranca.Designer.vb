@@ -1,4 +1,0 @@
-Partial Class frm_email
-    Inherits DevExpress.XtraEditors.XtraForm
-
-End Class
