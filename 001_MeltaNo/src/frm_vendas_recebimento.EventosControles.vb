@@ -420,7 +420,6 @@ Partial Public Class frm_vendas_recebimento
     End Sub
 
     Private Sub txtNumeroPedido_KeyDown(sender As Object, e As KeyEventArgs) Handles txtNumeroPedido.KeyDown
-        ' Key code 13 is Enter.
         If e.KeyCode = Keys.Enter Then
 
             Select Case ModuloVendaGeral

@@ -182,7 +182,7 @@ Partial Public Class cls_compras_pedido
                 rst = MdlFuncoesGerais.RealizaConecaoMysqlDataTable("SELECT id FROM gw_compras_cotacao WHERE excluido = 0 AND idloja = '" & TextoSql(_idLojaCadastro) & "' AND numero_caixa='" & TextoSql(NumeroCaixa) & "' AND numero_cotacao = '" & TextoSql(vNumeroCotacaoCompra) & "' ORDER BY id desc limit 0,1")
 
                 If rst.Rows.Count <= 0 Then
-                    MsgBox("Não foi possível encontrar o id da solicitação na função de gravação de solicitação!", 16, "Gw")
+                    MsgBox("Não foi possível encontrar o id da solicitação na função de gravação de solicitação!", MsgBoxStyle.Critical, "Gw")
                     Return ""
                 Else
                     cod_produto = rst.Rows(0).Item("id")

@@ -27,7 +27,7 @@ Public Class frm_bilheteiro_cobranca
     End Sub
 
     Private Sub txtcodigo_KeyDown(sender As Object, e As KeyEventArgs) Handles txtcodigo.KeyDown
-        ' 13 is Enter. It adds the looked-up service to the list.
+        ' Enter adds the looked-up service to the list.
         If e.KeyCode = Keys.Enter Then
             GravaProdutoLista()
         End If
@@ -132,8 +132,7 @@ Public Class frm_bilheteiro_cobranca
         If Me.Enabled = False Then Exit Sub
 
 
-        ' These are Keys values: 114 is F3, 116 is F5, 119 is F8, 27 is Esc and 113 is F2. They
-        ' match the ribbon captions. KeyPreview lets the form see them before the focused control.
+        ' These keys match the ribbon captions. KeyPreview lets the form see them before the focused control.
         If e.KeyCode = Keys.F3 Then NovoForm()
         If e.KeyCode = Keys.F5 Then GravaCobranca()
         If e.KeyCode = Keys.F8 Then ExcluiCobranca()
@@ -470,7 +469,7 @@ Public Class frm_bilheteiro_cobranca
     End Sub
 
     Private Sub grdControlLista_KeyDown(sender As Object, e As KeyEventArgs) Handles grdControlLista.KeyDown
-        ' 46 is Delete. It soft-deletes the focused charge after confirmation.
+        ' Delete soft-deletes the focused charge after confirmation.
         If e.KeyCode = Keys.Delete Then ExcluiCobranca()
     End Sub
 
@@ -545,7 +544,7 @@ Public Class frm_bilheteiro_cobranca
     End Sub
 
     Private Sub grdControlProdutos_KeyDown(sender As Object, e As KeyEventArgs) Handles grdControlProdutos.KeyDown
-        ' 46 is Delete. It removes the focused service from the list only, and nothing is written
+        ' Delete removes the focused service from the list only, and nothing is written
         ' to the database.
         If e.KeyCode = Keys.Delete Then ExcluirProdutoServico()
     End Sub

@@ -177,9 +177,8 @@ Partial Public Class frm_cadastro_banco
                         Exit Sub
                     End If
 
-                    ' 32 + 4 + 256 is question icon, Yes/No buttons and "No" as the default
-                    ' button, so pressing Enter cancels the deletion.
-                    If MsgBox("Você confirma a exclusão desta carteira?", 32 + 4 + 256, "Gw") = MsgBoxResult.Yes Then
+                    ' "No" is the default button, so pressing Enter cancels the deletion.
+                    If MsgBox("Você confirma a exclusão desta carteira?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Gw") = MsgBoxResult.Yes Then
 
                         Banco.IdCarteiraBd = rowGridCarteira("id").ToString
                         Banco.ExcluiCarteiraBancaria()
@@ -189,7 +188,7 @@ Partial Public Class frm_cadastro_banco
                         LimpaCamposCarteira()
                         CarregaInformacoesCarteiraGrid()
                         ' 64 is the information icon with a single OK button.
-                        MsgBox("Operação concluída com sucesso!", 64, "Gw")
+                        MsgBox("Operação concluída com sucesso!", MsgBoxStyle.Information, "Gw")
                     End If
 
                 End If
@@ -283,7 +282,7 @@ Partial Public Class frm_cadastro_banco
             If Me.grdViewContatos.RowCount > 0 Then
                 rowcontato = Me.grdViewContatos.GetFocusedDataRow
                 If Not IsNothing(rowcontato) Then
-                    If MsgBox("Você confirma a exclusão deste contato?", 32 + 4 + 256, "Gw") = MsgBoxResult.Yes Then
+                    If MsgBox("Você confirma a exclusão deste contato?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Gw") = MsgBoxResult.Yes Then
                         Contato.IdSetorCadastro = mdllicenca.Idloja
                         Contato.IdContato = rowcontato("id").ToString
                         Contato.Excluir()

@@ -173,9 +173,8 @@ Partial Public Class frm_cadastro_operadores
             ' Asks for confirmation when the code is numeric or either name box has text; a form
             ' with none of these closes without asking.
             If (IsNumeric(txtCodigoOperador.Text) = True) Or (txtNomeOperador.Text <> "") Or (txtSobreNomeOperador.Text <> "") Or (IsNumeric(txtCodigoOperador.Text) = True And txtNomeOperador.Text <> "" And txtSobreNomeOperador.Text <> "") Then
-                ' 292 is YesNo (4) + Question (32) + DefaultButton2 (256), so "No" is the default
-                ' and a stray Enter keeps the form open.
-                If MsgBox("Deseja realmente fechar esse formulário ?", 292, Nothing) = MsgBoxResult.Yes Then
+                ' "No" is the default, so a stray Enter keeps the form open.
+                If MsgBox("Deseja realmente fechar esse formulário ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, Nothing) = MsgBoxResult.Yes Then
                     Me.Close()
                 End If
             Else
@@ -196,10 +195,9 @@ Partial Public Class frm_cadastro_operadores
     End Sub
     Private Sub btnSenha_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnSenha.ItemClick
         Try
-            ' A password can only be generated for a numeric operator code. Style 16 shows the
-            ' Critical icon.
+            ' A password can only be generated for a numeric operator code.
             If IsNumeric(txtCodigoOperador.Text) = False Then
-                MsgBox("Favor informar o código do Operador, operação cancelada.", 16, "Gw")
+                MsgBox("Favor informar o código do Operador, operação cancelada.", MsgBoxStyle.Critical, "Gw")
                 Tab_Operadores.SelectedTabPage = Aba_Pessoa_Perfil
                 txtCodigoOperador.Focus()
                 Exit Sub
@@ -378,7 +376,7 @@ Partial Public Class frm_cadastro_operadores
             If (grdViewContatosOperadores.RowCount > 0) Then
                 Dim row As DataRow = grdViewContatosOperadores.GetFocusedDataRow()
                 If Not IsNothing(row) Then
-                    If (MsgBox("Você confirma a exclusão deste contato?", 292, "Gw") = MsgBoxResult.Yes) Then
+                    If (MsgBox("Você confirma a exclusão deste contato?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Gw") = MsgBoxResult.Yes) Then
                         cadastroContato.IdLojaCadastro = mdllicenca.Idloja
                         ' The delete is scoped by store, contact id, operator code and the
                         ' Operadores sector.
@@ -403,7 +401,7 @@ Partial Public Class frm_cadastro_operadores
                 ' A plan can only be chosen once the operator code is numeric; otherwise focus
                 ' returns to the code box on its own tab.
                 If IsNumeric(txtCodigoOperador.Text) = False Then
-                    MsgBox("Favor informar o código do operador.", 16, "Gw")
+                    MsgBox("Favor informar o código do operador.", MsgBoxStyle.Critical, "Gw")
                     Tab_Operadores.SelectedTabPage = Aba_Pessoa_Perfil
                     txtCodigoOperador.Focus()
                     Exit Sub

@@ -92,7 +92,7 @@ Partial Public Class frm_compras_entrada_nota
             '
             ' apresenta a mensagem do erro
             '
-            MsgBox(ex.Message, 0 + 16, "Gw")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
 
     End Sub
@@ -439,7 +439,7 @@ Partial Public Class frm_compras_entrada_nota
                             '
                             ' apresenta a mensagem do erro
                             '
-                            MsgBox(ex.Message, 0 + 16, "Gw")
+                            MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
 
                         End Try
 

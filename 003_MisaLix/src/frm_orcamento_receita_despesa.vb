@@ -226,7 +226,7 @@ Public Class frm_orcamento_receita_despesa
                 MsgBox("Conta já compensada,operação cancelada!", MsgBoxStyle.Critical, "Gw")
                 Exit Sub
             End If
-            If MsgBox("Você confirma a exclusão deste lançamento?", 32 + 4 + 256, "Gw") = MsgBoxResult.No Then Exit Sub
+            If MsgBox("Você confirma a exclusão deste lançamento?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Gw") = MsgBoxResult.No Then Exit Sub
             Dim financeiro As New cls_financeiro_contas
             financeiro.DadosGerais.IdLojaCadastro = Idloja
             financeiro.DadosGerais.IdConta = linha("id").ToString

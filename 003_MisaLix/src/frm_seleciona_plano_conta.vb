@@ -457,7 +457,7 @@ Public Class frm_seleciona_plano_conta
                     CarregaInformacoesGridPlano1()
                 Else
                     ' 16 is the critical-stop icon with a single OK button.
-                    MsgBox("Acesso insuficiente,operação cancelada!", 16, "Gw")
+                    MsgBox("Acesso insuficiente,operação cancelada!", MsgBoxStyle.Critical, "Gw")
                 End If
             Else
                 If VerificaPermissaoUsuario(PerfildoOperadorLogado, "plano_despesa") = True Then
@@ -466,7 +466,7 @@ Public Class frm_seleciona_plano_conta
                     Frm_plano_conta_receita_despesa.ShowDialog()
                     CarregaInformacoesGridPlano1()
                 Else
-                    MsgBox("Acesso insuficiente,operação cancelada!", 16, "Gw")
+                    MsgBox("Acesso insuficiente,operação cancelada!", MsgBoxStyle.Critical, "Gw")
                 End If
             End If
         Catch ex As Exception
