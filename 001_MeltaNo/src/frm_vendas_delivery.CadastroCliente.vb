@@ -367,7 +367,7 @@ Partial Public Class frm_vendas_delivery
                     clientes.Sexo = "Sr(a),"
                 End If
                 clientes.SobreNomeCliente = txtsobrenome.Text
-                If Not IsNumeric(txttaxa.Text) Then txttaxa.Text = CStr(0)
+                If Not IsNumeric(txttaxa.Text) Then txttaxa.Text = "0"
                 clientes.TaxaEntrega = CDbl(txttaxa.Text)
                 clientes.Telefone = txttelefone.Text
                 clientes.DeliveryNomeTabela = ConfiguracaoSistema.Vendas.DeliveryNomeTabela

@@ -172,7 +172,7 @@ Partial Public Class cls_produto_venda
                 Else
                     Producao = False
                     _grupoIpi = ""
-                    _aliquotaProduto = CStr(0)
+                    _aliquotaProduto = "0"
                     _ipiClasse = ""
                     _ipiCnpjProdutor = ""
                     _ipiCodigoSelo = ""

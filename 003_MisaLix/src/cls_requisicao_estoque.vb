@@ -1277,7 +1277,7 @@ Public Class cls_requisicao_estoque
                     DadosGerais.IdLojaCadastro = DadosGerais.IdLojaCadastro
                     Produto.CodigoProduto = CStr(dtInformacoes.Rows(i).Item("codigo_produto"))
                     Produto.ObsRequicao = CStr(dtInformacoes.Rows(i).Item("observacao"))
-                    Produto.QtdInfomada = CStr(0)
+                    Produto.QtdInfomada = "0"
                     Produto.QtdCompra = CDec(dtInformacoes.Rows(i).Item("qtd"))
                     Produto.QtdVenda = CDec(dtInformacoes.Rows(i).Item("qtd_venda"))
                     Produto.QtdTotalVenda = CDec(dtInformacoes.Rows(i).Item("total_geral"))

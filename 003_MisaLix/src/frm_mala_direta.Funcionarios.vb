@@ -216,7 +216,7 @@ Partial Public Class frm_mala_direta
 
             Dim data_ser As Date = Date.Now
 
-            Dim idfuncionario As String = CStr(0)
+            Dim idfuncionario As String = "0"
             TotalClientes = 0
 
             If (cbooperador.Text = "MÊS" Or cbooperador.Text = "MêS") And txtvalormes.Text <> "" Then
