@@ -175,7 +175,7 @@ Partial Public Class frm_delivery_pedidos
                 If Not gmcMapa.Overlays.Contains(routes) Then gmcMapa.Overlays.Add(routes)
 
 
-                Dim TESTEGOOGLE As GMap.NET.Placemark = Nothing
+                Dim EnderecoRota As GMap.NET.Placemark = Nothing
                 Dim status As GMap.NET.GeoCoderStatusCode
 
                 Dim bolencontrado As Boolean = False
@@ -186,19 +186,19 @@ Partial Public Class frm_delivery_pedidos
                 ' X, Y, X give X, Y.
                 For n As Integer = 0 To route.Points.Count - 1
 
-                    TESTEGOOGLE = GMap.NET.MapProviders.GMapProviders.GoogleMap.GetPlacemark(route.Points(n), status)
+                    EnderecoRota = GMap.NET.MapProviders.GMapProviders.GoogleMap.GetPlacemark(route.Points(n), status)
 
-                    If status = GMap.NET.GeoCoderStatusCode.G_GEO_SUCCESS And Not IsNothing(TESTEGOOGLE) Then
+                    If status = GMap.NET.GeoCoderStatusCode.G_GEO_SUCCESS And Not IsNothing(EnderecoRota) Then
 
                         bolencontrado = False
                         For i As Integer = 0 To DadosEndereco.Rows.Count - 1
-                            If DadosEndereco.Rows(i).Item("Endereço").ToString = TESTEGOOGLE.ThoroughfareName.ToString Then
+                            If DadosEndereco.Rows(i).Item("Endereço").ToString = EnderecoRota.ThoroughfareName.ToString Then
                                 bolencontrado = True
                             End If
                         Next
 
                         If bolencontrado = False Then
-                            DadosEndereco.Rows.Add(TESTEGOOGLE.ThoroughfareName.ToString)
+                            DadosEndereco.Rows.Add(EnderecoRota.ThoroughfareName.ToString)
                         End If
 
                     End If
@@ -238,19 +238,19 @@ Partial Public Class frm_delivery_pedidos
 
                     For n As Integer = 0 To route.Points.Count - 1
 
-                        TESTEGOOGLE = GMap.NET.MapProviders.GMapProviders.GoogleMap.GetPlacemark(route.Points(n), status)
+                        EnderecoRota = GMap.NET.MapProviders.GMapProviders.GoogleMap.GetPlacemark(route.Points(n), status)
 
-                        If status = GMap.NET.GeoCoderStatusCode.G_GEO_SUCCESS And Not IsNothing(TESTEGOOGLE) Then
+                        If status = GMap.NET.GeoCoderStatusCode.G_GEO_SUCCESS And Not IsNothing(EnderecoRota) Then
 
                             bolencontrado = False
                             For i As Integer = 0 To DadosEndereco.Rows.Count - 1
-                                If DadosEndereco.Rows(i).Item("Endereço").ToString = TESTEGOOGLE.ThoroughfareName.ToString Then
+                                If DadosEndereco.Rows(i).Item("Endereço").ToString = EnderecoRota.ThoroughfareName.ToString Then
                                     bolencontrado = True
                                 End If
                             Next
 
                             If bolencontrado = False Then
-                                DadosEndereco.Rows.Add(TESTEGOOGLE.ThoroughfareName.ToString)
+                                DadosEndereco.Rows.Add(EnderecoRota.ThoroughfareName.ToString)
                             End If
 
                         End If

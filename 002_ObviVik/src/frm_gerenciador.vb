@@ -461,7 +461,7 @@ Public Class frm_gerenciador
         Try
             Dim AlvoSolicitacao As String = ""
             Dim StrNumeroCaixa As String = ""
-            Dim StrSesssao As String = ""
+            Dim StrSessao As String = ""
             Dim StrNumeroPedido As String = ""
             Dim StrNumeroSerie As String = ""
             Dim StrNumeroNFE As String = ""
@@ -629,23 +629,23 @@ Public Class frm_gerenciador
 
                         Case "NFCE INUTILIZACAO"
                             tmrOperacoes.Enabled = False
-                            StrSesssao = GeraNumeroSesssao()
+                            StrSessao = GeraNumeroSesssao()
                             ' The NFC-e cases use the shared NFeDoc, configured once at startup by
                             ' CarregaConfNFe, plus a new session number for each request.
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(NFeDoc.InutilizarNFe(StrSesssao, StrNumeroPedido, StrNumeroCaixa, StrOperador, StrValorServico)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(NFeDoc.InutilizarNFe(StrSessao, StrNumeroPedido, StrNumeroCaixa, StrOperador, StrValorServico)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "NFCE CANCELAR CUPOM"
                             tmrOperacoes.Enabled = False
-                            StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(NFeDoc.CancelarNFe(StrSesssao, StrNumeroPedido, StrNumeroCaixa, StrOperador, StrValorServico)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
+                            StrSessao = GeraNumeroSesssao()
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(NFeDoc.CancelarNFe(StrSessao, StrNumeroPedido, StrNumeroCaixa, StrOperador, StrValorServico)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
 
                         Case "NFCE CUPOM"
                             tmrOperacoes.Enabled = False
-                            StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(NFeDoc.GerarNFCe(StrSesssao, StrNumeroPedido, StrNumeroCaixa, StrOperador, StrValorServico)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
+                            StrSessao = GeraNumeroSesssao()
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(NFeDoc.GerarNFCe(StrSessao, StrNumeroPedido, StrNumeroCaixa, StrOperador, StrValorServico)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
 
@@ -684,68 +684,68 @@ Public Class frm_gerenciador
                             tmrOperacoes.Enabled = True
                         Case "CUPOM SAT"
                             tmrOperacoes.Enabled = False
-                            StrSesssao = GeraNumeroSesssao()
+                            StrSessao = GeraNumeroSesssao()
                             ' SETOR VENDA is passed for two of the arguments, and NOME OPERADOR is
                             ' passed as the last one.
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatEnviarDadosVenda(StrSesssao, CodigoAtivacaoSat, StrNumeroPedido, StrNumeroCaixa, StrOperador, StrValorServico, StrOperador, StrNumeroNFE)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatEnviarDadosVenda(StrSessao, CodigoAtivacaoSat, StrNumeroPedido, StrNumeroCaixa, StrOperador, StrValorServico, StrOperador, StrNumeroNFE)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "CANCELAMENTO CUPOM SAT"
                             tmrOperacoes.Enabled = False
-                            StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatCancelarUltimaVendaCupomDividido(StrSesssao, CodigoAtivacaoSat, StrNumeroPedido, StrNumeroCaixa, StrOperador)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
+                            StrSessao = GeraNumeroSesssao()
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatCancelarUltimaVendaCupomDividido(StrSessao, CodigoAtivacaoSat, StrNumeroPedido, StrNumeroCaixa, StrOperador)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "TESTE FIM A FIM"
                             tmrOperacoes.Enabled = False
-                            StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatTesteFimAFim(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
+                            StrSessao = GeraNumeroSesssao()
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatTesteFimAFim(StrSessao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "EXTRAIR LOG SAT"
                             tmrOperacoes.Enabled = False
-                            StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatExtrairLogs(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
+                            StrSessao = GeraNumeroSesssao()
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatExtrairLogs(StrSessao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "ATUALIZAR SAT"
                             tmrOperacoes.Enabled = False
-                            StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatAtualizarSoftwareSAT(StrSesssao, CodigoAtivacaoSat)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
+                            StrSessao = GeraNumeroSesssao()
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatAtualizarSoftwareSAT(StrSessao, CodigoAtivacaoSat)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "TROCAR CODIGO SAT"
                             tmrOperacoes.Enabled = False
-                            StrSesssao = GeraNumeroSesssao()
+                            StrSessao = GeraNumeroSesssao()
                             ' NOVO CODIGO is sent as both the new code and its confirmation,
                             ' together with the current code loaded from gw_config_cx.
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatTrocarCodigoDeAtivacao(StrSesssao, CodigoAtivacaoSat, 1, StrNovoCodigo, StrNovoCodigo, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatTrocarCodigoDeAtivacao(StrSessao, CodigoAtivacaoSat, 1, StrNovoCodigo, StrNovoCodigo, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "BLOQUEAR SAT"
                             tmrOperacoes.Enabled = False
-                            StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatBloquearSAT(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
+                            StrSessao = GeraNumeroSesssao()
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatBloquearSAT(StrSessao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "DESBLOQUEAR SAT"
                             tmrOperacoes.Enabled = False
-                            StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatDesBloquearSAT(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
+                            StrSessao = GeraNumeroSesssao()
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatDesBloquearSAT(StrSessao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "ASSOCIAR SOFTWARE SAT"
                             tmrOperacoes.Enabled = False
-                            StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatAssociarAssinatura(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
+                            StrSessao = GeraNumeroSesssao()
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatAssociarAssinatura(StrSessao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "CONSULTAR SESSAO"
                             tmrOperacoes.Enabled = False
-                            StrSesssao = GeraNumeroSesssao()
-                            ' SESSAO from the request names the session to look up; StrSesssao is
+                            StrSessao = GeraNumeroSesssao()
+                            ' SESSAO from the request names the session to look up; StrSessao is
                             ' only the number of this call itself.
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatConsultarSessao(StrSesssao, CodigoAtivacaoSat, StrDocumentoId, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatConsultarSessao(StrSessao, CodigoAtivacaoSat, StrDocumentoId, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "OBTER NUMERO SERIE SAT"
@@ -767,42 +767,42 @@ Public Class frm_gerenciador
 
                         Case "CONSULTA OPERACIONAL SAT"
                             tmrOperacoes.Enabled = False
-                            StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatConsultarStatusOperacional(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
+                            StrSessao = GeraNumeroSesssao()
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatConsultarStatusOperacional(StrSessao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "CONSULTA SAT"
                             tmrOperacoes.Enabled = False
-                            StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatConsultaSat(StrSesssao, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
+                            StrSessao = GeraNumeroSesssao()
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatConsultaSat(StrSessao, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "ATIVAR SAT"
                             tmrOperacoes.Enabled = False
-                            StrSesssao = GeraNumeroSesssao()
+                            StrSessao = GeraNumeroSesssao()
                             ' In homologation the device is activated with fixed literal
                             ' arguments. Otherwise it uses the stored activation code, the
                             ' licensed CNPJ and the company's state code.
                             If SatemHomologacao Then
 
-                                WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatAtivaSat(StrSesssao, 1, "123456789", "61099008000141", "11", StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
+                                WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatAtivaSat(StrSessao, 1, "123456789", "61099008000141", "11", StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             Else
 
-                                WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatAtivaSat(StrSesssao, 1, CodigoAtivacaoSat, MdlLicenca.CnpjEmpresa, CodigoUfEmpresa(MdlLicenca.UfEmpresa), StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
+                                WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatAtivaSat(StrSessao, 1, CodigoAtivacaoSat, MdlLicenca.CnpjEmpresa, CodigoUfEmpresa(MdlLicenca.UfEmpresa), StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             End If
 
                             tmrOperacoes.Enabled = True
 
                         Case "CONFIG REDE SAT"
                             tmrOperacoes.Enabled = False
-                            StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatConfigurarInterfaceDeRede(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
+                            StrSessao = GeraNumeroSesssao()
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatConfigurarInterfaceDeRede(StrSessao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         Case "CERTIFICADO ICPBRASIL SAT"
                             tmrOperacoes.Enabled = False
-                            StrSesssao = GeraNumeroSesssao()
-                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatComunicarCertificadoICPBRASIL(StrSesssao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
+                            StrSessao = GeraNumeroSesssao()
+                            WritePrivateProfileString("NumeroCaixa" & I, "msg", """" & RemoveAcentos(SatComunicarCertificadoICPBRASIL(StrSessao, CodigoAtivacaoSat, StrNumeroCaixa)) & """", PastaSat & "\ObviVikResp" & I & ".ini")
                             tmrOperacoes.Enabled = True
 
                         ' This branch never stopped the timer, so it leaves it running.
