@@ -89,8 +89,7 @@ Partial Module mdlfuncoesgerais
     ''' </summary>
     Public Function FormataMoedaBrasil4CasasDecimais(Valor)
         Try
-            Dim vlr As String = CType(Valor, Decimal).ToString("#,###.0000")
-            Return vlr
+            Return CType(Valor, Decimal).ToString("#,###.0000")
         Catch ex As Exception
             Return ""
         End Try
@@ -98,8 +97,7 @@ Partial Module mdlfuncoesgerais
 
     Public Function FormataMoedaBrasil3CasasDecimais(Valor)
         Try
-            Dim vlr As String = CType(Valor, Decimal).ToString("#,##0.000")
-            Return vlr
+            Return CType(Valor, Decimal).ToString("#,##0.000")
         Catch ex As Exception
             GravaErroGeral(ex.Message, ex.Message)
             Return ""
@@ -245,8 +243,7 @@ Partial Module mdlfuncoesgerais
     ''' </summary>
     Public Function FormataNumeroCaixa(Valor)
         Try
-            Dim vlr As String = CType(Valor, Single).ToString("000")
-            Return vlr
+            Return CType(Valor, Single).ToString("000")
         Catch ex As Exception
 
             Return ""
@@ -256,8 +253,7 @@ Partial Module mdlfuncoesgerais
 
     Public Function FormataDataBrasil(Valor)
         Try
-            Dim vdat As String = CType(Valor, Date).ToString("dd/MM/yyyy")
-            Return vdat
+            Return CType(Valor, Date).ToString("dd/MM/yyyy")
         Catch ex As Exception
 
             Return ""
@@ -266,8 +262,7 @@ Partial Module mdlfuncoesgerais
 
     Public Function ObterDataAtualPadraoMysql()
         Try
-            Dim vdat As String = System.DateTime.Now.Date.ToString("yyyy-MM-dd")
-            Return vdat
+            Return System.DateTime.Now.Date.ToString("yyyy-MM-dd")
         Catch ex As Exception
             Return ""
         End Try
@@ -276,8 +271,7 @@ Partial Module mdlfuncoesgerais
         Try
             Dim Agora As Date = System.DateTime.Now
             ' Hour, minute and second are not zero-padded, so 09:05:03 yields "9:5:3".
-            Dim vdat As String = Agora.Date.ToString("yyyy-MM-dd") & " " & Agora.Hour & ":" & Agora.Minute & ":" & Agora.Second
-            Return vdat
+            Return Agora.Date.ToString("yyyy-MM-dd") & " " & Agora.Hour & ":" & Agora.Minute & ":" & Agora.Second
         Catch ex As Exception
 
             Return ""
@@ -286,8 +280,7 @@ Partial Module mdlfuncoesgerais
 
     Public Function FormataDataMysql(Valor)
         Try
-            Dim vdat As String = CType(Valor, Date).ToString("yyyy-MM-dd")
-            Return vdat
+            Return CType(Valor, Date).ToString("yyyy-MM-dd")
         Catch ex As Exception
 
             Return ""
