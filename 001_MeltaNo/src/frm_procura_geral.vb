@@ -34,7 +34,7 @@ Public Class frm_procura_geral
             Exit Sub
         End If
 
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             Exit Sub
         End If
 
@@ -664,7 +664,7 @@ Public Class frm_procura_geral
     Private Sub GridView1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles GridView1.KeyPress
         Try
 
-            If e.KeyChar.ToString = Chr(13) Then
+            If e.KeyChar.ToString = ControlChars.Cr Then
                 If GridView1.RowCount > 0 Then
                     CarregaProdutoSelecionado()
                 End If

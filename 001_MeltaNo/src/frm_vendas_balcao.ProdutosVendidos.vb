@@ -171,7 +171,7 @@ Partial Public Class frm_vendas_balcao
                         VendasSubTotal = VendasSubTotal + TabVendas.Rows(cont)("subtotal")
                         VendasDesconto = VendasDesconto + TabVendas.Rows(cont)("desconto")
                         VendasAcrescimo = VendasAcrescimo + TabVendas.Rows(cont)("acrescimo")
-                        TabGridVenda.Rows.Add("0", TabVendas.Rows(cont)("id"), TabVendas.Rows(cont)("codigo_produto"), IIf(TabVendas.Rows(cont)("obs") <> "", TabVendas.Rows(cont)("descricao_produto") & Chr(13) & Chr(10) & ">>" & TabVendas.Rows(cont)("obs"), TabVendas.Rows(cont)("descricao_produto")), TabVendas.Rows(cont)("unitario"), TabVendas.Rows(cont)("qtd"), TabVendas.Rows(cont)("unidade"), TabVendas.Rows(cont)("subtotal"), TabVendas.Rows(cont)("acrescimo"), TabVendas.Rows(cont)("desconto"), TabVendas.Rows(cont)("total"), TabVendas.Rows(cont)("id"), TabVendas.Rows(cont)("combo"), TabVendas.Rows(cont)("id_combo"), TabVendas.Rows(cont)("complemento"), TabVendas.Rows(cont)("id_pizza_master"), TabVendas.Rows(cont)("pizza_master"), TabVendas.Rows(cont)("borda"), atendente, modulo, TabVendas.Rows(cont)("datahora"), localizacao, TabVendas.Rows(cont)("local_impressao"))
+                        TabGridVenda.Rows.Add("0", TabVendas.Rows(cont)("id"), TabVendas.Rows(cont)("codigo_produto"), IIf(TabVendas.Rows(cont)("obs") <> "", TabVendas.Rows(cont)("descricao_produto") & vbCrLf & ">>" & TabVendas.Rows(cont)("obs"), TabVendas.Rows(cont)("descricao_produto")), TabVendas.Rows(cont)("unitario"), TabVendas.Rows(cont)("qtd"), TabVendas.Rows(cont)("unidade"), TabVendas.Rows(cont)("subtotal"), TabVendas.Rows(cont)("acrescimo"), TabVendas.Rows(cont)("desconto"), TabVendas.Rows(cont)("total"), TabVendas.Rows(cont)("id"), TabVendas.Rows(cont)("combo"), TabVendas.Rows(cont)("id_combo"), TabVendas.Rows(cont)("complemento"), TabVendas.Rows(cont)("id_pizza_master"), TabVendas.Rows(cont)("pizza_master"), TabVendas.Rows(cont)("borda"), atendente, modulo, TabVendas.Rows(cont)("datahora"), localizacao, TabVendas.Rows(cont)("local_impressao"))
                     Next
                 End If
             End If
@@ -316,7 +316,7 @@ Partial Public Class frm_vendas_balcao
             If TelasDesabilitarCodigo = "0" Then
                 Exit Sub
             End If
-            If e.KeyChar = Chr(13) Then
+            If e.KeyChar = ControlChars.Cr Then
                 If IsNumeric(StrCodigoBarras) = True Then
                     If StrCodigoBarras > 0 Then
                         txtcodigo.Text = StrCodigoBarras

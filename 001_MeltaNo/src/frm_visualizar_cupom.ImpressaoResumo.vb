@@ -53,13 +53,13 @@ Partial Public Class frm_visualizar_cupom
             If ModeloEmissorCupomFiscal = "ECF" Then
                 If EcfAtiva() = False Then
                     Me.Enabled = True
-                    MsgBox("Ocorreu um erro no retorno do ecf:" + Chr(13) + Chr(10) + EcfMensagemErroRetorno, vbCritical, "Cydarel")
+                    MsgBox("Ocorreu um erro no retorno do ecf:" + vbCrLf + EcfMensagemErroRetorno, vbCritical, "Cydarel")
                     Exit Sub
                 End If
 
                 If EcfRelatorioAbre(NumeroRelatorioGerencialProduto) = False Then
                     Me.Enabled = True
-                    MsgBox("Ocorreu um erro no retorno do ecf:" + Chr(13) + Chr(10) + EcfMensagemErroRetorno, vbCritical, "Cydarel")
+                    MsgBox("Ocorreu um erro no retorno do ecf:" + vbCrLf + EcfMensagemErroRetorno, vbCritical, "Cydarel")
                     Exit Sub
                 End If
                 RelatorioAberto = True
@@ -85,7 +85,7 @@ Partial Public Class frm_visualizar_cupom
             If ModeloEmissorCupomFiscal = "ECF" Then
                 If EcfRelatorioImprime(linha) = False Then
                     Me.Enabled = True
-                    MsgBox("Ocorreu um erro no retorno do ecf:" + Chr(13) + Chr(10) + EcfMensagemErroRetorno, vbCritical, "Cydarel")
+                    MsgBox("Ocorreu um erro no retorno do ecf:" + vbCrLf + EcfMensagemErroRetorno, vbCritical, "Cydarel")
                     Exit Sub
                 End If
             Else
@@ -111,7 +111,7 @@ Partial Public Class frm_visualizar_cupom
                         If ModeloEmissorCupomFiscal = "ECF" Then
                             If EcfRelatorioImprime(linha) = False Then
                                 Me.Enabled = True
-                                MsgBox("Ocorreu um erro no retorno do ecf:" + Chr(13) + Chr(10) + EcfMensagemErroRetorno, vbCritical, "Cydarel")
+                                MsgBox("Ocorreu um erro no retorno do ecf:" + vbCrLf + EcfMensagemErroRetorno, vbCritical, "Cydarel")
                                 Exit Sub
 
                             End If
@@ -129,7 +129,7 @@ Partial Public Class frm_visualizar_cupom
                     If ModeloEmissorCupomFiscal = "ECF" Then
                         If EcfRelatorioImprime(nome_grupo) = False Then
                             Me.Enabled = True
-                            MsgBox("Ocorreu um erro no retorno do ecf:" + Chr(13) + Chr(10) + EcfMensagemErroRetorno, vbCritical, "Cydarel")
+                            MsgBox("Ocorreu um erro no retorno do ecf:" + vbCrLf + EcfMensagemErroRetorno, vbCritical, "Cydarel")
                             Exit Sub
 
                         End If
@@ -163,7 +163,7 @@ Partial Public Class frm_visualizar_cupom
                     If ModeloEmissorCupomFiscal = "ECF" Then
                         If EcfRelatorioImprime(linha) = False Then
                             Me.Enabled = True
-                            MsgBox("Ocorreu um erro no retorno do ecf:" + Chr(13) + Chr(10) + EcfMensagemErroRetorno, vbCritical, "Cydarel")
+                            MsgBox("Ocorreu um erro no retorno do ecf:" + vbCrLf + EcfMensagemErroRetorno, vbCritical, "Cydarel")
                             Exit Sub
                         End If
                     Else
@@ -184,7 +184,7 @@ Partial Public Class frm_visualizar_cupom
             If ModeloEmissorCupomFiscal = "ECF" Then
                 If EcfRelatorioImprime(linha) = False Then
                     Me.Enabled = True
-                    MsgBox("Ocorreu um erro no retorno do ecf:" + Chr(13) + Chr(10) + EcfMensagemErroRetorno, vbCritical, "Cydarel")
+                    MsgBox("Ocorreu um erro no retorno do ecf:" + vbCrLf + EcfMensagemErroRetorno, vbCritical, "Cydarel")
                     Exit Sub
                 End If
             Else
@@ -196,7 +196,7 @@ Partial Public Class frm_visualizar_cupom
             If ModeloEmissorCupomFiscal = "ECF" Then
                 If EcfRelatorioImprime(linha) = False Then
                     Me.Enabled = True
-                    MsgBox("Ocorreu um erro no retorno do ecf:" + Chr(13) + Chr(10) + EcfMensagemErroRetorno, vbCritical, "Cydarel")
+                    MsgBox("Ocorreu um erro no retorno do ecf:" + vbCrLf + EcfMensagemErroRetorno, vbCritical, "Cydarel")
                     Exit Sub
                 End If
             Else
@@ -208,7 +208,7 @@ Partial Public Class frm_visualizar_cupom
             If ModeloEmissorCupomFiscal = "ECF" Then
                 If EcfRelatorioImprime(linha) = False Then
                     Me.Enabled = True
-                    MsgBox("Ocorreu um erro no retorno do ecf:" + Chr(13) + Chr(10) + EcfMensagemErroRetorno, vbCritical, "Cydarel")
+                    MsgBox("Ocorreu um erro no retorno do ecf:" + vbCrLf + EcfMensagemErroRetorno, vbCritical, "Cydarel")
                     Exit Sub
                 End If
             Else
@@ -223,7 +223,7 @@ Partial Public Class frm_visualizar_cupom
             If ModeloEmissorCupomFiscal = "ECF" Then
                 If EcfRelatorioImprime(linha) = False Then
                     Me.Enabled = True
-                    MsgBox("Ocorreu um erro no retorno do ecf:" + Chr(13) + Chr(10) + EcfMensagemErroRetorno, vbCritical, "Cydarel")
+                    MsgBox("Ocorreu um erro no retorno do ecf:" + vbCrLf + EcfMensagemErroRetorno, vbCritical, "Cydarel")
                     Exit Sub
                 End If
             Else
@@ -235,7 +235,7 @@ Partial Public Class frm_visualizar_cupom
             If ModeloEmissorCupomFiscal = "ECF" Then
                 If EcfRelatorioImprime(linha) = False Then
                     Me.Enabled = True
-                    MsgBox("Ocorreu um erro no retorno do ecf:" + Chr(13) + Chr(10) + EcfMensagemErroRetorno, vbCritical, "Cydarel")
+                    MsgBox("Ocorreu um erro no retorno do ecf:" + vbCrLf + EcfMensagemErroRetorno, vbCritical, "Cydarel")
                     Exit Sub
                 End If
             Else
@@ -247,7 +247,7 @@ Partial Public Class frm_visualizar_cupom
                 RelatorioAberto = False
                 If EcfRelatorioFecha() = False Then
                     Me.Enabled = True
-                    MsgBox("Ocorreu um erro no retorno do ecf:" + Chr(13) + Chr(10) + EcfMensagemErroRetorno, vbCritical, "Cydarel")
+                    MsgBox("Ocorreu um erro no retorno do ecf:" + vbCrLf + EcfMensagemErroRetorno, vbCritical, "Cydarel")
                     Exit Sub
                 End If
             Else

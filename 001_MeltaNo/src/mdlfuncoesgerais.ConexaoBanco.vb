@@ -135,14 +135,14 @@ Module mdlfuncoesgerais
                             Tentativas = Tentativas + 1
                             Continue While
                         ElseIf TratarErro = True Then
-                            GravaErroGeral(Err.Number, ex.Message + Chr(13) + Chr(10) + " COMANDO SQL: " + Sql, ex)
+                            GravaErroGeral(Err.Number, ex.Message + vbCrLf + " COMANDO SQL: " + Sql, ex)
                         End If
                     Case "FATAL ERROR ENCOUNTERED DURING COMMAND EXECUTION."
                         If Tentativas <= 2 Then
                             Tentativas = Tentativas + 1
                             Continue While
                         ElseIf TratarErro = True Then
-                            GravaErroGeral(Err.Number, ex.Message + Chr(13) + Chr(10) + " COMANDO SQL: " + Sql, ex)
+                            GravaErroGeral(Err.Number, ex.Message + vbCrLf + " COMANDO SQL: " + Sql, ex)
                         End If
                     Case UCase("Invalid attempt to Read when reader is closed.")
                         If Tentativas <= 2 Then
@@ -158,7 +158,7 @@ Module mdlfuncoesgerais
                             Continue While
                         End If
                         If TratarErro = True Then
-                            GravaErroGeral(Err.Number, ex.Message + Chr(13) + Chr(10) + " COMANDO SQL: " + Sql, ex)
+                            GravaErroGeral(Err.Number, ex.Message + vbCrLf + " COMANDO SQL: " + Sql, ex)
                         End If
                         Return tabela
                     Case Else
@@ -173,7 +173,7 @@ Module mdlfuncoesgerais
                                     Continue While
                                 End If
                             End If
-                            GravaErroGeral(Err.Number, ex.Message + Chr(13) + Chr(10) + " COMANDO SQL: " + Sql, ex)
+                            GravaErroGeral(Err.Number, ex.Message + vbCrLf + " COMANDO SQL: " + Sql, ex)
                         End If
                 End Select
                 Return tabela

@@ -25,7 +25,7 @@ Partial Module mdlfuncoesgerais
                 tabela.Load(rsDados)
             End Using
         Catch ex As Exception
-            GravaErroGeral(Err.Number, ex.Message + Chr(13) + Chr(10) + " COMANDO SQL: " + SqlBanco, ex)
+            GravaErroGeral(Err.Number, ex.Message + vbCrLf + " COMANDO SQL: " + SqlBanco, ex)
         End Try
         Return tabela
     End Function

@@ -63,31 +63,31 @@ Partial Module mdlfuncoesgerais
                             NumeroViasPendura = "1"
                         End If
                         For QtdeVias = 1 To NumeroViasPendura
-                            DescOBS = "Comprovante de Pendura" & Chr(13) + Chr(10)
-                            DescOBS = DescOBS & "Cód: " & CodCliente & Chr(13) + Chr(10)
-                            DescOBS = DescOBS & "Nome Cliente: " & TabelaCliente.Rows(0).Item("nome") & " " & TabelaCliente.Rows(0).Item("sobrenome") & Chr(13) + Chr(10)
+                            DescOBS = "Comprovante de Pendura" & vbCrLf
+                            DescOBS = DescOBS & "Cód: " & CodCliente & vbCrLf
+                            DescOBS = DescOBS & "Nome Cliente: " & TabelaCliente.Rows(0).Item("nome") & " " & TabelaCliente.Rows(0).Item("sobrenome") & vbCrLf
                             If ControleClube = "1" Then
-                                DescOBS = DescOBS & "Matricula: " & TabelaCliente.Rows(0).Item("numero_matricula") & Chr(13) + Chr(10)
+                                DescOBS = DescOBS & "Matricula: " & TabelaCliente.Rows(0).Item("numero_matricula") & vbCrLf
                             Else
-                                DescOBS = DescOBS & "Telefone: " & TabelaCliente.Rows(0).Item("telefone") & Chr(13) + Chr(10)
+                                DescOBS = DescOBS & "Telefone: " & TabelaCliente.Rows(0).Item("telefone") & vbCrLf
                             End If
 
-                            DescOBS = DescOBS & "Data Hora: " & Date.Now & Chr(13) + Chr(10)
-                            DescOBS = DescOBS & "Nº Caixa: " & NumeroCaixa & Chr(13) + Chr(10)
-                            DescOBS = DescOBS & "Op: " & NomeUsuarioAbertura & Chr(13) + Chr(10)
-                            DescOBS = DescOBS & "Nº Pedido: " & NumeroPedidoPendura & Chr(13) + Chr(10)
-                            DescOBS = DescOBS & "------------------------------------------------" & Chr(13) + Chr(10)
+                            DescOBS = DescOBS & "Data Hora: " & Date.Now & vbCrLf
+                            DescOBS = DescOBS & "Nº Caixa: " & NumeroCaixa & vbCrLf
+                            DescOBS = DescOBS & "Op: " & NomeUsuarioAbertura & vbCrLf
+                            DescOBS = DescOBS & "Nº Pedido: " & NumeroPedidoPendura & vbCrLf
+                            DescOBS = DescOBS & "------------------------------------------------" & vbCrLf
                             'imprime o saldo anterior
                             numerolinha = 48 - (15 + Len(SaldoAtualStr))
-                            DescOBS = DescOBS & "Saldo Anterior:" & Space(numerolinha) & SaldoAtualStr & Chr(13) + Chr(10)
+                            DescOBS = DescOBS & "Saldo Anterior:" & Space(numerolinha) & SaldoAtualStr & vbCrLf
                             ' Same right alignment, with 16 for the width of "Total Pendurado:".
                             numerolinha = 48 - (16 + Len(FormataMoedaBrasil2CasasDecimais(TabelaPenduras.Rows(Cont).Item("valor_pendura"))))
-                            DescOBS = DescOBS & "Total Pendurado:" & Space(numerolinha) & FormataMoedaBrasil2CasasDecimais(TabelaPenduras.Rows(Cont).Item("valor_pendura")) & Chr(13) + Chr(10)
+                            DescOBS = DescOBS & "Total Pendurado:" & Space(numerolinha) & FormataMoedaBrasil2CasasDecimais(TabelaPenduras.Rows(Cont).Item("valor_pendura")) & vbCrLf
                             ' Same right alignment, with 12 for the width of "Saldo Atual:".
                             numerolinha = 48 - (12 + Len(SaldoLiquidoClienteStr))
-                            DescOBS = DescOBS & "Saldo Atual:" & Space(numerolinha) & SaldoLiquidoClienteStr & Chr(13) + Chr(10)
-                            DescOBS = DescOBS & Chr(13) + Chr(10) & Chr(13) + Chr(10) & Chr(13) + Chr(10)
-                            DescOBS = DescOBS & "Ass:--------------------------------------------" & Chr(13) + Chr(10)
+                            DescOBS = DescOBS & "Saldo Atual:" & Space(numerolinha) & SaldoLiquidoClienteStr & vbCrLf
+                            DescOBS = DescOBS & vbCrLf & vbCrLf & vbCrLf
+                            DescOBS = DescOBS & "Ass:--------------------------------------------" & vbCrLf
                             ''Imprime a via avulsa independente se for ecf ou não fiscal
                             If ModeloEmissorCupomFiscal = "ECF" Then
                                 'Verifica se o ecf não esta em modo de contingência antes de fazer qualquer coisa
@@ -304,7 +304,7 @@ Partial Module mdlfuncoesgerais
                                 ' On the ECF every unit is its own gerencial report, opened and
                                 ' closed per ticket.
                                 If EcfRelatorioAbre(NumeroRelatorioGerencialProduto) = False Then
-                                    MsgBox("Ocorreu um erro na impressão do documento segue o retorno do ecf:" & Chr(13) & Chr(10) & EcfMensagemErroRetorno & Chr(13) & Chr(10) & "Operação cancelada!", MsgBoxStyle.Critical, "Cydarel")
+                                    MsgBox("Ocorreu um erro na impressão do documento segue o retorno do ecf:" & vbCrLf & EcfMensagemErroRetorno & vbCrLf & "Operação cancelada!", MsgBoxStyle.Critical, "Cydarel")
                                     Return False
                                 End If
                             Else
@@ -312,20 +312,20 @@ Partial Module mdlfuncoesgerais
                                 ' A non-numeric result is taken as the error text and shown to the
                                 ' operator.
                                 If IsNumeric(numeroimpressao) = False Then
-                                    MsgBox("Ocorreu um erro na impressão do Ticket segue o retorno:" & Chr(13) & Chr(10) & numeroimpressao, MsgBoxStyle.Critical, "Cydarel")
+                                    MsgBox("Ocorreu um erro na impressão do Ticket segue o retorno:" & vbCrLf & numeroimpressao, MsgBoxStyle.Critical, "Cydarel")
                                     Return False
                                 End If
                             End If
-                            DescOBS = "Venda Balcão" & Chr(13) & Chr(10)
-                            DescOBS = DescOBS & "N.Cx: " & NumeroCaixa & " Op: " & CodigoUsuarioAbertura & " Data: " & Date.Now & Chr(13) & Chr(10)
-                            DescOBS = DescOBS & "N.Ctrl: " & NumeroPedidoTicket & Chr(13) & Chr(10)
-                            DescOBS = DescOBS & "Item: " & item & " de " & CInt(TabelaTicket1a1.Rows(linha).Item("qtd")) & Chr(13) & Chr(10)
+                            DescOBS = "Venda Balcão" & vbCrLf
+                            DescOBS = DescOBS & "N.Cx: " & NumeroCaixa & " Op: " & CodigoUsuarioAbertura & " Data: " & Date.Now & vbCrLf
+                            DescOBS = DescOBS & "N.Ctrl: " & NumeroPedidoTicket & vbCrLf
+                            DescOBS = DescOBS & "Item: " & item & " de " & CInt(TabelaTicket1a1.Rows(linha).Item("qtd")) & vbCrLf
                             ' The keyword is printed only when set, cut to 40 characters like the
                             ' product description.
-                            If PalavraChaveBalcao <> "" Then DescOBS = DescOBS & "<e>" & Mid(PalavraChaveBalcao, 1, 40) & "</e>" & Chr(13) + Chr(10)
-                            DescOBS = DescOBS & "Produto                                         " & Chr(13) + Chr(10)
-                            DescOBS = DescOBS & "------------------------------------------------" & Chr(13) + Chr(10)
-                            DescOBS = DescOBS & "<e>" & Mid(TabelaTicket1a1.Rows(linha).Item("descricao_produto"), 1, 40) & "</e>" & Chr(13) + Chr(10)
+                            If PalavraChaveBalcao <> "" Then DescOBS = DescOBS & "<e>" & Mid(PalavraChaveBalcao, 1, 40) & "</e>" & vbCrLf
+                            DescOBS = DescOBS & "Produto                                         " & vbCrLf
+                            DescOBS = DescOBS & "------------------------------------------------" & vbCrLf
+                            DescOBS = DescOBS & "<e>" & Mid(TabelaTicket1a1.Rows(linha).Item("descricao_produto"), 1, 40) & "</e>" & vbCrLf
                             'Se for Ticket código de barras gera o código de barras
                             If TicketCodigoBarras = "1" Then
                                 ' Called once per printed ticket, so each unit gets its own
@@ -333,17 +333,17 @@ Partial Module mdlfuncoesgerais
                                 codigobarras = VendasGravaTicketBalcao(TabelaTicket1a1.Rows(linha).Item("codigo_produto"), TabelaTicket1a1.Rows(linha).Item("descricao_produto"), "Item: " & item & " de " & CInt(TabelaTicket1a1.Rows(linha).Item("qtd")), NumeroPedidoTicket)
                                 ' EAN-13 carries 12 data digits plus a check digit, so the code is
                                 ' brought to 12 characters with "0".
-                                DescOBS = DescOBS & "<ean13>" & PreecheCampos(codigobarras, 12, "0") & "</ean13>" & Chr(13) + Chr(10)
+                                DescOBS = DescOBS & "<ean13>" & PreecheCampos(codigobarras, 12, "0") & "</ean13>" & vbCrLf
                             End If
-                            DescOBS = DescOBS & "------------------------------------------------" & Chr(13) + Chr(10)
+                            DescOBS = DescOBS & "------------------------------------------------" & vbCrLf
                             If ModeloEmissorCupomFiscal = "ECF" Then
                                 If EcfRelatorioImprime(DescOBS) = False Then
                                     EcfRelatorioFecha()
-                                    MsgBox("Ocorreu um erro na impressão do documento segue o retorno do ecf:" & Chr(13) & Chr(10) & EcfMensagemErroRetorno & Chr(13) & Chr(10) & "Operação cancelada!", MsgBoxStyle.Critical, "Cydarel")
+                                    MsgBox("Ocorreu um erro na impressão do documento segue o retorno do ecf:" & vbCrLf & EcfMensagemErroRetorno & vbCrLf & "Operação cancelada!", MsgBoxStyle.Critical, "Cydarel")
                                     Return False
                                 End If
                                 If EcfRelatorioFecha() = False Then
-                                    MsgBox("Ocorreu um erro na impressão do documento segue o retorno do ecf:" & Chr(13) & Chr(10) & EcfMensagemErroRetorno & Chr(13) & Chr(10) & "Operação cancelada!", MsgBoxStyle.Critical, "Cydarel")
+                                    MsgBox("Ocorreu um erro na impressão do documento segue o retorno do ecf:" & vbCrLf & EcfMensagemErroRetorno & vbCrLf & "Operação cancelada!", MsgBoxStyle.Critical, "Cydarel")
                                     Return False
                                 End If
                             Else

@@ -138,7 +138,7 @@ Partial Module mdlfuncoesgerais
                 ' DefaultButton2 makes No the default answer, so pressing Enter does not enter
                 ' contingency mode. ImpressoraLigada is True only when the user explicitly answers
                 ' Yes.
-                ImpressoraLigada = MsgBox("Erro na comunicação com a impressora fiscal:" + Chr(13) + Chr(10) + "Você deseja abrir o sistema em modo de Contingência?" + Chr(13) + Chr(10) + "" + Chr(13) + Chr(10) + "Se caso você escolher SIM observer o texto abaixo da Portaria CAT-55 de 14/07/98:" + Chr(13) + Chr(10) + "" + Chr(13) + Chr(10) + "Artigo 19 – Na impossibilidade de uso de ECF, por falta de energia elétrica ou em decorrência de" + Chr(13) + Chr(10) + "outro motivo que impeça utilização simultânea de todos os equipamentos, os documentos fiscais serão" + Chr(13) + Chr(10) + "emitidos por outro meio, inclusive o manual, e deverão ser registrados no ECF, tão logo normalizada" + Chr(13) + Chr(10) + "a situação pelo valor total dos documentos emitidos no período, respeitada a situação tributária de " + Chr(13) + Chr(10) + "cada operação ou prestação, devendo ainda, a ocorrência ser registrada, pelo usuário do equipamento," + Chr(13) + Chr(10) + "no Livro de Utilização de Documentos Fiscais e Termos de Ocorrências (RUDFTO), modelo 6. Portaria CAT-55/98" + Chr(13) + Chr(10) + "Fundamento: artigo 19 da Portaria CAT-55/98, na redação da Portaria CAT-58/99 e artigo132-A do RICMS/00.", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Cydarel") = MsgBoxResult.Yes
+                ImpressoraLigada = MsgBox("Erro na comunicação com a impressora fiscal:" + vbCrLf + "Você deseja abrir o sistema em modo de Contingência?" + vbCrLf + "" + vbCrLf + "Se caso você escolher SIM observer o texto abaixo da Portaria CAT-55 de 14/07/98:" + vbCrLf + "" + vbCrLf + "Artigo 19 – Na impossibilidade de uso de ECF, por falta de energia elétrica ou em decorrência de" + vbCrLf + "outro motivo que impeça utilização simultânea de todos os equipamentos, os documentos fiscais serão" + vbCrLf + "emitidos por outro meio, inclusive o manual, e deverão ser registrados no ECF, tão logo normalizada" + vbCrLf + "a situação pelo valor total dos documentos emitidos no período, respeitada a situação tributária de " + vbCrLf + "cada operação ou prestação, devendo ainda, a ocorrência ser registrada, pelo usuário do equipamento," + vbCrLf + "no Livro de Utilização de Documentos Fiscais e Termos de Ocorrências (RUDFTO), modelo 6. Portaria CAT-55/98" + vbCrLf + "Fundamento: artigo 19 da Portaria CAT-55/98, na redação da Portaria CAT-58/99 e artigo132-A do RICMS/00.", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Cydarel") = MsgBoxResult.Yes
 
 
                 ' Answering No ends the call with True, with nothing printed and nothing queued.
@@ -295,9 +295,9 @@ ImpressaoProducao_inicial:
                 ' The manual (counted) block is built here but printed only at 564, after the
                 ' system values. It goes out as a single multi-line call joined by CR LF.
                 Dim Valores_Manuais As String
-                Valores_Manuais = "Valores Manuais(Bordero): " + Chr(13) + Chr(10)
-                Valores_Manuais = Valores_Manuais & "AQUI VOCE INFORMOU O QUE TINHA NA GAVETA" & Chr(13) & Chr(10)
-                Valores_Manuais = Valores_Manuais & "" & Chr(13) & Chr(10)
+                Valores_Manuais = "Valores Manuais(Bordero): " + vbCrLf
+                Valores_Manuais = Valores_Manuais & "AQUI VOCE INFORMOU O QUE TINHA NA GAVETA" & vbCrLf
+                Valores_Manuais = Valores_Manuais & "" & vbCrLf
                 Dim dtSangriasExcluidas As New DataTable
 
                 ' Only repique rows with cheque=0 go into TotalRepique here. Rows with cheque=1
@@ -341,7 +341,7 @@ ImpressaoProducao_inicial:
                         ' Example: "Dinheiro / DIN" (14) and "1.234,56" (8) give 40 - 22 = 18
                         ' spaces.
                         TamanhoEspaco = (TamanhoLinha - (Len(Mid(dtpagamento.Rows(Contador)("descricao_pag") & " / " & dtpagamento.Rows(Contador)("tipo_pag"), 1, 28)) + Len(StrValorFormatado)))
-                        Valores_Manuais = Valores_Manuais & Mid((dtpagamento.Rows(Contador)("descricao_pag") & " / " & dtpagamento.Rows(Contador)("tipo_pag")), 1, 28) & Space(TamanhoEspaco) & StrValorFormatado & Chr(13) & Chr(10)
+                        Valores_Manuais = Valores_Manuais & Mid((dtpagamento.Rows(Contador)("descricao_pag") & " / " & dtpagamento.Rows(Contador)("tipo_pag")), 1, 28) & Space(TamanhoEspaco) & StrValorFormatado & vbCrLf
                         TotalGaveta = TotalGaveta + dtpagamento.Rows(Contador)("Valor")
 
                     Next
@@ -354,7 +354,7 @@ ImpressaoProducao_inicial:
                 TamanhoEspaco = (TamanhoLinha - (14 + Len(StrValorFormatado)))
 
                 ' TotalGaveta here is the manual total that the final comparison at 581 uses.
-                Valores_Manuais = Valores_Manuais & "Total Manual" & Space(TamanhoLinha - 12 - (Len(StrValorFormatado)) * 2) & "<e>" & StrValorFormatado & "</e>" & Chr(13) & Chr(10)
+                Valores_Manuais = Valores_Manuais & "Total Manual" & Space(TamanhoLinha - 12 - (Len(StrValorFormatado)) * 2) & "<e>" & StrValorFormatado & "</e>" & vbCrLf
                 ' VlrTrocoProximo was reset to 0 above, so TotalGaveta keeps the plain manual
                 ' total.
                 TotalGaveta = TotalGaveta - VlrTrocoProximo
@@ -449,7 +449,7 @@ ImpressaoProducao_inicial:
 
                 TamanhoEspaco = (TamanhoLinha - (8 + Len(StrValorFormatado)))
 
-                GLInst = "Cheque: " + Space(TamanhoEspaco) + StrValorFormatado + Chr(13) + Chr(10)
+                GLInst = "Cheque: " + Space(TamanhoEspaco) + StrValorFormatado + vbCrLf
 
                 'Quando existir a fita de repique do dia anterior que foi computada no cheque
                 'ou outra forma
@@ -476,7 +476,7 @@ ImpressaoProducao_inicial:
                 ' separated by CR LF.
                 If totalcuponsexcluidosCheque > 0 Then
 
-                    GLInst = "Cheque: " + Space(TamanhoEspaco) + StrValorFormatado + Chr(13) + Chr(10)
+                    GLInst = "Cheque: " + Space(TamanhoEspaco) + StrValorFormatado + vbCrLf
                     GLInst = GLInst + "Existe R$ " & FormataMoedaBrasil2CasasDecimais(totalcuponsexcluidosCheque) & " de repique no cheque!"
                 Else
                     GLInst = "Cheque: " + Space(TamanhoEspaco) + StrValorFormatado
@@ -515,7 +515,7 @@ ImpressaoProducao_inicial:
                 TamanhoEspaco = (TamanhoLinha - (8 + Len(StrValorFormatado)))
                 GLInst = "Cartao: " + Space(TamanhoEspaco) + StrValorFormatado
                 If totalcuponsexcluidosConvenio > 0 Then
-                    GLInst = GLInst & Chr(13) & Chr(10) & "Existe R$ " & FormataMoedaBrasil2CasasDecimais(totalcuponsexcluidosConvenio) & " de repique no cartao!"
+                    GLInst = GLInst & vbCrLf & "Existe R$ " & FormataMoedaBrasil2CasasDecimais(totalcuponsexcluidosConvenio) & " de repique no cartao!"
 
                 End If
 
@@ -562,7 +562,7 @@ ImpressaoProducao_inicial:
                 StrValorFormatado = TotalDinheiro + TotalCheque + TotalTicket + TotalCartao + VlrTroco + TotalRepique - VlrTrocoProximo
 
                 StrValorFormatado = FormataMoedaBrasil2CasasDecimais(StrValorFormatado)
-                GLInst = "Sistema Valor Bruto" & Space(TamanhoLinha - 19 - Len(StrValorFormatado) * 2) & "<e>" & StrValorFormatado & "</e>" & Chr(13) & Chr(10)
+                GLInst = "Sistema Valor Bruto" & Space(TamanhoLinha - 19 - Len(StrValorFormatado) * 2) & "<e>" & StrValorFormatado & "</e>" & vbCrLf
 
                 GLAtiv = EcfRelatorioImprime(GLInst)
                 If GLAtiv = False Then
@@ -616,7 +616,7 @@ ImpressaoProducao_inicial:
                 StrValorFormatado = TotalDinheiro + TotalCheque + TotalTicket + TotalCartao + VlrTroco + TotalRepique - (VlrTrocoProximo + TotalPagamento + TotalRetirada)
                 StrValorFormatado = FormataMoedaBrasil2CasasDecimais(StrValorFormatado)
 
-                GLInst = "Resultado(Gaveta)" & Space(TamanhoLinha - 17 - Len(StrValorFormatado) * 2) & "<e>" & StrValorFormatado & "</e>" & Chr(13) & Chr(10)
+                GLInst = "Resultado(Gaveta)" & Space(TamanhoLinha - 17 - Len(StrValorFormatado) * 2) & "<e>" & StrValorFormatado & "</e>" & vbCrLf
                 GLInst = GLInst & "Este Valor tem que ter na sua GAVETA"
 
                 GLAtiv = EcfRelatorioImprime(GLInst)
@@ -1258,7 +1258,7 @@ ImpressaoProducao_inicial:
                                     strTotalVendaFormatado = PessoasDelivery
 
                                 End If
-                                mensagemVenda = "N.Pessoas:" & Space(TamanhoLinha - 10 - Len(strTotalVendaFormatado) * 2) & "<e>" & strTotalVendaFormatado & "</e>" + Chr(13) + Chr(10)
+                                mensagemVenda = "N.Pessoas:" & Space(TamanhoLinha - 10 - Len(strTotalVendaFormatado) * 2) & "<e>" & strTotalVendaFormatado & "</e>" + vbCrLf
                                 GLAtiv = EcfRelatorioImprime(mensagemVenda)
                                 If GLAtiv = False Then
                                     MsgBox("Ocorreu um erro na impressão do fechamento segue o retorno:" + EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Cydarel")
@@ -1499,16 +1499,16 @@ ImpressaoProducao_inicial:
                 If dtpagamento.Rows.Count > 0 Then
                     For Contador = 0 To dtpagamento.Rows.Count - 1
                         StrValorFormatado = dtpagamento.Rows(Contador)("Valor")
-                        GLInst = GLInst + Mid(dtpagamento.Rows(Contador)("Descricao"), 1, 30) & Space(TamanhoLinha - Len(Mid(dtpagamento.Rows(Contador)("Descricao"), 1, 30)) - Len(FormataMoedaBrasil2CasasDecimais(StrValorFormatado))) & FormataMoedaBrasil2CasasDecimais(StrValorFormatado) & Chr(13) & Chr(10)
+                        GLInst = GLInst + Mid(dtpagamento.Rows(Contador)("Descricao"), 1, 30) & Space(TamanhoLinha - Len(Mid(dtpagamento.Rows(Contador)("Descricao"), 1, 30)) - Len(FormataMoedaBrasil2CasasDecimais(StrValorFormatado))) & FormataMoedaBrasil2CasasDecimais(StrValorFormatado) & vbCrLf
                         totalPagamentoEfetuado = totalPagamentoEfetuado + CDbl(dtpagamento.Rows(Contador)("Valor"))
 
                     Next
                 End If
                 StrValorFormatado = totalPagamentoEfetuado
 
-                GLInst = GLInst + Mid("Total Pagamento:", 1, 30) & Space(TamanhoLinha - Len(Mid("Total Pagamento:", 1, 30)) - Len(FormataMoedaBrasil2CasasDecimais(StrValorFormatado))) & FormataMoedaBrasil2CasasDecimais(StrValorFormatado) & Chr(13) & Chr(10)
+                GLInst = GLInst + Mid("Total Pagamento:", 1, 30) & Space(TamanhoLinha - Len(Mid("Total Pagamento:", 1, 30)) - Len(FormataMoedaBrasil2CasasDecimais(StrValorFormatado))) & FormataMoedaBrasil2CasasDecimais(StrValorFormatado) & vbCrLf
 
-                GLInst = GLInst + "--------------------------------------------" & Chr(13) & Chr(10)
+                GLInst = GLInst + "--------------------------------------------" & vbCrLf
                 GLAtiv = EcfRelatorioImprime(GLInst)
                 If GLAtiv = False Then
                     MsgBox("Ocorreu um erro na impressão do fechamento segue o retorno:" + EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Cydarel")
@@ -1533,7 +1533,7 @@ ImpressaoProducao_inicial:
                     For Contador = 0 To dtpagamento.Rows.Count - 1
                         StrValorFormatado = dtpagamento.Rows(Contador)("Valor")
                         GLInst = GLInst & Mid(dtpagamento.Rows(Contador)("Descricao"), 1, 30) & Space(TamanhoLinha - Len(Mid(dtpagamento.Rows(Contador)("Descricao"), 1, 30)) - _
-                                     Len(FormataMoedaBrasil2CasasDecimais(StrValorFormatado))) & FormataMoedaBrasil2CasasDecimais(StrValorFormatado) & Chr(13) & Chr(10)
+                                     Len(FormataMoedaBrasil2CasasDecimais(StrValorFormatado))) & FormataMoedaBrasil2CasasDecimais(StrValorFormatado) & vbCrLf
 
 
                         totalRetiradaEfetuada = totalRetiradaEfetuada + CDbl(dtpagamento.Rows(Contador)("Valor"))
@@ -1543,9 +1543,9 @@ ImpressaoProducao_inicial:
 
                 StrValorFormatado = totalRetiradaEfetuada
                 GLInst = GLInst & Mid("Total Retirada:", 1, 30) & Space(TamanhoLinha - Len(Mid("Total Retirada:", 1, 30)) - _
-                                     Len(FormataMoedaBrasil2CasasDecimais(StrValorFormatado))) & FormataMoedaBrasil2CasasDecimais(StrValorFormatado) & Chr(13) & Chr(10)
+                                     Len(FormataMoedaBrasil2CasasDecimais(StrValorFormatado))) & FormataMoedaBrasil2CasasDecimais(StrValorFormatado) & vbCrLf
 
-                GLInst = GLInst & "--------------------------------------------" & Chr(13) & Chr(10)
+                GLInst = GLInst & "--------------------------------------------" & vbCrLf
                 GLAtiv = EcfRelatorioImprime(GLInst)
                 If GLAtiv = False Then
                     MsgBox("Ocorreu um erro na impressão do fechamento segue o retorno:" + EcfMensagemErroRetorno, MsgBoxStyle.Critical, "Cydarel")
@@ -1565,7 +1565,7 @@ ImpressaoProducao_inicial:
 
                         Return False
                     End If
-                    GLInst = "Produto                     Qtd.Ant   Qtd.Alt" & Chr(13) & Chr(10)
+                    GLInst = "Produto                     Qtd.Ant   Qtd.Alt" & vbCrLf
                     dtProdutos = RealizaConecaoMysqlDinamicaDataTable("select * from gw_produto_alteracao where numero_fechamento='" & NumeroFechamentoSql & "' order by id asc", 1, 30, True)
 
                     For Contador = 0 To dtProdutos.Rows.Count - 1
@@ -1573,7 +1573,7 @@ ImpressaoProducao_inicial:
                         ' Column layout: description cut to 27 and padded to 28, previous quantity
                         ' cut to 6 and right-aligned in 7, altered quantity cut to 9 and
                         ' right-aligned in 10.
-                        GLInst = GLInst & Mid(dtProdutos.Rows(Contador)("descricao"), 1, 27) & Space(28 - Len(Mid(dtProdutos.Rows(Contador)("descricao"), 1, 27))) & Space(7 - (Len(Mid(FormataMoedaBrasil3CasasDecimais(dtProdutos.Rows(Contador)("qtd_anterior")), 1, 6)))) & Mid(FormataMoedaBrasil3CasasDecimais(dtProdutos.Rows(Contador)("qtd_anterior")), 1, 6) & Space(10 - (Len(Mid(FormataMoedaBrasil3CasasDecimais(dtProdutos.Rows(Contador)("qtd_alterada")), 1, 9)))) & Mid(FormataMoedaBrasil3CasasDecimais(dtProdutos.Rows(Contador)("qtd_alterada")), 1, 9) & Chr(13) & Chr(10) & "Mesa: " & dtProdutos.Rows(Contador)("mesa") & " Nº Pedido: " & dtProdutos.Rows(Contador)("numero_pedido") & Chr(13) & Chr(10) & "Data: " & dtProdutos.Rows(Contador)("datahora") & Chr(13) & Chr(10) & "--------------------------------------------" & Chr(13) & Chr(10)
+                        GLInst = GLInst & Mid(dtProdutos.Rows(Contador)("descricao"), 1, 27) & Space(28 - Len(Mid(dtProdutos.Rows(Contador)("descricao"), 1, 27))) & Space(7 - (Len(Mid(FormataMoedaBrasil3CasasDecimais(dtProdutos.Rows(Contador)("qtd_anterior")), 1, 6)))) & Mid(FormataMoedaBrasil3CasasDecimais(dtProdutos.Rows(Contador)("qtd_anterior")), 1, 6) & Space(10 - (Len(Mid(FormataMoedaBrasil3CasasDecimais(dtProdutos.Rows(Contador)("qtd_alterada")), 1, 9)))) & Mid(FormataMoedaBrasil3CasasDecimais(dtProdutos.Rows(Contador)("qtd_alterada")), 1, 9) & vbCrLf & "Mesa: " & dtProdutos.Rows(Contador)("mesa") & " Nº Pedido: " & dtProdutos.Rows(Contador)("numero_pedido") & vbCrLf & "Data: " & dtProdutos.Rows(Contador)("datahora") & vbCrLf & "--------------------------------------------" & vbCrLf
 
                         GLAtiv = EcfRelatorioImprime(GLInst)
                         If GLAtiv = False Then

@@ -91,15 +91,15 @@ Partial Module mdlfuncoesgerais
                 ValorRetorno = ValorRetorno & "<body>" & vbNewLine
             End If
             If CampoBaseTexto = True Then
-                ValorRetorno = ValorRetorno & "<div id=" & Chr(34) & "panel" & Chr(34) & ">" & vbNewLine
-                ValorRetorno = ValorRetorno & "<input id=" & Chr(34) & "address" & Chr(34) & " type=" & Chr(34) & "textbox" & Chr(34) & " value=" & Chr(34) & System.Net.WebUtility.HtmlEncode(EnderecoCliente) & Chr(34) & ">" & vbNewLine
-                ValorRetorno = ValorRetorno & "<input type=" & Chr(34) & "button" & Chr(34) & " id=" & Chr(34) & "geocode" & Chr(34) & " value=" & Chr(34) & "Geocode" & Chr(34) & " onclick=" & Chr(34) & "codeAddress()" & Chr(34) & ">" & vbNewLine
+                ValorRetorno = ValorRetorno & "<div id=" & ControlChars.Quote & "panel" & ControlChars.Quote & ">" & vbNewLine
+                ValorRetorno = ValorRetorno & "<input id=" & ControlChars.Quote & "address" & ControlChars.Quote & " type=" & ControlChars.Quote & "textbox" & ControlChars.Quote & " value=" & ControlChars.Quote & System.Net.WebUtility.HtmlEncode(EnderecoCliente) & ControlChars.Quote & ">" & vbNewLine
+                ValorRetorno = ValorRetorno & "<input type=" & ControlChars.Quote & "button" & ControlChars.Quote & " id=" & ControlChars.Quote & "geocode" & ControlChars.Quote & " value=" & ControlChars.Quote & "Geocode" & ControlChars.Quote & " onclick=" & ControlChars.Quote & "codeAddress()" & ControlChars.Quote & ">" & vbNewLine
                 ValorRetorno = ValorRetorno & "</div>" & vbNewLine
-                ValorRetorno = ValorRetorno & "<div id=" & Chr(34) & "panel2" & Chr(34) & ">" & vbNewLine
-                ValorRetorno = ValorRetorno & "<input id=" & Chr(34) & "cliente" & Chr(34) & " type=" & Chr(34) & "textbox" & Chr(34) & ">" & vbNewLine
+                ValorRetorno = ValorRetorno & "<div id=" & ControlChars.Quote & "panel2" & ControlChars.Quote & ">" & vbNewLine
+                ValorRetorno = ValorRetorno & "<input id=" & ControlChars.Quote & "cliente" & ControlChars.Quote & " type=" & ControlChars.Quote & "textbox" & ControlChars.Quote & ">" & vbNewLine
                 ValorRetorno = ValorRetorno & "</div>" & vbNewLine
             End If
-            ValorRetorno = ValorRetorno & "<div id=" & Chr(34) & "map-canvas" & Chr(34) & "></div>" & vbNewLine
+            ValorRetorno = ValorRetorno & "<div id=" & ControlChars.Quote & "map-canvas" & ControlChars.Quote & "></div>" & vbNewLine
             ValorRetorno = ValorRetorno & "</body>" & vbNewLine
             ValorRetorno = ValorRetorno & "</html>"
             ' With the address panel shown, codeAddress runs on load, so the given address is

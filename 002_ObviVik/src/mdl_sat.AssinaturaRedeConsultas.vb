@@ -291,7 +291,7 @@ TENTAR:     retorno = SatConsultarStatusOperacional(CInt(GeraNumeroSesssao()), C
             RetornoSat = ""
             CabTag = ""
 
-            PrimTag = "<?xml version=" & Chr(34) & "1.0" & Chr(34) & " encoding=" & Chr(34) & "UTF-8" & Chr(34) & "?>"
+            PrimTag = "<?xml version=" & ControlChars.Quote & "1.0" & ControlChars.Quote & " encoding=" & ControlChars.Quote & "UTF-8" & ControlChars.Quote & "?>"
             DadosTag = "<config>"
             tipoInter = "ETHE"
             Proxy = ""

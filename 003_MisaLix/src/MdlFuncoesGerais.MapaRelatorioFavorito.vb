@@ -177,19 +177,19 @@ GoogleIncluiFuncaoMarcas_Error:
         If CampoBaseTexto = True Then
 
 
-            texto = texto & "<div id=" & Chr(34) & "panel" & Chr(34) & ">" & vbNewLine
+            texto = texto & "<div id=" & ControlChars.Quote & "panel" & ControlChars.Quote & ">" & vbNewLine
             ' The address is HTML-encoded because it sits inside a quoted attribute value.
-            texto = texto & "<input id=" & Chr(34) & "address" & Chr(34) & " type=" & Chr(34) & "textbox" & Chr(34) & " value=" & Chr(34) & System.Net.WebUtility.HtmlEncode(EnderecoCliente) & Chr(34) & ">" & vbNewLine
-            texto = texto & "<input type=" & Chr(34) & "button" & Chr(34) & " id=" & Chr(34) & "geocode" & Chr(34) & " value=" & Chr(34) & "Geocode" & Chr(34) & " onclick=" & Chr(34) & "codeAddress()" & Chr(34) & ">" & vbNewLine
+            texto = texto & "<input id=" & ControlChars.Quote & "address" & ControlChars.Quote & " type=" & ControlChars.Quote & "textbox" & ControlChars.Quote & " value=" & ControlChars.Quote & System.Net.WebUtility.HtmlEncode(EnderecoCliente) & ControlChars.Quote & ">" & vbNewLine
+            texto = texto & "<input type=" & ControlChars.Quote & "button" & ControlChars.Quote & " id=" & ControlChars.Quote & "geocode" & ControlChars.Quote & " value=" & ControlChars.Quote & "Geocode" & ControlChars.Quote & " onclick=" & ControlChars.Quote & "codeAddress()" & ControlChars.Quote & ">" & vbNewLine
             texto = texto & "</div>" & vbNewLine
 
-            texto = texto & "<div id=" & Chr(34) & "panel2" & Chr(34) & ">" & vbNewLine
-            texto = texto & "<input id=" & Chr(34) & "cliente" & Chr(34) & " type=" & Chr(34) & "textbox" & Chr(34) & ">" & vbNewLine
+            texto = texto & "<div id=" & ControlChars.Quote & "panel2" & ControlChars.Quote & ">" & vbNewLine
+            texto = texto & "<input id=" & ControlChars.Quote & "cliente" & ControlChars.Quote & " type=" & ControlChars.Quote & "textbox" & ControlChars.Quote & ">" & vbNewLine
             texto = texto & "</div>" & vbNewLine
 
         End If
 
-        texto = texto & "<div id=" & Chr(34) & "map-canvas" & Chr(34) & "></div>" & vbNewLine
+        texto = texto & "<div id=" & ControlChars.Quote & "map-canvas" & ControlChars.Quote & "></div>" & vbNewLine
         texto = texto & "</body>" & vbNewLine
 
         texto = texto & "</html>"

@@ -586,9 +586,9 @@ Public Class cls_cadastro_fornecedor
     Public Sub carregaIndicadorIE(ByVal combo As DevExpress.XtraEditors.ComboBoxEdit)
         Try
             combo.Properties.Items.Clear()
-            combo.Properties.Items.Add("1" & Chr(9) & "Contribuinte ICMS")
-            combo.Properties.Items.Add("2" & Chr(9) & "Contribuinte isento de Inscrição no cadastro de Contribuintes do ICMS")
-            combo.Properties.Items.Add("9" & Chr(9) & "Não Contribuinte, que pode ou não possuir Inscrição Estadual no Cadastro de Contribuintes do ICMS")
+            combo.Properties.Items.Add("1" & ControlChars.Tab & "Contribuinte ICMS")
+            combo.Properties.Items.Add("2" & ControlChars.Tab & "Contribuinte isento de Inscrição no cadastro de Contribuintes do ICMS")
+            combo.Properties.Items.Add("9" & ControlChars.Tab & "Não Contribuinte, que pode ou não possuir Inscrição Estadual no Cadastro de Contribuintes do ICMS")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try

@@ -36,7 +36,7 @@ Public Class frm_compras_gestor
                 If IsNothing(dtrNfe) = False Then
                     ' DefaultButton2 makes No the default, so pressing Enter on the prompt does
                     ' not delete.
-                    If MsgBox("Você confirma a exclusão dessa nota fiscal?" & Chr(13) & Chr(10) & "Nº Nfe: " & dtrNfe.Item("Nº Nfe").ToString, vbDefaultButton2 + vbYesNo, "Gw") = vbYes Then
+                    If MsgBox("Você confirma a exclusão dessa nota fiscal?" & vbCrLf & "Nº Nfe: " & dtrNfe.Item("Nº Nfe").ToString, vbDefaultButton2 + vbYesNo, "Gw") = vbYes Then
 
                         'Pede o motivo da exclusão
                         strMotivo = InputBox("Informe o motivo da exclusão!", "Exclusão Nfe")
@@ -515,7 +515,7 @@ Public Class frm_compras_gestor
                         Exit Sub
                     End If
 
-                    If MsgBox("Você deseja realmente alterar a data de emissão desta nota fiscal?" & Chr(13) & Chr(10) & "Nº NFe: " & drwNfe.Item("Nº Nfe").ToString & Chr(13) & Chr(10) & "Data de emissão: " & strData, vbDefaultButton2 + vbYesNo, "Gw") = vbYes Then
+                    If MsgBox("Você deseja realmente alterar a data de emissão desta nota fiscal?" & vbCrLf & "Nº NFe: " & drwNfe.Item("Nº Nfe").ToString & vbCrLf & "Data de emissão: " & strData, vbDefaultButton2 + vbYesNo, "Gw") = vbYes Then
                         'Pega o id da loja de cadastro
                         NotaFiscal.IdLojaCadastro = Idloja
                         'Pega o numero de controle

@@ -211,7 +211,7 @@ Public Class frm_desconto
             Dim rowc As DataRow = Me.grdViewHistorico.GetFocusedDataRow()
             If Not IsNothing(rowc) Then
                 If rowc("Código").ToString <> "" And rowc("Descrição").ToString <> "" Then
-                    If MsgBox("Você confirma voltar o Desconto : '" & rowc("Descrição").ToString & "'" & Chr(13) & " excluido ?", vbQuestion + vbYesNo + vbDefaultButton2, "Gw") = MsgBoxResult.Yes Then
+                    If MsgBox("Você confirma voltar o Desconto : '" & rowc("Descrição").ToString & "'" & ControlChars.Cr & " excluido ?", vbQuestion + vbYesNo + vbDefaultButton2, "Gw") = MsgBoxResult.Yes Then
 
                         'Verifica se já existe um desconto ativo com essa descrição
                         ds = RealizaConecaoMysqlDataTable("SELECT id, descricao FROM gw_caddesconto WHERE excluido = 0 AND idloja = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Idloja) & "' AND descricao = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(rowc("Descrição").ToString) & "'")

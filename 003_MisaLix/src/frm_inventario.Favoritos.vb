@@ -226,7 +226,7 @@ Partial Public Class frm_inventario
                         ' Products missing from that store are not saved. They are added to
                         ' MensagemErroFavoritos, one per line, and that text is shown only after
                         ' the store dialog closes.
-                        MensagemErroFavoritos = MensagemErroFavoritos & "Produto: " & dt.Rows(i)("código") & " " & dt.Rows(i)("descrição") & " não foi encontrado na loja: " & Idloja & " " & NomeFantasia & Chr(13)
+                        MensagemErroFavoritos = MensagemErroFavoritos & "Produto: " & dt.Rows(i)("código") & " " & dt.Rows(i)("descrição") & " não foi encontrado na loja: " & Idloja & " " & NomeFantasia & ControlChars.Cr
                     End If
                 Else
                     Inventario.gravarFavoritos()

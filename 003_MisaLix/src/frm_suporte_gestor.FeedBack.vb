@@ -171,7 +171,7 @@ Partial Public Class frm_suporte_gestor
                 Me.Enabled = True
                 utilitarios.BarraProgressoFecha()
                 ' TotalFeedBacks must be read before suporte is set to Nothing below.
-                MsgBox("Operação concluida com sucesso!" & Chr(13) &
+                MsgBox("Operação concluida com sucesso!" & ControlChars.Cr &
                        " Foram encontrados " & suporte.TotalFeedBacks & " feed backs finalizados!", MsgBoxStyle.Information, "GW")
                 utilitarios = Nothing
                 suporte = Nothing
