@@ -187,7 +187,6 @@ Partial Public Class frm_cadastro_banco
                         ' stays empty until CarregaInstrucoes runs again.
                         LimpaCamposCarteira()
                         CarregaInformacoesCarteiraGrid()
-                        ' 64 is the information icon with a single OK button.
                         MsgBox("Operação concluída com sucesso!", MsgBoxStyle.Information, "Gw")
                     End If
 

@@ -45,7 +45,7 @@ Partial Public Class frm_email
                 txtCorpoEmail.Text = msg_email
             End If
         Catch ex As Exception
-            ' 16 shows the critical icon. Errors are reported and the body may stay partly filled.
+            ' Errors are reported and the body may stay partly filled.
             MsgBox("Ocorreu um erro interno no sistema segue sua descrição:" & vbNewLine & Err.Description & vbNewLine & ".", MsgBoxStyle.Critical, "Gw")
             Exit Sub
         End Try
@@ -55,7 +55,7 @@ Partial Public Class frm_email
         Try
             Dim processoVerificacao As Boolean
 
-            ' 260 is Yes/No with No as the default button, and 6 is Yes. Declining does nothing.
+            ' No is the default button. Declining does nothing.
             If MsgBox("Você confirma a verificação do preenchimento das cotações?", MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, "Gw") = MsgBoxResult.Yes Then
                 If IsNothing(cotacao) Then cotacao = New cls_compras_cotacao_email
                 If IsNothing(utilitarios) Then utilitarios = New cls_utilitarios

@@ -34,8 +34,6 @@ Partial Public Class frm_financeiro_controle_comissao
             grdViewComissao.BestFitColumns()
 
         Catch ex As Exception
-            ' 16 is the critical-icon style. 64, used for success messages, is the information
-            ' icon.
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub

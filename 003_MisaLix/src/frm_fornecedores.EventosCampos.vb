@@ -85,7 +85,6 @@ Partial Public Class frm_fornecedores
             If txtEmailContato.Text <> "" Then
                 'se estiver incorreta, limpa o texto, coloca o foco novamente e mostra a msg
                 If ValidaEmail(LCase(txtEmailContato.Text)) = False Then
-                    ' 16 shows the critical (stop) icon.
                     MsgBox("Email informado invalido", MsgBoxStyle.Critical, "Gw")
                     txtEmailContato.Text = ""
                     txtEmailContato.Focus()

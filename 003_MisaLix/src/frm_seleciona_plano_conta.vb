@@ -456,7 +456,6 @@ Public Class frm_seleciona_plano_conta
                     Frm_plano_conta_receita_despesa.ShowDialog()
                     CarregaInformacoesGridPlano1()
                 Else
-                    ' 16 is the critical-stop icon with a single OK button.
                     MsgBox("Acesso insuficiente,operação cancelada!", MsgBoxStyle.Critical, "Gw")
                 End If
             Else
