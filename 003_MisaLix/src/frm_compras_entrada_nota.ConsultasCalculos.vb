@@ -341,7 +341,7 @@ Partial Public Class frm_compras_entrada_nota
                         '
                         ' inicializa barra de progresso 
                         '
-                        Ultilitarios.BarraProgressoInicializa(Me)
+                        utilitarios.BarraProgressoInicializa(Me)
                         ' Every path from here (imported, rejected result, exception) sets
                         ' Me.Enabled back to True and closes the progress bar. Any new exit from
                         ' this block must do both, or the screen stays locked with the progress
@@ -354,7 +354,7 @@ Partial Public Class frm_compras_entrada_nota
                             '
                             ' leitura das informação contida no arquivo xml
                             '
-                            caminhoXml = NotaFiscal.LerArquivoXml(openFileDialog1.FileName, Ultilitarios)
+                            caminhoXml = NotaFiscal.LerArquivoXml(openFileDialog1.FileName, utilitarios)
 
                             ' LerArquivoXml returns the control number as text. Anything not
                             ' numeric counts as a failed import: nothing is loaded and
@@ -390,7 +390,7 @@ Partial Public Class frm_compras_entrada_nota
                                 txtDescontoProduto.Enabled = False
                                 ' fechar progresso
                                 '
-                                Call Ultilitarios.BarraProgressoFecha()
+                                Call utilitarios.BarraProgressoFecha()
                                 '
                                 ' bloquear edição 
                                 '
@@ -419,7 +419,7 @@ Partial Public Class frm_compras_entrada_nota
                                 '
                                 ' fechar progresso
                                 '
-                                Call Ultilitarios.BarraProgressoFecha()
+                                Call utilitarios.BarraProgressoFecha()
 
                             End If
 
@@ -435,7 +435,7 @@ Partial Public Class frm_compras_entrada_nota
                             '
                             ' fechar progresso
                             '
-                            Call Ultilitarios.BarraProgressoFecha()
+                            Call utilitarios.BarraProgressoFecha()
                             '
                             ' apresenta a mensagem do erro
                             '

@@ -67,7 +67,7 @@ Partial Public Class frm_compras_entrada_nota
         Try
             carregandoEmpresas = True
             cmbEmpresas.Properties.Items.Clear()
-            Dim empresas As DataTable = Ultilitarios.CarregaInformacoesGrdSelecaoEmpresa(True)
+            Dim empresas As DataTable = utilitarios.CarregaInformacoesGrdSelecaoEmpresa(True)
             For Each linha As DataRow In empresas.Rows
                 cmbEmpresas.Properties.Items.Add(New EmpresaEstoque With {.Codigo = CDbl(linha("Código")), .Nome = linha("Nome Fantasia").ToString})
             Next

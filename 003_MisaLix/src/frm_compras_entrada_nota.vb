@@ -67,7 +67,7 @@ Partial Public Class frm_compras_entrada_nota
     ''' State held by one is never seen through the other.
     ''' </summary>
     Private ComprasPedido As New cls_compras_pedido
-    Private Ultilitarios As New cls_utilitarios
+    Private utilitarios As New cls_utilitarios
     ''' <summary>
     ''' This field starts as Nothing, not an empty string. Any test on it has to allow for the
     ''' unassigned state.

@@ -14,7 +14,7 @@ Public Class frm_relatorio_balancete
     ''' tag through it.
     ''' </summary>
     Dim TipoReceitaDespesa As New PivotGridField("Tipo", PivotArea.RowArea)
-    Dim CamopoAno As New PivotGridField("Ano", PivotArea.RowArea)
+    Dim CampoAno As New PivotGridField("Ano", PivotArea.RowArea)
 
     ''' <summary>
     ''' This fills the company grid from gw_empresasatende with every company unchecked. The data
@@ -261,7 +261,7 @@ Public Class frm_relatorio_balancete
             RsTabela.Close()
             PivotGridControl1.DataSource = Nothing
 
-            Dim CamopoAno As New PivotGridField("Ano", PivotArea.RowArea)
+            Dim CampoAno As New PivotGridField("Ano", PivotArea.RowArea)
             PivotGridControl1.DataSource = dt
             PivotGridControl1.BestFit()
             Me.Enabled = True
@@ -280,9 +280,9 @@ Public Class frm_relatorio_balancete
         Try
 
 
-            Dim CamopoAno As New PivotGridField("Ano", PivotArea.RowArea)
-            CamopoAno.Caption = "Ano"
-            CamopoAno.GroupInterval = PivotGroupInterval.DateYear
+            Dim CampoAno As New PivotGridField("Ano", PivotArea.RowArea)
+            CampoAno.Caption = "Ano"
+            CampoAno.GroupInterval = PivotGroupInterval.DateYear
 
             Dim CampoPlano1 As New PivotGridField("Plano1", PivotArea.RowArea)
 
@@ -308,10 +308,10 @@ Public Class frm_relatorio_balancete
             fieldExtendedPrice.UnboundType = DevExpress.Data.UnboundColumnType.Decimal
             fieldExtendedPrice.Options.AllowFilter = DevExpress.Utils.DefaultBoolean.False
 
-            PivotGridControl1.Fields.AddRange(New DevExpress.XtraPivotGrid.PivotGridField() {CamopoAno, TipoReceitaDespesa, CampoPlano1, CampoPlano2, CampoPlano3, CampoPlano4, fieldOrderDate, fieldExtendedPrice})
+            PivotGridControl1.Fields.AddRange(New DevExpress.XtraPivotGrid.PivotGridField() {CampoAno, TipoReceitaDespesa, CampoPlano1, CampoPlano2, CampoPlano3, CampoPlano4, fieldOrderDate, fieldExtendedPrice})
             ' Ano stays the outermost row field, so the yearly net line groups everything below
             ' it.
-            CamopoAno.AreaIndex = 0
+            CampoAno.AreaIndex = 0
             ' Descending order puts "Receitas" above "Despesas". Sorting is locked so the user
             ' cannot flip it.
             TipoReceitaDespesa.SortOrder = PivotSortOrder.Descending
