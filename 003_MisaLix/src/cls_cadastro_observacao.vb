@@ -35,10 +35,10 @@ Public Class cls_cadastro_observacao
                 ' the licensed store and register.
                 If Dt.Rows.Count > 0 Then
                     ' update
-                    RealizaConecaoMysqlDataTable("UPDATE gw_cadobs SET datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & EscapaTexto(CStr(CodigoUsuarioAbertura)) & "', nome_operador = '" & EscapaTexto(CStr(NomeUsuarioAbertura)) & "', obs = '" & EscapaTexto(_observacao) & "' where id = '" & EscapaTexto(CStr(Dt.Rows(0)("id"))) & "'")
+                    RealizaConecaoMysqlDataTable("UPDATE gw_cadobs SET datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & EscapaTexto(CodigoUsuarioAbertura) & "', nome_operador = '" & EscapaTexto(NomeUsuarioAbertura) & "', obs = '" & EscapaTexto(_observacao) & "' where id = '" & EscapaTexto(CStr(Dt.Rows(0)("id"))) & "'")
                 Else
                     ' insert
-                    RealizaConecaoMysqlDataTable("INSERT INTO gw_cadobs (idLoja, numero_caixa, datahora, codigo, obs, subgrupo, codigo_operador, nome_operador) VALUES ('" & EscapaTexto(CStr(mdllicenca.Idloja)) & "', '" & EscapaTexto(CStr(mdllicenca.NumeroCaixa)) & "', '" & ObterDataHoraPadraoMysql() & "', '" & EscapaTexto(_codigoObservacao) & "', '" & EscapaTexto(_observacao) & "', '" & EscapaTexto(_descricaoSubGrupo) & "', '" & EscapaTexto(CStr(CodigoUsuarioAbertura)) & "', '" & EscapaTexto(CStr(NomeUsuarioAbertura)) & "')")
+                    RealizaConecaoMysqlDataTable("INSERT INTO gw_cadobs (idLoja, numero_caixa, datahora, codigo, obs, subgrupo, codigo_operador, nome_operador) VALUES ('" & EscapaTexto(CStr(mdllicenca.Idloja)) & "', '" & EscapaTexto(CStr(mdllicenca.NumeroCaixa)) & "', '" & ObterDataHoraPadraoMysql() & "', '" & EscapaTexto(_codigoObservacao) & "', '" & EscapaTexto(_observacao) & "', '" & EscapaTexto(_descricaoSubGrupo) & "', '" & EscapaTexto(CodigoUsuarioAbertura) & "', '" & EscapaTexto(NomeUsuarioAbertura) & "')")
                 End If
             End If
         Catch erro As Exception
@@ -55,7 +55,7 @@ Public Class cls_cadastro_observacao
             ' Deletes by code across every subgroup of the store. ExcluirObservacaoSubGrupo
             ' deletes a single row by id instead. Rows already deleted are skipped, so their
             ' recorded deletion time and operator stay.
-            RealizaConecaoMysqlDataTable("UPDATE gw_cadobs SET datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & EscapaTexto(CStr(CodigoUsuarioAbertura)) & "', nome_operador = '" & EscapaTexto(CStr(NomeUsuarioAbertura)) & "', excluido = 1 where codigo = '" & EscapaTexto(_codigoObservacao) & "' and idloja='" & _idLojaCadastro & "' and excluido=0")
+            RealizaConecaoMysqlDataTable("UPDATE gw_cadobs SET datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & EscapaTexto(CodigoUsuarioAbertura) & "', nome_operador = '" & EscapaTexto(NomeUsuarioAbertura) & "', excluido = 1 where codigo = '" & EscapaTexto(_codigoObservacao) & "' and idloja='" & _idLojaCadastro & "' and excluido=0")
         Catch erro As Exception
             Throw New ArgumentException(erro.Message)
         End Try
@@ -66,7 +66,7 @@ Public Class cls_cadastro_observacao
     ''' </summary>
     Public Sub ExcluirObservacaoSubGrupo()
         Try
-            RealizaConecaoMysqlDataTable("UPDATE gw_cadobs SET datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & EscapaTexto(CStr(CodigoUsuarioAbertura)) & "', nome_operador = '" & EscapaTexto(CStr(NomeUsuarioAbertura)) & "', excluido = 1 where id = '" & EscapaTexto(_idObs) & "' and idloja='" & _idLojaCadastro & "' and excluido=0")
+            RealizaConecaoMysqlDataTable("UPDATE gw_cadobs SET datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & EscapaTexto(CodigoUsuarioAbertura) & "', nome_operador = '" & EscapaTexto(NomeUsuarioAbertura) & "', excluido = 1 where id = '" & EscapaTexto(_idObs) & "' and idloja='" & _idLojaCadastro & "' and excluido=0")
         Catch erro As Exception
             Throw New ArgumentException(erro.Message)
         End Try
@@ -79,7 +79,7 @@ Public Class cls_cadastro_observacao
         Try
             ' The store comes from mdllicenca.Idloja here, not idLojaCadastro. No check for a live
             ' row with the same code is made here; VerificaVoltarExcluido does that check.
-            RealizaConecaoMysqlDataTable("UPDATE gw_cadobs SET excluido = 0, datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & EscapaTexto(CStr(CodigoUsuarioAbertura)) & "', nome_operador = '" & EscapaTexto(CStr(NomeUsuarioAbertura)) & "' WHERE excluido = 1 AND idloja = '" & EscapaTexto(CStr(mdllicenca.Idloja)) & "' AND id = '" & EscapaTexto(_idObs) & "'")
+            RealizaConecaoMysqlDataTable("UPDATE gw_cadobs SET excluido = 0, datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & EscapaTexto(CodigoUsuarioAbertura) & "', nome_operador = '" & EscapaTexto(NomeUsuarioAbertura) & "' WHERE excluido = 1 AND idloja = '" & EscapaTexto(CStr(mdllicenca.Idloja)) & "' AND id = '" & EscapaTexto(_idObs) & "'")
         Catch erro As Exception
             Throw New ArgumentException(erro.Message)
         End Try

@@ -81,7 +81,7 @@ Public Class cls_requisicao_estoque_setor_consumo
     End Function
     Public Function GravaSetor() As Boolean
         Try
-            RealizaConecaoMysqlDataTable("insert into gw_estoque_requisicao_setor (numero_caixa,idloja,codigo_operador,nome_operador,datahora,descricao) values ('" & EscapaSql(CStr(NumeroCaixa)) & "','" & EscapaSql(_idLojaCadastro) & "','" & EscapaSql(CStr(CodigoUsuarioAbertura)) & "','" & EscapaSql(CStr(NomeUsuarioAbertura)) & "','" & ObterDataHoraPadraoMysql() & "','" & EscapaSql(_descricao) & "')")
+            RealizaConecaoMysqlDataTable("insert into gw_estoque_requisicao_setor (numero_caixa,idloja,codigo_operador,nome_operador,datahora,descricao) values ('" & EscapaSql(CStr(NumeroCaixa)) & "','" & EscapaSql(_idLojaCadastro) & "','" & EscapaSql(CodigoUsuarioAbertura) & "','" & EscapaSql(NomeUsuarioAbertura) & "','" & ObterDataHoraPadraoMysql() & "','" & EscapaSql(_descricao) & "')")
 
             Return True
         Catch ex As Exception
@@ -96,7 +96,7 @@ Public Class cls_requisicao_estoque_setor_consumo
         Try
             ' The delete overwrites the operator and time with the deleting operator. It matches
             ' on id alone, not on store.
-            RealizaConecaoMysqlDataTable("update gw_estoque_requisicao_setor set excluido=1,codigo_operador='" & EscapaSql(CStr(CodigoUsuarioAbertura)) & "',nome_operador='" & EscapaSql(CStr(NomeUsuarioAbertura)) & "',datahora='" & ObterDataHoraPadraoMysql() & "' where id='" & EscapaSql(_idSetor) & "'")
+            RealizaConecaoMysqlDataTable("update gw_estoque_requisicao_setor set excluido=1,codigo_operador='" & EscapaSql(CodigoUsuarioAbertura) & "',nome_operador='" & EscapaSql(NomeUsuarioAbertura) & "',datahora='" & ObterDataHoraPadraoMysql() & "' where id='" & EscapaSql(_idSetor) & "'")
 
             Return True
 

@@ -35,7 +35,7 @@ Public Class frm_relatorio_perfil
             arraytime = New ArrayList
             dt.Columns.Add("Perfil")
             dt.Columns.Add("Data")
-            Sql = "select * from gw_perfil where excluido=0 and idloja='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(CStr(Idloja)) & "' order by perfil asc"
+            Sql = "select * from gw_perfil where excluido=0 and idloja='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Idloja) & "' order by perfil asc"
             grcperfil.BeginUpdate()
             RealizaConecaoMysql(Sql)
             ' With no rows, the grid keeps its earlier data source.

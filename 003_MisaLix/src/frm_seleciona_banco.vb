@@ -136,7 +136,7 @@ Public Class frm_seleciona_banco
             dtBanco.Columns.Add("Conta", GetType(String))
 
             ' Only this store's banks are listed, and rows flagged as excluido are left out.
-            dt = RealizaConecaoMysqlDataTable("SELECT id, nome_instituicao, agencia, conta FROM gw_banco WHERE excluido = 0 AND idloja = '" & MySqlHelper.EscapeString(CStr(Idloja)) & "'")
+            dt = RealizaConecaoMysqlDataTable("SELECT id, nome_instituicao, agencia, conta FROM gw_banco WHERE excluido = 0 AND idloja = '" & MySqlHelper.EscapeString(Idloja) & "'")
             ' With no rows the empty table is still bound, so the grid shows its headers and
             ' filter row.
             If dt.Rows.Count > 0 Then
