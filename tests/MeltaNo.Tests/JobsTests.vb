@@ -154,7 +154,7 @@ Public Class JobsTests
     Public Sub LancamentoEmMesaETransferenciaPeloF6()
         NaTela(Sub()
                    Dim tela = Balcao()
-                   Dim mesa = (7000 + New Random().Next(999)).ToString, destino = (8000 + New Random().Next(999)).ToString
+                   Dim mesa = (10000 + New Random().Next(999)).ToString, destino = (8000 + New Random().Next(999)).ToString
                    Dim codigo = NovoProduto(8D)
                    ModuloBalcaoLicenca = "0"
                    Try
