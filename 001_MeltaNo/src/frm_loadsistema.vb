@@ -73,9 +73,9 @@ Public Class frm_loadsistema
 
             ' The empty default makes a missing SERVER key fail the check below.
             ServidorBancoGw = LeArquivoINI("", "SERVIDOR", "SERVER", "")
-            UsuarioBancoGw = "root"
+            UsuarioBancoGw = LeArquivoINI("", "SERVIDOR", "USUARIO", "")
 
-            SenhaBancoGw = "SENHA_BANCO"
+            SenhaBancoGw = LeArquivoINI("", "SERVIDOR", "SENHA", "")
 
             If ServidorBancoGw = "" Then
                 MsgBox("Servidor não configurado,operação cancelada!", MsgBoxStyle.Critical, "Gw")

@@ -281,8 +281,8 @@ Public Class frm_gerenciador
             ' The database server comes from Gwconfig.ini. An empty value stops the program,
             ' because every configuration query below needs it.
             ServidorBancoGw = LeArquivoINI("", "SERVIDOR", "SERVER", "", False)
-            UsuarioBancoGw = "root"
-            SenhaBancoGw = "DB_PASSWORD_PLACEHOLDER"
+            UsuarioBancoGw = LeArquivoINI("", "SERVIDOR", "USUARIO", "", False)
+            SenhaBancoGw = LeArquivoINI("", "SERVIDOR", "SENHA", "", False)
             If ServidorBancoGw = "" Then
                 MsgBox("Servidor não configurado,operação cancelada!", MsgBoxStyle.Critical, "Gw")
                 End
@@ -326,8 +326,8 @@ Public Class frm_gerenciador
             CodigoAtivacaoSat = ""
 
             lblhora.Caption = Date.Now
-            SenhaBancoGw = "DB_PASSWORD_PLACEHOLDER"
-            UsuarioBancoGw = "root"
+            SenhaBancoGw = LeArquivoINI("", "SERVIDOR", "SENHA", "", False)
+            UsuarioBancoGw = LeArquivoINI("", "SERVIDOR", "USUARIO", "", False)
 
             CodigoUsuarioAbertura = "9999"
             NomeUsuarioAbertura = "GERENCIADOR"

@@ -94,8 +94,8 @@ Public Class frm_loadsistema
             ConfiguracaoSistema.DadosConfig.VersaoSistema = Vervoo.FileMajorPart & "." & Vervoo.FileMinorPart
 
             ServidorBancoGw = LeArquivoINI("", "SERVIDOR", "SERVER", "")
-            UsuarioBancoGw = "root"
-            SenhaBancoGw = "<SENHA_BANCO>"
+            UsuarioBancoGw = LeArquivoINI("", "SERVIDOR", "USUARIO", "")
+            SenhaBancoGw = LeArquivoINI("", "SERVIDOR", "SENHA", "")
 
             ' An empty SERVER entry in Gwconfig.ini ends the program, because every later database
             ' and download step uses it.

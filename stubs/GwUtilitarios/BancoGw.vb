@@ -7,7 +7,7 @@ Namespace GwUtilitarios
     Friend Module BancoGw
 
         Friend Function Conexao(Optional servidor As String = "", Optional banco As String = "evrafen") As String
-            Return "server=" & If(servidor = "", GwEnum.Urls.Servidor(), servidor) & ";user id=root;password=<SENHA_BANCO>;database=" &
+            Return "server=" & If(servidor = "", GwEnum.Urls.Servidor(), servidor) & ";user id=" & GwEnum.Urls.LeIni("SERVIDOR", "USUARIO") & ";password=" & GwEnum.Urls.LeIni("SERVIDOR", "SENHA") & ";database=" &
                 If(banco = "", "evrafen", banco) & ";convert zero datetime=true"
         End Function
 
