@@ -69,7 +69,7 @@ Partial Public Class cls_nfe
 
                         With icms90
                             .CST = Csticms.Cst90
-                            .orig = ObterOrigemMercadoria(dadosIcms.Rows(0)("90_orig").ToString)
+                            .orig = CType(CInt(dadosIcms.Rows(0)("90_orig")), OrigemMercadoria)
 
                         End With
                         ' Each case attaches its group to the wrapper first and then the wrapper
@@ -81,7 +81,7 @@ Partial Public Class cls_nfe
                     Case "70=Com redução de base de cálculo e cobrança do ICMS por substituição tributária"
 
                         With icms70
-                            .orig = ObterOrigemMercadoria(dadosIcms.Rows(0)("70_orig").ToString)
+                            .orig = CType(CInt(dadosIcms.Rows(0)("70_orig")), OrigemMercadoria)
                             .CST = Csticms.Cst70
                             .modBC = Nothing
                             .pRedBC = dadosIcms.Rows(0)("70_pRedBC")
@@ -116,7 +116,7 @@ Partial Public Class cls_nfe
 
                         With icms60
                             .CST = Csticms.Cst60
-                            .orig = ObterOrigemMercadoria(dadosIcms.Rows(0)("60_orig").ToString)
+                            .orig = CType(CInt(dadosIcms.Rows(0)("60_orig")), OrigemMercadoria)
                         End With
 
                         impostoIcmsProduto.TipoICMS = icms60
@@ -127,7 +127,7 @@ Partial Public Class cls_nfe
 
                         With icms51
                             .CST = Csticms.Cst51
-                            .orig = ObterOrigemMercadoria(dadosIcms.Rows(0)("51_orig").ToString)
+                            .orig = CType(CInt(dadosIcms.Rows(0)("51_orig")), OrigemMercadoria)
                             ' The base mode is fixed to the operation value. pRedBC, pDif and the
                             ' deferred amounts are copied as stored, without checking that vICMS
                             ' equals vICMSOp minus vICMSDif.
@@ -154,7 +154,7 @@ Partial Public Class cls_nfe
                         ' origin column differ between them. At most one case runs per call, so
                         ' the sharing cannot mix values.
                         With icms40
-                            .orig = ObterOrigemMercadoria(dadosIcms.Rows(0)("40_orig").ToString)
+                            .orig = CType(CInt(dadosIcms.Rows(0)("50_orig")), OrigemMercadoria)
                             .CST = NFe.Classes.Informacoes.Detalhe.Tributacao.Estadual.Tipos.Csticms.Cst50
                         End With
 
@@ -165,7 +165,7 @@ Partial Public Class cls_nfe
                     Case "41=Não tributada"
 
                         With icms40
-                            .orig = ObterOrigemMercadoria(dadosIcms.Rows(0)("41_orig").ToString)
+                            .orig = CType(CInt(dadosIcms.Rows(0)("41_orig")), OrigemMercadoria)
                             .CST = NFe.Classes.Informacoes.Detalhe.Tributacao.Estadual.Tipos.Csticms.Cst41
                         End With
 
@@ -176,7 +176,7 @@ Partial Public Class cls_nfe
                     Case "40=Isenta"
 
                         With icms40
-                            .orig = ObterOrigemMercadoria(dadosIcms.Rows(0)("50_orig").ToString)
+                            .orig = CType(CInt(dadosIcms.Rows(0)("40_orig")), OrigemMercadoria)
                             .CST = NFe.Classes.Informacoes.Detalhe.Tributacao.Estadual.Tipos.Csticms.Cst40
                         End With
 
@@ -187,7 +187,7 @@ Partial Public Class cls_nfe
                     Case "30=Isenta ou não tributada e com cobrança do ICMS por substituição tributária"
 
                         With icms30
-                            .orig = ObterOrigemMercadoria(dadosIcms.Rows(0)("30_orig").ToString)
+                            .orig = CType(CInt(dadosIcms.Rows(0)("30_orig")), OrigemMercadoria)
                             .CST = NFe.Classes.Informacoes.Detalhe.Tributacao.Estadual.Tipos.Csticms.Cst30
                             .modBCST = Nothing
                             .pMVAST = dadosIcms.Rows(0)("30_pMVAST")
@@ -207,7 +207,7 @@ Partial Public Class cls_nfe
 
                         With icms20
 
-                            .orig = ObterOrigemMercadoria(dadosIcms.Rows(0)("20_orig").ToString)
+                            .orig = CType(CInt(dadosIcms.Rows(0)("20_orig")), OrigemMercadoria)
                             .CST = Csticms.Cst20
                             .pRedBC = dadosIcms.Rows(0)("20_pRedBC")
                             .pICMS = dadosIcms.Rows(0)("20_pICMS")
@@ -226,7 +226,7 @@ Partial Public Class cls_nfe
                     Case "10=Tributada e com cobrança do ICMS por substituição tributária"
 
                         With icms10
-                            .orig = ObterOrigemMercadoria(dadosIcms.Rows(0)("10_orig").ToString)
+                            .orig = CType(CInt(dadosIcms.Rows(0)("10_orig")), OrigemMercadoria)
                             .CST = Csticms.Cst10
                             .modBC = NFe.Classes.Informacoes.Detalhe.Tributacao.Estadual.Tipos.DeterminacaoBaseIcms.ValorOperacao
                             .vBC = dadosIcms.Rows(0)("vBC")
@@ -251,7 +251,7 @@ Partial Public Class cls_nfe
 
                         With icms00
                             .CST = Csticms.Cst00
-                            .orig = ObterOrigemMercadoria(dadosIcms.Rows(0)("00_orig").ToString)
+                            .orig = CType(CInt(dadosIcms.Rows(0)("00_orig")), OrigemMercadoria)
                             .pICMS = dadosIcms.Rows(0)("00_pICMS")
                             .vBC = dadosIcms.Rows(0)("vBC")
                             ' The value passes through a string and is converted back to the
@@ -307,7 +307,7 @@ Partial Public Class cls_nfe
                     Case "201=Tributada pelo Simples Nacional com permissão de crédito e com cobrança do ICMS por Substituição"
 
                         With icms201
-                            .orig = ObterOrigemMercadoria(dadosIcms.Rows(0)("201_orig").ToString)
+                            .orig = CType(CInt(dadosIcms.Rows(0)("201_orig")), OrigemMercadoria)
                             .CSOSN = Csosnicms.SN201
                             .modBCST = Nothing
                             .pMVAST = dadosIcms.Rows(0)("201_pMVAST")
@@ -328,7 +328,7 @@ Partial Public Class cls_nfe
 
                     Case "202=Tributada pelo Simples Nacional sem permissão de crédito e com cobrança do ICMS por Substituição Tributária"
                         With icms202
-                            .orig = ObterOrigemMercadoria(dadosIcms.Rows(0)("202_orig").ToString)
+                            .orig = CType(CInt(dadosIcms.Rows(0)("202_orig")), OrigemMercadoria)
                             .CSOSN = Csosnicms.SN202
                             .modBCST = Nothing
                             .pMVAST = dadosIcms.Rows(0)("202_pMVAST")
@@ -342,7 +342,7 @@ Partial Public Class cls_nfe
 
                     Case "203- Isenção do ICMS nos Simples Nacional para faixa de receita bruta e com cobrança do ICMS por Substituição Tributária"
                         With icms202
-                            .orig = ObterOrigemMercadoria(dadosIcms.Rows(0)("203_orig").ToString)
+                            .orig = CType(CInt(dadosIcms.Rows(0)("203_orig")), OrigemMercadoria)
                             .CSOSN = Csosnicms.SN203
                             .modBCST = Nothing
                             .pMVAST = dadosIcms.Rows(0)("203_pMVAST")

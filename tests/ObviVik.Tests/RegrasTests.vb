@@ -107,6 +107,16 @@ Public Class RegrasTests
         Assert.Equal(44, G.Sql("select chNFe from gw_nota_identificacao where idloja=@0 and numero_controle=90127", Loja).Rows(0)(0).ToString.Length)
     End Sub
 
+    ' An exempt item (ICMS group 40) of a product bought from an importer carries the origin MisaLix saved for it.
+    <Fact>
+    Public Sub Emissao_nfe_de_item_isento_leva_a_origem_gravada()
+        G.NotaFiscal("90128")
+        G.Sql("update gw_nota_icms set grupo_icms='40=Isenta',40_orig='2',40_CST='40' where idloja=@0 and numero_controle=90128", Loja)
+        Assert.Equal("OK", G.Pede("EMISSAO NFE", pedido:="90128", operador:=Loja))
+        Dim arquivo = G.Sql("select caminho_xml from gw_nota_identificacao where idloja=@0 and numero_controle=90128", Loja).Rows(0)(0).ToString
+        Assert.Equal("2", Xml.Linq.XDocument.Load(arquivo).Descendants().First(Function(e) e.Name.LocalName = "orig").Value)
+    End Sub
+
     <Fact>
     Public Sub Emissao_nfe_sem_produtos_e_cancelada()
         Assert.Equal("Não foi possível obter o numero de controle,operação cancelada!", G.Pede("EMISSAO NFE", pedido:="90122", operador:=Loja))
