@@ -121,8 +121,9 @@ Partial Public Class cls_nfe
         Try
             Dim Tabela As New DataTable
             ' Counters are kept per store and per environment. The ambiente column must hold
-            ' exactly these literals, or no row is found.
-            Tabela = RealizaConecaoMysqlDinamicaDataTable("select * from gw_nota_numero_nota where idloja='" & _idLojaCadastro & "' and ambiente='" & IIf(NFeConfig.tpAmb = TipoAmbiente.taProducao, "PRODUÇÃO", "HOMOLOGACAO") & "'", 1)
+            ' exactly these literals, or no row is found. The row stays locked until the commit
+            ' below, so another till of the store waits and reads the number this one saves.
+            Tabela = RealizaConecaoMysqlDinamicaDataTable("start transaction; select * from gw_nota_numero_nota where idloja='" & _idLojaCadastro & "' and ambiente='" & IIf(NFeConfig.tpAmb = TipoAmbiente.taProducao, "PRODUÇÃO", "HOMOLOGACAO") & "' for update", 1)
             If Tabela.Rows.Count > 0 Then
                 numeroNotaFiscal = Tabela.Rows(0).Item("numero_nfe") + 1
                 ' The number is capped at nine digits. Example: a stored 999999999 gives
@@ -150,6 +151,8 @@ Partial Public Class cls_nfe
             ' Only the message is kept. ObterIdentificacaoNotaFiscal catches it and stores it in
             ' _ocorrencia.
             Throw New Exception(ex.Message)
+        Finally
+            RealizaConecaoMysqlDinamicaDataTable("commit", 1)
         End Try
     End Function
 

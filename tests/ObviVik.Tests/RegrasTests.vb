@@ -1,4 +1,5 @@
 Imports System.IO
+Imports MySql.Data.MySqlClient
 Imports Xunit
 Imports ObviVik
 Imports G = ObviVik.Tests.Gerenciador
@@ -155,7 +156,27 @@ Public Class RegrasTests
         Assert.Equal(1, Linhas("select id from gw_nota_inutilizacao where idloja=@0 and numero_serie=4", Loja))
     End Sub
 
-    ' Numbering: RPS keeps only the number just issued; NFC-e numbers past nine digits open a new series.
+    ' Numbering: RPS keeps only the number just issued; NFC-e numbers past nine digits open a new series;
+    ' an NF-e issued while another till of the store is taking the next NF-e number waits for it and takes the one after.
+    <Fact>
+    Public Sub Nfe_emitida_enquanto_outro_caixa_numera_leva_o_numero_seguinte()
+        G.NotaFiscal("90129")
+        Using outroCaixa As New MySqlConnection("server=127.0.0.1;user id=root;database=evrafen")
+            outroCaixa.Open()
+            Dim transacao = outroCaixa.BeginTransaction()
+            Dim contador = " where idloja=" & Loja & " and ambiente='HOMOLOGACAO'"
+            Dim numeroOutro = CLng(New MySqlCommand("select numero_nfe from gw_nota_numero_nota" & contador & " for update", outroCaixa) With {.Transaction = transacao}.ExecuteScalar()) + 1
+            Dim outro = Threading.Tasks.Task.Run(Sub()
+                                                     Threading.Thread.Sleep(3000)
+                                                     Call New MySqlCommand("update gw_nota_numero_nota set numero_nfe=" & numeroOutro & contador, outroCaixa) With {.Transaction = transacao}.ExecuteNonQuery()
+                                                     transacao.Commit()
+                                                 End Sub)
+            Assert.Equal("OK", G.Pede("EMISSAO NFE", pedido:="90129", operador:=Loja))
+            outro.Wait()
+            Assert.Equal(CStr(numeroOutro + 1), G.Sql("select numero_nota from gw_nota_identificacao where idloja=@0 and numero_controle=90129", Loja).Rows(0)(0).ToString)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Rps_guarda_so_o_ultimo_numero()
         G.Pede("RPS GERA NUMERO")
