@@ -136,9 +136,11 @@ Partial Public Class cls_nfe
                 Case 104
                     'Lote processado
                     _retornoConfimado = True
+                    Return True
                 Case 105
                     'Lote em processamento
                     _retornoConfimado = True
+                    Return True
                 Case 106
                     'Lote não localizado
                     Return False
