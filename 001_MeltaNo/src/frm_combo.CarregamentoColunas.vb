@@ -30,10 +30,9 @@ Partial Public Class frm_combo
             TecladoNumero.Show()
 
 
-            ' MESA and CARTAO leave the product code and order number at the values set above.
+            ' MESA and CARTAO sell on the counter screen, so they read it as BALCAO does.
             Select Case ModuloVendaGeral
-                Case "MESA", "CARTAO"
-                Case "BALCAO"
+                Case "MESA", "CARTAO", "BALCAO"
                     CodigoProdutoCombo = frm_vendas_balcao.txtcodigo.Text
                     NumeroPedidoCombo = frm_vendas_balcao.lblnumeropedido.Caption
                 Case "DELIVERY"

@@ -122,6 +122,36 @@ Public Class VendaTests
     End Sub
 
     <Fact>
+    Public Sub ComboMontadoNaMesa()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   Dim mesa = (11000 + New Random().Next(999)).ToString
+                   Dim combo = NovoProduto(25D), bebida = NovoProduto(6D)
+                   Dim grupo = "COMBO " & combo
+                   Banco("update gw_produto set combo=1 where codigo=@p0", combo)
+                   Banco("update gw_produto set subgrupo=@p1 where codigo=@p0", bebida, grupo)
+                   Banco("insert into gw_combo (idloja,codigo_master,subgrupo,qtd,excluido) values (1,@p0,@p1,1,0)", combo, grupo)
+                   ModuloBalcaoLicenca = "0"
+                   Try
+                       AbreMesa(tela, mesa)
+                       QuandoAbrir(Of frm_combo)(Sub(c)
+                                                     c.txtcodigo.Text = bebida
+                                                     c.txtqtd.Text = "1"
+                                                     Tecla(c.txtqtd, Keys.Enter)
+                                                     Tecla(c, Keys.F5)
+                                                 End Sub)
+                       LancaItem(tela, combo, "1")
+                       Dim mestre = Banco("select combo from gw_mov_mesas where idloja=1 and mesa=@p0 and codigo_produto=@p1 and excluido=0", mesa, combo).Rows(0)
+                       Assert.NotEqual("0", mestre("combo").ToString)
+                       Assert.Equal(mestre("combo").ToString, Valor("select id_combo from gw_mov_mesas where idloja=1 and mesa=@p0 and codigo_produto=@p1 and excluido=0", mesa, bebida).ToString)
+                   Finally
+                       ModuloBalcaoLicenca = "1"
+                       tela.NovaVenda(True)
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ComplementoDoProdutoMontado()
         NaTela(Sub()
                    Dim tela = Balcao()
