@@ -398,6 +398,43 @@ Public Class JobsTests
                End Sub)
     End Sub
 
+    ''' <summary>A delivery the customer picks up at the counter, confirmed with its fee zeroed, is stored without the fee.</summary>
+    <Fact>
+    Public Sub DeliveryRetiradoNoBalcaoSemTaxa()
+        NaTela(Sub()
+                   Balcao()
+                   FormaDinheiro()
+                   Dim produto = NovoProduto(22D)
+                   ModuloVendaGeral = "DELIVERY"
+                   Dim delivery = Telas.frm_vendas_delivery
+                   delivery.Show()
+                   Espera()
+                   Try
+                       delivery.txttaxa.Text = "5,00"
+                       PedidoDelivery(delivery, (30000000 + New Random().Next(9999999)).ToString, produto)
+                       Dim pedido = delivery.lblnumeropedido.Caption, mostrado = ""
+                       ' "Cliente Retira no Balcão", then F9 in cash: "Você confirma este pedido?" and the fee zeroed, both Yes.
+                       QuandoAbrir(Of frm_delivery_finaliza)(Sub(f)
+                                                                 f.chkbalcao.Checked = True
+                                                                 mostrado = f.lbltotalpedido.Text
+                                                                 Foca(f.grdViewFormas, "Descrição", "DINHEIRO")
+                                                                 Respostas.Enqueue("Yes")
+                                                                 Respostas.Enqueue("Yes")
+                                                                 Tecla(f, Keys.F9)
+                                                             End Sub)
+                       Tecla(delivery, Keys.F5)
+                       Espera()
+                       Assert.Equal("66,00", mostrado)
+                       Dim cabecalho = Banco("select total_pedido,total_geral,taxa_entrega,retira_balcao from gw_pagamento_delivery_local where excluido=0 and idloja=1 and numero_pedido=@p0", pedido).Rows(0)
+                       Assert.Equal("1", cabecalho("retira_balcao").ToString)
+                       Assert.Equal({66D, 66D, 0D}, {CDec(cabecalho("total_pedido")), CDec(cabecalho("total_geral")), CDec(cabecalho("taxa_entrega"))})
+                   Finally
+                       delivery.NovaVenda()
+                       delivery.Hide()
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>
     ''' A delivery order for a new customer registers the customer with the order; the next order finds the customer
     ''' from the phone typed (then Enter), filling in the name and address.
