@@ -66,6 +66,7 @@ Partial Public Class frm_menufiscal
                     Me.Enabled = False
                     prgbarra.Visible = True
                     Application.DoEvents()
+                    EcfBase.PafMF_LMFS_Impressao(CInt(txtinicio.Text), CInt(txtfinal.Text))
                     prgbarra.Visible = False
                     Me.Enabled = True
                     txtinicio.Text = ""
@@ -78,6 +79,7 @@ Partial Public Class frm_menufiscal
                     Me.Enabled = False
                     prgbarra.Visible = True
                     Application.DoEvents()
+                    EcfBase.PafMF_LMFS_Espelho(CInt(txtinicio.Text), CInt(txtfinal.Text), txtlocal.Text + NomeBackup)
                     prgbarra.Visible = False
                     Me.Enabled = True
                     '............selecao do periodo

@@ -266,6 +266,7 @@ Partial Public Class frm_menufiscal
                     prgbarra.Visible = True
                     My.Application.DoEvents()
 
+                    EcfBase.PafMF_LMFC_Impressao(CInt(txtinicio.Text), CInt(txtfinal.Text))
                     prgbarra.Visible = False
                     Me.Enabled = True
                     txtinicio.Text = ""

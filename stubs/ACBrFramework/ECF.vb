@@ -570,12 +570,24 @@ Namespace ACBrFramework.ECF
             ImprimeLeitura(MemoriaFiscal("LEITURA DA MEMÓRIA FISCAL SIMPLIFICADA", PorData(inicio, fim)))
         End Sub
 
+        Public Sub PafMF_LMFC_Impressao(crzInicial As Integer, crzFinal As Integer)
+            ImprimeLeitura(MemoriaFiscal("LEITURA DA MEMÓRIA FISCAL COMPLETA", PorNumero(crzInicial, crzFinal)))
+        End Sub
+
+        Public Sub PafMF_LMFS_Impressao(crzInicial As Integer, crzFinal As Integer)
+            ImprimeLeitura(MemoriaFiscal("LEITURA DA MEMÓRIA FISCAL SIMPLIFICADA", PorNumero(crzInicial, crzFinal)))
+        End Sub
+
         Public Sub PafMF_LMFC_Espelho(crzInicial As Integer, crzFinal As Integer, arquivo As String)
             File.WriteAllLines(arquivo, MemoriaFiscal("LEITURA DA MEMÓRIA FISCAL COMPLETA", PorNumero(crzInicial, crzFinal)))
         End Sub
 
         Public Sub PafMF_LMFC_Espelho(inicio As Date, fim As Date, arquivo As String)
             File.WriteAllLines(arquivo, MemoriaFiscal("LEITURA DA MEMÓRIA FISCAL COMPLETA", PorData(inicio, fim)))
+        End Sub
+
+        Public Sub PafMF_LMFS_Espelho(crzInicial As Integer, crzFinal As Integer, arquivo As String)
+            File.WriteAllLines(arquivo, MemoriaFiscal("LEITURA DA MEMÓRIA FISCAL SIMPLIFICADA", PorNumero(crzInicial, crzFinal)))
         End Sub
 
         Public Sub PafMF_LMFS_Espelho(inicio As Date, fim As Date, arquivo As String)

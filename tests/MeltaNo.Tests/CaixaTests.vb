@@ -314,6 +314,29 @@ Public Class CaixaTests
     End Sub
 
     <Fact>
+    Public Sub LmfsPorReducaoGravadaEmArquivoPeloMenuFiscal()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   Dim pasta = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "lmfs" & Now.Ticks)).FullName
+                   Dim marca = Mensagens.Count
+                   ' By reduction (CRZ 1 to 9999), to a file in the folder chosen, then LMFS.
+                   QuandoAbrir(Of frm_menufiscal)(Sub(m)
+                                                      m.optreducao.Checked = True
+                                                      m.optarquivo.Checked = True
+                                                      m.txtinicio.Text = "1"
+                                                      m.txtfinal.Text = "9999"
+                                                      m.txtlocal.Text = pasta
+                                                      m.SimpleButton3.PerformClick()
+                                                      m.Close()
+                                                  End Sub)
+                   tela.btnmenufiscal1.PerformClick()
+                   Dim salvo = Text.RegularExpressions.Regex.Match(String.Join(" ", Mensagens.Skip(marca)), "sucesso:\s*(\S*LMFS\d+\.txt)")
+                   Assert.True(salvo.Success, String.Join(" | ", Mensagens.Skip(marca)))
+                   Assert.Equal("LEITURA DA MEMÓRIA FISCAL SIMPLIFICADA", IO.File.ReadAllLines(salvo.Groups(1).Value)(0))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TefAvulsoAprovado()
         NaTela(Sub()
                    Dim tela = Balcao()
