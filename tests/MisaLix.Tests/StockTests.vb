@@ -1012,4 +1012,30 @@ Public Class StockTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The newer quotation screen finishes a pending quotation whose winning supplier's contact holds an apostrophe: the order
+    ''' is printed and keeps the contact.
+    ''' </summary>
+    <Fact>
+    Public Sub CotacaoNovaFinalizaComContatoComApostrofo()
+        Executa(Sub()
+                   Banco("insert into gw_compras_cotacao (idloja,numero_cotacao,codigo_produto,descricao_produto,qtd,und_compra,datahora,finalizado,excluido) values (1,770603,@p0,'PRODUTO ESTOQUE TESTE',2,'CX',now(),0,0)", Produto)
+                   Banco("insert into gw_compras_cotacao_fornecedores (idloja,numero_cotacao,codigo_fornecedor,codigo_produto,descricao_produto,fantasia,razao,qtd,unitario,total,und_compra,codigo_fornecedor_vencedor,fantasia_fornecedor_vencedor,razao_fornecedor_vencedor,contato,previsao,datahora,finalizado,excluido) " &
+                         "values (1,770603,@p0,@p1,'PRODUTO ESTOQUE TESTE','FORNECEDOR TESTE','FORNECEDOR TESTE LTDA',2,24,48,'CX',@p0,'FORNECEDOR TESTE','FORNECEDOR TESTE LTDA','JOAO D''AVILA',curdate(),now(),0,0)", Fornecedor, Produto)
+                   Dim tela As New frm_compras_cotacao_novo
+                   tela.Show()
+                   tela.grdViewCotacaoPendente.FocusedRowHandle = Linhas(tela.grdControlCotacaoPendente).FindIndex(Function(r) CDbl(r("Nº Cotação")) = 770603)
+                   Chama(tela, "CarregaCotacaoPendenteLancamento")
+                   Assert.Equal("770603", tela.lblNumeroCotacao.Text)
+                   Dim paginas = Previa()
+                   Respostas.Enqueue("Yes") : Respostas.Enqueue("No")
+                   Mensagens.Clear()
+                   tela.btnFinalizarCotacao.PerformClick()
+                   Assert.Equal({"Deseja finalizar a cotação Nº 770603 ?", "Cotação finalizada. Deseja enviar os pedidos aos fornecedores por e-mail ?"}, Mensagens)
+                   Assert.True(paginas() > 0)
+                   Assert.Equal("JOAO D'AVILA", Valor("select contato from gw_compras_pedido where excluido=0 and idloja=1 and numero_cotacao=770603 and codigo_produto=@p0", Produto))
+                   tela.Close()
+               End Sub)
+    End Sub
+
 End Class
