@@ -683,7 +683,7 @@ Public Class StockTests
     End Sub
 
     ''' <summary>Types a manual invoice of the test supplier with the product (2 boxes at 24,00) on the goods-in screen.</summary>
-    Private Shared Function NotaManual(numero As String) As frm_compras_entrada_nota
+    Private Shared Function NotaManual(numero As String, Optional subGrupo As String = "TESTE") As frm_compras_entrada_nota
         Dim tela = Abre(Of frm_compras_entrada_nota)("btnEntradaNotaFiscal")
         tela.txtNumeroNotaFiscal.Text = numero : tela.txtModeloNf.Text = "55" : tela.txtSerieNf.Text = "1" : tela.dtpEmissao.EditValue = Date.Today
         tela.txtCodigoFornecedor.Text = Fornecedor.ToString : tela.txtFantasiaFornecedor.Text = "FORNECEDOR TESTE"
@@ -691,7 +691,7 @@ Public Class StockTests
         tela.txtPlanoConta1Fornecedor.Text = "DESPESAS" : tela.txtPlanoConta2Fornecedor.Text = "COMPRAS"
         tela.txtCodigoProduto.Text = Produto.ToString : tela.txtDescricaoProduto.Text = "PRODUTO ESTOQUE TESTE"
         tela.txtQtd.Text = "2" : tela.txtValorUnitario.Text = "24" : tela.txtFator.Text = "12"
-        tela.cmbUndCompra.Text = "CX" : tela.cmbUndVenda.Text = "UN" : tela.txtGrupo.Text = "TESTE" : tela.txtSubGrupo.Text = "TESTE"
+        tela.cmbUndCompra.Text = "CX" : tela.cmbUndVenda.Text = "UN" : tela.txtGrupo.Text = "TESTE" : tela.txtSubGrupo.Text = subGrupo
         tela.txtPlano1.Text = "DESPESAS" : tela.txtPlano2.Text = "COMPRAS" : tela.chkEstoque.Checked = True
         Chama(tela, "GravaItem", False)
         tela.txtValorProduto.Text = "48" : tela.txtValorNfe.Text = "48"
@@ -718,6 +718,16 @@ Public Class StockTests
                    gestor.btnConsultaCriterio.PerformClick()
                    Assert.Single(Linhas(gestor.grdControlNfe))
                    gestor.Close()
+               End Sub)
+    End Sub
+
+    ''' <summary>A manual invoice's product line typed with a subgroup holding an apostrophe is saved with that subgroup.</summary>
+    <Fact>
+    Public Sub NotaManualGravaSubgrupoComApostrofo()
+        Executa(Sub()
+                   Dim tela = NotaManual("770505", "PAO D'AGUA")
+                   Assert.Equal("PAO D'AGUA", Valor("select subgrupo1 from gw_compras_produto where excluido=0 and idloja=1 and identradanfe=@p0 and codigo_produto=@p1", tela.txtNumeroControle.Text, Produto))
+                   tela.Close()
                End Sub)
     End Sub
 
