@@ -91,42 +91,42 @@ Partial Public Class cls_produto_venda
                 End Select
             End If
 
-            RealizaConecaoMysqlDataTable("update gw_produto set descricao='" & DescricaoProduto & "',grupo='" & Grupo &
-                                          "',subgrupo='" & SubGrupo &
-                                          "',valor_venda='" & FormataMoedaMysql(PrecoVenda) &
-                                          "',und_venda='" & UnidadeVenda &
-                                          "',tributo='" & TributoProduto &
-                                          "',alicota='" & FormataMoedaMysql(AliquotaProduto) &
-                                          "',impressao='" & SetorImpressao &
-                                          "',idloja='" & IdLojaCadastro &
+            ConsultaMysqlParametros("update gw_produto set descricao=@p0,grupo=@p1" &
+                                          ",subgrupo=@p2" &
+                                          ",valor_venda='" & FormataMoedaMysql(PrecoVenda) &
+                                          "',und_venda=@p3" &
+                                          ",tributo=@p4" &
+                                          ",alicota='" & FormataMoedaMysql(AliquotaProduto) &
+                                          "',impressao=@p5" &
+                                          ",idloja='" & IdLojaCadastro &
                                           "',numero_caixa='" & NumeroCaixa &
                                           "',datahora='" & ObterDataHoraPadraoMysql() &
                                           "',codigo_operador='" & CodigoUsuarioAbertura &
                                           "',nome_operador='" & EscaparSql(NomeUsuarioAbertura) &
-                                          "',codigo_ncm='" & CodigoNcm &
-                                          "',ean='" & CodigoEan &
-                                          "',cfop='" & CfopDentro &
-                                          "',preco_compra='" & FormataMoedaMysql(PrecoCompra) &
-                                          "',und_compra='" & UnidadeCompra &
-                                          "',fator_conversao='" & FormataMoedaMysql4CasasDecimais(FatorProduto) &
+                                          "',codigo_ncm=@p6" &
+                                          ",ean=@p7" &
+                                          ",cfop=@p8" &
+                                          ",preco_compra='" & FormataMoedaMysql(PrecoCompra) &
+                                          "',und_compra=@p9" &
+                                          ",fator_conversao='" & FormataMoedaMysql4CasasDecimais(FatorProduto) &
                                           "',nao_visualizar='" & ChkEstoque &
                                           "',qtd_estoque_minima='" & FormataMoedaMysql4CasasDecimais(EstoqueMinimo) &
                                           "',producao='" & ChkProducao &
                                           "',servico='" & ChkServico &
                                           "',software_gw='" & ChkSoftwareGw &
                                           "',servico_gw='" & ChkServicoGw &
-                                          "',ecf_iat='" & IatProduto &
-                                          "',ecf_iptt='" & IpttProduto &
-                                          "',origem_produto='" & OrigemMercadoria &
-                                          "',grupo_fiscal='" & GrupoFiscalSat &
-                                          "',codigo_fiscal_servico='" & _codigoIssFederal &
-                                          "',cfop_dentro='" & CfopDentro &
-                                          "',cfop_fora='" & CfopFora &
-                                          "',cobrar_servico='" & ChkCobraServico &
+                                          "',ecf_iat=@p10" &
+                                          ",ecf_iptt=@p11" &
+                                          ",origem_produto='" & OrigemMercadoria &
+                                          "',grupo_fiscal=@p12" &
+                                          ",codigo_fiscal_servico=@p13" &
+                                          ",cfop_dentro=@p8" &
+                                          ",cfop_fora=@p14" &
+                                          ",cobrar_servico='" & ChkCobraServico &
                                           "',gw_cobrado='" & ChkSoftwareCobrado &
                                           "',codigo_referencia='" & CodigoReferencia &
-                                          "',grupo_fiscal_nfe='" & GrupoFiscalNFe &
-                                          "',montagem='" & _chkMontagemProduto &
+                                          "',grupo_fiscal_nfe=@p15" &
+                                          ",montagem='" & _chkMontagemProduto &
                                           "',pizza='" & _chkPizza &
                                           "',borda='" & _chkPizzaBorda &
                                           "',meio='" & _chkPizzaMeio &
@@ -136,35 +136,35 @@ Partial Public Class cls_produto_venda
                                           "',media='" & _chkPizzaMassaMedia &
                                           "',grossa='" & _chkPizzaMassaGrossa &
                                           "',combo='" & _chkCombo &
-                                          "',plano1_compras='" & _despesaPlano1 &
-                                          "',plano2_compras='" & _despesaPlano2 &
-                                          "',plano3_compras='" & _despesaPlano3 &
-                                          "',plano4_compras='" & _despesaPlano4 &
-                                          "',plano1_vendas='" & _receitaPlano1 &
-                                          "',plano2_vendas='" & _receitaPlano2 &
-                                          "',plano3_vendas='" & _receitaPlano3 &
-                                          "',plano4_vendas='" & _receitaPlano4 &
-                                          "',dias_vencimento='" & _diasVencimento &
+                                          "',plano1_compras=@p16" &
+                                          ",plano2_compras=@p17" &
+                                          ",plano3_compras=@p18" &
+                                          ",plano4_compras=@p19" &
+                                          ",plano1_vendas=@p20" &
+                                          ",plano2_vendas=@p21" &
+                                          ",plano3_vendas=@p22" &
+                                          ",plano4_vendas=@p23" &
+                                          ",dias_vencimento='" & _diasVencimento &
                                           "',produto_balanca='" & _chkBalanca &
-                                          "',receita_produto='" & Mid(_receitaProduto, 1, 250) &
-                                          "',codigo_departamento='" & _codigoDepartamento &
-                                          "',codigo_etiqueta='" & _codigoEtiqueta &
-                                          "',iss_codigo_fiscal_proprio='" & _codigoIssMunicipal &
-                                          "',codigo_cest='" & _codigoCest &
-                                          "',grupo_markup='" & _grupoMarkup &
-                                          "',ipi_codigo_classeenquadramento='" & _ipiClasse &
-                                          "',ipi_cnpjprodutos='" & _ipiCnpjProdutor &
-                                          "',ipi_codigoselo='" & _ipiCodigoSelo &
-                                          "',ipi_qtdselo='" & _ipiQtdSelo &
-                                          "',ipi_codigoenquadramento='" & _ipiCodigoEnquadramento &
-                                          "',produto_motado=" & Montado.Montado &
-                                          ",obs_produto='" & _obsProduto &
-                                          "',grupo_ipi='" & _grupoIpi &
-                                          "',aliquota_ipi='" & FormataMoedaMysql(_aliquotaIpi) &
+                                          "',receita_produto=@p24" &
+                                          ",codigo_departamento=@p25" &
+                                          ",codigo_etiqueta=@p26" &
+                                          ",iss_codigo_fiscal_proprio=@p27" &
+                                          ",codigo_cest=@p28" &
+                                          ",grupo_markup=@p29" &
+                                          ",ipi_codigo_classeenquadramento=@p30" &
+                                          ",ipi_cnpjprodutos=@p31" &
+                                          ",ipi_codigoselo=@p32" &
+                                          ",ipi_qtdselo=@p33" &
+                                          ",ipi_codigoenquadramento=@p34" &
+                                          ",produto_motado=" & Montado.Montado &
+                                          ",obs_produto=@p35" &
+                                          ",grupo_ipi=@p36" &
+                                          ",aliquota_ipi='" & FormataMoedaMysql(_aliquotaIpi) &
                                           "',loja_virtual=" & _ecommerce &
-                                          ",tabela_preco_ecommerce='" & _tabelaEcommerce &
-                                          "',descricao_ecommerce='" & _descricaoProdutoEcommerce &
-                                          "' where codigo='" & CodigoProduto & "' and excluido=0 and idloja='" & IdLojaCadastro & "'")
+                                          ",tabela_preco_ecommerce=@p37" &
+                                          ",descricao_ecommerce=@p38" &
+                                          " where codigo='" & CodigoProduto & "' and excluido=0 and idloja='" & IdLojaCadastro & "'", If(DescricaoProduto, ""), If(Grupo, ""), If(SubGrupo, ""), If(UnidadeVenda, ""), If(TributoProduto, ""), If(SetorImpressao, ""), If(CodigoNcm, ""), If(CodigoEan, ""), If(CfopDentro, ""), If(UnidadeCompra, ""), If(IatProduto, ""), If(IpttProduto, ""), If(GrupoFiscalSat, ""), If(_codigoIssFederal, ""), If(CfopFora, ""), If(GrupoFiscalNFe, ""), If(_despesaPlano1, ""), If(_despesaPlano2, ""), If(_despesaPlano3, ""), If(_despesaPlano4, ""), If(_receitaPlano1, ""), If(_receitaPlano2, ""), If(_receitaPlano3, ""), If(_receitaPlano4, ""), Mid(_receitaProduto, 1, 250), If(_codigoDepartamento, ""), If(_codigoEtiqueta, ""), If(_codigoIssMunicipal, ""), If(_codigoCest, ""), If(_grupoMarkup, ""), If(_ipiClasse, ""), If(_ipiCnpjProdutor, ""), If(_ipiCodigoSelo, ""), If(_ipiQtdSelo, ""), If(_ipiCodigoEnquadramento, ""), If(_obsProduto, ""), If(_grupoIpi, ""), If(_tabelaEcommerce, ""), If(_descricaoProdutoEcommerce, ""))
 
             If ConfiguracaoSistema.DadosGw.LicencaControleGw = True Then
                 RealizaConecaoMysqlDataTable("update gw_produto set gw_mod_mesa=" & Licenca.Mesa & ",gw_qtd_mesa=" & Licenca.MesaQtd &
@@ -230,21 +230,21 @@ Partial Public Class cls_produto_venda
                     grupoSubgrupo.grupo = _grupo
                     grupoSubgrupo.subGrupo = _MontagemSubGrupo
                     grupoSubgrupo.CarregaInformacoesDiaSemana()
-                    RealizaConecaoMysqlDataTable("insert into gw_montagem_produto (numero_caixa,datahora,codigo_operador,nome_operador,codigo_produto,subgrupo,idloja,categoria_ecommerce) values ('" & NumeroCaixa & "','" & ObterDataHoraPadraoMysql() & "','" & CodigoUsuarioAbertura & "','" & EscaparSql(NomeUsuarioAbertura) & "','" & _codigoProduto & "','" & _MontagemSubGrupo & "','" & _idLojaCadastro & "','" & grupoSubgrupo.CategoriaEcommerce & "')")
+                    ConsultaMysqlParametros("insert into gw_montagem_produto (numero_caixa,datahora,codigo_operador,nome_operador,codigo_produto,subgrupo,idloja,categoria_ecommerce) values ('" & NumeroCaixa & "','" & ObterDataHoraPadraoMysql() & "','" & CodigoUsuarioAbertura & "','" & EscaparSql(NomeUsuarioAbertura) & "','" & _codigoProduto & "',@p0,'" & _idLojaCadastro & "',@p1)", If(_MontagemSubGrupo, ""), If(grupoSubgrupo.CategoriaEcommerce, ""))
 
-                    RealizaConecaoMysqlDataTable("insert into gw_produto_adicionais (idloja,fantasia,razao,codigo_operador,nome_operador,datahora,subgrupo,codigo_produto,descricao_produto,categoria_ecommerce) values ('" & _idLojaCadastro & "','" & NomeFantasia & "','" & RazaoSocial & "','" & CodigoUsuarioAbertura & "','" & EscaparSql(NomeUsuarioAbertura) & "','" & ObterDataHoraPadraoMysql() & "','" & _MontagemSubGrupo & "','" & _codigoProduto & "','" & _descricaoProduto & "','" & grupoSubgrupo.CategoriaEcommerce & "')")
+                    ConsultaMysqlParametros("insert into gw_produto_adicionais (idloja,fantasia,razao,codigo_operador,nome_operador,datahora,subgrupo,codigo_produto,descricao_produto,categoria_ecommerce) values ('" & _idLojaCadastro & "',@p0,@p1,'" & CodigoUsuarioAbertura & "','" & EscaparSql(NomeUsuarioAbertura) & "','" & ObterDataHoraPadraoMysql() & "',@p2,'" & _codigoProduto & "',@p3,@p4)", If(NomeFantasia, ""), If(RazaoSocial, ""), If(_MontagemSubGrupo, ""), If(_descricaoProduto, ""), If(grupoSubgrupo.CategoriaEcommerce, ""))
                 End If
             End If
 
             If Not _comboSubGrupoPrincipal = "" And IsNumeric(_comboQtd) Then
                 If Not ComboVerificaSubGrupoCadastrado(True) = True Then
-                    RealizaConecaoMysqlDataTable("insert into gw_combo (idloja,numero_caixa,codigo_operador,nome_operador,codigo_master,subgrupo,qtd,datahora) values ('" & _idLojaCadastro & "','" & NumeroCaixa & "','" & CodigoUsuarioAbertura & "','" & EscaparSql(NomeUsuarioAbertura) & "','" & _codigoProduto & "','" & _comboSubGrupoPrincipal & "','" & FormataMoedaMysql(_comboQtd) & "','" & ObterDataHoraPadraoMysql() & "')")
+                    ConsultaMysqlParametros("insert into gw_combo (idloja,numero_caixa,codigo_operador,nome_operador,codigo_master,subgrupo,qtd,datahora) values ('" & _idLojaCadastro & "','" & NumeroCaixa & "','" & CodigoUsuarioAbertura & "','" & EscaparSql(NomeUsuarioAbertura) & "','" & _codigoProduto & "',@p0,'" & FormataMoedaMysql(_comboQtd) & "','" & ObterDataHoraPadraoMysql() & "')", If(_comboSubGrupoPrincipal, ""))
                 End If
             End If
 
             If Not _comboSubGrupoOpcional = "" And Not _comboSubGrupoPrincipalCampoTexto = "" Then
                 If Not ComboVerificaSubGrupoCadastrado(False) = True Then
-                    RealizaConecaoMysqlDataTable("insert into gw_combo_opcional (sub_master,sub_opcional,idloja,numero_caixa,codigo_operador,nome_operador,datahora,codigo) values ('" & _comboSubGrupoPrincipalCampoTexto & "','" & _comboSubGrupoOpcional & "','" & _idLojaCadastro & "','" & NumeroCaixa & "','" & CodigoUsuarioAbertura & "','" & EscaparSql(NomeUsuarioAbertura) & "','" & ObterDataHoraPadraoMysql() & "','" & _codigoProduto & "')")
+                    ConsultaMysqlParametros("insert into gw_combo_opcional (sub_master,sub_opcional,idloja,numero_caixa,codigo_operador,nome_operador,datahora,codigo) values (@p0,@p1,'" & _idLojaCadastro & "','" & NumeroCaixa & "','" & CodigoUsuarioAbertura & "','" & EscaparSql(NomeUsuarioAbertura) & "','" & ObterDataHoraPadraoMysql() & "','" & _codigoProduto & "')", If(_comboSubGrupoPrincipalCampoTexto, ""), If(_comboSubGrupoOpcional, ""))
                 End If
             End If
 
@@ -252,10 +252,10 @@ Partial Public Class cls_produto_venda
 
             If Not _tabelaPreco = "" Then
                 Dim DtTabelaPreco As New DataTable
-                DtTabelaPreco = RealizaConecaoMysqlDataTable("select id from gw_produto_tabela_vinculada where excluido=0 and idloja='" & _idLojaCadastro & "' and codigo_produto='" & _codigoProduto & "' and nome_tabela='" & _tabelaPreco & "'")
+                DtTabelaPreco = ConsultaMysqlParametros("select id from gw_produto_tabela_vinculada where excluido=0 and idloja='" & _idLojaCadastro & "' and codigo_produto='" & _codigoProduto & "' and nome_tabela=@p0", If(_tabelaPreco, ""))
 
                 If DtTabelaPreco.Rows.Count <= 0 Then
-                    RealizaConecaoMysqlDataTable("insert into gw_produto_tabela_vinculada (idloja,codigo_operador,nome_operador,datahora,nome_tabela,codigo_produto) values ('" & _idLojaCadastro & "','" & CodigoUsuarioAbertura & "','" & EscaparSql(NomeUsuarioAbertura) & "','" & ObterDataHoraPadraoMysql() & "','" & _tabelaPreco & "','" & _codigoProduto & "')")
+                    ConsultaMysqlParametros("insert into gw_produto_tabela_vinculada (idloja,codigo_operador,nome_operador,datahora,nome_tabela,codigo_produto) values ('" & _idLojaCadastro & "','" & CodigoUsuarioAbertura & "','" & EscaparSql(NomeUsuarioAbertura) & "','" & ObterDataHoraPadraoMysql() & "',@p0,'" & _codigoProduto & "')", If(_tabelaPreco, ""))
                 End If
             End If
 

@@ -263,6 +263,26 @@ Public Class RegistrationsTests
                End Sub)
     End Sub
 
+    ''' <summary>A product whose scale recipe, typed on the Balança tab, holds an apostrophe is saved with that recipe.</summary>
+    <Fact>
+    Public Sub ProdutoGravaReceitaComApostrofo()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnCadastroProdutoVenda", "frm_cadastro_produto_venda"), frm_cadastro_produto_venda)
+                       Digita(tela.txtDescricao, "produto receita teste") : Digita(tela.cmbUnidadeVenda, "UN") : Digita(tela.txtPrecoVenda, "7,90")
+                       tela.xtcTabGeral.SelectedTabPage = tela.xtpBalanca
+                       Espera()
+                       Digita(tela.txtReceita, "FARINHA, OVOS E UM COPO D'AGUA")
+                       tela.btnGravarProduto.PerformClick()
+                       Espera()
+                       Assert.Equal("FARINHA, OVOS E UM COPO D'AGUA", Valor("select receita_produto from gw_produto where excluido=0 and idloja=1 and descricao='PRODUTO RECEITA TESTE'"))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_produto where descricao='PRODUTO RECEITA TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub SetorDeEstoquePrincipalNaoSeExclui()
         NaTela(Sub()
