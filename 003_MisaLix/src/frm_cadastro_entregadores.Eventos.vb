@@ -128,11 +128,8 @@ Partial Public Class frm_cadastro_entregadores
                             Exit Sub
 
                         End If
-                        Sql = "update gw_entregadores set senha = " & Sennha & " where codigo = " & _
-                             Me.txtCodigoEntregador.Text & " and idLoja = " & Idloja & " and excluido = 0"
-                        RealizaConecaoMysql2(Sql)
+                        ConsultaMysqlParametros("update gw_entregadores set senha = @p0 where codigo = @p1 and idLoja = @p2 and excluido = 0", Sennha, Me.txtCodigoEntregador.Text, Idloja)
                         MsgBox("Senha criada com sucesso", MsgBoxStyle.Information, "Gw")
-                        RsTabela2.Close()
                     End If
                 End If
 

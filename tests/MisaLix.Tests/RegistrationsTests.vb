@@ -633,6 +633,35 @@ Public Class RegistrationsTests
                End Sub)
     End Sub
 
+    ''' <summary>A courier's password of digits, typed and confirmed on the couriers screen, is saved as typed, its leading zero too.</summary>
+    <Fact>
+    Public Sub SenhaDoEntregadorGravaComoDigitada()
+        NaTela(Sub()
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnEntregadores", "frm_cadastro_entregadores"), frm_cadastro_entregadores)
+                       Digita(tela.txtCodigoEntregador, "99109") : Digita(tela.txtNomeEntregador, "ENTREGADOR") : Digita(tela.txtSobreNomeEntregador, "SENHA")
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       ' The saved courier called up again by its code, then the password and its confirmation, each in its own input box.
+                       Digita(tela.txtCodigoEntregador, "99109")
+                       For i = 1 To 2
+                           QuandoAbrir(Of Form)(Sub(caixa)
+                                                    caixa.Controls.OfType(Of TextBox)().Single().Text = "0123"
+                                                    CType(caixa.AcceptButton, Button).PerformClick()
+                                                End Sub)
+                       Next
+                       Mensagens.Clear()
+                       tela.btnSenha.PerformClick()
+                       Espera()
+                       Assert.Contains("Senha criada com sucesso", Mensagens)
+                       Assert.Equal("0123", Valor("select senha from gw_entregadores where idloja=1 and codigo=99109").ToString)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_entregadores where codigo=99109")
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>Two suppliers saved one after the other from the suppliers screen each keep a code of their own.</summary>
     <Fact>
     Public Sub DoisFornecedoresGravadosEmSeguidaFicamOsDois()
