@@ -745,7 +745,7 @@ Public Class cls_sistema_suporte
 
     Public Sub ExcluirAtendimento()
         Try
-            RealizaConecaoMysqlDataTable("update gw_assistencia_os set excluido=1,motivo_exclusao='" & _motivoExclusao & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_os='" & _numeroAtendimento & "' and finalizado=0")
+            ConsultaMysqlParametros("update gw_assistencia_os set excluido=1,motivo_exclusao=@p0 where excluido=0 and idloja=@p1 and numero_os=@p2 and finalizado=0", _motivoExclusao, _idLojaCadastro, _numeroAtendimento)
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
@@ -764,7 +764,7 @@ Public Class cls_sistema_suporte
             _tempoAtendimento = utilitarios.Calculo.CalculoDiferencaDataHoraTexto(_dataHoraInicioAtendimento)
             Dim tempo As TimeSpan
             tempo = utilitarios.Calculo.CalculoDiferencaDataHoraHMS(_dataHoraInicioAtendimento)
-            RealizaConecaoMysqlDataTable("update gw_assistencia_os set finalizado=1,data_finalizado='" & ObterDataAtualPadraoMysql() & "',hora_finalizado='" & TimeOfDay.ToString("h:mm:ss tt") & "',datahora_finalizado='" & ObterDataHoraPadraoMysql() & "',tempo_atendimento='" & _tempoAtendimento & "',fantasia='" & Clientes.NomeFantasia & "',razao='" & Clientes.RazaoEmpresa & "',ocorrencia='" & _ocorrencia & "',solucao='" & _solucao & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',codigo_tecnico='" & CodigoUsuarioAbertura & "',nome_tecnico='" & NomeUsuarioAbertura & "',sistema='" & _sistemaEmpresa & "',solicitante='" & _solicitante & "',modulo='" & _modulo & "',sub_modulo='" & _subModulo & "',tempo_atendimento_hora='" & tempo.ToString & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_os='" & _numeroAtendimento & "'")
+            ConsultaMysqlParametros("update gw_assistencia_os set finalizado=1,data_finalizado=@p0,hora_finalizado=@p1,datahora_finalizado=@p2,tempo_atendimento=@p3,fantasia=@p4,razao=@p5,ocorrencia=@p6,solucao=@p7,codigo_operador=@p8,nome_operador=@p9,codigo_tecnico=@p8,nome_tecnico=@p9,sistema=@p10,solicitante=@p11,modulo=@p12,sub_modulo=@p13,tempo_atendimento_hora=@p14 where excluido=0 and idloja=@p15 and numero_os=@p16", ObterDataAtualPadraoMysql(), TimeOfDay.ToString("h:mm:ss tt"), ObterDataHoraPadraoMysql(), _tempoAtendimento, Clientes.NomeFantasia, Clientes.RazaoEmpresa, _ocorrencia, _solucao, CodigoUsuarioAbertura, NomeUsuarioAbertura, _sistemaEmpresa, _solicitante, _modulo, _subModulo, tempo.ToString, _idLojaCadastro, _numeroAtendimento)
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
@@ -980,7 +980,7 @@ Public Class cls_sistema_suporte
         Try
             Dim dadosRegistro As DataTable = RealizaConecaoMysqlDataTable("select id from gw_assistencia_os where excluido=0 and numero_os='" & _numeroAtendimento & "' and codigo_cliente='" & _codigoCliente & "' and idloja='" & _idLojaCadastro & "'")
             If dadosRegistro.Rows.Count > 0 Then
-                RealizaConecaoMysqlDataTable("update gw_assistencia_os set ocorrencia='" & Trim(UCase(_ocorrencia)) & "',solucao='" & Trim(UCase(_solucao)) & "' where id='" & dadosRegistro.Rows(0).Item("id") & "'")
+                ConsultaMysqlParametros("update gw_assistencia_os set ocorrencia=@p0,solucao=@p1 where id=@p2", Trim(UCase(_ocorrencia)), Trim(UCase(_solucao)), dadosRegistro.Rows(0).Item("id"))
             Else
                 Throw New Exception("Não foi possivel localizar Os!")
             End If
@@ -1039,7 +1039,7 @@ Public Class cls_sistema_suporte
                 If Not utilitarios.Web.EnviaDadosFeedBack(link, False) Then
                     Throw New Exception("Erro ao obter dados do provedor!" & vbNewLine & utilitarios.Web.Ocorrencia)
                 End If
-                RealizaConecaoMysqlDataTable("update gw_assistencia_os set feed=1, feed_datahora='" & ObterDataHoraPadraoMysql() & "', feed_database='" & ObterDataAtualPadraoMysql() & "',feed_texto='" & utilitarios.Web.FeedTexto & "',feed_estrela='" & utilitarios.Web.FeedEstrela & "' where feed_enviado=1 and feed=0 and idloja='" & _idLojaCadastro & "' and numero_os='" & utilitarios.Web.NumeroAtendimento & "'")
+                ConsultaMysqlParametros("update gw_assistencia_os set feed=1, feed_datahora=@p0, feed_database=@p1,feed_texto=@p2,feed_estrela=@p3 where feed_enviado=1 and feed=0 and idloja=@p4 and numero_os=@p5", ObterDataHoraPadraoMysql(), ObterDataAtualPadraoMysql(), utilitarios.Web.FeedTexto, utilitarios.Web.FeedEstrela, _idLojaCadastro, utilitarios.Web.NumeroAtendimento)
                 _totalFeedBacks = utilitarios.Web.TotalFeedBackFilnalizado
             End If
         Catch ex As Exception
@@ -1050,7 +1050,7 @@ Public Class cls_sistema_suporte
 
     Public Sub RemoverFeedBackLista()
         Try
-            RealizaConecaoMysqlDataTable("update gw_assistencia_os set feed=1, motivo_remocao='" & _motivoExclusao & "' where numero_os='" & _numeroAtendimento & "' and idloja='" & _idLojaCadastro & "'")
+            ConsultaMysqlParametros("update gw_assistencia_os set feed=1, motivo_remocao=@p0 where numero_os=@p1 and idloja=@p2", _motivoExclusao, _numeroAtendimento, _idLojaCadastro)
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
@@ -1158,13 +1158,13 @@ Public Class cls_sistema_suporte
                 Case "Por Período"
                     dataConsulta = RealizaConecaoMysqlDataTable("select" & where & "from gw_assistencia_os where excluido=0 and idloja='" & _idLojaCadastro & "' and finalizado=1 and data_base>='" & FormataDataMysql(dataInicial) & "' and data_base<='" & FormataDataMysql(dataFinal) & "'")
                 Case "Nº Os"
-                    dataConsulta = RealizaConecaoMysqlDataTable("select" & where & "from gw_assistencia_os where excluido=0 and idloja='" & _idLojaCadastro & "' and finalizado=1 and numero_os='" & criterioProcura & "'")
+                    dataConsulta = ConsultaMysqlParametros("select" & where & "from gw_assistencia_os where excluido=0 and idloja=@p0 and finalizado=1 and numero_os=@p1", _idLojaCadastro, criterioProcura)
                 Case "Fantasia"
-                    dataConsulta = RealizaConecaoMysqlDataTable("select" & where & "from gw_assistencia_os where excluido=0 and idloja='" & _idLojaCadastro & "' and finalizado=1 and fantasia like '%" & criterioProcura & "%'")
+                    dataConsulta = ConsultaMysqlParametros("select" & where & "from gw_assistencia_os where excluido=0 and idloja=@p0 and finalizado=1 and fantasia like @p1", _idLojaCadastro, "%" & criterioProcura & "%")
                 Case "Razão"
-                    dataConsulta = RealizaConecaoMysqlDataTable("select" & where & "from gw_assistencia_os where excluido=0 and idloja='" & _idLojaCadastro & "' and finalizado=1 and razao like '%" & criterioProcura & "%'")
+                    dataConsulta = ConsultaMysqlParametros("select" & where & "from gw_assistencia_os where excluido=0 and idloja=@p0 and finalizado=1 and razao like @p1", _idLojaCadastro, "%" & criterioProcura & "%")
                 Case "NomeTénico"
-                    dataConsulta = RealizaConecaoMysqlDataTable("select" & where & "from gw_assistencia_os where excluido=0 and idloja='" & _idLojaCadastro & "' and finalizado=1 and nome_tecnico like '%" & criterioProcura & "%'")
+                    dataConsulta = ConsultaMysqlParametros("select" & where & "from gw_assistencia_os where excluido=0 and idloja=@p0 and finalizado=1 and nome_tecnico like @p1", _idLojaCadastro, "%" & criterioProcura & "%")
                 Case "Data Feed Back"
                     dataConsulta = RealizaConecaoMysqlDataTable("select" & where & "from gw_assistencia_os where excluido=0 and feed=1 and idloja='" & _idLojaCadastro & "' and finalizado=1 and feed_database>='" & FormataDataMysql(dataInicial) & "' and feed_database<='" & FormataDataMysql(dataFinal) & "'")
                 Case "Feeds Respondidos"
@@ -1417,7 +1417,7 @@ Public Class cls_sistema_suporte
             _solicitante = UCase(Replace(_solicitante, "'", ""))
             _ocorrencia = UCase(Replace(_ocorrencia, "'", ""))
             _solucao = UCase(Replace(_solucao, "'", ""))
-            RealizaConecaoMysqlDataTable("update gw_assistencia_os set data_base='" & ObterDataAtualPadraoMysql() & "',datahora='" & ObterDataHoraPadraoMysql() & "',codigo_cliente='" & _codigoCliente & "',fantasia='" & Clientes.NomeFantasia & "',razao='" & Clientes.RazaoEmpresa & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',codigo_tecnico='" & CodigoUsuarioAbertura & "',nome_tecnico='" & NomeUsuarioAbertura & "',data_iniciado='" & FormataDataMysql(_dataInicioAtendimento) & "',hora_iniciado='" & horaInicio & "',datahora_iniciado='" & FormataDataHoraMysql(_dataHoraInicioAtendimento) & "',sistema='" & _sistemaEmpresa & "',solicitante='" & _solicitante & "',fantasia_empresa='" & mdllicenca.NomeFantasia & "',razao_empresa='" & mdllicenca.RazaoSocial & "',modulo='" & _modulo & "',sub_modulo='" & _subModulo & "',ocorrencia='" & _ocorrencia & "',solucao='" & _solucao & "',empresa_endereco='" & mdllicenca.EnderecoEmpresa & "',empresa_numero='" & mdllicenca.NumeroEmpresa & "',empresa_bairro='" & mdllicenca.BairroEmpresa & "',empresa_cidade='" & mdllicenca.CidadeEmpresa & "',empresa_ddd='" & mdllicenca.DddFixoEmpresa & "',empresa_telefone='" & mdllicenca.TelefoneEmpresa & "',empresa_cnpj='" & mdllicenca.CnpjEmpresa & "',empresa_ie='" & mdllicenca.IeEmpresa & "',cliente_endereco='" & Clientes.EnderecoCliente & "',cliente_endereco_numero='" & Clientes.NumeroCliente & "',cliente_endereco_complemento='" & Clientes.ComplementoCliente & "',cliente_bairro='" & Clientes.BairroCliente & "',cliente_cidade='" & Clientes.CidadeCliente & "',cliente_cnpj='" & Clientes.CPFCNPJ & "',cliente_ddd='" & Clientes.DDDCliente & "',cliente_telefone='" & Clientes.TelefoneCliente & "' where id='" & idRegistroOs & "'")
+            RealizaConecaoMysqlDataTable("update gw_assistencia_os set data_base='" & ObterDataAtualPadraoMysql() & "',datahora='" & ObterDataHoraPadraoMysql() & "',codigo_cliente='" & _codigoCliente & "',fantasia='" & Clientes.NomeFantasia & "',razao='" & Clientes.RazaoEmpresa & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',codigo_tecnico='" & CodigoUsuarioAbertura & "',nome_tecnico='" & NomeUsuarioAbertura & "',data_iniciado='" & FormataDataMysql(_dataInicioAtendimento) & "',hora_iniciado='" & horaInicio & "',datahora_iniciado='" & FormataDataHoraMysql(_dataHoraInicioAtendimento) & "',sistema='" & _sistemaEmpresa & "',solicitante='" & _solicitante & "',fantasia_empresa='" & mdllicenca.NomeFantasia & "',razao_empresa='" & mdllicenca.RazaoSocial & "',modulo='" & _modulo & "',sub_modulo='" & _subModulo & "',ocorrencia='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(_ocorrencia) & "',solucao='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(_solucao) & "',empresa_endereco='" & mdllicenca.EnderecoEmpresa & "',empresa_numero='" & mdllicenca.NumeroEmpresa & "',empresa_bairro='" & mdllicenca.BairroEmpresa & "',empresa_cidade='" & mdllicenca.CidadeEmpresa & "',empresa_ddd='" & mdllicenca.DddFixoEmpresa & "',empresa_telefone='" & mdllicenca.TelefoneEmpresa & "',empresa_cnpj='" & mdllicenca.CnpjEmpresa & "',empresa_ie='" & mdllicenca.IeEmpresa & "',cliente_endereco='" & Clientes.EnderecoCliente & "',cliente_endereco_numero='" & Clientes.NumeroCliente & "',cliente_endereco_complemento='" & Clientes.ComplementoCliente & "',cliente_bairro='" & Clientes.BairroCliente & "',cliente_cidade='" & Clientes.CidadeCliente & "',cliente_cnpj='" & Clientes.CPFCNPJ & "',cliente_ddd='" & Clientes.DDDCliente & "',cliente_telefone='" & Clientes.TelefoneCliente & "' where id='" & idRegistroOs & "'")
             If Not CarregaVariaveisAtendimento() Then
                 Throw New Exception("Não foi possível obter os dados no atendimento!")
             End If

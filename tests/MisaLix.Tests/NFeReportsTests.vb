@@ -618,6 +618,67 @@ Public Class NFeReportsTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Support: the technician finishes a call whose solution names a folder, and the support manager finds a finished
+    ''' call by a trade name with an apostrophe and takes its feedback off the list for a reason with one; each as typed.
+    ''' </summary>
+    <Fact>
+    Public Sub SuporteGravaEProcuraOsTextosComoDigitados()
+        NaTela(Sub()
+                   Entra("1", "1")
+                   Banco("insert into gw_clientes (id,idloja,nome,sobrenome) values (990071,1,'CLIENTE SUPORTE','SUPORTE LTDA')")
+                   Banco("insert into gw_sistema_sugestao_modulos (idloja,modulo,sub_modulo) values (1,'MODULO SUPORTE','SUBMODULO SUPORTE')")
+                   Banco("insert into gw_assistencia_os (idloja,numero_os,codigo_cliente,fantasia,razao,finalizado,datahora_iniciado,datahora_finalizado) values (1,990072,990071,'PIZZARIA D''ORO','PIZZARIA D''ORO LTDA',1,now(),now())")
+                   Try
+                       Dim atendimento = Telas.frm_suporte_atendimento
+                       atendimento.Show()
+                       Espera()
+                       atendimento.tabGeral.SelectedTabPage = atendimento.abaAtendimento
+                       Digita(atendimento.txtCodigoCliente, "990071")
+                       Chama(atendimento, "txtCodigoCliente_KeyDown", atendimento.txtCodigoCliente, New KeyEventArgs(Keys.Enter))
+                       Digita(atendimento.txtSolicitante, "JOAO")
+                       Digita(atendimento.cboModulo, "MODULO SUPORTE") : Digita(atendimento.cboSubModulo, "SUBMODULO SUPORTE")
+                       atendimento.btnIniciarAtendimento.PerformClick()
+                       Espera()
+                       Digita(atendimento.txtOcorrencia, "SAT SEM COMUNICACAO")
+                       Digita(atendimento.txtSolucao, "REINSTALADO EM C:\EVRAFEN\SAT")
+                       Mensagens.Clear() : Respostas.Enqueue("Yes")
+                       atendimento.btnFinalizarAtendimento.PerformClick()
+                       Espera()
+                       Assert.Contains("Operação concluída com sucesso!", Mensagens)
+                       Assert.Equal("REINSTALADO EM C:\EVRAFEN\SAT", Valor("select solucao from gw_assistencia_os where idloja=1 and codigo_cliente=990071 and finalizado=1 and numero_os<>990072").ToString)
+                       atendimento.btnVoltar.PerformClick()
+
+                       Dim gestor = Telas.frm_suporte_gestor
+                       gestor.Show()
+                       Espera()
+                       gestor.abaGeral.SelectedTabPage = gestor.abaHistorico
+                       gestor.cboOpcaoProcura.Text = "Fantasia"
+                       Digita(gestor.txtCriterio, "D'ORO")
+                       gestor.btnConsultaOs.PerformClick()
+                       Espera()
+                       Assert.Equal({"990072"}, CType(gestor.grdControlOs.DataSource, DataTable).AsEnumerable().Select(Function(r) r("numero_os").ToString))
+                       gestor.abaGeral.SelectedTabPage = gestor.abaFeedBack
+                       Dim feed = CType(gestor.grdControlFeedBack.DataSource, DataTable)
+                       gestor.grdViewFeedBack.FocusedRowHandle = feed.Rows.IndexOf(feed.Select("numero_os=990072")(0))
+                       QuandoAbrir(Of Form)(Sub(caixa)
+                                                caixa.Controls.OfType(Of TextBox)().Single().Text = "CLIENTE D'AGUA SEM EMAIL"
+                                                CType(caixa.AcceptButton, Button).PerformClick()
+                                            End Sub)
+                       Mensagens.Clear()
+                       gestor.btnRemoverLista.PerformClick()
+                       Espera()
+                       Assert.Contains("Registro Removido com Sucesso!", Mensagens)
+                       Assert.Equal("CLIENTE D'AGUA SEM EMAIL", Valor("select motivo_remocao from gw_assistencia_os where numero_os=990072 and feed=1").ToString)
+                       gestor.btnVoltar.PerformClick()
+                   Finally
+                       Banco("delete from gw_assistencia_os where codigo_cliente=990071")
+                       Banco("delete from gw_sistema_sugestao_modulos where modulo='MODULO SUPORTE'")
+                       Banco("delete from gw_clientes where id=990071")
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub EmailPadraoGravaAConfiguracaoDoOperadorEAvisaFalhaDoProvedor()
         ComServidor(Sub(sat, www)
