@@ -1019,7 +1019,7 @@ Public Class cls_sistema_suporte
             email.EmailRemetente = "suporte@suporte.example"
             email.EmailDestinatario = Clientes.EmailCliente
             email.Smtp = "smtp.suporte.example"
-            email.SenhaEmail = "SENHA_SMTP"
+            email.SenhaEmail = LeArquivoINI("", "EMAILSUPORTE", "SENHA", "")
             email.EmailCopia = "suporte@suporte.example"
             email.RequerAutenticacao = False
             email.CorpoEmailSimples = html
