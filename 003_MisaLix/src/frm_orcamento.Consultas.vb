@@ -189,10 +189,6 @@ Partial Public Class frm_orcamento
                                 MsgBox(ex.Message, vbCritical + vbOKOnly, "Gw")
                                 aliquotaIpi = 0
                             End Try
-
-                            ' Whatever the group lookup above set, the rate used for the item is
-                            ' the product's own AliquotaIpi from this point on.
-                            aliquotaIpi = produto.AliquotaIpi
                         Else
                             aliquotaIpi = 0
                         End If

@@ -928,6 +928,35 @@ Public Class FinanceTests
     End Sub
 
     ''' <summary>
+    ''' Quotation of a product with IPI whose fiscal group has no rule for the customer's state: the line is quoted
+    ''' without IPI, its total the subtotal.
+    ''' </summary>
+    <Fact>
+    Public Sub OrcamentoSemGrupoFiscalDoEstadoNaoCobraIpi()
+        NaTela(Sub()
+                   ClienteEProduto()
+                   Banco("update gw_clientes set uf='SP' where id=990101")
+                   Banco("update gw_produto set grupo_fiscal_nfe='GRUPO TESTE SEM REGRA',aliquota_ipi=10 where codigo=990102")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("btnGerarOrcamento", "frm_orcamento"), frm_orcamento)
+                       tela.txtCodigoCliente.Text = "990101"
+                       Assert.Equal("SP", tela.lblUfCliente.Text)
+                       tela.txtCodigoProduto.Text = "990102"
+                       tela.ConsultaProduto()
+                       tela.txtQtd.Text = "3"
+                       Assert.Equal("30,00", tela.lblSubtotal.Text)
+                       Assert.Equal("0,00", tela.lblValorIpi.Text)
+                       Assert.Equal("30,00", tela.lblTotal.Text)
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_orcamento where codigo_cliente=990101")
+                       Banco("delete from gw_clientes where id=990101")
+                       Banco("delete from gw_produto where codigo=990102")
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Quotation finished with a later competence date, confirmed in the prompt: the quotation keeps that date.
     ''' </summary>
     <Fact>
