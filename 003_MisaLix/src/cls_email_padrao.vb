@@ -53,7 +53,7 @@ Public Class cls_email_padrao
     Public Property CorpoAviso As String
 
     ''' <summary>
-    ''' Holds several addresses joined by ";". Each part is added to CC exactly as written.
+    ''' Holds several addresses joined by ";". Each part that is not blank is added to CC as written.
     ''' </summary>
     Public Property EmailCopia As String
 
@@ -217,7 +217,8 @@ Public Class cls_email_padrao
                 Dim myEmail() As String = Strings.Split(_emailCopia, ";")
                 If myEmail.Length > 0 Then
                     For i As Integer = 0 To myEmail.Length - 1
-                        message.CC.Add(myEmail(i))
+                        ' An empty segment (a trailing or doubled ";") names no copy.
+                        If Trim(myEmail(i)) <> "" Then message.CC.Add(myEmail(i))
                     Next
                 End If
             End If

@@ -711,4 +711,71 @@ Public Class NFeReportsTests
                     End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The e-mail screen sends with a copy list typed ending in ";": the message goes to the recipient and to the copy.
+    ''' </summary>
+    <Fact>
+    Public Sub EmailPadraoEnviaComACopiaTerminadaEmPontoEVirgula()
+        ComServidor(Sub(sat, www)
+                        Entra("1", "1")
+                        Dim smtp As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+                        smtp.Start()
+                        Dim destinos As New Concurrent.ConcurrentBag(Of String)
+                        Dim atende = Task.Run(Sub() AtendeSmtp(smtp, destinos))
+                        Try
+                            ConfiguracaoSistema.Email.SetorEmail = SetorEmail.AVULSO
+                            Dim tela = Telas.frm_email_padrao
+                            QuandoAbrir(Of frm_email_padrao)(Sub(f)
+                                                                f.txtConfigEmail.Text = "loja@teste.example" : f.txtConfigSenha.Text = "segredo"
+                                                                f.txtConfigSmtp.Text = "127.0.0.1" : f.txtConfigPorta.Text = CType(smtp.LocalEndpoint, Net.IPEndPoint).Port.ToString
+                                                                f.BeginInvoke(Sub()
+                                                                                  Digita(f.txtDestinatario, "cliente@teste.example")
+                                                                                  Digita(f.txtCopia, "copia@teste.example;")
+                                                                                  f.btnEnviar.PerformClick()
+                                                                                  f.Close()
+                                                                              End Sub)
+                                                            End Sub)
+                            Mensagens.Clear()
+                            tela.ShowDialog()
+                            Assert.Contains("Email enviado com sucesso!", Mensagens)
+                            Assert.Equal({"cliente@teste.example", "copia@teste.example"}, destinos.OrderBy(Function(d) d, StringComparer.Ordinal).ToArray)
+                        Finally
+                            smtp.Stop()
+                        End Try
+                    End Sub)
+    End Sub
+
+    ''' <summary>A mail server on the machine that takes one message and keeps the addresses it is sent to.</summary>
+    Private Shared Sub AtendeSmtp(servidor As Net.Sockets.TcpListener, destinos As Concurrent.ConcurrentBag(Of String))
+        Using cliente = servidor.AcceptTcpClient(), fluxo = cliente.GetStream()
+            Dim leitor As New IO.StreamReader(fluxo)
+            Dim escritor As New IO.StreamWriter(fluxo) With {.AutoFlush = True, .NewLine = vbCrLf}
+            escritor.WriteLine("220 teste")
+            Dim dados = False, autentica = 0
+            Do
+                Dim linha = leitor.ReadLine()
+                If linha Is Nothing Then Exit Do
+                Dim comando = linha.ToUpperInvariant()
+                If dados Then
+                    If linha = "." Then dados = False : escritor.WriteLine("250 ok")
+                ElseIf autentica > 0 Then
+                    autentica -= 1
+                    escritor.WriteLine(If(autentica > 0, "334 UGFzc3dvcmQ6", "235 ok"))
+                ElseIf comando.StartsWith("EHLO") Then
+                    escritor.WriteLine("250-teste") : escritor.WriteLine("250 AUTH LOGIN")
+                ElseIf comando.StartsWith("AUTH LOGIN") Then
+                    autentica = 2 : escritor.WriteLine("334 VXNlcm5hbWU6")
+                ElseIf comando.StartsWith("RCPT TO:") Then
+                    destinos.Add(linha.Substring(8).Trim(" "c, "<"c, ">"c)) : escritor.WriteLine("250 ok")
+                ElseIf comando = "DATA" Then
+                    dados = True : escritor.WriteLine("354 go")
+                ElseIf comando = "QUIT" Then
+                    escritor.WriteLine("221 bye") : Exit Do
+                Else
+                    escritor.WriteLine("250 ok")
+                End If
+            Loop
+        End Using
+    End Sub
+
 End Class
