@@ -40,20 +40,20 @@ Public Class cls_documento_referenciado
             Dim dt As New DataTable()
 
             ' An existing document is matched only among rows that are not deleted, so a deleted
-            ' one gets a new row when it is added again. ECF coupons match on serie and number.
+            ' one gets a new row when it is added again. ECF coupons match on serie and number;
+            ' model 1/1A and rural producer notes on their model, serie, number and year/month.
             ' NFCE, NFE and SAT match on the access key.
             Select Case _modeloRefenciado
                 Case DocumentoReferenciado.Eletronico_Modelo_CF_ECF
                     dt = RealizaConecaoMysqlDataTable("select id from gw_nota_referenciado where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_controle='" & _numeroControle & "' and ecf_nECF='" & EscapaSql(_serieDoc) & "' and ecf_nCOO='" & EscapaSql(_numeroDocumento) & "'")
                 Case DocumentoReferenciado.Modelo_1A
-                    'IGNORAR
-                    'nao tem chave
+                    dt = ConsultaMysqlParametros("select id from gw_nota_referenciado where excluido=0 and idloja=@p0 and numero_controle=@p1 and modelo_referenciado=@p2 and ecf_nECF=@p3 and ecf_nCOO=@p4 and modeloa_anomes=@p5", _idLojaCadastro, _numeroControle, ObterNomeTipoDocumento(), If(_serieDoc, ""), If(_numeroDocumento, ""), If(_modelo1AAnoMes, ""))
                 Case DocumentoReferenciado.Eletronico_Modelo_NFCE
                     dt = RealizaConecaoMysqlDataTable("select id from gw_nota_referenciado where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_controle='" & _numeroControle & "' and chave_nfe='" & EscapaSql(_chaveAcesso) & "'")
                 Case DocumentoReferenciado.Eletronico_Modelo_NFE
                     dt = RealizaConecaoMysqlDataTable("select id from gw_nota_referenciado where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_controle='" & _numeroControle & "' and chave_nfe='" & EscapaSql(_chaveAcesso) & "'")
                 Case DocumentoReferenciado.Eletronico_Produtor_Rural_55_46_4
-                    'IGNORAR
+                    dt = ConsultaMysqlParametros("select id from gw_nota_referenciado where excluido=0 and idloja=@p0 and numero_controle=@p1 and modelo_referenciado=@p2 and ecf_nECF=@p3 and ecf_nCOO=@p4 and modeloa_anomes=@p5", _idLojaCadastro, _numeroControle, ObterNomeTipoDocumento(), If(_serieDoc, ""), If(_numeroDocumento, ""), If(_modelo1AAnoMes, ""))
                 Case DocumentoReferenciado.Eletronico_Modelo_SAT
                     dt = RealizaConecaoMysqlDataTable("select id from gw_nota_referenciado where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_controle='" & _numeroControle & "' and chave_nfe='" & EscapaSql(_chaveAcesso) & "'")
                 ' Any model not listed fails here, before anything is written.
@@ -68,14 +68,13 @@ Public Class cls_documento_referenciado
                     Case DocumentoReferenciado.Eletronico_Modelo_CF_ECF
                         RealizaConecaoMysqlDataTable("insert into gw_nota_referenciado (idloja,numero_controle,ecf_nECF,ecf_nCOO) values ('" & _idLojaCadastro & "','" & _numeroControle & "','" & EscapaSql(_serieDoc) & "','" & EscapaSql(_numeroDocumento) & "')")
                     Case DocumentoReferenciado.Modelo_1A
-                        'IGNORAR
-                        'nao tem chave
+                        ConsultaMysqlParametros("insert into gw_nota_referenciado (idloja,numero_controle,modelo_referenciado,ecf_nECF,ecf_nCOO,modeloa_anomes) values (@p0,@p1,@p2,@p3,@p4,@p5)", _idLojaCadastro, _numeroControle, ObterNomeTipoDocumento(), If(_serieDoc, ""), If(_numeroDocumento, ""), If(_modelo1AAnoMes, ""))
                     Case DocumentoReferenciado.Eletronico_Modelo_NFCE
                         RealizaConecaoMysqlDataTable("insert into gw_nota_referenciado (idloja,numero_controle,chave_nfe) values ('" & _idLojaCadastro & "','" & _numeroControle & "','" & EscapaSql(_chaveAcesso) & "')")
                     Case DocumentoReferenciado.Eletronico_Modelo_NFE
                         RealizaConecaoMysqlDataTable("insert into gw_nota_referenciado (idloja,numero_controle,chave_nfe) values ('" & _idLojaCadastro & "','" & _numeroControle & "','" & EscapaSql(_chaveAcesso) & "')")
                     Case DocumentoReferenciado.Eletronico_Produtor_Rural_55_46_4
-                        'IGNORAR
+                        ConsultaMysqlParametros("insert into gw_nota_referenciado (idloja,numero_controle,modelo_referenciado,ecf_nECF,ecf_nCOO,modeloa_anomes) values (@p0,@p1,@p2,@p3,@p4,@p5)", _idLojaCadastro, _numeroControle, ObterNomeTipoDocumento(), If(_serieDoc, ""), If(_numeroDocumento, ""), If(_modelo1AAnoMes, ""))
                     Case DocumentoReferenciado.Eletronico_Modelo_SAT
                         RealizaConecaoMysqlDataTable("insert into gw_nota_referenciado (idloja,numero_controle,chave_nfe) values ('" & _idLojaCadastro & "','" & _numeroControle & "','" & EscapaSql(_chaveAcesso) & "')")
                     Case Else
@@ -88,14 +87,13 @@ Public Class cls_documento_referenciado
                     Case DocumentoReferenciado.Eletronico_Modelo_CF_ECF
                         dt = RealizaConecaoMysqlDataTable("select id from gw_nota_referenciado where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_controle='" & _numeroControle & "' and ecf_nECF='" & EscapaSql(_serieDoc) & "' and ecf_nCOO='" & EscapaSql(_numeroDocumento) & "'")
                     Case DocumentoReferenciado.Modelo_1A
-                        'IGNORAR
-                        'nao tem chave
+                        dt = ConsultaMysqlParametros("select id from gw_nota_referenciado where excluido=0 and idloja=@p0 and numero_controle=@p1 and modelo_referenciado=@p2 and ecf_nECF=@p3 and ecf_nCOO=@p4 and modeloa_anomes=@p5", _idLojaCadastro, _numeroControle, ObterNomeTipoDocumento(), If(_serieDoc, ""), If(_numeroDocumento, ""), If(_modelo1AAnoMes, ""))
                     Case DocumentoReferenciado.Eletronico_Modelo_NFCE
                         dt = RealizaConecaoMysqlDataTable("select id from gw_nota_referenciado where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_controle='" & _numeroControle & "' and chave_nfe='" & EscapaSql(_chaveAcesso) & "'")
                     Case DocumentoReferenciado.Eletronico_Modelo_NFE
                         dt = RealizaConecaoMysqlDataTable("select id from gw_nota_referenciado where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_controle='" & _numeroControle & "' and chave_nfe='" & EscapaSql(_chaveAcesso) & "'")
                     Case DocumentoReferenciado.Eletronico_Produtor_Rural_55_46_4
-                        'IGNORAR
+                        dt = ConsultaMysqlParametros("select id from gw_nota_referenciado where excluido=0 and idloja=@p0 and numero_controle=@p1 and modelo_referenciado=@p2 and ecf_nECF=@p3 and ecf_nCOO=@p4 and modeloa_anomes=@p5", _idLojaCadastro, _numeroControle, ObterNomeTipoDocumento(), If(_serieDoc, ""), If(_numeroDocumento, ""), If(_modelo1AAnoMes, ""))
                     Case DocumentoReferenciado.Eletronico_Modelo_SAT
                         dt = RealizaConecaoMysqlDataTable("select id from gw_nota_referenciado where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_controle='" & _numeroControle & "' and chave_nfe='" & EscapaSql(_chaveAcesso) & "'")
                     Case Else

@@ -778,4 +778,29 @@ Public Class NFeReportsTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' A referenced document of model 1/1A, and one of a rural producer, saved against the note: each is recorded once,
+    ''' with its series, number and year/month, and saving it again keeps the one row.
+    ''' </summary>
+    <Fact>
+    Public Sub DocumentoReferenciadoModelo1AEProdutorRuralGravados()
+        NaTela(Sub()
+                   Inicia()
+                   Try
+                       For Each modelo In {DocumentoReferenciado.Modelo_1A, DocumentoReferenciado.Eletronico_Produtor_Rural_55_46_4}
+                           For vez = 1 To 2
+                               Dim documento As New cls_documento_referenciado With {.ModeloRefenciado = modelo, .IdLojaCadastro = 1, .NumeroControle = 990095,
+                                   .SerieDoc = "1", .NumeroDocumento = "4521", .Modelo1AAnoMes = "2612"}
+                               documento.GravaDocumento()
+                           Next
+                       Next
+                       Dim linhas = Banco("select modelo_referenciado,ecf_necf,ecf_ncoo,modeloa_anomes from gw_nota_referenciado where excluido=0 and idloja=1 and numero_controle=990095 order by id")
+                       Assert.Equal({"MODELO 1/1A|1|4521|2612", "PRODUTOR RURAL|1|4521|2612"},
+                                    linhas.Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToArray)
+                   Finally
+                       Banco("delete from gw_nota_referenciado where numero_controle=990095")
+                   End Try
+               End Sub)
+    End Sub
+
 End Class
