@@ -289,12 +289,11 @@ Partial Module mdlfuncoesgerais
                                 TabelaPendura = False
                             End If
 
-                            ' ValorDebito already includes ticket payments. If both this test and
-                            ' the cheque test pass, two rows are inserted, and their sum can
-                            ' differ from ValorRepique: a bill of 100 paid by cheque 150 and card
-                            ' 150 stores 50 and 50, while the slip shows 200.
-                            If ValorDebito > CDbl(TotalLiquidoConta) Then
-                                ValorDebito = ValorDebito - CDbl(TotalLiquidoConta)
+                            ' After a cheque row, the card and ticket row takes the rest of the
+                            ' tip, so the rows add up to ValorRepique: a bill of 100 paid by
+                            ' cheque 110 and card 50 stores 10 and 50, and the slip shows 60.
+                            If Not TabelaPendura AndAlso ValorRepique > ValorCheque Then
+                                ValorDebito = ValorRepique - ValorCheque
                                 RealizaConecaoMysqlDinamicaDataTable("insert into gw_controle_repique (numero_caixa,idloja,numero_abertura,codigo_operador,nome_operador,datahora,data_base,codigo_atendente,nome_atendente,valor,cheque,numero_pedido) values ('" & EscapaValorSql(NumeroCaixa) & "','" & EscapaValorSql(Idloja) & "','" & EscapaValorSql(NumeroFechamentoCaixa) & "','" & EscapaValorSql(CodigoUsuarioAbertura) & "','" & EscapaValorSql(NomeUsuarioAbertura) & "','" & ObterDataHoraPadraoMysql() & "','" & EscapaValorSql(DataBaseMovimentoCaixa) & "','" & EscapaValorSql(CodigoUsuarioAbertura) & "','" & EscapaValorSql(NomeUsuarioAbertura) & "','" & FormataMoedaMysql(ValorDebito) & "','" & "2" & "','" & EscapaValorSql(NumeroPedidoRepiqeu) & "')", 1)
                                 TabelaPendura = False
                             End If

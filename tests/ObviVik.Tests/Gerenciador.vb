@@ -93,7 +93,7 @@ Public NotInheritable Class Gerenciador
                             "obvivik_cupom", "obvivik_cancelamento", "obvivik_log", "gw_rps_numero", "gw_rps_serie", "gw_nfce_numero", "gw_nfce_serie", "gw_nfce_controle",
                             "gw_nfce_inutilizacao", "gw_nota_identificacao", "gw_nota_produto", "gw_nota_icms", "gw_nota_pis", "gw_nota_cofins", "gw_nota_ipi", "gw_nota_emitente",
                             "gw_nota_destinatario", "gw_nota_frete", "gw_nota_totais", "gw_nota_evento", "gw_nota_inutilizacao", "gw_nota_numero_nota", "gw_nota_numero_serie",
-                            "gw_nota_numero_sessao"}
+                            "gw_nota_numero_sessao", "gw_controle_repique"}
             Sql("delete from " & tabela & " where idloja=@0", Loja)
         Next
         Sql("delete from gw_config_cx where numero_caixa=@0", Loja)
@@ -158,6 +158,33 @@ Public NotInheritable Class Gerenciador
         acao(repositorio)
         repositorio.Close()
     End Sub
+
+    Private Shared Vigia As Timer
+
+    ''' <summary>
+    ''' While an action is given, the windows ObviVik opens on this thread (its message boxes, a
+    ''' report's preview) are first handed to it, then answered as the user would: a box with Yes,
+    ''' else OK; any other window closed. Nothing turns it off.
+    ''' </summary>
+    Public Shared Sub Responde(acao As Action(Of Form))
+        If Vigia IsNot Nothing Then Vigia.Dispose() : Vigia = Nothing
+        If acao Is Nothing Then Return
+        Vigia = New Timer With {.Interval = 150}
+        AddHandler Vigia.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso x.Modal).ToList()
+                                       acao(f)
+                                       Dim botoes = Todos(f).OfType(Of Button)().ToList()
+                                       Dim b = If(botoes.FirstOrDefault(Function(x) x.Text.Replace("&", "").StartsWith("Y", StringComparison.OrdinalIgnoreCase)),
+                                                  botoes.FirstOrDefault(Function(x) x.Text.Replace("&", "") = "OK"))
+                                       If f.GetType().Name.Contains("MessageBox") AndAlso b IsNot Nothing Then b.PerformClick() Else f.Close()
+                                   Next
+                               End Sub
+        Vigia.Start()
+    End Sub
+
+    Private Shared Function Todos(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Todos(x)))
+    End Function
 
     Public Shared Sub Privado(f As Object, metodo As String, ParamArray argumentos() As Object)
         f.GetType.GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, argumentos)

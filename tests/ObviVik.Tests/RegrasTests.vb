@@ -156,6 +156,22 @@ Public Class RegrasTests
         Assert.Equal(1, Linhas("select id from gw_nota_inutilizacao where idloja=@0 and numero_serie=4", Loja))
     End Sub
 
+    ' Tip: a bill of 100,00 paid by a cheque of 110,00 and a card of 50,00 leaves a tip of 60,00, confirmed and recorded whole.
+    <Fact>
+    Public Sub Repique_de_cheque_e_cartao_grava_o_valor_confirmado()
+        G.Sql("insert into gw_caixa_detalha (idloja,numero_caixa,numero_pedido,tipo,valor,excluido) values (@0,1,901501,'CHEQUE',110,0),(@0,1,901501,'CREDITO',50,0)", Loja)
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.DefaultThreadCurrentCulture
+        Dim mensagens As New List(Of String)
+        Try
+            G.Responde(Sub(f) mensagens.Add(f.Text))
+            Assert.True(mdlfuncoesgerais.VendasControleRepique("901501", "100,00"))
+        Finally
+            G.Responde(Nothing)
+        End Try
+        Assert.NotEmpty(mensagens)
+        Assert.Equal(60D, CDec(G.Sql("select sum(valor) from gw_controle_repique where idloja=@0 and numero_pedido=901501", Loja).Rows(0)(0)))
+    End Sub
+
     ' Numbering: RPS keeps only the number just issued; NFC-e numbers past nine digits open a new series;
     ' an NF-e issued while another till of the store is taking the next NF-e number waits for it and takes the one after.
     <Fact>
