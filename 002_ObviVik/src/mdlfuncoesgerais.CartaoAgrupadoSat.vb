@@ -36,18 +36,19 @@ Partial Module mdlfuncoesgerais
         End Try
     End Function
     ''' <summary>
-    ''' Writes one gw_cartao_recebido row per card that shares the grouping number. Returns True
+    ''' Writes one gw_cartao_recebido row per card that shares the grouping number of the card
+    ''' typed (MesaCartaoInformadoTeclado). Returns True
     ''' once a grouping is found, even if it inserts nothing, and False when the card is not
     ''' grouped.
     ''' </summary>
     Public Function VendasGravaCartaoMesaAgrupado() As Boolean
         Try
-            Dim cartao As String = ""
+            Dim cartao As String = MesaCartaoInformadoTeclado
             Dim cartao_agrupador As New DataTable
             Dim cartoes_agrupados As New DataTable
             Dim NumeroAgrupador As String = ""
             'Diferencia qual tipo de cartao
-            cartao_agrupador = RealizaConecaoMysqlDinamicaDataTable("select numero from gw_cartaoagrupado where cartao='" & cartao & "'", 1)
+            cartao_agrupador = RealizaConecaoMysqlDinamicaDataTable("select numero from gw_cartaoagrupado where cartao='" & EscaparValorSql(cartao) & "'", 1)
             If cartao_agrupador.Rows.Count > 0 Then
                 cartoes_agrupados = Nothing
                 cartoes_agrupados = RealizaConecaoMysqlDinamicaDataTable("select * from gw_cartaoagrupado where numero='" & EscaparValorSql(cartao_agrupador.Rows(0).Item("Numero").ToString()) & "'", 1)

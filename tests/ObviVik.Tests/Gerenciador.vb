@@ -93,7 +93,7 @@ Public NotInheritable Class Gerenciador
                             "obvivik_cupom", "obvivik_cancelamento", "obvivik_log", "gw_rps_numero", "gw_rps_serie", "gw_nfce_numero", "gw_nfce_serie", "gw_nfce_controle",
                             "gw_nfce_inutilizacao", "gw_nota_identificacao", "gw_nota_produto", "gw_nota_icms", "gw_nota_pis", "gw_nota_cofins", "gw_nota_ipi", "gw_nota_emitente",
                             "gw_nota_destinatario", "gw_nota_frete", "gw_nota_totais", "gw_nota_evento", "gw_nota_inutilizacao", "gw_nota_numero_nota", "gw_nota_numero_serie",
-                            "gw_nota_numero_sessao", "gw_controle_repique"}
+                            "gw_nota_numero_sessao", "gw_mov_mesas", "gw_cartao_recebido", "gw_controle_repique"}
             Sql("delete from " & tabela & " where idloja=@0", Loja)
         Next
         Sql("delete from gw_config_cx where numero_caixa=@0", Loja)

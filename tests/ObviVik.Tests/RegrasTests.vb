@@ -156,6 +156,21 @@ Public Class RegrasTests
         Assert.Equal(1, Linhas("select id from gw_nota_inutilizacao where idloja=@0 and numero_serie=4", Loja))
     End Sub
 
+    ' Grouped cards: receiving the card typed records a receipt row for every card of its grouping, with its order.
+    <Fact>
+    Public Sub Cartao_agrupado_recebido_grava_todos_os_cartoes_do_grupo()
+        G.Sql("insert into gw_cartaoagrupado (cartao,numero) values ('90141',90140),('90142',90140)")
+        G.Sql("insert into gw_mov_mesas (idloja,mesa,numero_pedido,excluido,baixa,finalizado) values (@0,'90141',901411,0,0,1),(@0,'90142',901421,0,0,1)", Loja)
+        mdlfuncoesgerais.MesaCartaoInformadoTeclado = "90141"
+        Try
+            Assert.True(mdlfuncoesgerais.VendasGravaCartaoMesaAgrupado())
+            Assert.Equal({"90141|901411", "90142|901421"}, G.Sql("select concat(numero_cartao,'|',numero_pedido) from gw_cartao_recebido where idloja=@0 and numero_agrupamento=90140 order by numero_cartao", Loja).Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString))
+        Finally
+            mdlfuncoesgerais.MesaCartaoInformadoTeclado = ""
+            G.Sql("delete from gw_cartaoagrupado where numero=90140")
+        End Try
+    End Sub
+
     ' Tip: a bill of 100,00 paid by a cheque of 110,00 and a card of 50,00 leaves a tip of 60,00, confirmed and recorded whole.
     <Fact>
     Public Sub Repique_de_cheque_e_cartao_grava_o_valor_confirmado()
