@@ -172,6 +172,15 @@ Public Class VendaTests
                    Assert.Equal("1", mestre("complemento").ToString)
                    Assert.Equal(mestre("id").ToString, Valor("select id_master from gw_balcao_temp where numero_pedido=@p0 and codigo_produto=@p1 and excluido=0", pedido, queijo).ToString)
                    Assert.Equal("21,00", tela.lbltotal.Text)
+                   ' Changing the quantity (".") of the item brings its complements back to the complement screen as they were sold.
+                   Dim copiados As DataTable = Nothing
+                   QuandoAbrir(Of frm_complemento)(Sub(c)
+                                                       copiados = Banco("select codigo_montagem,und,unitario from gw_montagem_pre where excluido=0 and id_master=@p0", IdProdutoMontagem)
+                                                       Tecla(c, Keys.F5)
+                                                   End Sub)
+                   Foca(tela.GridView1, "Código", lanche)
+                   Tecla(tela, Keys.OemPeriod)
+                   Assert.Equal({queijo & "|UN|3,0000"}, copiados.Rows.Cast(Of DataRow).Select(Function(r) r("codigo_montagem").ToString & "|" & r("und").ToString & "|" & r("unitario").ToString))
                    tela.NovaVenda(True)
                End Sub)
     End Sub
