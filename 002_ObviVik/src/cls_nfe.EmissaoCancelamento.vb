@@ -347,6 +347,8 @@ VERIFICA_PROTOCOLO_NFE:
 
                 ' EXPORTA O XML
                 Dim diretorioDepois As String = CriaDiretorioBaseXmlNFeNFCe()
+                ' "" means the folder could not be made; _ocorrencia says why.
+                If diretorioDepois = "" Then Return False
                 Dim diretorioAntes As String = diretorioDepois
                 ' diretorioAntes keeps the base folder; diretorioDepois becomes the full path
                 ' of "<key>-nfe.xml".

@@ -73,7 +73,7 @@ Partial Public Class cls_nfe
                 _camihoProvedor = "Gwfuncoes\NFe\" & _idLojaCadastro & "\Emissao\" & ano & "\" & mes & "\" & dia
             Else
                 _ocorrencia = "Não foi possível grava o diretório padrão"
-                Return False
+                Return ""
             End If
 
 
@@ -83,7 +83,7 @@ Partial Public Class cls_nfe
 
         Catch ex As Exception
             _ocorrencia = ex.Message
-            Return False
+            Return ""
         End Try
     End Function
 

@@ -118,6 +118,26 @@ Public Class RegrasTests
         Assert.Equal("2", Xml.Linq.XDocument.Load(arquivo).Descendants().First(Function(e) e.Name.LocalName = "orig").Value)
     End Sub
 
+    ' The dated folder of the note cannot be made (a file stands where the folder of its year goes): the answer gives
+    ' that reason, and no note is filed under a folder named after a failure.
+    <Fact>
+    Public Sub Emissao_nfe_sem_a_pasta_do_dia_diz_por_que()
+        G.NotaFiscal("90130")
+        G.Sql("update gw_nota_identificacao set data_base='2001-01-01' where idloja=@0 and numero_controle=90130", Loja)
+        Dim ano = Path.Combine(Application.StartupPath, "Sat", "NFe", "Emissao", Loja, "2001")
+        Directory.CreateDirectory(Path.GetDirectoryName(ano))
+        File.WriteAllText(ano, "")
+        Dim resposta As String
+        Try
+            resposta = G.Pede("EMISSAO NFE", pedido:="90130", operador:=Loja)
+        Finally
+            File.Delete(ano)
+        End Try
+        Assert.DoesNotContain("False", resposta)
+        Assert.Contains("2001", resposta)
+        Assert.DoesNotContain("False", G.Sql("select ifnull(caminho_xml,'') from gw_nota_identificacao where idloja=@0 and numero_controle=90130", Loja).Rows(0)(0).ToString)
+    End Sub
+
     <Fact>
     Public Sub Emissao_nfe_sem_produtos_e_cancelada()
         Assert.Equal("Não foi possível obter o numero de controle,operação cancelada!", G.Pede("EMISSAO NFE", pedido:="90122", operador:=Loja))
