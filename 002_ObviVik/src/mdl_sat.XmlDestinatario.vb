@@ -3,7 +3,7 @@ Imports MySql.Data.MySqlClient
 Partial Module mdl_sat
     ''' <summary>
     ''' Returns the &lt;dest&gt; XML fragment and also sets the buyer and freight data on NFeDoc as
-    ''' a side effect. On any exception it returns the exception message instead of XML.
+    ''' a side effect. On failure the exception is passed on to the caller.
     ''' </summary>
     Public Function XmldestDestinatario(ByVal NumeroPedidoSat As String, ByVal SetorVenda As String, Optional ByVal CancelamentoCupom As Boolean = False) As String
         Try
@@ -114,7 +114,7 @@ Partial Module mdl_sat
                 Return StrXML
             End If
         Catch ex As Exception
-            Return ex.Message
+            Throw
         End Try
     End Function
 
