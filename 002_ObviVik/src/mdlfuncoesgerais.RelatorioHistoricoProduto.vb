@@ -16,7 +16,7 @@ Partial Module mdlfuncoesgerais
     ''' footer with page numbers, then opens the ribbon preview. Exceptions are logged and never
     ''' rethrown, so the caller gets no signal when printing fails.
     ''' </summary>
-    Public Sub FormataImpressaoRelatorio(Objeto As Object, NomeRelatorio As String, Optional PeriodoRelatorio As String = "", Optional ModoPaisagem As Boolean = False, Optional Grafico As String = "", Optional GridNomeEmpresa As DevExpress.XtraGrid.Views.Grid.GridView = Nothing, Optional GraficoPadrao As String = "")
+    Public Sub FormataImpressaoRelatorio(Objeto As Object, NomeRelatorio As String, Optional PeriodoRelatorio As String = "", Optional ModoPaisagem As Boolean = False, Optional Grafico As String = "", Optional GridNomeEmpresa As DevExpress.XtraGrid.Views.Grid.GridView = Nothing, Optional GraficoPadrao As DevExpress.XtraCharts.ChartControl = Nothing)
 
         Try
 
@@ -28,9 +28,9 @@ Partial Module mdlfuncoesgerais
             NomeRelatorioImpr = NomeRelatorio
             GraficoRelatorio = Grafico
 
-            If Not String.IsNullOrEmpty(GraficoPadrao) Then
+            If Not IsNothing(GraficoPadrao) Then
 
-                linksrelatorio.Component = CType(CObj(GraficoPadrao), IPrintable)
+                linksrelatorio.Component = GraficoPadrao
                 composite.Links.Add(linksrelatorio)
             End If
 

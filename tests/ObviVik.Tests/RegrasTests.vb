@@ -207,6 +207,20 @@ Public Class RegrasTests
         Assert.Equal(60D, CDec(G.Sql("select sum(valor) from gw_controle_repique where idloja=@0 and numero_pedido=901501", Loja).Rows(0)(0)))
     End Sub
 
+    ' Reports: a chart given to a report's printout goes with it to the preview.
+    <Fact>
+    Public Sub Relatorio_com_grafico_abre_a_previa()
+        Dim grafico As Object = New DevExpress.XtraCharts.ChartControl()
+        Dim previa As Form = Nothing
+        Try
+            G.Responde(Sub(f) previa = f)
+            mdlfuncoesgerais.FormataImpressaoRelatorio(New DevExpress.XtraGrid.GridControl(), "HISTORICO", "", False, "", Nothing, grafico)
+        Finally
+            G.Responde(Nothing)
+        End Try
+        Assert.NotNull(previa)
+    End Sub
+
     ' Numbering: RPS keeps only the number just issued; NFC-e numbers past nine digits open a new series;
     ' an NF-e issued while another till of the store is taking the next NF-e number waits for it and takes the one after.
     <Fact>
