@@ -246,22 +246,23 @@ Partial Module mdlfuncoesgerais
 
                         If MsgBox("Você confirma o valor de R$ " & FormataMoedaBrasil2CasasDecimais(ValorInsert) & ", para repique?", MsgBoxStyle.YesNo, "Cydarel") = MsgBoxResult.Yes Then
 
-                            ' A per-type row is written only when that single type alone exceeds
-                            ' the whole bill. Its value is that type's amount minus the bill. The
-                            ' cheque column is "1" for cheque and "2" for card or ticket.
+                            ' A cheque row is written only when the cheque alone exceeds the whole
+                            ' bill, with the cheque's amount minus the bill; the card and ticket row
+                            ' then takes the rest of the tip. The cheque column is "1" for cheque
+                            ' and "2" for card or ticket.
                             If ValorDinheiro > TotalLiquidoConta Then
                                 ValorDinheiro = ValorDinheiro - TotalLiquidoConta
                                 RealizaConecaoMysqlDinamicaDataTable("insert into gw_controle_repique (numero_caixa,idloja,numero_abertura,codigo_operador,nome_operador,datahora,data_base,codigo_atendente,nome_atendente,valor,cheque,numero_pedido) values ('" & NumeroCaixa & "','" & Idloja & "','" & NumeroFechamentoCaixa & "','" & CodigoUsuarioAbertura & "','" & EscapaValorSql(NomeUsuarioAbertura) & "','" & ObterDataHoraPadraoMysql() & "','" & DataBaseMovimentoCaixa & "','" & CodigoAtendente & "','" & EscapaValorSql(NomeAtendente) & "','" & FormataMoedaMysql(ValorDinheiro) & "','" & "1" & "','" & EscapaValorSql(NumeroPedidoRepiqeu) & "')", 1, 30, True)
                                 GravaControle = False
                             End If
 
-                            If ValorCredito > TotalLiquidoConta Then
-                                ValorCredito = ValorCredito - TotalLiquidoConta
+                            If GravaControle = False And ValorInsert > ValorDinheiro Then
+                                ValorCredito = ValorInsert - ValorDinheiro
                                 RealizaConecaoMysqlDinamicaDataTable("insert into gw_controle_repique (numero_caixa,idloja,numero_abertura,codigo_operador,nome_operador,datahora,data_base,codigo_atendente,nome_atendente,valor,cheque,numero_pedido) values ('" & NumeroCaixa & "','" & Idloja & "','" & NumeroFechamentoCaixa & "','" & CodigoUsuarioAbertura & "','" & EscapaValorSql(NomeUsuarioAbertura) & "','" & ObterDataHoraPadraoMysql() & "','" & DataBaseMovimentoCaixa & "','" & CodigoAtendente & "','" & EscapaValorSql(NomeAtendente) & "','" & FormataMoedaMysql(ValorCredito) & "','" & "2" & "','" & EscapaValorSql(NumeroPedidoRepiqeu) & "')", 1, 30, True)
                                 GravaControle = False
                             End If
 
-                            ' When no single type covers the bill, one row with the combined
+                            ' When the cheque alone does not exceed the bill, one row with the combined
                             ' excess is written under "2". For example, cheque 60 plus card 60 on
                             ' a bill of 100 gives 20.
                             If GravaControle = True Then

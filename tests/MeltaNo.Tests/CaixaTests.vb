@@ -193,6 +193,35 @@ Public Class CaixaTests
                End Sub)
     End Sub
 
+    ''' <summary>A counter sale of 100,00 paid by a cheque of 110,00 and a card of 50,00: the tip of 60,00 is confirmed and recorded whole.</summary>
+    <Fact>
+    Public Sub RepiqueDeChequeECartaoGravadoInteiro()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   For Each forma In {"CHEQUE|CHEQUE|CHEQUE", "CARTAO CREDITO|CREDITO|CARTAO"}
+                       Dim f = forma.Split("|"c)
+                       If Valor("select id from gw_formas_recebimento where idloja=1 and excluido=0 and descricao=@p0", f(0)) Is Nothing Then
+                           Banco("insert into gw_formas_recebimento (idloja,descricao,tipo,excluido,nao_visualizar_pdv,gravar_ecf) values (1,@p0,@p1,0,0,@p2)", f(0), f(1), f(2))
+                       End If
+                   Next
+                   LancaItem(tela, NovoProduto(100D), "1")
+                   Dim pedido = tela.lblnumeropedido.Caption
+                   QuandoAbrir(Of frm_vendas_recebimento)(Sub(r)
+                                                              For Each pago In {"CHEQUE|110,00", "CARTAO CREDITO|50,00"}
+                                                                  Foca(r.gdvFormaPagamento, "Descrição", pago.Split("|"c)(0))
+                                                                  r.txtvalor.Text = pago.Split("|"c)(1)
+                                                                  Tecla(r, Keys.F9)
+                                                              Next
+                                                              r.txtvalor.Text = ""
+                                                              Tecla(r, Keys.F9)
+                                                          End Sub)
+                   Tecla(tela, Keys.F9)
+                   Espera()
+                   Assert.Contains(Mensagens, Function(m) m.Contains("R$ 60,00, para repique"))
+                   Assert.Equal(60D, CDec(Valor("select sum(valor) from gw_controle_repique where idloja=1 and numero_pedido=@p0 and excluido=0", pedido)))
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub ComissoesDoDiaImpressas()
         NaTela(Sub()
