@@ -23,12 +23,19 @@ Partial Public Class frm_transferencia_estoque
 
                         Dim dtRetAuxProd As DataTable
                         Dim dataBase As DataTable
-                        ' Every product must exist in the receiving store before any movement is written.
+                        ' Every product must exist in the receiving and the sending store before any movement is
+                        ' written (the full search reads the store set in IdLojaCadastro, the short one the logged-in store).
                         For contador As Integer = 0 To grdViewProdutosTransferenciasRealizadas.RowCount - 1
                             produto.IdLojaCadastro = dr("Codigo Empresa Entrada").ToString
-                            If produto.PesquisaProduto(grdViewProdutosTransferenciasRealizadas.GetRowCellValue(contador, "Código").ToString, False).Rows.Count = 0 Then
+                            If produto.PesquisaProduto(grdViewProdutosTransferenciasRealizadas.GetRowCellValue(contador, "Código").ToString, True).Rows.Count = 0 Then
                                 Me.Enabled = True
                                 MsgBox("Produto " & grdViewProdutosTransferenciasRealizadas.GetRowCellValue(contador, "Código").ToString & " não cadastrado na loja de entrada.", vbExclamation, "Gw")
+                                Exit Sub
+                            End If
+                            produto.IdLojaCadastro = dr("Codigo Empresa Saida").ToString
+                            If produto.PesquisaProduto(grdViewProdutosTransferenciasRealizadas.GetRowCellValue(contador, "Código").ToString, True).Rows.Count = 0 Then
+                                Me.Enabled = True
+                                MsgBox("Produto " & grdViewProdutosTransferenciasRealizadas.GetRowCellValue(contador, "Código").ToString & " não cadastrado na loja de saída.", vbExclamation, "Gw")
                                 Exit Sub
                             End If
                         Next

@@ -544,6 +544,58 @@ Public Class StockTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' A transfer of two products to another store, one of them deleted since in the receiving store: the return moves
+    ''' nothing back and leaves the transfer done; with the product back, the return moves each product back once.
+    ''' </summary>
+    <Fact>
+    Public Sub TransferenciaParaOutraLojaNaoRetornaPelaMetadeComProdutoExcluidoNaLojaDeEntrada()
+        Executa(Sub()
+                   Banco("insert into gw_empresasatende (idloja,fantasia,razao) values (2,'LOJA 2 TESTE','LOJA 2 TESTE')")
+                   Banco("insert into gw_setores_estoque (idloja,descricao,datahora,codigo_operador,nome_operador,principal,excluido,desativado) values (2,@p0,now(),9999,'USUARIO MASTER',0,0,'0')", Bar)
+                   Dim colunas = String.Join(",", Banco("select column_name from information_schema.columns where table_schema=database() and table_name='gw_produto' and column_name not in ('id','idloja')").AsEnumerable().Select(Function(c) c(0).ToString))
+                   Banco("insert into gw_produto (idloja," & colunas & ") select 2," & colunas & " from gw_produto where idloja=1 and codigo in (@p0,@p1)", Produto, Insumo)
+                   Try
+                       PoeEstoque(Produto, 24) : PoeEstoque(Insumo, 5)
+                       Dim tela = Abre(Of frm_transferencia_estoque)("BarButtonItem90")
+                       tela.txtCodigoLojaSaida.Text = "1" : tela.txtDescricaoLojaSaida.Text = NomeFantasia : tela.txtDescricaoEstoqueSaida.Text = Central
+                       tela.txtCodigoLojaEntrada.Text = "2" : tela.txtDescricaoLojaEntrada.Text = "LOJA 2 TESTE" : tela.txtDescricaoEstoqueEntrada.Text = Bar
+                       tela.txtCodigoEstoqueSaida.Text = CodigoSetor(Central) : tela.txtCodigoEstoqueEntrada.Text = Valor("select id from gw_setores_estoque where excluido=0 and idloja=2 and descricao=@p0", Bar).ToString
+                       For Each item In {Produto, Insumo}
+                           tela.txtCodigoProduto.Text = item.ToString
+                           Chama(tela, "PesquisaProduto")
+                           tela.txtQtdCompra.Text = "1"
+                           tela.btnAdicionarProdutoTranferencia.PerformClick()
+                       Next
+                       Dim numero = tela.lblNumeroTranferenciaMercadoria.Text
+                       Respostas.Enqueue("Yes")
+                       tela.btnFinalizarTransferencia.PerformClick()
+                       Assert.Equal(2, CInt(Valor("select count(*) from gw_estoque_transferencia where excluido=0 and finalizado=1 and numero_transferencia=@p0", numero)))
+                       Banco("update gw_produto set excluido=1 where idloja=2 and codigo=@p0", Insumo)
+                       Dim retorna = Sub()
+                                         tela.TabControlTranferencia.SelectedTabPage = tela.aba_transferenciasRealizadas
+                                         Dim realizadas = CType(tela.grdControlTransferenciasRealizadas.DataSource, DataTable)
+                                         tela.grdViewTransferenciasRealizadas.FocusedRowHandle = realizadas.Rows.IndexOf(realizadas.Select("[Nº de Transferência]=" & numero)(0))
+                                         Chama(tela, "CarregaInformacoesgrdProdutosTransferenciasRealizadas")
+                                         Respostas.Enqueue("Yes")
+                                         tela.btnRetornarTransferencia.PerformClick()
+                                     End Sub
+                       retorna()
+                       Assert.Equal(0, CInt(Valor("select count(*) from gw_historico_estoque where numero_operacao=@p0 and descricao_operacao like 'Retorno%'", numero)))
+                       Assert.Equal(2, CInt(Valor("select count(*) from gw_estoque_transferencia where excluido=0 and finalizado=1 and numero_transferencia=@p0", numero)))
+                       Banco("update gw_produto set excluido=0 where idloja=2 and codigo=@p0", Insumo)
+                       retorna()
+                       Assert.Equal(0, CInt(Valor("select count(*) from gw_estoque_transferencia where excluido=0 and finalizado=1 and numero_transferencia=@p0", numero)))
+                       Assert.Equal({24.0, 5.0}, {Saldo(Produto), Saldo(Insumo)})
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_produto where idloja=2 and codigo in (@p0,@p1)", Produto, Insumo)
+                       Banco("delete from gw_setores_estoque where idloja=2 and descricao=@p0", Bar)
+                       Banco("delete from gw_empresasatende where fantasia='LOJA 2 TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub SolicitacaoDeTransferenciaGravaEFinaliza()
         Executa(Sub()
