@@ -195,24 +195,30 @@ Partial Public Class frm_cotacao_compras
             Dim theEditVencedor As New RepositoryItemComboBox()
             ' The empty first item lets the buyer clear a chosen winner.
             theEditVencedor.Items.Add("")
+            Dim nomesFornecedores As New List(Of String)
             For vCount = 0 To grdViewCotacaoFornecedores.RowCount - 1
                 If Not IsNothing(Utilitario) Then
 
                 End If
-                ' Price columns are named after each supplier's Fantasia. If two suppliers share a
-                ' trade name, Add throws and the whole load stops in the handler.
-                DataProdutos.Columns.Add(grdViewCotacaoFornecedores.GetRowCellValue(vCount, "Fantasia"), GetType(Double))
+                ' Price columns are named after each supplier's Fantasia. Suppliers sharing a trade
+                ' name take their code after it, so that each has its own column.
+                Dim nomeFornecedor As String = Convert.ToString(grdViewCotacaoFornecedores.GetRowCellValue(vCount, "Fantasia"))
+                For vOutro As Integer = 0 To grdViewCotacaoFornecedores.RowCount - 1
+                    If vOutro <> vCount AndAlso Convert.ToString(grdViewCotacaoFornecedores.GetRowCellValue(vOutro, "Fantasia")) = nomeFornecedor Then nomeFornecedor &= " (" & grdViewCotacaoFornecedores.GetRowCellValue(vCount, "Código") & ")" : Exit For
+                Next
+                nomesFornecedores.Add(nomeFornecedor)
+                DataProdutos.Columns.Add(nomeFornecedor, GetType(Double))
 
                 CriaColunaGridGeral(grdViewProdutosCotacao, _
                                   grdControlProdutosCotacao, _
                                   False, _
-                                  grdViewCotacaoFornecedores.GetRowCellValue(vCount, "Fantasia"), _
+                                  nomeFornecedor, _
                                   DevExpress.Utils.FormatType.Custom, _
                                   True, False, "{0:c2}", False, True, True, False, "", False, grdViewCotacaoFornecedores.GetRowCellValue(vCount, "Código"), True, _
                                   False, True, False, True, True, False, False, False, False, True, True, True, True, _
                                   DevExpress.XtraGrid.Views.Grid.GroupFooterShowMode.VisibleIfExpanded, "", DevExpress.Data.SummaryItemType.Sum, False)
 
-                theEditVencedor.Items.Add(grdViewCotacaoFornecedores.GetRowCellValue(vCount, "Fantasia"))
+                theEditVencedor.Items.Add(nomeFornecedor)
             Next
 
             ' Winners can only be picked from the list of suppliers, not typed in.
@@ -244,11 +250,11 @@ Partial Public Class frm_cotacao_compras
             For vCount = 0 To grdViewCotacaoFornecedores.RowCount - 1
                 If Not IsNothing(Utilitario) Then
                 End If
-                DataProdutos.Columns.Add("Obs.(" & grdViewCotacaoFornecedores.GetRowCellValue(vCount, "Fantasia") & ")", GetType(String))
+                DataProdutos.Columns.Add("Obs.(" & nomesFornecedores(vCount) & ")", GetType(String))
                 CriaColunaGridGeral(grdViewProdutosCotacao, _
                                   grdControlProdutosCotacao, _
                                   False, _
-                                  "Obs.(" & grdViewCotacaoFornecedores.GetRowCellValue(vCount, "Fantasia") & ")", _
+                                  "Obs.(" & nomesFornecedores(vCount) & ")", _
                                   DevExpress.Utils.FormatType.None, _
                                   False, False, "{0:c2}", False, True, True, False, "", False, grdViewCotacaoFornecedores.GetRowCellValue(vCount, "Código"), True, _
                                   False, False, False, True, True, False, False, False, False, True, True, True, True, _

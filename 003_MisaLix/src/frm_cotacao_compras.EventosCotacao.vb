@@ -390,9 +390,8 @@ Partial Public Class frm_cotacao_compras
                 CarregaDadosFornecedorPelaFantasia(id, vFantasia, False, False)
                 CarregaInformacoesGrdCotacaoFornecedor(False, False)
                 ' The flag is read after the two loads above have run. The winner is saved only
-                ' when it is False. The code comes from the trade name, so two suppliers sharing a
-                ' trade name cannot be told apart here.
-                If Not vUltimaAnaliseRodadaFornecedor Then AlteraVencedorCotacao(id, vFantasia, fornecedores.ConsultaFornecedorPelaFantasia(vFantasia))
+                ' when it is False. The code comes from the winner's price column.
+                If Not vUltimaAnaliseRodadaFornecedor Then AlteraVencedorCotacao(id, vFantasia, CodigoFornecedorVencedor(vFantasia))
                 Exit Sub
             End If
 

@@ -72,9 +72,9 @@ Partial Public Class frm_cotacao_compras
 
             For idx = 0 To iMax
 
-                ' The winner column holds the supplier's trade name, so the supplier is looked up
-                ' by that name before the winner is saved for the row's Id.
-                AlteraVencedorCotacao(grdViewProdutosCotacao.GetRowCellValue(idx, "Id"), grdViewProdutosCotacao.GetRowCellValue(idx, "Vencedor"), fornecedores.ConsultaFornecedorPelaFantasia(grdViewProdutosCotacao.GetRowCellValue(idx, "Vencedor")))
+                ' The winner column holds the name of the supplier's price column, so the supplier
+                ' is looked up by that column before the winner is saved for the row's Id.
+                AlteraVencedorCotacao(grdViewProdutosCotacao.GetRowCellValue(idx, "Id"), grdViewProdutosCotacao.GetRowCellValue(idx, "Vencedor"), CodigoFornecedorVencedor(grdViewProdutosCotacao.GetRowCellValue(idx, "Vencedor")))
 
             Next
 
@@ -108,7 +108,7 @@ Partial Public Class frm_cotacao_compras
 
             For idx = 0 To iMax
 
-                AlteraVencedorCotacao(grdViewProdutosCotacao.GetRowCellValue(idx, "Id"), grdViewProdutosCotacao.GetRowCellValue(idx, "Vencedor"), fornecedores.ConsultaFornecedorPelaFantasia(grdViewProdutosCotacao.GetRowCellValue(idx, "Vencedor")))
+                AlteraVencedorCotacao(grdViewProdutosCotacao.GetRowCellValue(idx, "Id"), grdViewProdutosCotacao.GetRowCellValue(idx, "Vencedor"), CodigoFornecedorVencedor(grdViewProdutosCotacao.GetRowCellValue(idx, "Vencedor")))
 
             Next
 

@@ -294,7 +294,7 @@ Partial Public Class frm_cotacao_compras
         Try
             If analisandoCotacao Then Exit Sub
             If Convert.ToString(fantasia) = "" Then Exit Sub
-            Dim codigoFornecedor As Double = fornecedores.ConsultaFornecedorPelaFantasia(fantasia)
+            Dim codigoFornecedor As Double = CodigoFornecedorVencedor(fantasia)
             For i As Integer = 0 To grdViewProdutosCotacao.RowCount - 1
                 If Not todosProdutos AndAlso ValorCelula(i, "Id") <> referencia Then Continue For
                 If todosProdutos AndAlso Convert.ToString(grdViewProdutosCotacao.GetRowCellValue(i, "Vencedor")) <> fantasia Then
@@ -309,6 +309,16 @@ Partial Public Class frm_cotacao_compras
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Gw")
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The supplier of a winner name: the code of its price column (suppliers sharing a trade name
+    ''' have one each), or, with no such column, the supplier of that trade name.
+    ''' </summary>
+    Private Function CodigoFornecedorVencedor(ByVal fantasia As String) As Double
+        Dim coluna As DevExpress.XtraGrid.Columns.GridColumn = grdViewProdutosCotacao.Columns.ColumnByFieldName(fantasia)
+        If coluna IsNot Nothing AndAlso IsNumeric(coluna.Tag) AndAlso CDbl(coluna.Tag) > 0 Then Return CDbl(coluna.Tag)
+        Return fornecedores.ConsultaFornecedorPelaFantasia(fantasia)
+    End Function
 
     ''' <summary>
     ''' Writes the winner of a grid row: supplier, its unit price and the line total.
@@ -453,7 +463,7 @@ Partial Public Class frm_cotacao_compras
             Dim numero As String = txtNumeroCotacao.Text
             For i As Integer = 0 To grdViewProdutosCotacao.RowCount - 1
                 Dim vencedor As String = Convert.ToString(grdViewProdutosCotacao.GetRowCellValue(i, "Vencedor"))
-                GravaVencedorProduto(i, vencedor, fornecedores.ConsultaFornecedorPelaFantasia(vencedor))
+                GravaVencedorProduto(i, vencedor, CodigoFornecedorVencedor(vencedor))
                 CotacaoCompra.IdLojaCadastro = mdllicenca.Idloja
                 CotacaoCompra.id = ValorCelula(i, "Id")
                 CotacaoCompra.numero_cotacao = numero

@@ -674,6 +674,44 @@ Public Class StockTests
     End Sub
 
     ''' <summary>
+    ''' Two suppliers of a quotation with the same trade name: the product grid shows a price column for each, and the
+    ''' supplier whose price wins is the one the finished quotation keeps.
+    ''' </summary>
+    <Fact>
+    Public Sub CotacaoComDoisFornecedoresDeMesmaFantasiaMostraOsDois()
+        Executa(Sub()
+                   Banco("insert into gw_fornecedores (idloja,id,cnpj,razao,fantasia,excluido,desativado,email_compras,uf) values (1,770902,'11444777000242','FORNECEDOR TESTE FILIAL LTDA','FORNECEDOR TESTE',0,0,'filial@fornecedor.test','SP')")
+                   Try
+                       Dim tela = Abre(Of frm_cotacao_compras)("btnComprasCotacao")
+                       tela.tabControlCotacao.SelectedTabPage = tela.aba_Cotacao
+                       tela.cboFornecedorProduto.SelectedIndex = 0
+                       tela.txtCodigoProdutoFornecedor.Text = Produto.ToString
+                       tela.txtQuantidade.Text = "4"
+                       tela.btnAdicionarProdutoFornecedorCotacao.PerformClick()
+                       Dim numero = tela.txtNumeroCotacao.Text
+                       tela.cboFornecedorProduto.SelectedIndex = 1
+                       For Each codigo In {Fornecedor, 770902}
+                           tela.txtCodigoProdutoFornecedor.Text = codigo.ToString
+                           tela.btnAdicionarProdutoFornecedorCotacao.PerformClick()
+                       Next
+                       Chama(tela, "AlteraValorFornecedor", numero, Produto.ToString, 770902, 20.0, 80.0)
+                       Chama(tela, "AlteraValorFornecedor", numero, Produto.ToString, Fornecedor, 25.0, 100.0)
+                       Chama(tela, "CarregaInformacoesGrdProdutosCotacao", False, False)
+                       Dim precos = tela.grdViewProdutosCotacao.Columns.Cast(Of DevExpress.XtraGrid.Columns.GridColumn)().Where(Function(c) IsNumeric(c.Tag) AndAlso CDbl(c.Tag) > 0 AndAlso Not c.FieldName.StartsWith("Obs.")).OrderBy(Function(c) CDbl(c.Tag)).ToList()
+                       Assert.Equal({CDbl(Fornecedor), 770902.0}, precos.Select(Function(c) CDbl(c.Tag)))
+                       Assert.Equal({25.0, 20.0}, precos.Select(Function(c) CDbl(tela.grdViewProdutosCotacao.GetRowCellValue(0, c.FieldName))))
+                       tela.btnAnalisarProduto.PerformClick()
+                       Respostas.Enqueue("Yes")
+                       Assert.True(CBool(Chama(tela, "FinalizaCotacao")))
+                       Assert.Equal(770902.0, CDbl(Valor("select codigo_vencedor from gw_compras_cotacao where excluido=0 and idloja=1 and numero_cotacao=@p0 and codigo_produto=@p1", numero, Produto)))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_fornecedores where id=770902")
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Separating an authorised quotation between the stores: the quantity typed for the store is kept at the winning
     ''' supplier's price and leaves only the rest pending.
     ''' </summary>
