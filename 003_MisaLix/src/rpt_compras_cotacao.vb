@@ -258,39 +258,39 @@ Public Class rpt_compras_cotacao
 
 
             For I = 0 To cotacao_fornecedores_agrupado.Rows.Count - 1
-                ' A supplier name is cut to its first 20 characters, and that text is the key for
-                ' its header, its price column and its SubTotal/Acrescimo/Desconto/Total columns.
-                ' If two suppliers share the same first 20 characters, Columns.Add throws on the
-                ' duplicate column name.
+                ' A supplier name is cut to its first 20 characters for its header; that text and
+                ' the supplier's code are the key of its price column and its
+                ' SubTotal/Acrescimo/Desconto/Total columns, so suppliers sharing the same first 20
+                ' characters keep their own columns.
                 rowFornecedores.Cells.Add(CriaCelulaTabela(Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20), arialFornecedores, larguraLinhaPrincipalSubTotal))
                 tabelaFornecedores.Rows.Add(rowFornecedores)
 
                 ' Each column must exist before CriaCelulaTabela binds a cell to it by the same
                 ' name.
-                orcamento_agrupado.Columns.Add(Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20), GetType(System.Double))
-                orcamento_agrupado.Columns.Add("SubTotal" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20), GetType(System.Double))
-                orcamento_agrupado.Columns.Add("Acrescimo" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20), GetType(System.Double))
-                orcamento_agrupado.Columns.Add("Desconto" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20), GetType(System.Double))
-                orcamento_agrupado.Columns.Add("Total" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20), GetType(System.Double))
+                orcamento_agrupado.Columns.Add(Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20) & cotacao_fornecedores_agrupado.Rows(I)("codigo_fornecedor"), GetType(System.Double))
+                orcamento_agrupado.Columns.Add("SubTotal" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20) & cotacao_fornecedores_agrupado.Rows(I)("codigo_fornecedor"), GetType(System.Double))
+                orcamento_agrupado.Columns.Add("Acrescimo" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20) & cotacao_fornecedores_agrupado.Rows(I)("codigo_fornecedor"), GetType(System.Double))
+                orcamento_agrupado.Columns.Add("Desconto" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20) & cotacao_fornecedores_agrupado.Rows(I)("codigo_fornecedor"), GetType(System.Double))
+                orcamento_agrupado.Columns.Add("Total" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20) & cotacao_fornecedores_agrupado.Rows(I)("codigo_fornecedor"), GetType(System.Double))
                 ' The supplier price cell uses four decimals and the winning-price highlight.
-                rowPrincipal.Cells.Add(CriaCelulaTabela(Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20), arialFornecedoresBold, larguraLinhaPrincipalSubTotal, DevExpress.XtraPrinting.TextAlignment.BottomRight, orcamento_agrupado, FormacacaoCampo.VALOR, True, , , True))
+                rowPrincipal.Cells.Add(CriaCelulaTabela(Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20) & cotacao_fornecedores_agrupado.Rows(I)("codigo_fornecedor"), arialFornecedoresBold, larguraLinhaPrincipalSubTotal, DevExpress.XtraPrinting.TextAlignment.BottomRight, orcamento_agrupado, FormacacaoCampo.VALOR, True, , , True))
                 tabelaPrincipal.Rows.Add(rowPrincipal)
 
 
                 'SUBTOTAL
-                rowSubTotais.Cells.Add(CriaCelulaTabela("SubTotal" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20), arialFornecedoresBold, larguraLinhaPrincipalSubTotal, DevExpress.XtraPrinting.TextAlignment.BottomRight, orcamento_agrupado, FormacacaoCampo.VALOR))
+                rowSubTotais.Cells.Add(CriaCelulaTabela("SubTotal" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20) & cotacao_fornecedores_agrupado.Rows(I)("codigo_fornecedor"), arialFornecedoresBold, larguraLinhaPrincipalSubTotal, DevExpress.XtraPrinting.TextAlignment.BottomRight, orcamento_agrupado, FormacacaoCampo.VALOR))
                 tabelaSubTotais.Rows.Add(rowSubTotais)
 
                 'ACRESCIMO
-                rowAcrescimo.Cells.Add(CriaCelulaTabela("Acrescimo" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20), arialFornecedoresBold, larguraLinhaPrincipalSubTotal, DevExpress.XtraPrinting.TextAlignment.BottomRight, orcamento_agrupado, FormacacaoCampo.VALOR))
+                rowAcrescimo.Cells.Add(CriaCelulaTabela("Acrescimo" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20) & cotacao_fornecedores_agrupado.Rows(I)("codigo_fornecedor"), arialFornecedoresBold, larguraLinhaPrincipalSubTotal, DevExpress.XtraPrinting.TextAlignment.BottomRight, orcamento_agrupado, FormacacaoCampo.VALOR))
                 tabelaAcrescimo.Rows.Add(rowAcrescimo)
 
                 'DESCONTO
-                rowDesconto.Cells.Add(CriaCelulaTabela("Desconto" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20), arialFornecedoresBold, larguraLinhaPrincipalSubTotal, DevExpress.XtraPrinting.TextAlignment.BottomRight, orcamento_agrupado, FormacacaoCampo.VALOR))
+                rowDesconto.Cells.Add(CriaCelulaTabela("Desconto" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20) & cotacao_fornecedores_agrupado.Rows(I)("codigo_fornecedor"), arialFornecedoresBold, larguraLinhaPrincipalSubTotal, DevExpress.XtraPrinting.TextAlignment.BottomRight, orcamento_agrupado, FormacacaoCampo.VALOR))
                 tabelaDesconto.Rows.Add(rowDesconto)
 
                 'TOTAL
-                rowTotais.Cells.Add(CriaCelulaTabela("Total" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20), arialFornecedoresBold, larguraLinhaPrincipalSubTotal, DevExpress.XtraPrinting.TextAlignment.BottomRight, orcamento_agrupado, FormacacaoCampo.VALOR, True, CampoCalculoTabela.MELHOR_FORNECEDOR))
+                rowTotais.Cells.Add(CriaCelulaTabela("Total" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20) & cotacao_fornecedores_agrupado.Rows(I)("codigo_fornecedor"), arialFornecedoresBold, larguraLinhaPrincipalSubTotal, DevExpress.XtraPrinting.TextAlignment.BottomRight, orcamento_agrupado, FormacacaoCampo.VALOR, True, CampoCalculoTabela.MELHOR_FORNECEDOR))
                 tabelaTotais.Rows.Add(rowTotais)
             Next I
 
@@ -329,7 +329,7 @@ Public Class rpt_compras_cotacao
                         campoRela1 = False
                         For k As Integer = 0 To orcamento_agrupado.Rows.Count - 1
                             If orcamento_agrupado.Rows(k)("CÓDIGO").ToString = tabela_layout.Rows(j)("codigo_produto") Then
-                                orcamento_agrupado.Rows(k)(Mid(tabela_layout.Rows(j)("fantasia"), 1, 20)) = FormataMoedaBrasil4CasasDecimais(tabela_layout.Rows(j)("unitario"))
+                                orcamento_agrupado.Rows(k)(Mid(tabela_layout.Rows(j)("fantasia"), 1, 20) & tabela_layout.Rows(j)("codigo_fornecedor")) = FormataMoedaBrasil4CasasDecimais(tabela_layout.Rows(j)("unitario"))
                                 ' A positive codigo_fornecedor_vencedor marks this line as the
                                 ' winning supplier. Its price then replaces the seeded unit price.
                                 If CDbl(tabela_layout.Rows(j)("codigo_fornecedor_vencedor")) > 0 Then
@@ -352,7 +352,7 @@ Public Class rpt_compras_cotacao
                          tabela_layout.Rows(j)("fantasia_fornecedor_vencedor"),
                          FormataMoedaBrasil4CasasDecimais(tabela_layout.Rows(j)("unitario")),
                          tabela_layout.Rows(j)("ult_preco"))
-                        orcamento_agrupado.Rows(orcamento_agrupado.Rows.Count - 1)(Mid(tabela_layout.Rows(j)("fantasia"), 1, 20)) = FormataMoedaBrasil4CasasDecimais(tabela_layout.Rows(j)("unitario"))
+                        orcamento_agrupado.Rows(orcamento_agrupado.Rows.Count - 1)(Mid(tabela_layout.Rows(j)("fantasia"), 1, 20) & tabela_layout.Rows(j)("codigo_fornecedor")) = FormataMoedaBrasil4CasasDecimais(tabela_layout.Rows(j)("unitario"))
                         ' A new row seeds the product's unit price with this line's price, winner
                         ' or not. If no supplier wins, unitario keeps the first supplier's price.
                         valorUnitarioMelhorFornecedor = tabela_layout.Rows(j)("unitario")
@@ -457,7 +457,7 @@ Public Class rpt_compras_cotacao
 
     Private Function EhColunaTotais(nomeColuna As String, prefixo As String, fornecedores As DataTable) As Boolean
         For Each linha As DataRow In fornecedores.Rows
-            If nomeColuna = prefixo + Mid(linha("fantasia"), 1, 20) Then
+            If nomeColuna = prefixo + Mid(linha("fantasia"), 1, 20) & linha("codigo_fornecedor") Then
                 Return True
             End If
         Next

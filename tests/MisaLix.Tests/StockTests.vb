@@ -712,6 +712,27 @@ Public Class StockTests
     End Sub
 
     ''' <summary>
+    ''' The quotation report of two suppliers whose trade names begin with the same 20 letters: each keeps its own price and
+    ''' totals, and the lower total is the best.
+    ''' </summary>
+    <Fact>
+    Public Sub RelatorioDaCotacaoSeparaFornecedoresDeNomesParecidos()
+        Executa(Sub()
+                   Banco("insert into gw_compras_cotacao_fornecedores (idloja,numero_cotacao,codigo_fornecedor,codigo_produto,descricao_produto,fantasia,razao,qtd,unitario,total,und_compra,nome_operador,datahora,excluido) values " &
+                         "(1,770604,@p0,@p1,'PRODUTO ESTOQUE TESTE','FORNECEDOR TESTE DO CENTRO','FORNECEDOR TESTE LTDA',2,24,48,'CX','USUARIO MASTER',now(),0),(1,770604,770902,@p1,'PRODUTO ESTOQUE TESTE','FORNECEDOR TESTE DO BAIRRO','FORNECEDOR TESTE FILIAL LTDA',2,20,40,'CX','USUARIO MASTER',now(),0)", Fornecedor, Produto)
+                   ConfiguracaoSistema.Compras.NumeroCotacao = 770604
+                   Dim relatorio As New rpt_compras_cotacao
+                   Dim paginas = Previa()
+                   relatorio.ShowPreviewDialog()
+                   Assert.True(paginas() > 0)
+                   Dim linha = CType(relatorio.DataSource, DataTable).Rows.Cast(Of DataRow)().Single()
+                   Dim totais = linha.Table.Columns.Cast(Of DataColumn)().Where(Function(c) c.ColumnName.StartsWith("Total")).Select(Function(c) CDbl(linha(c))).OrderBy(Function(v) v)
+                   Assert.Equal({40.0, 48.0}, totais)
+                   Assert.Equal(40.0, CDbl(linha("melhor")))
+               End Sub)
+    End Sub
+
+    ''' <summary>
     ''' Separating an authorised quotation between the stores: the quantity typed for the store is kept at the winning
     ''' supplier's price and leaves only the rest pending.
     ''' </summary>
