@@ -764,6 +764,35 @@ Public Class StockTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The purchase orders' table adapter saves an order line changed in its table, and an update by the id alone changes
+    ''' nothing.
+    ''' </summary>
+    <Fact>
+    Public Sub AdaptadorDePedidosGravaALinhaAlterada()
+        Executa(Sub()
+                   Banco("insert into gw_compras_pedido (idloja,numero_cotacao,numero_pedido,nome_operador,datahora,codigo_produto,descricao_produto,qtd,und_compra,unitario,subtotal,total,codigo_fornecedor,fantasia_fornecedor,razao_fornecedor,previsao_entrega,observacao_estoque,excluido) " &
+                         "values (1,770605,770605,'USUARIO MASTER',now(),@p0,'PRODUTO ESTOQUE TESTE',2,'CX',24,48,48,@p1,'FORNECEDOR TESTE','FORNECEDOR TESTE LTDA',curdate(),'',0)", Produto, Fornecedor)
+                   Dim id = Valor("select id from gw_compras_pedido where numero_cotacao=770605 and codigo_produto=@p0", Produto)
+                   Dim fonte = Banco("select * from gw_compras_pedido where id=@p0", id).Rows(0)
+                   ' The order lines as the adapter fills them: its columns and the row's id.
+                   Dim tabela As New evrafenDataSet1.gw_compras_pedidoDataTable
+                   tabela.Columns.Add("id", GetType(Long))
+                   Dim linha = tabela.NewRow()
+                   For Each coluna As DataColumn In tabela.Columns
+                       linha(coluna) = fonte(coluna.ColumnName)
+                   Next
+                   tabela.Rows.Add(linha)
+                   tabela.AcceptChanges()
+                   linha("observacao_estoque") = "ENTREGAR PELA MANHA"
+                   Dim adaptador As New evrafenDataSet1TableAdapters.gw_compras_pedidoTableAdapter
+                   Assert.Equal(1, adaptador.Update(tabela))
+                   adaptador.Update(CLng(id))
+                   Dim gravado = Banco("select observacao_estoque,qtd,total,fantasia_fornecedor from gw_compras_pedido where id=@p0", id).Rows(0)
+                   Assert.Equal({"ENTREGAR PELA MANHA", "2", "48", "FORNECEDOR TESTE"}, {gravado(0).ToString, CDec(gravado(1)).ToString("0"), CDec(gravado(2)).ToString("0"), gravado(3).ToString})
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub CalendarioMostraOPedidoAtrasadoEConfirmaAEntrega()
         Executa(Sub()

@@ -172,7 +172,8 @@ Namespace evrafenDataSet1TableAdapters
             Me._adapter.DeleteCommand.Parameters.Add(param)
             Me._adapter.UpdateCommand = New Global.MySql.Data.MySqlClient.MySqlCommand()
             Me._adapter.UpdateCommand.Connection = Me.Connection
-            Me._adapter.UpdateCommand.CommandText = "UPDATE `gw_compras_pedido` WHERE ((`id` = @p1))"
+            ' Each mapped column takes the row's current value; a value not given (an update by the id alone) keeps the column's.
+            Me._adapter.UpdateCommand.CommandText = "UPDATE `gw_compras_pedido` SET " & String.Join(", ", tableMapping.ColumnMappings.Cast(Of Global.System.Data.Common.DataColumnMapping)().Select(Function(m) "`" & m.SourceColumn & "` = IFNULL(@" & m.SourceColumn & ", `" & m.SourceColumn & "`)")) & " WHERE ((`id` = @p1))"
             Me._adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
             param = New Global.MySql.Data.MySqlClient.MySqlParameter()
             param.ParameterName = "@p1"
@@ -182,6 +183,14 @@ Namespace evrafenDataSet1TableAdapters
             param.SourceColumn = "id"
             param.SourceVersion = Global.System.Data.DataRowVersion.Original
             Me._adapter.UpdateCommand.Parameters.Add(param)
+            For Each mapeamento As Global.System.Data.Common.DataColumnMapping In tableMapping.ColumnMappings
+                param = New Global.MySql.Data.MySqlClient.MySqlParameter()
+                param.ParameterName = "@" & mapeamento.SourceColumn
+                param.IsNullable = true
+                param.SourceColumn = mapeamento.DataSetColumn
+                param.SourceVersion = Global.System.Data.DataRowVersion.Current
+                Me._adapter.UpdateCommand.Parameters.Add(param)
+            Next
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
@@ -285,6 +294,10 @@ Namespace evrafenDataSet1TableAdapters
          Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
         Public Overloads Overridable Function Update(ByVal p1 As Long) As Integer
             Me.Adapter.UpdateCommand.Parameters(0).Value = CType(p1,Long)
+            ' No column value is given here, so none is left from a row saved before.
+            For Each param As Global.MySql.Data.MySqlClient.MySqlParameter In Me.Adapter.UpdateCommand.Parameters
+                If param IsNot Me.Adapter.UpdateCommand.Parameters(0) Then param.Value = Global.System.DBNull.Value
+            Next
             Dim previousConnectionState As Global.System.Data.ConnectionState = Me.Adapter.UpdateCommand.Connection.State
             If ((Me.Adapter.UpdateCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
                         <> Global.System.Data.ConnectionState.Open) Then
