@@ -33,9 +33,9 @@ Module mdl_eventos_form
             Select Case e.InsertType
                 Case DevExpress.Utils.DragDrop.InsertType.After
 
-                    ' Example: target index 5 with last dragged row 2 gives N = 4, which allows
-                    ' for the dragged row's removal shifting later rows up by one.
-                    N = If((dataSourceIndex > DropRows(DropRows.Length - 1)), dataSourceIndex - 1, dataSourceIndex)
+                    ' Example: target index 5 with last dragged row 2 gives N = 5, the place after the
+                    ' target once the dragged row's removal has shifted it up by one.
+                    N = If((dataSourceIndex > DropRows(DropRows.Length - 1)), dataSourceIndex, dataSourceIndex + 1)
                     ' A negative N leaves the table unchanged.
                     If N < 0 Then
                         Exit Select
@@ -54,8 +54,8 @@ Module mdl_eventos_form
                     Next
                 Case DevExpress.Utils.DragDrop.InsertType.Before
 
-                    ' Example: target index 1 with first dragged row 4 gives N = 2.
-                    N = If((dataSourceIndex < DropRows(0)), dataSourceIndex + 1, dataSourceIndex)
+                    ' Example: target index 1 with first dragged row 4 gives N = 1.
+                    N = If((dataSourceIndex < DropRows(0)), dataSourceIndex, dataSourceIndex - 1)
                     If N < 0 Then
                         Exit Select
                     End If

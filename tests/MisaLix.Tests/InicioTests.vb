@@ -153,4 +153,40 @@ Public Class InicioTests
                End Sub)
     End Sub
 
+    ''' <summary>
+    ''' The grids' shared drag and drop of rows: a row dragged down and dropped after a later row lands after it, one
+    ''' dragged up and dropped before an earlier row lands before it.
+    ''' </summary>
+    <Fact>
+    Public Sub LinhaArrastadaCaiDepoisOuAntesDaLinhaDoAlvo()
+        NaTela(Sub()
+                   Dim tabela As New DataTable
+                   tabela.Columns.Add("item")
+                   For Each item In {"A", "B", "C", "D", "E", "F"}
+                       tabela.Rows.Add(item)
+                   Next
+                   Dim janela As New Form With {.Size = New Size(400, 300), .StartPosition = FormStartPosition.Manual, .Location = New Point(100, 100)}
+                   Dim grade As New DevExpress.XtraGrid.GridControl With {.Dock = DockStyle.Fill}
+                   Dim vista As New DevExpress.XtraGrid.Views.Grid.GridView(grade)
+                   grade.MainView = vista
+                   grade.DataSource = tabela
+                   janela.Controls.Add(grade)
+                   janela.Show()
+                   Espera()
+                   Dim interna = grade.Controls.OfType(Of DataGridView)().Single()
+                   Dim solta = Sub(linha As Integer, alvo As Integer, tipo As DevExpress.Utils.DragDrop.InsertType)
+                                   Dim celula = interna.GetCellDisplayRectangle(0, alvo, False)
+                                   Cursor.Position = interna.PointToScreen(New Point(celula.X + celula.Width \ 2, celula.Y + celula.Height \ 2))
+                                   mdl_eventos_form.Global_Behavior_DragDrop(grade, New DevExpress.Utils.DragDrop.DragDropEventArgs(vista, vista, New Integer() {linha}, DevExpress.Utils.DragDrop.DragDropActions.Move) With {.InsertType = tipo})
+                                   Espera()
+                               End Sub
+                   Dim ordem = Function() String.Concat(tabela.Rows.Cast(Of DataRow)().Select(Function(r) r("item").ToString))
+                   solta(1, 4, DevExpress.Utils.DragDrop.InsertType.After)
+                   Assert.Equal("ACDEBF", ordem())
+                   solta(3, 1, DevExpress.Utils.DragDrop.InsertType.Before)
+                   Assert.Equal("AECDBF", ordem())
+                   janela.Close()
+               End Sub)
+    End Sub
+
 End Class
