@@ -520,7 +520,7 @@ Public Class cls_sistema_suporte
                 _titulo = titulos(i)
                 emo_grupoTreinamento = CarregaListagemGrupoTreinamento(TipoAgrupamentoGrupoTreinamento.GRUPO_TREINAMENTO_SELECIONADO_PELO_TITULO)
                 For g = 0 To emo_grupoTreinamento.Rows.Count - 1
-                    RealizaConecaoMysqlDataTable("insert into gw_assistencia_os_treinamento (idloja,fantasia_empresa,razao_empresa,datahora,codigo_operador,nome_operador,titulo,descricao,modulo,sub_modulo,ordem,numero_os) values ('" & _idLojaCadastro & "','" & mdllicenca.NomeFantasia & "','" & mdllicenca.RazaoSocial & "','" & ObterDataHoraPadraoMysql() & "','" & CodigoUsuarioAbertura & "','" & NomeUsuarioAbertura & "','" & titulos(i) & "','" & emo_grupoTreinamento.Rows(g).Item("descricao") & "','" & emo_grupoTreinamento.Rows(g).Item("modulo") & "','" & emo_grupoTreinamento.Rows(g).Item("sub_modulo") & "','" & emo_grupoTreinamento.Rows(g).Item("ordem") & "','" & _numeroAtendimento & "')")
+                    RealizaConecaoMysqlDataTable("insert into gw_assistencia_os_treinamento (idloja,fantasia_empresa,razao_empresa,datahora,codigo_operador,nome_operador,titulo,descricao,modulo,sub_modulo,ordem,numero_os) values ('" & _idLojaCadastro & "','" & mdllicenca.NomeFantasia & "','" & mdllicenca.RazaoSocial & "','" & ObterDataHoraPadraoMysql() & "','" & CodigoUsuarioAbertura & "','" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeUsuarioAbertura) & "','" & titulos(i) & "','" & emo_grupoTreinamento.Rows(g).Item("descricao") & "','" & emo_grupoTreinamento.Rows(g).Item("modulo") & "','" & emo_grupoTreinamento.Rows(g).Item("sub_modulo") & "','" & emo_grupoTreinamento.Rows(g).Item("ordem") & "','" & _numeroAtendimento & "')")
                 Next
             Next
         Catch ex As Exception
@@ -702,7 +702,7 @@ Public Class cls_sistema_suporte
                     Throw New Exception("Não foi possível selecionar oo registro!")
                 End If
             End If
-            RealizaConecaoMysqlDataTable("update gw_sistema_grupo_treinamento set fantasia_empresa='" & mdllicenca.NomeFantasia & "',razao_empresa='" & mdllicenca.RazaoSocial & "',datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',descricao='" & _descricaoGrupoTreinamento & "',ordem='" & _ordemSubModulo & "' where id='" & idRegistroSelecione & "'")
+            RealizaConecaoMysqlDataTable("update gw_sistema_grupo_treinamento set fantasia_empresa='" & mdllicenca.NomeFantasia & "',razao_empresa='" & mdllicenca.RazaoSocial & "',datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeUsuarioAbertura) & "',descricao='" & _descricaoGrupoTreinamento & "',ordem='" & _ordemSubModulo & "' where id='" & idRegistroSelecione & "'")
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
@@ -736,7 +736,7 @@ Public Class cls_sistema_suporte
                 End If
             End If
             _lembrete = Replace(_lembrete, "'", "")
-            RealizaConecaoMysqlDataTable("insert into gw_lembrete (idloja,fantasia_empresa,razao_empresa,datahora,codigo_operador,nome_operador,codigo_cliente,fantasia_cliente,razao_cliente,setor,lembrete) values ('" & _idLojaCadastro & "','" & mdllicenca.NomeFantasia & "','" & mdllicenca.RazaoSocial & "','" & ObterDataHoraPadraoMysql() & "','" & CodigoUsuarioAbertura & "','" & NomeUsuarioAbertura & "','" & Clientes.Codigo & "','" & Clientes.NomeFantasia & "','" & Clientes.RazaoEmpresa & "','" & ObterNomeSetorLembrete(ConfiguracaoSistema.Lembrete.SetorLembrete) & "','" & _lembrete & "')")
+            RealizaConecaoMysqlDataTable("insert into gw_lembrete (idloja,fantasia_empresa,razao_empresa,datahora,codigo_operador,nome_operador,codigo_cliente,fantasia_cliente,razao_cliente,setor,lembrete) values ('" & _idLojaCadastro & "','" & mdllicenca.NomeFantasia & "','" & mdllicenca.RazaoSocial & "','" & ObterDataHoraPadraoMysql() & "','" & CodigoUsuarioAbertura & "','" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeUsuarioAbertura) & "','" & Clientes.Codigo & "','" & Clientes.NomeFantasia & "','" & Clientes.RazaoEmpresa & "','" & ObterNomeSetorLembrete(ConfiguracaoSistema.Lembrete.SetorLembrete) & "','" & _lembrete & "')")
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
@@ -824,7 +824,7 @@ Public Class cls_sistema_suporte
                     Throw New Exception("Não foi possível selecionar o registro!")
                 End If
             End If
-            RealizaConecaoMysqlDataTable("update gw_sistema_sugestao_modulos set fantasia='" & mdllicenca.NomeFantasia & "',razao='" & mdllicenca.RazaoSocial & "',datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',data_base='" & ObterDataAtualPadraoMysql() & "',ordem='" & _ordemSubModulo & "' where id='" & idRegistroModulo & "'")
+            RealizaConecaoMysqlDataTable("update gw_sistema_sugestao_modulos set fantasia='" & mdllicenca.NomeFantasia & "',razao='" & mdllicenca.RazaoSocial & "',datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeUsuarioAbertura) & "',data_base='" & ObterDataAtualPadraoMysql() & "',ordem='" & _ordemSubModulo & "' where id='" & idRegistroModulo & "'")
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
@@ -832,7 +832,7 @@ Public Class cls_sistema_suporte
 
     Public Sub ExcluiModulo()
         Try
-            RealizaConecaoMysqlDataTable("update gw_sistema_sugestao_modulos set excluido=1,datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and modulo='" & _modulo & "'")
+            RealizaConecaoMysqlDataTable("update gw_sistema_sugestao_modulos set excluido=1,datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeUsuarioAbertura) & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and modulo='" & _modulo & "'")
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
@@ -840,7 +840,7 @@ Public Class cls_sistema_suporte
 
     Public Sub ExcluiSubModulo()
         Try
-            RealizaConecaoMysqlDataTable("update gw_sistema_sugestao_modulos set excluido=1,datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and modulo='" & _modulo & "' and sub_modulo='" & _subModulo & "'")
+            RealizaConecaoMysqlDataTable("update gw_sistema_sugestao_modulos set excluido=1,datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeUsuarioAbertura) & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and modulo='" & _modulo & "' and sub_modulo='" & _subModulo & "'")
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
@@ -952,7 +952,7 @@ Public Class cls_sistema_suporte
                 Throw New Exception("Não foi possível selecionar o registro!")
             End If
 
-            RealizaConecaoMysqlDataTable("update gw_sistema_sugestao_novo set fantasia_empresa='" & mdllicenca.NomeFantasia & "',razao_empresa='" & mdllicenca.RazaoSocial & "',datahora_insercao='" & ObterDataHoraPadraoMysql() & "',nome_operador='" & NomeUsuarioAbertura & "',data_base_insercao='" & ObterDataAtualPadraoMysql() & "',tipo='" & _statusInsercao & "',modulo='" & _modulo & "',sub_modulo='" & _subModulo & "',codigo_cliente='" & _codigoCliente & "',fantasia_cliente='" & _fantasiaCliente & "',razao_cliente='" & Clientes.RazaoEmpresa & "',titulo='" & _titulo & "',prioridade='" & _prioridade & "',versao='" & _versao & "' where id='" & retorno & "'")
+            RealizaConecaoMysqlDataTable("update gw_sistema_sugestao_novo set fantasia_empresa='" & mdllicenca.NomeFantasia & "',razao_empresa='" & mdllicenca.RazaoSocial & "',datahora_insercao='" & ObterDataHoraPadraoMysql() & "',nome_operador='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeUsuarioAbertura) & "',data_base_insercao='" & ObterDataAtualPadraoMysql() & "',tipo='" & _statusInsercao & "',modulo='" & _modulo & "',sub_modulo='" & _subModulo & "',codigo_cliente='" & _codigoCliente & "',fantasia_cliente='" & _fantasiaCliente & "',razao_cliente='" & Clientes.RazaoEmpresa & "',titulo='" & _titulo & "',prioridade='" & _prioridade & "',versao='" & _versao & "' where id='" & retorno & "'")
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
@@ -999,7 +999,7 @@ Public Class cls_sistema_suporte
                     Throw New Exception("Erro ao gravar os dados no provedor!" & vbNewLine & utilitarios.Web.Ocorrencia)
                 End If
                 EnviaEmailCliente()
-                RealizaConecaoMysqlDataTable("update gw_assistencia_os set feed_enviado=1,feed_datahora_envio='" & ObterDataHoraPadraoMysql() & "',feed_database_envio='" & ObterDataAtualPadraoMysql() & "',feed_codigo_operador_envio='" & CodigoUsuarioAbertura & "',feed_nome_operador_envio='" & NomeUsuarioAbertura & "' where excluido=0 and codigo_cliente='" & _codigoCliente & "' and numero_os='" & _numeroAtendimento & "'")
+                RealizaConecaoMysqlDataTable("update gw_assistencia_os set feed_enviado=1,feed_datahora_envio='" & ObterDataHoraPadraoMysql() & "',feed_database_envio='" & ObterDataAtualPadraoMysql() & "',feed_codigo_operador_envio='" & CodigoUsuarioAbertura & "',feed_nome_operador_envio='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeUsuarioAbertura) & "' where excluido=0 and codigo_cliente='" & _codigoCliente & "' and numero_os='" & _numeroAtendimento & "'")
             Else
                 Throw New Exception("Os não encontrada nº: " & _numeroAtendimento)
             End If
@@ -1417,7 +1417,7 @@ Public Class cls_sistema_suporte
             _solicitante = UCase(Replace(_solicitante, "'", ""))
             _ocorrencia = UCase(Replace(_ocorrencia, "'", ""))
             _solucao = UCase(Replace(_solucao, "'", ""))
-            RealizaConecaoMysqlDataTable("update gw_assistencia_os set data_base='" & ObterDataAtualPadraoMysql() & "',datahora='" & ObterDataHoraPadraoMysql() & "',codigo_cliente='" & _codigoCliente & "',fantasia='" & Clientes.NomeFantasia & "',razao='" & Clientes.RazaoEmpresa & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',codigo_tecnico='" & CodigoUsuarioAbertura & "',nome_tecnico='" & NomeUsuarioAbertura & "',data_iniciado='" & FormataDataMysql(_dataInicioAtendimento) & "',hora_iniciado='" & horaInicio & "',datahora_iniciado='" & FormataDataHoraMysql(_dataHoraInicioAtendimento) & "',sistema='" & _sistemaEmpresa & "',solicitante='" & _solicitante & "',fantasia_empresa='" & mdllicenca.NomeFantasia & "',razao_empresa='" & mdllicenca.RazaoSocial & "',modulo='" & _modulo & "',sub_modulo='" & _subModulo & "',ocorrencia='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(_ocorrencia) & "',solucao='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(_solucao) & "',empresa_endereco='" & mdllicenca.EnderecoEmpresa & "',empresa_numero='" & mdllicenca.NumeroEmpresa & "',empresa_bairro='" & mdllicenca.BairroEmpresa & "',empresa_cidade='" & mdllicenca.CidadeEmpresa & "',empresa_ddd='" & mdllicenca.DddFixoEmpresa & "',empresa_telefone='" & mdllicenca.TelefoneEmpresa & "',empresa_cnpj='" & mdllicenca.CnpjEmpresa & "',empresa_ie='" & mdllicenca.IeEmpresa & "',cliente_endereco='" & Clientes.EnderecoCliente & "',cliente_endereco_numero='" & Clientes.NumeroCliente & "',cliente_endereco_complemento='" & Clientes.ComplementoCliente & "',cliente_bairro='" & Clientes.BairroCliente & "',cliente_cidade='" & Clientes.CidadeCliente & "',cliente_cnpj='" & Clientes.CPFCNPJ & "',cliente_ddd='" & Clientes.DDDCliente & "',cliente_telefone='" & Clientes.TelefoneCliente & "' where id='" & idRegistroOs & "'")
+            RealizaConecaoMysqlDataTable("update gw_assistencia_os set data_base='" & ObterDataAtualPadraoMysql() & "',datahora='" & ObterDataHoraPadraoMysql() & "',codigo_cliente='" & _codigoCliente & "',fantasia='" & Clientes.NomeFantasia & "',razao='" & Clientes.RazaoEmpresa & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeUsuarioAbertura) & "',codigo_tecnico='" & CodigoUsuarioAbertura & "',nome_tecnico='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeUsuarioAbertura) & "',data_iniciado='" & FormataDataMysql(_dataInicioAtendimento) & "',hora_iniciado='" & horaInicio & "',datahora_iniciado='" & FormataDataHoraMysql(_dataHoraInicioAtendimento) & "',sistema='" & _sistemaEmpresa & "',solicitante='" & _solicitante & "',fantasia_empresa='" & mdllicenca.NomeFantasia & "',razao_empresa='" & mdllicenca.RazaoSocial & "',modulo='" & _modulo & "',sub_modulo='" & _subModulo & "',ocorrencia='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(_ocorrencia) & "',solucao='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(_solucao) & "',empresa_endereco='" & mdllicenca.EnderecoEmpresa & "',empresa_numero='" & mdllicenca.NumeroEmpresa & "',empresa_bairro='" & mdllicenca.BairroEmpresa & "',empresa_cidade='" & mdllicenca.CidadeEmpresa & "',empresa_ddd='" & mdllicenca.DddFixoEmpresa & "',empresa_telefone='" & mdllicenca.TelefoneEmpresa & "',empresa_cnpj='" & mdllicenca.CnpjEmpresa & "',empresa_ie='" & mdllicenca.IeEmpresa & "',cliente_endereco='" & Clientes.EnderecoCliente & "',cliente_endereco_numero='" & Clientes.NumeroCliente & "',cliente_endereco_complemento='" & Clientes.ComplementoCliente & "',cliente_bairro='" & Clientes.BairroCliente & "',cliente_cidade='" & Clientes.CidadeCliente & "',cliente_cnpj='" & Clientes.CPFCNPJ & "',cliente_ddd='" & Clientes.DDDCliente & "',cliente_telefone='" & Clientes.TelefoneCliente & "' where id='" & idRegistroOs & "'")
             If Not CarregaVariaveisAtendimento() Then
                 Throw New Exception("Não foi possível obter os dados no atendimento!")
             End If
@@ -1576,7 +1576,7 @@ Public Class cls_sistema_suporte
 
     Public Function AlteraStatusSugestao(ByVal statusSelecionado As StatusSuporte) As Boolean
         Try
-            RealizaConecaoMysqlDataTable("update gw_sistema_sugestao_novo set status='" & ObterNomeStatus(statusSelecionado) & "',codigo_programador='" & CodigoUsuarioAbertura & "',nome_programador='" & NomeUsuarioAbertura & "',datahora_programador='" & ObterDataHoraPadraoMysql() & "',data_base_programador='" & ObterDataAtualPadraoMysql() & "' where id='" & _numeroSugestao & "'")
+            RealizaConecaoMysqlDataTable("update gw_sistema_sugestao_novo set status='" & ObterNomeStatus(statusSelecionado) & "',codigo_programador='" & CodigoUsuarioAbertura & "',nome_programador='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeUsuarioAbertura) & "',datahora_programador='" & ObterDataHoraPadraoMysql() & "',data_base_programador='" & ObterDataAtualPadraoMysql() & "' where id='" & _numeroSugestao & "'")
             Return True
         Catch ex As Exception
             Throw New Exception(ex.Message)

@@ -998,4 +998,35 @@ Public Class RegistrationsTests
                    End Try
                End Sub)
     End Sub
+
+    ''' <summary>
+    ''' An operator whose name holds an apostrophe (JOAO D'AVILA) saves a client through the shared client routine and a
+    ''' reseller on its screen: both are saved, with the operator's name.
+    ''' </summary>
+    <Fact>
+    Public Sub OperadorComApostrofoGravaClienteERevenda()
+        NaTela(Sub()
+                   Dim tela = DirectCast(PeloMenu("btnNovaRevenda", "frm_revenda"), frm_revenda)
+                   Dim nome = NomeUsuarioAbertura
+                   NomeUsuarioAbertura = "JOAO D'AVILA"
+                   Try
+                       Dim codigo = ClienteCadastro("", "SR", "cliente operador teste", "da silva", "13010000", "rua das flores", "10", "", "", "centro", "campinas", "sao paulo", "SP",
+                                                    "19", "32345678", "", "", "15/03/1990", "", 0, "FISICA", "", "", "", "", "", "", "", "",
+                                                    False, "", "", "", "", "", "", "", "", "",
+                                                    False, "", "", "", "", "", "9",
+                                                    "", "", "", "", "", "", "", "", "", "", "")
+                       Assert.NotEqual("", codigo)
+                       Assert.Equal("JOAO D'AVILA", Valor("select nome_operador from gw_clientes where id=@p0 and nome='CLIENTE OPERADOR TESTE'", codigo))
+                       Digita(tela.txtFantasia, "revenda operador") : Digita(tela.txtRazao, "revenda operador ltda") : Digita(tela.txtCNPJ, "11444777000161")
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Assert.Equal("JOAO D'AVILA", Valor("select nome_operador from gw_revenda where excluido=0 and fantasia='REVENDA OPERADOR'"))
+                       tela.Close()
+                   Finally
+                       NomeUsuarioAbertura = nome
+                       Banco("delete from gw_clientes where nome='CLIENTE OPERADOR TESTE'")
+                       Banco("delete from gw_revenda where fantasia='REVENDA OPERADOR'")
+                   End Try
+               End Sub)
+    End Sub
 End Class
