@@ -1029,4 +1029,42 @@ Public Class RegistrationsTests
                    End Try
                End Sub)
     End Sub
+
+    ''' <summary>
+    ''' Support: a pending call of a client whose name holds an apostrophe (PIZZARIA D'ORO), taken up from the pending list,
+    ''' shows the client's last finished call as its last visit, and is saved with the client when the technician leaves it.
+    ''' </summary>
+    <Fact>
+    Public Sub AtendimentoPendenteMostraOUltimoFinalizadoEGravaAoSair()
+        NaTela(Sub()
+                   Entra("1", "1")
+                   Banco("insert into gw_clientes (id,idloja,nome,sobrenome) values (990091,1,'PIZZARIA D''ORO','PIZZARIA D''ORO LTDA')")
+                   Banco("insert into gw_assistencia_os (idloja,numero_os,codigo_cliente,fantasia,finalizado,encaminhado,codigo_tecnico,nome_tecnico,data_iniciado,hora_iniciado,datahora_iniciado,solicitante,modulo,sub_modulo) " &
+                         "values (1,990092,990091,'PIZZARIA D''ORO',1,0,7,'TECNICO ANTERIOR','2026-03-02','09:30:00','2026-03-02 09:30:00','ANA','MODULO SUPORTE','SUBMODULO SUPORTE')")
+                   Banco("insert into gw_assistencia_os (idloja,numero_os,codigo_cliente,fantasia,finalizado,encaminhado,codigo_tecnico,nome_tecnico,data_iniciado,hora_iniciado,datahora_iniciado,solicitante,modulo,sub_modulo,ocorrencia) " &
+                         "values (1,990093,990091,'PIZZARIA',0,0,1,'TECNICO ATUAL',curdate(),curtime(),now(),'ANA','MODULO SUPORTE','SUBMODULO SUPORTE','SEM IMPRESSAO')")
+                   Try
+                       Dim atendimento = Telas.frm_suporte_atendimento
+                       atendimento.Show()
+                       Espera()
+                       Dim pendentes = CType(atendimento.grdControlPendente.DataSource, DataTable)
+                       atendimento.grdViewPendente.FocusedRowHandle = pendentes.Rows.IndexOf(pendentes.Select("numero_os=990093")(0))
+                       Chama(atendimento, "grdControlPendente_KeyDown", atendimento.grdControlPendente, New KeyEventArgs(Keys.Enter))
+                       Espera()
+                       Assert.Equal("990093", atendimento.lblNumeroAtendimento.Text)
+                       Assert.StartsWith("02/03/2026 09:30:00", atendimento.lblUltimoAtendimentoData.Text)
+                       Assert.Equal("TECNICO ANTERIOR", atendimento.lblUltimoTecnico.Text)
+                       Mensagens.Clear()
+                       Chama(atendimento, "NovoForm", False)
+                       Espera()
+                       Assert.Empty(Mensagens)
+                       Assert.Equal("PIZZARIA D'ORO", Valor("select fantasia from gw_assistencia_os where numero_os=990093").ToString)
+                       Assert.Equal("TECNICO ANTERIOR", Valor("select nome_tecnico from gw_assistencia_os where numero_os=990092").ToString)
+                       atendimento.btnVoltar.PerformClick()
+                   Finally
+                       Banco("delete from gw_assistencia_os where codigo_cliente=990091")
+                       Banco("delete from gw_clientes where id=990091")
+                   End Try
+               End Sub)
+    End Sub
 End Class
