@@ -896,7 +896,7 @@ Public Class cls_cadastro_cliente
                     Case "RAZÃO SOCIAL"
                         cSQL = " and sobrenome LIKE '%" & EscapaSql(_PalavraPesquisa) & "%'"
                     Case "CONTATO"
-                        cSQL = " and codigo in (select codigo_setor from gw_contatos_gerais where excluido = 0 and idloja = '" & Idloja & "' and descricao_setor = 'Cadastro Fornecedores' and nome_contato like '%" & EscapaSql(_PalavraPesquisa) & "%')"
+                        cSQL = " and id in (select codigo_setor from gw_contatos_gerais where excluido = 0 and idloja = '" & Idloja & "' and descricao_setor = 'CLIENTES' and nome_contato like '%" & EscapaSql(_PalavraPesquisa) & "%')"
                     Case "CNPJ"
                         cSQL = " and cpf LIKE '%" & EscapaSql(_PalavraPesquisa) & "%'"
                     Case "IM"

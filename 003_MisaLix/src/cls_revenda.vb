@@ -267,7 +267,7 @@ Public Class cls_revenda
                     Case "RAZÃO SOCIAL"
                         strSql = " and razao LIKE '%" & EscapaSql(pesquisa) & "%'"
                     Case "CONTATO"
-                        strSql = " and codigo in (select codigo_setor from gw_contatos_gerais where excluido = 0 and idloja = '" & EscapaSql(idLoja) & "' and descricao_setor = 'Cadastro Fornecedores' and nome_contato like '%" & EscapaSql(pesquisa) & "%')"
+                        strSql = " and id in (select codigo_setor from gw_contatos_gerais where excluido = 0 and idloja = '" & EscapaSql(idLoja) & "' and descricao_setor = 'REVENDA' and nome_contato like '%" & EscapaSql(pesquisa) & "%')"
                     Case "CNPJ"
                         strSql = " and cnpj LIKE '%" & EscapaSql(pesquisa) & "%'"
                     Case "IM"

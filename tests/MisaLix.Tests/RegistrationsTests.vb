@@ -1067,4 +1067,45 @@ Public Class RegistrationsTests
                    End Try
                End Sub)
     End Sub
+
+    ''' <summary>
+    ''' A client and a reseller are found by the name of one of their contacts: the client list searched with its
+    ''' contact option, and the resellers' screen searched with its CONTATO option for the contact typed on the screen.
+    ''' </summary>
+    <Fact>
+    Public Sub ClienteERevendaAchadosPeloNomeDoContato()
+        NaTela(Sub()
+                   Dim tela = DirectCast(PeloMenu("btnNovaRevenda", "frm_revenda"), frm_revenda)
+                   Try
+                       Dim cliente = ClienteCadastro("", "SR", "cliente contato teste", "contato ltda", "", "", "", "", "", "", "campinas", "", "SP",
+                                                     "", "", "", "", "", "", 0, "JURIDICA", "", "", "", "", "", "", "", "",
+                                                     False, "", "", "", "", "", "", "", "", "",
+                                                     False, "", "", "", "", "", "9",
+                                                     "", "", "", "", "", "", "", "", "", "", "")
+                       Dim contato As New cls_cadastro_contato("1", SetorCadastroContatos.Clientes, cliente, "0", "MARIA APARECIDA", "19", "32345678", "", "GERENTE", "", "")
+                       Dim lista As New cls_cadastro_cliente With {.idLojaCadastro = "1", .OpcaoPessquisa = "CONTATO", .PalavraPesquisa = "APARECIDA"}
+                       Assert.Equal({CDbl(cliente)}, lista.CarregaListaClientes().AsEnumerable().Select(Function(r) CDbl(r("Código"))))
+
+                       Digita(tela.txtFantasia, "revenda contato") : Digita(tela.txtRazao, "revenda contato ltda") : Digita(tela.txtCNPJ, "11444777000161")
+                       tela.tabControlRevenda.SelectedTabPage = tela.aba_Contatos
+                       Espera()
+                       Digita(tela.txtNomeContato, "JOSE BENEDITO") : Digita(tela.cboTipoContato, "GERENTE") : Digita(tela.txtDDDContato, "19") : Digita(tela.txtTelefoneContato, "32345678")
+                       tela.btnGravar.PerformClick()
+                       Espera()
+                       Dim revenda = Valor("select id from gw_revenda where excluido=0 and fantasia='REVENDA CONTATO'")
+                       tela.tabControlRevenda.SelectedTabPage = tela.aba_DadosGerais
+                       Espera()
+                       Digita(tela.cboOpcao, "CONTATO")
+                       Digita(tela.txtPalavraPesquisa, "BENEDITO")
+                       Chama(tela, "txtPalavraPesquisa_KeyDown", tela.txtPalavraPesquisa, New KeyEventArgs(Keys.Enter))
+                       Espera()
+                       Assert.Equal({CDbl(revenda)}, CType(tela.grdControlRevendas.DataSource, DataTable).AsEnumerable().Select(Function(r) CDbl(r("Código"))))
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_contatos_gerais where nome_contato in ('MARIA APARECIDA','JOSE BENEDITO')")
+                       Banco("delete from gw_clientes where nome='CLIENTE CONTATO TESTE'")
+                       Banco("delete from gw_revenda where fantasia='REVENDA CONTATO'")
+                   End Try
+               End Sub)
+    End Sub
 End Class
