@@ -380,7 +380,7 @@ Public Class cls_revenda
                 ' Only the constructor call matters here; the instance is not used afterwards. The
                 ' reseller id passed in is the one just inserted or updated, so this must run
                 ' after the save above.
-                objCadastroContato = New cls_cadastro_contato("0", SetorCadastroContatos.revenda, _id, _IdContato, Trim(RemoveAcentos(UCase(_NomeContato))), _DDContato, Trim(RemoveAcentos(UCase(_TelefoneContato))), Trim(RemoveAcentos(UCase(_RamalContato))), Trim(RemoveAcentos(UCase(_TipoContato))), Trim(RemoveAcentos(UCase(_EmailContato))), Trim(RemoveAcentos(UCase(_RedeSocialContato))))
+                objCadastroContato = New cls_cadastro_contato(_idLoja, SetorCadastroContatos.revenda, _id, _IdContato, Trim(RemoveAcentos(UCase(_NomeContato))), _DDContato, Trim(RemoveAcentos(UCase(_TelefoneContato))), Trim(RemoveAcentos(UCase(_RamalContato))), Trim(RemoveAcentos(UCase(_TipoContato))), Trim(RemoveAcentos(UCase(_EmailContato))), Trim(RemoveAcentos(UCase(_RedeSocialContato))))
             End If
 
             Return _id

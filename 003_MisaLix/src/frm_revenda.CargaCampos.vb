@@ -210,7 +210,7 @@ Partial Public Class frm_revenda
             grdControlRevendas.DataSource = Nothing
 
             If IsNothing(revenda) Then
-                revenda = New cls_revenda()
+                revenda = New cls_revenda() With {.idLoja = Idloja}
             End If
             Try
                 ' Both the search word and the option are passed as the raw text of their editors.

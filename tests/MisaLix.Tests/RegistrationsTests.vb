@@ -1070,7 +1070,8 @@ Public Class RegistrationsTests
 
     ''' <summary>
     ''' A client and a reseller are found by the name of one of their contacts: the client list searched with its
-    ''' contact option, and the resellers' screen searched with its CONTATO option for the contact typed on the screen.
+    ''' contact option; the contact typed on the resellers' screen is seen in its contacts grid, and the screen searched
+    ''' with its CONTATO option finds the reseller.
     ''' </summary>
     <Fact>
     Public Sub ClienteERevendaAchadosPeloNomeDoContato()
@@ -1093,6 +1094,7 @@ Public Class RegistrationsTests
                        tela.btnGravar.PerformClick()
                        Espera()
                        Dim revenda = Valor("select id from gw_revenda where excluido=0 and fantasia='REVENDA CONTATO'")
+                       Assert.Equal({"JOSE BENEDITO"}, CType(tela.grdControlContatos.DataSource, DataTable).AsEnumerable().Select(Function(r) r("Nome").ToString))
                        tela.tabControlRevenda.SelectedTabPage = tela.aba_DadosGerais
                        Espera()
                        Digita(tela.cboOpcao, "CONTATO")
