@@ -39,7 +39,7 @@ Partial Module MdlFuncoesGerais
                                          "', plano3 = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(plano3)))) & "', plano4 = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(plano4)))) & "', carteira = '" & EscapaTextoSql(carteira) & "', instrucao1 = '" & EscapaTextoSql(instrucao1) &
                                          "', instrucao2 = '" & EscapaTextoSql(instrucao2) & "', aceite = '" & EscapaTextoSql(aceite) & "', esp_doc = '" & EscapaTextoSql(espdoc) & "', plano1_despesa = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(plano1Despesas)))) &
                                          "', plano2_despesa = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(plano2Despesas)))) & "', plano3_despesa = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(plano3Despesas)))) & "', plano4_despesa = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(plano4Despesas)))) &
-                                         "', codigo_operador ='" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "'" &
+                                         "', codigo_operador ='" & CodigoUsuarioAbertura & "', nome_operador = '" & EscapaTextoSql(NomeUsuarioAbertura) & "'" &
                                          ", datahora = '" & ObterDataHoraPadraoMysql() & "' WHERE excluido = 0 AND idloja = '" & Idloja & "' AND id = '" & IdBanco & "'")
             vLinha = Nothing
 
@@ -108,7 +108,7 @@ Partial Module MdlFuncoesGerais
                                          "mensagem2 = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(vMensagem2)))) & "', " &
                                          "mensagem3 = '" & EscapaTextoSql(Trim(RemoveAcentos(UCase(vMensagem3)))) & "', " &
                                          "carteira_homologada = '" & EscapaTextoSql(carteira_homologada) & "', " &
-                                         "codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "', " &
+                                         "codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & EscapaTextoSql(NomeUsuarioAbertura) & "', " &
                                          "datahora = '" & ObterDataAtualPadraoMysql() & "' WHERE id = '" & vIdBancoCarteira & "'")
             vLinha = Nothing
 
@@ -127,7 +127,7 @@ Partial Module MdlFuncoesGerais
         Try
 
             If IsNumeric(vIdBancoCarteira) Then
-                RealizaConecaoMysqlDataTable("UPDATE gw_banco_carteira SET excluido = 1,datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "' WHERE excluido = 0 and idloja = '" & Idloja & "' and id = '" & vIdBancoCarteira & "'")
+                RealizaConecaoMysqlDataTable("UPDATE gw_banco_carteira SET excluido = 1,datahora='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & EscapaTextoSql(NomeUsuarioAbertura) & "' WHERE excluido = 0 and idloja = '" & Idloja & "' and id = '" & vIdBancoCarteira & "'")
                 Return True
             Else
                 MsgBox("Id da carteira não informada!", MsgBoxStyle.Critical, "Gw")

@@ -43,14 +43,14 @@ Partial Public Class frm_mala_direta
                 Do While RsTabela.Read = True
                     numero_campanha = RsTabela("numero_campanha")
                     Sql = "update gw_maladireta_campanha set excluido=1,data_excluido = '" & ObterDataHoraPadraoMysql() & "', codigo_operador_excluido = '" & CodigoUsuarioAbertura & "', " & _
-                          "nome_operador_excluido = '" & NomeUsuarioAbertura & "'  where numero_campanha='" & numero_campanha & "'"
+                          "nome_operador_excluido = '" & MySqlHelper.EscapeString(NomeUsuarioAbertura) & "'  where numero_campanha='" & numero_campanha & "'"
                     ' This loop is still reading RsTabela, so the updates go through
                     ' RealizaConecaoMysql2 rather than the call that filled RsTabela.
                     RealizaConecaoMysql2(Sql)
                     ' Queued sends share numero_campanha, so they are flagged along with their
                     ' campaign.
                     Sql = "update gw_maladireta_gerenciador set excluido=1,datahora_excluido = '" & ObterDataHoraPadraoMysql() & "', codigo_operador_excluido = '" & CodigoUsuarioAbertura & "', " & _
-                          "nome_operador_excluido = '" & NomeUsuarioAbertura & "'  where numero_campanha='" & numero_campanha & "'"
+                          "nome_operador_excluido = '" & MySqlHelper.EscapeString(NomeUsuarioAbertura) & "'  where numero_campanha='" & numero_campanha & "'"
                     RealizaConecaoMysql2(Sql)
                 Loop
             End If
@@ -97,13 +97,13 @@ trataerro:
 
         ' The campaign is flagged first, then its queued sends, with the same operator fields.
         Sql = "update gw_maladireta_campanha set excluido=1,data_excluido = '" & ObterDataHoraPadraoMysql() & "', codigo_operador_excluido = '" & CodigoUsuarioAbertura & "', " & _
-              "nome_operador_excluido = '" & NomeUsuarioAbertura & "'  where numero_campanha='" & numCampanha & "'"
+              "nome_operador_excluido = '" & MySqlHelper.EscapeString(NomeUsuarioAbertura) & "'  where numero_campanha='" & numCampanha & "'"
 
 
         RealizaConecaoMysql(Sql)
 
         Sql = "update gw_maladireta_gerenciador set excluido=1,datahora_excluido = '" & ObterDataHoraPadraoMysql() & "', codigo_operador_excluido = '" & CodigoUsuarioAbertura & "', " & _
-              "nome_operador_excluido = '" & NomeUsuarioAbertura & "'  where numero_campanha='" & numCampanha & "'"
+              "nome_operador_excluido = '" & MySqlHelper.EscapeString(NomeUsuarioAbertura) & "'  where numero_campanha='" & numCampanha & "'"
 
         RealizaConecaoMysql(Sql)
 

@@ -1000,8 +1000,8 @@ Public Class RegistrationsTests
     End Sub
 
     ''' <summary>
-    ''' An operator whose name holds an apostrophe (JOAO D'AVILA) saves a client through the shared client routine and a
-    ''' reseller on its screen: both are saved, with the operator's name.
+    ''' An operator whose name holds an apostrophe (JOAO D'AVILA) saves a client through the shared client routine, and a
+    ''' reseller and a bank on their screens: each is saved, with the operator's name.
     ''' </summary>
     <Fact>
     Public Sub OperadorComApostrofoGravaClienteERevenda()
@@ -1022,10 +1022,17 @@ Public Class RegistrationsTests
                        Espera()
                        Assert.Equal("JOAO D'AVILA", Valor("select nome_operador from gw_revenda where excluido=0 and fantasia='REVENDA OPERADOR'"))
                        tela.Close()
+                       Dim banco = DirectCast(PeloMenu("BarButtonItem72", "frm_cadastro_banco"), frm_cadastro_banco)
+                       Digita(banco.txtNome, "banco operador")
+                       banco.btnGravar.PerformClick()
+                       Espera()
+                       Assert.Equal("JOAO D'AVILA", Valor("select nome_operador from gw_banco where excluido=0 and nome_instituicao='BANCO OPERADOR'"))
+                       banco.Close()
                    Finally
                        NomeUsuarioAbertura = nome
                        Banco("delete from gw_clientes where nome='CLIENTE OPERADOR TESTE'")
                        Banco("delete from gw_revenda where fantasia='REVENDA OPERADOR'")
+                       Banco("delete from gw_banco where nome_instituicao='BANCO OPERADOR'")
                    End Try
                End Sub)
     End Sub
