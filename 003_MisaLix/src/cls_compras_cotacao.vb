@@ -467,13 +467,13 @@ Partial Public Class cls_compras_cotacao
                 End If
                 ' Reopens every non-deleted order of the quotation, not only the finalized ones,
                 ' and stamps each with the current operator and time.
-                RealizaConecaoMysqlDataTable("update gw_compras_pedido set finalizado=0,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',datahora='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_cotacao='" & _numeroCotacao & "'")
+                RealizaConecaoMysqlDataTable("update gw_compras_pedido set finalizado=0,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & MySqlHelper.EscapeString(NomeUsuarioAbertura & "") & "',datahora='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_cotacao='" & _numeroCotacao & "'")
                 ' The quotation header, its supplier rows and the linked requests are reopened in
                 ' the statements that follow, each run as its own call.
-                RealizaConecaoMysqlDataTable("update gw_compras_cotacao set finalizado=0,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',datahora='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_cotacao='" & _numeroCotacao & "'")
-                RealizaConecaoMysqlDataTable("update gw_compras_cotacao_fornecedores set finalizado=0,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',datahora='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_cotacao='" & _numeroCotacao & "'")
+                RealizaConecaoMysqlDataTable("update gw_compras_cotacao set finalizado=0,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & MySqlHelper.EscapeString(NomeUsuarioAbertura & "") & "',datahora='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_cotacao='" & _numeroCotacao & "'")
+                RealizaConecaoMysqlDataTable("update gw_compras_cotacao_fornecedores set finalizado=0,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & MySqlHelper.EscapeString(NomeUsuarioAbertura & "") & "',datahora='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_cotacao='" & _numeroCotacao & "'")
                 ' Clears cotato on every request linked to this quotation.
-                RealizaConecaoMysqlDataTable("update gw_compras_solicitacao set cotato=0,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',datahora='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_cotacao='" & _numeroCotacao & "'")
+                RealizaConecaoMysqlDataTable("update gw_compras_solicitacao set cotato=0,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & MySqlHelper.EscapeString(NomeUsuarioAbertura & "") & "',datahora='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_cotacao='" & _numeroCotacao & "'")
             Else
                 Throw New Exception("Nenhum pedido gerado nesta cotação!")
             End If
@@ -487,10 +487,10 @@ Partial Public Class cls_compras_cotacao
             ' Soft delete: rows are marked excluido=1, not removed. The finalizado=0 filter leaves
             ' finalized quotations untouched, and no error is raised when nothing matches. Running
             ' it again changes nothing, because deleted rows fail excluido=0.
-            RealizaConecaoMysqlDataTable("update gw_compras_cotacao_fornecedores set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',datahora='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_cotacao='" & _numeroCotacao & "' and finalizado=0")
+            RealizaConecaoMysqlDataTable("update gw_compras_cotacao_fornecedores set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & MySqlHelper.EscapeString(NomeUsuarioAbertura & "") & "',datahora='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_cotacao='" & _numeroCotacao & "' and finalizado=0")
             ' Supplier rows are deleted first, then the header, both under the same pending-only
             ' filter.
-            RealizaConecaoMysqlDataTable("update gw_compras_cotacao set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',datahora='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_cotacao='" & _numeroCotacao & "' and finalizado=0")
+            RealizaConecaoMysqlDataTable("update gw_compras_cotacao set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & MySqlHelper.EscapeString(NomeUsuarioAbertura & "") & "',datahora='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_cotacao='" & _numeroCotacao & "' and finalizado=0")
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try

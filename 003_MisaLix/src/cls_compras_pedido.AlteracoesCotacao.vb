@@ -20,8 +20,8 @@ Partial Public Class cls_compras_pedido
 
     Public Sub ExcluirFavorito()
         Try
-            RealizaConecaoMysqlDataTable("update gw_compras_favproduto set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',datahora='" & ObterDataHoraPadraoMysql() & "' where idloja='" & _idLojaCadastro & "' and titulo='" & TextoSql(_titulo) & "'")
-            RealizaConecaoMysqlDataTable("update gw_compras_favfornecedor set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',datahora='" & ObterDataHoraPadraoMysql() & "' where idloja='" & _idLojaCadastro & "' and titulo='" & TextoSql(_titulo) & "'")
+            RealizaConecaoMysqlDataTable("update gw_compras_favproduto set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & TextoSql(NomeUsuarioAbertura) & "',datahora='" & ObterDataHoraPadraoMysql() & "' where idloja='" & _idLojaCadastro & "' and titulo='" & TextoSql(_titulo) & "'")
+            RealizaConecaoMysqlDataTable("update gw_compras_favfornecedor set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & TextoSql(NomeUsuarioAbertura) & "',datahora='" & ObterDataHoraPadraoMysql() & "' where idloja='" & _idLojaCadastro & "' and titulo='" & TextoSql(_titulo) & "'")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
@@ -45,7 +45,7 @@ Partial Public Class cls_compras_pedido
                 'Caso o fornecedor não tenha sido incluido ou não existe.
                 fornecedores.unitario = 0 'Coloco o unitario zerado para não herda preço de outro fornecedor.
                 RealizaConecaoMysqlDataTable("INSERT INTO gw_compras_cotacao_fornecedores (datahora, nome_operador, codigo_operador, idloja, numero_cotacao, codigo_produto," & _
-                                                                    "numero_caixa, codigo_fornecedor) VALUES ('" & ObterDataHoraPadraoMysql() & "', '" & NomeUsuarioAbertura & "', '" & CodigoUsuarioAbertura & "', '" & _
+                                                                    "numero_caixa, codigo_fornecedor) VALUES ('" & ObterDataHoraPadraoMysql() & "', '" & TextoSql(NomeUsuarioAbertura) & "', '" & CodigoUsuarioAbertura & "', '" & _
                                                                     _idLojaCadastro & "', '" & _
                                                                       TextoSql(vNumeroCotacaoCompra) & "', '" & _
                                                                     fornecedores.codigo_produto & "','" & mdllicenca.NumeroCaixa & "', '" & fornecedores.codigo_fornecedor & "')")
@@ -57,7 +57,7 @@ Partial Public Class cls_compras_pedido
                 vNumeroFornecedorCotacao = CDbl(dt.Rows(0)("id"))
             End If
 
-            RealizaConecaoMysqlDataTable("update gw_compras_cotacao_fornecedores set codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "', datahora = '" & _
+            RealizaConecaoMysqlDataTable("update gw_compras_cotacao_fornecedores set codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & TextoSql(NomeUsuarioAbertura) & "', datahora = '" & _
                                               ObterDataHoraPadraoMysql() & "', data_base = '" & FormataDataMysql(Date.Now.Date) & "', codigo_produto = '" & fornecedores.codigo_produto & "', descricao_produto = '" & TextoSql(fornecedores.descricao_produto) & "', grupo = '" & TextoSql(_grupo) & "', " & _
                                               "subgrupo = '" & TextoSql(_subgrupo) & "', Und_compra = '" & TextoSql(fornecedores.und_compra) & "',unitario = '" & IIf(fornecedores.unitario > 0, FormataMoedaMysql(fornecedores.unitario), 0) & "', qtd = '" & _
                                               FormataMoedaMysql(_qtd) & "', codigo_fornecedor = '" & fornecedores.codigo_fornecedor & "', fantasia = '" & TextoSql(fornecedores.fantasia) & "', razao = '" & TextoSql(fornecedores.razao) & "', forma_pagamento = '" & TextoSql(fornecedores.forma_pagamento) & "', " & _
@@ -93,9 +93,9 @@ Partial Public Class cls_compras_pedido
 
     Public Sub RetornarCotacaoFinalizada()
         Try
-            RealizaConecaoMysqlDataTable("UPDATE gw_compras_cotacao SET finalizado = 0, datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "'  WHERE excluido = 0 AND finalizado = 1 AND idloja = '" &
+            RealizaConecaoMysqlDataTable("UPDATE gw_compras_cotacao SET finalizado = 0, datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & TextoSql(NomeUsuarioAbertura) & "'  WHERE excluido = 0 AND finalizado = 1 AND idloja = '" &
                                         _idLojaCadastro & "' AND numero_cotacao = '" & _numero_cotacao & "'")
-            RealizaConecaoMysqlDataTable("UPDATE gw_compras_cotacao_fornecedores SET finalizado = 0, datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "'  WHERE excluido = 0 AND finalizado = 1 AND idloja = '" &
+            RealizaConecaoMysqlDataTable("UPDATE gw_compras_cotacao_fornecedores SET finalizado = 0, datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & TextoSql(NomeUsuarioAbertura) & "'  WHERE excluido = 0 AND finalizado = 1 AND idloja = '" &
                                         _idLojaCadastro & "' AND numero_cotacao = '" & _numero_cotacao & "'")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
@@ -114,7 +114,7 @@ Partial Public Class cls_compras_pedido
     Public Sub AlteraValorUnitarioProdutoCotacao()
         Try
             RealizaConecaoMysqlDataTable("UPDATE gw_compras_cotacao SET unitario = '" & FormataMoedaMysql(_unitario) & "', total = '" & FormataMoedaMysql(_total) & "', datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & _
-                                         CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "' WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND numero_cotacao = '" & _
+                                         CodigoUsuarioAbertura & "', nome_operador = '" & TextoSql(NomeUsuarioAbertura) & "' WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND numero_cotacao = '" & _
                                           _numero_cotacao & "' AND codigo_produto = '" & _codigo_produto & "'")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)

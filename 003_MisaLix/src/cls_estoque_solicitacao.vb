@@ -299,7 +299,7 @@ Public Class cls_estoque_solicitacao
                                          "excluido = 1, " +
                                          "datahora = '" & ObterDataHoraPadraoMysql() & "', " +
                                          "codigo_operador = '" & CodigoUsuarioAbertura & "', " +
-                                         "nome_operador = '" & NomeUsuarioAbertura & "', " +
+                                         "nome_operador = '" & TextoSql(NomeUsuarioAbertura) & "', " +
                                          "numero_caixa = '" & NumeroCaixa & "', " +
                                          "idloja = '" & Idloja & "' " +
                                          "WHERE excluido = 0 AND idloja = '" & Idloja & "' AND id = '" & vId & "'")
@@ -315,7 +315,7 @@ Public Class cls_estoque_solicitacao
                                         "excluido = 1, " +
                                         "datahora = '" & ObterDataHoraPadraoMysql() & "', " +
                                         "codigo_operador = '" & CodigoUsuarioAbertura & "', " +
-                                        "nome_operador = '" & NomeUsuarioAbertura & "', " +
+                                        "nome_operador = '" & TextoSql(NomeUsuarioAbertura) & "', " +
                                         "numero_caixa = '" & NumeroCaixa & "' " +
                                         "WHERE excluido = 0 AND idloja = '" & Idloja & "' AND numero_solicitacao = '" & vNumeroSolicitacao & "'")
 
@@ -332,7 +332,7 @@ Public Class cls_estoque_solicitacao
                                         "total_geral = '" & FormataMoedaMysql4CasasDecimais(_total) & "', " +
                                         "datahora = '" & ObterDataHoraPadraoMysql() & "', " +
                                         "codigo_operador = '" & CodigoUsuarioAbertura & "', " +
-                                        "nome_operador = '" & NomeUsuarioAbertura & "', " +
+                                        "nome_operador = '" & TextoSql(NomeUsuarioAbertura) & "', " +
                                         "numero_caixa = '" & NumeroCaixa & "' " +
                                         "WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND numero_solicitacao = '" & _numeroSolicitacao & "' AND codigo_produto = '" & _codigo_produto & "'")
 
@@ -350,7 +350,7 @@ Public Class cls_estoque_solicitacao
                                          "total_geral = '" & FormataMoedaMysql4CasasDecimais(_total) & "', " +
                                          "datahora = '" & ObterDataHoraPadraoMysql() & "', " +
                                          "codigo_operador = '" & CodigoUsuarioAbertura & "', " +
-                                         "nome_operador = '" & NomeUsuarioAbertura & "', " +
+                                         "nome_operador = '" & TextoSql(NomeUsuarioAbertura) & "', " +
                                          "numero_caixa = '" & NumeroCaixa & "' " +
                                          "WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND numero_solicitacao = '" & _numeroSolicitacao & "' AND codigo_produto = '" & _codigo_produto & "'")
 
@@ -404,7 +404,7 @@ Public Class cls_estoque_solicitacao
                                          "total_geral = '" & FormataMoedaMysql4CasasDecimais(_total) & "', " +
                                          "datahora = '" & ObterDataHoraPadraoMysql() & "', " +
                                          "codigo_operador = '" & CodigoUsuarioAbertura & "', " +
-                                         "nome_operador = '" & NomeUsuarioAbertura & "', " +
+                                         "nome_operador = '" & TextoSql(NomeUsuarioAbertura) & "', " +
                                          "numero_caixa = '" & NumeroCaixa & "' " +
                                          "WHERE excluido = 0 AND idloja = '" & _idLojaCadastro & "' AND numero_solicitacao = '" & _numeroSolicitacao & "' AND codigo_produto = '" & _codigo_produto & "'")
 
@@ -558,13 +558,13 @@ Public Class cls_estoque_solicitacao
             If baixaSolicitacao = 0 Then
                 RealizaConecaoMysqlDataTable("update gw_estoque_solicitacao set gerado=0," +
                                         "codigo_operador='" & CodigoUsuarioAbertura & "'," +
-                                        "nome_operador='" & NomeUsuarioAbertura & "'," +
+                                        "nome_operador='" & TextoSql(NomeUsuarioAbertura) & "'," +
                                         "datahora='" & ObterDataHoraPadraoMysql() & "' " +
                                         "where excluido=0 and gerado=1 AND finalizado=1 and numero_solicitacao='" & _numeroSolicitacao & "'")
             Else
                 RealizaConecaoMysqlDataTable("update gw_estoque_solicitacao set gerado=1," +
                                         "codigo_operador='" & CodigoUsuarioAbertura & "'," +
-                                        "nome_operador='" & NomeUsuarioAbertura & "'," +
+                                        "nome_operador='" & TextoSql(NomeUsuarioAbertura) & "'," +
                                         "datahora='" & ObterDataHoraPadraoMysql() & "' " +
                                         "where excluido=0 and gerado=0 AND finalizado=1 and numero_solicitacao='" & _numeroSolicitacao & "'")
             End If
@@ -581,7 +581,7 @@ Public Class cls_estoque_solicitacao
 
             RealizaConecaoMysqlDataTable("update gw_estoque_solicitacao set gerado=1," +
                                         "codigo_operador='" & CodigoUsuarioAbertura & "'," +
-                                        "nome_operador='" & NomeUsuarioAbertura & "'," +
+                                        "nome_operador='" & TextoSql(NomeUsuarioAbertura) & "'," +
                                         "datahora='" & ObterDataHoraPadraoMysql() & "' " +
                                         "where excluido=0 and gerado=0 and idloja = '" & _idLojaCadastro & "' AND finalizado=1 and numero_solicitacao='" & _numeroSolicitacao & "'")
 
@@ -597,7 +597,7 @@ Public Class cls_estoque_solicitacao
 
             RealizaConecaoMysqlDataTable("update gw_estoque_solicitacao set finalizado = 1, " +
                                         "codigo_operador='" & CodigoUsuarioAbertura & "'," +
-                                        "nome_operador='" & NomeUsuarioAbertura & "'," +
+                                        "nome_operador='" & TextoSql(NomeUsuarioAbertura) & "'," +
                                         "datahora='" & ObterDataHoraPadraoMysql() & "' " +
                                         "where excluido=0 and gerado=0 and idloja = '" & _idLojaCadastro & "' AND numero_solicitacao='" & _numeroSolicitacao & "'")
 
@@ -612,7 +612,7 @@ Public Class cls_estoque_solicitacao
         Try
             RealizaConecaoMysqlDataTable("update gw_estoque_solicitacao set finalizado = 0, " +
                                         "codigo_operador='" & CodigoUsuarioAbertura & "'," +
-                                        "nome_operador='" & NomeUsuarioAbertura & "'," +
+                                        "nome_operador='" & TextoSql(NomeUsuarioAbertura) & "'," +
                                         "datahora='" & ObterDataHoraPadraoMysql() & "' " +
                                         "where excluido=0 and gerado=0 and idloja = '" & _idLojaCadastro & "' AND numero_solicitacao='" & _numeroSolicitacao & "'")
 
@@ -627,7 +627,7 @@ Public Class cls_estoque_solicitacao
         Try
             RealizaConecaoMysqlDataTable("update gw_estoque_solicitacao set gerado=0," +
                                         "codigo_operador='" & CodigoUsuarioAbertura & "'," +
-                                        "nome_operador='" & NomeUsuarioAbertura & "'," +
+                                        "nome_operador='" & TextoSql(NomeUsuarioAbertura) & "'," +
                                         "datahora='" & ObterDataHoraPadraoMysql() & "' " +
                                         "where excluido=0 and gerado=1 AND idloja = '" & _idLojaCadastro & "' and finalizado=1 and numero_solicitacao='" & _numeroSolicitacao & "'")
 
@@ -786,7 +786,7 @@ Public Class cls_estoque_solicitacao
                                          "numero_caixa) " +
                                          "VALUES " +
                                          "('" & ObterDataHoraPadraoMysql() & "', " +
-                                         "'" & NomeUsuarioAbertura & "', " +
+                                         "'" & TextoSql(NomeUsuarioAbertura) & "', " +
                                          "'" & CodigoUsuarioAbertura & "', " +
                                          "'" & Idloja & "', " +
                                          "'" & vNumeroSolicitacao & "', " +
@@ -803,7 +803,7 @@ Public Class cls_estoque_solicitacao
 
                 RealizaConecaoMysqlDataTable("update gw_estoque_solicitacao set " +
                                      "codigo_operador = '" & CodigoUsuarioAbertura & "', " +
-                                     "nome_operador = '" & NomeUsuarioAbertura & "', " +
+                                     "nome_operador = '" & TextoSql(NomeUsuarioAbertura) & "', " +
                                      "datahora = '" & ObterDataHoraPadraoMysql() & "', " +
                                      "data_base = '" & FormataDataMysql(DateTime.Now.Date) & "', " +
                                      "setor_estoque = '" & TextoSql(_setor_estoque) & "', " +

@@ -16,7 +16,7 @@ Public Class cls_inventario
                                          "SET excluido = 1, " & _
                                          "datahora = '" & ObterDataHoraPadraoMysql() & "', " & _
                                          "codigo_operador = '" & CodigoUsuarioAbertura & "', " & _
-                                         "nome_operador = '" & NomeUsuarioAbertura & "', " & _
+                                         "nome_operador = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeUsuarioAbertura & "") & "', " & _
                                          "numero_caixa = '" & mdllicenca.NumeroCaixa & "' " & _
                                          "WHERE excluido = 0 AND idloja = '" & DadosOperacional.idlojaCadastro & "' " & _
                                          "AND numero_inventario = '" & vNumeroInventario & "'")
@@ -54,7 +54,7 @@ Public Class cls_inventario
                                          "idloja = '" & DadosOperacional.idlojaCadastro & "', " & _
                                          "datahora = '" & ObterDataHoraPadraoMysql() & "', " & _
                                          "codigo_operador = '" & CodigoUsuarioAbertura & "', " & _
-                                         "nome_operador = '" & NomeUsuarioAbertura & "' " & _
+                                         "nome_operador = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeUsuarioAbertura & "") & "' " & _
                                          "WHERE numero_inventario = '" & vNumeroInventario & "'")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
@@ -188,7 +188,7 @@ Public Class cls_inventario
                                          "fator_venda = '" & FormataMoedaMysql(Me.Produto.fator_venda) & "', " & _
                                          "datahora = '" & ObterDataHoraPadraoMysql() & "', " & _
                                          "codigo_operador = '" & CodigoUsuarioAbertura & "', " & _
-                                         "nome_operador = '" & NomeUsuarioAbertura & "' WHERE excluido = 0 AND idloja = '" & DadosOperacional.idlojaCadastro & "' " & _
+                                         "nome_operador = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeUsuarioAbertura & "") & "' WHERE excluido = 0 AND idloja = '" & DadosOperacional.idlojaCadastro & "' " & _
                                          "AND numero_inventario = '" & DadosOperacional.numero_inventario & "' AND codigo_produto = '" & Produto.codigo_produto & "'")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
@@ -199,7 +199,7 @@ Public Class cls_inventario
         Try
             dataBaseInventario = Mid(dataBaseInventario, 1, 10)
 
-            RealizaConecaoMysqlDataTable("update gw_estoque_inventario set excluido=1,finalizado=0,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',datahora='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & Me.DadosOperacional.idlojaCadastro & "' and descricao_estoque='" & Estoque & "' and data='" & FormataDataMysql(dataBaseInventario) & "' and codigo_produto='" & vCodigoProduto & "' and numero_inventario<>'" & numeroInventario & "'")
+            RealizaConecaoMysqlDataTable("update gw_estoque_inventario set excluido=1,finalizado=0,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeUsuarioAbertura & "") & "',datahora='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja='" & Me.DadosOperacional.idlojaCadastro & "' and descricao_estoque='" & Estoque & "' and data='" & FormataDataMysql(dataBaseInventario) & "' and codigo_produto='" & vCodigoProduto & "' and numero_inventario<>'" & numeroInventario & "'")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
@@ -212,7 +212,7 @@ Public Class cls_inventario
             If dados.Rows.Count > 0 Then
                 RealizaConecaoMysqlDataTable("UPDATE gw_estoque_inventario_favorito SET excluido = 1 WHERE excluido = 0 AND idloja = '" & Favoritos.idloja & "' AND Titulo = '" & Trim(RemoveAcentos(UCase(Favoritos.titulo))) & "' AND codigo_produto = '" & Favoritos.codigo_produto & "'")
             End If
-            RealizaConecaoMysqlDataTable("INSERT INTO gw_estoque_inventario_favorito (idloja, codigo_operador, nome_operador, datahora, titulo, setor_estoque, codigo_produto, descricao_produto) VALUES ('" & Favoritos.idloja & "','" & CodigoUsuarioAbertura & "','" & NomeUsuarioAbertura & "','" & ObterDataHoraPadraoMysql() & "','" & Trim(RemoveAcentos(UCase(Favoritos.titulo))) & "', '" & Favoritos.setor_estoque & "', '" & Favoritos.codigo_produto & "','" & Favoritos.descricao_produto & "')")
+            RealizaConecaoMysqlDataTable("INSERT INTO gw_estoque_inventario_favorito (idloja, codigo_operador, nome_operador, datahora, titulo, setor_estoque, codigo_produto, descricao_produto) VALUES ('" & Favoritos.idloja & "','" & CodigoUsuarioAbertura & "','" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(NomeUsuarioAbertura & "") & "','" & ObterDataHoraPadraoMysql() & "','" & Trim(RemoveAcentos(UCase(Favoritos.titulo))) & "', '" & Favoritos.setor_estoque & "', '" & Favoritos.codigo_produto & "','" & Favoritos.descricao_produto & "')")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try

@@ -436,7 +436,7 @@ Public Class cls_transferencia_estoque
     End Property
     Public Sub Excluir()
         Try
-            RealizaConecaoMysqlDataTable("UPDATE gw_estoque_transferencia SET excluido = 1, datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "', numero_caixa = '" & mdllicenca.NumeroCaixa & "' WHERE excluido = 0 AND idloja_saida = '" & _idloja & "' AND numero_transferencia = '" & _numero_transferencia & "'")
+            RealizaConecaoMysqlDataTable("UPDATE gw_estoque_transferencia SET excluido = 1, datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & TextoSql(NomeUsuarioAbertura) & "', numero_caixa = '" & mdllicenca.NumeroCaixa & "' WHERE excluido = 0 AND idloja_saida = '" & _idloja & "' AND numero_transferencia = '" & _numero_transferencia & "'")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
@@ -444,7 +444,7 @@ Public Class cls_transferencia_estoque
 
     Public Sub ExcluirProduto(vIdTransferencia As Double)
         Try
-            RealizaConecaoMysqlDataTable("UPDATE gw_estoque_transferencia SET excluido = 1, datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "', numero_caixa = '" & _numero_caixa & "', idloja = '" & _idloja & "' WHERE excluido = 0 AND idloja_saida = '" & _idloja & "' AND id = '" & vIdTransferencia & "'")
+            RealizaConecaoMysqlDataTable("UPDATE gw_estoque_transferencia SET excluido = 1, datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & TextoSql(NomeUsuarioAbertura) & "', numero_caixa = '" & _numero_caixa & "', idloja = '" & _idloja & "' WHERE excluido = 0 AND idloja_saida = '" & _idloja & "' AND id = '" & vIdTransferencia & "'")
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)
         End Try
@@ -685,7 +685,7 @@ Public Class cls_transferencia_estoque
 
     Public Sub ExcluiProdutoSemQtd()
         Try
-            RealizaConecaoMysqlDataTable("update gw_estoque_transferencia set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & NomeUsuarioAbertura & "',datahora='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja_saida='" & _idloja_saida & "' and numero_transferencia='" & _numero_transferencia & "' and qtd_geral<=0")
+            RealizaConecaoMysqlDataTable("update gw_estoque_transferencia set excluido=1,codigo_operador='" & CodigoUsuarioAbertura & "',nome_operador='" & TextoSql(NomeUsuarioAbertura) & "',datahora='" & ObterDataHoraPadraoMysql() & "' where excluido=0 and idloja_saida='" & _idloja_saida & "' and numero_transferencia='" & _numero_transferencia & "' and qtd_geral<=0")
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
@@ -707,7 +707,7 @@ Public Class cls_transferencia_estoque
                 RealizaConecaoMysqlDataTable("UPDATE gw_estoque_transferencia SET excluido = 1 WHERE excluido = 0 AND idloja_saida = '" & _idloja_saida & "'AND numero_transferencia = '" & vNumeroTransferencia & "' AND codigo_produto = '" & _codigo_produto & "'")
             End If
             'Inserindo produto na transferência.
-            RealizaConecaoMysqlDataTable("INSERT INTO gw_estoque_transferencia (datahora, nome_operador, codigo_operador, idloja, numero_transferencia, codigo_produto,numero_caixa) VALUES ('" & ObterDataHoraPadraoMysql() & "', '" & NomeUsuarioAbertura & "', '" & CodigoUsuarioAbertura & "', '" & _idloja_saida & "', '" & vNumeroTransferencia & "', '" & _codigo_produto & "','" & _numero_caixa & "')")
+            RealizaConecaoMysqlDataTable("INSERT INTO gw_estoque_transferencia (datahora, nome_operador, codigo_operador, idloja, numero_transferencia, codigo_produto,numero_caixa) VALUES ('" & ObterDataHoraPadraoMysql() & "', '" & TextoSql(NomeUsuarioAbertura) & "', '" & CodigoUsuarioAbertura & "', '" & _idloja_saida & "', '" & vNumeroTransferencia & "', '" & _codigo_produto & "','" & _numero_caixa & "')")
 
             'Pesquisando id que acabou de se inserido no mysql para inserir de um só update o resto das informações.
             table = RealizaConecaoMysqlDataTable("SELECT id FROM gw_estoque_transferencia WHERE excluido = 0 AND idloja = '" & _idloja_saida & "' AND numero_caixa='" & _numero_caixa & "' " &
@@ -934,7 +934,7 @@ Public Class cls_transferencia_estoque
                 Return False
             End If
 
-            RealizaConecaoMysqlDataTable("UPDATE gw_estoque_transferencia SET finalizado = 1, datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "', observacao = '" & MySqlHelper.EscapeString(Trim(UCase(RemoveAcentos(vObservacao)))) & "', numero_caixa = '" & mdllicenca.NumeroCaixa & "',nova_transferencia=1 WHERE excluido = 0 AND idloja_saida = '" & idloja & "' AND numero_transferencia = '" & vCodigoTransferencia & "'")
+            RealizaConecaoMysqlDataTable("UPDATE gw_estoque_transferencia SET finalizado = 1, datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & TextoSql(NomeUsuarioAbertura) & "', observacao = '" & MySqlHelper.EscapeString(Trim(UCase(RemoveAcentos(vObservacao)))) & "', numero_caixa = '" & mdllicenca.NumeroCaixa & "',nova_transferencia=1 WHERE excluido = 0 AND idloja_saida = '" & idloja & "' AND numero_transferencia = '" & vCodigoTransferencia & "'")
             Return True
 
         Catch ex As Exception
@@ -1058,7 +1058,7 @@ Public Class cls_transferencia_estoque
     Public Function Retornar() As Boolean
 
         Try
-            RealizaConecaoMysqlDataTable("UPDATE gw_estoque_transferencia SET finalizado = 0, datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura & "', numero_caixa = '" & _numero_caixa & "' WHERE excluido = 0 AND finalizado = 1 AND idloja_saida = '" & _idloja & "' AND numero_transferencia = '" & _numero_transferencia & "'")
+            RealizaConecaoMysqlDataTable("UPDATE gw_estoque_transferencia SET finalizado = 0, datahora = '" & ObterDataHoraPadraoMysql() & "', codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & TextoSql(NomeUsuarioAbertura) & "', numero_caixa = '" & _numero_caixa & "' WHERE excluido = 0 AND finalizado = 1 AND idloja_saida = '" & _idloja & "' AND numero_transferencia = '" & _numero_transferencia & "'")
             Return True
         Catch ex As Exception
             Throw New ArgumentException(ex.Message)

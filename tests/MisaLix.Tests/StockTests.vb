@@ -222,26 +222,34 @@ Public Class StockTests
                End Sub)
     End Sub
 
+    ''' <summary>A goods request, made by an operator whose name holds an apostrophe, is saved under that name and finalised.</summary>
     <Fact>
     Public Sub SolicitacaoDeMercadoriaGravaEFinaliza()
         Executa(Sub()
                    Dim tela = Abre(Of frm_estoque_solicitacao_mercadoria)("BarButtonItem91")
-                   tela.txtDescricaoEstoque.Text = Central
-                   Chama(tela, "CarregaSetorEstoque")
-                   Assert.True(IsNumeric(tela.txtCodigoSetorEstoque.Text))
-                   tela.txtCodigoProduto.Text = Produto.ToString
-                   Chama(tela, "PesquisaProduto")
-                   Assert.Equal("PRODUTO ESTOQUE TESTE", tela.lblDescricaoProduto.Text)
-                   tela.txtQtdCompra.Text = "1" : tela.txtQtdVenda.Text = "2" : tela.txtQuantidadeSolicitacao.Text = "14"
-                   tela.btnAdicionarProdutoSolicitacao.PerformClick()
-                   Dim numero = tela.lblNumeroSolicitacao.Text
-                   Assert.Equal(14D, CDec(Valor("select total_geral from gw_estoque_solicitacao where excluido=0 and idloja=1 and numero_solicitacao=@p0 and codigo_produto=@p1", numero, Produto)))
-                   Dim paginas = Previa()
-                   Respostas.Enqueue("Yes")
-                   tela.btnFinalizarSolicitacao.PerformClick()
-                   Assert.Equal(1, CInt(Valor("select finalizado from gw_estoque_solicitacao where excluido=0 and idloja=1 and numero_solicitacao=@p0 and codigo_produto=@p1", numero, Produto)))
-                   Assert.True(paginas() > 0)
-                   tela.Close()
+                   Dim nome = NomeUsuarioAbertura
+                   NomeUsuarioAbertura = "JOAO D'AVILA"
+                   Try
+                       tela.txtDescricaoEstoque.Text = Central
+                       Chama(tela, "CarregaSetorEstoque")
+                       Assert.True(IsNumeric(tela.txtCodigoSetorEstoque.Text))
+                       tela.txtCodigoProduto.Text = Produto.ToString
+                       Chama(tela, "PesquisaProduto")
+                       Assert.Equal("PRODUTO ESTOQUE TESTE", tela.lblDescricaoProduto.Text)
+                       tela.txtQtdCompra.Text = "1" : tela.txtQtdVenda.Text = "2" : tela.txtQuantidadeSolicitacao.Text = "14"
+                       tela.btnAdicionarProdutoSolicitacao.PerformClick()
+                       Dim numero = tela.lblNumeroSolicitacao.Text
+                       Assert.Equal(14D, CDec(Valor("select total_geral from gw_estoque_solicitacao where excluido=0 and idloja=1 and numero_solicitacao=@p0 and codigo_produto=@p1", numero, Produto)))
+                       Dim paginas = Previa()
+                       Respostas.Enqueue("Yes")
+                       tela.btnFinalizarSolicitacao.PerformClick()
+                       Assert.Equal(1, CInt(Valor("select finalizado from gw_estoque_solicitacao where excluido=0 and idloja=1 and numero_solicitacao=@p0 and codigo_produto=@p1", numero, Produto)))
+                       Assert.Equal("JOAO D'AVILA", Valor("select nome_operador from gw_estoque_solicitacao where excluido=0 and idloja=1 and numero_solicitacao=@p0 and codigo_produto=@p1", numero, Produto))
+                       Assert.True(paginas() > 0)
+                       tela.Close()
+                   Finally
+                       NomeUsuarioAbertura = nome
+                   End Try
                End Sub)
     End Sub
 
