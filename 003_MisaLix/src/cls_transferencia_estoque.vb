@@ -728,7 +728,7 @@ Public Class cls_transferencia_estoque
                 _preco_compra = produto.PrecoCompra / produto.FatorProduto
                 PQuantidadeInformadaFatorVenda = FormataMoedaBrasil2CasasDecimais((PQuantidadeInformadaFatorVenda + (pQuantidadeFatorcompra * produto.FatorProduto)))
                 ValorTotal = PQuantidadeInformadaFatorVenda * _preco_compra
-                RealizaConecaoMysqlDataTable("UPDATE gw_estoque_transferencia SET codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & NomeUsuarioAbertura &
+                RealizaConecaoMysqlDataTable("UPDATE gw_estoque_transferencia SET codigo_operador = '" & CodigoUsuarioAbertura & "', nome_operador = '" & TextoSql(NomeUsuarioAbertura) &
                                              "', datahora = '" & ObterDataHoraPadraoMysql() & "', data_base = '" & FormataDataMysql(_data_base) & "', idloja_saida = '" & _idloja_saida & "', fantasia_saida = '" & TextoSql(_fantasia_saida) & "', setor_saida = '" & TextoSql(_setor_saida) & "', " &
                                              "idloja_entrada = '" & _idloja_entrada & "', fantasia_entrada = '" & TextoSql(_fantasia_entrada) & "', setor_entrada = '" & TextoSql(_setor_entrada) & "', " &
                                              "plano_conta1 = '" & TextoSql(_plano_conta1) & "', plano_conta2 = '" & TextoSql(_plano_conta2) & "', plano_conta3 = '" & TextoSql(_plano_conta3) & "', " &
