@@ -6,6 +6,15 @@ Partial Public Class cls_compras_cotacao
 #Region "Funcoes"
 
     ''' <summary>
+    ''' The name of a supplier's report columns after their prefix: the first 20 characters of its
+    ''' fantasia and its codigo_fornecedor, so suppliers sharing those 20 characters keep their own
+    ''' columns. The summary below and rpt_compras_cotacao name the same columns with it.
+    ''' </summary>
+    Public Shared Function ColunaFornecedor(linha As DataRow) As String
+        Return Mid(linha("fantasia"), 1, 20) & linha("codigo_fornecedor")
+    End Function
+
+    ''' <summary>
     ''' carrega o total que o fornecedor vendeu agrupada. este e utilizado para montar o relatiorio de resumo
     ''' </summary>
     Public Function CarregaTotalFornecedorAgrupadoRelatorioResumo(somenteVencedoresCotacao As Boolean) As DataTable
@@ -34,12 +43,11 @@ Partial Public Class cls_compras_cotacao
             dt = RealizaConecaoMysqlDataTable("select codigo_fornecedor,fantasia from gw_compras_cotacao_fornecedores where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_cotacao='" & _numeroCotacao & "'" & auxSql & " group by codigo_fornecedor order by fantasia asc")
 
             For I As Integer = 0 To dt.Rows.Count - 1
-                ' Column names are the prefix plus the first 20 characters of fantasia and the
-                ' supplier's code, so suppliers sharing those 20 characters keep their own columns.
-                dtRetorno.Columns.Add("SubTotal" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor"), GetType(Double))
-                dtRetorno.Columns.Add("Acrescimo" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor"), GetType(Double))
-                dtRetorno.Columns.Add("Desconto" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor"), GetType(Double))
-                dtRetorno.Columns.Add("Total" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor"), GetType(Double))
+                ' Column names are the prefix plus ColunaFornecedor.
+                dtRetorno.Columns.Add("SubTotal" & ColunaFornecedor(dt.Rows(I)), GetType(Double))
+                dtRetorno.Columns.Add("Acrescimo" & ColunaFornecedor(dt.Rows(I)), GetType(Double))
+                dtRetorno.Columns.Add("Desconto" & ColunaFornecedor(dt.Rows(I)), GetType(Double))
+                dtRetorno.Columns.Add("Total" & ColunaFornecedor(dt.Rows(I)), GetType(Double))
             Next
 
             ' Split lines are priced by qtd_divisao. Total is computed in SQL as subtotal +
@@ -58,28 +66,28 @@ Partial Public Class cls_compras_cotacao
                         cont = dtRetorno.Rows.Count - 1
                         For x As Integer = 0 To cont
 
-                            If IsDBNull(dtRetorno.Rows(x)("Total" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor"))) = False Then
-                                dtRetorno.Rows(x)("Total" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor")) += CDbl(dt.Rows(I)("total"))
+                            If IsDBNull(dtRetorno.Rows(x)("Total" & ColunaFornecedor(dt.Rows(I)))) = False Then
+                                dtRetorno.Rows(x)("Total" & ColunaFornecedor(dt.Rows(I))) += CDbl(dt.Rows(I)("total"))
                             Else
-                                dtRetorno.Rows(x)("Total" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor")) = CDbl(dt.Rows(I)("total"))
+                                dtRetorno.Rows(x)("Total" & ColunaFornecedor(dt.Rows(I))) = CDbl(dt.Rows(I)("total"))
                             End If
 
-                            If IsDBNull(dtRetorno.Rows(x)("Acrescimo" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor"))) = False Then
-                                dtRetorno.Rows(x)("Acrescimo" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor")) += CDbl(dt.Rows(I)("acrescimo"))
+                            If IsDBNull(dtRetorno.Rows(x)("Acrescimo" & ColunaFornecedor(dt.Rows(I)))) = False Then
+                                dtRetorno.Rows(x)("Acrescimo" & ColunaFornecedor(dt.Rows(I))) += CDbl(dt.Rows(I)("acrescimo"))
                             Else
-                                dtRetorno.Rows(x)("Acrescimo" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor")) = CDbl(dt.Rows(I)("acrescimo"))
+                                dtRetorno.Rows(x)("Acrescimo" & ColunaFornecedor(dt.Rows(I))) = CDbl(dt.Rows(I)("acrescimo"))
                             End If
 
-                            If IsDBNull(dtRetorno.Rows(x)("Desconto" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor"))) = False Then
-                                dtRetorno.Rows(x)("Desconto" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor")) += CDbl(dt.Rows(I)("desconto"))
+                            If IsDBNull(dtRetorno.Rows(x)("Desconto" & ColunaFornecedor(dt.Rows(I)))) = False Then
+                                dtRetorno.Rows(x)("Desconto" & ColunaFornecedor(dt.Rows(I))) += CDbl(dt.Rows(I)("desconto"))
                             Else
-                                dtRetorno.Rows(x)("Desconto" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor")) = CDbl(dt.Rows(I)("desconto"))
+                                dtRetorno.Rows(x)("Desconto" & ColunaFornecedor(dt.Rows(I))) = CDbl(dt.Rows(I)("desconto"))
                             End If
 
-                            If IsDBNull(dtRetorno.Rows(x)("SubTotal" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor"))) = False Then
-                                dtRetorno.Rows(x)("SubTotal" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor")) += CDbl(dt.Rows(I)("subtotal"))
+                            If IsDBNull(dtRetorno.Rows(x)("SubTotal" & ColunaFornecedor(dt.Rows(I)))) = False Then
+                                dtRetorno.Rows(x)("SubTotal" & ColunaFornecedor(dt.Rows(I))) += CDbl(dt.Rows(I)("subtotal"))
                             Else
-                                dtRetorno.Rows(x)("SubTotal" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor")) = CDbl(dt.Rows(I)("subtotal"))
+                                dtRetorno.Rows(x)("SubTotal" & ColunaFornecedor(dt.Rows(I))) = CDbl(dt.Rows(I)("subtotal"))
                             End If
 
                             inserido = True
@@ -109,28 +117,28 @@ Partial Public Class cls_compras_cotacao
                         cont = dtRetorno.Rows.Count - 1
                         For X As Integer = 0 To cont
 
-                            If IsDBNull(dtRetorno.Rows(X)("Total" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor"))) = False Then
-                                dtRetorno.Rows(X)("Total" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor")) += CDbl(dt.Rows(I)("total"))
+                            If IsDBNull(dtRetorno.Rows(X)("Total" & ColunaFornecedor(dt.Rows(I)))) = False Then
+                                dtRetorno.Rows(X)("Total" & ColunaFornecedor(dt.Rows(I))) += CDbl(dt.Rows(I)("total"))
                             Else
-                                dtRetorno.Rows(X)("Total" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor")) = CDbl(dt.Rows(I)("total"))
+                                dtRetorno.Rows(X)("Total" & ColunaFornecedor(dt.Rows(I))) = CDbl(dt.Rows(I)("total"))
                             End If
 
-                            If IsDBNull(dtRetorno.Rows(X)("Acrescimo" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor"))) = False Then
-                                dtRetorno.Rows(X)("Acrescimo" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor")) += CDbl(dt.Rows(I)("acrescimo"))
+                            If IsDBNull(dtRetorno.Rows(X)("Acrescimo" & ColunaFornecedor(dt.Rows(I)))) = False Then
+                                dtRetorno.Rows(X)("Acrescimo" & ColunaFornecedor(dt.Rows(I))) += CDbl(dt.Rows(I)("acrescimo"))
                             Else
-                                dtRetorno.Rows(X)("Acrescimo" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor")) = CDbl(dt.Rows(I)("acrescimo"))
+                                dtRetorno.Rows(X)("Acrescimo" & ColunaFornecedor(dt.Rows(I))) = CDbl(dt.Rows(I)("acrescimo"))
                             End If
 
-                            If IsDBNull(dtRetorno.Rows(X)("Desconto" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor"))) = False Then
-                                dtRetorno.Rows(X)("Desconto" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor")) += CDbl(dt.Rows(I)("desconto"))
+                            If IsDBNull(dtRetorno.Rows(X)("Desconto" & ColunaFornecedor(dt.Rows(I)))) = False Then
+                                dtRetorno.Rows(X)("Desconto" & ColunaFornecedor(dt.Rows(I))) += CDbl(dt.Rows(I)("desconto"))
                             Else
-                                dtRetorno.Rows(X)("Desconto" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor")) = CDbl(dt.Rows(I)("desconto"))
+                                dtRetorno.Rows(X)("Desconto" & ColunaFornecedor(dt.Rows(I))) = CDbl(dt.Rows(I)("desconto"))
                             End If
 
-                            If IsDBNull(dtRetorno.Rows(X)("SubTotal" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor"))) = False Then
-                                dtRetorno.Rows(X)("SubTotal" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor")) += CDbl(dt.Rows(I)("subtotal"))
+                            If IsDBNull(dtRetorno.Rows(X)("SubTotal" & ColunaFornecedor(dt.Rows(I)))) = False Then
+                                dtRetorno.Rows(X)("SubTotal" & ColunaFornecedor(dt.Rows(I))) += CDbl(dt.Rows(I)("subtotal"))
                             Else
-                                dtRetorno.Rows(X)("SubTotal" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor")) = CDbl(dt.Rows(I)("subtotal"))
+                                dtRetorno.Rows(X)("SubTotal" & ColunaFornecedor(dt.Rows(I))) = CDbl(dt.Rows(I)("subtotal"))
                             End If
 
                             inserido = True
@@ -155,7 +163,7 @@ Partial Public Class cls_compras_cotacao
             dt = RealizaConecaoMysqlDataTable("select codigo_fornecedor,fantasia from gw_compras_cotacao_fornecedores where excluido=0 and idloja='" & _idLojaCadastro & "' and numero_cotacao='" & _numeroCotacao & "'" & auxSql & " group by codigo_fornecedor order by fantasia asc")
 
             For I As Integer = 0 To dt.Rows.Count - 1
-                If dtRetorno.Rows.Count = 0 OrElse IsDBNull(dtRetorno.Rows(0)("Total" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor"))) Then
+                If dtRetorno.Rows.Count = 0 OrElse IsDBNull(dtRetorno.Rows(0)("Total" & ColunaFornecedor(dt.Rows(I)))) Then
                     Continue For
                 End If
                 ' A value of 0 means not yet set. A zero total therefore re-seeds from the next
@@ -165,12 +173,12 @@ Partial Public Class cls_compras_cotacao
                 If melhor = 0.0 Then
                     ' This reads row 0 for every supplier. Suppliers without an amount there,
                     ' or a table with no rows, are skipped above.
-                    melhor = CDbl(dtRetorno.Rows(0)("Total" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor")))
+                    melhor = CDbl(dtRetorno.Rows(0)("Total" & ColunaFornecedor(dt.Rows(I))))
                 End If
 
                 If melhor > 0.0 Then
-                    If CDbl(dtRetorno.Rows(0)("Total" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor"))) < melhor Then
-                        melhor = CDbl(dtRetorno.Rows(0)("Total" & Mid(dt.Rows(I)("fantasia"), 1, 20) & dt.Rows(I)("codigo_fornecedor")))
+                    If CDbl(dtRetorno.Rows(0)("Total" & ColunaFornecedor(dt.Rows(I)))) < melhor Then
+                        melhor = CDbl(dtRetorno.Rows(0)("Total" & ColunaFornecedor(dt.Rows(I))))
                     End If
                 End If
             Next

@@ -258,39 +258,38 @@ Public Class rpt_compras_cotacao
 
 
             For I = 0 To cotacao_fornecedores_agrupado.Rows.Count - 1
-                ' A supplier name is cut to its first 20 characters for its header; that text and
-                ' the supplier's code are the key of its price column and its
-                ' SubTotal/Acrescimo/Desconto/Total columns, so suppliers sharing the same first 20
-                ' characters keep their own columns.
+                ' A supplier name is cut to its first 20 characters for its header. Its price column
+                ' and its SubTotal/Acrescimo/Desconto/Total columns are named with
+                ' cls_compras_cotacao.ColunaFornecedor, as the summary's totals are.
                 rowFornecedores.Cells.Add(CriaCelulaTabela(Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20), arialFornecedores, larguraLinhaPrincipalSubTotal))
                 tabelaFornecedores.Rows.Add(rowFornecedores)
 
                 ' Each column must exist before CriaCelulaTabela binds a cell to it by the same
                 ' name.
-                orcamento_agrupado.Columns.Add(Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20) & cotacao_fornecedores_agrupado.Rows(I)("codigo_fornecedor"), GetType(System.Double))
-                orcamento_agrupado.Columns.Add("SubTotal" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20) & cotacao_fornecedores_agrupado.Rows(I)("codigo_fornecedor"), GetType(System.Double))
-                orcamento_agrupado.Columns.Add("Acrescimo" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20) & cotacao_fornecedores_agrupado.Rows(I)("codigo_fornecedor"), GetType(System.Double))
-                orcamento_agrupado.Columns.Add("Desconto" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20) & cotacao_fornecedores_agrupado.Rows(I)("codigo_fornecedor"), GetType(System.Double))
-                orcamento_agrupado.Columns.Add("Total" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20) & cotacao_fornecedores_agrupado.Rows(I)("codigo_fornecedor"), GetType(System.Double))
+                orcamento_agrupado.Columns.Add(cls_compras_cotacao.ColunaFornecedor(cotacao_fornecedores_agrupado.Rows(I)), GetType(System.Double))
+                orcamento_agrupado.Columns.Add("SubTotal" + cls_compras_cotacao.ColunaFornecedor(cotacao_fornecedores_agrupado.Rows(I)), GetType(System.Double))
+                orcamento_agrupado.Columns.Add("Acrescimo" + cls_compras_cotacao.ColunaFornecedor(cotacao_fornecedores_agrupado.Rows(I)), GetType(System.Double))
+                orcamento_agrupado.Columns.Add("Desconto" + cls_compras_cotacao.ColunaFornecedor(cotacao_fornecedores_agrupado.Rows(I)), GetType(System.Double))
+                orcamento_agrupado.Columns.Add("Total" + cls_compras_cotacao.ColunaFornecedor(cotacao_fornecedores_agrupado.Rows(I)), GetType(System.Double))
                 ' The supplier price cell uses four decimals and the winning-price highlight.
-                rowPrincipal.Cells.Add(CriaCelulaTabela(Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20) & cotacao_fornecedores_agrupado.Rows(I)("codigo_fornecedor"), arialFornecedoresBold, larguraLinhaPrincipalSubTotal, DevExpress.XtraPrinting.TextAlignment.BottomRight, orcamento_agrupado, FormacacaoCampo.VALOR, True, , , True))
+                rowPrincipal.Cells.Add(CriaCelulaTabela(cls_compras_cotacao.ColunaFornecedor(cotacao_fornecedores_agrupado.Rows(I)), arialFornecedoresBold, larguraLinhaPrincipalSubTotal, DevExpress.XtraPrinting.TextAlignment.BottomRight, orcamento_agrupado, FormacacaoCampo.VALOR, True, , , True))
                 tabelaPrincipal.Rows.Add(rowPrincipal)
 
 
                 'SUBTOTAL
-                rowSubTotais.Cells.Add(CriaCelulaTabela("SubTotal" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20) & cotacao_fornecedores_agrupado.Rows(I)("codigo_fornecedor"), arialFornecedoresBold, larguraLinhaPrincipalSubTotal, DevExpress.XtraPrinting.TextAlignment.BottomRight, orcamento_agrupado, FormacacaoCampo.VALOR))
+                rowSubTotais.Cells.Add(CriaCelulaTabela("SubTotal" + cls_compras_cotacao.ColunaFornecedor(cotacao_fornecedores_agrupado.Rows(I)), arialFornecedoresBold, larguraLinhaPrincipalSubTotal, DevExpress.XtraPrinting.TextAlignment.BottomRight, orcamento_agrupado, FormacacaoCampo.VALOR))
                 tabelaSubTotais.Rows.Add(rowSubTotais)
 
                 'ACRESCIMO
-                rowAcrescimo.Cells.Add(CriaCelulaTabela("Acrescimo" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20) & cotacao_fornecedores_agrupado.Rows(I)("codigo_fornecedor"), arialFornecedoresBold, larguraLinhaPrincipalSubTotal, DevExpress.XtraPrinting.TextAlignment.BottomRight, orcamento_agrupado, FormacacaoCampo.VALOR))
+                rowAcrescimo.Cells.Add(CriaCelulaTabela("Acrescimo" + cls_compras_cotacao.ColunaFornecedor(cotacao_fornecedores_agrupado.Rows(I)), arialFornecedoresBold, larguraLinhaPrincipalSubTotal, DevExpress.XtraPrinting.TextAlignment.BottomRight, orcamento_agrupado, FormacacaoCampo.VALOR))
                 tabelaAcrescimo.Rows.Add(rowAcrescimo)
 
                 'DESCONTO
-                rowDesconto.Cells.Add(CriaCelulaTabela("Desconto" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20) & cotacao_fornecedores_agrupado.Rows(I)("codigo_fornecedor"), arialFornecedoresBold, larguraLinhaPrincipalSubTotal, DevExpress.XtraPrinting.TextAlignment.BottomRight, orcamento_agrupado, FormacacaoCampo.VALOR))
+                rowDesconto.Cells.Add(CriaCelulaTabela("Desconto" + cls_compras_cotacao.ColunaFornecedor(cotacao_fornecedores_agrupado.Rows(I)), arialFornecedoresBold, larguraLinhaPrincipalSubTotal, DevExpress.XtraPrinting.TextAlignment.BottomRight, orcamento_agrupado, FormacacaoCampo.VALOR))
                 tabelaDesconto.Rows.Add(rowDesconto)
 
                 'TOTAL
-                rowTotais.Cells.Add(CriaCelulaTabela("Total" + Mid(cotacao_fornecedores_agrupado.Rows(I)("fantasia"), 1, 20) & cotacao_fornecedores_agrupado.Rows(I)("codigo_fornecedor"), arialFornecedoresBold, larguraLinhaPrincipalSubTotal, DevExpress.XtraPrinting.TextAlignment.BottomRight, orcamento_agrupado, FormacacaoCampo.VALOR, True, CampoCalculoTabela.MELHOR_FORNECEDOR))
+                rowTotais.Cells.Add(CriaCelulaTabela("Total" + cls_compras_cotacao.ColunaFornecedor(cotacao_fornecedores_agrupado.Rows(I)), arialFornecedoresBold, larguraLinhaPrincipalSubTotal, DevExpress.XtraPrinting.TextAlignment.BottomRight, orcamento_agrupado, FormacacaoCampo.VALOR, True, CampoCalculoTabela.MELHOR_FORNECEDOR))
                 tabelaTotais.Rows.Add(rowTotais)
             Next I
 
@@ -329,7 +328,7 @@ Public Class rpt_compras_cotacao
                         campoRela1 = False
                         For k As Integer = 0 To orcamento_agrupado.Rows.Count - 1
                             If orcamento_agrupado.Rows(k)("CÓDIGO").ToString = tabela_layout.Rows(j)("codigo_produto") Then
-                                orcamento_agrupado.Rows(k)(Mid(tabela_layout.Rows(j)("fantasia"), 1, 20) & tabela_layout.Rows(j)("codigo_fornecedor")) = FormataMoedaBrasil4CasasDecimais(tabela_layout.Rows(j)("unitario"))
+                                orcamento_agrupado.Rows(k)(cls_compras_cotacao.ColunaFornecedor(tabela_layout.Rows(j))) = FormataMoedaBrasil4CasasDecimais(tabela_layout.Rows(j)("unitario"))
                                 ' A positive codigo_fornecedor_vencedor marks this line as the
                                 ' winning supplier. Its price then replaces the seeded unit price.
                                 If CDbl(tabela_layout.Rows(j)("codigo_fornecedor_vencedor")) > 0 Then
@@ -352,7 +351,7 @@ Public Class rpt_compras_cotacao
                          tabela_layout.Rows(j)("fantasia_fornecedor_vencedor"),
                          FormataMoedaBrasil4CasasDecimais(tabela_layout.Rows(j)("unitario")),
                          tabela_layout.Rows(j)("ult_preco"))
-                        orcamento_agrupado.Rows(orcamento_agrupado.Rows.Count - 1)(Mid(tabela_layout.Rows(j)("fantasia"), 1, 20) & tabela_layout.Rows(j)("codigo_fornecedor")) = FormataMoedaBrasil4CasasDecimais(tabela_layout.Rows(j)("unitario"))
+                        orcamento_agrupado.Rows(orcamento_agrupado.Rows.Count - 1)(cls_compras_cotacao.ColunaFornecedor(tabela_layout.Rows(j))) = FormataMoedaBrasil4CasasDecimais(tabela_layout.Rows(j)("unitario"))
                         ' A new row seeds the product's unit price with this line's price, winner
                         ' or not. If no supplier wins, unitario keeps the first supplier's price.
                         valorUnitarioMelhorFornecedor = tabela_layout.Rows(j)("unitario")
@@ -457,7 +456,7 @@ Public Class rpt_compras_cotacao
 
     Private Function EhColunaTotais(nomeColuna As String, prefixo As String, fornecedores As DataTable) As Boolean
         For Each linha As DataRow In fornecedores.Rows
-            If nomeColuna = prefixo + Mid(linha("fantasia"), 1, 20) & linha("codigo_fornecedor") Then
+            If nomeColuna = prefixo + cls_compras_cotacao.ColunaFornecedor(linha) Then
                 Return True
             End If
         Next
