@@ -198,12 +198,8 @@ Public Class CaixaTests
     Public Sub RepiqueDeChequeECartaoGravadoInteiro()
         NaTela(Sub()
                    Dim tela = Balcao()
-                   For Each forma In {"CHEQUE|CHEQUE|CHEQUE", "CARTAO CREDITO|CREDITO|CARTAO"}
-                       Dim f = forma.Split("|"c)
-                       If Valor("select id from gw_formas_recebimento where idloja=1 and excluido=0 and descricao=@p0", f(0)) Is Nothing Then
-                           Banco("insert into gw_formas_recebimento (idloja,descricao,tipo,excluido,nao_visualizar_pdv,gravar_ecf) values (1,@p0,@p1,0,0,@p2)", f(0), f(1), f(2))
-                       End If
-                   Next
+                   FormaRecebimento("CHEQUE", "CHEQUE", "CHEQUE")
+                   FormaRecebimento("CARTAO CREDITO", "CREDITO", "CARTAO")
                    LancaItem(tela, NovoProduto(100D), "1")
                    Dim pedido = tela.lblnumeropedido.Caption
                    QuandoAbrir(Of frm_vendas_recebimento)(Sub(r)

@@ -248,10 +248,15 @@ Friend Module Sessao
 
     ''' <summary>Store 1's cash payment form, registered when missing.</summary>
     Public Function FormaDinheiro() As String
-        If Valor("select id from gw_formas_recebimento where idloja=1 and excluido=0 and descricao='DINHEIRO'") Is Nothing Then
-            Banco("insert into gw_formas_recebimento (idloja,descricao,tipo,excluido,nao_visualizar_pdv,gravar_ecf) values (1,'DINHEIRO','ESPECIE',0,0,'DINHEIRO')")
+        Return FormaRecebimento("DINHEIRO", "ESPECIE", "DINHEIRO")
+    End Function
+
+    ''' <summary>Store 1's payment form of that description, registered with that type and ECF name when missing.</summary>
+    Public Function FormaRecebimento(descricao As String, tipo As String, gravarEcf As String) As String
+        If Valor("select id from gw_formas_recebimento where idloja=1 and excluido=0 and descricao=@p0", descricao) Is Nothing Then
+            Banco("insert into gw_formas_recebimento (idloja,descricao,tipo,excluido,nao_visualizar_pdv,gravar_ecf) values (1,@p0,@p1,0,0,@p2)", descricao, tipo, gravarEcf)
         End If
-        Return Valor("select id from gw_formas_recebimento where idloja=1 and excluido=0 and descricao='DINHEIRO'").ToString
+        Return Valor("select id from gw_formas_recebimento where idloja=1 and excluido=0 and descricao=@p0", descricao).ToString
     End Function
 
     ''' <summary>Selects the row of the view whose column holds the value.</summary>
