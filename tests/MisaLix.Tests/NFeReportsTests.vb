@@ -721,7 +721,7 @@ Public Class NFeReportsTests
                         Dim smtp As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
                         smtp.Start()
                         Dim destinos As New Concurrent.ConcurrentBag(Of String)
-                        Dim atende = Task.Run(Sub() AtendeSmtp(smtp, destinos))
+                        Task.Run(Sub() AtendeSmtp(smtp, destinos))
                         Try
                             ConfiguracaoSistema.Email.SetorEmail = SetorEmail.AVULSO
                             Dim tela = Telas.frm_email_padrao
