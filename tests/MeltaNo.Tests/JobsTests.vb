@@ -97,6 +97,25 @@ Public Class JobsTests
     End Sub
 
     <Fact>
+    Public Sub RecebimentoNaLojaDeNomeComApostrofo()
+        NaTela(Sub()
+                   Dim tela = Balcao()
+                   FormaDinheiro()
+                   LancaItem(tela, NovoProduto(10D), "1")
+                   Dim pedido = tela.lblnumeropedido.Caption
+                   NomeFantasia = "BAR D'AVILA"
+                   Try
+                       QuandoAbrir(Of frm_vendas_recebimento)(Sub(r) PagaEmDinheiro(r, "10,00"))
+                       Tecla(tela, Keys.F9)
+                       Espera()
+                   Finally
+                       NomeFantasia = "LOJA TESTE"
+                   End Try
+                   Assert.Equal("BAR D'AVILA", Valor("select nome_empresa from gw_caixa_detalha where idloja=1 and numero_pedido=@p0 and excluido=0", pedido))
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ClienteIdentificadoNaVendaPeloF1()
         NaTela(Sub()
                    Dim tela = Balcao()
