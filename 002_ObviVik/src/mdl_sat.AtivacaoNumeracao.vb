@@ -192,7 +192,8 @@ Partial Module mdl_sat
 
             Do
                 RealizaConecaoMysqlDinamicaDataTable("insert into gw_rps_numero (idloja) values ('" & EscapaSql(Idloja) & "')", 1)
-                dtRetorno = RealizaConecaoMysqlDinamicaDataTable("select id from gw_rps_numero where idloja='" & EscapaSql(Idloja) & "' order by id desc", 1)
+                ' Reads back this connection's own insert, not a number another till took meanwhile.
+                dtRetorno = RealizaConecaoMysqlDinamicaDataTable("select id from gw_rps_numero where idloja='" & EscapaSql(Idloja) & "' and id=last_insert_id()", 1)
                 If dtRetorno.Rows.Count > 0 Then
                     ' Numbers stop at 12 digits. Past 999999999999 a new series row is created,
                     ' the older series rows and this store's numbers are deleted, and the loop
@@ -272,7 +273,7 @@ Partial Module mdl_sat
 
             Do
                 RealizaConecaoMysqlDinamicaDataTable("insert into gw_nfce_numero (idloja) values ('" & EscapaSql(Idloja) & "')", 1)
-                dtRetorno = RealizaConecaoMysqlDinamicaDataTable("select id from gw_nfce_numero where idloja='" & EscapaSql(Idloja) & "' order by id desc", 1)
+                dtRetorno = RealizaConecaoMysqlDinamicaDataTable("select id from gw_nfce_numero where idloja='" & EscapaSql(Idloja) & "' and id=last_insert_id()", 1)
                 If dtRetorno.Rows.Count > 0 Then
                     If CDbl(dtRetorno.Rows(0)("id")) > 999999999 Then
                         RealizaConecaoMysqlDinamicaDataTable("insert into gw_nfce_serie (idloja) values ('" & EscapaSql(Idloja) & "')", 1)

@@ -222,7 +222,8 @@ Public Class RegrasTests
     End Sub
 
     ' Numbering: RPS keeps only the number just issued; NFC-e numbers past nine digits open a new series;
-    ' an NF-e issued while another till of the store is taking the next NF-e number waits for it and takes the one after.
+    ' an NF-e issued while another till of the store is taking the next NF-e number waits for it and takes the one after;
+    ' an RPS or NFC-e number taken while another till of the store takes one is the till's own.
     <Fact>
     Public Sub Nfe_emitida_enquanto_outro_caixa_numera_leva_o_numero_seguinte()
         G.NotaFiscal("90129")
@@ -240,6 +241,41 @@ Public Class RegrasTests
             outro.Wait()
             Assert.Equal(CStr(numeroOutro + 1), G.Sql("select numero_nota from gw_nota_identificacao where idloja=@0 and numero_controle=90129", Loja).Rows(0)(0).ToString)
         End Using
+    End Sub
+
+    ''' <summary>
+    ''' The number the request takes and the one another till of the store inserts into tabela while
+    ''' the request's own insert waits for it.
+    ''' </summary>
+    Private Function NumerosJuntoComOutroCaixa(tabela As String, pede As Func(Of String)) As String()
+        Using outroCaixa As New MySqlConnection("server=127.0.0.1;user id=root;database=evrafen")
+            outroCaixa.Open()
+            Dim transacao = outroCaixa.BeginTransaction()
+            Call New MySqlCommand("select id from " & tabela & " for update", outroCaixa) With {.Transaction = transacao}.ExecuteScalar()
+            Dim outro = Threading.Tasks.Task.Run(Function()
+                                                     Threading.Thread.Sleep(3000)
+                                                     Dim numero = New MySqlCommand("insert into " & tabela & " (idloja) values (" & Loja & "); select last_insert_id()", outroCaixa) With {.Transaction = transacao}.ExecuteScalar().ToString
+                                                     transacao.Commit()
+                                                     Return numero
+                                                 End Function)
+            Return {pede(), outro.Result}
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub Rps_pedido_junto_com_outro_caixa_leva_o_proprio_numero()
+        Dim numeros = NumerosJuntoComOutroCaixa("gw_rps_numero", Function() G.Pede("RPS GERA NUMERO").Split("|"c)(0))
+        Assert.NotEqual(numeros(1), numeros(0))
+    End Sub
+
+    <Fact>
+    Public Sub Nfce_emitida_junto_com_outro_caixa_leva_o_proprio_numero()
+        G.Pedido("901206")
+        Dim numeros = NumerosJuntoComOutroCaixa("gw_nfce_numero", Function()
+                                                                      G.Pede("NFCE CUPOM", pedido:="901206", setor:="BALCAO")
+                                                                      Return G.Sql("select sat_numero_cfe from obvivik_cupom where idloja=@0 and numero_pedido=901206", Loja).Rows(0)(0).ToString
+                                                                  End Function)
+        Assert.NotEqual(numeros(1), numeros(0))
     End Sub
 
     <Fact>
