@@ -196,14 +196,16 @@ Partial Module mdl_sat
                 dtRetorno = RealizaConecaoMysqlDinamicaDataTable("select id from gw_rps_numero where idloja='" & EscapaSql(Idloja) & "' and id=last_insert_id()", 1)
                 If dtRetorno.Rows.Count > 0 Then
                     ' Numbers stop at 12 digits. Past 999999999999 a new series row is created,
-                    ' the older series rows and this store's numbers are deleted, and the loop
+                    ' every store's older series rows and all numbers are deleted, and the loop
                     ' inserts again so numbering restarts under the new series.
                     If CDbl(dtRetorno.Rows(0)("id")) > 999999999999 Then
                         RealizaConecaoMysqlDinamicaDataTable("insert into gw_rps_serie (idloja) values ('" & EscapaSql(Idloja) & "')", 1)
                         dtRetornoSerie = RealizaConecaoMysqlDinamicaDataTable("select id from gw_rps_serie where idloja='" & EscapaSql(Idloja) & "' order by id desc", 1)
                         If dtRetornoSerie.Rows.Count > 0 Then
-                            RealizaConecaoMysqlDinamicaDataTable("delete from gw_rps_serie where idloja='" & EscapaSql(Idloja) & "' and id<'" & EscapaSql(dtRetornoSerie.Rows(0)("id")) & "'", 1)
-                            RealizaConecaoMysqlDinamicaDataTable("delete from gw_rps_numero where idloja='" & EscapaSql(Idloja) & "'", 1)
+                            ' The ids are shared by all stores, so every store's older series and all
+                            ' numbers go: each store restarts from 1 under a new series.
+                            RealizaConecaoMysqlDinamicaDataTable("delete from gw_rps_serie where id<'" & EscapaSql(dtRetornoSerie.Rows(0)("id")) & "'", 1)
+                            RealizaConecaoMysqlDinamicaDataTable("delete from gw_rps_numero", 1)
                             ' Once the number rows are removed, this lets the next insert restart
                             ' counting from 1.
                             RealizaConecaoMysqlDinamicaDataTable("ALTER TABLE gw_rps_numero AUTO_INCREMENT = 1", 1)
