@@ -1022,10 +1022,26 @@ Public Class StockTests
                        Dim item = Function(c As String) Banco("select vFrete,vDesc,vProd from gw_compras_produto where excluido=0 and idloja=1 and identradanfe=@p0 and cProd=@p1", controle, c).Rows(0)
                        Assert.Equal({1.5D, 1D, 9D}, item("D1").ItemArray.Select(Function(v) CDec(v)).ToArray())
                        Assert.Equal({0D, 0D, 10D}, item("D2").ItemArray.Select(Function(v) CDec(v)).ToArray())
+                       ' The invoice's total is the file's (20,50), not the last item's.
+                       Assert.Equal(20.5D, CDec(Valor("select total_nfe from gw_compras_entrada where id=@p0", controle)))
                        tela.Close()
                    Finally
                        Banco("delete from gw_compras_produto where identradanfe=@p0", controle)
                    End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>A manual invoice of two items keeps as its total the sum of both (48,00 + 30,00), not the last item's value.</summary>
+    <Fact>
+    Public Sub NotaManualDeDoisItensGuardaOTotalDaNota()
+        Executa(Sub()
+                   Dim tela = NotaManual("770506")
+                   tela.txtCodigoProduto.Text = Insumo.ToString : tela.txtDescricaoProduto.Text = "INSUMO ESTOQUE TESTE"
+                   tela.txtQtd.Text = "3" : tela.txtValorUnitario.Text = "10" : tela.txtFator.Text = "1" : tela.cmbUndCompra.Text = "KG" : tela.cmbUndVenda.Text = "KG"
+                   tela.txtGrupo.Text = "TESTE" : tela.txtSubGrupo.Text = "TESTE" : tela.txtPlano1.Text = "DESPESAS" : tela.txtPlano2.Text = "COMPRAS"
+                   Chama(tela, "GravaItem", False)
+                   Assert.Equal(78D, CDec(Valor("select total_nfe from gw_compras_entrada where id=@p0", tela.txtNumeroControle.Text)))
+                   tela.Close()
                End Sub)
     End Sub
 
