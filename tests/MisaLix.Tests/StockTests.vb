@@ -1045,6 +1045,21 @@ Public Class StockTests
                End Sub)
     End Sub
 
+    ''' <summary>An invoice whose only item was removed is refused at finishing and leaves no recipient record behind.</summary>
+    <Fact>
+    Public Sub NotaSemItensNaoFinalizaNemGuardaODestinatario()
+        Executa(Sub()
+                   Dim tela = NotaManual("770507")
+                   Dim controle = tela.txtNumeroControle.Text
+                   tela.grdViewProdutos.FocusedRowHandle = 0
+                   Chama(tela, "ExcluirProduto")
+                   Chama(tela, "FinalizarNfe")
+                   Assert.Contains(Mensagens, Function(m) m.Contains("Não foi possível selecionar os produtos"))
+                   Assert.Null(Valor("select id from gw_compras_destinatario where identradanfe=@p0", controle))
+                   tela.Close()
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub NotaSoFinalizaComDuplicatasIguaisAoTotal()
         Executa(Sub()
