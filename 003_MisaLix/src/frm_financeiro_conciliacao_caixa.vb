@@ -2,7 +2,8 @@ Public Class frm_financeiro_conciliacao_caixa
 
     ''' <summary>
     ''' One report instance serves every Gerar click. Each closing processed writes into the same
-    ''' subreport slots and text fields of this instance.
+    ''' subreport slots and text fields of this instance, and each closing row refills them as it
+    ''' prints.
     ''' </summary>
     Dim RelatorioFinanceiroConciliacao As New relatorio_financeiro_conciliacao_caixa
 
@@ -20,6 +21,20 @@ Public Class frm_financeiro_conciliacao_caixa
         dtpfinal.DateTime = Date.Now
 
         Call Me.CarregaListaEmpresas()
+
+        ' Each closing row, as it prints, fills the subreports and text fields with its own details.
+        AddHandler RelatorioFinanceiroConciliacao.Detail.BeforePrint, Sub()
+                                                                           Dim NumeroFechamento As Integer = RelatorioFinanceiroConciliacao.GetCurrentColumnValue("numero_fechamento")
+                                                                           Dim NumeroLoja As Integer = RelatorioFinanceiroConciliacao.GetCurrentColumnValue("idloja")
+                                                                           Call PenduraCortesia(NumeroFechamento, NumeroLoja)
+                                                                           Call RepiqueAutomaticoManual(NumeroFechamento, NumeroLoja)
+                                                                           Call GeraRelatorioDetalhamentoCaixaReceitas(NumeroFechamento, NumeroLoja)
+                                                                           Call GeraRelatorioDetalhamentoFinanceiroReceitas(NumeroFechamento, NumeroLoja)
+                                                                           Call GeraRelatorioDetalhamentoCaixaDespesas(NumeroFechamento, NumeroLoja)
+                                                                           Call GeraRelatorioDetalhamentoFinanceiroDespesas(NumeroFechamento, NumeroLoja)
+                                                                           Call GeraRelatorioDetalhamentoCaixaRetiradas(NumeroFechamento, NumeroLoja)
+                                                                           Call GeraRelatorioRecebimentoDetalhado(NumeroFechamento, NumeroLoja)
+                                                                       End Sub
 
     End Sub
 
@@ -163,8 +178,8 @@ Public Class frm_financeiro_conciliacao_caixa
             End If
 
             Sql = SqlConsulta & SqlEmpresas & SqlConsulta2
-            ' The same query runs twice. This copy feeds the main report, and the reader below
-            ' walks the closings to fill the subreports.
+            ' The same query runs twice. This copy feeds the main report, whose rows refill the
+            ' subreports as they print, and the reader below walks the closings to fill them.
             RelatorioFinanceiroConciliacao.DataSource = RealizaConecaoMysqlReport(Sql)
 
             Call RealizaConecaoMysql(Sql)

@@ -553,6 +553,32 @@ Public Class FinanceTests
                End Sub)
     End Sub
 
+    ''' <summary>The cash reconciliation report of two closings of the day: each closing's page shows its own detailed receipts.</summary>
+    <Fact>
+    Public Sub RelatorioDeConciliacaoDetalhaCadaFechamento()
+        NaTela(Sub()
+                   Banco("insert into gw_financeiro_conciliacao (idloja,numero_fechamento,data_base) values (1,990411,curdate()),(1,990412,curdate())")
+                   Banco("insert into gw_caixa_detalhatemp (idloja,numero_fechamento,recebimento,tipo,setor,valor) values (1,990411,'DINHEIRO','ESPECIE','BORDERO',31.5),(1,990412,'DINHEIRO','ESPECIE','BORDERO',46.5)")
+                   Try
+                       Dim tela = DirectCast(PeloMenu("BarButtonItem3", "frm_financeiro_conciliacao_caixa"), frm_financeiro_conciliacao_caixa)
+                       tela.GridView2.SetRowCellValue(0, "Check", "1")
+                       Previa()
+                       tela.Gerar.PerformClick()
+                       Espera()
+                       Dim relatorio = CType(tela.GetType().GetField("RelatorioFinanceiroConciliacao", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(tela), relatorio_financeiro_conciliacao_caixa)
+                       Dim pdf As New IO.MemoryStream
+                       relatorio.ExportToPdf(pdf)
+                       Dim texto = Text.Encoding.GetEncoding(1252).GetString(pdf.ToArray)
+                       ' The first closing's page shows its own receipts, before the second's.
+                       Assert.True(texto.IndexOf("(31,5000) Tj") >= 0 AndAlso texto.IndexOf("(31,5000) Tj") < texto.IndexOf("(46,5000) Tj"), "31,50 antes de 46,50")
+                       tela.Close()
+                   Finally
+                       Banco("delete from gw_caixa_detalhatemp where numero_fechamento in (990411,990412)")
+                       Banco("delete from gw_financeiro_conciliacao where numero_fechamento in (990411,990412)")
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>
     ''' The detailed receipts of a cash closing, from the reconciliation (its summary inside the screen as it opens): the closing, as MeltaNo's sale and register
     ''' close leave it, opened by a double click with its entry, receipts and withdrawal; the receipts grouped by method, each of them written to the
