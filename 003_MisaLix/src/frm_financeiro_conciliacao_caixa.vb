@@ -355,6 +355,23 @@ Public Class frm_financeiro_conciliacao_caixa
 
             RelatorioRecebimentoDetalhado.DataSource = RealizaConecaoMysqlReport(sql)
 
+            ' The loop below sums the totals; each row, as it prints, shows the values of its own method
+            ' and type.
+            AddHandler RelatorioRecebimentoDetalhado.Detail.BeforePrint, Sub()
+                                                                              Dim Recebimento As String = RelatorioRecebimentoDetalhado.GetCurrentColumnValue("recebimento")
+                                                                              Dim Tipo As String = RelatorioRecebimentoDetalhado.GetCurrentColumnValue("tipo")
+                                                                              RelatorioRecebimentoDetalhado.txtCaixaValor.Text = ValorSetorAnalise(numeroLoja, "BORDERO", Recebimento, Tipo, numeroFechamento)
+                                                                              RelatorioRecebimentoDetalhado.txtSistemaValor.Text = ValorSetorAnalise(numeroLoja, "SISTEMA", Recebimento, Tipo, numeroFechamento)
+                                                                              RelatorioRecebimentoDetalhado.txtCxSistemaValor.Text = RelatorioRecebimentoDetalhado.txtCaixaValor.Text - RelatorioRecebimentoDetalhado.txtSistemaValor.Text
+                                                                              If RelatorioRecebimentoDetalhado.txtCxSistemaValor.Text < 0 Then
+                                                                                  RelatorioRecebimentoDetalhado.txtCxSistemaValor.BackColor = Color.Red
+                                                                              Else
+                                                                                  RelatorioRecebimentoDetalhado.txtCxSistemaValor.BackColor = Color.Blue
+                                                                              End If
+                                                                              RelatorioRecebimentoDetalhado.txtFinanceiroValor.Text = ValorSetorAnalise(numeroLoja, "FINANCEIRO", Recebimento, Tipo, numeroFechamento)
+                                                                              RelatorioRecebimentoDetalhado.txtFinanceiroSistemaValor.Text = RelatorioRecebimentoDetalhado.txtFinanceiroValor.Text - RelatorioRecebimentoDetalhado.txtSistemaValor.Text
+                                                                          End Sub
+
             Call RealizaConecaoMysql2(sql)
 
             If RsTabela2.HasRows Then

@@ -545,6 +545,13 @@ Public Class FinanceTests
                        Dim relatorio = CType(tela.GetType().GetField("RelatorioFinanceiroConciliacao", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(tela), relatorio_financeiro_conciliacao_caixa)
                        Dim detalhe = CType(relatorio.subReport_recebimentos_detalhados.ReportSource, relatorio_financeiro_recebimentos_detalhados)
                        Assert.Equal("89,90 89,80 0,10", String.Join(" ", {detalhe.txtTotalCaixaValor, detalhe.txtTotalSistemaValor, detalhe.txtTotalCxSistemaValor}.Select(Function(l) CDec(l.Text).ToString("0.00"))))
+                       ' Each method's row shows its own values: the card's as well as the cash's.
+                       Dim pdf As New IO.MemoryStream
+                       relatorio.ExportToPdf(pdf)
+                       Dim texto = Text.Encoding.GetEncoding(1252).GetString(pdf.ToArray)
+                       For Each esperado In {"(59,9000) Tj", "(30,0000) Tj", "(29,9000) Tj"}
+                           Assert.Contains(esperado, texto)
+                       Next
                        tela.Close()
                    Finally
                        Banco("delete from gw_caixa_detalhatemp where numero_fechamento=990401")
