@@ -63,7 +63,7 @@ Public Class cls_financeiro_livro_caixa
                 saldoatual = saldoBanco - DadosConta.Liquido
             End If
             tabela01 = New DataTable
-            RealizaConecaoMysqlDataTable("insert into gw_financeiro_livrocaixa (idloja,numero_caixa,codigo_operador,nome_operador) values ('" & DadosConta.IdLojaCadastro & "','" & numeroCaixa & "','" & codigoUsuarioAbertura & "','" & nomeUsuarioAbertura & "')")
+            RealizaConecaoMysqlDataTable("insert into gw_financeiro_livrocaixa (idloja,numero_caixa,codigo_operador,nome_operador) values ('" & DadosConta.IdLojaCadastro & "','" & numeroCaixa & "','" & codigoUsuarioAbertura & "','" & MySqlHelper.EscapeString(nomeUsuarioAbertura) & "')")
             '###############################################################################
             tabela01 = RealizaConecaoMysqlDataTable("select id from gw_financeiro_livrocaixa where excluido=0 and idloja='" & DadosConta.IdLojaCadastro & "' and numero_caixa='" & numeroCaixa & "' and codigo_operador='" & codigoUsuarioAbertura & "' order by id desc limit 0,1")
             If tabela01.Rows.Count > 0 Then
@@ -80,7 +80,7 @@ Public Class cls_financeiro_livro_caixa
             If contasFinanceira.DadosGerais.SetorReferencia = SetorReferenciaConta.TRANSFERENCIA Then
                 '############fica como esta pois já esta marcado para compensado############### 
             Else
-                RealizaConecaoMysqlDataTable("update gw_financeiro_contas set compensado=1,data_compesado='" & FormataDataMysql(DadosConta.DataCompensacao) & "',codigo_operadorcompensado='" & codigoUsuarioAbertura & "',nome_operadorcompensado='" & nomeUsuarioAbertura & "',datahora_compensado='" & ObterDataHoraPadraoMysql() & "',id_banco='" & contaBancaria.CodigoBancoInterno & "',banco='" & contaBancaria.NomeInstituicao & "' where id='" & DadosConta.NumeroConta & "'")
+                RealizaConecaoMysqlDataTable("update gw_financeiro_contas set compensado=1,data_compesado='" & FormataDataMysql(DadosConta.DataCompensacao) & "',codigo_operadorcompensado='" & codigoUsuarioAbertura & "',nome_operadorcompensado='" & MySqlHelper.EscapeString(nomeUsuarioAbertura) & "',datahora_compensado='" & ObterDataHoraPadraoMysql() & "',id_banco='" & contaBancaria.CodigoBancoInterno & "',banco='" & contaBancaria.NomeInstituicao & "' where id='" & DadosConta.NumeroConta & "'")
             End If
             Return True
         Catch ex As Exception
@@ -101,12 +101,12 @@ Public Class cls_financeiro_livro_caixa
                     t2 = New DataTable
                     t2 = RealizaConecaoMysqlDataTable("select id,idloja from gw_financeiro_livrocaixa where setor_cadastro='" & "TRANSFERENCIA" & "' and numero_conta='" & DadosConta.NumeroConta & "'")
                     For i = 0 To t2.Rows.Count - 1
-                        RealizaConecaoMysqlDataTable("update gw_financeiro_livrocaixa set excluido=1,motivo='" & MySqlHelper.EscapeString(Mid(DadosConta.MotivoExclusao, 1, 500)) & "',datahora_excluido='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & codigoUsuarioAbertura & "',nome_operador='" & nomeUsuarioAbertura & "' where idloja='" & t2.Rows(i).Item("idloja") & "' and id='" & t2.Rows(i).Item("id") & "'")
+                        RealizaConecaoMysqlDataTable("update gw_financeiro_livrocaixa set excluido=1,motivo='" & MySqlHelper.EscapeString(Mid(DadosConta.MotivoExclusao, 1, 500)) & "',datahora_excluido='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & codigoUsuarioAbertura & "',nome_operador='" & MySqlHelper.EscapeString(nomeUsuarioAbertura) & "' where idloja='" & t2.Rows(i).Item("idloja") & "' and id='" & t2.Rows(i).Item("id") & "'")
                     Next
                     '#################marca a transferencia como excluída################################
-                    RealizaConecaoMysqlDataTable("update gw_financeiro_transferencia set excluido=1,codigo_operador='" & codigoUsuarioAbertura & "',nome_operador='" & nomeUsuarioAbertura & "',datahora='" & ObterDataHoraPadraoMysql() & "' where id='" & DadosConta.NumeroConta & "'")
+                    RealizaConecaoMysqlDataTable("update gw_financeiro_transferencia set excluido=1,codigo_operador='" & codigoUsuarioAbertura & "',nome_operador='" & MySqlHelper.EscapeString(nomeUsuarioAbertura) & "',datahora='" & ObterDataHoraPadraoMysql() & "' where id='" & DadosConta.NumeroConta & "'")
                 Else
-                    RealizaConecaoMysqlDataTable("update gw_financeiro_livrocaixa set excluido=1,motivo='" & MySqlHelper.EscapeString(Mid(DadosConta.MotivoExclusao, 1, 500)) & "',datahora_excluido='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & codigoUsuarioAbertura & "',nome_operador='" & nomeUsuarioAbertura & "' where idloja='" & DadosConta.IdLojaCadastro & "' and id='" & DadosConta.IdLivroCaixa & "'")
+                    RealizaConecaoMysqlDataTable("update gw_financeiro_livrocaixa set excluido=1,motivo='" & MySqlHelper.EscapeString(Mid(DadosConta.MotivoExclusao, 1, 500)) & "',datahora_excluido='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & codigoUsuarioAbertura & "',nome_operador='" & MySqlHelper.EscapeString(nomeUsuarioAbertura) & "' where idloja='" & DadosConta.IdLojaCadastro & "' and id='" & DadosConta.IdLivroCaixa & "'")
                 End If
                 '####################################################################################
             Else
@@ -117,7 +117,7 @@ Public Class cls_financeiro_livro_caixa
                 For i = 0 To tabela01.Rows.Count - 1
                     If tabela01.Rows(i).Item("setor_cadastro") = "TRANSFERENCIA" Or tabela01.Rows(i).Item("setor_cadastro") = "ACERTO" Then
                     Else
-                        RealizaConecaoMysqlDataTable("update gw_financeiro_livrocaixa set excluido=1,motivo='" & MySqlHelper.EscapeString(Mid(UCase(DadosConta.MotivoExclusao), 1, 500)) & "',datahora_excluido='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & codigoUsuarioAbertura & "',nome_operador='" & nomeUsuarioAbertura & "' where idloja='" & DadosConta.IdLojaCadastro & "' and id='" & tabela01.Rows(i).Item("id") & "'")
+                        RealizaConecaoMysqlDataTable("update gw_financeiro_livrocaixa set excluido=1,motivo='" & MySqlHelper.EscapeString(Mid(UCase(DadosConta.MotivoExclusao), 1, 500)) & "',datahora_excluido='" & ObterDataHoraPadraoMysql() & "',codigo_operador='" & codigoUsuarioAbertura & "',nome_operador='" & MySqlHelper.EscapeString(nomeUsuarioAbertura) & "' where idloja='" & DadosConta.IdLojaCadastro & "' and id='" & tabela01.Rows(i).Item("id") & "'")
                     End If
                 Next
                 RealizaConecaoMysqlDataTable("update gw_financeiro_contas set compensado=0 where idloja='" & DadosConta.IdLojaCadastro & "' and id='" & DadosConta.NumeroConta & "'")

@@ -760,8 +760,9 @@ Public Class FinanceTests
     End Sub
 
     ''' <summary>
-    ''' Bank transfer from the cash book: the amount leaves one bank and enters the other, both written to the cash book
-    ''' under the transfer; removing it from the list cancels the transfer and its cash book entries.
+    ''' Bank transfer from the cash book, by an operator whose name holds an apostrophe (JOAO D'AVILA): the amount leaves one bank
+    ''' and enters the other, both written to the cash book under the transfer; removing it from the list cancels the transfer and
+    ''' its cash book entries.
     ''' </summary>
     <Fact>
     Public Sub TransferenciaEntreBancosGravadaEExcluida()
@@ -769,8 +770,10 @@ Public Class FinanceTests
                    Dim idA = NovoBanco("BANCO TRANSF A", 89.9D)
                    Dim idB = NovoBanco("BANCO TRANSF B", 0)
                    Banco("update gw_banco set limite=500 where id=@p0", idA)
+                   Dim nome = NomeUsuarioAbertura
                    Try
                        Dim livro = DirectCast(PeloMenu("btnLivroCaixa", "frm_financeiro_livro_caixa"), frm_financeiro_livro_caixa)
+                       NomeUsuarioAbertura = "JOAO D'AVILA"
                        Dim lido As String = Nothing, saldoA As Decimal
                        QuandoAbrir(Of frm_financeiro_transferencia)(Sub(d)
                                                                         d.cmbBancoDebito.EditValue = CDbl(idA)
@@ -798,11 +801,12 @@ Public Class FinanceTests
                        Assert.Equal(459.5D, CDec(transf.Rows(0)("saldoatual_debito")))
                        Assert.Equal(49.4D, saldoA)
                        Assert.Equal(1, CInt(transf.Rows(0)("excluido")))
-                       Dim caixa = Banco("select setor_financeiro,id_banco,liquido_conta,excluido from gw_financeiro_livrocaixa where setor_referencia='TRANSFERENCIA' and numero_conta=@p0 order by setor_financeiro", transf.Rows(0)("id"))
+                       Dim caixa = Banco("select setor_financeiro,id_banco,liquido_conta,excluido,nome_operador from gw_financeiro_livrocaixa where setor_referencia='TRANSFERENCIA' and numero_conta=@p0 order by setor_financeiro", transf.Rows(0)("id"))
                        Assert.Equal({"CREDITO " & idB & " 40,50", "DEBITO " & idA & " 40,50"}, caixa.AsEnumerable.Select(Function(r) r(0).ToString & " " & r(1).ToString & " " & CDec(r(2)).ToString("0.00")).ToArray)
-                       Assert.All(caixa.AsEnumerable, Sub(r) Assert.Equal(1, CInt(r("excluido"))))
+                       Assert.All(caixa.AsEnumerable, Sub(r) Assert.Equal("1 JOAO D'AVILA", r("excluido").ToString & " " & r("nome_operador").ToString))
                        livro.Close()
                    Finally
+                       NomeUsuarioAbertura = nome
                        Banco("delete from gw_financeiro_livrocaixa where setor_referencia='TRANSFERENCIA' and numero_conta in (select id from gw_financeiro_transferencia where idbancodebito=@p0)", idA)
                        Banco("delete from gw_financeiro_transferencia where idbancodebito=@p0", idA)
                        Banco("delete from gw_banco where id in (@p0,@p1)", idA, idB)
