@@ -764,7 +764,7 @@ Public Class cls_sistema_suporte
             _tempoAtendimento = utilitarios.Calculo.CalculoDiferencaDataHoraTexto(_dataHoraInicioAtendimento)
             Dim tempo As TimeSpan
             tempo = utilitarios.Calculo.CalculoDiferencaDataHoraHMS(_dataHoraInicioAtendimento)
-            ConsultaMysqlParametros("update gw_assistencia_os set finalizado=1,data_finalizado=@p0,hora_finalizado=@p1,datahora_finalizado=@p2,tempo_atendimento=@p3,fantasia=@p4,razao=@p5,ocorrencia=@p6,solucao=@p7,codigo_operador=@p8,nome_operador=@p9,codigo_tecnico=@p8,nome_tecnico=@p9,sistema=@p10,solicitante=@p11,modulo=@p12,sub_modulo=@p13,tempo_atendimento_hora=@p14 where excluido=0 and idloja=@p15 and numero_os=@p16", ObterDataAtualPadraoMysql(), TimeOfDay.ToString("h:mm:ss tt"), ObterDataHoraPadraoMysql(), _tempoAtendimento, Clientes.NomeFantasia, Clientes.RazaoEmpresa, _ocorrencia, _solucao, CodigoUsuarioAbertura, NomeUsuarioAbertura, _sistemaEmpresa, _solicitante, _modulo, _subModulo, tempo.ToString, _idLojaCadastro, _numeroAtendimento)
+            ConsultaMysqlParametros("update gw_assistencia_os set finalizado=1,data_finalizado=@p0,hora_finalizado=@p1,datahora_finalizado=@p2,tempo_atendimento=@p3,fantasia=@p4,razao=@p5,ocorrencia=@p6,solucao=@p7,codigo_operador=@p8,nome_operador=@p9,codigo_tecnico=@p8,nome_tecnico=@p9,sistema=@p10,solicitante=@p11,modulo=@p12,sub_modulo=@p13,tempo_atendimento_hora=@p14 where excluido=0 and idloja=@p15 and numero_os=@p16", ObterDataAtualPadraoMysql(), TimeOfDay.ToString("HH:mm:ss"), ObterDataHoraPadraoMysql(), _tempoAtendimento, Clientes.NomeFantasia, Clientes.RazaoEmpresa, _ocorrencia, _solucao, CodigoUsuarioAbertura, NomeUsuarioAbertura, _sistemaEmpresa, _solicitante, _modulo, _subModulo, tempo.ToString, _idLojaCadastro, _numeroAtendimento)
         Catch ex As Exception
             Throw New Exception(ex.Message)
         End Try
@@ -1398,7 +1398,7 @@ Public Class cls_sistema_suporte
                     RealizaConecaoMysqlDataTable("insert gw_assistencia_os (numero_os,idloja) values ('" & _numeroAtendimento & "','" & _idLojaCadastro & "')")
                     _dataHoraInicioAtendimento = Date.Now
                     _dataInicioAtendimento = Date.Now.Date
-                    horaInicio = TimeOfDay.ToString("h:mm:ss tt")
+                    horaInicio = TimeOfDay.ToString("HH:mm:ss")
                 End If
             Else
                 ocorrenciaSalvo = _ocorrencia

@@ -647,6 +647,8 @@ Public Class NFeReportsTests
                        Espera()
                        Assert.Contains("Operação concluída com sucesso!", Mensagens)
                        Assert.Equal("REINSTALADO EM C:\EVRAFEN\SAT", Valor("select solucao from gw_assistencia_os where idloja=1 and codigo_cliente=990071 and finalizado=1 and numero_os<>990072").ToString)
+                       ' Start and end times are kept on the 24-hour clock, the hour of the start's and end's date and time.
+                       Assert.Equal(1, CInt(Valor("select count(*) from gw_assistencia_os where codigo_cliente=990071 and finalizado=1 and numero_os<>990072 and hour(hora_iniciado)=hour(datahora_iniciado) and hour(hora_finalizado)=hour(datahora_finalizado)")))
                        atendimento.btnVoltar.PerformClick()
 
                        Dim gestor = Telas.frm_suporte_gestor
