@@ -360,11 +360,15 @@ Public Class frm_consulta_cnpj
                                 frm_clientes.txtEmail.Text = RemoveAcentos(Replace(ocliente.Element("ENDERECO_ELETRONICO"), "*", ""))
 
 
-                                frm_clientes.txtDDD.Text = Trim(RemoveAcentos(Replace(Replace(Split(Split(ocliente.Element("TELEFONE"), "/")(0), ")")(0), "(", ""), "*", "")))
-                                frm_clientes.txtTelefone.Text = Trim(RemoveAcentos(Replace(Replace(Split(Split(ocliente.Element("TELEFONE"), "/")(0), ")")(1), "*", ""), "-", "")))
-                                If Not Split(ocliente.Element("TELEFONE"), "/")(1) = Nothing Then
-                                    frm_clientes.txtObservacao.Text = "TELEFONE PARA CONTATO: " & Trim(Replace(Split(Split(ocliente.Element("TELEFONE"), "/")(0), ")")(0), "(", "")) & " " & Trim(RemoveAcentos(Replace(Split(Split(ocliente.Element("TELEFONE"), "/")(1), ")")(1), "-", "")))
-                                End If
+                                Try
+                                    frm_clientes.txtDDD.Text = Trim(RemoveAcentos(Replace(Replace(Split(Split(ocliente.Element("TELEFONE"), "/")(0), ")")(0), "(", ""), "*", "")))
+                                    frm_clientes.txtTelefone.Text = Trim(RemoveAcentos(Replace(Replace(Split(Split(ocliente.Element("TELEFONE"), "/")(0), ")")(1), "*", ""), "-", "")))
+                                    If Not Split(ocliente.Element("TELEFONE"), "/")(1) = Nothing Then
+                                        frm_clientes.txtObservacao.Text = "TELEFONE PARA CONTATO: " & Trim(Replace(Split(Split(ocliente.Element("TELEFONE"), "/")(0), ")")(0), "(", "")) & " " & Trim(RemoveAcentos(Replace(Split(Split(ocliente.Element("TELEFONE"), "/")(1), ")")(1), "-", "")))
+                                    End If
+                                Catch ex As Exception
+
+                                End Try
 
                                 frm_clientes.txtAtividadeEconomicaPrincipal.Text = RemoveAcentos(Replace(ocliente.Element("CODIGO_E_DESCRICAO_DA_ATIVIDADE_ECONOMICA_PRINCIPAL"), "*", ""))
                                 frm_clientes.txtCodigoAtividadeSecundaria.Text = RemoveAcentos(Replace(ocliente.Element("CODIGO_E_DESCRICAO_DAS_ATIVIDADES_ECONOMICAS_SECUNDQRIAS"), "*", ""))
