@@ -227,7 +227,7 @@ Public Class frm_motivo_exclusao
                     Me.rpgGravar.Visible = True
                     Me.Text = "Motivo do Retorno"
 
-                Case "ARQUIVO DIGITAL INSERÇÃO DOCUMENTO"
+                Case "ARQUIVO DIGITAL INSERÇÃO DOCUMENTO", "ARQUIVO DIGITAL INSERÇÃO PASTA", "ARQUIVO DIGITAL INSERÇÃO GAVETA", "ARQUIVO DIGITAL INSERÇÃO ARQUIVO"
                     Me.vArquivoExcluir = frm_inserir_arquivo.ArquivoPesquisa
                     Me.vGavetaExcluir = frm_inserir_arquivo.GavetaPesquisa
                     Me.vPastaExcluir = frm_inserir_arquivo.PastaPesquisa

@@ -530,6 +530,31 @@ Public Class RegistrationsTests
                End Sub)
     End Sub
 
+    ''' <summary>A folder deleted with a reason from the digital archive's insertion screen is the one it names.</summary>
+    <Fact>
+    Public Sub MotivoExclusaoExcluiAPastaDoArquivoDigital()
+        NaTela(Sub()
+                   Inicia()
+                   Dim arquivo As New cls_cadastro_arquivo_digital With {.idlojaArquivoDigital = "1", .nomearquivo = "ARQ MOTIVO TESTE", .nomegaveta = "GAVETA MOTIVO", .nomepastaArquivoDigitalPasta = "PASTA MOTIVO"}
+                   Try
+                       arquivo.Grava()
+                       Telas.frm_inserir_arquivo.ArquivoPesquisa = "ARQ MOTIVO TESTE"
+                       Telas.frm_inserir_arquivo.GavetaPesquisa = "GAVETA MOTIVO"
+                       Telas.frm_inserir_arquivo.PastaPesquisa = "PASTA MOTIVO"
+                       FormChamaMotivoExclusao = "ARQUIVO DIGITAL INSERÇÃO PASTA"
+                       QuandoAbrir(Of frm_motivo_exclusao)(Sub(motivo)
+                                                                motivo.txtMotivo.Text = "PASTA SEM DOCUMENTOS"
+                                                                motivo.btnGravar.PerformClick()
+                                                            End Sub)
+                       Telas.frm_motivo_exclusao.ShowDialog()
+                       Assert.Equal("0,0,1", Valor("select group_concat(excluido order by tipo) from gw_arquivo_digital where idloja=1 and arquivo='ARQ MOTIVO TESTE'").ToString)
+                   Finally
+                       FormChamaMotivoExclusao = ""
+                       Banco("delete from gw_arquivo_digital where arquivo='ARQ MOTIVO TESTE'")
+                   End Try
+               End Sub)
+    End Sub
+
     ''' <summary>
     ''' The CNPJ lookup from the suppliers screen (its ribbon's Consulta CNPJ) asks the local server: a number that the
     ''' server's data file lacks shows the registry's not-found status; the company the file holds fills the supplier.
@@ -540,7 +565,7 @@ Public Class RegistrationsTests
         IO.Directory.CreateDirectory(IO.Path.Combine(www, "funcoes", "consulta"))
         IO.File.WriteAllText(IO.Path.Combine(www, "funcoes", "consulta", "empresas.xml"), "<empresas><cliente><NUMERO_DE_INSCRICAO>11.444.777/0001-61</NUMERO_DE_INSCRICAO>" &
             "<NOME_EMPRESARIAL>COMÉRCIO CONSULTA LTDA</NOME_EMPRESARIAL><NOME_FANTASIA>********</NOME_FANTASIA><LOGRADOURO>RUA DAS FLORES</LOGRADOURO><NUMERO>120</NUMERO>" &
-            "<BAIRRO_DISTRITO>CENTRO</BAIRRO_DISTRITO><MUNICIPIO>CAMPINAS</MUNICIPIO><UF>SP</UF></cliente></empresas>")
+            "<BAIRRO_DISTRITO>CENTRO</BAIRRO_DISTRITO><MUNICIPIO>CAMPINAS</MUNICIPIO><UF>SP</UF><TELEFONE>(19) 3232-1000</TELEFONE><SITUACAO_CADASTRAL>ATIVA</SITUACAO_CADASTRAL></cliente></empresas>")
         Dim servidor = NFeReportsTests.ServidorLocal(www, www, porta)
         NaTela(Sub()
                    Inicia()
@@ -566,7 +591,14 @@ Public Class RegistrationsTests
                        Assert.Equal({"COMERCIO CONSULTA LTDA", "COMERCIO CONSULTA LTDA", "RUA DAS FLORES", "120", "CAMPINAS", "SP"},
                                     {tela.txtNome.Text, tela.txtSobreNomeRazaoSocial.Text, tela.txtEndereco.Text, tela.txtNumero.Text, tela.txtCidade.Text, tela.cboEstado.Text})
                        tela.Close()
+                       ' Asked for the customers' screen, the company with a single phone fills it too.
+                       FormConsultaCnpj = "CLIENTES"
+                       Telas.frm_clientes.txtCPFCNPJ.Text = "11444777000161"
+                       dialogo.ShowDialog()
+                       Assert.Equal({"19", "32321000", "ATIVA"}, {Telas.frm_clientes.txtDDD.Text, Telas.frm_clientes.txtTelefone.Text, Telas.frm_clientes.txtSituacaoCadastral.Text})
                    Finally
+                       FormConsultaCnpj = ""
+                       Telas.frm_clientes.Dispose()
                        RemoveHandler dialogo.Shown, pesquisa
                        PortaWamp = "80"
                        servidor.Kill()
