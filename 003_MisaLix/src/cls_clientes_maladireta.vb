@@ -619,25 +619,28 @@ Public Class cls_clientes_maladireta
                 tblGeral.Columns.Add("id", GetType(Double))
                 tblGeral.Columns.Add("nome_completo", GetType(String))
                 tblGeral.Columns.Add("email", GetType(String))
-                For u As Integer = 0 To grdClientes.RowCount - 1
-                    If ValidaEmail(grdClientes.GetRowCellValue(u, "email").ToString) Then
-                        existeEmailCliente = False
-                        If tblGeral.Select("email='" & grdClientes.GetRowCellValue(u, "email").ToString.Replace("'", "''") & "'").Length > 0 Then
-                            existeEmailCliente = True
-                        End If
-                        If existeEmailCliente = False Then
-                            If grdClientes.GetRowCellValue(u, "tipo_cliente").ToString() = "FISICA" Then
-                                nomeCliente = grdClientes.GetRowCellValue(u, "nome").ToString & " " & grdClientes.GetRowCellValue(u, "sobrenome").ToString
-                            Else
-                                nomeCliente = grdClientes.GetRowCellValue(u, "sobrenome").ToString
+                ' The grid belongs to the screen, which goes on running while this thread sends, so its rows are read on the screen's thread.
+                grdClientes.GridControl.Invoke(New Action(Sub()
+                    For u As Integer = 0 To grdClientes.RowCount - 1
+                        If ValidaEmail(grdClientes.GetRowCellValue(u, "email").ToString) Then
+                            existeEmailCliente = False
+                            If tblGeral.Select("email='" & grdClientes.GetRowCellValue(u, "email").ToString.Replace("'", "''") & "'").Length > 0 Then
+                                existeEmailCliente = True
                             End If
-                            tblGeral.Rows.Add(
-                               grdClientes.GetRowCellValue(u, "id").ToString() _
-                               , nomeCliente _
-                               , grdClientes.GetRowCellValue(u, "email").ToString())
+                            If existeEmailCliente = False Then
+                                If grdClientes.GetRowCellValue(u, "tipo_cliente").ToString() = "FISICA" Then
+                                    nomeCliente = grdClientes.GetRowCellValue(u, "nome").ToString & " " & grdClientes.GetRowCellValue(u, "sobrenome").ToString
+                                Else
+                                    nomeCliente = grdClientes.GetRowCellValue(u, "sobrenome").ToString
+                                End If
+                                tblGeral.Rows.Add(
+                                   grdClientes.GetRowCellValue(u, "id").ToString() _
+                                   , nomeCliente _
+                                   , grdClientes.GetRowCellValue(u, "email").ToString())
+                            End If
                         End If
-                    End If
-                Next
+                    Next
+                                                          End Sub))
 
                 If tblGeral.Rows.Count <= 0 Then
                     Throw New Exception("Nenhum email válido,operação cancelada!")
